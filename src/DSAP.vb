@@ -1,0 +1,2 @@
+Partial Class DSAP
+End Class

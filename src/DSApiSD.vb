@@ -1,0 +1,2 @@
+Partial Class DSApiSD
+End Class

@@ -1,0 +1,5 @@
+Partial Class DSPOS
+    Partial Public Class DTPOSDataTable
+    End Class
+
+End Class

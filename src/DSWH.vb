@@ -1,0 +1,2 @@
+Partial Public Class DSWH
+End Class

@@ -1,0 +1,79 @@
+Partial Class FrmAkj
+    Inherits System.Windows.Forms.Form
+#Region " Windows Form Designer generated code "
+
+	Friend WithEvents GrdFormal As Infragistics.Win.UltraWinGrid.UltraGrid
+	Friend WithEvents TabCtr1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+	Friend WithEvents UltraTabSharedControlsPage4 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+	Friend WithEvents UltraTabPageControl22 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+	Friend WithEvents UltraGroupBox13 As Infragistics.Win.Misc.UltraGroupBox
+	Friend WithEvents UltraTabPageControl23 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+	Friend WithEvents UltraGroupBox15 As Infragistics.Win.Misc.UltraGroupBox
+	Friend WithEvents UltraTabPageControl24 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+	Friend WithEvents UltraGroupBox16 As Infragistics.Win.Misc.UltraGroupBox
+	Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+	Friend WithEvents UltraTabPageControl8 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+	Friend WithEvents UltraGroupBox5 As Infragistics.Win.Misc.UltraGroupBox
+	Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
+	Friend WithEvents Label25 As System.Windows.Forms.Label
+	Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+	Friend WithEvents Label26 As System.Windows.Forms.Label
+	Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
+	Friend WithEvents Label27 As System.Windows.Forms.Label
+	Friend WithEvents TextBox20 As System.Windows.Forms.TextBox
+	Friend WithEvents Label28 As System.Windows.Forms.Label
+	Friend WithEvents UltraGroupBox6 As Infragistics.Win.Misc.UltraGroupBox
+	Friend WithEvents Label29 As System.Windows.Forms.Label
+	Friend WithEvents TextBox21 As System.Windows.Forms.TextBox
+	Friend WithEvents TextBox22 As System.Windows.Forms.TextBox
+	Friend WithEvents TextBox23 As System.Windows.Forms.TextBox
+	Friend WithEvents Label30 As System.Windows.Forms.Label
+	Friend WithEvents TextBox24 As System.Windows.Forms.TextBox
+	Friend WithEvents TextBox25 As System.Windows.Forms.TextBox
+	Friend WithEvents TextBox26 As System.Windows.Forms.TextBox
+	Friend WithEvents Label31 As System.Windows.Forms.Label
+	Friend WithEvents Label32 As System.Windows.Forms.Label
+	Friend WithEvents Label33 As System.Windows.Forms.Label
+	Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+	Friend WithEvents TextBox27 As System.Windows.Forms.TextBox
+	Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
+	Friend WithEvents TextBox28 As System.Windows.Forms.TextBox
+	Friend WithEvents ComboBox5 As System.Windows.Forms.ComboBox
+	Friend WithEvents TextBox29 As System.Windows.Forms.TextBox
+	Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
+	Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton
+	Friend WithEvents Label34 As System.Windows.Forms.Label
+	Friend WithEvents RadioButton5 As System.Windows.Forms.RadioButton
+	Friend WithEvents RadioButton6 As System.Windows.Forms.RadioButton
+	Friend WithEvents TextBox30 As System.Windows.Forms.TextBox
+	Friend WithEvents TextBox31 As System.Windows.Forms.TextBox
+	Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+	Friend WithEvents TextBox32 As System.Windows.Forms.TextBox
+	Friend WithEvents Label35 As System.Windows.Forms.Label
+	Friend WithEvents Label36 As System.Windows.Forms.Label
+	Friend WithEvents Label37 As System.Windows.Forms.Label
+	Friend WithEvents Label38 As System.Windows.Forms.Label
+	Friend WithEvents Label39 As System.Windows.Forms.Label
+	Friend WithEvents Label40 As System.Windows.Forms.Label
+	Friend WithEvents Label41 As System.Windows.Forms.Label
+	Friend WithEvents Label42 As System.Windows.Forms.Label
+	Friend WithEvents Label43 As System.Windows.Forms.Label
+	Friend WithEvents Label44 As System.Windows.Forms.Label
+	Friend WithEvents Label45 As System.Windows.Forms.Label
+	Friend WithEvents UltraTabPageControl9 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+	Friend WithEvents UltraGroupBox7 As Infragistics.Win.Misc.UltraGroupBox
+	Friend WithEvents UltraGrid1 As Infragistics.Win.UltraWinGrid.UltraGrid
+	Friend WithEvents UltraTabPageControl10 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+	Friend WithEvents UltraGroupBox8 As Infragistics.Win.Misc.UltraGroupBox
+	Friend WithEvents UltraTabPageControl11 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+	Friend WithEvents UltraTabPageControl12 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+	Friend WithEvents UltraTabPageControl13 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+	Friend WithEvents UltraTabPageControl14 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+	Friend WithEvents UltraTabSharedControlsPage3 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+	Friend WithEvents UltraTabPageControl15 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+	Friend WithEvents UltraGroupBox9 As Infragistics.Win.Misc.UltraGroupBox
+	Friend WithEvents TextBox33 As System.Windows.Forms.TextBox
+	Friend WithEvents Label46 As System.Windows.Forms.Label
+
+#End Region
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmAkj
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraTabPageControl30 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGroupBox17 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraGroupBox3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents GrdRef As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraGroupBox18 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents tboxket As System.Windows.Forms.TextBox
+    Friend WithEvents Cmbjpk As System.Windows.Forms.ComboBox
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Cmblps As System.Windows.Forms.ComboBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents txtboxtempat As System.Windows.Forms.TextBox
+    Friend WithEvents txtboxperjalanan As System.Windows.Forms.TextBox
+    Friend WithEvents txtboxkerjamlm As System.Windows.Forms.TextBox
+    Friend WithEvents txtboxlembur As System.Windows.Forms.TextBox
+    Friend WithEvents txtboxrotasi As System.Windows.Forms.TextBox
+    Friend WithEvents txtboxshift1 As System.Windows.Forms.TextBox
+    Friend WithEvents TabCtr3 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage6 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl31 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGroupBox19 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabPageControl32 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGroupBox20 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents grdsk As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraTabPageControl33 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGroupBox21 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents GrdExp As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents Label102 As System.Windows.Forms.Label
+    Friend WithEvents Label101 As System.Windows.Forms.Label
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents Label98 As System.Windows.Forms.Label
+    Friend WithEvents Label99 As System.Windows.Forms.Label
+    Friend WithEvents Label100 As System.Windows.Forms.Label
+    Friend WithEvents tboxtelpayah As System.Windows.Forms.TextBox
+    Friend WithEvents tboxalmayah As System.Windows.Forms.TextBox
+    Friend WithEvents dtglayah As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tboxtlhrayah As System.Windows.Forms.TextBox
+    Friend WithEvents tboxanak3 As System.Windows.Forms.TextBox
+    Friend WithEvents tboxanak2 As System.Windows.Forms.TextBox
+    Friend WithEvents tboxanak1 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,49 @@
+Partial Class FrmAkj
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tboxistri As System.Windows.Forms.TextBox
+    Friend WithEvents Tboxsuami As System.Windows.Forms.TextBox
+    Friend WithEvents tboxibu As System.Windows.Forms.TextBox
+    Friend WithEvents tboxayah As System.Windows.Forms.TextBox
+    Friend WithEvents Label107 As System.Windows.Forms.Label
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Friend WithEvents tboxtelpanak3 As System.Windows.Forms.TextBox
+    Friend WithEvents tboxalmanak3 As System.Windows.Forms.TextBox
+    Friend WithEvents dtglanak3 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tboxtlhranak3 As System.Windows.Forms.TextBox
+    Friend WithEvents tboxtelpanak2 As System.Windows.Forms.TextBox
+    Friend WithEvents tboxalmanak2 As System.Windows.Forms.TextBox
+    Friend WithEvents dtglanak2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tboxtlhranak2 As System.Windows.Forms.TextBox
+    Friend WithEvents tboxtelpanak1 As System.Windows.Forms.TextBox
+    Friend WithEvents tboxalmanak1 As System.Windows.Forms.TextBox
+    Friend WithEvents dtglanak1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tboxtlhranak1 As System.Windows.Forms.TextBox
+    Friend WithEvents tboxtelpistri As System.Windows.Forms.TextBox
+    Friend WithEvents tboxalmistri As System.Windows.Forms.TextBox
+    Friend WithEvents dtglistri As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tboxtlhristri As System.Windows.Forms.TextBox
+    Friend WithEvents tboxtelpsuami As System.Windows.Forms.TextBox
+    Friend WithEvents tboxalmsuami As System.Windows.Forms.TextBox
+    Friend WithEvents dtglsuami As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tboxtlhsuami As System.Windows.Forms.TextBox
+    Friend WithEvents tboxtelpibu As System.Windows.Forms.TextBox
+    Friend WithEvents tboxalmibu As System.Windows.Forms.TextBox
+    Friend WithEvents dtglibu As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tboxtlhribu As System.Windows.Forms.TextBox
+    Friend WithEvents Label108 As System.Windows.Forms.Label
+    Friend WithEvents grdkenalan As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraGroupBox23 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents grdkegiatan As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraGroupBox24 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents tboxpengsamp As System.Windows.Forms.TextBox
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents Label112 As System.Windows.Forms.Label
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents Label114 As System.Windows.Forms.Label
+    Friend WithEvents UltraGroupBox22 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraGrid5 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents tboxmulkrj As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmAkj
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tboxjml_hut As System.Windows.Forms.TextBox
+    Friend WithEvents tboxpenjsingkat As System.Windows.Forms.TextBox
+    Friend WithEvents UltraGroupBox25 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents dtglakhirstskaryawan As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtglawalstskaryawan As System.Windows.Forms.DateTimePicker
+    Friend WithEvents UltraGroupBox26 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents tboxketkeputusan As System.Windows.Forms.TextBox
+    Friend WithEvents tboxketerangan As System.Windows.Forms.TextBox
+    Friend WithEvents tboxkeputusan As System.Windows.Forms.TextBox
+    Friend WithEvents tboxwawancara As System.Windows.Forms.TextBox
+    Friend WithEvents dtglmskkerja As System.Windows.Forms.DateTimePicker
+    Friend WithEvents rbtnjk2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtnjk1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RBtnKw2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RBtnKw1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Rbtshift2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Rbtshift1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Rbtrotasi1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Rbtrotasi2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Rbtperjalanan1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Rbtperjalanan2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Rbtditempatkan1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Rbtditempatkan2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Rbtkerjamlm1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Rbtkerjamlm2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Rbtlembur1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Rbtlembur2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents CboDep As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents CboCab As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cbolevel As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cbojab As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+End Class

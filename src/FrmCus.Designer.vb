@@ -1,0 +1,65 @@
+Partial Class FrmCus
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TBarM As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents FrmCus_Fill_Panel As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents _FrmCust_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _FrmCust_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _FrmCust_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _FrmCust_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents DSCus As System.Data.DataSet
+    Friend WithEvents DTCus As System.Data.DataTable
+    Friend WithEvents DataColumn1 As System.Data.DataColumn
+    Friend WithEvents DataColumn2 As System.Data.DataColumn
+    Friend WithEvents DataColumn3 As System.Data.DataColumn
+    Friend WithEvents DataColumn4 As System.Data.DataColumn
+    Friend WithEvents DataColumn5 As System.Data.DataColumn
+    Friend WithEvents DataColumn6 As System.Data.DataColumn
+    Friend WithEvents DataColumn15 As System.Data.DataColumn
+    Friend WithEvents DataColumn17 As System.Data.DataColumn
+    Friend WithEvents DtSev As System.Data.DataTable
+    Friend WithEvents DataColumn7 As System.Data.DataColumn
+    Friend WithEvents DataColumn8 As System.Data.DataColumn
+    Friend WithEvents DataColumn9 As System.Data.DataColumn
+    Friend WithEvents DataColumn10 As System.Data.DataColumn
+    Friend WithEvents DataColumn11 As System.Data.DataColumn
+    Friend WithEvents DataColumn12 As System.Data.DataColumn
+    Friend WithEvents DataColumn13 As System.Data.DataColumn
+    Friend WithEvents DataColumn14 As System.Data.DataColumn
+    Friend WithEvents DtHistori As System.Data.DataTable
+    Friend WithEvents DataColumn18 As System.Data.DataColumn
+    Friend WithEvents DataColumn19 As System.Data.DataColumn
+    Friend WithEvents DataColumn20 As System.Data.DataColumn
+    Friend WithEvents ErrProv As System.Windows.Forms.ErrorProvider
+    Friend WithEvents TTips As System.Windows.Forms.ToolTip
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnRefresh As System.Windows.Forms.Button
+    Friend WithEvents CBoxTampil As System.Windows.Forms.ComboBox
+    Friend WithEvents DtpMG2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DtpMG1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents RbtnT1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RbtnT2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RbtnT3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RbtnT4 As System.Windows.Forms.RadioButton
+    Friend WithEvents GrdCus As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents TabCtrl As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Gbox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents TBoxIDOpr As System.Windows.Forms.TextBox
+    Friend WithEvents CBoxWil As System.Windows.Forms.ComboBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents TBoxAlamat As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxNPWP As System.Windows.Forms.TextBox
+    Friend WithEvents DTPGabung As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents CBoxSales As System.Windows.Forms.ComboBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+
+End Class

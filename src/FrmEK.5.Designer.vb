@@ -1,0 +1,57 @@
+Partial Class FrmEK
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TBoxKR1 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKT5 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKT4 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKT3 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKT2 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKT1 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents TBoxKN6 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKN5 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKN4 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKN3 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKN2 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKN1 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents TBoxKS5 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKS4 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKS3 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKS2 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxKS1 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents TBoxT51 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxT41 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxT5 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxT4 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents TBoxT31 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxT21 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxT11 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxT6 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents TBoxT3 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxT2 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxT1 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents TBoxI41 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxI4 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents TBoxI31 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxI21 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxI11 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxI5 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents TBoxI3 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxI2 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxI1 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents TabPribadi As Infragistics.Win.UltraWinTabControl.UltraTabControl
+End Class

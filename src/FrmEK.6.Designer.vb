@@ -1,0 +1,57 @@
+Partial Class FrmEK
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl8 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGroupBox5 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents TBoxPS31 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxPS21 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxPS11 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxPS4 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents TBoxPS3 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxPS2 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxPS1 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl9 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGroupBox6 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents TBoxPN21 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxPN11 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxPN3 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents TBoxPN2 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxPN1 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents UltraGroupBox7 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents RBtnR13 As System.Windows.Forms.RadioButton
+    Friend WithEvents RBtnR12 As System.Windows.Forms.RadioButton
+    Friend WithEvents RBtnR11 As System.Windows.Forms.RadioButton
+    Friend WithEvents TBoxR12 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxR11 As System.Windows.Forms.TextBox
+    Friend WithEvents DTPR5 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TBoxR4 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxR3 As System.Windows.Forms.TextBox
+    Friend WithEvents TBoxR2 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TBoxKT6 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents TBoxT7 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents TBoxPS5 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents TBoxI6 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents TBoxR0 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents TBoxPN4 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents UltraGroupBox4 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents TBoxKSN5 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+End Class

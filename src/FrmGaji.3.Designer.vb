@@ -1,0 +1,54 @@
+Partial Class FrmGaji
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RBtnSetKompSta1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RBtnSetKompSta2 As System.Windows.Forms.RadioButton
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents TreeGjGj As Infragistics.Win.UltraWinTree.UltraTree
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents DTPGjGjTgl As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents TBoxGjGjJlh As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents BtnGjGjSimpan As System.Windows.Forms.Button
+    Friend WithEvents BtnGjGjBaru As System.Windows.Forms.Button
+    Friend WithEvents CBoGjGjKd As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents TreeGjByr As Infragistics.Win.UltraWinTree.UltraTree
+    Friend WithEvents TreeGjHutang As Infragistics.Win.UltraWinTree.UltraTree
+    Friend WithEvents UltraGroupBox8 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents CBoGjTbhKd As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents BtnGjTbhBaru As System.Windows.Forms.Button
+    Friend WithEvents BtnGjTbhSimpan As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents TBoxGjTbhJlh As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents TreeGjTbh As Infragistics.Win.UltraWinTree.UltraTree
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TBoxGjTbhKet As System.Windows.Forms.TextBox
+    Friend WithEvents CBoGjTbhPeriod As System.Windows.Forms.ComboBox
+    Friend WithEvents UltraTabControl2 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage4 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl13 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGroupBox9 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents CBoHitGjPeriod As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl14 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage3 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl15 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents BtnHitGjHitung As System.Windows.Forms.Button
+    Friend WithEvents RBtnHitGj1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RBtnHitGj2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents CBoHitGjKar As System.Windows.Forms.ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents CBoxSetKomp1 As System.Windows.Forms.CheckBox
+    Friend WithEvents UltraGroupBox10 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents CBoxTHR As System.Windows.Forms.ComboBox
+    Friend WithEvents Label110 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents BtnTHRHitGjHitung As System.Windows.Forms.Button
+    Friend WithEvents RBtnTHR1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RBtnTHR2 As System.Windows.Forms.RadioButton
+End Class

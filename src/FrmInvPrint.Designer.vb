@@ -1,0 +1,244 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmInvPrint
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance60 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Me.UltraGroupBox1 = New Infragistics.Win.Misc.UltraGroupBox()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.RBtn2 = New System.Windows.Forms.RadioButton()
+        Me.RBtn1 = New System.Windows.Forms.RadioButton()
+        Me.TBoxINVNo1 = New System.Windows.Forms.MaskedTextBox()
+        Me.LblLKNo = New System.Windows.Forms.Label()
+        Me.Btnexit = New Infragistics.Win.Misc.UltraButton()
+        Me.BtnPreview = New Infragistics.Win.Misc.UltraButton()
+        Me.Lblmin = New System.Windows.Forms.Label()
+        Me.CRptV = New CrystalDecisions.Windows.Forms.CrystalReportViewer()
+        Me.ErrProv = New System.Windows.Forms.ErrorProvider(Me.components)
+        Me.TTips = New System.Windows.Forms.ToolTip(Me.components)
+        CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.UltraGroupBox1.SuspendLayout()
+        CType(Me.ErrProv, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'UltraGroupBox1
+        '
+        Me.UltraGroupBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Appearance3.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Appearance3.BackGradientStyle = CType(15, Infragistics.Win.GradientStyle)
+        Me.UltraGroupBox1.Appearance = Appearance3
+        Me.UltraGroupBox1.CaptionAlignment = CType(1, Infragistics.Win.Misc.GroupBoxCaptionAlignment)
+        Appearance1.TextHAlignAsString = "Center"
+        Me.UltraGroupBox1.ContentAreaAppearance = Appearance1
+        Me.UltraGroupBox1.Controls.Add(Me.Label10)
+        Me.UltraGroupBox1.Controls.Add(Me.RBtn2)
+        Me.UltraGroupBox1.Controls.Add(Me.RBtn1)
+        Me.UltraGroupBox1.Controls.Add(Me.TBoxINVNo1)
+        Me.UltraGroupBox1.Controls.Add(Me.LblLKNo)
+        Me.UltraGroupBox1.Controls.Add(Me.Btnexit)
+        Me.UltraGroupBox1.Controls.Add(Me.BtnPreview)
+        Me.UltraGroupBox1.Controls.Add(Me.Lblmin)
+        Appearance2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Appearance2.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Appearance2.BackGradientStyle = CType(24, Infragistics.Win.GradientStyle)
+        Appearance2.FontData.BoldAsString = "True"
+        Appearance2.FontData.SizeInPoints = 11.0!
+        Appearance2.ForeColor = System.Drawing.SystemColors.InactiveBorder
+        Appearance2.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance2.TextHAlignAsString = "Center"
+        Appearance2.TextTrimming = CType(1, Infragistics.Win.TextTrimming)
+        Appearance2.TextVAlignAsString = "Middle"
+        Me.UltraGroupBox1.HeaderAppearance = Appearance2
+        Me.UltraGroupBox1.HeaderBorderStyle = CType(6, Infragistics.Win.UIElementBorderStyle)
+        Me.UltraGroupBox1.HeaderPosition = CType(1, Infragistics.Win.Misc.GroupBoxHeaderPosition)
+        Me.UltraGroupBox1.Location = New System.Drawing.Point(8, 3)
+        Me.UltraGroupBox1.Name = "UltraGroupBox1"
+        Me.UltraGroupBox1.Size = New System.Drawing.Size(787, 122)
+        Me.UltraGroupBox1.TabIndex = 78
+        Me.UltraGroupBox1.Text = "PRINT INVOICE"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.BackColor = System.Drawing.Color.Transparent
+        Me.Label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label10.ForeColor = System.Drawing.Color.SlateBlue
+        Me.Label10.Location = New System.Drawing.Point(313, 30)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(53, 13)
+        Me.Label10.TabIndex = 106
+        Me.Label10.Text = "Layout :"
+        '
+        'RBtn2
+        '
+        Me.RBtn2.AutoSize = True
+        Me.RBtn2.BackColor = System.Drawing.Color.Transparent
+        Me.RBtn2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RBtn2.ForeColor = System.Drawing.Color.SlateBlue
+        Me.RBtn2.Location = New System.Drawing.Point(448, 28)
+        Me.RBtn2.Name = "RBtn2"
+        Me.RBtn2.Size = New System.Drawing.Size(58, 17)
+        Me.RBtn2.TabIndex = 107
+        Me.RBtn2.Text = "Detail"
+        Me.RBtn2.UseVisualStyleBackColor = False
+        '
+        'RBtn1
+        '
+        Me.RBtn1.AutoSize = True
+        Me.RBtn1.BackColor = System.Drawing.Color.Transparent
+        Me.RBtn1.Checked = True
+        Me.RBtn1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RBtn1.ForeColor = System.Drawing.Color.SlateBlue
+        Me.RBtn1.Location = New System.Drawing.Point(373, 28)
+        Me.RBtn1.Name = "RBtn1"
+        Me.RBtn1.Size = New System.Drawing.Size(61, 17)
+        Me.RBtn1.TabIndex = 105
+        Me.RBtn1.TabStop = True
+        Me.RBtn1.Text = "Global"
+        Me.RBtn1.UseVisualStyleBackColor = False
+        '
+        'TBoxINVNo1
+        '
+        Me.TBoxINVNo1.BackColor = System.Drawing.Color.Honeydew
+        Me.TBoxINVNo1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TBoxINVNo1.ForeColor = System.Drawing.Color.DarkGreen
+        Me.TBoxINVNo1.Location = New System.Drawing.Point(371, 52)
+        Me.TBoxINVNo1.Mask = ">9999999999"
+        Me.TBoxINVNo1.Name = "TBoxINVNo1"
+        Me.TBoxINVNo1.Size = New System.Drawing.Size(121, 20)
+        Me.TBoxINVNo1.TabIndex = 104
+        '
+        'LblLKNo
+        '
+        Me.LblLKNo.AutoSize = True
+        Me.LblLKNo.BackColor = System.Drawing.Color.Transparent
+        Me.LblLKNo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblLKNo.ForeColor = System.Drawing.Color.BlueViolet
+        Me.LblLKNo.Location = New System.Drawing.Point(313, 57)
+        Me.LblLKNo.Name = "LblLKNo"
+        Me.LblLKNo.Size = New System.Drawing.Size(52, 13)
+        Me.LblLKNo.TabIndex = 103
+        Me.LblLKNo.Text = "INV No."
+        '
+        'Btnexit
+        '
+        Appearance60.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Btnexit.Appearance = Appearance60
+        Me.Btnexit.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btnexit.Location = New System.Drawing.Point(406, 87)
+        Me.Btnexit.Name = "Btnexit"
+        Me.Btnexit.Size = New System.Drawing.Size(98, 27)
+        Me.Btnexit.TabIndex = 6
+        Me.Btnexit.Text = "Exit"
+        '
+        'BtnPreview
+        '
+        Appearance4.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.BtnPreview.Appearance = Appearance4
+        Me.BtnPreview.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnPreview.Location = New System.Drawing.Point(291, 87)
+        Me.BtnPreview.Name = "BtnPreview"
+        Me.BtnPreview.Size = New System.Drawing.Size(96, 27)
+        Me.BtnPreview.TabIndex = 5
+        Me.BtnPreview.Text = "Preview"
+        '
+        'Lblmin
+        '
+        Me.Lblmin.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Lblmin.BackColor = System.Drawing.Color.Transparent
+        Me.Lblmin.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Lblmin.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lblmin.ForeColor = System.Drawing.Color.SlateBlue
+        Me.Lblmin.Location = New System.Drawing.Point(762, 0)
+        Me.Lblmin.Name = "Lblmin"
+        Me.Lblmin.Size = New System.Drawing.Size(16, 16)
+        Me.Lblmin.TabIndex = 65
+        Me.Lblmin.Text = "-"
+        Me.Lblmin.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'CRptV
+        '
+        Me.CRptV.ActiveViewIndex = -1
+        Me.CRptV.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.CRptV.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CRptV.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CRptV.Location = New System.Drawing.Point(0, 0)
+        Me.CRptV.Name = "CRptV"
+        Me.CRptV.Padding = New System.Windows.Forms.Padding(0, 130, 0, 0)
+        Me.CRptV.SelectionFormula = ""
+        Me.CRptV.Size = New System.Drawing.Size(802, 401)
+        Me.CRptV.TabIndex = 79
+        Me.CRptV.ToolPanelView = CrystalDecisions.Windows.Forms.ToolPanelViewType.None
+        Me.CRptV.ViewTimeSelectionFormula = ""
+        '
+        'ErrProv
+        '
+        Me.ErrProv.ContainerControl = Me
+        '
+        'TTips
+        '
+        Me.TTips.AutoPopDelay = 5000
+        Me.TTips.BackColor = System.Drawing.Color.PapayaWhip
+        Me.TTips.ForeColor = System.Drawing.Color.DarkOrchid
+        Me.TTips.InitialDelay = 500
+        Me.TTips.IsBalloon = True
+        Me.TTips.ReshowDelay = 50
+        Me.TTips.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
+        Me.TTips.ToolTipTitle = "Informasi"
+        '
+        'FrmInvPrint
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(802, 401)
+        Me.Controls.Add(Me.UltraGroupBox1)
+        Me.Controls.Add(Me.CRptV)
+        Me.Name = "FrmInvPrint"
+        Me.Text = "Print Invoice"
+        CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.UltraGroupBox1.ResumeLayout(False)
+        Me.UltraGroupBox1.PerformLayout()
+        CType(Me.ErrProv, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents TBoxINVNo1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents LblLKNo As System.Windows.Forms.Label
+    Friend WithEvents Btnexit As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents BtnPreview As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Lblmin As System.Windows.Forms.Label
+    Friend WithEvents CRptV As CrystalDecisions.Windows.Forms.CrystalReportViewer
+    Friend WithEvents ErrProv As System.Windows.Forms.ErrorProvider
+    Friend WithEvents TTips As System.Windows.Forms.ToolTip
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents RBtn2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RBtn1 As System.Windows.Forms.RadioButton
+End Class

@@ -1,0 +1,4 @@
+Partial Class FrmInv
+    Inherits System.Windows.Forms.Form
+
+End Class

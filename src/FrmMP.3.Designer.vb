@@ -1,0 +1,56 @@
+Partial Class FrmMP
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents TBox74 As System.Windows.Forms.TextBox
+    Friend WithEvents TBox64 As System.Windows.Forms.TextBox
+    Friend WithEvents TBox54 As System.Windows.Forms.TextBox
+    Friend WithEvents TBox44 As System.Windows.Forms.TextBox
+    Friend WithEvents TBox34 As System.Windows.Forms.TextBox
+    Friend WithEvents TBox24 As System.Windows.Forms.TextBox
+    Friend WithEvents TBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents TBox73 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox72 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox71 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox63 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox53 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox43 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox62 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox52 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox42 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox61 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox51 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox41 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents TBox33 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox23 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox13 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox32 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox22 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox12 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox31 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox21 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBox11 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGroupBox15 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents MTboxT7 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents MTBoxT15 As System.Windows.Forms.TextBox
+    Friend WithEvents MTBoxT14 As System.Windows.Forms.TextBox
+    Friend WithEvents MTboxT5 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents MTboxT4 As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,225 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmPOSPrint
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim Appearance22 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance23 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance24 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance14 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance13 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Me.UltraGroupBox1 = New Infragistics.Win.Misc.UltraGroupBox()
+        Me.TBoxPOSNo2 = New System.Windows.Forms.MaskedTextBox()
+        Me.TBoxPOSNo1 = New System.Windows.Forms.MaskedTextBox()
+        Me.LblLKNo = New System.Windows.Forms.Label()
+        Me.LblLKNo1 = New System.Windows.Forms.Label()
+        Me.Btnexit = New Infragistics.Win.Misc.UltraButton()
+        Me.BtnPreview = New Infragistics.Win.Misc.UltraButton()
+        Me.Lblmin = New System.Windows.Forms.Label()
+        Me.ErrProv = New System.Windows.Forms.ErrorProvider(Me.components)
+        Me.CRptV = New CrystalDecisions.Windows.Forms.CrystalReportViewer()
+        Me.TTips = New System.Windows.Forms.ToolTip(Me.components)
+        CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.UltraGroupBox1.SuspendLayout()
+        CType(Me.ErrProv, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'UltraGroupBox1
+        '
+        Me.UltraGroupBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance22.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Appearance22.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Appearance22.BackGradientStyle = CType(15, Infragistics.Win.GradientStyle)
+        Me.UltraGroupBox1.Appearance = Appearance22
+        Me.UltraGroupBox1.CaptionAlignment = CType(1, Infragistics.Win.Misc.GroupBoxCaptionAlignment)
+        Appearance23.TextHAlignAsString = "Center"
+        Me.UltraGroupBox1.ContentAreaAppearance = Appearance23
+        Me.UltraGroupBox1.Controls.Add(Me.TBoxPOSNo2)
+        Me.UltraGroupBox1.Controls.Add(Me.TBoxPOSNo1)
+        Me.UltraGroupBox1.Controls.Add(Me.LblLKNo)
+        Me.UltraGroupBox1.Controls.Add(Me.LblLKNo1)
+        Me.UltraGroupBox1.Controls.Add(Me.Btnexit)
+        Me.UltraGroupBox1.Controls.Add(Me.BtnPreview)
+        Me.UltraGroupBox1.Controls.Add(Me.Lblmin)
+        Appearance24.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Appearance24.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Appearance24.BackGradientStyle = CType(24, Infragistics.Win.GradientStyle)
+        Appearance24.FontData.BoldAsString = "True"
+        Appearance24.FontData.SizeInPoints = 11.0!
+        Appearance24.ForeColor = System.Drawing.SystemColors.InactiveBorder
+        Appearance24.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance24.TextHAlignAsString = "Center"
+        Appearance24.TextTrimming = CType(1, Infragistics.Win.TextTrimming)
+        Appearance24.TextVAlignAsString = "Middle"
+        Me.UltraGroupBox1.HeaderAppearance = Appearance24
+        Me.UltraGroupBox1.HeaderBorderStyle = CType(6, Infragistics.Win.UIElementBorderStyle)
+        Me.UltraGroupBox1.HeaderPosition = CType(1, Infragistics.Win.Misc.GroupBoxHeaderPosition)
+        Me.UltraGroupBox1.Location = New System.Drawing.Point(8, 3)
+        Me.UltraGroupBox1.Name = "UltraGroupBox1"
+        Me.UltraGroupBox1.Size = New System.Drawing.Size(787, 122)
+        Me.UltraGroupBox1.TabIndex = 74
+        Me.UltraGroupBox1.Text = "PRINT PURCHASE ORDER ELECTRIC"
+        '
+        'TBoxPOSNo2
+        '
+        Me.TBoxPOSNo2.BackColor = System.Drawing.Color.Honeydew
+        Me.TBoxPOSNo2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TBoxPOSNo2.ForeColor = System.Drawing.Color.DarkGreen
+        Me.TBoxPOSNo2.Location = New System.Drawing.Point(424, 40)
+        Me.TBoxPOSNo2.Mask = ">9999999999"
+        Me.TBoxPOSNo2.Name = "TBoxPOSNo2"
+        Me.TBoxPOSNo2.Size = New System.Drawing.Size(121, 20)
+        Me.TBoxPOSNo2.TabIndex = 105
+        '
+        'TBoxPOSNo1
+        '
+        Me.TBoxPOSNo1.BackColor = System.Drawing.Color.Honeydew
+        Me.TBoxPOSNo1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TBoxPOSNo1.ForeColor = System.Drawing.Color.DarkGreen
+        Me.TBoxPOSNo1.Location = New System.Drawing.Point(260, 41)
+        Me.TBoxPOSNo1.Mask = ">9999999999"
+        Me.TBoxPOSNo1.Name = "TBoxPOSNo1"
+        Me.TBoxPOSNo1.Size = New System.Drawing.Size(121, 20)
+        Me.TBoxPOSNo1.TabIndex = 104
+        '
+        'LblLKNo
+        '
+        Me.LblLKNo.AutoSize = True
+        Me.LblLKNo.BackColor = System.Drawing.Color.Transparent
+        Me.LblLKNo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblLKNo.ForeColor = System.Drawing.Color.BlueViolet
+        Me.LblLKNo.Location = New System.Drawing.Point(202, 46)
+        Me.LblLKNo.Name = "LblLKNo"
+        Me.LblLKNo.Size = New System.Drawing.Size(56, 13)
+        Me.LblLKNo.TabIndex = 103
+        Me.LblLKNo.Text = "POS No."
+        '
+        'LblLKNo1
+        '
+        Me.LblLKNo1.AutoSize = True
+        Me.LblLKNo1.BackColor = System.Drawing.Color.Transparent
+        Me.LblLKNo1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblLKNo1.ForeColor = System.Drawing.Color.BlueViolet
+        Me.LblLKNo1.Location = New System.Drawing.Point(390, 45)
+        Me.LblLKNo1.Name = "LblLKNo1"
+        Me.LblLKNo1.Size = New System.Drawing.Size(22, 13)
+        Me.LblLKNo1.TabIndex = 87
+        Me.LblLKNo1.Text = "To"
+        '
+        'Btnexit
+        '
+        Appearance14.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Btnexit.Appearance = Appearance14
+        Me.Btnexit.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btnexit.Location = New System.Drawing.Point(406, 78)
+        Me.Btnexit.Name = "Btnexit"
+        Me.Btnexit.Size = New System.Drawing.Size(98, 36)
+        Me.Btnexit.TabIndex = 6
+        Me.Btnexit.Text = "Exit"
+        '
+        'BtnPreview
+        '
+        Appearance13.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.BtnPreview.Appearance = Appearance13
+        Me.BtnPreview.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnPreview.Location = New System.Drawing.Point(291, 78)
+        Me.BtnPreview.Name = "BtnPreview"
+        Me.BtnPreview.Size = New System.Drawing.Size(96, 36)
+        Me.BtnPreview.TabIndex = 5
+        Me.BtnPreview.Text = "Preview"
+        '
+        'Lblmin
+        '
+        Me.Lblmin.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Lblmin.BackColor = System.Drawing.Color.Transparent
+        Me.Lblmin.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Lblmin.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lblmin.ForeColor = System.Drawing.Color.SlateBlue
+        Me.Lblmin.Location = New System.Drawing.Point(762, 0)
+        Me.Lblmin.Name = "Lblmin"
+        Me.Lblmin.Size = New System.Drawing.Size(16, 16)
+        Me.Lblmin.TabIndex = 65
+        Me.Lblmin.Text = "-"
+        Me.Lblmin.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'ErrProv
+        '
+        Me.ErrProv.ContainerControl = Me
+        '
+        'CRptV
+        '
+        Me.CRptV.ActiveViewIndex = -1
+        Me.CRptV.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.CRptV.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CRptV.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CRptV.Location = New System.Drawing.Point(0, 0)
+        Me.CRptV.Name = "CRptV"
+        Me.CRptV.Padding = New System.Windows.Forms.Padding(0, 130, 0, 0)
+        Me.CRptV.SelectionFormula = ""
+        Me.CRptV.Size = New System.Drawing.Size(802, 403)
+        Me.CRptV.TabIndex = 75
+        Me.CRptV.ToolPanelView = CrystalDecisions.Windows.Forms.ToolPanelViewType.None
+        Me.CRptV.ViewTimeSelectionFormula = ""
+        '
+        'TTips
+        '
+        Me.TTips.AutoPopDelay = 5000
+        Me.TTips.BackColor = System.Drawing.Color.PapayaWhip
+        Me.TTips.ForeColor = System.Drawing.Color.DarkOrchid
+        Me.TTips.InitialDelay = 500
+        Me.TTips.IsBalloon = True
+        Me.TTips.ReshowDelay = 50
+        Me.TTips.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
+        Me.TTips.ToolTipTitle = "Informasi"
+        '
+        'FrmPOSPrint
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(802, 403)
+        Me.Controls.Add(Me.UltraGroupBox1)
+        Me.Controls.Add(Me.CRptV)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.SizableToolWindow
+        Me.Name = "FrmPOSPrint"
+        Me.Text = "Print Purchase Order Electric"
+        CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.UltraGroupBox1.ResumeLayout(False)
+        Me.UltraGroupBox1.PerformLayout()
+        CType(Me.ErrProv, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents TBoxPOSNo2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBoxPOSNo1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents LblLKNo As System.Windows.Forms.Label
+    Friend WithEvents LblLKNo1 As System.Windows.Forms.Label
+    Friend WithEvents Btnexit As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents BtnPreview As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Lblmin As System.Windows.Forms.Label
+    Friend WithEvents ErrProv As System.Windows.Forms.ErrorProvider
+    Friend WithEvents CRptV As CrystalDecisions.Windows.Forms.CrystalReportViewer
+    Friend WithEvents TTips As System.Windows.Forms.ToolTip
+End Class

@@ -1,0 +1,273 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmPenerimaanPrint
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim Appearance13 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance15 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance42 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance7 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance43 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Me.UltraGroupBox1 = New Infragistics.Win.Misc.UltraGroupBox()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.RBtn2 = New System.Windows.Forms.RadioButton()
+        Me.RBtn1 = New System.Windows.Forms.RadioButton()
+        Me.TBoxByrNo2 = New System.Windows.Forms.MaskedTextBox()
+        Me.TBoxByrNo1 = New System.Windows.Forms.MaskedTextBox()
+        Me.LblbYRNo = New System.Windows.Forms.Label()
+        Me.LblLKNo1 = New System.Windows.Forms.Label()
+        Me.Btnexit = New Infragistics.Win.Misc.UltraButton()
+        Me.BtnPreview = New Infragistics.Win.Misc.UltraButton()
+        Me.Lblmin = New System.Windows.Forms.Label()
+        Me.CRptV = New CrystalDecisions.Windows.Forms.CrystalReportViewer()
+        Me.ErrProv = New System.Windows.Forms.ErrorProvider(Me.components)
+        Me.TTips = New System.Windows.Forms.ToolTip(Me.components)
+        CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.UltraGroupBox1.SuspendLayout()
+        CType(Me.ErrProv, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'UltraGroupBox1
+        '
+        Me.UltraGroupBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance13.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Appearance13.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Appearance13.BackGradientStyle = Infragistics.Win.GradientStyle.GlassBottomUp
+        Me.UltraGroupBox1.Appearance = Appearance13
+        Me.UltraGroupBox1.CaptionAlignment = Infragistics.Win.Misc.GroupBoxCaptionAlignment.Center
+        Appearance15.TextHAlignAsString = "Center"
+        Me.UltraGroupBox1.ContentAreaAppearance = Appearance15
+        Me.UltraGroupBox1.Controls.Add(Me.Label10)
+        Me.UltraGroupBox1.Controls.Add(Me.RBtn2)
+        Me.UltraGroupBox1.Controls.Add(Me.RBtn1)
+        Me.UltraGroupBox1.Controls.Add(Me.TBoxByrNo2)
+        Me.UltraGroupBox1.Controls.Add(Me.TBoxByrNo1)
+        Me.UltraGroupBox1.Controls.Add(Me.LblbYRNo)
+        Me.UltraGroupBox1.Controls.Add(Me.LblLKNo1)
+        Me.UltraGroupBox1.Controls.Add(Me.Btnexit)
+        Me.UltraGroupBox1.Controls.Add(Me.BtnPreview)
+        Me.UltraGroupBox1.Controls.Add(Me.Lblmin)
+        Appearance42.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Appearance42.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Appearance42.BackGradientStyle = Infragistics.Win.GradientStyle.VistaDiagonal
+        Appearance42.FontData.BoldAsString = "True"
+        Appearance42.FontData.SizeInPoints = 11.0!
+        Appearance42.ForeColor = System.Drawing.SystemColors.InactiveBorder
+        Appearance42.ImageHAlign = Infragistics.Win.HAlign.Center
+        Appearance42.TextHAlignAsString = "Center"
+        Appearance42.TextTrimming = Infragistics.Win.TextTrimming.EllipsisWord
+        Appearance42.TextVAlignAsString = "Middle"
+        Me.UltraGroupBox1.HeaderAppearance = Appearance42
+        Me.UltraGroupBox1.HeaderBorderStyle = Infragistics.Win.UIElementBorderStyle.RaisedInner
+        Me.UltraGroupBox1.HeaderPosition = Infragistics.Win.Misc.GroupBoxHeaderPosition.TopLeftBorder
+        Me.UltraGroupBox1.Location = New System.Drawing.Point(8, 3)
+        Me.UltraGroupBox1.Name = "UltraGroupBox1"
+        Me.UltraGroupBox1.Size = New System.Drawing.Size(787, 122)
+        Me.UltraGroupBox1.TabIndex = 80
+        Me.UltraGroupBox1.Text = "PRINT PENERIMAAN PEMBAYARAN (A/R)"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.BackColor = System.Drawing.Color.Transparent
+        Me.Label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label10.ForeColor = System.Drawing.Color.SlateBlue
+        Me.Label10.Location = New System.Drawing.Point(205, 30)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(53, 13)
+        Me.Label10.TabIndex = 109
+        Me.Label10.Text = "Layout :"
+        '
+        'RBtn2
+        '
+        Me.RBtn2.AutoSize = True
+        Me.RBtn2.BackColor = System.Drawing.Color.Transparent
+        Me.RBtn2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RBtn2.ForeColor = System.Drawing.Color.SlateBlue
+        Me.RBtn2.Location = New System.Drawing.Point(375, 28)
+        Me.RBtn2.Name = "RBtn2"
+        Me.RBtn2.Size = New System.Drawing.Size(58, 17)
+        Me.RBtn2.TabIndex = 110
+        Me.RBtn2.Text = "Detail"
+        Me.RBtn2.UseVisualStyleBackColor = False
+        '
+        'RBtn1
+        '
+        Me.RBtn1.AutoSize = True
+        Me.RBtn1.BackColor = System.Drawing.Color.Transparent
+        Me.RBtn1.Checked = True
+        Me.RBtn1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RBtn1.ForeColor = System.Drawing.Color.SlateBlue
+        Me.RBtn1.Location = New System.Drawing.Point(281, 28)
+        Me.RBtn1.Name = "RBtn1"
+        Me.RBtn1.Size = New System.Drawing.Size(61, 17)
+        Me.RBtn1.TabIndex = 108
+        Me.RBtn1.TabStop = True
+        Me.RBtn1.Text = "Global"
+        Me.RBtn1.UseVisualStyleBackColor = False
+        '
+        'TBoxByrNo2
+        '
+        Me.TBoxByrNo2.BackColor = System.Drawing.Color.Honeydew
+        Me.TBoxByrNo2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TBoxByrNo2.ForeColor = System.Drawing.Color.DarkGreen
+        Me.TBoxByrNo2.Location = New System.Drawing.Point(424, 55)
+        Me.TBoxByrNo2.Mask = ">9999999999"
+        Me.TBoxByrNo2.Name = "TBoxByrNo2"
+        Me.TBoxByrNo2.Size = New System.Drawing.Size(121, 20)
+        Me.TBoxByrNo2.TabIndex = 105
+        '
+        'TBoxByrNo1
+        '
+        Me.TBoxByrNo1.BackColor = System.Drawing.Color.Honeydew
+        Me.TBoxByrNo1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TBoxByrNo1.ForeColor = System.Drawing.Color.DarkGreen
+        Me.TBoxByrNo1.Location = New System.Drawing.Point(260, 56)
+        Me.TBoxByrNo1.Mask = ">9999999999"
+        Me.TBoxByrNo1.Name = "TBoxByrNo1"
+        Me.TBoxByrNo1.Size = New System.Drawing.Size(121, 20)
+        Me.TBoxByrNo1.TabIndex = 104
+        '
+        'LblbYRNo
+        '
+        Me.LblbYRNo.AutoSize = True
+        Me.LblbYRNo.BackColor = System.Drawing.Color.Transparent
+        Me.LblbYRNo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblbYRNo.ForeColor = System.Drawing.Color.BlueViolet
+        Me.LblbYRNo.Location = New System.Drawing.Point(186, 61)
+        Me.LblbYRNo.Name = "LblbYRNo"
+        Me.LblbYRNo.Size = New System.Drawing.Size(69, 13)
+        Me.LblbYRNo.TabIndex = 103
+        Me.LblbYRNo.Text = "No. Terima"
+        '
+        'LblLKNo1
+        '
+        Me.LblLKNo1.AutoSize = True
+        Me.LblLKNo1.BackColor = System.Drawing.Color.Transparent
+        Me.LblLKNo1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblLKNo1.ForeColor = System.Drawing.Color.BlueViolet
+        Me.LblLKNo1.Location = New System.Drawing.Point(390, 60)
+        Me.LblLKNo1.Name = "LblLKNo1"
+        Me.LblLKNo1.Size = New System.Drawing.Size(26, 13)
+        Me.LblLKNo1.TabIndex = 87
+        Me.LblLKNo1.Text = "s/d"
+        '
+        'Btnexit
+        '
+        Appearance7.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Btnexit.Appearance = Appearance7
+        Me.Btnexit.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Btnexit.Location = New System.Drawing.Point(406, 90)
+        Me.Btnexit.Name = "Btnexit"
+        Me.Btnexit.Size = New System.Drawing.Size(98, 26)
+        Me.Btnexit.TabIndex = 6
+        Me.Btnexit.Text = "Exit"
+        '
+        'BtnPreview
+        '
+        Appearance43.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.BtnPreview.Appearance = Appearance43
+        Me.BtnPreview.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnPreview.Location = New System.Drawing.Point(291, 90)
+        Me.BtnPreview.Name = "BtnPreview"
+        Me.BtnPreview.Size = New System.Drawing.Size(96, 26)
+        Me.BtnPreview.TabIndex = 5
+        Me.BtnPreview.Text = "Preview"
+        '
+        'Lblmin
+        '
+        Me.Lblmin.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Lblmin.BackColor = System.Drawing.Color.Transparent
+        Me.Lblmin.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Lblmin.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lblmin.ForeColor = System.Drawing.Color.SlateBlue
+        Me.Lblmin.Location = New System.Drawing.Point(762, 0)
+        Me.Lblmin.Name = "Lblmin"
+        Me.Lblmin.Size = New System.Drawing.Size(16, 16)
+        Me.Lblmin.TabIndex = 65
+        Me.Lblmin.Text = "-"
+        Me.Lblmin.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'CRptV
+        '
+        Me.CRptV.ActiveViewIndex = -1
+        Me.CRptV.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.CRptV.Cursor = System.Windows.Forms.Cursors.Default
+        Me.CRptV.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CRptV.Location = New System.Drawing.Point(0, 0)
+        Me.CRptV.Name = "CRptV"
+        Me.CRptV.Padding = New System.Windows.Forms.Padding(0, 130, 0, 0)
+        Me.CRptV.SelectionFormula = ""
+        Me.CRptV.Size = New System.Drawing.Size(802, 401)
+        Me.CRptV.TabIndex = 81
+        Me.CRptV.ToolPanelView = CrystalDecisions.Windows.Forms.ToolPanelViewType.None
+        Me.CRptV.ViewTimeSelectionFormula = ""
+        '
+        'ErrProv
+        '
+        Me.ErrProv.ContainerControl = Me
+        '
+        'TTips
+        '
+        Me.TTips.AutoPopDelay = 5000
+        Me.TTips.BackColor = System.Drawing.Color.PapayaWhip
+        Me.TTips.ForeColor = System.Drawing.Color.DarkOrchid
+        Me.TTips.InitialDelay = 500
+        Me.TTips.IsBalloon = True
+        Me.TTips.ReshowDelay = 50
+        Me.TTips.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
+        Me.TTips.ToolTipTitle = "Informasi"
+        '
+        'FrmPenerimaanPrint
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(802, 401)
+        Me.Controls.Add(Me.UltraGroupBox1)
+        Me.Controls.Add(Me.CRptV)
+        Me.Name = "FrmPenerimaanPrint"
+        Me.Text = "Print Penerimaan Pembayaran (A/R)"
+        CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.UltraGroupBox1.ResumeLayout(False)
+        Me.UltraGroupBox1.PerformLayout()
+        CType(Me.ErrProv, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents TBoxByrNo2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TBoxByrNo1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents LblbYRNo As System.Windows.Forms.Label
+    Friend WithEvents LblLKNo1 As System.Windows.Forms.Label
+    Friend WithEvents Btnexit As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents BtnPreview As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Lblmin As System.Windows.Forms.Label
+    Friend WithEvents CRptV As CrystalDecisions.Windows.Forms.CrystalReportViewer
+    Friend WithEvents ErrProv As System.Windows.Forms.ErrorProvider
+    Friend WithEvents TTips As System.Windows.Forms.ToolTip
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents RBtn2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RBtn1 As System.Windows.Forms.RadioButton
+End Class
