@@ -142,7 +142,7 @@ Partial Public Class FrmMain
         End If
 
     End Sub
-    Private Sub TSCBoxProduct_SelectedIndexChanged(sender As Object, e As System.EventArgs)
+    Private Sub TSCBoxProduct_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles TSCBoxProduct.SelectedIndexChanged
         StrProgramProduk = TSCBoxProduct.Text
     End Sub
     ''' <summary>

@@ -49,7 +49,7 @@ Public Class NorneMex
     End Function
     Public Function F_con(ByVal strnmsvr As String, ByVal strusrid As String, ByVal strpass As String, ByVal strdb As String)
         Dim StrcnMySQL As New MySqlConnection
-        StrcnMySQL.ConnectionString = "Persist Security Info=False;server=" & strnmsvr & ";user id=" & strusrid & ";pwd=" & strpass & ";database=" & strdb & ";use procedure bodies=true"
+        StrcnMySQL.ConnectionString = "Persist Security Info=False;server=" & strnmsvr & ";user id=" & strusrid & ";pwd=" & strpass & ";database=" & strdb
         Return StrcnMySQL
     End Function
     Public Function FSimPass(ByVal strteks As String, ByVal strjenis As String)

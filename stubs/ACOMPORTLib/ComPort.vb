@@ -1,0 +1,100 @@
+' Stand-in for the ACOMPORTLib COM serial-port/modem component (no COM here): ComPort over System.IO.Ports.SerialPort.
+Imports System.IO.Ports
+
+Namespace ACOMPORTLib
+
+    Public Class ComPort
+        Private ReadOnly m_port As New SerialPort
+        Private m_lastError As Integer
+        Private m_lastMessage As String = ""
+
+        Public Const ERROR_OPEN As Integer = 1
+        Public Const ERROR_NOT_OPEN As Integer = 2
+        Public Const ERROR_IO As Integer = 3
+
+        ' The port name, e.g. "COM3" or "/dev/ttyUSB0".
+        Public Property Device() As String
+            Get
+                Return m_port.PortName
+            End Get
+            Set(ByVal value As String)
+                m_port.PortName = value
+            End Set
+        End Property
+
+        Public Property BaudRate() As Integer
+            Get
+                Return m_port.BaudRate
+            End Get
+            Set(ByVal value As Integer)
+                m_port.BaudRate = value
+            End Set
+        End Property
+
+        Public ReadOnly Property IsOpened() As Boolean
+            Get
+                Return m_port.IsOpen
+            End Get
+        End Property
+
+        Public ReadOnly Property LastError() As Integer
+            Get
+                Return m_lastError
+            End Get
+        End Property
+
+        Public Sub Open()
+            Try
+                m_port.Open()
+                SetError(0, "")
+            Catch ex As Exception
+                SetError(ERROR_OPEN, ex.Message)
+            End Try
+        End Sub
+
+        Public Sub Close()
+            If m_port.IsOpen Then m_port.Close()
+            SetError(0, "")
+        End Sub
+
+        ' Sends the text followed by a carriage return, as a modem command line ends.
+        Public Sub WriteString(ByVal text As String)
+            If Not m_port.IsOpen Then SetError(ERROR_NOT_OPEN, "Port is not open") : Return
+            Try
+                m_port.Write(text & vbCr)
+                SetError(0, "")
+            Catch ex As Exception
+                SetError(ERROR_IO, ex.Message)
+            End Try
+        End Sub
+
+        ' Returns what the port has received so far without waiting; "" when nothing came.
+        Public Function ReadString() As String
+            If Not m_port.IsOpen Then SetError(ERROR_NOT_OPEN, "Port is not open") : Return ""
+            Try
+                Dim received As String = m_port.ReadExisting()
+                SetError(0, "")
+                Return received
+            Catch ex As Exception
+                SetError(ERROR_IO, ex.Message)
+                Return ""
+            End Try
+        End Function
+
+        Public Function GetErrorDescription(ByVal errorCode As Integer) As String
+            If errorCode = 0 Then Return "Success"
+            If errorCode = m_lastError Then Return m_lastMessage
+            Select Case errorCode
+                Case ERROR_OPEN : Return "The port could not be opened"
+                Case ERROR_NOT_OPEN : Return "Port is not open"
+                Case Else : Return "Read or write failed"
+            End Select
+        End Function
+
+        Private Sub SetError(ByVal code As Integer, ByVal message As String)
+            m_lastError = code
+            m_lastMessage = message
+        End Sub
+    End Class
+
+End Namespace

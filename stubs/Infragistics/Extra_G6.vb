@@ -1,0 +1,14 @@
+' Stand-in members of the Infragistics library that the G6 screens call and the other stub files do not hold.
+Namespace Infragistics.Win.UltraWinTabControl
+    Partial Public Class UltraTab
+        ''' <summary>Whether this is the active tab; setting True makes it the tab shown, as Selected does.</summary>
+        Public Property Active As Boolean
+            Get
+                Return Selected
+            End Get
+            Set(value As Boolean)
+                Selected = value
+            End Set
+        End Property
+    End Class
+End Namespace

@@ -1,0 +1,50 @@
+''' <summary>
+''' What the tests share: the settings the program reads from Myconfig.xml, SQL run as the seeded
+''' user, and a watcher that closes the message boxes an action raises and keeps their text.
+''' </summary>
+Public Module TestDb
+    Public Const TestUser As String = "admin"
+    Public Const TestPass As String = "admin"
+
+    Public Sub UseSettings()
+        Environment.CurrentDirectory = IO.Path.GetDirectoryName(GetType(TestDb).Assembly.Location)
+        Dim NorneMex1 As New NorneMex.NorneMex
+        Strsvr = NorneMex1.F_setting01("server", "name", "", False)
+        StrdbMain = NorneMex1.F_setting01("server", "dbmain", "", False)
+        strusr = TestUser
+        strpass = TestPass
+    End Sub
+
+    Public Function Exec(ByVal strsql As String, ParamArray values() As Object) As Object
+        Using con As New MySqlConnection("server=" & Strsvr & ";user id=" & TestUser & ";pwd=" & TestPass & ";database=" & StrdbMain)
+            con.Open()
+            Dim cmd As New MySqlCommand(strsql, con)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>Runs the action and returns the text of every message box it showed.</summary>
+    Public Function Messages(ByVal action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim known As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim watcher As New Timer With {.Interval = 100}
+        AddHandler watcher.Tick, Sub()
+                                     For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
+                                         If Not known.Contains(frm) AndAlso frm.Modal Then
+                                             texts.Add(String.Join(" ", frm.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & frm.Text)
+                                             frm.Close()
+                                         End If
+                                     Next
+                                 End Sub
+        watcher.Start()
+        Try
+            action()
+        Finally
+            watcher.Stop()
+        End Try
+        Return texts
+    End Function
+End Module
