@@ -50,10 +50,11 @@ DROP USER IF EXISTS ''@'localhost';
 DROP USER IF EXISTS ''@'$(hostname)';
 DROP USER IF EXISTS 'admin'@'%';
 CREATE USER 'admin'@'%' IDENTIFIED BY 'admin';
-GRANT ALL ON \`nornemex\`.* TO 'admin'@'%';
-GRANT ALL ON \`nornemex_personalia\`.* TO 'admin'@'%';
-GRANT ALL ON \`nornemex_gl\`.* TO 'admin'@'%';
-GRANT SELECT ON \`mysql\`.* TO 'admin'@'%';
+GRANT ALL ON \`nornemex\`.* TO 'admin'@'%' WITH GRANT OPTION;
+GRANT ALL ON \`nornemex_personalia\`.* TO 'admin'@'%' WITH GRANT OPTION;
+GRANT ALL ON \`nornemex_gl\`.* TO 'admin'@'%' WITH GRANT OPTION;
+GRANT SELECT ON \`mysql\`.* TO 'admin'@'%' WITH GRANT OPTION;
+GRANT CREATE USER ON *.* TO 'admin'@'%';
 FLUSH PRIVILEGES;
 EOF
 

@@ -2,7 +2,7 @@
 ''' Cached report source for RptARAging3. A viewer gets a new report instance from CreateReport, and
 ''' the setters below ignore assigned values, so these settings stay fixed.
 ''' </summary>
-<Global.System.ComponentModel.ToolboxBitmap(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+<Global.System.Drawing.ToolboxBitmap(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
   Public Class CachedRptARAging3
     Inherits Global.System.ComponentModel.Component
     Implements CrystalDecisions.ReportSource.ICachedReport

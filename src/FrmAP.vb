@@ -31,7 +31,7 @@ Public Class FrmAP
         MDIMainfrm = Me.MdiParent
 
         Dim exitstat As Boolean
-        exitstat = Usrclass.F_frmrights(strgrp, "laphutangap")
+        Usrclass.F_frmrights(strgrp, "laphutangap")
         If MDIMainfrm.Width >= 900 Then
             Me.Size = New Size(900, 504)
         Else
@@ -46,7 +46,7 @@ Public Class FrmAP
         MDIMainfrm = Me.MdiParent
 
         Dim exitstat As Boolean
-        exitstat = Usrclass.F_frmrights(strgrp, "laphutangap")
+        Usrclass.F_frmrights(strgrp, "laphutangap")
         If MDIMainfrm.Width >= 900 Then
             Me.Size = New Size(900, 504)
         Else

@@ -35,7 +35,7 @@ Partial Public Class FrmAkj
     Dim oldstrjlhklk, oldstrjlhalk, oldstrjlhkpr, oldstrjlhapr, oldspeng_samp As String
     Dim oldsjml_hut, oldsmul_krj, oldspenj_singkat, oldspelamar, oldssts_kywn, oldsms_percb As String
     Dim oldscd_branch, oldscd_dep, oldscd_jab, oldscd_bag, oldscd_level, oldsintv, oldsintv_ket, oldskep_pnrm, oldskep_pnrm_ket, oldscd_thr As String
-    Dim Oldspph, Oldsnpwp As String
+    Dim Oldspph, Oldsnpwp, OldStrPass As String
     Dim strjht, strjp As String
 
     Friend WithEvents CBoxTHR As System.Windows.Forms.ComboBox

@@ -332,7 +332,7 @@ Public Class FrmAkjPrint
     ''' entry.
     ''' </summary>
     Private Sub BtnPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
-        Dim Drr, Dr, Dr1, Dr21 As DataRow
+        Dim Drr, Dr, Dr1, Dr21, X As DataRow
         If RbtnJenis1.Checked = True Then
             Dim MyConA As New MySqlConnection
             Me.Cursor = Cursors.WaitCursor

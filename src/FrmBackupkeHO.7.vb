@@ -257,7 +257,7 @@ Lanjut1:
 
             If strbs.Trim <> "" Then
                 If Microsoft.VisualBasic.Left(strbs, 1) = "#" Then
-                    For x = strbs.Trim.Length To 0 Step -1
+                    For x As Integer = strbs.Trim.Length To 0 Step -1
                         If Not IsNumeric(Microsoft.VisualBasic.Mid(strbs, x, 1)) Then
                             Exit For
                         End If
@@ -392,7 +392,7 @@ Lanjut1:
 
             If strbs.Trim <> "" Then
                 If Microsoft.VisualBasic.Left(strbs, 1) = "#" Then
-                    For x = strbs.Trim.Length To 0 Step -1
+                    For x As Integer = strbs.Trim.Length To 0 Step -1
                         If Not IsNumeric(Microsoft.VisualBasic.Mid(strbs, x, 1)) Then
                             Exit For
                         End If

@@ -108,7 +108,7 @@ Partial Public Class FrmCus
 
                 ' F_Generate returning 0 means the running number for "CUS" is not set up for this
                 ' branch, so nothing is written.
-                IntModel = (F_Generate(NorneMexMod.strgbra, "CUS"))
+                IntModel = (NorneMexTra1.F_Generate(NorneMexMod.strgbra, "CUS"))
 
                 If IntModel = 0 Then
                     System.Windows.Forms.MessageBox.Show("Master Running Number belum dikonfiguransi")

@@ -53,6 +53,7 @@ Partial Public Class FrmEK
     Dim strpes As String
     Dim OldStrdst As String
     Dim myCommand As MySqlCommand
+    Dim myReader As MySqlDataReader
     ''' <summary>
     ''' These tables stay Nothing until assigned. Touching Rows or Columns before then throws
     ''' NullReferenceException.

@@ -23,6 +23,7 @@ Public Class FrmEiPrint
         ' Assumes the form is opened as an MDI child of FrmMain. Without a parent, m is Nothing
         ' and reading Width throws. The width is capped at 900.
         Dim m As FrmMain = Me.MdiParent
+        Dim x As Integer
         If m.Width >= 900 Then
             Me.Size = New Size(900, 504)
         Else

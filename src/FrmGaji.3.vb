@@ -158,7 +158,7 @@ Partial Public Class FrmGaji
 
         DtHitungSal.Rows.Add(Dr)
 
-        Dim NorneMexTra As New NorneMex.ObteNiaTra
+        Dim NorneMexTra As New ObteNiaTra
         mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         boobaru = True
         strcompany = ""

@@ -1,5 +1,4 @@
 Imports LumenWorks.Framework.IO.Csv
-Imports System.Data.SqlClient.SqlDataReader
 Imports Infragistics.Win.UltraWinGrid.UltraCombo
 Imports MySql.Data.MySqlClient
 Imports Infragistics.Shared

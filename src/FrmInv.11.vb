@@ -213,7 +213,7 @@ Partial Public Class FrmInv
 
                     ' Month and day are padded to two digits, so trdate is always the
                     ' eight-character yyyymmdd form.
-                    strTgl = Year(DTpTgl.Value) & Strings.Right("0" & Month(DTpTgl.Value), 2) & Strings.Right("0" & Day(DTpTgl.Value), 2)
+                    strTgl = Year(DTpTgl.Value) & Strings.Right("0" & Month(DTpTgl.Value), 2) & Strings.Right("0" & DateAndTime.Day(DTpTgl.Value), 2)
 
                     ' Each combo's display text (column 0) is mapped to its code (column 1). If
                     ' there is no match, the code stays empty, and that empty code is then written

@@ -26,7 +26,7 @@ Partial Public Class FrmInv
         If intDelete = 0 Or OldStrdst = "006" Then
             e.Cancel = True : Exit Sub
         Else
-            Dim EMCRan As New Classes.ObteNiaTra
+            Dim EMCRan As New ObteNiaTra
             Dim XintRan As Integer
             'Cek Ranged Periode
             If BooPOSEdit = False Or intspecial = 0 Then

@@ -275,7 +275,7 @@ Partial Public Class FrmInvPersediaanPrint
             Dim myReport As New RptInvPersediaanNew
             ' The stamp is "Printed by: USER\yyyyMMdd\HHmmss". Right("00" & n, 2) pads single
             ' digits, so 7 becomes "07".
-            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Year(Now()) & Microsoft.VisualBasic.Right("00" & Month(Now), 2) & Microsoft.VisualBasic.Right("00" & Day(Now), 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
+            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Year(Now()) & Microsoft.VisualBasic.Right("00" & Month(Now), 2) & Microsoft.VisualBasic.Right("00" & DateAndTime.Day(Now), 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             myReport.SetDataSource(DSLapInventory1)
             myReport.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
@@ -305,7 +305,7 @@ Partial Public Class FrmInvPersediaanPrint
 
 
             Dim myReport As New RptInvPersediaanDetail
-            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Year(Now()) & Microsoft.VisualBasic.Right("00" & Month(Now), 2) & Microsoft.VisualBasic.Right("00" & Day(Now), 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
+            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Year(Now()) & Microsoft.VisualBasic.Right("00" & Month(Now), 2) & Microsoft.VisualBasic.Right("00" & DateAndTime.Day(Now), 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             myReport.SetDataSource(DSLapInventory1)
             myReport.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
@@ -460,7 +460,7 @@ Partial Public Class FrmInvPersediaanPrint
             End Try
             cn.Close()
             Dim myReport As New RptInvPersediaanMutasi
-            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Year(Now()) & Microsoft.VisualBasic.Right("00" & Month(Now), 2) & Microsoft.VisualBasic.Right("00" & Day(Now), 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
+            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Year(Now()) & Microsoft.VisualBasic.Right("00" & Month(Now), 2) & Microsoft.VisualBasic.Right("00" & DateAndTime.Day(Now), 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             myReport.SetDataSource(DSLapInventory1)
             myReport.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
@@ -510,7 +510,7 @@ Partial Public Class FrmInvPersediaanPrint
             cn.Close()
 
             Dim myReport As New RptInvPersediaanMutasi1
-            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Year(Now()) & Microsoft.VisualBasic.Right("00" & Month(Now), 2) & Microsoft.VisualBasic.Right("00" & Day(Now), 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
+            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Year(Now()) & Microsoft.VisualBasic.Right("00" & Month(Now), 2) & Microsoft.VisualBasic.Right("00" & DateAndTime.Day(Now), 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             myReport.SetDataSource(DSLapInventory1)
             myReport.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
@@ -770,7 +770,7 @@ Partial Public Class FrmInvPersediaanPrint
             End Try
             cn.Close()
             Dim myReport As New RptInvPersediaan
-            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Year(Now()) & Microsoft.VisualBasic.Right("00" & Month(Now), 2) & Microsoft.VisualBasic.Right("00" & Day(Now), 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
+            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Year(Now()) & Microsoft.VisualBasic.Right("00" & Month(Now), 2) & Microsoft.VisualBasic.Right("00" & DateAndTime.Day(Now), 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             myReport.SetDataSource(DSLapInventory1)
             myReport.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True

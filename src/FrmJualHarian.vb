@@ -36,11 +36,10 @@ Partial Public Class FrmJualHarian
 
     ''' <summary>
     ''' Fields declared with Dim at class level are Private, but every part of this partial class
-    ''' can see them. The reference-typed ones here start as Nothing, so using a member of one
-    ''' before it is assigned throws NullReferenceException.
+    ''' can see them. The two helper objects here are created with the form.
     ''' </summary>
-    Dim NorneMex1 As NorneMex
-    Dim EMCorpuser1 As NorneMexUser
+    Dim NorneMex1 As New NorneMex
+    Dim EMCorpuser1 As New NorneMexUser
     ''' <summary>
     ''' A Boolean field starts as False until it is assigned.
     ''' </summary>
@@ -49,8 +48,8 @@ Partial Public Class FrmJualHarian
     Dim strpes As String
     Dim strformcode As String
     Private myCommand As MySql.Data.MySqlClient.MySqlCommand
-    Dim DtSales As DataTable
-    Dim DtBra As DataTable
+    Dim DtSales As New DataTable
+    Dim DtBra As New DataTable
     ''' <summary>
     ''' A Date field starts at Date.MinValue until assigned. An unset value therefore looks like a
     ''' real date unless the code checks for MinValue explicitly.

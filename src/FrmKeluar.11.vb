@@ -1,7 +1,6 @@
 #Region "Imports"
 Imports System
 Imports System.Data
-Imports System.Data.DataTableReader
 Imports System.Math
 Imports System.Drawing
 Imports System.Drawing.Printing

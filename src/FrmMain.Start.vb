@@ -49,13 +49,13 @@ Partial Public Class FrmMain
 
     ''' <summary>
     ''' Proves the user and password by opening the main database with them, then reads the
-    ''' user's group and branch and fills the branch list. A refused login leaves no session.
+    ''' user's group, branch, company and department and fills the branch list. A refused login leaves no session.
     ''' </summary>
     Public Function PLogin(ByVal struser As String, ByVal strpassword As String) As Boolean
         Dim con As MySqlConnection = NorneMex1.F_con(Strsvr, struser, strpassword, StrdbMain)
         Try
             con.Open()
-            Dim cmd As New MySqlCommand("SELECT `group`,`branch` FROM `master_user` WHERE `userid`=@userid", con)
+            Dim cmd As New MySqlCommand("SELECT a.`group`,a.`branch`,a.`company`,a.`dep`,IFNULL(b.`fullaccess`,0) AS `fullaccess` FROM `master_user` a LEFT JOIN `master_group` b ON b.`code`=a.`group` WHERE a.`userid`=@userid", con)
             cmd.Parameters.AddWithValue("@userid", struser)
             Dim dr As MySqlDataReader = cmd.ExecuteReader
             If Not dr.Read Then
@@ -66,6 +66,10 @@ Partial Public Class FrmMain
             End If
             strgrp = dr("group").ToString
             strgbra = dr("branch").ToString
+            strobra = strgbra
+            strocom = dr("company").ToString
+            strodep = dr("dep").ToString
+            intfullaccess = dr("fullaccess")
             dr.Close()
             DtBra = New DataTable
             Dim da As New MySqlDataAdapter("SELECT `branch`,`name` FROM `master_branch` WHERE `branch`=`code` ORDER BY `branch`", con)
@@ -130,6 +134,7 @@ Partial Public Class FrmMain
         strusr = ""
         strpass = ""
         strgrp = ""
+        intfullaccess = 0
         TSCBoxBra.Items.Clear()
         PSession(False)
     End Sub

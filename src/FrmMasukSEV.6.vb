@@ -70,7 +70,7 @@ Partial Public Class FrmMasukSEV
         Dim Myconn As New MySqlConnection
         myCommand = New MySqlCommand(mySQL, Myconn)
         Dim intNoTrans, i, U As Integer
-        Myconn = CType(NorneMex.F_con(Strsvr, strusr, strpass, StrdbMain), MySqlConnection)
+        Myconn = CType(NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain), MySqlConnection)
         Dim StrtglXfer, StrTipe, StrTglTupNoRef, strkdDari, strMSISDNDari, strMSISDNKe, StrTupNoRef, strupdate As String
         mySQL = ""
         ' Dates are stored as eight-digit yyyyMMdd strings, so they compare and sort as text in

@@ -273,7 +273,7 @@ Partial Public Class FrmPJSumPrint
         ' A failure here is only shown as a message. The report is still built from whatever the
         ' dataset holds.
         Try
-            Backup_P_invoice(strgbra)
+            P_invoice(strgbra)
 
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)

@@ -6,7 +6,7 @@ Imports Infragistics.Win.UltraWinToolbars
 Partial Public Class FrmPO
     Inherits System.Windows.Forms.Form
 
-    Dim NorneMex1 As NorneMex
+    Dim NorneMex1 As New NorneMex
     Dim mycn As MySqlConnection
     Dim mySQL As String
     Dim myCommand As MySqlCommand

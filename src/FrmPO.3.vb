@@ -42,7 +42,7 @@ Partial Public Class FrmPO
 
         '----edit 26/09/2016 ada password
         Dim strpass As String
-        strpass = F_setting01("server", "notrxpass", "", False)
+        strpass = NorneMex1.F_setting01("server", "notrxpass", "", False)
         ' Only the setting value "1" turns the password prompt off. Any other value, including
         ' empty, requires the login dialog.
         If strpass.Trim() = "1" Then BooPOSPass = False Else BooPOSPass = True

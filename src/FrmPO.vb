@@ -43,11 +43,11 @@ Partial Public Class FrmPO
     End Sub
 #End Region
 
-    Private Sub FrmPO_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmPO_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         MTBoxNo.Select()
     End Sub
 
-    Private Sub FrmPO_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmPO_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         Call EMCorpuser1.F_frmrights(strgrp, "pof")
         ' Delete is switched off on every focus change. Only FTampil1 turns it back on, and only
         ' for a loaded order the user may delete.
@@ -59,7 +59,7 @@ Partial Public Class FrmPO
         End If
     End Sub
 
-    Private Sub FrmPO_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmPO_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Call EMCorpuser1.F_frmrights(strgrp, "pof")
         ' Save and delete start disabled. No order is loaded yet, so there is nothing to save or
         ' delete.

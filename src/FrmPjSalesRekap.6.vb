@@ -15,7 +15,7 @@ Partial Public Class FrmPjSalesRekap
     ''' </summary>
     Sub P_invoicetrx(ByVal strbranch As String)
         Dim ConMySQL As New MySqlConnection
-        ConMySQL = NorneMex.NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
+        ConMySQL = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
         Dim CR_Tra As New ObteNiaTra
         Dim strperiod1 As String
         Dim strperiod2 As String

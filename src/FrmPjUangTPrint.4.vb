@@ -324,8 +324,8 @@ Partial Public Class FrmPjUangTPrint
 
                 ' These two codes are compared with ab.inv_cons in the next query. Only earlier
                 ' payments carrying exactly one of them reduce a bill.
-                Dim InvAw As String = F_formcode("INV")
-                Dim InvAFw As String = F_formcode("APA")
+                Dim InvAw As String = NorneMexTra1.F_formcode("INV")
+                Dim InvAFw As String = NorneMexTra1.F_formcode("APA")
 
                 ' This lists payments made before the start date on the same invoices, so the bill
                 ' column shows what was still open when the range began. Only receipt lines whose

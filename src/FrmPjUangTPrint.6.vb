@@ -269,8 +269,8 @@ Partial Public Class FrmPjUangTPrint
 
             ' These form codes become the inv_cons values searched in the earlier-receipt query
             ' below.
-            ARCode = (F_formcode("INV"))
-            noTrno = (F_formcode("APA"))
+            ARCode = (NorneMexTra1.F_formcode("INV"))
+            noTrno = (NorneMexTra1.F_formcode("APA"))
             ' Earlier receipts, dated strictly before the start date. They are not filtered by
             ' salesperson or receipt range, so only those whose invoice key matches a row already
             ' loaded have any effect.

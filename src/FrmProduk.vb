@@ -22,8 +22,9 @@ Partial Public Class FrmProduk
     Friend WithEvents DataColumn38 As System.Data.DataColumn
     Friend WithEvents DataColumn39 As System.Data.DataColumn
 
-    Dim NorneMex1 As NorneMex
-    Dim EMCorpuser1 As NorneMexUser
+    Private components As System.ComponentModel.IContainer
+    Dim NorneMex1 As New NorneMex
+    Dim EMCorpuser1 As New NorneMexUser
     Dim boobaru As Boolean
 
     Dim mycn As MySqlConnection
@@ -45,8 +46,12 @@ Partial Public Class FrmProduk
     Dim OldDecttlpo As Decimal
     Dim OldDecqtypo As Decimal
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
-    Private Sub FrmProduk_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    Private Sub FrmProduk_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' The tab Key is a string compared with numbers, so every tab key must be a numeric string
         ' such as "0" or "8". Only tabs 0 to 4 move the focus on activation; other tabs keep it
         ' where it was.
@@ -65,7 +70,7 @@ Partial Public Class FrmProduk
         End Select
     End Sub
 
-    Private Sub FrmProduk_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmProduk_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         ' Called before the intPreview and intPrint flags are tested below, as in FrmProduk_Load.
         EMCorpuser1.F_frmrights(strgrp, "nproduk")
 
@@ -80,7 +85,7 @@ Partial Public Class FrmProduk
         End If
     End Sub
 
-    Private Sub FrmProduk_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmProduk_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim xreader As MySqlDataReader
         Dim Strkode As String
         Dim StrNama As String

@@ -4,8 +4,6 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class FrmSEV
     Inherits System.Windows.Forms.Form
 
-    Private OldStrSkode1, OldStrSNama, OldStrSalamat, OldStrSKota, OldStrSPos, OldStrSTlp, OldStrSFax, OldStrSPerson, OldStrSHP, OldStrSWeb, OldStrSEmail, OldStrSPemilik As String
-    Private OldStrRkode1, OldStrRNama, OldStrRalamat, OldStrRKota, OldStrRPos, OldStrRTlp, OldStrRFax, OldStrRPerson, OldStrRHP, OldStrRWeb, OldStrREmail, OldStrRPemilik As String
 
     ''' <summary>
     ''' Saves or deletes one sub-distributor row in master_sev_sd. A strstat of "D" means delete;

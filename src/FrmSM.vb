@@ -104,6 +104,7 @@ Partial Public Class FrmSM
     Dim strpes As String
     Dim strformcode As String
     Dim myCommand As MySqlCommand
+    Dim myReader As MySqlDataReader
     ''' <summary>
     ''' Each form instance gets its own empty tables. They hold no rows until something fills them.
     ''' </summary>

@@ -75,8 +75,8 @@ Partial Public Class FrmSales
             MyConn.Open()
             ' Builds a yyyyMMdd string. Right("0" & n, 2) pads month 3 to "03" and leaves month 11
             ' as "11".
-            strtgl = Year(Me.DTPtgl.Value) & Microsoft.VisualBasic.Right("0" & Month(Me.DTPtgl.Value), 2) & Microsoft.VisualBasic.Right("0" & Day(Me.DTPtgl.Value), 2)
-            strtgl1 = Year(Me.DTPtgl1.Value) & Microsoft.VisualBasic.Right("0" & Month(Me.DTPtgl1.Value), 2) & Microsoft.VisualBasic.Right("0" & Day(Me.DTPtgl1.Value), 2)
+            strtgl = Year(Me.DTPtgl.Value) & Microsoft.VisualBasic.Right("0" & Month(Me.DTPtgl.Value), 2) & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Day(Me.DTPtgl.Value), 2)
+            strtgl1 = Year(Me.DTPtgl1.Value) & Microsoft.VisualBasic.Right("0" & Month(Me.DTPtgl1.Value), 2) & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Day(Me.DTPtgl1.Value), 2)
             If strstat = "D" Then
                 ' Counts this salesperson's invoices with type_sales '4' in the current branch.
                 ' The query returns a single count row.

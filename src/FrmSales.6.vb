@@ -64,7 +64,7 @@ Partial Public Class FrmSales
                 ' Only a non-empty password is decrypted. OldStrPass keeps the plain text so
                 ' TBoxPass_KeyUp compares like with like.
                 If OldStrPass <> "" Then
-                    OldStrPass = DecryptText(OldStrPass)
+                    OldStrPass = NorneMex1.DecryptText(OldStrPass)
                 End If
 
                 TBoxPass.Text = OldStrPass

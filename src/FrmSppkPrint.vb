@@ -1,4 +1,3 @@
-Imports MySql.Data.MySqlClient.MySqlDataReader
 Imports MySql.Data.MySqlClient
 
 ''' <summary>

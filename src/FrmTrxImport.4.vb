@@ -20,7 +20,7 @@ Partial Public Class FrmTrxImport
         strsql = ""
 
         ' cr_trd is the prefix of the reference in column 7, written as prefix & "." & trno.
-        cr_trd = F_formcode("INV")
+        cr_trd = NorneMexTra1.F_formcode("INV")
         Dim bp1, cri As Boolean
         Dim baris As Integer
         Dim tot1, totdisc1, totgrandtagihan2, totgrandtagihan3 As Decimal

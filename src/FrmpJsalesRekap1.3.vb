@@ -15,7 +15,7 @@ Partial Public Class FrmpJsalesRekap1
         Dim StrType_Sales As String
         Dim conn As New MySql.Data.MySqlClient.MySqlConnection
         conn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
-        Dim clsT As NorneMexCLS.ObteNiaTra = New NorneMexCLS.ObteNiaTra
+        Dim clsT As ObteNiaTra = New ObteNiaTra
         Dim strKodeform As String
         ' yyyyMMdd text is compared with trdate in BETWEEN, which includes both ends of the range.
         strTgl01 = DTPTgl1.Value.ToString("yyyyMMdd")

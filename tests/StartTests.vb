@@ -36,10 +36,15 @@ Public Class StartTests
     Public Sub RightsComeFromTheGroupAccessOfTheScreen()
         Dim strgroup As String = Exec("SELECT `group` FROM `master_user` WHERE `userid`=@p0", TestUser)
         Dim UserRights As New NorneMexUser
+        intfullaccess = 0
         UserRights.F_frmrights(strgroup, "pof")
         Assert.AreEqual({1, 1, 1, 1, 1, 1}, {intCreate, intEdit, intDelete, intPrint, intPreview, intappv})
         UserRights.F_frmrights("nogroup", "pof")
         Assert.AreEqual({0, 0, 0, 0, 0, 0, 0}, {intCreate, intEdit, intDelete, intPrint, intPreview, intappv, intspecial})
+        intfullaccess = 1
+        UserRights.F_frmrights("nogroup", "pof")
+        Assert.AreEqual({1, 1, 1, 1, 1, 1, 1}, {intCreate, intEdit, intDelete, intPrint, intPreview, intappv, intspecial})
+        intfullaccess = 0
     End Sub
 
     <Test>

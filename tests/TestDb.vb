@@ -26,7 +26,8 @@ Public Module TestDb
         End Using
     End Function
 
-    ''' <summary>Runs the action and returns the text of every message box it showed.</summary>
+    ''' <summary>Runs the action and returns the text of every message box it showed and of every
+    ''' exception that reached the message loop.</summary>
     Public Function Messages(ByVal action As Action) As List(Of String)
         Dim texts As New List(Of String)
         Dim known As New List(Of Form)(Application.OpenForms.Cast(Of Form))
@@ -39,11 +40,14 @@ Public Module TestDb
                                          End If
                                      Next
                                  End Sub
+        Dim onException As Threading.ThreadExceptionEventHandler = Sub(sender, e) texts.Add(e.Exception.ToString)
+        AddHandler Application.ThreadException, onException
         watcher.Start()
         Try
             action()
         Finally
             watcher.Stop()
+            RemoveHandler Application.ThreadException, onException
         End Try
         Return texts
     End Function

@@ -18,13 +18,14 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
         Public Function Export(grid As UltraGrid, fileName As String) As Workbook
             Dim book As New Workbook
             Dim sheet = book.Worksheets.Add("Sheet1")
-            Dim cols = grid.DisplayLayout.Bands(0).Columns.Cast(Of UltraGridColumn)().Where(Function(c) Not c.Hidden).
-                OrderBy(Function(c) If(c.GridColumn IsNot Nothing, c.GridColumn.DisplayIndex, c.Index)).ToList()
+            Dim cols = grid.DisplayLayout.Bands(0).Columns.Cast(Of UltraGridColumn)().Where(Function(c) c.GridColumn IsNot Nothing AndAlso Not c.Hidden).
+                OrderBy(Function(c) c.GridColumn.DisplayIndex).ToList()
             For i = 0 To cols.Count - 1
                 sheet.Rows(0).Cells(i).Value = cols(i).Header.Caption
             Next
             Dim n = 1
             For Each row As UltraGridRow In grid.Rows
+                If row.Hidden Then Continue For
                 For i = 0 To cols.Count - 1
                     sheet.Rows(n).Cells(i).Value = row.Cells(cols(i)).Value
                 Next

@@ -108,19 +108,31 @@ Namespace Infragistics.Win.Misc
     Public Class UltraPanel
         Inherits Panel
 
-        Private ReadOnly _clientArea As New Panel With {.Dock = DockStyle.Fill}
+        Private ReadOnly _clientArea As New UltraPanelClientArea With {.Dock = DockStyle.Fill}
 
         Public Sub New()
             Controls.Add(_clientArea)
         End Sub
 
-        Public ReadOnly Property ClientArea As Panel
+        Public ReadOnly Property ClientArea As UltraPanelClientArea
             Get
                 Return _clientArea
             End Get
         End Property
 
         Public Property Appearance As Appearance
+    End Class
+
+    ''' <summary>The area of an UltraPanel that holds its controls.</summary>
+    Public Class UltraPanelClientArea
+        Inherits Panel
+        Implements System.ComponentModel.ISupportInitialize
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
     End Class
 
 End Namespace

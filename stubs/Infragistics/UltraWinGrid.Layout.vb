@@ -237,7 +237,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property BandLabelAppearance As Infragistics.Win.Appearance
         Public Property PromptAppearance As Infragistics.Win.Appearance
         Public Property BorderStyle As Infragistics.Win.UIElementBorderStyle
-        Public Property Hidden As Boolean
     End Class
 
     ''' <summary>Layout settings of a grid or a band; the ones that change behaviour reach the DataGridView.</summary>
@@ -369,17 +368,6 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(key As String) As UltraGridBand
-            Get
-                For Each b In _list
-                    If String.Equals(b.Key, key, StringComparison.OrdinalIgnoreCase) Then Return b
-                Next
-                Dim nb As New UltraGridBand(key, _list.Count - 1)
-                AddBand(nb)
-                Return nb
-            End Get
-        End Property
-
         Public ReadOnly Property Count As Integer
             Get
                 Return _list.Count
@@ -397,13 +385,11 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public Sub New(key As String, parentIndex As Integer)
             Me.Key = key
-            ParentIndex = parentIndex
             _columns = New ColumnsCollection(Me)
             Override = New UltraGridOverride
         End Sub
 
         Public Property Key As String
-        Public ReadOnly Property ParentIndex As Integer
         Public ReadOnly Property Header As New BandHeader
         Public Property Override As UltraGridOverride
         Public Property HeaderVisible As Boolean
@@ -416,7 +402,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        Public ReadOnly Property Index As Integer
+        Friend ReadOnly Property Index As Integer
             Get
                 If Layout Is Nothing Then Return -1
                 Dim i = 0
@@ -471,7 +457,6 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
 
         Public Property Appearance As Infragistics.Win.Appearance
-        Public Property ToolTipText As String
     End Class
 
     ''' <summary>The columns of a band: the data source's columns in their order, then columns only the designer declared.</summary>
@@ -490,7 +475,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Next
         End Sub
 
-        Public Function Add(key As String) As UltraGridColumn
+        Friend Function Add(key As String) As UltraGridColumn
             Dim c = Find(key)
             If c IsNot Nothing Then Return c
             c = New UltraGridColumn(key)
@@ -500,7 +485,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub Adopt(c As UltraGridColumn)
             c.Band = _band
-            c.Header.Column = c
             _list.Add(c)
         End Sub
 
@@ -527,8 +511,12 @@ Namespace Infragistics.Win.UltraWinGrid
             _list = nl
         End Sub
 
+        ''' <summary>Once the grid is bound, only the data's columns exist.</summary>
         Public Function Exists(key As String) As Boolean
-            Return Find(key) IsNot Nothing
+            Dim c = Find(key)
+            If c Is Nothing Then Return False
+            Dim owner = If(_band.Layout Is Nothing, Nothing, _band.Layout.Owner)
+            Return c.Prop IsNot Nothing OrElse owner Is Nothing OrElse owner.List Is Nothing
         End Function
 
         Default Public ReadOnly Property Item(index As Integer) As UltraGridColumn
@@ -590,12 +578,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property Index As Integer
             Get
                 Return If(Band Is Nothing, -1, Band.Columns.IndexOf(Me))
-            End Get
-        End Property
-
-        Public ReadOnly Property DataType As Type
-            Get
-                Return If(Prop Is Nothing, GetType(String), Prop.PropertyType)
             End Get
         End Property
 

@@ -25,12 +25,6 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        Public ReadOnly Property Band As UltraGridBand
-            Get
-                Return _owner.DisplayLayout.Bands(0)
-            End Get
-        End Property
-
         Public Function GetEnumerator() As RowEnumerator
             Return New RowEnumerator(Me)
         End Function
@@ -86,12 +80,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Friend Item As Object
 
-        Public ReadOnly Property ListObject As Object
-            Get
-                Return Item
-            End Get
-        End Property
-
         Public ReadOnly Property Index As Integer
             Get
                 Owner.RefreshIndex(Me)
@@ -99,7 +87,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
-        Public ReadOnly Property Band As UltraGridBand
+        Friend ReadOnly Property Band As UltraGridBand
             Get
                 Return Owner.DisplayLayout.Bands(0)
             End Get
@@ -121,6 +109,16 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property Appearance As New Infragistics.Win.Appearance
         Public Property CellAppearance As New Infragistics.Win.Appearance
 
+        Public Property Hidden As Boolean
+            Get
+                Return _hidden
+            End Get
+            Set(value As Boolean)
+                _hidden = value
+                Owner.ShowRow(Me)
+            End Set
+        End Property
+
         Public Sub Activate()
             Owner.ActivateRow(Me, Nothing)
         End Sub
@@ -134,14 +132,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 If value Then Activate()
             End Set
         End Property
-
-        Public Function Delete() As Boolean
-            Return Owner.DeleteRows(New UltraGridRow() {Me}, True)
-        End Function
-
-        Public Function Delete(displayPrompt As Boolean) As Boolean
-            Return Owner.DeleteRows(New UltraGridRow() {Me}, displayPrompt)
-        End Function
 
     End Class
 
@@ -214,31 +204,29 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
 
         Public Property Appearance As New Infragistics.Win.Appearance
-        Public Property Activation As Activation
 
         ''' <summary>The value in the data source (a column the data lacks keeps its value in the row).</summary>
         Public Property Value As Object
             Get
-                If _column.Prop IsNot Nothing Then Return _column.Prop.GetValue(_row.ListObject)
+                If _column.Prop IsNot Nothing Then Return _column.Prop.GetValue(_row.Item)
                 Dim v As Object = Nothing
                 _row.Values.TryGetValue(_column.Key, v)
                 Return v
             End Get
             Set(value As Object)
                 If _column.Prop IsNot Nothing Then
-                    If value Is Nothing AndAlso TypeOf _row.ListObject Is DataRowView Then value = DBNull.Value
+                    If value Is Nothing AndAlso TypeOf _row.Item Is DataRowView Then value = DBNull.Value
                     If value IsNot Nothing AndAlso Not TypeOf value Is DBNull AndAlso Not _column.Prop.PropertyType.IsInstanceOfType(value) AndAlso TypeOf value Is IConvertible Then
                         If Not (TypeOf value Is String AndAlso CStr(value) = "" AndAlso _column.Prop.PropertyType IsNot GetType(String)) Then
                             value = Convert.ChangeType(value, _column.Prop.PropertyType)
-                        ElseIf TypeOf _row.ListObject Is DataRowView Then
+                        ElseIf TypeOf _row.Item Is DataRowView Then
                             value = DBNull.Value
                         End If
                     End If
-                    _column.Prop.SetValue(_row.ListObject, value)
+                    _column.Prop.SetValue(_row.Item, value)
                 Else
                     _row.Values(_column.Key) = value
                 End If
-                _row.Owner.CellWritten(Me)
             End Set
         End Property
 
@@ -261,7 +249,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Get
                 Dim edit = _row.Owner.EditText(Me)
                 If edit IsNot Nothing AndAlso edit <> ValueText() Then Return True
-                Dim drv = TryCast(_row.ListObject, DataRowView)
+                Dim drv = TryCast(_row.Item, DataRowView)
                 If drv Is Nothing OrElse _column.Prop Is Nothing OrElse Not drv.Row.HasVersion(DataRowVersion.Original) Then Return False
                 Return Not Equals(drv.Row(_column.Key, DataRowVersion.Original), Value)
             End Get
@@ -275,16 +263,6 @@ Namespace Infragistics.Win.UltraWinGrid
             _row.Owner.ActivateRow(_row, _column)
         End Sub
 
-        Public Property Selected As Boolean
-            Get
-                Dim c = _row.Owner.GridCell(Me)
-                Return c IsNot Nothing AndAlso c.Selected
-            End Get
-            Set(value As Boolean)
-                Dim c = _row.Owner.GridCell(Me)
-                If c IsNot Nothing Then c.Selected = value
-            End Set
-        End Property
     End Class
 
     Public Class SelectedRowsCollection
@@ -316,10 +294,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return All()(index)
             End Get
         End Property
-
-        Public Sub Clear()
-            _owner.Grid.ClearSelection()
-        End Sub
 
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return All().GetEnumerator()

@@ -17,12 +17,14 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _manager As CurrencyManager
         Private _keys As New List(Of String)
         Private _firing As Boolean
+        Private _initializing As Boolean
         Friend Binding As Boolean
 
         Public Event InitializeLayout(sender As Object, e As InitializeLayoutEventArgs)
         Public Event InitializeRow(sender As Object, e As InitializeRowEventArgs)
 
         Protected Sub New()
+            SetStyle(ControlStyles.Selectable, False)
             _layout.Owner = Me
             _rows = New RowsCollection(Me)
             Grid.AllowUserToAddRows = False
@@ -30,6 +32,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Grid.AutoGenerateColumns = False
             Grid.BackgroundColor = SystemColors.Window
             AddHandler Grid.CellFormatting, AddressOf GridCellFormatting
+            AddHandler Grid.DataBindingComplete, AddressOf GridBindingComplete
             AddHandler Grid.DataError, Sub(s, e) e.ThrowException = False
         End Sub
 
@@ -66,9 +69,41 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _initializing = True
         End Sub
 
+        ''' <summary>A designer sets the source before its data set holds its tables: the binding waits for the end of both initialisations.</summary>
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _initializing = False
+            If _ds IsNot Nothing Then Bind()
+        End Sub
+
+        Private Function SourceReady() As Boolean
+            Dim notify As ISupportInitializeNotification = TryCast(_ds, ISupportInitializeNotification)
+            If notify IsNot Nothing AndAlso Not notify.IsInitialized Then
+                RemoveHandler notify.Initialized, AddressOf SourceInitialized
+                AddHandler notify.Initialized, AddressOf SourceInitialized
+                Return False
+            End If
+            Dim ds As DataSet = TryCast(_ds, DataSet)
+            If ds IsNot Nothing AndAlso _dm <> "" AndAlso Not ds.Tables.Contains(_dm.Split("."c)(0)) Then
+                RemoveHandler ds.Tables.CollectionChanged, AddressOf TablesChanged
+                AddHandler ds.Tables.CollectionChanged, AddressOf TablesChanged
+                Return False
+            End If
+            Return True
+        End Function
+
+        Private Sub TablesChanged(sender As Object, e As CollectionChangeEventArgs)
+            Dim ds As DataSet = TryCast(_ds, DataSet)
+            If ds Is Nothing OrElse ds.Tables IsNot sender OrElse Not ds.Tables.Contains(_dm.Split("."c)(0)) Then Return
+            RemoveHandler ds.Tables.CollectionChanged, AddressOf TablesChanged
+            If Not _initializing Then Bind()
+        End Sub
+
+        Private Sub SourceInitialized(sender As Object, e As EventArgs)
+            RemoveHandler CType(sender, ISupportInitializeNotification).Initialized, AddressOf SourceInitialized
+            If sender Is _ds AndAlso Not _initializing Then Bind()
         End Sub
 
         Friend ReadOnly Property List As IList
@@ -77,7 +112,14 @@ Namespace Infragistics.Win.UltraWinGrid
             End Get
         End Property
 
+        Friend ReadOnly Property Manager As CurrencyManager
+            Get
+                Return _manager
+            End Get
+        End Property
+
         Private Sub Bind()
+            If _initializing OrElse Not SourceReady() Then Return
             If _manager IsNot Nothing Then RemoveHandler _manager.ListChanged, AddressOf ManagerListChanged
             _manager = Nothing
             _rowCache.Clear()
@@ -164,7 +206,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Private Sub ManagerListChanged(sender As Object, e As ListChangedEventArgs)
             Select Case e.ListChangedType
                 Case ListChangedType.Reset, ListChangedType.PropertyDescriptorAdded, ListChangedType.PropertyDescriptorDeleted, ListChangedType.PropertyDescriptorChanged
-                    _rowCache.Clear()
+                    For Each k In _rowCache.Keys.ToList()
+                        If TypeOf k Is DataRow AndAlso CType(k, DataRow).RowState = DataRowState.Detached Then _rowCache.Remove(k)
+                    Next
                     If Not ItemKeys().SequenceEqual(_keys) Then
                         Bind()
                     ElseIf e.ListChangedType = ListChangedType.Reset Then
@@ -259,10 +303,27 @@ Namespace Infragistics.Win.UltraWinGrid
             If gc IsNot Nothing AndAlso gr.Visible Then Grid.CurrentCell = gr.Cells(gc.Index)
         End Sub
 
+        Friend Sub ShowRow(r As UltraGridRow)
+            Dim gr = GridRow(r)
+            If gr Is Nothing Then Return
+            If r.Hidden AndAlso Grid.CurrentCell IsNot Nothing AndAlso Grid.CurrentCell.RowIndex = gr.Index Then Grid.CurrentCell = Nothing
+            Try
+                gr.Visible = Not r.Hidden
+            Catch ex As InvalidOperationException
+            End Try
+        End Sub
+
+        ''' <summary>The DataGridView rebuilds its rows on rebinding; rows the code hid stay hidden.</summary>
+        Private Sub GridBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs)
+            For Each r In _rowCache.Values.Where(Function(x) x.Hidden).ToList()
+                ShowRow(r)
+            Next
+        End Sub
+
         ''' <summary>The text in the cell's editor while the user edits it, else Nothing.</summary>
         Friend Function EditText(c As UltraGridCell) As String
             Dim cur = Grid.CurrentCell
-            If cur Is Nothing OrElse Not Grid.IsCurrentCellInEditMode OrElse c.Column.GridColumn IsNot cur.OwningColumn OrElse cur.RowIndex <> c.Row.ListIndex Then Return Nothing
+            If cur Is Nothing OrElse Not Grid.IsCurrentCellInEditMode OrElse c.Column.GridColumn IsNot cur.OwningColumn OrElse cur.RowIndex <> c.Row.Index Then Return Nothing
             Return Convert.ToString(cur.EditedFormattedValue)
         End Function
 
@@ -271,10 +332,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Grid.CancelEdit()
                 Grid.RefreshEdit()
             End If
-        End Sub
-
-        Friend Sub CellWritten(c As UltraGridCell)
-            If c.Column.Prop Is Nothing Then Grid.Invalidate()
         End Sub
 
         Friend Overridable Function DeleteRows(rows As UltraGridRow(), displayPrompt As Boolean) As Boolean
@@ -341,7 +398,7 @@ Namespace Infragistics.Win.UltraWinGrid
             End Try
             If col.WidthSet Then gc.Width = Math.Max(col.SetWidth, 5)
             If col.Header.CaptionSet Then gc.HeaderText = col.Header.Caption
-            Dim ro = col.CellActivation <> Activation.AllowEdit OrElse col.CellClickAction = CellClickAction.RowSelect
+            Dim ro = col.CellActivation <> Activation.AllowEdit OrElse col.CellClickAction = CellClickAction.RowSelect OrElse col.Prop.IsReadOnly
             If gc.ReadOnly <> ro AndAlso Not Grid.ReadOnly Then
                 Try
                     gc.ReadOnly = ro
@@ -413,6 +470,15 @@ Namespace Infragistics.Win.UltraWinGrid
             Next
         End Sub
 
+        ''' <summary>Focus goes to the inner control; the outer one only raises Leave/LostFocus for it.</summary>
+        Public Shadows Function Focus() As Boolean
+            Return FocusTarget.ContainsFocus OrElse FocusTarget.Focus()
+        End Function
+
+        Public Shadows Sub [Select]()
+            FocusTarget.Select()
+        End Sub
+
         Protected Overrides Sub OnGotFocus(e As EventArgs)
             MyBase.OnGotFocus(e)
             FocusTarget.Focus()
@@ -471,7 +537,7 @@ Namespace Infragistics.Win.UltraWinGrid
             AddHandler Grid.MouseUp, Sub(s, e) OnMouseUp(e)
         End Sub
 
-        Public Property UpdateMode As UpdateMode
+        Public Property UpdateMode As UpdateMode = UpdateMode.OnRowChangeOrLostFocus
 
         Public ReadOnly Property Selected As Selected
             Get
@@ -502,8 +568,7 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>Writes the edit in progress into the data source.</summary>
         Public Sub UpdateData()
             Grid.EndEdit()
-            Dim cm = TryCast(If(DataSource Is Nothing OrElse Grid.BindingContext Is Nothing, Nothing, Grid.BindingContext(Grid.DataSource, Grid.DataMember)), CurrencyManager)
-            If cm IsNot Nothing AndAlso cm.Position >= 0 Then cm.EndCurrentEdit()
+            If Manager IsNot Nothing AndAlso Manager.Position >= 0 Then Manager.EndCurrentEdit()
         End Sub
 
         Protected Overrides Sub OnContextMenuStripChanged(e As EventArgs)
@@ -513,7 +578,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Protected Overrides Sub OnLeave(e As EventArgs)
             MyBase.OnLeave(e)
-            If UpdateMode = UpdateMode.OnCellChangeOrLostFocus OrElse UpdateMode = UpdateMode.OnRowChangeOrLostFocus Then UpdateData()
+            If UpdateMode <> UpdateMode.OnUpdate AndAlso UpdateMode <> UpdateMode.OnRowChange Then UpdateData()
             OnLostFocus(e)
         End Sub
 
@@ -585,6 +650,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub EditorKeyDown(sender As Object, e As KeyEventArgs)
             OnKeyDown(e)
+            If e.KeyCode = Keys.Enter AndAlso Not e.Handled Then Grid.EndEdit()
         End Sub
 
         Private Sub EditorKeyUp(sender As Object, e As KeyEventArgs)
@@ -662,6 +728,7 @@ Namespace Infragistics.Win.UltraWinGrid
             AddHandler _box.KeyUp, Sub(s, e) OnKeyUp(e)
             AddHandler _button.Click, Sub(s, e) ShowDrop()
             AddHandler Grid.CellClick, Sub(s, e) If e.RowIndex >= 0 Then Pick(e.RowIndex)
+            AddHandler Grid.PreviewKeyDown, Sub(s, e) If e.KeyCode = Keys.Enter AndAlso Grid.CurrentCell IsNot Nothing AndAlso _drop.Visible Then Pick(Grid.CurrentCell.RowIndex)
             AddHandler Grid.KeyDown, AddressOf DropKeyDown
         End Sub
 
@@ -837,7 +904,8 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>Typing picks the row whose text matches, completing the text from the first row that starts with it.</summary>
         Private Sub BoxTextChanged(sender As Object, e As EventArgs)
             If Not _setting Then
-                Dim r = FindRow(_box.Text, _typed)
+                Dim r = FindRow(_box.Text)
+                If r Is Nothing AndAlso _typed Then r = FindRow(_box.Text, True)
                 If r IsNot Nothing AndAlso _typed Then
                     Dim typed = _box.Text.Length
                     SetText(DisplayText(r))

@@ -1,0 +1,31 @@
+' Blank placeholder for the RptFrmPjSevWil report (its .rpt layout is not here).
+Public Class RptFrmPjSevWil
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "RptFrmPjSevWil.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return true
+        End Get
+        Set(ByVal value As Boolean)
+            ' Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "NorneMex.RptFrmPjSevWil.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing
+        End Set
+    End Property
+End Class
