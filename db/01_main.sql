@@ -164,6 +164,12 @@ DELIMITER ;
 CREATE TABLE `master_product` (
   `product` VARCHAR(20) NOT NULL,
   `desc` VARCHAR(100) NOT NULL DEFAULT '',
+  `merk` VARCHAR(10) NOT NULL DEFAULT '',
+  `jenis` VARCHAR(10) NOT NULL DEFAULT '',
+  `status` INT NOT NULL DEFAULT 1,
+  `tipe` VARCHAR(10) NOT NULL DEFAULT '',
+  `category` VARCHAR(10) NOT NULL DEFAULT '',
+  `seri` VARCHAR(20) NOT NULL DEFAULT '',
   PRIMARY KEY (`product`)
 );
 
@@ -182,6 +188,11 @@ CREATE TABLE `master_sev_tld` (
   `msisdn` VARCHAR(20) NOT NULL,
   `name` VARCHAR(100) NOT NULL DEFAULT '',
   `saldo` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `addr` VARCHAR(200) NOT NULL DEFAULT '',
+  `phone` VARCHAR(50) NOT NULL DEFAULT '',
+  `bbq` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `bbq_rp` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `hrg_modal` DECIMAL(18,2) NOT NULL DEFAULT 0,
   PRIMARY KEY (`branch`, `msisdn`)
 );
 
@@ -191,6 +202,8 @@ CREATE TABLE `master_sev_sd` (
   `jenis` VARCHAR(1) NOT NULL DEFAULT '1',
   `name` VARCHAR(100) NOT NULL DEFAULT '',
   `saldo` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `hrg_modal` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `msisdn_tld` VARCHAR(20) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`, `msisdn`)
 );
 
@@ -200,6 +213,8 @@ CREATE TABLE `master_sev_rs` (
   `jenis` VARCHAR(1) NOT NULL DEFAULT '1',
   `name` VARCHAR(100) NOT NULL DEFAULT '',
   `saldo` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `hrg_modal` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `msisdn_sd` VARCHAR(20) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`, `msisdn`)
 );
 
@@ -208,6 +223,17 @@ CREATE TABLE `master_customer` (
   `branch` VARCHAR(10) NOT NULL,
   `code` VARCHAR(20) NOT NULL,
   `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `person` VARCHAR(50) NOT NULL DEFAULT '',
+  `hp` VARCHAR(50) NOT NULL DEFAULT '',
+  `fax` VARCHAR(50) NOT NULL DEFAULT '',
+  `price_plan` INT NOT NULL DEFAULT 0,
+  `rek_piutang_dagang` VARCHAR(20) NOT NULL DEFAULT '',
+  `target` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `dt_gabung` DATE NULL,
+  `sales` VARCHAR(20) NOT NULL DEFAULT '',
+  `wilayah` VARCHAR(20) NOT NULL DEFAULT '',
+  `category` INT NOT NULL DEFAULT 0,
+  `status` INT NOT NULL DEFAULT 1,
   PRIMARY KEY (`branch`, `code`)
 );
 
@@ -215,6 +241,17 @@ CREATE TABLE `master_supplier` (
   `branch` VARCHAR(10) NOT NULL,
   `code` VARCHAR(20) NOT NULL,
   `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `addr` VARCHAR(200) NOT NULL DEFAULT '',
+  `city` VARCHAR(50) NOT NULL DEFAULT '',
+  `zip` VARCHAR(10) NOT NULL DEFAULT '',
+  `phone` VARCHAR(50) NOT NULL DEFAULT '',
+  `fax` VARCHAR(50) NOT NULL DEFAULT '',
+  `website` VARCHAR(100) NOT NULL DEFAULT '',
+  `email` VARCHAR(100) NOT NULL DEFAULT '',
+  `person` VARCHAR(50) NOT NULL DEFAULT '',
+  `bank` VARCHAR(10) NOT NULL DEFAULT '',
+  `bank_rek` VARCHAR(30) NOT NULL DEFAULT '',
+  `category` INT NOT NULL DEFAULT 0,
   PRIMARY KEY (`branch`, `code`)
 );
 
@@ -223,6 +260,23 @@ CREATE TABLE `master_sales` (
   `code` VARCHAR(20) NOT NULL,
   `name` VARCHAR(100) NOT NULL DEFAULT '',
   `password` VARCHAR(100) NOT NULL DEFAULT '',
+  `addr` VARCHAR(200) NOT NULL DEFAULT '',
+  `hp` VARCHAR(50) NOT NULL DEFAULT '',
+  `sales_sementara` VARCHAR(20) NOT NULL DEFAULT '',
+  `yahoo_messenger` VARCHAR(50) NOT NULL DEFAULT '',
+  `prestasi` VARCHAR(50) NOT NULL DEFAULT '',
+  `ar` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `rek_deposit` VARCHAR(30) NOT NULL DEFAULT '',
+  `dep_unit` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `auto_deposit_limit` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `status` INT NOT NULL DEFAULT 1,
+  `team` VARCHAR(20) NOT NULL DEFAULT '',
+  `level` VARCHAR(20) NOT NULL DEFAULT '',
+  `tgl_gabung` DATE NULL,
+  `nik` VARCHAR(30) NOT NULL DEFAULT '',
+  `jenis` VARCHAR(1) NOT NULL DEFAULT '',
+  `target_bantuan` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_insentif` DECIMAL(18,2) NOT NULL DEFAULT 0,
   PRIMARY KEY (`branch`, `code`)
 );
 
@@ -237,6 +291,7 @@ CREATE TABLE `trhinvfa` (
   `cd_sales` VARCHAR(20) NOT NULL DEFAULT '',
   `tagihan` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `penerimaan` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `no_faktur` VARCHAR(30) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`, `trno`)
 );
 
@@ -246,6 +301,8 @@ CREATE TABLE `trdinvfa` (
   `trno` INT NOT NULL,
   `product` VARCHAR(20) NOT NULL DEFAULT '',
   `price` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `disca` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `harga_modal` DECIMAL(18,2) NOT NULL DEFAULT 0,
   PRIMARY KEY (`line`),
   KEY (`branch`, `trno`)
@@ -257,6 +314,8 @@ CREATE TABLE `trdinvfc` (
   `trno` INT NOT NULL,
   `product` VARCHAR(20) NOT NULL DEFAULT '',
   `price` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `disca` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `harga_modal` DECIMAL(18,2) NOT NULL DEFAULT 0,
   PRIMARY KEY (`line`),
   KEY (`branch`, `trno`)

@@ -1,6 +1,6 @@
 #!/bin/sh
 # Starts MariaDB on 127.0.0.1:3306 with a data folder of its own (NORNEMEX_DB_DIR, default
-# /tmp/nornemex-db), then drops and recreates the three databases, loads db/*.sql in order and
+# /tmp/nornemex-db; table names ignore case, as the program's SQL expects), then drops and recreates the three databases, loads db/*.sql in order and
 # makes the program's account admin/admin. Run it again to reload: a running server is reused.
 set -e
 
@@ -13,13 +13,13 @@ SQL="mariadb --socket=$SOCK --user=$OSUSER"
 
 mkdir -p "$DIR"
 if [ ! -d "$DIR/data/mysql" ]; then
-    mariadb-install-db --user="$OSUSER" --datadir="$DIR/data" --auth-root-authentication-method=socket > "$DIR/install.log" 2>&1
+    mariadb-install-db --user="$OSUSER" --datadir="$DIR/data" --auth-root-authentication-method=socket --lower-case-table-names=1 > "$DIR/install.log" 2>&1
 fi
 
 if ! mariadb-admin --socket="$SOCK" --user="$OSUSER" ping > /dev/null 2>&1; then
     mariadbd --no-defaults --user="$OSUSER" --datadir="$DIR/data" --socket="$SOCK" \
         --pid-file="$DIR/mariadbd.pid" --log-error="$DIR/error.log" \
-        --port="$PORT" --bind-address=127.0.0.1 --old-mode=NO_NULL_COLLATION_IDS \
+        --port="$PORT" --bind-address=127.0.0.1 --old-mode=NO_NULL_COLLATION_IDS --lower-case-table-names=1 \
         --character-set-server=utf8mb4 --collation-server=utf8mb4_general_ci > /dev/null 2>&1 &
     PID=$!
     i=0

@@ -38,8 +38,8 @@ Partial Public Class FrmEK
     ''' Dim at class level makes these fields Private. Only this class, across its partial files,
     ''' can read them.
     ''' </summary>
-    Dim NorneMex1 As NorneMex
-    Dim EMCorpuser1 As NorneMexUser
+    Dim NorneMex1 As New NorneMex
+    Dim EMCorpuser1 As New NorneMexUser
     ''' <summary>
     ''' This starts False and stays False until code sets it.
     ''' </summary>
@@ -54,13 +54,9 @@ Partial Public Class FrmEK
     Dim OldStrdst As String
     Dim myCommand As MySqlCommand
     Dim myReader As MySqlDataReader
-    ''' <summary>
-    ''' These tables stay Nothing until assigned. Touching Rows or Columns before then throws
-    ''' NullReferenceException.
-    ''' </summary>
-    Dim DtDep As DataTable
-    Dim DtJab As DataTable
-    Dim DtBagian As DataTable
+    Dim DtDep As New DataTable
+    Dim DtJab As New DataTable
+    Dim DtBagian As New DataTable
 
     ''' <summary>
     ''' These String fields start as Nothing until assigned.

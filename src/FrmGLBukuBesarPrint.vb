@@ -8,7 +8,7 @@ Public Class FrmGLBukuBesarPrint
     Dim NorneMex1 As New NorneMex
     Dim NorneMexTra1 As New ObteNiaTra
     Dim mySQL As String
-    Dim stracccab As String
+    Dim stracccab As String = ""
     Dim myCommand As MySqlCommand
     Dim DtProyek As New DataTable
     Dim DtReke As New DataTable
@@ -91,8 +91,8 @@ Public Class FrmGLBukuBesarPrint
             Loop
             MyReader2.Close()
 
-            ' Only the last code read is kept. If no row comes back, stracccab stays Nothing,
-            ' .Trim at 510 raises, and the Catch reports it, leaving the account list empty.
+            ' Only the last code read is kept. If no row comes back, stracccab stays empty and
+            ' the account list below stays empty.
             mySQL = "select distinct `code`  from `master_proyek` where `cab`=@cab"
             myCommand = New MySqlCommand(mySQL, MyConn2)
             myCommand.Parameters.AddWithValue("@cab", NorneMexMod.strgbra)

@@ -14,7 +14,7 @@ Public Class FrmGLSA
     Private OldStrdst As String
     Private OldstrJSA As String
     Private OldStrrek As String
-    Private stracccab As String
+    Private stracccab As String = ""
     Private OldDebet As Decimal
     Private OldKredit As Decimal
     Private OldDtPeriod As Date

@@ -35,7 +35,9 @@ Public Module TestDb
         AddHandler watcher.Tick, Sub()
                                      For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
                                          If Not known.Contains(frm) AndAlso frm.Modal Then
-                                             texts.Add(String.Join(" ", frm.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & frm.Text)
+                                             ' Mono's message box draws its text itself and keeps it in a field of its own.
+                                             Dim textField As Reflection.FieldInfo = frm.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                             texts.Add(frm.Text & ": " & If(textField Is Nothing, String.Join(" ", frm.Controls.Cast(Of Control).Select(Function(c) c.Text)), textField.GetValue(frm)))
                                              frm.Close()
                                          End If
                                      Next

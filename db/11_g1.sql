@@ -1,0 +1,104 @@
+-- Group 1 (master screens: users, groups, banks, suppliers, customers, products, sales, SEV,
+-- personnel masters): the tables their screens' Load and first lists read.
+USE `nornemex`;
+
+-- Categories of suppliers and customers.
+CREATE TABLE `master_category_supplier` (
+  `code` VARCHAR(10) NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`code`)
+);
+
+-- Selling price plans of a branch (status 1 = active) and their price per product.
+CREATE TABLE `master_product_price_plan` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `code` INT NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `status` INT NOT NULL DEFAULT 1,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `code`),
+  UNIQUE KEY (`line`)
+);
+
+CREATE TABLE `master_product_price_plan_detail` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `cd_plan` INT NOT NULL,
+  `product` VARCHAR(20) NOT NULL DEFAULT '',
+  `hrg_jual` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`line`),
+  KEY (`branch`, `cd_plan`)
+);
+
+-- Product brands and kinds; the code is given by the database.
+CREATE TABLE `master_product_merk` (
+  `code` INT NOT NULL AUTO_INCREMENT,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`code`)
+);
+
+CREATE TABLE `master_product_jenis` (
+  `code` INT NOT NULL AUTO_INCREMENT,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`code`)
+);
+
+-- The current cost price of a product in a branch and the purchases it was worked out from.
+CREATE TABLE `master_product_modal` (
+  `branch` VARCHAR(10) NOT NULL,
+  `product` VARCHAR(20) NOT NULL,
+  `hrg_modal` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `total_pembayaran_po` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qty_po` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `product`)
+);
+
+USE `nornemex_personalia`;
+
+-- Working hours of a branch per day (hari = DayOfWeek number) and its holidays.
+CREATE TABLE `master_jam_kerja` (
+  `branch` VARCHAR(10) NOT NULL,
+  `hari` VARCHAR(1) NOT NULL,
+  `jam_msk` VARCHAR(8) NOT NULL DEFAULT '',
+  `jam_klr` VARCHAR(8) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `hari`)
+);
+
+CREATE TABLE `master_hari_libur` (
+  `branch` VARCHAR(10) NOT NULL,
+  `date` DATE NOT NULL,
+  `keterangan` VARCHAR(200) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `date`)
+);

@@ -1,0 +1,117 @@
+-- Group 3 (sales invoice, incentive, commission and daily sales screens): the tables their
+-- screens' Load reads.
+USE `nornemex`;
+
+-- The SEV numbers (msisdn2) of a customer.
+CREATE TABLE `master_customer_sev` (
+  `branch` VARCHAR(10) NOT NULL,
+  `cd_cust` VARCHAR(20) NOT NULL,
+  `msisdn2` VARCHAR(20) NOT NULL,
+  PRIMARY KEY (`branch`, `cd_cust`, `msisdn2`)
+);
+
+-- Incentive per product for sales and team leader.
+CREATE TABLE `master_product_insentif` (
+  `branch` VARCHAR(10) NOT NULL,
+  `product` VARCHAR(20) NOT NULL,
+  `sales_insentif` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `tl_insentif` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  PRIMARY KEY (`branch`, `product`)
+);
+
+-- Target lines (1 to 9) and their points.
+CREATE TABLE `master_target` (
+  `branch` VARCHAR(10) NOT NULL,
+  `line` INT NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `sales_point` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `tl_point` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  PRIMARY KEY (`branch`, `line`)
+);
+
+-- Point ranges (point1 to point2) and the final point they give.
+CREATE TABLE `master_target_final` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `point1` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `point2` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `fin_point` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  PRIMARY KEY (`line`),
+  KEY (`branch`)
+);
+
+-- Operational cost per time band (jam1 to jam2).
+CREATE TABLE `mu_operational` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `jam1` VARCHAR(8) NOT NULL DEFAULT '',
+  `jam2` VARCHAR(8) NOT NULL DEFAULT '',
+  `nilai` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`line`),
+  KEY (`branch`)
+);
+
+-- Commission settings of a branch.
+CREATE TABLE `mu_setup` (
+  `branch` VARCHAR(10) NOT NULL,
+  `prestasi_perunggu` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `prestasi_perak` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `prestasi_emas` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `prestasi_platinum` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `RS_Min_bon` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `RS_Min_total_trx` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  PRIMARY KEY (`branch`)
+);
+
+-- Commission target lines with their weight and the bronze/silver/gold/platinum levels.
+CREATE TABLE `mu_target` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `bobot` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `perunggu` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `perak` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `emas` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `platinum` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  PRIMARY KEY (`line`),
+  KEY (`branch`)
+);
+
+-- Commission per product.
+CREATE TABLE `mu_product_komisi` (
+  `branch` VARCHAR(10) NOT NULL,
+  `product` VARCHAR(20) NOT NULL,
+  `komisi` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  PRIMARY KEY (`branch`, `product`)
+);
+
+-- Product groups (name) of the daily sales screen and the products in each.
+CREATE TABLE `trdppjfb` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `product` VARCHAR(20) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`line`),
+  KEY (`branch`)
+);
+
+USE `nornemex_personalia`;
+
+-- Pay periods of a branch.
+CREATE TABLE `master_periode_salary` (
+  `branch` VARCHAR(10) NOT NULL,
+  `year` INT NOT NULL,
+  `month` INT NOT NULL,
+  `date_from` DATE NULL,
+  `date_to` DATE NULL,
+  `tgl_hitung_gaji` DATE NULL,
+  `tgl_proses_hitung_gaji` DATETIME NULL,
+  `user_proses_hitung_gaji` VARCHAR(20) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `year`, `month`)
+);

@@ -1,0 +1,155 @@
+-- Group 5 (sales, purchase, receivable and stock reports): the tables their screens' Load reads.
+USE `nornemex`;
+
+-- Accounting periods per branch; status 'O' open, 'C' closed.
+CREATE TABLE `master_periode` (
+  `branch` VARCHAR(10) NOT NULL,
+  `year` INT NOT NULL,
+  `month` INT NOT NULL,
+  `date_from` DATE NULL,
+  `date_to` DATE NULL,
+  `status` VARCHAR(1) NOT NULL DEFAULT 'O',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `year`, `month`)
+);
+
+-- Sales teams and their leaders (a master_sales code); a new team gets the next code.
+CREATE TABLE `master_sales_team` (
+  `branch` VARCHAR(10) NOT NULL,
+  `code` INT NOT NULL AUTO_INCREMENT,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `leader` VARCHAR(20) NOT NULL DEFAULT '',
+  `dt_born` DATE NULL,
+  `remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`code`),
+  KEY (`branch`)
+);
+
+-- A sales level (jabatan) and its targets with their weights.
+CREATE TABLE `master_sales_level` (
+  `branch` VARCHAR(10) NOT NULL,
+  `code` VARCHAR(20) NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `target_sev` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_sev_bobot` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_sev_nota` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_sev_nota_bobot` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_multi` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_multi_bobot` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_multi_nota` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_multi_nota_bobot` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_vch` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_vch_bobot` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_vch_nota` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_vch_nota_bobot` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_sp` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_sp_bobot` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_sp_nota` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_sp_nota_bobot` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_hadir` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_hadir_bobot` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  `target_kuasa_tm_ao` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  PRIMARY KEY (`branch`, `code`)
+);
+
+-- Areas (wilayah), grouped into subclusters, clusters and reps.
+CREATE TABLE `master_wilayah` (
+  `branch` VARCHAR(10) NOT NULL,
+  `code` VARCHAR(20) NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `code1` VARCHAR(20) NOT NULL DEFAULT '',
+  `subcluster` VARCHAR(50) NOT NULL DEFAULT '',
+  `remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `code`)
+);
+
+CREATE TABLE `master_wilayah_cluster` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `subcluster` VARCHAR(50) NOT NULL DEFAULT '',
+  `cluster` VARCHAR(50) NOT NULL DEFAULT '',
+  `reps` VARCHAR(50) NOT NULL DEFAULT '',
+  `area` VARCHAR(50) NOT NULL DEFAULT '',
+  `sales_area` VARCHAR(50) NOT NULL DEFAULT '',
+  `jenis_cluster` VARCHAR(50) NOT NULL DEFAULT '',
+  `cmo` VARCHAR(50) NOT NULL DEFAULT '',
+  `sales` VARCHAR(20) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`line`),
+  KEY (`branch`)
+);
+
+-- Regions and the branches in each.
+CREATE TABLE `master_region` (
+  `code` VARCHAR(10) NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`code`)
+);
+
+CREATE TABLE `master_region_detail` (
+  `kd_region` VARCHAR(10) NOT NULL,
+  `kd_branch` VARCHAR(10) NOT NULL,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`kd_region`, `kd_branch`)
+);
+
+-- Product categories and types; a new row gets the next code.
+CREATE TABLE `master_product_category` (
+  `code` INT NOT NULL AUTO_INCREMENT,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`code`)
+);
+
+CREATE TABLE `master_product_tipe` (
+  `code` INT NOT NULL AUTO_INCREMENT,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`code`)
+);
+
+-- Report tree of products: group 0 rows name a product's heading, group 1 rows list products.
+CREATE TABLE `master_product_tree` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `group` INT NOT NULL DEFAULT 0,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `product` VARCHAR(20) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`line`),
+  KEY (`branch`)
+);

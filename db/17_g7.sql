@@ -1,0 +1,118 @@
+-- Group 7 screens: daily closing (ClosingD), the price and inter-branch sales checks, and the
+-- ledger (GL) masters, entries and reports. Tables hold the columns the screens' queries use.
+USE `nornemex`;
+
+-- The days of a branch that are closed, per kind of transaction (jenis_trx '' = all, from
+-- FrmClosingD; INV, APN, ... from the import).
+CREATE TABLE `master_closing_harian` (
+  `branch` VARCHAR(10) NOT NULL,
+  `date` DATE NOT NULL,
+  `jenis_trx` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  KEY (`branch`, `date`)
+);
+
+USE `nornemex_gl`;
+
+-- Projects / branches of the ledger: `cab` is the branch the project belongs to.
+CREATE TABLE `master_proyek` (
+  `code` VARCHAR(10) NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `cab` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`code`)
+);
+
+-- Banks of the ledger and their account numbers.
+CREATE TABLE `master_bank` (
+  `bank` VARCHAR(50) NOT NULL,
+  `remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `norek` VARCHAR(30) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`bank`)
+);
+
+-- Departments of the ledger.
+CREATE TABLE `master_department` (
+  `code` VARCHAR(10) NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`code`)
+);
+
+-- Posting accounts (third level of the chart): kd_tbl_rek + kd_rek + sub_kd_rek + code, with the
+-- account number `account` and the project it belongs to.
+CREATE TABLE `master_rek_sub2` (
+  `kd_tbl_rek` VARCHAR(10) NOT NULL,
+  `kd_rek` VARCHAR(10) NOT NULL,
+  `sub_kd_rek` VARCHAR(10) NOT NULL,
+  `code` VARCHAR(10) NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `account` VARCHAR(20) NOT NULL DEFAULT '',
+  `kd_proyek` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`kd_tbl_rek`, `kd_rek`, `sub_kd_rek`, `code`),
+  KEY (`account`)
+);
+
+-- Opening balances (jenis_sa '1') and budgets ('2') of an account per month of a branch.
+CREATE TABLE `trhsafa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `period` DATE NOT NULL,
+  `jenis_sa` VARCHAR(1) NOT NULL DEFAULT '1',
+  `norek` VARCHAR(20) NOT NULL,
+  `debet` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `kredit` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `dst` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `period`, `jenis_sa`, `norek`)
+);
+
+-- Ledger periods per branch; status 'O' open, 'C' closed.
+CREATE TABLE `master_periode` (
+  `branch` VARCHAR(10) NOT NULL,
+  `year` INT NOT NULL,
+  `month` INT NOT NULL,
+  `date_from` DATE NULL,
+  `date_to` DATE NULL,
+  `status` VARCHAR(1) NOT NULL DEFAULT 'O',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `year`, `month`)
+);
+
+-- The profit and loss formulas, shared by all branches.
+CREATE TABLE `master_setup` (
+  `rumus_rlkotor` VARCHAR(500) NOT NULL DEFAULT '',
+  `rumus_rlusaha` VARCHAR(500) NOT NULL DEFAULT '',
+  `rumus_rlpbersih` VARCHAR(500) NOT NULL DEFAULT ''
+);
+
+-- The special accounts of a branch.
+CREATE TABLE `master_setup1` (
+  `branch` VARCHAR(10) NOT NULL,
+  `rek_lr_thn_berjalan` VARCHAR(20) NOT NULL DEFAULT '',
+  `rek_lr_thn_ditahan` VARCHAR(20) NOT NULL DEFAULT '',
+  `rek_bank` VARCHAR(20) NOT NULL DEFAULT '',
+  `rek_ppn_keluaran` VARCHAR(20) NOT NULL DEFAULT '',
+  `kode_rek_equitas` VARCHAR(20) NOT NULL DEFAULT '',
+  `rek_cash_in_transit` VARCHAR(20) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`)
+);
