@@ -16,6 +16,16 @@ CREATE TABLE `master_periode` (
   PRIMARY KEY (`branch`, `year`, `month`)
 );
 
+-- The status of the branch's period that holds a date ('O' open, 'C' closed); '' when no period
+-- holds it. ObteNiaTra.F_Period lets a transaction be saved only in an open period.
+DELIMITER //
+CREATE PROCEDURE `sp_periode_status`(IN dtdate DATE, IN strbranch VARCHAR(10), OUT strstatus VARCHAR(1))
+BEGIN
+  SET strstatus = IFNULL((SELECT `status` FROM `master_periode` WHERE `branch` = strbranch
+    AND dtdate BETWEEN `date_from` AND `date_to` LIMIT 1), '');
+END //
+DELIMITER ;
+
 -- Sales teams and their leaders (a master_sales code); a new team gets the next code.
 CREATE TABLE `master_sales_team` (
   `branch` VARCHAR(10) NOT NULL,

@@ -12,6 +12,15 @@ CREATE TABLE `master_closing_harian` (
   KEY (`branch`, `date`)
 );
 
+-- 1 when the branch's day is closed (FrmClosingD), else 0; ObteNiaTra.F_edit then asks for the
+-- head office's authorisation.
+DELIMITER //
+CREATE PROCEDURE `sp_chk_closing_harian`(IN cbranch VARCHAR(10), IN dtdate DATE, OUT intktm SMALLINT)
+BEGIN
+  SET intktm = EXISTS (SELECT 1 FROM `master_closing_harian` WHERE `branch` = cbranch AND `date` = dtdate);
+END //
+DELIMITER ;
+
 USE `nornemex_gl`;
 
 -- Projects / branches of the ledger: `cab` is the branch the project belongs to.
@@ -97,6 +106,15 @@ CREATE TABLE `master_periode` (
   `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`, `year`, `month`)
 );
+
+-- The status of the branch's ledger period that holds a date; '' when none (F_PeriodGl).
+DELIMITER //
+CREATE PROCEDURE `sp_periode_status`(IN dtdate DATE, IN strbranch VARCHAR(10), OUT strstatus VARCHAR(1))
+BEGIN
+  SET strstatus = IFNULL((SELECT `status` FROM `master_periode` WHERE `branch` = strbranch
+    AND dtdate BETWEEN `date_from` AND `date_to` LIMIT 1), '');
+END //
+DELIMITER ;
 
 -- The profit and loss formulas, shared by all branches.
 CREATE TABLE `master_setup` (

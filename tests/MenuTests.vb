@@ -6,8 +6,6 @@ Imports Infragistics.Win.UltraWinToolbars
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class MenuTests
-    Private FMain As FrmMain
-    Private Items As Dictionary(Of String, ToolStripItem)
 
     Public Shared Function MenuKeys() As IEnumerable(Of String)
         Using FKeys As New FrmMain
@@ -15,35 +13,10 @@ Public Class MenuTests
         End Using
     End Function
 
-    Private Shared Function MenuItems(ByVal items As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
-        Return items.Cast(Of ToolStripItem).SelectMany(Function(i) If(TypeOf i Is ToolStripDropDownItem AndAlso CType(i, ToolStripDropDownItem).HasDropDownItems, MenuItems(CType(i, ToolStripDropDownItem).DropDownItems), {i}))
-    End Function
-
-    <OneTimeSetUp>
-    Public Sub ShowMainWindow()
-        UseSettings()
-        FMain = Global.NorneMex.My.MyProject.Forms.FrmMain
-        FMain.lfrmlogin = False
-        FMain.Show()
-        Assert.IsTrue(FMain.PLogin(TestUser, TestPass))
-        Items = MenuItems(FMain.MainMenuStrip.Items).ToDictionary(Function(i) i.Name)
-        Application.DoEvents()
-    End Sub
-
-    <OneTimeTearDown>
-    Public Sub CloseMainWindow()
-        FMain.Close()
-    End Sub
-
     <TestCaseSource(NameOf(MenuKeys))>
     Public Sub MenuKeyOpensItsScreen(ByVal strkey As String)
-        Dim item As ToolStripItem = Items(strkey)
-        Dim before As Form() = FMain.MdiChildren
-        Dim texts As List(Of String) = Messages(Sub()
-                                                    item.PerformClick()
-                                                    Application.DoEvents()
-                                                End Sub)
-        Dim opened As Form() = FMain.MdiChildren.Except(before).ToArray
+        Dim texts As List(Of String) = Nothing
+        Dim opened As Form() = OpenScreens(strkey, texts)
         For Each frm As Form In opened
             frm.Close()
         Next

@@ -11,12 +11,19 @@ Public Module TestDb
         Dim NorneMex1 As New NorneMex.NorneMex
         Strsvr = NorneMex1.F_setting01("server", "name", "", False)
         StrdbMain = NorneMex1.F_setting01("server", "dbmain", "", False)
+        StrdbPersonalia = NorneMex1.F_setting01("server", "dbpersonalia", "", False)
+        StrdbGL = NorneMex1.F_setting01("server", "dbgl", "", False)
         strusr = TestUser
         strpass = TestPass
     End Sub
 
     Public Function Exec(ByVal strsql As String, ParamArray values() As Object) As Object
-        Using con As New MySqlConnection("server=" & Strsvr & ";user id=" & TestUser & ";pwd=" & TestPass & ";database=" & StrdbMain)
+        Return ExecIn(StrdbMain, strsql, values)
+    End Function
+
+    ''' <summary>Runs SQL on one of the program's databases (StrdbMain, StrdbPersonalia, StrdbGL).</summary>
+    Public Function ExecIn(ByVal strdb As String, ByVal strsql As String, ParamArray values() As Object) As Object
+        Using con As New MySqlConnection("server=" & Strsvr & ";user id=" & TestUser & ";pwd=" & TestPass & ";database=" & strdb)
             con.Open()
             Dim cmd As New MySqlCommand(strsql, con)
             For i As Integer = 0 To values.Length - 1
@@ -52,5 +59,40 @@ Public Module TestDb
             RemoveHandler Application.ThreadException, onException
         End Try
         Return texts
+    End Function
+
+    Private FMain As FrmMain
+    Private MenuItemsByKey As Dictionary(Of String, ToolStripItem)
+
+    Private Function MenuItems(ByVal items As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
+        Return items.Cast(Of ToolStripItem).SelectMany(Function(i) If(TypeOf i Is ToolStripDropDownItem AndAlso CType(i, ToolStripDropDownItem).HasDropDownItems, MenuItems(CType(i, ToolStripDropDownItem).DropDownItems), {i}))
+    End Function
+
+    ''' <summary>The program's main window (its default instance), shown and logged in as the seeded user.</summary>
+    Public Function MainWindow() As FrmMain
+        If FMain Is Nothing OrElse FMain.IsDisposed Then
+            UseSettings()
+            FMain = Global.NorneMex.My.MyProject.Forms.FrmMain
+            FMain.lfrmlogin = False
+            FMain.Show()
+            Assert.IsTrue(FMain.PLogin(TestUser, TestPass))
+            MenuItemsByKey = MenuItems(FMain.MainMenuStrip.Items).ToDictionary(Function(i) i.Name)
+            Application.DoEvents()
+        ElseIf strusr <> TestUser OrElse intfullaccess = 0 Then
+            UseSettings()
+            Assert.IsTrue(FMain.PLogin(TestUser, TestPass))
+        End If
+        Return FMain
+    End Function
+
+    ''' <summary>Clicks a menu key of the main window and returns the screens it opened inside it,
+    ''' with the texts of the message boxes and exceptions on the way.</summary>
+    Public Function OpenScreens(ByVal strkey As String, ByRef texts As List(Of String)) As Form()
+        Dim before As Form() = MainWindow().MdiChildren
+        texts = Messages(Sub()
+                             MenuItemsByKey(strkey).PerformClick()
+                             Application.DoEvents()
+                         End Sub)
+        Return FMain.MdiChildren.Except(before).ToArray
     End Function
 End Module
