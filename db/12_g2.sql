@@ -95,3 +95,173 @@ BEGIN
   SET stropname = IF(EXISTS(SELECT 1 FROM `trhsopfa` WHERE `branch` = strbranch AND `trdate` = DATE(dtdate)), '0', '1');
 END //
 DELIMITER ;
+
+-- Purchase orders (form code POF): header and one line per product. qty_del / qty_issue /
+-- qty_receive follow the goods received against the line; pembayaran what was paid of tagihan.
+CREATE TABLE `trhpofa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` INT NOT NULL,
+  `trdate` DATE NOT NULL,
+  `jenis_po` VARCHAR(1) NOT NULL DEFAULT '1',
+  `po_no` VARCHAR(30) NOT NULL DEFAULT '',
+  `cd_sup` VARCHAR(20) NOT NULL DEFAULT '',
+  `cd_addr` VARCHAR(10) NOT NULL DEFAULT '',
+  `Remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `dt_del` DATE NULL,
+  `ppn_type` VARCHAR(1) NOT NULL DEFAULT '',
+  `pay_type` VARCHAR(30) NOT NULL DEFAULT '',
+  `pay_term` INT NOT NULL DEFAULT 0,
+  `dt_due_pay` DATE NULL,
+  `disc` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `disca` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `tagihan` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `pembayaran` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `dst` VARCHAR(3) NOT NULL DEFAULT '',
+  `eop` INT NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `trno`)
+);
+
+CREATE TABLE `trdpofa` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` INT NOT NULL,
+  `product` VARCHAR(20) NOT NULL DEFAULT '',
+  `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `price` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `disc` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `disca` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qty_del` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qty_issue` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qty_receive` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `eop` INT NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`line`),
+  KEY (`branch`, `trno`)
+);
+
+-- Electric (pulsa) purchase orders (form code POS): one amount per order; tagihan the bill,
+-- pembayaran what was paid, qty_del what was received.
+CREATE TABLE `trhposfa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` INT NOT NULL,
+  `trdate` DATE NOT NULL,
+  `po_no` VARCHAR(30) NOT NULL DEFAULT '',
+  `cd_sup` VARCHAR(20) NOT NULL DEFAULT '',
+  `cd_addr` VARCHAR(10) NOT NULL DEFAULT '',
+  `Remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `ppn_type` VARCHAR(1) NOT NULL DEFAULT '',
+  `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `price` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `disc` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `disca` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `tagihan` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `pembayaran` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qty_del` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `dt_topup` DATE NULL,
+  `dt_due_pay` DATE NULL,
+  `dst` VARCHAR(3) NOT NULL DEFAULT '',
+  `eop` INT NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `trno`)
+);
+
+-- Starter pack deposits (form code in FrmDepositSP): header with jenis '1' (amount per branch,
+-- qty) or '2' (need and payment per branch), one line per branch (kd_branch).
+CREATE TABLE `trhdpstfa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` INT NOT NULL,
+  `trdate` DATE NOT NULL,
+  `jenis` VARCHAR(1) NOT NULL DEFAULT '',
+  `Remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `dst` VARCHAR(3) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `trno`)
+);
+
+CREATE TABLE `trddpstfa` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` INT NOT NULL,
+  `kd_branch` VARCHAR(10) NOT NULL DEFAULT '',
+  `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `kebutuhan` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `pembayaran` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`line`),
+  KEY (`branch`, `trno`)
+);
+
+-- Opening stock balances (form code WSA): header and one line per product and location; the
+-- serial numbers entered for a line go to trdserfa under the same form code and number.
+CREATE TABLE `trhsafa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` INT NOT NULL,
+  `trdate` DATE NOT NULL,
+  `po_no` VARCHAR(30) NOT NULL DEFAULT '',
+  `Remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `dst` VARCHAR(3) NOT NULL DEFAULT '',
+  `eop` INT NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `trno`)
+);
+
+CREATE TABLE `trdsafa` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` INT NOT NULL,
+  `product` VARCHAR(20) NOT NULL DEFAULT '',
+  `colli` VARCHAR(10) NOT NULL DEFAULT '',
+  `location` VARCHAR(10) NOT NULL DEFAULT '',
+  `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `price` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `dt_born` DATE NULL,
+  `dt_berlaku` DATE NULL,
+  `dt_aktif` DATE NULL,
+  `eop` INT NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`line`),
+  KEY (`branch`, `trno`)
+);
+
+-- Serial numbers (sn) of the stock lines of a transaction (form_code and trno).
+CREATE TABLE `trdserfa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `form_code` VARCHAR(10) NOT NULL,
+  `trno` VARCHAR(20) NOT NULL,
+  `trdate` DATE NULL,
+  `product` VARCHAR(20) NOT NULL DEFAULT '',
+  `colli` VARCHAR(10) NOT NULL DEFAULT '',
+  `location` VARCHAR(10) NOT NULL DEFAULT '',
+  `sn` VARCHAR(50) NOT NULL DEFAULT '',
+  `po_no` VARCHAR(30) NOT NULL DEFAULT '',
+  `type` VARCHAR(10) NOT NULL DEFAULT '',
+  `flag` INT NOT NULL DEFAULT 0,
+  `sales_area` VARCHAR(10) NOT NULL DEFAULT '',
+  `area` VARCHAR(10) NOT NULL DEFAULT '',
+  `eop` INT NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  KEY (`branch`, `form_code`, `trno`)
+);

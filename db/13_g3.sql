@@ -7,6 +7,7 @@ CREATE TABLE `master_customer_sev` (
   `branch` VARCHAR(10) NOT NULL,
   `cd_cust` VARCHAR(20) NOT NULL,
   `msisdn2` VARCHAR(20) NOT NULL,
+  `jenis` VARCHAR(1) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`, `cd_cust`, `msisdn2`)
 );
 
@@ -101,6 +102,54 @@ CREATE TABLE `trdppjfb` (
   KEY (`branch`)
 );
 
+-- A value per salesperson and day: KTM results (trhktmfa) and post mart results (trhposmfa).
+CREATE TABLE `trhktmfa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trdate` DATE NOT NULL,
+  `cd_sales` VARCHAR(20) NOT NULL,
+  `nilai` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `trdate`, `cd_sales`)
+);
+
+CREATE TABLE `trhposmfa` LIKE `trhktmfa`;
+
+-- Selling price tiers of a product: a quantity from jumlah1 to jumlah2 sells at hrg_jual
+-- (ObteNiaTra.F_Harga "fisik", tried in line order).
+CREATE TABLE `master_product_price` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `product` VARCHAR(20) NOT NULL,
+  `jumlah1` INT NOT NULL DEFAULT 0,
+  `jumlah2` INT NOT NULL DEFAULT 0,
+  `hrg_jual` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  PRIMARY KEY (`line`),
+  KEY (`branch`, `product`)
+);
+
+-- The goods an invoice sells leave the stock of their location and colli; a deleted invoice
+-- (its header) takes its lines with it and gives their stock back.
+DELIMITER //
+CREATE TRIGGER `trdinvfa_ai` AFTER INSERT ON `trdinvfa` FOR EACH ROW
+  UPDATE `master_stock_detail` SET `qty` = `qty` - NEW.`qty`
+  WHERE `branch` = NEW.`branch` AND `location` = NEW.`location` AND `product` = NEW.`product` AND `colli` = NEW.`colli` //
+CREATE TRIGGER `trdinvfa_au` AFTER UPDATE ON `trdinvfa` FOR EACH ROW
+BEGIN
+  UPDATE `master_stock_detail` SET `qty` = `qty` + OLD.`qty`
+  WHERE `branch` = OLD.`branch` AND `location` = OLD.`location` AND `product` = OLD.`product` AND `colli` = OLD.`colli`;
+  UPDATE `master_stock_detail` SET `qty` = `qty` - NEW.`qty`
+  WHERE `branch` = NEW.`branch` AND `location` = NEW.`location` AND `product` = NEW.`product` AND `colli` = NEW.`colli`;
+END //
+CREATE TRIGGER `trdinvfa_ad` AFTER DELETE ON `trdinvfa` FOR EACH ROW
+  UPDATE `master_stock_detail` SET `qty` = `qty` + OLD.`qty`
+  WHERE `branch` = OLD.`branch` AND `location` = OLD.`location` AND `product` = OLD.`product` AND `colli` = OLD.`colli` //
+CREATE TRIGGER `trhinvfa_ad` AFTER DELETE ON `trhinvfa` FOR EACH ROW
+  DELETE FROM `trdinvfa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno` //
+DELIMITER ;
+
 USE `nornemex_personalia`;
 
 -- Pay periods of a branch.
@@ -113,5 +162,9 @@ CREATE TABLE `master_periode_salary` (
   `tgl_hitung_gaji` DATE NULL,
   `tgl_proses_hitung_gaji` DATETIME NULL,
   `user_proses_hitung_gaji` VARCHAR(20) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`, `year`, `month`)
 );

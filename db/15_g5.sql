@@ -42,10 +42,10 @@ CREATE TABLE `master_sales_team` (
   KEY (`branch`)
 );
 
--- A sales level (jabatan) and its targets with their weights.
+-- A sales level (jabatan) and its targets with their weights; the code is given by the database.
 CREATE TABLE `master_sales_level` (
   `branch` VARCHAR(10) NOT NULL,
-  `code` VARCHAR(20) NOT NULL,
+  `code` INT NOT NULL AUTO_INCREMENT,
   `name` VARCHAR(100) NOT NULL DEFAULT '',
   `target_sev` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `target_sev_bobot` DECIMAL(18,2) NOT NULL DEFAULT 0,
@@ -70,7 +70,8 @@ CREATE TABLE `master_sales_level` (
   `user_update` VARCHAR(20) NOT NULL DEFAULT '',
   `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   `target_kuasa_tm_ao` DECIMAL(18,2) NOT NULL DEFAULT 0,
-  PRIMARY KEY (`branch`, `code`)
+  PRIMARY KEY (`branch`, `code`),
+  KEY (`code`)
 );
 
 -- Areas (wilayah), grouped into subclusters, clusters and reps.
@@ -162,4 +163,52 @@ CREATE TABLE `master_product_tree` (
   `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`line`),
   KEY (`branch`)
+);
+
+-- Goods receipts (srn): header and lines, read by the purchase, stock and Isat reports and written
+-- by the goods-in screens. IF NOT EXISTS: the goods-in screens' file may hold them too.
+CREATE TABLE IF NOT EXISTS `trhsrnfa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` INT NOT NULL,
+  `trdate` DATE NOT NULL,
+  `jenis_srn` VARCHAR(1) NOT NULL DEFAULT '',
+  `jenis_sev` VARCHAR(1) NOT NULL DEFAULT '',
+  `msisdn` VARCHAR(20) NOT NULL DEFAULT '',
+  `type` VARCHAR(3) NOT NULL DEFAULT '',
+  `ref_cons` VARCHAR(10) NOT NULL DEFAULT '',
+  `ref_no` VARCHAR(30) NOT NULL DEFAULT '',
+  `sjno` VARCHAR(30) NOT NULL DEFAULT '',
+  `type_from` VARCHAR(1) NOT NULL DEFAULT '',
+  `cd_from` VARCHAR(20) NOT NULL DEFAULT '',
+  `location` VARCHAR(10) NOT NULL DEFAULT '',
+  `Remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `po_no` VARCHAR(30) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `trno`)
+);
+
+CREATE TABLE IF NOT EXISTS `trdsrnfa` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` INT NOT NULL,
+  `location` VARCHAR(10) NOT NULL DEFAULT '',
+  `product` VARCHAR(20) NOT NULL DEFAULT '',
+  `colli` VARCHAR(10) NOT NULL DEFAULT '',
+  `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `price` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `dt_born` DATE NULL,
+  `dt_berlaku` DATE NULL,
+  `dt_aktif` DATE NULL,
+  `hour_topup` VARCHAR(10) NOT NULL DEFAULT '',
+  `refno` VARCHAR(30) NOT NULL DEFAULT '',
+  `line_ref` INT NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`line`),
+  KEY (`branch`, `trno`)
 );

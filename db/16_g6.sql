@@ -8,6 +8,10 @@ USE `nornemex`;
 CREATE TABLE `master_department` (
   `code` VARCHAR(10) NOT NULL,
   `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`code`)
 );
 
@@ -15,6 +19,10 @@ CREATE TABLE `master_department` (
 CREATE TABLE `master_bagian` (
   `code` VARCHAR(10) NOT NULL,
   `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`code`)
 );
 
@@ -33,6 +41,10 @@ USE `nornemex_personalia`;
 CREATE TABLE `master_jabatan` (
   `code` VARCHAR(10) NOT NULL,
   `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`code`)
 );
 
@@ -40,6 +52,10 @@ CREATE TABLE `master_jabatan` (
 CREATE TABLE `master_sekolah` (
   `code` VARCHAR(10) NOT NULL,
   `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`code`)
 );
 
@@ -47,6 +63,10 @@ CREATE TABLE `master_sekolah` (
 CREATE TABLE `master_jurusan` (
   `code` VARCHAR(10) NOT NULL,
   `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`code`)
 );
 
@@ -153,3 +173,27 @@ BEGIN
     AND NOT EXISTS (SELECT 1 FROM `absensi` a WHERE a.`branch` = p.`branch` AND a.`trdate` = dtdate AND a.`nik` = p.`nik`);
 END //
 DELIMITER ;
+
+-- PPh 21 tax brackets of a year: income from batas1 to batas2 (-1 = no upper bound) is taxed
+-- iuran_npwp percent; iuran_non_npwp is the surcharge percent without a tax number (NPWP).
+CREATE TABLE `master_pph_iuran` (
+  `tahun` INT NOT NULL,
+  `batas1` INT NOT NULL DEFAULT 0,
+  `batas2` INT NOT NULL DEFAULT 0,
+  `iuran_npwp` INT NOT NULL DEFAULT 0,
+  `iuran_non_npwp` INT NOT NULL DEFAULT 0,
+  PRIMARY KEY (`tahun`, `batas1`)
+);
+
+-- Non-taxable income (PTKP) of a year per marital status.
+CREATE TABLE `master_ptkp` (
+  `tahun` INT NOT NULL,
+  `status` VARCHAR(10) NOT NULL,
+  `sendiri` INT NOT NULL DEFAULT 0,
+  `istri` INT NOT NULL DEFAULT 0,
+  `tg1` INT NOT NULL DEFAULT 0,
+  `tg2` INT NOT NULL DEFAULT 0,
+  `tg3` INT NOT NULL DEFAULT 0,
+  `total` INT NOT NULL DEFAULT 0,
+  PRIMARY KEY (`tahun`, `status`)
+);

@@ -85,6 +85,7 @@ CREATE TABLE `trhsafa` (
   `debet` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `kredit` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `dst` VARCHAR(10) NOT NULL DEFAULT '',
+  `date_edit` TIMESTAMP NOT NULL DEFAULT CURRENT_TIMESTAMP,
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   `user_update` VARCHAR(20) NOT NULL DEFAULT '',
@@ -133,4 +134,125 @@ CREATE TABLE `master_setup1` (
   `kode_rek_equitas` VARCHAR(20) NOT NULL DEFAULT '',
   `rek_cash_in_transit` VARCHAR(20) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`)
+);
+
+-- The chart of accounts (FrmGLRekening): groups (`code` is the account's first digit; jenis_rek
+-- 'N' balance sheet / 'R' profit and loss, jenis_sal 'D'/'K'), accounts (two digits) and
+-- sub-accounts (three digits); master_rek_sub2 holds the posting accounts.
+CREATE TABLE `master_tabel_rek` (
+  `code` VARCHAR(10) NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `jenis_rek` VARCHAR(1) NOT NULL DEFAULT '',
+  `jenis_sal` VARCHAR(1) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`code`)
+);
+
+CREATE TABLE `master_rek` (
+  `kd_tbl_rek` VARCHAR(10) NOT NULL,
+  `code` VARCHAR(10) NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `jenis_sal` VARCHAR(1) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`kd_tbl_rek`, `code`)
+);
+
+CREATE TABLE `master_rek_sub` (
+  `kd_tbl_rek` VARCHAR(10) NOT NULL,
+  `kd_rek` VARCHAR(10) NOT NULL,
+  `code` VARCHAR(10) NOT NULL,
+  `name` VARCHAR(100) NOT NULL DEFAULT '',
+  `jenis_sal` VARCHAR(1) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`kd_tbl_rek`, `kd_rek`, `code`)
+);
+
+-- General journal vouchers (FrmGLJurnalVch): header and lines.
+CREATE TABLE `trhjvfa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` VARCHAR(20) NOT NULL,
+  `trdate` DATE NULL,
+  `jenis_jurnal` VARCHAR(1) NOT NULL DEFAULT '1',
+  `no_bukti` VARCHAR(30) NOT NULL DEFAULT '',
+  `kd_jurnal` VARCHAR(10) NOT NULL DEFAULT '',
+  `Remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `debet` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `kredit` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  `date_edit` TIMESTAMP NOT NULL DEFAULT CURRENT_TIMESTAMP,
+  PRIMARY KEY (`branch`, `trno`)
+);
+
+CREATE TABLE `trdjvfa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` VARCHAR(20) NOT NULL,
+  `norek` VARCHAR(20) NOT NULL DEFAULT '',
+  `kd_dep` VARCHAR(10) NOT NULL DEFAULT '',
+  `debet` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `kredit` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `noref` VARCHAR(30) NOT NULL DEFAULT '',
+  `Remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `date_edit` TIMESTAMP NOT NULL DEFAULT CURRENT_TIMESTAMP,
+  KEY (`branch`, `trno`)
+);
+
+-- Bank journals (FrmGLJurnalBank): the header's `norek` is the bank account, `total` its amount.
+CREATE TABLE `trhjbfa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` VARCHAR(20) NOT NULL,
+  `trdate` DATE NULL,
+  `jenis_jurnal` VARCHAR(1) NOT NULL DEFAULT '1',
+  `no_bukti` VARCHAR(30) NOT NULL DEFAULT '',
+  `norek` VARCHAR(20) NOT NULL DEFAULT '',
+  `Remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `total` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `nocek` VARCHAR(30) NOT NULL DEFAULT '',
+  `nocek_siapa` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  `date_edit` TIMESTAMP NOT NULL DEFAULT CURRENT_TIMESTAMP,
+  PRIMARY KEY (`branch`, `trno`)
+);
+
+CREATE TABLE `trdjbfa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` VARCHAR(20) NOT NULL,
+  `norek` VARCHAR(20) NOT NULL DEFAULT '',
+  `kd_dep` VARCHAR(10) NOT NULL DEFAULT '',
+  `jumlah` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `noref` VARCHAR(30) NOT NULL DEFAULT '',
+  `Remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `date_edit` TIMESTAMP NOT NULL DEFAULT CURRENT_TIMESTAMP,
+  KEY (`branch`, `trno`)
+);
+
+-- The closed months' balances of the accounts (FrmClosingGL), read as the next opening balances.
+CREATE TABLE `saldo_rekening` (
+  `branch` VARCHAR(10) NOT NULL,
+  `period` DATE NOT NULL,
+  `norek` VARCHAR(20) NOT NULL,
+  `debet` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `kredit` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `date_edit` TIMESTAMP NOT NULL DEFAULT CURRENT_TIMESTAMP,
+  KEY (`branch`, `period`)
 );

@@ -61,6 +61,31 @@ Partial Public Class DSGL
         End Get
     End Property
 
+    Public Sub New()
+        MyBase.New
+        Me.BeginInit
+        Me.InitClass
+        Me.EndInit
+    End Sub
+
+    Private Sub InitClass()
+        Me.DataSetName = "DSGL"
+        Me.tableDtNeraca1 = New DtNeraca1DataTable()
+        MyBase.Tables.Add(Me.tableDtNeraca1)
+        Me.tableDtNeraca2 = New DtNeraca2DataTable()
+        MyBase.Tables.Add(Me.tableDtNeraca2)
+        Me.tableDtNeracaLajur = New DtNeracaLajurDataTable()
+        MyBase.Tables.Add(Me.tableDtNeracaLajur)
+        Me.tableDtRugiLaba = New DtRugiLabaDataTable()
+        MyBase.Tables.Add(Me.tableDtRugiLaba)
+        Me.tableDtJurTrx = New DtJurTrxDataTable()
+        MyBase.Tables.Add(Me.tableDtJurTrx)
+        Me.tableDtNeracat = New DtNeracatDataTable()
+        MyBase.Tables.Add(Me.tableDtNeracat)
+        Me.tableDtNeracaPercobaan = New DtNeracaPercobaanDataTable()
+        MyBase.Tables.Add(Me.tableDtNeracaPercobaan)
+    End Sub
+
     Public Delegate Sub DtNeraca1RowChangeEventHandler(ByVal sender As Object, ByVal e As DtNeraca1RowChangeEvent)
 
     Public Delegate Sub DtNeraca2RowChangeEventHandler(ByVal sender As Object, ByVal e As DtNeraca2RowChangeEvent)

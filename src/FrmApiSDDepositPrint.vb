@@ -340,7 +340,7 @@ Public Class FrmApiSDDepositPrint
                         drowsaldo(5) = dblpoint * -1
                     Else
                         drowsaldo(4) = dblpoint
-                        drowsaldo(5) = dblpoint
+                        drowsaldo(5) = dblpoint * -1
                     End If
                     DSApiSD1.Tables("DtDep1").Rows.Add(drowsaldo)
                 End If

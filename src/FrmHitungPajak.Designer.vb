@@ -1,5 +1,6 @@
 Imports Infragistics.Win.UltraWinGrid
 
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FrmHitungPajak
     Inherits System.Windows.Forms.Form
 

@@ -26,17 +26,17 @@ Partial Public Class FrmHitungPajak
     Friend WithEvents DataColumn40 As System.Data.DataColumn
     Friend WithEvents DataColumn41 As System.Data.DataColumn
 
-    Dim NorneMex1 As NorneMex
-    Dim EMCorpuser1 As NorneMexUser
+    Dim NorneMex1 As New NorneMex
+    Dim EMCorpuser1 As New NorneMexUser
     Dim mycn As MySqlConnection
     Dim mySQL As String
     Dim myCommand As MySqlCommand
-    Dim DtPeriodeHitung As DataTable
-    Dim DtJab As DataTable
+    Dim DtPeriodeHitung As New DataTable
+    Dim DtJab As New DataTable
     Dim Strnpwpcomp As String
     Dim Straddrcomp As String
 
-    Private Sub FrmGaji_GotFocus(sender As Object, e As EventArgs)
+    Private Sub FrmGaji_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus
         EMCorpuser1.F_frmrights(NorneMexMod.strgrp, "payrollpajak2")
         ' Save is always disabled here. Print is enabled when either the preview flag or the print
         ' flag is 1.
@@ -48,10 +48,10 @@ Partial Public Class FrmHitungPajak
         End If
 
     End Sub
-    Private Sub FrmGaji_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmGaji_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         CboPeriod.Select()
     End Sub
-    Private Sub FrmHitungPajak_Load(sender As Object, e As EventArgs)
+    Private Sub FrmHitungPajak_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         EMCorpuser1.F_frmrights(NorneMexMod.strgrp, "payrollpajak2")
 
         ' New and Save start disabled. The Print rule is the same as on focus.

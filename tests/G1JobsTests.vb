@@ -1,0 +1,432 @@
+''' <summary>The master-data screens (group 1) save, edit and delete their records as a user drives them.</summary>
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class G1JobsTests
+
+    Private Function Open(ByVal strkey As String) As Form
+        Dim texts As List(Of String) = Nothing
+        Dim frm As Form = OpenScreens(strkey, texts).Single
+        Assert.IsEmpty(texts, strkey)
+        Return frm
+    End Function
+
+    ''' <summary>Types into a box as a user does: the text, then the key up the screen listens to.</summary>
+    Private Sub Typed(ByVal box As Control, ByVal strtext As String)
+        box.Text = strtext
+        box.GetType.GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.A)})
+    End Sub
+
+    ''' <summary>Clicks the toolbar tool of the form and returns the messages it showed.</summary>
+    Private Function Click(ByVal frm As Form, ByVal strtool As String) As List(Of String)
+        Dim item As ToolStripItem = Strips(frm).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)).First(Function(i) String.Equals(i.Name, strtool, StringComparison.OrdinalIgnoreCase))
+        Assert.IsTrue(item.Enabled, strtool & " enabled")
+        Return Messages(Sub()
+                            item.PerformClick()
+                            Application.DoEvents()
+                        End Sub)
+    End Function
+
+    Private Function Strips(ByVal ctl As Control) As IEnumerable(Of ToolStrip)
+        Return If(TypeOf ctl Is ToolStrip, {CType(ctl, ToolStrip)}, {}).Concat(ctl.Controls.Cast(Of Control).SelectMany(Function(c) Strips(c)))
+    End Function
+
+    Private Function Saved(ByVal texts As List(Of String)) As Boolean
+        Return texts.Count = 1 AndAlso texts(0).Contains("telah disimpan")
+    End Function
+
+    <Test>
+    Public Sub BankSavesANewAccountWithACodeOfItsOwn()
+        Dim frm As FrmCompanyBank = Open("bank")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxNama, "T1 Bank")
+            Typed(frm.TBoxNorek, "T1-001")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1-001", Exec("select norek from master_bank where branch=@p0 and name='T1 Bank'", strgbra))
+            ' The grid lists it; picking it and deleting removes it.
+            Dim row = frm.GrdBank.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(2).Text = "T1 Bank")
+            frm.GrdBank.ActiveRow = row
+            texts = Click(frm, "delete")
+            Assert.IsTrue(texts.Single.Contains("telah dihapus"), String.Join("|", texts))
+            Assert.AreEqual(0L, Exec("select count(*) from master_bank where name='T1 Bank'"))
+        Finally
+            frm.Close()
+            Exec("delete from master_bank where name='T1 Bank'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub LokasiSavesANewLocationOfTheBranch()
+        Dim frm As FrmCompanyLokasi = Open("lokasi")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1L")
+            Typed(frm.TBoxNama, "T1 Gudang")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Gudang", Exec("select name from master_location where branch=@p0 and code='T1L'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_location where code='T1L'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub BagianSavesANewSection()
+        Dim frm As FrmCompanyBagian = Open("bagian")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1B")
+            Typed(frm.TBoxNama, "T1 Bagian")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Bagian", Exec("select name from master_bagian where code='T1B'"))
+        Finally
+            frm.Close()
+            Exec("delete from master_bagian where code='T1B'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub JabatanSavesANewPosition()
+        Dim frm As FrmCompanyJabatan = Open("jabatan")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1J")
+            Typed(frm.TBoxNama, "T1 Jabatan")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Jabatan", ExecIn(StrdbPersonalia, "select name from master_jabatan where code='T1J'"))
+        Finally
+            frm.Close()
+            ExecIn(StrdbPersonalia, "delete from master_jabatan where code='T1J'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub SekolahSavesASchoolAndAMajorOnItsTwoTabs()
+        Dim frm As FrmSekolah = Open("sekolah")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1S")
+            Typed(frm.TBoxNama, "T1 Sekolah")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            frm.TabCtr.SelectedTab = frm.TabCtr.Tabs("1")
+            frm.BtnUNew1.PerformClick()
+            Typed(frm.TBoxKode1, "T1M")
+            Typed(frm.TBoxNama1, "T1 Jurusan")
+            texts = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Sekolah", ExecIn(StrdbPersonalia, "select name from master_sekolah where code='T1S'"))
+            Assert.AreEqual("T1 Jurusan", ExecIn(StrdbPersonalia, "select name from master_jurusan where code='T1M'"))
+        Finally
+            frm.Close()
+            ExecIn(StrdbPersonalia, "delete from master_sekolah where code='T1S'")
+            ExecIn(StrdbPersonalia, "delete from master_jurusan where code='T1M'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub UserSavesANewUserWhoCanThenLogInAndDeletesHim()
+        Dim frm As FrmUser = Open("userid")
+        Try
+            frm.BtnUNew.PerformClick()
+            frm.TBoxKode.Text = "t1user"
+            frm.TBoxNama.Text = "T1 User"
+            frm.CBoxBra.SelectedIndex = 1
+            frm.CBoxGrp.SelectedIndex = 1
+            frm.TBoxPass.Text = "t1pass"
+            frm.TBoxCPass.Text = "t1pass"
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 User", Exec("select name from master_user where userid='t1user'"))
+            Using con As New MySqlConnection("server=" & Strsvr & ";user id=t1user;pwd=t1pass;database=" & StrdbMain)
+                con.Open()
+            End Using
+            frm.GrdUser.ActiveRow = frm.GrdUser.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "t1user")
+            texts = Click(frm, "delete")
+            Assert.IsTrue(texts.Single.Contains("telah dihapus"), String.Join("|", texts))
+            Assert.AreEqual(0L, Exec("select count(*) from master_user where userid='t1user'"))
+            Assert.AreEqual(0L, Exec("select count(*) from mysql.user where user='t1user'"))
+        Finally
+            frm.Close()
+            Exec("delete from master_user where userid='t1user'")
+            Exec("DROP USER IF EXISTS 't1user'@'%'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub GroupSavesANewGroup()
+        Dim frm As FrmGroup = Open("group")
+        Try
+            frm.BtnGNew.PerformClick()
+            frm.TBoxGGroup.Text = "T1G"
+            frm.TBoxGnm.Text = "T1 Group"
+            frm.ChkBoxGAccess.Checked = True
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Group", Exec("select name from master_group where code='T1G' and FullAccess=1"))
+        Finally
+            frm.Close()
+            Exec("delete from master_group where code='T1G'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub CompanySavesANewCompany()
+        Dim frm As FrmCompany = Open("perusahaanid")
+        Try
+            Typed(frm.TBoxkode, "T1C")
+            Typed(frm.TBoxNama, "T1 Company")
+            Typed(frm.TBoxKota, "Jakarta")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("Jakarta", Exec("select city from master_company where code='T1C' and name='T1 Company'"))
+        Finally
+            frm.Close()
+            Exec("delete from master_company where code='T1C'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub CabangSavesANewBranch()
+        Dim frm As FrmCompanyCab = Open("cabang")
+        Try
+            Typed(frm.TBoxkode, "T1K")
+            Typed(frm.TBoxNama, "T1 Cabang")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("1", Exec("select jenis from master_branch where branch=@p0 and code='T1K' and name='T1 Cabang'", strgbra).ToString)
+        Finally
+            frm.Close()
+            Exec("delete from master_branch where code='T1K'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub RegionSavesARegionAndTheBranchesInIt()
+        Dim frm As FrmCompanyRegion = Open("region")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1R")
+            Typed(frm.TBoxNama, "T1 Region")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Region", Exec("select name from master_region where code='T1R'"))
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("1")
+            frm.CboRegion.ActiveRow = frm.CboRegion.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1R")
+            Dim i As Integer = Enumerable.Range(0, frm.ChkLBoxBra.Items.Count).First(Function(n) Strings.Left(frm.ChkLBoxBra.Items(n).ToString, 20).Trim = strgbra)
+            frm.ChkLBoxBra.SetItemChecked(i, True)
+            texts = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual(strgbra, Exec("select kd_branch from master_region_detail where kd_region='T1R'"))
+        Finally
+            frm.Close()
+            Exec("delete from master_region where code='T1R'")
+            Exec("delete from master_region_detail where kd_region='T1R'")
+        End Try
+    End Sub
+    Private Function Row(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal intcell As Integer, ByVal strtext As String) As Infragistics.Win.UltraWinGrid.UltraGridRow
+        Return grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(intcell).Text = strtext)
+    End Function
+
+    <Test>
+    Public Sub SupplierSavesANewSupplierUnderTheNextRunningNumber()
+        Dim frm As FrmSupplier = Open("nsupplier")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxNama, "T1 Supplier")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Dim strcode As String = Exec("select code from master_supplier where branch=@p0 and name='T1 Supplier'", strgbra)
+            Assert.AreEqual(Exec("select lpad(`no`,5,'0') from master_run_no where branch=@p0 and formcode='SUP'", strgbra), strcode)
+        Finally
+            frm.Close()
+            Exec("delete from master_supplier where name='T1 Supplier'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub SupplierWithAnInvoiceIsNotDeleted()
+        Exec("insert into master_supplier(branch,code,name) values(@p0,'T1SU','T1 Supplier')", strgbra)
+        Exec("insert into trhinvfa(branch,trno,trdate,type_sales,cd_sales) values(@p0,-91,curdate(),'2','T1SU')", strgbra)
+        Dim frm As FrmSupplier = Open("nsupplier")
+        Try
+            frm.GrdSup.ActiveRow = Row(frm.GrdSup, 1, "T1SU")
+            Dim texts As List(Of String) = Click(frm, "delete")
+            Assert.IsEmpty(texts)
+            Assert.AreEqual(1L, Exec("select count(*) from master_supplier where code='T1SU'"))
+            StringAssert.Contains("tidak bisa dihapus", frm.ErrProv.GetError(frm.TBoxKode))
+        Finally
+            frm.Close()
+            Exec("delete from master_supplier where code='T1SU'")
+            Exec("delete from trhinvfa where trno=-91")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub PelangganSavesANewCustomerWithItsSalesAreaAndCategory()
+        Exec("insert into master_category_supplier(code,name) values('91','T1 Kategori')")
+        Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
+        Exec("insert into master_wilayah(branch,code,name) values(@p0,'T1WL','T1 Wilayah')", strgbra)
+        Dim frm As FrmCus = Open("npelanggan")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxNama, "T1 Pelanggan")
+            frm.CBoxSales.SelectedIndex = frm.CBoxSales.FindString("T1SL")
+            frm.CBoxKat.SelectedIndex = frm.CBoxKat.FindString("T1 Kategori")
+            frm.CBoxWil.SelectedIndex = frm.CBoxWil.FindString("T1WL")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1SL|91|T1WL", Exec("select concat(sales,'|',category,'|',wilayah) from master_customer where branch=@p0 and name='T1 Pelanggan'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_customer where name='T1 Pelanggan'")
+            Exec("delete from master_category_supplier where code='91'")
+            Exec("delete from master_sales where code='T1SL'")
+            Exec("delete from master_wilayah where code='T1WL'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub ProdukSavesANewProduct()
+        Dim frm As FrmProduk = Open("nproduk")
+        Try
+            Typed(frm.TBoxkode, "T1P")
+            Typed(frm.TBoxNama, "T1 Produk")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Produk", Exec("select `desc` from master_product where product='T1P'"))
+        Finally
+            frm.Close()
+            Exec("delete from master_product where product='T1P'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub SalesSavesALevelAndASalesmanOfThatLevel()
+        Dim frm As FrmSales = Open("nsales")
+        Try
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("1")
+            frm.BtnLNew.PerformClick()
+            frm.TBoxLNama.Text = "T1 Level"
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Dim strlevel As String = Exec("select code from master_sales_level where branch=@p0 and name='T1 Level'", strgbra).ToString
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("0")
+            frm.BtnSNew.PerformClick()
+            frm.TBoxkode.Text = "T1SL"
+            frm.TBoxNama.Text = "T1 Sales"
+            frm.CBoxLevel.SelectedIndex = frm.CBoxLevel.FindString("T1 Level")
+            texts = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual(strlevel, Exec("select level from master_sales where branch=@p0 and code='T1SL' and name='T1 Sales'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_sales where code='T1SL'")
+            Exec("delete from master_sales_level where name='T1 Level'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub WilayahSavesANewArea()
+        Dim frm As FrmWilayah = Open("wilayah")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1W")
+            Typed(frm.TBoxNama, "T1 Wilayah")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Wilayah", Exec("select name from master_wilayah where branch=@p0 and code='T1W'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_wilayah where code='T1W'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub TkodeSetsAndClearsTheConstantOfATransaction()
+        Exec("insert into master_transaction(code,name) values('T1X','T1 Transaksi')")
+        Dim frm As FrmTransaksi = Open("tkode")
+        Try
+            frm.GrdTransaksi.ActiveRow = Row(frm.GrdTransaksi, 1, "T1X")
+            Typed(frm.TBoxKode, "TQ1")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("TQ1", Exec("select constanta from master_transaction where code='T1X'"))
+            frm.GrdTransaksi.ActiveRow = Row(frm.GrdTransaksi, 1, "T1X")
+            texts = Click(frm, "delete")
+            Assert.IsTrue(texts.Single.Contains("telah dihapus"), String.Join("|", texts))
+            Assert.AreEqual("", Exec("select constanta from master_transaction where code='T1X'"))
+        Finally
+            frm.Close()
+            Exec("delete from master_transaction where code='T1X'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub TeamSavesANewTeamWithItsLeader()
+        Exec("insert into master_sales_level(branch,name) values(@p0,'T1 Level')", strgbra)
+        Exec("insert into master_sales(branch,code,name,level) select branch,'T1LD','T1 Leader',code from master_sales_level where name='T1 Level'")
+        Dim frm As FrmSalesTeam = Open("team")
+        Try
+            frm.BtnTNew.PerformClick()
+            Typed(frm.TBoxNama, "T1 Team")
+            frm.CBoxSales.SelectedIndex = frm.CBoxSales.FindString("T1LD")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1LD", Exec("select leader from master_sales_team where branch=@p0 and name='T1 Team'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_sales_team where name='T1 Team'")
+            Exec("delete from master_sales where code='T1LD'")
+            Exec("delete from master_sales_level where name='T1 Level'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub SevSavesANewDealer()
+        Dim frm As FrmSEV = Open("msev")
+        Try
+            frm.BtnTNew.PerformClick()
+            Typed(frm.TBoxTKode, "0819100001")
+            Typed(frm.TBoxTNama, "T1 Dealer")
+            Typed(frm.TBoxTKota, "Bogor")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("Bogor", Exec("select city from master_sev_tld where branch=@p0 and msisdn='0819100001' and name='T1 Dealer'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_sev_tld where msisdn='0819100001'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub PriceplanSavesANewPlanWithItsProductPrices()
+        Dim frm As FrmProductPricePlan = Open("npelangganprice")
+        Try
+            frm.BtnUNew.PerformClick()
+            frm.TBoxNama.Text = "T1 Plan"
+            frm.DtPHarga.Rows.Add(1, "T1P", 5000D, 1, 1, 0)
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Dim intplan As Integer = Exec("select code from master_product_price_plan where branch=@p0 and name='T1 Plan' and status=1", strgbra)
+            Assert.AreEqual(5000D, Exec("select hrg_jual from master_product_price_plan_detail where branch=@p0 and cd_plan=@p1 and product='T1P'", strgbra, intplan))
+        Finally
+            frm.Close()
+            Exec("delete from master_product_price_plan_detail where cd_plan in (select code from master_product_price_plan where name='T1 Plan')")
+            Exec("delete from master_product_price_plan where name='T1 Plan'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub KalenderSavesAHoliday()
+        Dim frm As FrmPersonaliaHari = Open("kalender")
+        Try
+            frm.TabCtr.SelectedTab = frm.TabCtr.Tabs("2")
+            frm.BtnUNew2.PerformClick()
+            frm.DTPLibur.Value = New Date(2031, 12, 25)
+            frm.TBoxKetLibur.Text = "T1 Libur"
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Libur", ExecIn(StrdbPersonalia, "select keterangan from master_hari_libur where branch=@p0 and date='2031-12-25'", strgbra))
+        Finally
+            frm.Close()
+            ExecIn(StrdbPersonalia, "delete from master_hari_libur where keterangan='T1 Libur'")
+        End Try
+    End Sub
+End Class

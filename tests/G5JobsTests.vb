@@ -1,0 +1,192 @@
+Imports CrystalDecisions.Windows.Forms
+
+''' <summary>
+''' The sales, purchase, stock, receipt and Isat report screens: with a few rows set up here, the
+''' preview fills the report's typed dataset and the viewer shows it.
+''' </summary>
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class G5JobsTests
+
+    <SetUp>
+    Public Sub LogIn()
+        MainWindow()
+    End Sub
+
+    ''' <summary>Opens the screen, clicks Preview (after the set-up) and returns the table of that
+    ''' name that the viewer shows, with the texts of the message boxes on the way.</summary>
+    Private Function Preview(ByVal strkey As String, ByVal strtable As String, ByRef msgs As List(Of String), Optional ByVal setup As Action(Of Form) = Nothing) As DataTable
+        Dim texts As List(Of String) = Nothing
+        Dim frm As Form = OpenScreens(strkey, texts).Single
+        Try
+            If setup IsNot Nothing Then setup(frm)
+            Dim btn As Button = frm.Controls.Find("BtnPreview", True).Single
+            msgs = Messages(Sub() btn.PerformClick())
+            msgs.AddRange(texts)
+            Dim viewer As CrystalReportViewer = frm.Controls.Find("CRptV", True).Single
+            Return viewer.Controls.OfType(Of TabControl).Single.TabPages.Cast(Of TabPage).Where(Function(p) p.Text = strtable).Select(Function(p) CType(p.Controls.OfType(Of DataGridView).Single.DataSource, DataTable)).Single
+        Finally
+            frm.Close()
+        End Try
+    End Function
+
+    Private Sub FromToday(ByVal frm As Form)
+        For Each strname As String In {"DTpTglA", "DTpTglB"}
+            CType(frm.Controls.Find(strname, True).Single, DateTimePicker).Value = Today
+        Next
+    End Sub
+
+    Private Sub AddSales()
+        Exec("insert into master_sales (`branch`,`code`,`name`) values ('01','T5S','T5 Sales')")
+    End Sub
+
+    ''' <summary>Two invoices of today by a salesperson of its own: 95001 an operator sale (type 004),
+    ''' 95004 a gathering sale (type 010); runs the test and removes what it added.</summary>
+    Private Sub WithInvoices(ByVal test As Action)
+        Dim added As New List(Of String)
+        For Each strtype As String In {"004", "010"}
+            If CInt(Exec("select count(*) from master_transaction_tipe where form_code='INV' and code=@p0", strtype)) = 0 Then
+                Exec("insert into master_transaction_tipe (`form_code`,`code`,`name`) values ('INV',@p0,@p0)", strtype)
+                added.Add(strtype)
+            End If
+        Next
+        AddSales()
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type`,`cd_sales`,`tagihan`,`disca`) values ('01',95001,@p0,'004','T5S',90000,10000),('01',95004,@p0,'010','T5S',30000,0)", Today)
+        Try
+            test()
+        Finally
+            Exec("delete from trhinvfa where branch='01' and trno in (95001,95004)")
+            Exec("delete from master_sales where branch='01' and code='T5S'")
+            For Each strtype As String In added
+                Exec("delete from master_transaction_tipe where form_code='INV' and code=@p0", strtype)
+            Next
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub SalesReportListsTheInvoicesOfThePeriod()
+        WithInvoices(Sub()
+                         Dim msgs As List(Of String) = Nothing
+                         Dim dt As DataTable = Preview("LapPjlPenjualan", "DTPenjualan", msgs, AddressOf FromToday)
+                         Assert.IsEmpty(msgs)
+                         Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) r(5).ToString.EndsWith(".95001"))
+                         Assert.AreEqual("T5 Sales", row(1))
+                         ' The gross amount adds the header discount back onto the bill.
+                         Assert.AreEqual(100000D, CDec(row(14)))
+                         Assert.AreEqual(90000D, CDec(row(15)))
+                         Assert.AreEqual(1, dt.Rows.Cast(Of DataRow).Count(Function(r) r(5).ToString.EndsWith(".95004")))
+                     End Sub)
+    End Sub
+
+    <Test>
+    Public Sub SalesReportKeepsOnlyTheCheckedTypes()
+        WithInvoices(Sub()
+                         Dim msgs As List(Of String) = Nothing
+                         Dim dt As DataTable = Preview("LapPjlPenjualan", "DTPenjualan", msgs, Sub(frm)
+                                                                                                 FromToday(frm)
+                                                                                                 CType(frm, FrmPjOptionPrint).CBGathering.Checked = True
+                                                                                             End Sub)
+                         Assert.IsEmpty(msgs)
+                         Assert.AreEqual({"95004"}, dt.Rows.Cast(Of DataRow).Where(Function(r) r(1).ToString = "T5 Sales").Select(Function(r) r(5).ToString.Split("."c).Last).ToArray)
+                     End Sub)
+    End Sub
+
+    <Test>
+    Public Sub ReceiptReportListsThePaymentsOfThePeriodLessThoseBefore()
+        AddSales()
+        Exec("insert into master_customer (`branch`,`code`,`name`) values ('01','T5C','T5 Customer')")
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type_cust`,`cd_cust`,`cd_sales`,`tagihan`) values ('01',95002,@p0,'3','T5C','T5S',50000)", Today.AddDays(-1))
+        For Each pay In {New With {.trno = 95002, .dt = Today, .amount = 20000}, New With {.trno = 95003, .dt = Today.AddDays(-1), .amount = 10000}}
+            Exec("insert into trharfa (`branch`,`trno`,`trdate`,`penerimaan`) values ('01',@p0,@p1,@p2)", pay.trno, pay.dt, pay.amount)
+            Exec("insert into trdarfa (`branch`,`trno`,`inv_cons`,`inv_no`,`type_cust`,`cd_cust`,`pembayaran`,`cash`,`dt_due_pay`) values ('01',@p0,'INV',95002,'3','T5C',@p1,@p1,@p2)", pay.trno, pay.amount, Today)
+        Next
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapPiutangPenerimaan", "DTUangTerima", msgs, AddressOf FromToday)
+            Assert.IsEmpty(msgs)
+            Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) r(4).ToString = "T5 Customer")
+            Assert.AreEqual({"INV.95002", "T5 Sales"}, {row(2), row(8)})
+            ' The bill still open at the start date: 50000 less the 10000 paid the day before.
+            Assert.AreEqual(40000D, CDec(row(5)))
+            Assert.AreEqual(20000D, CDec(row(6)))
+        Finally
+            Exec("delete from trdarfa where branch='01' and trno in (95002,95003)")
+            Exec("delete from trharfa where branch='01' and trno in (95002,95003)")
+            Exec("delete from trhinvfa where branch='01' and trno=95002")
+            Exec("delete from master_customer where branch='01' and code='T5C'")
+            Exec("delete from master_sales where branch='01' and code='T5S'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub IsatOutletReportListsTheActiveOutletsOfTheCluster()
+        Exec("insert into master_customer (`branch`,`code`,`name`,`wilayah`,`category`,`status`,`addr`,`city`,`zip`,`phone`,`owner_name`,`Operator_Id`,`isat_server`) values ('01','T5D','T5 Outlet','T5W',2,1,'Jl T5','Kota','123','456','T5 Owner','OP5','1')")
+        Exec("insert into master_customer_sev (`branch`,`cd_cust`,`msisdn2`,`jenis`) values ('01','T5D','0815','2')")
+        Exec("insert into master_wilayah (`branch`,`code`,`name`,`subcluster`) values ('01','T5W','T5 Wil','T5SC')")
+        Exec("insert into master_wilayah_cluster (`branch`,`subcluster`,`cluster`,`area`,`sales_area`,`jenis_cluster`) values ('01','T5SC','T5CL','T5A','T5SA','1')")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("lapisat3", "DtSev", msgs)
+            Assert.IsEmpty(msgs)
+            Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) r(11).ToString = "T5 Outlet")
+            Assert.AreEqual({"T5A", "T5SA", "T5CL", "T5SC", "0815", "T5 Owner", "OP5"}, {row(2), row(3), row(4), row(9), row(10), row(12), row(13)})
+            Assert.AreEqual("Jl T5 Kota zip 123 Tlp 456", row(15))
+            Assert.AreEqual("Yes", row(16))
+        Finally
+            Exec("delete from master_wilayah_cluster where branch='01' and subcluster='T5SC'")
+            Exec("delete from master_wilayah where branch='01' and code='T5W'")
+            Exec("delete from master_customer_sev where branch='01' and cd_cust='T5D'")
+            Exec("delete from master_customer where branch='01' and code='T5D'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub PurchaseReportValuesTheReceiptsAtTheirOrderPrice()
+        Dim hadType As Boolean = CInt(Exec("select count(*) from master_transaction_tipe where form_code='WPB' and code='001'")) > 0
+        If Not hadType Then Exec("insert into master_transaction_tipe (`form_code`,`code`,`name`) values ('WPB','001','PEMBELIAN')")
+        Exec("insert into master_product (`product`,`desc`) values ('T5P','T5 Product')")
+        Exec("insert into trhpofa (`branch`,`trno`,`trdate`,`po_no`) values ('01',95010,@p0,'T5PO')", Today)
+        Exec("insert into trdpofa (`branch`,`trno`,`product`,`qty`,`price`,`disc`) values ('01',95010,'T5P',5,1000,10)")
+        Exec("insert into trhsrnfa (`branch`,`trno`,`trdate`,`jenis_srn`,`type`,`ref_cons`,`ref_no`) values ('01',95010,@p0,'1','001','POF','95010')", Today)
+        Exec("insert into trdsrnfa (`branch`,`trno`,`product`,`qty`) values ('01',95010,'T5P',3)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapPblPembelian", "Pembelian", msgs, AddressOf FromToday)
+            Assert.IsEmpty(msgs)
+            Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) r(2).ToString = "T5P")
+            Assert.AreEqual({"T5 Product", "POF.95010", "T5PO"}, {row(3), row(7), row(11)})
+            ' 3 received at the order's 1000 less its 10% discount.
+            Assert.AreEqual({3D, 1000D, 2700D, 10D}, {CDec(row(4)), CDec(row(5)), CDec(row(6)), CDec(row(8))})
+        Finally
+            Exec("delete from trdsrnfa where branch='01' and trno=95010")
+            Exec("delete from trhsrnfa where branch='01' and trno=95010")
+            Exec("delete from trdpofa where branch='01' and trno=95010")
+            Exec("delete from trhpofa where branch='01' and trno=95010")
+            Exec("delete from master_product where product='T5P'")
+            If Not hadType Then Exec("delete from master_transaction_tipe where form_code='WPB' and code='001'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub GoodsInReportListsTheReceiptsWithTheirSupplier()
+        Exec("insert into master_product (`product`,`desc`) values ('T5P','T5 Product')")
+        Exec("insert into master_supplier (`branch`,`code`,`name`) values ('01','T5SUP','T5 Supplier')")
+        Exec("insert into trhsrnfa (`branch`,`trno`,`trdate`,`jenis_srn`,`type`,`type_from`,`cd_from`,`sjno`) values ('01',95011,@p0,'1','001','2','T5SUP','T5SJ')", Today)
+        Exec("insert into trdsrnfa (`branch`,`trno`,`product`,`qty`) values ('01',95011,'T5P',4)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapInventory1", "DtMasuk", msgs, Sub(frm)
+                                                                               CType(frm, FrmLapPemasukkanPrint).Dtp1.Value = Today
+                                                                               CType(frm, FrmLapPemasukkanPrint).Dtp2.Value = Today
+                                                                           End Sub)
+            Assert.IsEmpty(msgs)
+            Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) r(10).ToString = "T5 Supplier")
+            Assert.AreEqual({"WPB.95011", "T5SJ", "T5P", "T5 Product"}, {row(5), row(9), row(12), row(13)})
+            Assert.AreEqual(4D, CDec(row(14)))
+        Finally
+            Exec("delete from trdsrnfa where branch='01' and trno=95011")
+            Exec("delete from trhsrnfa where branch='01' and trno=95011")
+            Exec("delete from master_supplier where branch='01' and code='T5SUP'")
+            Exec("delete from master_product where product='T5P'")
+        End Try
+    End Sub
+End Class
