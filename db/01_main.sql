@@ -184,6 +184,10 @@ CREATE TABLE `master_stock_detail` (
   `colli` VARCHAR(10) NOT NULL DEFAULT '',
   `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `qop` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `bbq` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `bbq_rp` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`, `location`, `product`, `colli`)
 );
 
@@ -382,6 +386,7 @@ CREATE TABLE `master_sales` (
 );
 
 -- Invoice header: type_cust '1' branch, '2' supplier, '3' customer.
+-- The payment is due top days after the invoice date.
 CREATE TABLE `trhinvfa` (
   `branch` VARCHAR(10) NOT NULL,
   `trno` INT NOT NULL,
@@ -402,7 +407,7 @@ CREATE TABLE `trhinvfa` (
   `type_sales` VARCHAR(1) NOT NULL DEFAULT '',
   `cd_wil` VARCHAR(20) NOT NULL DEFAULT '',
   `top` INT NOT NULL DEFAULT 0,
-  `dt_due_pay` DATE NULL,
+  `dt_due_pay` DATE AS (`trdate` + INTERVAL `top` DAY) STORED,
   `disc` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `disca` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `pay_cash` DECIMAL(18,2) NOT NULL DEFAULT 0,
@@ -415,6 +420,7 @@ CREATE TABLE `trhinvfa` (
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   `user_update` VARCHAR(20) NOT NULL DEFAULT '',
   `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  `date_edit` TIMESTAMP NOT NULL DEFAULT CURRENT_TIMESTAMP,
   PRIMARY KEY (`branch`, `trno`)
 );
 
@@ -435,6 +441,7 @@ CREATE TABLE `trdinvfa` (
   `original_disc` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `user` VARCHAR(20) NOT NULL DEFAULT '',
   `harga_modal` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `tagihan` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   `user_update` VARCHAR(20) NOT NULL DEFAULT '',
@@ -447,11 +454,25 @@ CREATE TABLE `trdinvfc` (
   `line` INT NOT NULL AUTO_INCREMENT,
   `branch` VARCHAR(10) NOT NULL,
   `trno` INT NOT NULL,
+  `topup_type` VARCHAR(1) NOT NULL DEFAULT '',
+  `from_MSISDN` VARCHAR(30) NOT NULL DEFAULT '',
+  `to_MSISDN` VARCHAR(30) NOT NULL DEFAULT '',
+  `dt_topup` DATE NULL,
+  `hour_topup` VARCHAR(10) NOT NULL DEFAULT '',
   `product` VARCHAR(20) NOT NULL DEFAULT '',
   `price` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `disc` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `disca` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `original_price` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `original_disc` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `noref` VARCHAR(30) NOT NULL DEFAULT '',
+  `Status_topup` VARCHAR(1) NOT NULL DEFAULT '',
+  `user` VARCHAR(20) NOT NULL DEFAULT '',
   `harga_modal` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `tagihan` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`line`),
   KEY (`branch`, `trno`)
 );

@@ -34,6 +34,9 @@ CREATE TABLE `master_product_price_plan_detail` (
   `cd_plan` INT NOT NULL,
   `product` VARCHAR(20) NOT NULL DEFAULT '',
   `hrg_jual` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `jumlah1` INT NOT NULL DEFAULT 0,
+  `jumlah2` INT NOT NULL DEFAULT 0,
+  `line_price_plan` INT NOT NULL DEFAULT 0,
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   `user_update` VARCHAR(20) NOT NULL DEFAULT '',
@@ -75,6 +78,81 @@ CREATE TABLE `master_product_modal` (
   `user_update` VARCHAR(20) NOT NULL DEFAULT '',
   `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`, `product`)
+);
+
+-- The stock of an electric product per phone number (msisdn) of a branch, and its opening
+-- balance (bbq: quantity, bbq_rp: value).
+CREATE TABLE `master_stock_detail1` (
+  `branch` VARCHAR(10) NOT NULL,
+  `msisdn` VARCHAR(20) NOT NULL,
+  `product` VARCHAR(20) NOT NULL,
+  `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qop` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qfop` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `bbq` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `bbq_rp` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qty_mutasi` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `bbq_mutasi` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `msisdn`, `product`)
+);
+
+-- The stock of a product in a branch over all its locations.
+CREATE TABLE `master_stock_branch` (
+  `branch` VARCHAR(10) NOT NULL,
+  `product` VARCHAR(20) NOT NULL,
+  `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qop` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qfop` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `bbq` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qty_mutasi` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `bbq_mutasi` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `product`)
+);
+
+-- The units (products) a salesperson holds, the most a customer may take of a product, and the
+-- selling price of an electric top-up (by denomination) to retailers.
+CREATE TABLE `api_sales_saldo_unit` (
+  `branch` VARCHAR(10) NOT NULL,
+  `code` VARCHAR(20) NOT NULL,
+  `product` VARCHAR(20) NOT NULL,
+  `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `code`, `product`)
+);
+
+CREATE TABLE `master_customer_max_unit` (
+  `branch` VARCHAR(10) NOT NULL,
+  `cd_cust` VARCHAR(20) NOT NULL,
+  `product` VARCHAR(20) NOT NULL,
+  `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `cd_cust`, `product`)
+);
+
+CREATE TABLE `master_sev_rs_price` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `topup` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `denom` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `hrg_jual` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`line`),
+  KEY (`branch`, `topup`)
 );
 
 USE `nornemex_personalia`;

@@ -8,6 +8,10 @@ CREATE TABLE `master_customer_sev` (
   `cd_cust` VARCHAR(20) NOT NULL,
   `msisdn2` VARCHAR(20) NOT NULL,
   `jenis` VARCHAR(1) NOT NULL DEFAULT '',
+  `msisdn1` VARCHAR(20) NOT NULL DEFAULT '',
+  `dst` VARCHAR(3) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`, `cd_cust`, `msisdn2`)
 );
 
@@ -126,8 +130,36 @@ CREATE TABLE `master_product_price` (
   `jumlah1` INT NOT NULL DEFAULT 0,
   `jumlah2` INT NOT NULL DEFAULT 0,
   `hrg_jual` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`line`),
   KEY (`branch`, `product`)
+);
+
+-- Electric (pulsa) commissions (form code WOS): an amount (Qty) and cost (modal) from a supplier
+-- (cd_from) to an MSISDN (to '1' TLD, '2' SD, '3' RS); upd_sa '1' when the balance was updated.
+CREATE TABLE `trhsrnefb` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` INT NOT NULL,
+  `trdate` DATE NOT NULL,
+  `cd_from` VARCHAR(20) NOT NULL DEFAULT '',
+  `Remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `to` VARCHAR(1) NOT NULL DEFAULT '',
+  `to_MSISDN` VARCHAR(20) NOT NULL DEFAULT '',
+  `dt_topup` DATE NULL,
+  `hour_topup` VARCHAR(10) NOT NULL DEFAULT '',
+  `Qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `modal` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `upd_sa` VARCHAR(1) NOT NULL DEFAULT '',
+  `dst` VARCHAR(3) NOT NULL DEFAULT '',
+  `eop` INT NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `trno`)
 );
 
 -- The goods an invoice sells leave the stock of their location and colli; a deleted invoice

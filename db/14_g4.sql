@@ -21,6 +21,9 @@ CREATE TABLE `master_bank` (
 CREATE TABLE `master_server` (
   `branch` VARCHAR(10) NOT NULL,
   `sd_bayangan` VARCHAR(20) NOT NULL,
+  `rs` VARCHAR(20) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`, `sd_bayangan`)
 );
 
@@ -120,6 +123,8 @@ CREATE TABLE `trdinvfb` (
   `Qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `noref` VARCHAR(30) NOT NULL DEFAULT '',
   `bayar` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `harga_modal` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `Status_topup` VARCHAR(1) NOT NULL DEFAULT '',
   `eop` INT NOT NULL DEFAULT 0,
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',

@@ -122,6 +122,7 @@ CREATE TABLE `master_region` (
 CREATE TABLE `master_region_detail` (
   `kd_region` VARCHAR(10) NOT NULL,
   `kd_branch` VARCHAR(10) NOT NULL,
+  `bbq_deposit` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   `user_update` VARCHAR(20) NOT NULL DEFAULT '',
@@ -209,6 +210,54 @@ CREATE TABLE IF NOT EXISTS `trdsrnfa` (
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   `user_update` VARCHAR(20) NOT NULL DEFAULT '',
   `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`line`),
+  KEY (`branch`, `trno`)
+);
+
+-- The purchase order lines with their header (trhpofa/trdpofa, written by the PO screen), as the
+-- deposit SP purchase report reads them: disch the header's discount, disc the line's.
+CREATE VIEW `mspofa` AS
+SELECT h.`branch`, h.`trno`, h.`trdate`, h.`ppn_type`, h.`po_no`, h.`disc` AS `disch`,
+  d.`line`, d.`product`, d.`qty`, d.`price`, d.`disc`
+FROM `trhpofa` h JOIN `trdpofa` d ON d.`branch` = h.`branch` AND d.`trno` = h.`trno`;
+
+-- Daily sales requests (written by the daily sales screen, read by the stock detail report):
+-- per line, what the salesperson held (saldo_awal), asked for twice (minta1, minta2), gave back
+-- (tarik), sold (jual) and returned at the end (sisa). IF NOT EXISTS: the daily sales screen's
+-- file may hold them too.
+CREATE TABLE IF NOT EXISTS `trhppjfa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` INT NOT NULL,
+  `trdate` DATE NOT NULL,
+  `type_sales` VARCHAR(1) NOT NULL DEFAULT '',
+  `sales` VARCHAR(20) NOT NULL DEFAULT '',
+  `Remarks` VARCHAR(200) NOT NULL DEFAULT '',
+  `total_jual_sev` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `total_jual_fisik` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_terima_sisa` VARCHAR(20) NOT NULL DEFAULT '',
+  `dst` VARCHAR(3) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `trno`)
+);
+
+CREATE TABLE IF NOT EXISTS `trdppjfa` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` INT NOT NULL,
+  `location` VARCHAR(10) NOT NULL DEFAULT '',
+  `product` VARCHAR(20) NOT NULL DEFAULT '',
+  `colli` VARCHAR(10) NOT NULL DEFAULT '',
+  `saldo_awal` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `minta1` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `minta2` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `tarik` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `jual` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `sisa` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `eop` INT NOT NULL DEFAULT 0,
+  `user_edit_sa` VARCHAR(20) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`line`),
   KEY (`branch`, `trno`)
 );

@@ -206,6 +206,9 @@ CREATE TABLE `trdjvfa` (
   `Remarks` VARCHAR(200) NOT NULL DEFAULT '',
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  `line` INT NOT NULL DEFAULT 0,
   `date_edit` TIMESTAMP NOT NULL DEFAULT CURRENT_TIMESTAMP,
   KEY (`branch`, `trno`)
 );
@@ -240,6 +243,9 @@ CREATE TABLE `trdjbfa` (
   `Remarks` VARCHAR(200) NOT NULL DEFAULT '',
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  `line` INT NOT NULL DEFAULT 0,
   `date_edit` TIMESTAMP NOT NULL DEFAULT CURRENT_TIMESTAMP,
   KEY (`branch`, `trno`)
 );

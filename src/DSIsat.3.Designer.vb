@@ -14,6 +14,8 @@ Partial Public Class DSIsat
 
     Private tableDtDistribusi As DtDistribusiDataTable
 
+    Private tableDtCanvasser As DtCanvasserDataTable
+
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Public Sub New()
         MyBase.New
@@ -76,6 +78,7 @@ Partial Public Class DSIsat
             End If
         End If
         Me.tableDtDistribusi = CType(MyBase.Tables("DtDistribusi"),DtDistribusiDataTable)
+        Me.tableDtCanvasser = CType(MyBase.Tables("DtCanvasser"),DtCanvasserDataTable)
         If (initTable = True) Then
             If (Not (Me.tableDtDistribusi) Is Nothing) Then
                 Me.tableDtDistribusi.InitVars
@@ -95,7 +98,22 @@ Partial Public Class DSIsat
         MyBase.Tables.Add(Me.tableDtSDM)
         Me.tableDtDistribusi = New DtDistribusiDataTable()
         MyBase.Tables.Add(Me.tableDtDistribusi)
+        Me.tableDtCanvasser = New DtCanvasserDataTable()
+        MyBase.Tables.Add(Me.tableDtCanvasser)
     End Sub
+
+    ''' <summary>The canvassers of the Isat report (FrmCanvasser): columns 0-5 from the cluster and
+    ''' sales masters, 6-18 from the staff record found by the nik in column 19.</summary>
+    Public Class DtCanvasserDataTable
+        Inherits Global.System.Data.DataTable
+
+        Public Sub New()
+            MyBase.New("DtCanvasser")
+            For Each strname As String In {"distributor", "region", "area", "salesarea", "cluster", "nama", "noktp", "npwp", "tglmasuk", "tglkeluar", "hp", "alamat", "ttl", "jk", "agama", "ket", "ibu", "pendidikan", "kaos", "nik"}
+                Me.Columns.Add(strname, If(strname.StartsWith("tgl"), GetType(Date), GetType(String)))
+            Next
+        End Sub
+    End Class
 
     Public Delegate Sub DtSevRowChangeEventHandler(ByVal sender As Object, ByVal e As DtSevRowChangeEvent)
 

@@ -213,7 +213,7 @@ Public Class FrmCheckPenjAntarCab
                 ' This includes the time of day, because the picker was set from Now on load.
                 drin(1) = DTPTgl.Value
                 drin(2) = Dr(0)
-                drin(3) = Dr(0)
+                drin(3) = Dr(4)
                 drin(4) = Dr(2)
                 drin(5) = Dr(3)
                 drin(6) = Dr(5)
@@ -245,10 +245,10 @@ Public Class FrmCheckPenjAntarCab
                 sub_tot = IIf(IsDBNull(MyReader("price")) = True, 0, MyReader("price"))
                 Dim x() As DataRow
                 Dim i As Integer
-                ' A PO line matches on nopo, to_branch and product in DtCinv, so these columns
+                ' A PO line matches on nopo (the invoice ref_no), cd_cust (the branch code) and product in DtCinv, so these columns
                 ' must be filled by the invoice loop above. Product is not trimmed, unlike the
                 ' other two keys.
-                x = DSMaster.Tables("DtCinv").Select("nopo='" & trno.Trim & "' and to_branch='" & branch.Trim & "' and product='" & product & "'", "nopo,to_branch,product")
+                x = DSMaster.Tables("DtCinv").Select("nopo='" & trno.Trim & "' and cd_cust='" & branch.Trim & "' and product='" & product & "'", "nopo,to_branch,product")
 
                 ' Only the first matching invoice line gets the PO figures. A second invoice line
                 ' with the same keys keeps zero.

@@ -429,4 +429,105 @@ Public Class G1JobsTests
             ExecIn(StrdbPersonalia, "delete from master_hari_libur where keterangan='T1 Libur'")
         End Try
     End Sub
+    <Test>
+    Public Sub GroupRightsSavedOnTheSecondTabAreTheRightsTheScreensGet()
+        MainWindow()
+        Exec("insert into master_group(code,name) values('T1G','T1 Group')")
+        Dim frm As FrmGroup = Open("group")
+        Dim intfull As Short = intfullaccess
+        Try
+            frm.GrdGroup.ActiveRow = Row(frm.GrdGroup, 1, "T1G")
+            frm.TabSCtl.SelectedTab = frm.TabSCtl.Tabs("2")
+            frm.TreeHGroup.ActiveNode = frm.TreeHGroup.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Single(Function(n) n.Key = Exec("select code from master_module where screen_key='bank'"))
+            frm.ChkBoxCreate.Checked = True
+            frm.ChkBoxPrint.Checked = True
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            intfullaccess = 0
+            Call New NorneMexUser().F_frmrights("T1G", "bank")
+            Assert.AreEqual({1, 0, 0, 1, 0}, {intCreate, intEdit, intDelete, intPrint, intPreview})
+            Call New NorneMexUser().F_frmrights("T1G", "nproduk")
+            Assert.AreEqual({0, 0, 0, 0, 0}, {intCreate, intEdit, intDelete, intPrint, intPreview})
+        Finally
+            intfullaccess = intfull
+            frm.Close()
+            Exec("delete from master_group_access where `group`='T1G'")
+            Exec("delete from master_group where code='T1G'")
+        End Try
+    End Sub
+    ''' <summary>Types text into a cell of the grid's editor, as a user does.</summary>
+    Private Sub TypeIn(ByVal ugrid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal introw As Integer, ByVal intcol As Integer, ByVal strtext As String)
+        Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ugrid), DataGridView)
+        dgv.CurrentCell = dgv.Rows(introw).Cells(intcol)
+        dgv.BeginEdit(True)
+        dgv.EditingControl.Text = strtext
+        dgv.EndEdit()
+    End Sub
+
+    <Test>
+    Public Sub ProdukSavesAPriceTierACostAndAnOpeningStock()
+        MainWindow()
+        Exec("insert into master_product(product,`desc`) values('T1P','T1 Produk')")
+        Exec("insert into master_stock_detail(branch,location,product,colli) values(@p0,'T1L','T1P','T1C')", strgbra)
+        Dim frm As FrmProduk = Open("nproduk")
+        Try
+            Dim texts As List(Of String) = Messages(Sub() frm.GrdProduk.ActiveRow = Row(frm.GrdProduk, 1, "T1P"))
+            Assert.IsEmpty(texts)
+            ' The cost on the product's tab.
+            frm.TBoxModal.Value = 1234D
+            texts = Messages(Sub() frm.BtnPSimpan.PerformClick())
+            StringAssert.EndsWith("Harga Modal Telah di ganti", texts.Single)
+            Assert.AreEqual(1234D, Exec("select hrg_modal from master_product_modal where branch=@p0 and product='T1P'", strgbra))
+            ' A price for 1 to 10 pieces on the selling-price tab.
+            texts = Messages(Sub()
+                                 frm.GrdProduk.ActiveRow = Row(frm.GrdProduk, 1, "T1P")
+                                 frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("6")
+                             End Sub)
+            Assert.IsEmpty(texts)
+            TypeIn(frm.GridHJual, 0, 1, "1")
+            TypeIn(frm.GridHJual, 0, 2, "10")
+            TypeIn(frm.GridHJual, 0, 3, "5000")
+            texts = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("1|10|5000.00", Exec("select concat(jumlah1,'|',jumlah2,'|',hrg_jual) from master_product_price where branch=@p0 and product='T1P'", strgbra))
+            ' The opening stock of its location and colli.
+            Assert.IsEmpty(Messages(Sub() frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("8")))
+            Dim introw As Integer = Row(frm.GrdSa, 1, "T1P").Index
+            TypeIn(frm.GrdSa, introw, 5, "7")
+            TypeIn(frm.GrdSa, introw, 6, "70000")
+            texts = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("7.00|70000.00", Exec("select concat(bbq,'|',bbq_rp) from master_stock_detail where branch=@p0 and product='T1P'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_product where product='T1P'")
+            Exec("delete from master_product_modal where product='T1P'")
+            Exec("delete from master_product_price where product='T1P'")
+            Exec("delete from master_stock_detail where product='T1P'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub GroupBranchesAreSavedOnlyWithADefaultBranch()
+        MainWindow()
+        Exec("insert into master_group(code,name) values('T1G','T1 Group')")
+        Dim frm As FrmGroup = Open("group")
+        Try
+            frm.GrdGroup.ActiveRow = Row(frm.GrdGroup, 1, "T1G")
+            frm.TabSCtl.SelectedTab = frm.TabSCtl.Tabs("3")
+            Dim node As Infragistics.Win.UltraWinTree.UltraTreeNode = frm.TreeCGroup.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Single(Function(n) n.Key = strgbra)
+            node.CheckedState = CheckState.Checked
+            frm.TreeCGroup.ActiveNode = node
+            Dim texts As List(Of String) = Click(frm, "save")
+            StringAssert.Contains("Cabang Default Belum dipilih", texts.Single)
+            Assert.AreEqual(0L, Exec("select count(*) from master_group_branch where `group`='T1G'"))
+            frm.ChkBoxCDefault.Checked = True
+            texts = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual(1, Exec("select `default` from master_group_branch where `group`='T1G' and branch=@p0", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_group_branch where `group`='T1G'")
+            Exec("delete from master_group where code='T1G'")
+        End Try
+    End Sub
 End Class

@@ -14,9 +14,10 @@ Public Class G2JobsTests
              Now.Year, Now.Month, New Date(Now.Year, Now.Month, 1), New Date(Now.Year, Now.Month, 1).AddMonths(1).AddDays(-1))
     End Sub
 
+    ''' <summary>Leaves the open period as the seed holds it.</summary>
     <TearDown>
     Public Sub ClosePeriod()
-        Exec("DELETE FROM master_periode WHERE branch='01' AND year=@p0 AND month=@p1", Now.Year, Now.Month)
+        OpenPeriod()
         For Each frm As Form In MainWindow().MdiChildren
             frm.Close()
         Next
@@ -169,6 +170,185 @@ Public Class G2JobsTests
         Finally
             Exec("DELETE d FROM trdsafa d JOIN trhsafa h ON h.branch=d.branch AND h.trno=d.trno WHERE h.Remarks LIKE 'T2%'")
             Exec("DELETE FROM trhsafa WHERE Remarks LIKE 'T2%'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub RpTransferSavesItsAmount()
+        Try
+            Dim frm As FrmKeluarRp = Screen(Of FrmKeluarRp)("sinrp")
+            PressKey(frm.TBoxNo, Keys.Enter)
+            frm.RBtn1.Checked = True
+            frm.CBoProduk.Text = "T2P1"
+            frm.TBoxKet.Text = "T2 mutasi rp"
+            frm.CEdtJlh.Value = 125000
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Assert.AreEqual(125000D, Exec("SELECT rp FROM trhsinefb WHERE branch='01' AND Remarks='T2 mutasi rp' AND jenis='1' AND produk='T2P1' AND trdate=CURDATE()"))
+        Finally
+            Exec("DELETE FROM trhsinefb WHERE Remarks LIKE 'T2%'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub GoodsInSavesHeaderAndLines()
+        Exec("INSERT INTO master_transaction_tipe (form_code, code, name) VALUES ('WPB', '002', 'T2 Retur')")
+        Exec("INSERT INTO master_location (branch, code, name) VALUES ('01', 'T2L', 'T2 Gudang')")
+        Try
+            Dim frm As FrmMasuk = Screen(Of FrmMasuk)("srn")
+            PressKey(frm.TBoxNo, Keys.Enter)
+            frm.CboTipe.Text = "T2 Retur"
+            PressKey(frm.CboTipe, Keys.Space)
+            frm.TboxRef.Text = "T2REF"
+            frm.CboDari.Text = "Cabang"
+            frm.CboDari1.Text = "Pusat"
+            frm.CboKe.Text = "T2 Gudang"
+            frm.TBoxKet.Text = "T2 masuk"
+            Dim row As DataRow = frm.DTMasuk.NewRow
+            row("No") = 1 : row("Produk") = "T2 Produk" : row("Colli") = "PCS" : row("Quantity") = 6D : row("Harga") = 900D
+            row("produk1") = "T2P1" : row("new") = 1
+            frm.DTMasuk.Rows.Add(row)
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Assert.AreEqual(6D, Exec("SELECT d.qty FROM trdsrnfa d JOIN trhsrnfa h ON h.branch=d.branch AND h.trno=d.trno WHERE h.Remarks='T2 masuk' AND h.type='002' AND h.type_from='1' AND h.cd_from='01' AND h.location='T2L' AND d.location='T2L' AND d.product='T2P1' AND d.colli='PCS' AND d.price=900"))
+        Finally
+            Exec("DELETE d FROM trdsrnfa d JOIN trhsrnfa h ON h.branch=d.branch AND h.trno=d.trno WHERE h.Remarks LIKE 'T2%'")
+            Exec("DELETE FROM trhsrnfa WHERE Remarks LIKE 'T2%'")
+            Exec("DELETE FROM master_location WHERE code='T2L'")
+            Exec("DELETE FROM master_transaction_tipe WHERE form_code='WPB' AND code='002'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub GoodsOutSavesHeaderAndLines()
+        Exec("INSERT INTO master_transaction_tipe (form_code, code, name) VALUES ('WKB', '002', 'T2 Keluar')")
+        Try
+            Dim frm As FrmKeluar = Screen(Of FrmKeluar)("sin")
+            PressKey(frm.TBoxNo, Keys.Enter)
+            frm.CboTipe.Text = "T2 Keluar"
+            frm.CboCons.Text = "WKB"
+            frm.TboxRef.Text = "9202"
+            frm.CboKe.Text = "Cabang"
+            frm.CboKe1.Text = "Pusat"
+            frm.TBoxKet.Text = "T2 keluar"
+            Dim row As DataRow = frm.DTKeluar.NewRow
+            row("No") = 1 : row("Produk") = "T2 Produk" : row("Colli") = "PCS" : row("Lokasi") = "G1" : row("Quantity") = 4D
+            row("produk1") = "T2P1" : row("new") = 1 : row("modal") = 500D
+            frm.DTKeluar.Rows.Add(row)
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Assert.AreEqual(4D, Exec("SELECT d.qty FROM trdsinfa d JOIN trhsinfa h ON h.branch=d.branch AND h.trno=d.trno WHERE h.Remarks='T2 keluar' AND h.type='002' AND h.type_to='1' AND h.cd_to='01' AND h.ref_no='9202' AND d.location='G1' AND d.product='T2P1' AND d.colli='PCS' AND d.price=500"))
+        Finally
+            Exec("DELETE d FROM trdsinfa d JOIN trhsinfa h ON h.branch=d.branch AND h.trno=d.trno WHERE h.Remarks LIKE 'T2%'")
+            Exec("DELETE FROM trhsinfa WHERE Remarks LIKE 'T2%'")
+            Exec("DELETE FROM master_transaction_tipe WHERE form_code='WKB' AND code='002'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub ElectricInSavesItsAmount()
+        Exec("INSERT INTO master_transaction_tipe (form_code, code, name) VALUES ('WPS', '001', 'T2 Beli')")
+        Exec("INSERT INTO master_supplier (branch, code, name) VALUES ('01', 'T2S1', 'T2 Supplier')")
+        Try
+            Dim frm As FrmMasukSEV = Screen(Of FrmMasukSEV)("srnsev")
+            PressKey(frm.TBoxNo, Keys.Enter)
+            frm.CBoTipe.Text = "T2 Beli"
+            frm.CboDari.Text = "T2 Supplier"
+            frm.TboxRef.Text = "9203"
+            frm.RBtnKe1.Checked = True
+            frm.CBOMSIDNKe.Text = "0811"
+            frm.TboxKet.Text = "T2 masuk sev"
+            frm.CEdtJlh.Value = 50000
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Assert.AreEqual(50000D, Exec("SELECT Qty FROM trhsrnefa WHERE branch='01' AND Remarks='T2 masuk sev' AND type='001' AND cd_from='T2S1' AND Refno='9203' AND `to`='1' AND to_MSISDN='0811'"))
+        Finally
+            Exec("DELETE FROM trhsrnefa WHERE Remarks LIKE 'T2%'")
+            Exec("DELETE FROM master_supplier WHERE code='T2S1'")
+            Exec("DELETE FROM master_transaction_tipe WHERE form_code='WPS' AND code='001'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub ElectricOutSavesItsAmount()
+        Try
+            Dim frm As FrmKeluarSEV = Screen(Of FrmKeluarSEV)("sinsev")
+            PressKey(frm.TBoxNo, Keys.Enter)
+            frm.RBtn1.Checked = True
+            frm.Cboke.Text = "Pusat"
+            frm.CBOMSIDNDari.Text = "0811"
+            frm.CBOMSIDNKe.Text = "0812"
+            frm.TBoxKet.Text = "T2 keluar sev"
+            frm.CEdtJlh.Value = 75000
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Assert.AreEqual(75000D, Exec("SELECT Qty FROM trhsinefa WHERE branch='01' AND Remarks='T2 keluar sev' AND jenis='1' AND to_branch='01' AND from_MSISDN='0811' AND to_MSISDN='0812'"))
+        Finally
+            Exec("DELETE FROM trhsinefa WHERE Remarks LIKE 'T2%'")
+        End Try
+    End Sub
+    ''' <summary>Hitung generates the day's sheet with the stock on record (opening balance 10, in 6,
+    ''' out 4) at its latest cost; the counts typed in are saved on the sheet's line.</summary>
+    <Test>
+    Public Sub StockOpnameGeneratesTheSheetAndSavesTheCounts()
+        Exec("INSERT INTO master_product (product, `desc`) VALUES ('T2P1', 'T2 Produk')")
+        Exec("INSERT INTO master_product_modal_detail (branch, product, date, hrg_modal) VALUES ('01', 'T2P1', @p0, 700)", Now.Date.AddDays(-1))
+        Exec("INSERT INTO trhsafa (branch, trno, trdate, Remarks) VALUES ('01', 9205, @p0, 'T2 sop')", Now.Date)
+        Exec("INSERT INTO trdsafa (branch, trno, product, colli, qty) VALUES ('01', 9205, 'T2P1', 'PCS', 10)")
+        Exec("INSERT INTO trhsrnfa (branch, trno, trdate, Remarks) VALUES ('01', 9205, @p0, 'T2 sop')", Now.Date)
+        Exec("INSERT INTO trdsrnfa (branch, trno, product, colli, qty) VALUES ('01', 9205, 'T2P1', 'PCS', 6)")
+        Exec("INSERT INTO trhsinfa (branch, trno, trdate, Remarks) VALUES ('01', 9205, @p0, 'T2 sop')", Now.Date)
+        Exec("INSERT INTO trdsinfa (branch, trno, product, colli, qty) VALUES ('01', 9205, 'T2P1', 'PCS', 4)")
+        Try
+            Dim frm As FrmSOP = Screen(Of FrmSOP)("so")
+            Assert.AreEqual({": test"}, ClickTool(frm, "Hitung"))
+            Dim row As DataRow = frm.DTsop.Rows.Cast(Of DataRow).Single(Function(r) r(21).ToString = "T2P1")
+            Assert.AreEqual({"PCS", 700D, 12D}, {row(2), row(3), row(4)})
+            Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GridSOP), DataGridView)
+            dgv.CurrentCell = dgv.Rows(frm.DTsop.Rows.IndexOf(row)).Cells(5)
+            dgv.BeginEdit(True)
+            dgv.EditingControl.Text = "11"
+            dgv.EndEdit()
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Assert.AreEqual(11D, Exec("SELECT d.qty_wh FROM trdsopfa d JOIN trhsopfa h ON h.branch=d.branch AND h.trno=d.trno WHERE h.branch='01' AND h.trdate=CURDATE() AND d.product='T2P1' AND d.qty_pos=12"))
+        Finally
+            Exec("DELETE d FROM trdsopfa d JOIN trhsopfa h ON h.branch=d.branch AND h.trno=d.trno WHERE h.branch='01' AND h.trdate=CURDATE()")
+            Exec("DELETE FROM trhsopfa WHERE branch='01' AND trdate=CURDATE()")
+            For Each strtable As String In {"safa", "srnfa", "sinfa"}
+                Exec("DELETE FROM trd" & strtable & " WHERE trno=9205")
+                Exec("DELETE FROM trh" & strtable & " WHERE trno=9205")
+            Next
+            Exec("DELETE FROM master_product_modal_detail WHERE product='T2P1'")
+            Exec("DELETE FROM master_product WHERE product='T2P1'")
+        End Try
+    End Sub
+    ''' <summary>Goods and electric in and out are refused for a date outside an open period, before
+    ''' anything is checked or written.</summary>
+    <Test>
+    Public Sub StockSavesAreRefusedInAClosedPeriod()
+        Exec("UPDATE master_periode SET status='C' WHERE branch='01' AND year=@p0 AND month=@p1", Now.Year, Now.Month)
+        For Each strkey As String In {"srn", "sin", "srnsev", "sinsev"}
+            Dim frm As Form = Screen(Of Form)(strkey)
+            PressKey(CType(frm.Controls.Find("TBoxNo", True).Single, Control), Keys.Enter)
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.AreEqual(1, texts.Count, strkey & ": " & String.Join(vbLf, texts))
+            StringAssert.Contains("telah di tutup", texts(0), strkey)
+            frm.Close()
+        Next
+    End Sub
+
+    ''' <summary>Once the day's stock opname sheet exists, Hitung is not offered again.</summary>
+    <Test>
+    Public Sub StockOpnameIsGeneratedOncePerDay()
+        Exec("INSERT INTO trhsopfa (branch, trno, trdate, Remarks) VALUES ('01', 9206, @p0, 'T2 sop')", Now.Date)
+        Try
+            Dim frm As FrmSOP = Screen(Of FrmSOP)("so")
+            Dim item As ToolStripItem = Strips(frm).SelectMany(Function(st) st.Items.Cast(Of ToolStripItem)).First(Function(i) i.Name = "Hitung")
+            Assert.IsFalse(item.Enabled)
+        Finally
+            Exec("DELETE FROM trhsopfa WHERE trno=9206")
         End Try
     End Sub
 End Class

@@ -32,12 +32,13 @@ Public Class G3JobsTests
         GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(key)})
     End Sub
 
-    ''' <summary>A customer, salesperson, area, location and product with 10 in stock, and an open
-    ''' period for today, for branch '01'.</summary>
+    ''' <summary>A customer, salesperson, area, location and product with 10 in stock, and the open
+    ''' period of the current month (as seeded), for branch '01'.</summary>
     Private Shared Sub SalesData()
         MainWindow()
         CleanSalesData()
-        Exec("INSERT INTO `master_periode` (`branch`,`year`,`month`,`date_from`,`date_to`,`status`) VALUES ('01',@p0,@p1,@p2,@p2,'O')", 3000 + Now.Day, Now.Month, Now.Date)
+        Exec("DELETE FROM `master_periode` WHERE `branch`='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month)
+        Exec("INSERT INTO `master_periode` (`branch`,`year`,`month`,`date_from`,`date_to`,`status`) VALUES ('01',@p0,@p1,@p2,@p3,'O')", Now.Year, Now.Month, Now.Date.AddDays(1 - Now.Day), Now.Date.AddDays(1 - Now.Day).AddMonths(1).AddDays(-1))
         Exec("INSERT INTO `master_transaction_tipe` (`form_code`,`code`,`name`) VALUES ('INV','001','T3 Tunai')")
         Exec("INSERT INTO `master_customer` (`branch`,`code`,`name`,`status`) VALUES ('01','T3C','T3 Pelanggan',1)")
         Exec("INSERT INTO `master_sales` (`branch`,`code`,`name`,`status`,`level`) VALUES ('01','T3S','T3 Sales',1,'T3')")
@@ -49,7 +50,7 @@ Public Class G3JobsTests
 
     Private Shared Sub CleanSalesData()
         Exec("DELETE FROM `trhinvfa` WHERE `branch`='01' AND `cd_cust`='T3C'")
-        Exec("DELETE FROM `master_periode` WHERE `branch`='01' AND `year`>3000")
+        Exec("UPDATE `master_periode` SET `status`='O' WHERE `branch`='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month)
         Exec("DELETE FROM `master_transaction_tipe` WHERE `form_code`='INV' AND `name`='T3 Tunai'")
         Exec("DELETE FROM `master_customer` WHERE `code`='T3C'")
         Exec("DELETE FROM `master_sales` WHERE `code`='T3S'")
@@ -111,20 +112,99 @@ Public Class G3JobsTests
     End Sub
 
     <Test>
+    Public Sub ASavedInvoiceLoadsByItsNumberAndItsDeleteGivesTheStockBack()
+        SalesData()
+        Assert.AreEqual(1, ClickTool(NewInvoice("T3-0003"), "save").Count)
+        Dim trno As Object = Exec("SELECT `trno` FROM `trhinvfa` WHERE `branch`='01' AND `cd_cust`='T3C'")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmInv = CType(OpenScreens("inv", texts).Single, FrmInv)
+        frm.TBoxNo.Text = trno.ToString
+        texts = Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter))
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Assert.AreEqual("T3-0003", frm.TBoxNoFaktur.Text)
+        Assert.AreEqual("T3 Pelanggan", frm.CboPelanggan.Text)
+        Assert.AreEqual(3000D, frm.CEdtCredit.Value)
+        Assert.AreEqual(1, frm.DTINV.Rows.Count)
+        Assert.AreEqual(3D, frm.DTINV.Rows(0)("Quantity"))
+        texts = ClickTool(frm, "delete")
+        Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
+        StringAssert.Contains("telah dihapus", texts(0))
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `trhinvfa` WHERE `branch`='01' AND `trno`=@p0", trno))
+        Assert.AreEqual(10D, Exec("SELECT `qty` FROM `master_stock_detail` WHERE `branch`='01' AND `product`='T3P'"))
+    End Sub
+
+    <Test>
+    Public Sub InvoicePrintPreviewHandsItsHeaderAndGoodsLinesToTheReport()
+        SalesData()
+        Dim frm As FrmInv = NewInvoice("T3-0004")
+        Assert.AreEqual(1, ClickTool(frm, "save").Count)
+        Dim trno As Object = Exec("SELECT `trno` FROM `trhinvfa` WHERE `branch`='01' AND `cd_cust`='T3C'")
+        Assert.IsEmpty(ClickTool(frm, "print"))
+        Dim frmp As FrmInvPrint = MainWindow().MdiChildren.OfType(Of FrmInvPrint).Single
+        frmp.TBoxINVNo1.Text = trno.ToString
+        Dim texts As List(Of String) = Messages(Sub() frmp.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Dim rpt As Object = frmp.CRptV.ReportSource
+        Dim ds As DataSet = CType(rpt.GetType.GetProperty("Data", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(rpt), DataSet)
+        Assert.AreEqual(1, ds.Tables("dtinv").Rows.Count)
+        StringAssert.EndsWith("." & trno.ToString, ds.Tables("dtinv").Rows(0)(2).ToString)
+        Assert.AreEqual(1, ds.Tables("dtinvfisik").Rows.Count)
+        Assert.AreEqual("T3 Produk", ds.Tables("dtinvfisik").Rows(0)(1).ToString.Trim)
+        Assert.AreEqual(3D, ds.Tables("dtinvfisik").Rows(0)(4))
+    End Sub
+
+    <Test>
     Public Sub InvoiceSaveIsRefusedInAClosedPeriodAndForAFakturNumberTaken()
         SalesData()
-        Exec("UPDATE `master_periode` SET `status`='C' WHERE `branch`='01' AND `year`>3000")
+        Exec("UPDATE `master_periode` SET `status`='C' WHERE `branch`='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month)
         Dim frm As FrmInv = NewInvoice("T3-0002")
         Dim texts As List(Of String) = ClickTool(frm, "save")
         Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
         StringAssert.Contains("telah di tutup", texts(0))
-        Exec("UPDATE `master_periode` SET `status`='O' WHERE `branch`='01' AND `year`>3000")
+        Exec("UPDATE `master_periode` SET `status`='O' WHERE `branch`='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month)
         Exec("INSERT INTO `trhinvfa` (`branch`,`trno`,`trdate`,`cd_cust`,`kd_cbg`,`no_faktur`) VALUES ('01',999003,@p0,'T3C','TG','T3-0002')", Now.Date)
         texts = ClickTool(frm, "save")
         Assert.IsEmpty(texts)
         Assert.AreEqual("No Faktur ini sudah di input, silahkan input yang lain", frm.ErrProv.GetError(frm.TBoxNoFaktur))
         Assert.AreEqual(1L, Exec("SELECT COUNT(*) FROM `trhinvfa` WHERE `branch`='01' AND `cd_cust`='T3C'"))
         Assert.AreEqual(10D, Exec("SELECT `qty` FROM `master_stock_detail` WHERE `branch`='01' AND `product`='T3P'"))
+    End Sub
+
+    <Test>
+    Public Sub ElectricCommissionIsSavedLoadedAndDeletedWhileTheBalanceHoldsIt()
+        MainWindow()
+        Exec("DELETE FROM `trhsrnefb` WHERE `branch`='01' AND `cd_from`='T3SUP'")
+        Exec("DELETE FROM `master_supplier` WHERE `code`='T3SUP'")
+        Exec("DELETE FROM `master_sev_tld` WHERE `msisdn`='T3081'")
+        Exec("INSERT INTO `master_supplier` (`branch`,`code`,`name`) VALUES ('01','T3SUP','T3 Pemasok')")
+        Exec("INSERT INTO `master_sev_tld` (`branch`,`msisdn`,`name`,`hrg_modal`,`saldo`) VALUES ('01','T3081','T3 TLD',0.98,40000)")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmKomisiSEV = CType(OpenScreens("komisisev", texts).Single, FrmKomisiSEV)
+        Assert.IsEmpty(texts)
+        PressKey(frm.TBoxNo, Keys.Enter)
+        frm.CboDari.Text = "T3 Pemasok"
+        frm.RBtn1.Checked = True
+        frm.CBOMSIDNKe.Text = "T3081"
+        frm.CEdtJlh.Value = 50000D
+        texts = ClickTool(frm, "save")
+        Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
+        StringAssert.Contains("telah disimpan", texts(0))
+        Dim trno As Object = Exec("SELECT `trno` FROM `trhsrnefb` WHERE `branch`='01' AND `cd_from`='T3SUP' AND `to`='1' AND `to_MSISDN`='T3081' AND `Qty`=50000")
+        Assert.IsNotNull(trno)
+        frm.TBoxNo.Text = trno.ToString
+        texts = Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter))
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Assert.AreEqual(50000D, frm.CEdtJlh.Value)
+        ' Deleting is offered only while the number's balance still holds the amount.
+        Assert.IsFalse(frm.TBarM.Tools(2).SharedProps.Enabled)
+        Exec("UPDATE `master_sev_tld` SET `saldo`=60000 WHERE `msisdn`='T3081'")
+        Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
+        texts = ClickTool(frm, "delete")
+        Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
+        StringAssert.Contains("telah dihapus", texts(0))
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `trhsrnefb` WHERE `branch`='01' AND `cd_from`='T3SUP'"))
+        Exec("DELETE FROM `master_supplier` WHERE `code`='T3SUP'")
+        Exec("DELETE FROM `master_sev_tld` WHERE `msisdn`='T3081'")
     End Sub
 
     <Test>

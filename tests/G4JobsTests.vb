@@ -6,18 +6,13 @@
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class G4JobsTests
 
-    ''' <summary>An open period of branch 01 for this month.</summary>
     <SetUp>
-    Public Sub OpenPeriod()
+    Public Sub ShowMainWindow()
         MainWindow()
-        Exec("DELETE FROM master_periode WHERE branch='01' AND year=@p0 AND month=@p1", Now.Year, Now.Month)
-        Exec("INSERT INTO master_periode (branch, year, month, date_from, date_to, status) VALUES ('01', @p0, @p1, @p2, @p3, 'O')",
-             Now.Year, Now.Month, New Date(Now.Year, Now.Month, 1), New Date(Now.Year, Now.Month, 1).AddMonths(1).AddDays(-1))
     End Sub
 
     <TearDown>
-    Public Sub ClosePeriod()
-        Exec("DELETE FROM master_periode WHERE branch='01' AND year=@p0 AND month=@p1", Now.Year, Now.Month)
+    Public Sub CloseScreens()
         For Each frm As Form In MainWindow().MdiChildren
             frm.Close()
         Next
@@ -201,8 +196,7 @@ Public Class G4JobsTests
                                         frm.CboSales.Text = "T4 Sales"
                                         frm.BtnPreview.PerformClick()
                                     End Sub))
-            Dim report As Object = frm.CRptV.ReportSource
-            Dim rows As DataRowCollection = CType(report.GetType.GetProperty("Data", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(report), DataSet).Tables("DtAging").Rows
+            Dim rows As DataRowCollection = ReportData(frm.CRptV).Tables("DtAging").Rows
             Assert.AreEqual(buckets.Count, rows.Count)
             For Each row As DataRow In rows
                 Dim age As Integer = CInt(CStr(row("trno")).Split("."c)(1)) - 940100
@@ -230,6 +224,7 @@ Public Class G4JobsTests
             StringAssert.Contains("telah di tutup", texts(0))
             Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trharsafa WHERE cd_sales='T4SL'"))
         Finally
+            Exec("UPDATE master_periode SET status='O' WHERE branch='01' AND year=@p0 AND month=@p1", Now.Year, Now.Month)
             Exec("DELETE FROM trharsafa WHERE cd_sales='T4SL'")
             Exec("DELETE FROM master_sales WHERE code='T4SL'")
         End Try

@@ -189,4 +189,75 @@ Public Class G5JobsTests
             Exec("delete from master_product where product='T5P'")
         End Try
     End Sub
+    <Test>
+    Public Sub CanvasserReportJoinsTheStaffRecordOfEachActiveClusterSalesperson()
+        Exec("insert into master_sales (`branch`,`code`,`name`,`nik`,`addr`,`status`) values ('01','T5S','T5 Sales','T5NIK','Jl Sales',1)")
+        Exec("insert into master_wilayah_cluster (`branch`,`subcluster`,`cluster`,`area`,`sales_area`,`jenis_cluster`,`sales`) values ('01','T5SC','T5CL','T5A','T5SA','1','T5S')")
+        ExecIn(StrdbPersonalia, "insert into master_jabatan (`code`,`name`) values ('T5J','T5 Jabatan')")
+        ExecIn(StrdbPersonalia, "insert into apk_pribadi (`branch`,`nik`,`namek`,`cd_jab`,`alamat`,`tmplahir`,`tgl_lhr`,`jns_kl`,`no_ktp`,`tgl_mskkrj`) values ('01','T5NIK','T5 Sales','T5J','Jl Rumah','Medan',@p0,'2','T5KTP',@p0)", Today)
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("lapisat22", "DtCanvasser", msgs)
+            Assert.IsEmpty(msgs)
+            Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) r(19).ToString = "T5NIK")
+            Assert.AreEqual({"T5A", "T5SA", "T5CL", "T5 Sales", "T5KTP", "Jl Rumah", "Wanita"}, {row(2), row(3), row(4), row(5), row(6), row(11), row(13)})
+            Assert.AreEqual(Today, CDate(row(8)))
+            StringAssert.StartsWith("Medan, ", row(12).ToString)
+        Finally
+            ExecIn(StrdbPersonalia, "delete from apk_pribadi where branch='01' and nik='T5NIK'")
+            ExecIn(StrdbPersonalia, "delete from master_jabatan where code='T5J'")
+            Exec("delete from master_wilayah_cluster where branch='01' and subcluster='T5SC'")
+            Exec("delete from master_sales where branch='01' and code='T5S'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub StockReportAddsThePeriodsReceiptsAndIssuesToTheOpeningStock()
+        Exec("insert into master_product (`product`,`desc`) values ('T5P','T5 Product')")
+        Exec("insert into master_stock_detail (`branch`,`location`,`product`,`bbq`,`bbq_rp`) values ('01','T5L','T5P',10,10000)")
+        Exec("insert into trhsrnfa (`branch`,`trno`,`trdate`,`jenis_srn`,`type`) values ('01',95012,@p0,'1','002')", Today)
+        Exec("insert into trdsrnfa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95012,'T5P',4,1100)")
+        Exec("insert into trhsinfa (`branch`,`trno`,`trdate`,`jenis_sin`,`type`) values ('01',95012,@p0,'1','003')", Today)
+        Exec("insert into trdsinfa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95012,'T5P',3,1100)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapInvPersediaan", "DtPersediaanGlobal", msgs, Sub(frm)
+                                                                                               CType(frm, FrmInvPersediaanPrint).DTPTgl1.Value = Today
+                                                                                               CType(frm, FrmInvPersediaanPrint).DTPTgl2.Value = Today
+                                                                                           End Sub)
+            Assert.IsEmpty(msgs)
+            Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) r(3).ToString = "T5P")
+            ' Opening 10, 4 received and 3 issued in the period (valued without the 10% tax): 11 left.
+            Assert.AreEqual({10D, 4D, 3D, 11D}, {CDec(row(5)), CDec(row(9)), CDec(row(13)), CDec(row(15))})
+            Assert.AreEqual({4000D, 3000D, 11000D}, {CDec(row(10)), CDec(row(14)), CDec(row(16))})
+        Finally
+            Exec("delete from trdsinfa where branch='01' and trno=95012")
+            Exec("delete from trhsinfa where branch='01' and trno=95012")
+            Exec("delete from trdsrnfa where branch='01' and trno=95012")
+            Exec("delete from trhsrnfa where branch='01' and trno=95012")
+            Exec("delete from master_stock_detail where branch='01' and product='T5P'")
+            Exec("delete from master_product where product='T5P'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub ElectricSalesReportListsTheTopUpsOfTheChosenKind()
+        AddSales()
+        Exec("insert into master_customer (`branch`,`code`,`name`) values ('01','T5C','T5 Customer')")
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type_cust`,`cd_cust`,`cd_sales`) values ('01',95005,@p0,'3','T5C','T5S'),('01',95006,@p0,'3','T5C','T5S')", Today)
+        ' A TLD top-up (type 1) and an RS one (type 3), which the TLD report leaves out.
+        Exec("insert into trdinvfb (`branch`,`trno`,`topup_type`,`from_MSISDN`,`to_MSISDN`,`dt_topup`,`Qty`,`bayar`) values ('01',95005,'1','0815','0816',@p0,5000,4900),('01',95006,'3','0815','0817',@p0,2000,1950)", Today)
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapPjlPenjualanSEV", "DTSEV", msgs)
+            Assert.IsEmpty(msgs)
+            Dim rows As DataRow() = dt.Rows.Cast(Of DataRow).Where(Function(r) r(15).ToString = "T5 Customer").ToArray
+            Assert.AreEqual({"INV.95005"}, rows.Select(Function(r) r(0).ToString).ToArray)
+            Assert.AreEqual({"0815", "0816", "T5 Sales"}, {rows(0)(3), rows(0)(4), rows(0)(14)})
+            Assert.AreEqual({5000D, 4900D}, {CDec(rows(0)(7)), CDec(rows(0)(9))})
+        Finally
+            Exec("delete from trdinvfb where branch='01' and trno in (95005,95006)")
+            Exec("delete from trhinvfa where branch='01' and trno in (95005,95006)")
+            Exec("delete from master_customer where branch='01' and code='T5C'")
+            Exec("delete from master_sales where branch='01' and code='T5S'")
+        End Try
+    End Sub
 End Class

@@ -27,4 +27,374 @@ Public Class G6JobsTests
             ExecIn(StrdbPersonalia, "DELETE FROM master_pph_iuran WHERE tahun=@p0", intyr)
         End Try
     End Sub
+
+    Private Function Open(Of T As Form)(ByVal strkey As String) As T
+        Dim texts As List(Of String) = Nothing
+        Dim frm As Form = OpenScreens(strkey, texts).Single
+        Assert.IsEmpty(texts, strkey)
+        Return CType(frm, T)
+    End Function
+
+    ''' <summary>Types text into a cell of the grid's editor, as a user does.</summary>
+    Private Sub TypeIn(ByVal ugrid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal introw As Integer, ByVal intcol As Integer, ByVal strtext As String)
+        Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ugrid), DataGridView)
+        dgv.CurrentCell = dgv.Rows(introw).Cells(intcol)
+        dgv.BeginEdit(True)
+        dgv.EditingControl.Text = strtext
+        dgv.EndEdit()
+    End Sub
+
+    ''' <summary>Clicks the toolbar tool of the form and returns the messages it showed.</summary>
+    Private Function ClickTool(ByVal frm As Form, ByVal strtool As String) As List(Of String)
+        Dim item As ToolStripItem = Strips(frm).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)).First(Function(i) i.Name = strtool)
+        Assert.IsTrue(item.Enabled, strtool & " enabled")
+        Return Messages(Sub()
+                            item.PerformClick()
+                            Application.DoEvents()
+                        End Sub)
+    End Function
+
+    Private Function Strips(ByVal ctl As Control) As IEnumerable(Of ToolStrip)
+        Return If(TypeOf ctl Is ToolStrip, {CType(ctl, ToolStrip)}, {}).Concat(ctl.Controls.Cast(Of Control).SelectMany(Function(c) Strips(c)))
+    End Function
+
+    <Test>
+    Public Sub AttendanceGeneratesTheDayForEachEmployeeStillWorking()
+        MainWindow()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_dep, pelamar, tgl_mskkrj, tgl_klrkrj) VALUES (@p0, '96001', 'T6 Ani', 'D1', 1, '2000-01-01', NULL), (@p0, '96003', 'T6 Cici', 'D1', 1, '2000-01-01', '2025-02-28')", strgbra)
+        ExecIn(StrdbPersonalia, "INSERT INTO master_jam_kerja (branch, hari, jam_msk, jam_klr) VALUES (@p0, '2', '0800', '1700')", strgbra)
+        Try
+            Dim frm As FrmAbensi = Open(Of FrmAbensi)("paea")
+            frm.DTPTgl.Value = New Date(2025, 3, 4)
+            Dim texts As List(Of String) = Messages(Sub() frm.BtnGen.PerformClick())
+            Assert.IsEmpty(texts)
+            ' A Tuesday with working hours: the employee who left in February gets no row.
+            Assert.AreEqual("0800 A", ExecIn(StrdbPersonalia, "select concat(ojam_msk, ' ', status) from absensi where branch=@p0 and trdate='2025-03-04' and nik='96001'", strgbra))
+            Assert.AreEqual(0L, ExecIn(StrdbPersonalia, "select count(*) from absensi where nik='96003'"))
+            Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow = frm.GrdAbsen.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text.Trim = "96001")
+            Assert.AreEqual("T6 Ani", row.Cells(2).Value)
+            ' Clocking in after the working hours' start marks the day late, and Save keeps it.
+            TypeIn(frm.GrdAbsen, row.Index, 3, "0815")
+            texts = ClickTool(frm, "Save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Assert.AreEqual("0815 L", ExecIn(StrdbPersonalia, "select concat(jam_msk, ' ', status) from absensi where branch=@p0 and trdate='2025-03-04' and nik='96001'", strgbra))
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM absensi WHERE branch=@p0 AND trdate='2025-03-04'", strgbra)
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik IN ('96001', '96003')")
+            ExecIn(StrdbPersonalia, "DELETE FROM master_jam_kerja WHERE branch=@p0 AND hari='2'", strgbra)
+        End Try
+    End Sub
+
+    ''' <summary>Clicks the button and answers OK to the screen's OK/Cancel question (title starting
+    ''' with strtitle); returns the texts of the other message boxes it showed.</summary>
+    Private Function ClickConfirmed(ByVal btn As Control, ByVal strtitle As String) As List(Of String)
+        Dim answer As New Timer With {.Interval = 30}
+        AddHandler answer.Tick, Sub()
+                                    For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.Text.StartsWith(strtitle)).ToList
+                                        box.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                                    Next
+                                End Sub
+        answer.Start()
+        Try
+            Return Messages(Sub()
+                                btn.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(btn, {EventArgs.Empty})
+                                Application.DoEvents()
+                            End Sub)
+        Finally
+            answer.Stop()
+        End Try
+    End Function
+
+    ''' <summary>An employee 96002 of the branch paid component 1 (fixed; its newest value by the period's
+    ''' end counts) and 2 (per day present), with a loan instalment due, and the pay period March 2025.</summary>
+    Private Sub PayData(ByVal dtmasuk As Date)
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, pelamar, tgl_mskkrj) VALUES (@p0, '96002', 'T6 Budi', @p0, 1, @p1)", strgbra, dtmasuk)
+        ExecIn(StrdbPersonalia, "INSERT INTO krwn_sal (branch, nik, hitung) VALUES (@p0, '96002', '1')", strgbra)
+        ExecIn(StrdbPersonalia, "INSERT INTO krwn_sal_nilai (branch, nik, cd_kom, kom_faktor, nilai, dt_efective, hitung_hr_kerja) VALUES " &
+               "(@p0, '96002', 1, '+', 2000000, '2020-01-01', ''), (@p0, '96002', 1, '+', 3000000, '2025-01-01', ''), (@p0, '96002', 1, '+', 9000000, '2025-04-01', ''), (@p0, '96002', 2, '+', 50000, '2020-01-01', '1')", strgbra)
+        ExecIn(StrdbPersonalia, "INSERT INTO absensi (branch, trdate, nik, status) VALUES (@p0, '2025-03-03', '96002', ''), (@p0, '2025-03-04', '96002', 'L'), (@p0, '2025-03-05', '96002', 'A')", strgbra)
+        ExecIn(StrdbPersonalia, "INSERT INTO trhsppfb (branch, nik, tgl, jlh_bayar) VALUES (@p0, '96002', '2025-03-10', 100000), (@p0, '96002', '2025-04-10', 100000)", strgbra)
+        ExecIn(StrdbPersonalia, "INSERT INTO master_periode_salary (branch, `year`, `month`, date_from, date_to, tgl_hitung_gaji) VALUES (@p0, 2025, 3, '2025-03-01', '2025-03-31', '2025-03-25')", strgbra)
+    End Sub
+
+    Private Sub ClearPayData()
+        For Each strtable As String In {"apk_pribadi", "krwn_sal", "krwn_sal_nilai", "absensi", "absensi1", "trhsppfb", "krwn_sal_byr"}
+            ExecIn(StrdbPersonalia, "DELETE FROM " & strtable & " WHERE nik='96002'")
+        Next
+        ExecIn(StrdbPersonalia, "DELETE FROM master_periode_salary WHERE `year`=2025 AND `month`=3")
+    End Sub
+
+    <Test>
+    Public Sub PayComputesEachComponentOfThePeriodAndDeductsTheInstalmentDue()
+        MainWindow()
+        PayData(New Date(2020, 1, 1))
+        Try
+            Dim frm As FrmGaji = Open(Of FrmGaji)("pgaji")
+            frm.CBoHitGjPeriod.ActiveRow = frm.CBoHitGjPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "2025" AndAlso r.Cells(2).Text = "3")
+            Dim texts As List(Of String) = ClickConfirmed(frm.BtnHitGjHitung, "Konfirmasi Hitung Gaji")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("Perhitungan Gaji Selesai", texts(0))
+            Dim strpaid As String = "select concat(kom_faktor, round(total), '/', hari_bayar) from krwn_sal_byr where nik='96002' and `year`=2025 and `month`=3 and cd_kom=@p0"
+            Assert.AreEqual("+3000000/0", ExecIn(StrdbPersonalia, strpaid, 1))
+            ' Present on time and late: 2 days of component 2; the instalment due in March only.
+            Assert.AreEqual("+100000/2", ExecIn(StrdbPersonalia, strpaid, 2))
+            Assert.AreEqual("-100000/0", ExecIn(StrdbPersonalia, strpaid, 0))
+            Assert.AreEqual(1L, ExecIn(StrdbPersonalia, "select count(*) from trhsppfb where nik='96002' and dt_byr is not null"))
+            Assert.AreEqual("1/1", ExecIn(StrdbPersonalia, "select concat(jalpa, '/', jlambat) from absensi1 where nik='96002' and tahun=2025 and bulan=3"))
+            Assert.AreEqual(TestUser, ExecIn(StrdbPersonalia, "select user_proses_hitung_gaji from master_periode_salary where branch=@p0 and `year`=2025 and `month`=3 and tgl_proses_hitung_gaji is not null", strgbra))
+            frm.Close()
+        Finally
+            ClearPayData()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub ThrPaysTheMonthsServedOutOfTwelveOfTheFixedPay()
+        MainWindow()
+        PayData(New Date(2024, 9, 15))
+        Try
+            Dim frm As FrmGaji = Open(Of FrmGaji)("pgaji")
+            frm.CBoxTHR.Text = "Lebaran"
+            frm.DtpHitThr.Value = New Date(2025, 3, 20)
+            frm.DtpHitThrbyr.Value = New Date(2025, 3, 25)
+            Dim texts As List(Of String) = ClickConfirmed(frm.BtnTHRHitGjHitung, "Konfirmasi Hitung THR")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("Perhitungan THR Selesai", texts(0))
+            ' Six months served of a fixed 3,000,000: half of it, in the period of the payment date.
+            Assert.AreEqual("2025/3 1500000 Lebaran", ExecIn(StrdbPersonalia, "select concat(`year`, '/', `month`, ' ', round(total), ' ', keterangan) from krwn_sal_byr where nik='96002' and cd_kom=25 and tgl_thr='2025-03-20'"))
+            frm.Close()
+        Finally
+            ClearPayData()
+        End Try
+    End Sub
+
+    Private Sub PressKey(ByVal ctl As Control, ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(key)})
+    End Sub
+
+    Private Function Row(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGridBase, ByVal intcell As Integer, ByVal strtext As String) As Infragistics.Win.UltraWinGrid.UltraGridRow
+        Return grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells(intcell).Text.Trim = strtext)
+    End Function
+
+    <Test>
+    Public Sub TripOrderSavesUnderTheBranchsNextNumber()
+        MainWindow()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Try
+            Dim frm As FrmSPD = Open(Of FrmSPD)("paspd")
+            frm.TBoxNik.Text = "96004"
+            PressKey(frm.TBoxNik, Keys.Enter)
+            frm.CboBra.ActiveRow = Row(frm.CboBra, 1, strgbra)
+            frm.TBoxKet.Text = "T6 rapat"
+            Dim texts As List(Of String) = ClickTool(frm, "Save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Dim intno As Object = Exec("select `no` from master_run_no where branch=@p0 and formcode='SPD'", strgbra)
+            Assert.AreEqual("96004 D1 J1 " & strgbra & " T6 rapat", ExecIn(StrdbPersonalia, "select concat_ws(' ', nik, cd_dep, cd_jab, to_branch, Remarks) from trhspdfa where branch=@p0 and trno=@p1", strgbra, intno))
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trhspdfa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub LeaveLetterAndLoanRequestSaveUnderTheirNextNumbers()
+        MainWindow()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Try
+            Dim spik As FrmSPIK = Open(Of FrmSPIK)("paspithk")
+            spik.TBoxNik.Text = "96004"
+            PressKey(spik.TBoxNik, Keys.Enter)
+            spik.RBtn2.PerformClick()
+            spik.TBoxKet.Text = "T6 ke dokter"
+            Dim texts As List(Of String) = ClickTool(spik, "Save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Dim intno As Object = Exec("select `no` from master_run_no where branch=@p0 and formcode='SPITK'", strgbra)
+            Assert.AreEqual("96004 D1 2 T6 ke dokter", ExecIn(StrdbPersonalia, "select concat_ws(' ', nik, cd_dep, keperluan, Remarks) from trhspikfa where branch=@p0 and trno=@p1", strgbra, intno))
+            spik.Close()
+
+            ' A loan of 1,200,000 paid in 12 instalments: each is 100,000.
+            Dim spp As FrmSPP = Open(Of FrmSPP)("pspp")
+            spp.TBoxNik.Text = "96004"
+            PressKey(spp.TBoxNik, Keys.Enter)
+            spp.RBtnT1.PerformClick()
+            spp.TBoxKeperluan.Text = "T6 sekolah anak"
+            spp.TBoxPinjam.Value = 1200000D
+            spp.RBtnP2.PerformClick()
+            spp.NUDCicil.Value = 12
+            texts = ClickTool(spp, "Save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            intno = Exec("select `no` from master_run_no where branch=@p0 and formcode='SPP'", strgbra)
+            Assert.AreEqual("96004 T6 sekolah anak 1200000 12 100000", ExecIn(StrdbPersonalia, "select concat_ws(' ', nik, keperluan, round(jlh_pinjaman), Lama_cicil, round(jlh_cicil)) from trhsppfa where branch=@p0 and trno=@p1", strgbra, intno))
+            spp.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trhspikfa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM trhsppfa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub WarningLetterSavesUnderTheBranchsNextNumber()
+        MainWindow()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Try
+            Dim frm As FrmSP = Open(Of FrmSP)("pksp")
+            frm.TBoxNik.Text = "96004"
+            PressKey(frm.TBoxNik, Keys.Enter)
+            frm.TBoxnama.Text = "T6 Usaha"
+            frm.CMBSP.SelectedIndex = 1
+            frm.TBoxPeringatan.Text = "T6 terlambat"
+            Dim texts As List(Of String) = ClickTool(frm, "Save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Dim intno As Object = Exec("select `no` from master_run_no where branch=@p0 and formcode='SP'", strgbra)
+            Assert.AreEqual("96004 SP II T6 terlambat", ExecIn(StrdbPersonalia, "select concat_ws(' ', nik, NoSP, isip) from trhspfa where branch=@p0 and trno=@p1", strgbra, intno))
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trhspfa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub StaffRequestSavesItsHeaderAndTheLinesWithAQuantity()
+        MainWindow()
+        Exec("INSERT INTO master_department (code, name) VALUES ('T6D', 'T6 Gudang')")
+        Try
+            Dim frm As FrmSppk = Open(Of FrmSppk)("pksppk")
+            frm.CboDep.Text = "T6 Gudang"
+            frm.TBoxKet.Text = "T6 musim ramai"
+            Dim row As DataRow = frm.DtSppk.NewRow
+            row(0) = 1
+            row(8) = 1
+            frm.DtSppk.Rows.Add(row)
+            TypeIn(frm.GrdKar, 0, 2, "Staf")
+            TypeIn(frm.GrdKar, 0, 4, "2")
+            Dim texts As List(Of String) = ClickTool(frm, "Save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Dim intno As Object = Exec("select `no` from master_run_no where branch=@p0 and formcode='SPPK'", strgbra)
+            Assert.AreEqual("T6D T6 musim ramai", ExecIn(StrdbPersonalia, "select concat_ws(' ', cd_dep, Remarks) from trhsppkfa where branch=@p0 and trno=@p1", strgbra, intno))
+            Assert.AreEqual("Staf 2", ExecIn(StrdbPersonalia, "select group_concat(concat_ws(' ', pangkat, jlh)) from trdsppkfa where branch=@p0 and trno=@p1", strgbra, intno))
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trdsppkfa WHERE pangkat='Staf'")
+            ExecIn(StrdbPersonalia, "DELETE FROM trhsppkfa WHERE cd_dep='T6D'")
+            Exec("DELETE FROM master_department WHERE code='T6D'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub ExitInterviewSavesTheEmployeesAnswers()
+        MainWindow()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Try
+            Dim frm As FrmEi = Open(Of FrmEi)("pkei")
+            frm.TBoxNik.Text = "96004"
+            PressKey(frm.TBoxNik, Keys.Enter)
+            frm.RBtn1.PerformClick()
+            frm.TBoxAtasan.Text = "T6 Atasan"
+            frm.TBox1.Text = "T6 gaji"
+            PressKey(frm.TBox1, Keys.A)
+            Dim texts As List(Of String) = ClickTool(frm, "Save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Assert.AreEqual("1 T6 Atasan T6 gaji", ExecIn(StrdbPersonalia, "select concat_ws(' ', `type`, atasan, q1) from trhseifa where branch=@p0 and nik='96004'", strgbra))
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trhseifa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub TransferLetterSavesTheNewPlacement()
+        MainWindow()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Exec("INSERT INTO master_department (code, name) VALUES ('T6D', 'T6 Gudang')")
+        Exec("INSERT INTO master_bagian (code, name) VALUES ('T6B', 'T6 Bongkar')")
+        ExecIn(StrdbPersonalia, "INSERT INTO master_jabatan (code, name) VALUES ('T6J', 'T6 Kepala')")
+        Exec("INSERT INTO master_sales_level (branch, name) VALUES (@p0, 'T6 Level')", strgbra)
+        Try
+            Dim frm As FrmSM = Open(Of FrmSM)("pkpromosi")
+            Assert.IsEmpty(Messages(Sub()
+                                        frm.TBoxNik.Text = "96004"
+                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                        frm.RBtnJ1.PerformClick()
+                                        frm.CboBra.ActiveRow = Row(frm.CboBra, 1, strgbra)
+                                        frm.CBoDep.ActiveRow = Row(frm.CBoDep, 1, "T6D")
+                                        frm.CboBag.ActiveRow = Row(frm.CboBag, 1, "T6B")
+                                        frm.CboJab.ActiveRow = Row(frm.CboJab, 1, "T6J")
+                                        frm.CboLevel.ActiveRow = Row(frm.CboLevel, 0, "T6 Level")
+                                    End Sub))
+            Dim texts As List(Of String) = ClickTool(frm, "Save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Dim intno As Object = Exec("select `no` from master_run_no where branch=@p0 and formcode='SPD'", strgbra)
+            Assert.AreEqual("96004 1 " & strgbra & " T6D T6B T6J D1 J1", ExecIn(StrdbPersonalia, "select concat_ws(' ', nik, jenis, ncd_bra, ncd_dep, ncd_bagian, ncd_jab, ocd_dep, ocd_jab) from trhsmfa where branch=@p0 and trno=@p1", strgbra, intno))
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trhsmfa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+            Exec("DELETE FROM master_department WHERE code='T6D'")
+            Exec("DELETE FROM master_bagian WHERE code='T6B'")
+            ExecIn(StrdbPersonalia, "DELETE FROM master_jabatan WHERE code='T6J'")
+            Exec("DELETE FROM master_sales_level WHERE name='T6 Level'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub AppraisalSavesTheEmployeesMarks()
+        MainWindow()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Try
+            Dim frm As FrmMP = Open(Of FrmMP)("ppmp")
+            Assert.IsEmpty(Messages(Sub()
+                                        frm.TBoxNik.Text = "96004"
+                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                        frm.TBoxS1.Text = "2"
+                                        PressKey(frm.TBoxS1, Keys.A)
+                                        frm.RBtn1.PerformClick()
+                                        frm.TBoxGaji.Value = 3000000D
+                                    End Sub))
+            Dim texts As List(Of String) = ClickTool(frm, "Save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Assert.AreEqual("D1 2 1", ExecIn(StrdbPersonalia, "select concat_ws(' ', cd_dep, `1Sakit`, rekomendasi) from trhsmpfa where branch=@p0 and nik='96004'", strgbra))
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trhsmpfa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub EvaluationSavesTheEmployeesReview()
+        MainWindow()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Try
+            Dim frm As FrmEK = Open(Of FrmEK)("ppek")
+            Assert.IsEmpty(Messages(Sub()
+                                        frm.TBoxNik.Text = "96004"
+                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                        frm.RbtnJ1.PerformClick()
+                                        frm.TBoxPenyelia.Text = "T6 Penyelia"
+                                        PressKey(frm.TBoxPenyelia, Keys.A)
+                                    End Sub))
+            Dim texts As List(Of String) = ClickTool(frm, "Save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Assert.AreEqual("1 D1 T6 Penyelia", ExecIn(StrdbPersonalia, "select concat_ws(' ', `type`, cd_dep, penyelia) from trhsekfa where branch=@p0 and nik='96004'", strgbra))
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trhsekfa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
 End Class

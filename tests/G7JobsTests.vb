@@ -82,9 +82,21 @@ Public Class G7JobsTests
         ExecIn(StrdbGL, "DELETE FROM trhsafa WHERE norek LIKE 'T7%' OR norek LIKE '_977%'")
         ExecIn(StrdbGL, "DELETE FROM master_rek_sub2 WHERE name LIKE 'T7%'")
         ExecIn(StrdbGL, "DELETE FROM master_proyek WHERE code LIKE 'T7%'")
+        ExecIn(StrdbGL, "DELETE FROM master_bank WHERE bank LIKE 'T7%'")
+        ExecIn(StrdbGL, "DELETE FROM trdjbfa WHERE Remarks LIKE 'T7%'")
+        ExecIn(StrdbGL, "DELETE FROM trhjbfa WHERE Remarks LIKE 'T7%'")
+        ExecIn(StrdbGL, "DELETE FROM master_department WHERE code LIKE 'T7%'")
         ExecIn(StrdbGL, "DELETE FROM master_setup")
         ExecIn(StrdbGL, "DELETE FROM master_setup1 WHERE branch='01'")
-        ExecIn(StrdbGL, "DELETE FROM master_periode WHERE branch='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month)
+        ExecIn(StrdbGL, "DELETE FROM saldo_rekening WHERE norek LIKE '_977%'")
+        SetPeriod("O")
+        Exec("DELETE FROM master_branch WHERE code='97'")
+        Exec("DELETE FROM master_product_price_plan_detail WHERE product='T7X'")
+        Exec("DELETE FROM master_product_price_plan WHERE name='T7 Plan'")
+        Exec("DELETE FROM trdinvfa WHERE product='T7X'")
+        Exec("DELETE FROM trhinvfa WHERE trno IN ('97001','97002') AND cd_cust IN ('T7C','97')")
+        Exec("DELETE FROM trdpofa WHERE branch='97'")
+        Exec("DELETE FROM trhpofa WHERE branch='97'")
         Exec("DELETE FROM master_closing_harian WHERE branch='01' AND YEAR(`date`)=2031")
     End Sub
 
@@ -215,5 +227,130 @@ Public Class G7JobsTests
         Assert.AreEqual(1, rows.Length, "the cash account is not a profit and loss account")
         Assert.AreEqual("497700", rows(0)(5))
         Assert.AreEqual(300D, rows(0)(7))
+    End Sub
+
+    <Test>
+    Public Sub ProjectsBanksAndDepartmentsSave()
+        Dim texts As List(Of String) = Nothing
+        Dim cab As FrmGLCab = CType(OpenScreens("MasterGL1", texts).Single, FrmGLCab)
+        cab.BtnUNew.PerformClick()
+        cab.TBoxKode.Text = "T7P"
+        cab.TBoxNama.Text = "T7 proyek"
+        cab.CboCab.Text = "Pusat"
+        texts = ClickTool(cab, cab.TBarM, 1)
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Assert.AreEqual("T7 proyek|01", ExecIn(StrdbGL, "SELECT CONCAT_WS('|',name,cab) FROM master_proyek WHERE code='T7P'"))
+        Dim bank As FrmGLBank = CType(OpenScreens("MasterGL3", texts).Single, FrmGLBank)
+        bank.BtnUNew.PerformClick()
+        bank.TBoxNama.Text = "T7 Bank"
+        bank.TBoxNorek.Text = "123"
+        bank.TBoxRem.Text = "giro"
+        texts = ClickTool(bank, bank.TBarM, 1)
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Assert.AreEqual("123|giro", ExecIn(StrdbGL, "SELECT CONCAT_WS('|',norek,remarks) FROM master_bank WHERE bank='T7 Bank'"))
+        Dim dep As FrmGLDep = CType(OpenScreens("MasterGL4", texts).Single, FrmGLDep)
+        dep.BtnUNew.PerformClick()
+        dep.TBoxKode.Text = "T7D"
+        dep.TBoxNama.Text = "T7 Gudang"
+        texts = ClickTool(dep, dep.TBarM, 1)
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Assert.AreEqual("T7 Gudang", ExecIn(StrdbGL, "SELECT name FROM master_department WHERE code='T7D'"))
+    End Sub
+
+    <Test>
+    Public Sub BankJournalSavesItsLinesAndTotal()
+        SetPeriod("O")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLJurnalBank = CType(OpenScreens("GL3", texts).Single, FrmGLJurnalBank)
+        frm.CBoBank.Text = "T7-123"
+        frm.TBoxKet.Text = "T7 bank"
+        frm.RBtnJns2.Checked = True
+        frm.DTDetail.Rows.Add("T7-4100", "", 120D, "", "T7 a")
+        frm.DTDetail.Rows.Add("T7-4200", "", 80D, "", "T7 b")
+        texts = ClickTool(frm, frm.TBarM, 1)
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Assert.AreEqual("T7123|2|200.00", ExecIn(StrdbGL, "SELECT CONCAT_WS('|',norek,jenis_jurnal,total) FROM trhjbfa WHERE branch='01' AND Remarks='T7 bank'"))
+        Assert.AreEqual("T74100:120.00,T74200:80.00", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(d.norek,':',d.jumlah ORDER BY d.norek) FROM trdjbfa d JOIN trhjbfa h ON d.branch=h.branch AND d.trno=h.trno WHERE h.Remarks='T7 bank'"))
+    End Sub
+
+    <Test>
+    Public Sub JournalBookListsTheVoucherAndBankJournalLines()
+        SeedLedger()
+        ExecIn(StrdbGL, "INSERT INTO trhjbfa (branch,trno,trdate,jenis_jurnal,norek,Remarks,total) VALUES ('01','97002',@p0,'2','197700010001','T7 bank',50)", Now.Date)
+        ExecIn(StrdbGL, "INSERT INTO trdjbfa (branch,trno,norek,jumlah,Remarks) VALUES ('01','97002','497700010001',50,'T7 jasa')")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLTrxJurnalPrint = CType(OpenScreens("LapGL11", texts).Single, FrmGLTrxJurnalPrint)
+        frm.DTPTgl1.Value = New Date(Now.Year, Now.Month, 1)
+        frm.DTPTgl2.Value = Now.Date
+        texts = Messages(Sub() frm.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts)
+        Dim rows As New List(Of String)
+        For Each r As DataRow In ReportData(frm.CRptV).Tables("DtJurTrx").Rows
+            rows.Add(r(1).ToString & " " & r(2).ToString & " " & Val(r(8).ToString) & "/" & Val(r(9).ToString))
+        Next
+        rows.Sort()
+        Assert.AreEqual({"97001 197-700-01-0001 300/0", "97001 497-700-01-0001 0/300", "97002 197-700-01-0001 0/50", "97002 497-700-01-0001 50/0"}, rows)
+    End Sub
+
+    <Test>
+    Public Sub LedgerBookRunsTheAccountsBalanceFromItsOpeningBalance()
+        SeedLedger()
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLBukuBesarPrint = CType(OpenScreens("LapGL12", texts).Single, FrmGLBukuBesarPrint)
+        frm.DTPTgl1.Value = New Date(Now.Year, Now.Month, 1)
+        frm.DTPTgl2.Value = Now.Date
+        frm.CBoRKode.Text = "197-700-01-0001"
+        texts = Messages(Sub() frm.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts)
+        Dim rows As DataRow() = ReportData(frm.CRptV).Tables("DtJurTrx").Select("", "cab,subrek,tgl,tglwkt,trno1,trno")
+        Assert.AreEqual({"Saldo Awal", ""}, rows.Select(Function(r) r(7).ToString).ToArray)
+        Assert.AreEqual({1000D, 1300D}, rows.Select(Function(r) CDec(r(13))).ToArray)
+    End Sub
+
+    <Test>
+    Public Sub MonthClosingClosesThePeriodAndCarriesTheBalances()
+        SetPeriod("O")
+        SeedLedger()
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmClosingGL = CType(OpenScreens("GL4", texts).Single, FrmClosingGL)
+        frm.CboPeriode.ActiveRow = frm.CboPeriode.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Value = Now.Year AndAlso r.Cells(2).Value = Now.Month)
+        texts = AnsweringYes(Sub() frm.BtnOk.PerformClick())
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Closing Selesai"))
+        Assert.AreEqual("C", ExecIn(StrdbGL, "SELECT status FROM master_periode WHERE branch='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month))
+        Assert.AreEqual("197700010001 1300.00/0.00;397700010001 0.00/300.00", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(norek,' ',debet,'/',kredit ORDER BY norek SEPARATOR ';') FROM saldo_rekening WHERE period=@p0 AND norek IN ('197700010001','397700010001')", New Date(Now.Year, Now.Month, 1).AddMonths(1)), "the cash and the month's profit open the next month")
+    End Sub
+
+    <Test>
+    Public Sub InterBranchSalesCheckSetsTheOrderingBranchsPurchaseOrderBesideTheSale()
+        Exec("INSERT INTO master_branch (branch,code,name) VALUES ('97','97','T7 Cabang')")
+        Exec("INSERT INTO trhinvfa (branch,trno,trdate,type,type_cust,cd_cust,ref_no) VALUES ('01','97001',@p0,'005','1','97','97005')", Now.Date)
+        Exec("INSERT INTO trdinvfa (branch,trno,product,qty,price) VALUES ('01','97001','T7X',5,100)")
+        Exec("INSERT INTO trhpofa (branch,trno,trdate) VALUES ('97',97005,@p0)", Now.Date)
+        Exec("INSERT INTO trdpofa (branch,trno,product,qty,price) VALUES ('97',97005,'T7X',4,90)")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmCheckPenjAntarCab = CType(OpenScreens("MtoolsPenjAntarCab", texts).Single, FrmCheckPenjAntarCab)
+        frm.DTPTgl.Value = Now
+        texts = Messages(Sub() frm.BtnChk.PerformClick())
+        Assert.IsEmpty(texts)
+        Dim row As DataRow = ReportData(frm.CRptV).Tables("DtCinv").Select("trno='97001'").Single
+        Assert.AreEqual("97005|T7 Cabang|5 x 100|4 x 90", String.Format("{0}|{1}|{2:0} x {3:0}|{4:0} x {5:0}", row("nopo"), row("to_branch"), CDec(row("qty")), CDec(row("price")), CDec(row("qty_po")), CDec(row("price_po"))))
+    End Sub
+
+    <Test>
+    Public Sub PriceCheckListsTheSalesOffThePlansPrice()
+        Exec("INSERT INTO master_product_price_plan (branch,code,name) VALUES ('01',97,'T7 Plan')")
+        Exec("INSERT INTO master_product_price_plan_detail (branch,cd_plan,product,jumlah1,jumlah2,hrg_jual,line_price_plan) SELECT '01',97,'T7X',1,10,100,line FROM master_product_price_plan WHERE name='T7 Plan'")
+        Exec("INSERT INTO trhinvfa (branch,trno,trdate,type_cust,cd_cust) VALUES ('01','97001',@p0,'3','T7C'),('01','97002',@p0,'3','T7C')", Now.Date)
+        Exec("INSERT INTO trdinvfa (branch,trno,product,qty,price) VALUES ('01','97001','T7X',5,100),('01','97002','T7X',5,120)")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmCheckHargaJual = CType(OpenScreens("MtoolsHrgJual", texts).Single, FrmCheckHargaJual)
+        frm.CboHarga.ActiveRow = frm.CboHarga.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text = "T7 Plan")
+        frm.DTPTgl.Value = Now
+        texts = Messages(Sub() frm.BtnCheck.PerformClick())
+        Assert.IsEmpty(texts)
+        Dim rows As DataRow() = ReportData(frm.CRptV).Tables("DtHargaJual").Select("product='T7X'")
+        Assert.AreEqual(1, rows.Length, "the sale at the plan's price is not listed")
+        Assert.AreEqual("97002", rows(0)(0))
+        Assert.AreEqual(" Jlh = 1 s/d 10 ; Hrg =100", rows(0)(5).ToString.Replace(".00", ""))
     End Sub
 End Class

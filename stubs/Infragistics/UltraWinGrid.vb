@@ -151,6 +151,10 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Overridable Sub OnBound()
         End Sub
 
+        ''' <summary>The bound list was reset (index -1) or got a row at index.</summary>
+        Friend Overridable Sub OnListChanged(index As Integer)
+        End Sub
+
         Private Function ItemKeys() As List(Of String)
             Dim keys As New List(Of String)
             If _manager Is Nothing Then Return keys
@@ -214,8 +218,10 @@ Namespace Infragistics.Win.UltraWinGrid
                     ElseIf e.ListChangedType = ListChangedType.Reset Then
                         FireInitializeRows()
                     End If
+                    OnListChanged(-1)
                 Case ListChangedType.ItemAdded
                     FireInitializeRow(e.NewIndex, False)
+                    OnListChanged(e.NewIndex)
                 Case ListChangedType.ItemChanged
                     FireInitializeRow(e.NewIndex, True)
             End Select
@@ -698,6 +704,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private ReadOnly _drop As New ToolStripDropDown
         Private ReadOnly _host As ToolStripControlHost
         Private _selected As UltraGridRow
+        Private _repick As Boolean
         Private _lastValue As Object
         Private _style As UltraComboStyle
         Private _setting As Boolean
@@ -861,6 +868,21 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Overrides Sub OnBound()
             _selected = FindRow(_box.Text)
             _lastValue = Value
+        End Sub
+
+        ''' <summary>A reset list that removed the picked row drops it; the next row added with the shown text is picked again.</summary>
+        Friend Overrides Sub OnListChanged(index As Integer)
+            If index < 0 Then
+                Dim item = If(_selected Is Nothing, Nothing, _selected.Item)
+                If TypeOf item Is DataRowView Then item = CType(item, DataRowView).Row
+                If TypeOf item Is DataRow AndAlso CType(item, DataRow).RowState = DataRowState.Detached Then
+                    _selected = Nothing
+                    _repick = True
+                End If
+            ElseIf _repick AndAlso _selected Is Nothing AndAlso index < Rows.Count AndAlso String.Equals(DisplayText(Rows(index)), _box.Text, StringComparison.OrdinalIgnoreCase) Then
+                _selected = Rows(index)
+                _repick = False
+            End If
         End Sub
 
         Private Function DisplayText(r As UltraGridRow) As String

@@ -204,7 +204,16 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
 
+        ''' <summary>Shows the first tab when the form is built, whatever order its pages were added in.</summary>
         Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+            If TabPages.Count = 0 OrElse MyBase.SelectedTab Is TabPages(0) Then Return
+            _syncing = True
+            Try
+                MyBase.SelectedTab = TabPages(0)
+            Finally
+                _syncing = False
+            End Try
+            _lastTab = ActiveTab
         End Sub
 
         Private ReadOnly _tabs As UltraTabsCollection
