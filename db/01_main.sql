@@ -362,7 +362,7 @@ CREATE TABLE `master_sales` (
   `dep_unit` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `auto_deposit_limit` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `status` INT NOT NULL DEFAULT 1,
-  `team` VARCHAR(20) NOT NULL DEFAULT '',
+  `team` VARCHAR(20) NOT NULL DEFAULT '0',
   `level` VARCHAR(20) NOT NULL DEFAULT '',
   `tgl_gabung` DATE NULL,
   `nik` VARCHAR(30) NOT NULL DEFAULT '',

@@ -182,6 +182,171 @@ CREATE TRIGGER `trhinvfa_ad` AFTER DELETE ON `trhinvfa` FOR EACH ROW
   DELETE FROM `trdinvfa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno` //
 DELIMITER ;
 
+-- Daily visit, sell and survey counts of a salesperson (the commission calculation's Sis).
+CREATE TABLE `mu_sis` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trdate` DATE NOT NULL,
+  `cd_sls` VARCHAR(20) NOT NULL,
+  `nik` VARCHAR(30) NOT NULL DEFAULT '',
+  `visit` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `crc` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `sell` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `survey` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `dst` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `trdate`, `cd_sls`)
+);
+
+-- Opening quantities and SEV per salesperson and product of a commission period (yyyyMM).
+CREATE TABLE `mu_saldo_awal` (
+  `branch` VARCHAR(10) NOT NULL,
+  `period` VARCHAR(6) NOT NULL,
+  `cd_sls` VARCHAR(20) NOT NULL,
+  `product` VARCHAR(20) NOT NULL,
+  `jlh` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `total_sev` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  PRIMARY KEY (`branch`, `period`, `cd_sls`, `product`)
+);
+
+-- The saved commission of a period (yyyyMM): per salesperson, per product, per attendance day.
+CREATE TABLE `mu_hit_komisi` (
+  `branch` VARCHAR(10) NOT NULL,
+  `periode` VARCHAR(6) NOT NULL,
+  `cd_sls` VARCHAR(20) NOT NULL,
+  `nik` VARCHAR(30) NOT NULL DEFAULT '',
+  `hari` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `total_sev` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `sis` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `komisi` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `total` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `bantuan_persen` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `insentif_persen` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `transport` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `bensin` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `pulsa` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_bantuan` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `target_insentif` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  KEY (`branch`, `periode`)
+);
+CREATE TABLE `mu_hit_komisi_det` (
+  `branch` VARCHAR(10) NOT NULL,
+  `periode` VARCHAR(6) NOT NULL,
+  `cd_sls` VARCHAR(20) NOT NULL,
+  `nik` VARCHAR(30) NOT NULL DEFAULT '',
+  `product` VARCHAR(20) NOT NULL DEFAULT '',
+  `jlh` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `total` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  KEY (`branch`, `periode`)
+);
+CREATE TABLE `mu_hit_komisi_det1` (
+  `branch` VARCHAR(10) NOT NULL,
+  `periode` VARCHAR(6) NOT NULL,
+  `tgl` DATE NULL,
+  `jam` VARCHAR(8) NOT NULL DEFAULT '',
+  `nik` VARCHAR(30) NOT NULL DEFAULT '',
+  `bo` DECIMAL(18,2) NULL,
+  KEY (`branch`, `periode`)
+);
+
+-- The saved sales incentive of a week (yyyyMM and week of month): its header, the points and
+-- pay per salesperson (a), the incentive per product sold (b) and the counts behind the points (c).
+CREATE TABLE `trhinsfa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `week` INT NOT NULL,
+  `trdate1` DATE NULL,
+  `trdate2` DATE NULL,
+  `total` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `week`)
+);
+CREATE TABLE `trdinsfa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `week` INT NOT NULL,
+  `sales` VARCHAR(100) NOT NULL DEFAULT '',
+  `insentif_bayar` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `insentif_jual` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `point_final` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `point_total` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `point_1` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `point_2` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `point_3` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `point_4` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `point_5` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `point_6` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `point_7` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `point_8` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `point_9` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  KEY (`branch`, `week`)
+);
+CREATE TABLE `trdinsfb` (
+  `branch` VARCHAR(10) NOT NULL,
+  `week` INT NOT NULL,
+  `sales` VARCHAR(100) NOT NULL DEFAULT '',
+  `product` VARCHAR(100) NOT NULL DEFAULT '',
+  `insentif` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `jual` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `total` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `tl` VARCHAR(100) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  KEY (`branch`, `week`)
+);
+CREATE TABLE `trdinsfc` (
+  `branch` VARCHAR(10) NOT NULL,
+  `week` INT NOT NULL,
+  `sales` VARCHAR(100) NOT NULL DEFAULT '',
+  `jrs_ot` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `jkm_ot` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `to_ot` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `jrs_ao` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `jkm_ao` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `to_ao` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `tokm_ao` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `jo_sp` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `jo_vf` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `jpos` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `jpro` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `jhdr` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `jhari` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  KEY (`branch`, `week`)
+);
+
+-- The saved achievement (prestasi) of a pay period (yyyyMM) per salesperson: the points b1..b8
+-- of the target lines, their total, the old and new level and the values t1..t8 behind them.
+CREATE TABLE `mu_hit_prestasi` (
+  `branch` VARCHAR(10) NOT NULL,
+  `periode` VARCHAR(6) NOT NULL,
+  `cd_sls` VARCHAR(20) NOT NULL,
+  `b1` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `b2` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `b3` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `b4` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `b5` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `b6` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `b7` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `b8` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `total` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `prestasi_lama` VARCHAR(50) NOT NULL DEFAULT '',
+  `prestasi_baru` VARCHAR(50) NOT NULL DEFAULT '',
+  `t1` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `t2` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `t3` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `t4` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `t5` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `t6` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `t7` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `t8` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  PRIMARY KEY (`branch`, `periode`, `cd_sls`)
+);
+
 USE `nornemex_personalia`;
 
 -- Pay periods of a branch.

@@ -50,9 +50,8 @@ DROP USER IF EXISTS ''@'localhost';
 DROP USER IF EXISTS ''@'$(hostname)';
 DROP USER IF EXISTS 'admin'@'%';
 CREATE USER 'admin'@'%' IDENTIFIED BY 'admin';
-GRANT ALL ON \`nornemex\`.* TO 'admin'@'%' WITH GRANT OPTION;
-GRANT ALL ON \`nornemex_personalia\`.* TO 'admin'@'%' WITH GRANT OPTION;
-GRANT ALL ON \`nornemex_gl\`.* TO 'admin'@'%' WITH GRANT OPTION;
+-- The three databases and the monthly ones named after the main one (nornemex + yyyyMM).
+GRANT ALL ON \`nornemex%\`.* TO 'admin'@'%' WITH GRANT OPTION;
 GRANT SELECT ON \`mysql\`.* TO 'admin'@'%' WITH GRANT OPTION;
 GRANT CREATE USER ON *.* TO 'admin'@'%';
 FLUSH PRIVILEGES;

@@ -266,6 +266,7 @@ Public Class G1JobsTests
 
     <Test>
     Public Sub PelangganSavesANewCustomerWithItsSalesAreaAndCategory()
+        MainWindow()
         Exec("insert into master_category_supplier(code,name) values('91','T1 Kategori')")
         Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
         Exec("insert into master_wilayah(branch,code,name) values(@p0,'T1WL','T1 Wilayah')", strgbra)
@@ -276,11 +277,15 @@ Public Class G1JobsTests
             frm.CBoxSales.SelectedIndex = frm.CBoxSales.FindString("T1SL")
             frm.CBoxKat.SelectedIndex = frm.CBoxKat.FindString("T1 Kategori")
             frm.CBoxWil.SelectedIndex = frm.CBoxWil.FindString("T1WL")
+            frm.DtSev.Rows.Add(1, "RSc", "T1-0811", "T1-0812", 1, 0)
             Dim texts As List(Of String) = Click(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1SL|91|T1WL", Exec("select concat(sales,'|',category,'|',wilayah) from master_customer where branch=@p0 and name='T1 Pelanggan'", strgbra))
+            ' Its service number row (type RSc is stored as 2) is kept under the new code.
+            Assert.AreEqual("2|T1-0811|T1-0812", Exec("select concat(b.jenis,'|',b.msisdn1,'|',b.msisdn2) from master_customer a join master_customer_sev b on b.branch=a.branch and b.cd_cust=a.code where a.branch=@p0 and a.name='T1 Pelanggan'", strgbra))
         Finally
             frm.Close()
+            Exec("delete from master_customer_sev where msisdn1='T1-0811'")
             Exec("delete from master_customer where name='T1 Pelanggan'")
             Exec("delete from master_category_supplier where code='91'")
             Exec("delete from master_sales where code='T1SL'")
@@ -528,6 +533,102 @@ Public Class G1JobsTests
             frm.Close()
             Exec("delete from master_group_branch where `group`='T1G'")
             Exec("delete from master_group where code='T1G'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub SalesSavesTheDepositUnitsOfASalesman()
+        MainWindow()
+        Exec("insert into master_sales(branch,code,name) values(@p0,'T1SU','T1 Unit')", strgbra)
+        Exec("insert into master_product(product,`desc`,category) values('T1U','T1 Voucher','3')")
+        Dim shtspecial As Short = intspecial
+        intspecial = 1
+        Dim frm As FrmSales = Open("nsales")
+        Try
+            frm.GrdSales.ActiveRow = frm.GrdSales.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1SU")
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("5")
+            Dim introw As Integer = frm.GrdUnit.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1U").Index
+            TypeIn(frm.GrdUnit, introw, 2, "7")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual(7D, Exec("select qty from api_sales_saldo_unit where branch=@p0 and code='T1SU' and product='T1U'", strgbra))
+        Finally
+            frm.Close()
+            intspecial = shtspecial
+            Exec("delete from api_sales_saldo_unit where code='T1SU'")
+            Exec("delete from master_product where product='T1U'")
+            Exec("delete from master_sales where code='T1SU'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub PelangganSavesTheMaxUnitsOfACustomer()
+        MainWindow()
+        Exec("insert into master_customer(branch,code,name) values(@p0,'T1C','T1 Pelanggan')", strgbra)
+        Exec("insert into master_product(product,`desc`,category) values('T1U','T1 Voucher','3')")
+        Dim shtspecial As Short = intspecial
+        intspecial = 1
+        Dim frm As FrmCus = Open("npelanggan")
+        Try
+            frm.RbtnT1.Checked = True
+            frm.BtnRefresh.PerformClick()
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("6")
+            frm.GrdCus.ActiveRow = frm.GrdCus.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1C")
+            Dim introw As Integer = frm.GrdUnit.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1U").Index
+            TypeIn(frm.GrdUnit, introw, 2, "9")
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual(9D, Exec("select qty from master_customer_max_unit where branch=@p0 and cd_cust='T1C' and product='T1U'", strgbra))
+        Finally
+            frm.Close()
+            intspecial = shtspecial
+            Exec("delete from master_customer_max_unit where cd_cust='T1C'")
+            Exec("delete from master_product where product='T1U'")
+            Exec("delete from master_customer where code='T1C'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub TeamSavesTheSalesmenCheckedAsItsMembers()
+        MainWindow()
+        Exec("insert into master_sales_level(branch,name) values(@p0,'T1 Level')", strgbra)
+        Exec("insert into master_sales(branch,code,name,level) select branch,'T1SM','T1 Member',code from master_sales_level where name='T1 Level'")
+        Exec("insert into master_sales_team(branch,name) values(@p0,'T1 Team')", strgbra)
+        Dim strteam As String = Exec("select code from master_sales_team where name='T1 Team'").ToString
+        Dim frm As FrmSalesTeam = Open("team")
+        Try
+            frm.GrdTeam.ActiveRow = Row(frm.GrdTeam, 1, strteam)
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("1")
+            frm.TreeUser.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Single(Function(n) n.Key = "T1SM").CheckedState = CheckState.Checked
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual(strteam, Exec("select team from master_sales where code='T1SM'"))
+        Finally
+            frm.Close()
+            Exec("delete from master_sales_team where name='T1 Team'")
+            Exec("delete from master_sales where code='T1SM'")
+            Exec("delete from master_sales_level where name='T1 Level'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub JourneyPlanSavesTheClusterOfASalesmanAndTheVisitDayOfHisCustomer()
+        MainWindow()
+        Exec("insert into master_sales(branch,code,name) values(@p0,'T1JS','T1 JP Sales')", strgbra)
+        Exec("insert into master_customer(branch,code,name,sales) values(@p0,'T1JC','T1 JP Cust','T1JS')", strgbra)
+        Dim frm As FrmSalesJP = Open("sales3")
+        Try
+            Assert.IsEmpty(Messages(Sub() frm.CboSales.Text = "T1 JP Sales"))
+            Assert.AreEqual("T1JC", frm.DtJP.Rows.Cast(Of DataRow).Single()(14))
+            Typed(frm.TBoxCluster, "T1CL")
+            Typed(frm.TBoxSCluster, "T1SC")
+            ' The visit day picked in the grid, flagged as edited the way its CellChange does.
+            frm.DtJP.Rows(0)(13) = "RABU"
+            frm.DtJP.Rows(0)(15) = 1
+            Dim texts As List(Of String) = Click(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1CL|T1SC", Exec("select concat(cluster,'|',subcluster) from master_sales where code='T1JS'"))
+            Assert.AreEqual("RABU", Exec("select jp_hari from master_customer where code='T1JC'"))
+        Finally
+            frm.Close()
+            Exec("delete from master_customer where code='T1JC'")
+            Exec("delete from master_sales where code='T1JS'")
         End Try
     End Sub
 End Class

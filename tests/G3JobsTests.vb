@@ -301,4 +301,163 @@ Public Class G3JobsTests
         Assert.AreEqual({":  Data telah disimpan"}, texts.ToArray)
         Assert.AreEqual(125D, Exec("SELECT `komisi` FROM `mu_product_komisi` WHERE `branch`='01' AND `product`='T3P'"))
     End Sub
+
+    <Test>
+    Public Sub CommissionOfAPayPeriodIsCalculatedSavedAndDeleted()
+        MainWindow()
+        Dim intyear As Integer = Now.Year - 1
+        Dim strperiode As String = intyear & "11"
+        Dim CleanUp = Sub()
+                          Exec("DELETE FROM `master_sales` WHERE `code`='T3K'")
+                          Exec("DELETE FROM `mu_sis` WHERE `cd_sls`='T3K'")
+                          Exec("DELETE FROM `mu_hit_komisi` WHERE `branch`='01' AND `periode`=@p0", strperiode)
+                          Exec("DELETE FROM `mu_hit_komisi_det1` WHERE `branch`='01' AND `periode`=@p0", strperiode)
+                          ExecIn(StrdbPersonalia, "DELETE FROM `master_periode_salary` WHERE `branch`='01' AND `year`=@p0 AND `month`=11", intyear)
+                          ExecIn(StrdbPersonalia, "DELETE FROM `absensi` WHERE `nik`='T3N'")
+                      End Sub
+        CleanUp()
+        ExecIn(StrdbPersonalia, "INSERT INTO `master_periode_salary` (`branch`,`year`,`month`,`date_from`,`date_to`) VALUES ('01',@p0,11,@p1,@p2)", intyear, New Date(intyear, 11, 1), New Date(intyear, 11, 30))
+        ExecIn(StrdbPersonalia, "INSERT INTO `absensi` (`branch`,`trdate`,`nik`,`jam_msk`) VALUES ('01',@p0,'T3N','08:00')", New Date(intyear, 11, 3))
+        Exec("INSERT INTO `master_sales` (`branch`,`code`,`name`,`status`,`level`,`nik`) VALUES ('01','T3K','T3 Komisi',1,'1','T3N')")
+        Exec("INSERT INTO `mu_sis` (`branch`,`trdate`,`cd_sls`,`visit`,`sell`,`survey`) VALUES ('01',@p0,'T3K',5,3,2)", New Date(intyear, 11, 3))
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmHitKomisi = CType(OpenScreens("penjualan52", texts).Single, FrmHitKomisi)
+        Assert.IsEmpty(texts)
+        texts = Messages(Sub()
+                             frm.CboPeriod.Text = strperiode
+                             frm.BtnHit.PerformClick()
+                         End Sub)
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        texts = ClickTool(frm, "save")
+        Assert.AreEqual({": Data Telah di SIMPAN"}, texts.ToArray)
+        Assert.AreEqual("T3N", Exec("SELECT `nik` FROM `mu_hit_komisi` WHERE `branch`='01' AND `periode`=@p0 AND `cd_sls`='T3K'", strperiode))
+        Assert.AreEqual(1D, Exec("SELECT `hari` FROM `mu_hit_komisi` WHERE `branch`='01' AND `periode`=@p0 AND `cd_sls`='T3K'", strperiode))
+        Assert.AreEqual("08:00", Exec("SELECT `jam` FROM `mu_hit_komisi_det1` WHERE `branch`='01' AND `periode`=@p0 AND `nik`='T3N'", strperiode))
+        texts = Messages(Sub()
+                             frm.CboPeriod.Text = ""
+                             frm.CboPeriod.Text = strperiode
+                         End Sub)
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Assert.IsEmpty(ClickTool(frm, "delete"))
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `mu_hit_komisi` WHERE `branch`='01' AND `periode`=@p0", strperiode))
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `mu_hit_komisi_det1` WHERE `branch`='01' AND `periode`=@p0", strperiode))
+        CleanUp()
+    End Sub
+
+    <Test>
+    Public Sub WeeklyIncentiveIsCalculatedFromTheSalesSavedAndDeleted()
+        MainWindow()
+        Dim dtf1 As New Date(Now.Year - 1, 11, 10)
+        Dim CleanUp = Sub()
+                          Exec("DELETE FROM `trhinvfa` WHERE `branch`='01' AND `trno`=999031")
+                          Exec("DELETE FROM `master_sales` WHERE `code`='T3K'")
+                          Exec("DELETE FROM `master_product` WHERE `product`='T3P'")
+                          Exec("DELETE FROM `master_product_insentif` WHERE `product`='T3P'")
+                          Exec("DELETE FROM `trdinsfb` WHERE `sales`='T3 Komisi'")
+                      End Sub
+        CleanUp()
+        Exec("INSERT INTO `master_sales` (`branch`,`code`,`name`,`status`,`level`,`nik`) VALUES ('01','T3K','T3 Komisi',1,'1','T3N')")
+        Exec("INSERT INTO `master_product` (`product`,`desc`) VALUES ('T3P','T3 Produk')")
+        Exec("INSERT INTO `master_product_insentif` (`branch`,`product`,`sales_insentif`,`tl_insentif`) VALUES ('01','T3P',150,50)")
+        Exec("INSERT INTO `trhinvfa` (`branch`,`trno`,`trdate`,`cd_cust`,`cd_sales`,`type_sales`,`type`) VALUES ('01',999031,@p0,'T3C','T3K','4','002')", dtf1.AddDays(1))
+        Exec("INSERT INTO `trdinvfa` (`branch`,`trno`,`product`,`qty`,`price`) VALUES ('01',999031,'T3P',3,1000)")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmHitInsentif = CType(OpenScreens("penjualan41", texts).Single, FrmHitInsentif)
+        Assert.IsEmpty(texts)
+        texts = Messages(Sub()
+                             frm.DtpFr1.Value = dtf1
+                             frm.BtnHit.PerformClick()
+                         End Sub)
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Dim strweek As String = frm.TBoxNo.Text
+        texts = ClickTool(frm, "save")
+        Assert.AreEqual({":  Data telah disimpan"}, texts.ToArray)
+        Assert.AreEqual(1L, Exec("SELECT COUNT(*) FROM `trhinsfa` WHERE `branch`='01' AND `week`=@p0 AND `trdate1`=@p1", strweek, dtf1))
+        Assert.AreEqual(450D, Exec("SELECT `total` FROM `trdinsfb` WHERE `branch`='01' AND `week`=@p0 AND `sales`='T3 Komisi' AND `product`='T3P'", strweek))
+        frm.TBoxNo.Text = strweek
+        Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
+        Assert.AreEqual({":  Data telah dihapus "}, ClickTool(frm, "delete").ToArray)
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `trhinsfa` WHERE `branch`='01' AND `week`=@p0", strweek))
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `trdinsfb` WHERE `branch`='01' AND `week`=@p0", strweek))
+        CleanUp()
+    End Sub
+
+    <Test>
+    Public Sub AchievementOfAPayPeriodIsCalculatedSavedAndDeleted()
+        MainWindow()
+        Dim intyear As Integer = Now.Year - 1
+        Dim strperiode As String = intyear & "11"
+        ' The period's first month is read from its monthly database (the main one's name and yyyyMM).
+        Dim strdbmonth As String = StrdbMain & strperiode
+        Dim CleanUp = Sub()
+                          Exec("DROP DATABASE IF EXISTS `" & strdbmonth & "`")
+                          Exec("DELETE FROM `master_sales` WHERE `code`='T3K'")
+                          Exec("DELETE FROM `mu_sis` WHERE `cd_sls`='T3K'")
+                          Exec("DELETE FROM `mu_hit_prestasi` WHERE `branch`='01' AND `periode`=@p0", strperiode)
+                          ExecIn(StrdbPersonalia, "DELETE FROM `master_periode_salary` WHERE `branch`='01' AND `year`=@p0 AND `month`=11", intyear)
+                      End Sub
+        CleanUp()
+        Exec("CREATE DATABASE `" & strdbmonth & "`")
+        For Each strtable As String In {"trhinvfa", "trdinvfa", "master_sales", "master_product"}
+            Exec("CREATE TABLE `" & strdbmonth & "`.`" & strtable & "` LIKE `" & strtable & "`")
+        Next
+        ExecIn(StrdbPersonalia, "INSERT INTO `master_periode_salary` (`branch`,`year`,`month`,`date_from`,`date_to`) VALUES ('01',@p0,11,@p1,@p2)", intyear, New Date(intyear, 11, 1), New Date(intyear, 11, 30))
+        Exec("INSERT INTO `master_sales` (`branch`,`code`,`name`,`status`,`level`,`nik`,`prestasi`) VALUES ('01','T3K','T3 Komisi',1,'1','T3N','perunggu')")
+        Exec("INSERT INTO `mu_sis` (`branch`,`trdate`,`cd_sls`,`nik`,`visit`,`crc`,`survey`,`sell`) VALUES ('01',@p0,'T3K','T3N',8,4,4,4),('01',@p1,'T3K','T3N',4,4,4,8)", New Date(intyear, 11, 3), New Date(intyear, 11, 4))
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmHitPrestasi = CType(OpenScreens("penjualan54", texts).Single, FrmHitPrestasi)
+        Assert.IsEmpty(texts)
+        texts = Messages(Sub()
+                             frm.CboPeriod.Text = strperiode
+                             frm.BtnHit.PerformClick()
+                         End Sub)
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Assert.IsEmpty(ClickTool(frm, "save"))
+        ' The activity is the four counters over 4, per day: (20 + 20) / 4 / 2.
+        Assert.AreEqual(5D, Exec("SELECT `t7` FROM `mu_hit_prestasi` WHERE `branch`='01' AND `periode`=@p0 AND `cd_sls`='T3K'", strperiode))
+        Assert.AreEqual("perunggu", Exec("SELECT `prestasi_lama` FROM `mu_hit_prestasi` WHERE `branch`='01' AND `periode`=@p0 AND `cd_sls`='T3K'", strperiode))
+        texts = Messages(Sub()
+                             frm.CboPeriod.Text = ""
+                             frm.CboPeriod.Text = strperiode
+                         End Sub)
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Assert.AreEqual(1, frm.DtSales.Rows.Count)
+        Assert.IsEmpty(ClickTool(frm, "delete"))
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `mu_hit_prestasi` WHERE `branch`='01' AND `periode`=@p0", strperiode))
+        CleanUp()
+    End Sub
+
+    <Test>
+    Public Sub DailySisScoresAreSavedChangedAndDeleted()
+        MainWindow()
+        Dim dttgl As New Date(2031, 1, 15)
+        Exec("DELETE FROM `master_sales` WHERE `code`='T3K'")
+        Exec("DELETE FROM `mu_sis` WHERE `cd_sls`='T3K'")
+        Exec("INSERT INTO `master_sales` (`branch`,`code`,`name`,`status`,`level`,`nik`) VALUES ('01','T3K','T3 Komisi',1,'1','T3N')")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As Frmsis = CType(OpenScreens("penjualan51", texts).Single, Frmsis)
+        Assert.IsEmpty(texts)
+        Dim EnterScores = Sub(strvisit As String)
+                              frm.DTPTgl.Value = dttgl
+                              Assert.IsEmpty(Messages(Sub() frm.BtnGen.PerformClick()))
+                              Dim introw As Integer = frm.DtAbsen.Rows.IndexOf(frm.DtAbsen.Select("cd_sls='T3K'").Single)
+                              TypeIn(frm.GrdAbsen, introw, 3, strvisit)
+                              TypeIn(frm.GrdAbsen, introw, 6, "2")
+                          End Sub
+        EnterScores("5")
+        texts = ClickTool(frm, "Save")
+        Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
+        StringAssert.Contains("telah disimpan", texts(0))
+        Assert.AreEqual(5D, Exec("SELECT `visit` FROM `mu_sis` WHERE `branch`='01' AND `trdate`=@p0 AND `cd_sls`='T3K' AND `nik`='T3N' AND `sell`=2", dttgl))
+        ' A saved day loads again and its change updates the row.
+        EnterScores("9")
+        Assert.AreEqual(1, ClickTool(frm, "Save").Count)
+        Assert.AreEqual(9D, Exec("SELECT `visit` FROM `mu_sis` WHERE `branch`='01' AND `trdate`=@p0 AND `cd_sls`='T3K'", dttgl))
+        frm.DTPTgl.Value = dttgl
+        texts = ClickTool(frm, "Delete")
+        Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
+        StringAssert.Contains("telah dihapus", texts(0))
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `mu_sis` WHERE `cd_sls`='T3K'"))
+        Exec("DELETE FROM `master_sales` WHERE `code`='T3K'")
+    End Sub
 End Class

@@ -415,4 +415,131 @@ Public Class G4JobsTests
             Exec("DELETE FROM master_supplier WHERE code='T4S1'")
         End Try
     End Sub
+    <Test>
+    Public Sub OutstandingPurchaseReportListsLinesStillToBeReceived()
+        Exec("INSERT INTO master_supplier (branch, code, name) VALUES ('01', 'T4S1', 'T4 Supplier')")
+        Exec("INSERT INTO master_product (product, `desc`) VALUES ('T4P1', 'T4 Barang 1'), ('T4P2', 'T4 Barang 2')")
+        Exec("INSERT INTO trhpofa (branch, trno, trdate, cd_sup, jenis_po) VALUES ('01', 940001, @p0, 'T4S1', '1')", Now.Date)
+        Exec("INSERT INTO trdpofa (branch, trno, product, qty, price, qty_del, qty_issue, qty_receive) VALUES ('01', 940001, 'T4P1', 10, 5000, 2, 3, 1), ('01', 940001, 'T4P2', 10, 5000, 2, 3, 5)")
+        Try
+            Dim frm As FrmLapOutStanding = Screen(Of FrmLapOutStanding)("LapPembelian1")
+            frm.Dtp1.Value = Now.Date
+            frm.Dtp2.Value = Now.Date
+            Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+            Dim rows As DataRow() = ReportData(frm.CRptV).Tables("DtOutSPO").Rows.Cast(Of DataRow).Where(Function(r) CStr(r(8)).StartsWith("T4")).ToArray
+            Assert.AreEqual(1, rows.Length)
+            Assert.AreEqual({"T4 Supplier", "T4P1", "T4 Barang 1"}, {rows(0)(7), rows(0)(8), rows(0)(9)})
+            Assert.AreEqual({10D, 3D, 3D}, {rows(0)(10), rows(0)(11), rows(0)(12)})
+        Finally
+            Exec("DELETE FROM trdpofa WHERE trno=940001")
+            Exec("DELETE FROM trhpofa WHERE trno=940001")
+            Exec("DELETE FROM master_product WHERE product IN ('T4P1', 'T4P2')")
+            Exec("DELETE FROM master_supplier WHERE code='T4S1'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub SmsRequestRecapListsTheDaysRequestsByDenomination()
+        Exec("INSERT INTO sdb_sms (branch, trno, tgl, nm_sls, hp, rs, namars, m5, m12, m100, saldo, h5, h12, h100, total) VALUES ('01', 940001, @p0, 'T4 Sales', '0811', 'T4RS', 'T4 Outlet', 2, 3, 1, 50000, 10000, 36000, 98000, 194000), ('01', 940002, @p1, 'T4 Sales', '0812', 'T4RS', 'T4 Outlet', 9, 9, 9, 0, 0, 0, 0, 0)", Now.Date, Now.Date.AddDays(-1))
+        Try
+            Dim frm As FrmApiSDRekap = Screen(Of FrmApiSDRekap)("apisd3")
+            frm.Dtp1.Value = Now.Date
+            Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+            Dim rows As DataRow() = ReportData(frm.CRptV).Tables("DtMinta").Rows.Cast(Of DataRow).Where(Function(r) r("rs").Equals("T4RS")).ToArray
+            Assert.AreEqual(1, rows.Length)
+            Assert.AreEqual({"0811", "T4 Sales", "T4 Outlet"}, {rows(0)("hp"), rows(0)("nama"), rows(0)("namars")})
+            Assert.AreEqual({2, 3, 1, 10000, 36000, 98000}, {rows(0)("m5"), rows(0)("m12"), rows(0)("m100"), rows(0)("h5"), rows(0)("h12"), rows(0)("h100")})
+            Assert.AreEqual(50000D, rows(0)("saldo"))
+        Finally
+            Exec("DELETE FROM sdb_sms WHERE trno BETWEEN 940001 AND 940002")
+        End Try
+    End Sub
+    <Test>
+    Public Sub ReceivablesReportShowsTheInvoiceAndItsCashReceipt()
+        Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
+        Exec("INSERT INTO trhinvfa (branch, trno, trdate, type_cust, cd_cust, type_sales, cd_sales, no_faktur, tagihan) VALUES ('01', 940001, @p0, '3', 'T4C1', '4', 'T4SL', 'T4F1', 500000)", Now.Date)
+        Exec("INSERT INTO trharfa (branch, trno, trdate, cd_sales, cash, penerimaan) VALUES ('01', 940002, @p0, 'T4SL', 200000, 200000)", Now.Date)
+        Exec("INSERT INTO trdarfa (branch, trno, cash, pembayaran, inv_cons, inv_no, type_cust, cd_cust) VALUES ('01', 940002, 200000, 200000, 'INV', 940001, '3', 'T4C1')")
+        Try
+            Dim frm As FrmAR = Screen(Of FrmAR)("LapPiutangAR")
+            frm.DTPTgl1.Value = Now.Date
+            frm.DTPTgl2.Value = Now.Date
+            Assert.IsEmpty(Messages(Sub()
+                                        frm.CBoSales.Text = "T4 Sales"
+                                        frm.BtnPreview.PerformClick()
+                                    End Sub))
+            Dim rows As DataRowCollection = ReportData(frm.CRptV).Tables("DtAR").Rows
+            Assert.AreEqual(1, rows.Count)
+            Assert.AreEqual({"T4 Sales", "T4F1", "INV.940001"}, {rows(0)("sales"), rows(0)("nofaktur"), rows(0)("no_inv")})
+            Assert.AreEqual({500000D, 200000D, 0D}, {rows(0)("rpjual"), rows(0)("rpkas"), rows(0)("rpbank")})
+        Finally
+            Exec("DELETE FROM trdarfa WHERE trno=940002")
+            Exec("DELETE FROM trharfa WHERE trno=940002")
+            Exec("DELETE FROM trhinvfa WHERE trno=940001")
+            Exec("DELETE FROM master_sales WHERE code='T4SL'")
+        End Try
+    End Sub
+    ''' <summary>The daily cash recap counts a receipt for an invoice of the same day as a cash sale and
+    ''' one for an older invoice as a paid-off receivable.</summary>
+    <Test>
+    Public Sub DailyCashRecapSplitsCashSalesFromPaidReceivables()
+        Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
+        Exec("INSERT INTO master_customer (branch, code, name) VALUES ('01', 'T4C1', 'T4 Customer')")
+        Exec("INSERT INTO trhinvfa (branch, trno, trdate, type_cust, cd_cust, type_sales, cd_sales, tagihan) VALUES ('01', 940001, @p0, '3', 'T4C1', '4', 'T4SL', 100000), ('01', 940003, @p1, '3', 'T4C1', '4', 'T4SL', 80000)", Now.Date, Now.Date.AddDays(-10))
+        Exec("INSERT INTO trharfa (branch, trno, trdate, cd_sales, cash, penerimaan) VALUES ('01', 940002, @p0, 'T4SL', 150000, 150000)", Now.Date)
+        Exec("INSERT INTO trdarfa (branch, trno, cash, pembayaran, inv_cons, inv_no, type_cust, cd_cust) VALUES ('01', 940002, 100000, 100000, 'INV', 940001, '3', 'T4C1'), ('01', 940002, 50000, 50000, 'INV', 940003, '3', 'T4C1')")
+        Try
+            Dim frm As FrmLapRekapTunaiHarian = Screen(Of FrmLapRekapTunaiHarian)("LapPiutangRekapHarian")
+            frm.DTPTgl1.Value = Now.Date
+            frm.DTPTgl2.Value = Now.Date
+            Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+            Dim rows As DataRow() = ReportData(frm.CRptV).Tables("DtRekapTerimaUangHarian").Rows.Cast(Of DataRow).Where(Function(r) r("sales").Equals("T4 Sales")).ToArray
+            Assert.AreEqual(1, rows.Length)
+            Assert.AreEqual({100000D, 50000D, 150000D}, {rows(0)("jual_tunai"), rows(0)("lunas_ar"), rows(0)("total_uang")})
+        Finally
+            Exec("DELETE FROM trdarfa WHERE trno=940002")
+            Exec("DELETE FROM trharfa WHERE trno=940002")
+            Exec("DELETE FROM trhinvfa WHERE cd_cust='T4C1'")
+            Exec("DELETE FROM master_customer WHERE code='T4C1'")
+            Exec("DELETE FROM master_sales WHERE code='T4SL'")
+        End Try
+    End Sub
+    ''' <summary>The gross profit report costs each sale at the cost price in force on its date (less
+    ''' 10% tax) and sets it against the net sale after line and invoice discounts.</summary>
+    <Test>
+    Public Sub GrossProfitReportCostsTheSaleAtTheCostPriceOfItsDate()
+        Exec("INSERT INTO master_product (product, `desc`) VALUES ('T4P1', 'T4 Barang 1')")
+        Exec("INSERT INTO master_product_modal_detail (branch, product, `date`, hrg_modal) VALUES ('01', 'T4P1', @p0, 11000), ('01', 'T4P1', @p1, 22000)", Now.Date.AddDays(-10), Now.Date.AddDays(5))
+        Exec("INSERT INTO trhinvfa (branch, trno, trdate, type_cust, cd_cust, disc) VALUES ('01', 940001, @p0, '3', 'T4C1', 10)", Now.Date)
+        Exec("INSERT INTO trdinvfa (branch, trno, product, qty, price, disca) VALUES ('01', 940001, 'T4P1', 3, 15000, 1000)")
+        Try
+            Dim frm As FrmARHpLrk = Screen(Of FrmARHpLrk)("LapPiutangHpLrk")
+            frm.DTPTgl1.Value = Now.Date
+            frm.DTPTgl2.Value = Now.Date
+            Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+            Dim rows As DataRow() = ReportData(frm.CRptV).Tables("DtHpLrk").Rows.Cast(Of DataRow).Where(Function(r) r(6).Equals("T4P1")).ToArray
+            Assert.AreEqual(1, rows.Length)
+            Assert.AreEqual({3D, 30000D, 39600D, 10000D, 9600D, 3200D}, {rows(0)(19), rows(0)(10), rows(0)(22), rows(0)(11), rows(0)(14), rows(0)(15)})
+        Finally
+            Exec("DELETE FROM trdinvfa WHERE trno=940001")
+            Exec("DELETE FROM trhinvfa WHERE trno=940001")
+            Exec("DELETE FROM master_product_modal_detail WHERE product='T4P1'")
+            Exec("DELETE FROM master_product WHERE product='T4P1'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub SmsTransactionSearchCountsAndTotalsTheDaysTransactions()
+        Exec("INSERT INTO sdb_sms (branch, trno, tgl, rs, status, total, m5, saldo) VALUES ('01', 940001, @p0, 'T4RS1', 'S', 30000, 2, 0), ('01', 940002, @p0, 'T4RS2', 'P', 15000, 1, 5000), ('01', 940003, @p0, 'T4RS1', 'G', 0, 0, 0), ('01', 940004, @p1, 'T4RS1', 'S', 99000, 9, 0)", Now.Date, Now.Date.AddDays(-1))
+        Try
+            Dim frm As FrmApiSdTrx = Screen(Of FrmApiSdTrx)("apisd2")
+            frm.DtpTrx.Value = Now.Date
+            frm.TBoxHp.Text = "T4RS%"
+            Assert.IsEmpty(Messages(Sub() frm.BtnSearch.PerformClick()))
+            Assert.AreEqual(3, frm.GrdTrx.Rows.Count)
+            StringAssert.StartsWith("Jumlah Trx = 3  S = 1 P = 1 G = 1  TOTAL = 45,000 ", frm.LblStatus.Text)
+            StringAssert.Contains(" N5 = 3 ", frm.LblStatus.Text)
+            StringAssert.EndsWith(" Saldo = 5,000", frm.LblStatus.Text)
+        Finally
+            Exec("DELETE FROM sdb_sms WHERE trno BETWEEN 940001 AND 940004")
+        End Try
+    End Sub
 End Class

@@ -8,6 +8,7 @@ Public Class G6JobsTests
     Public Sub Pph21TaxesEachSliceOfIncomeAtItsBracketRate()
         Dim intyr As Integer = Now.Year
         MainWindow()
+        ExecIn(StrdbPersonalia, "DELETE FROM master_pph_iuran WHERE tahun=@p0", intyr)
         For Each b As Integer() In {New Integer() {0, 50000000, 5}, New Integer() {50000000, 250000000, 15}, New Integer() {250000000, 500000000, 25}, New Integer() {500000000, -1, 30}}
             ExecIn(StrdbPersonalia, "INSERT INTO master_pph_iuran (tahun, batas1, batas2, iuran_npwp, iuran_non_npwp) VALUES (@p0, @p1, @p2, @p3, 20)", intyr, b(0), b(1), b(2))
         Next
@@ -61,7 +62,8 @@ Public Class G6JobsTests
     <Test>
     Public Sub AttendanceGeneratesTheDayForEachEmployeeStillWorking()
         MainWindow()
-        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_dep, pelamar, tgl_mskkrj, tgl_klrkrj) VALUES (@p0, '96001', 'T6 Ani', 'D1', 1, '2000-01-01', NULL), (@p0, '96003', 'T6 Cici', 'D1', 1, '2000-01-01', '2025-02-28')", strgbra)
+        ClearAttendance()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_dep, sts_kywn, pelamar, tgl_mskkrj, tgl_klrkrj) VALUES (@p0, '96001', 'T6 Ani', 'D1', '1', 1, '2000-01-01', NULL), (@p0, '96003', 'T6 Cici', 'D1', '1', 1, '2000-01-01', '2025-02-28')", strgbra)
         ExecIn(StrdbPersonalia, "INSERT INTO master_jam_kerja (branch, hari, jam_msk, jam_klr) VALUES (@p0, '2', '0800', '1700')", strgbra)
         Try
             Dim frm As FrmAbensi = Open(Of FrmAbensi)("paea")
@@ -81,10 +83,14 @@ Public Class G6JobsTests
             Assert.AreEqual("0815 L", ExecIn(StrdbPersonalia, "select concat(jam_msk, ' ', status) from absensi where branch=@p0 and trdate='2025-03-04' and nik='96001'", strgbra))
             frm.Close()
         Finally
-            ExecIn(StrdbPersonalia, "DELETE FROM absensi WHERE branch=@p0 AND trdate='2025-03-04'", strgbra)
-            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik IN ('96001', '96003')")
-            ExecIn(StrdbPersonalia, "DELETE FROM master_jam_kerja WHERE branch=@p0 AND hari='2'", strgbra)
+            ClearAttendance()
         End Try
+    End Sub
+
+    Private Sub ClearAttendance()
+        ExecIn(StrdbPersonalia, "DELETE FROM absensi WHERE branch=@p0 AND trdate='2025-03-04'", strgbra)
+        ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik IN ('96001', '96003')")
+        ExecIn(StrdbPersonalia, "DELETE FROM master_jam_kerja WHERE branch=@p0 AND hari='2'", strgbra)
     End Sub
 
     ''' <summary>Clicks the button and answers OK to the screen's OK/Cancel question (title starting
@@ -110,7 +116,8 @@ Public Class G6JobsTests
     ''' <summary>An employee 96002 of the branch paid component 1 (fixed; its newest value by the period's
     ''' end counts) and 2 (per day present), with a loan instalment due, and the pay period March 2025.</summary>
     Private Sub PayData(ByVal dtmasuk As Date)
-        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, pelamar, tgl_mskkrj) VALUES (@p0, '96002', 'T6 Budi', @p0, 1, @p1)", strgbra, dtmasuk)
+        ClearPayData()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, sts_kywn, pelamar, tgl_mskkrj) VALUES (@p0, '96002', 'T6 Budi', @p0, '1', 1, @p1)", strgbra, dtmasuk)
         ExecIn(StrdbPersonalia, "INSERT INTO krwn_sal (branch, nik, hitung) VALUES (@p0, '96002', '1')", strgbra)
         ExecIn(StrdbPersonalia, "INSERT INTO krwn_sal_nilai (branch, nik, cd_kom, kom_faktor, nilai, dt_efective, hitung_hr_kerja) VALUES " &
                "(@p0, '96002', 1, '+', 2000000, '2020-01-01', ''), (@p0, '96002', 1, '+', 3000000, '2025-01-01', ''), (@p0, '96002', 1, '+', 9000000, '2025-04-01', ''), (@p0, '96002', 2, '+', 50000, '2020-01-01', '1')", strgbra)
@@ -170,6 +177,18 @@ Public Class G6JobsTests
         End Try
     End Sub
 
+    ''' <summary>Employee 96004 of the branch, hired, with the rows earlier runs left of it removed.</summary>
+    Private Sub Employee96004()
+        ClearEmployee96004()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, sts_kywn, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', '1', 1, '2000-01-01')", strgbra)
+    End Sub
+
+    Private Sub ClearEmployee96004()
+        For Each strtable As String In {"trhspdfa", "trhspikfa", "trhsppfa", "trhspfa", "trhseifa", "trhsmfa", "trhsmpfa", "trhsekfa", "apk_pribadi"}
+            ExecIn(StrdbPersonalia, "DELETE FROM " & strtable & " WHERE nik='96004'")
+        Next
+    End Sub
+
     Private Sub PressKey(ByVal ctl As Control, ByVal key As Keys)
         GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(key)})
     End Sub
@@ -181,7 +200,7 @@ Public Class G6JobsTests
     <Test>
     Public Sub TripOrderSavesUnderTheBranchsNextNumber()
         MainWindow()
-        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Employee96004()
         Try
             Dim frm As FrmSPD = Open(Of FrmSPD)("paspd")
             frm.TBoxNik.Text = "96004"
@@ -203,7 +222,7 @@ Public Class G6JobsTests
     <Test>
     Public Sub LeaveLetterAndLoanRequestSaveUnderTheirNextNumbers()
         MainWindow()
-        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Employee96004()
         Try
             Dim spik As FrmSPIK = Open(Of FrmSPIK)("paspithk")
             spik.TBoxNik.Text = "96004"
@@ -242,7 +261,7 @@ Public Class G6JobsTests
     <Test>
     Public Sub WarningLetterSavesUnderTheBranchsNextNumber()
         MainWindow()
-        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Employee96004()
         Try
             Dim frm As FrmSP = Open(Of FrmSP)("pksp")
             frm.TBoxNik.Text = "96004"
@@ -265,6 +284,7 @@ Public Class G6JobsTests
     <Test>
     Public Sub StaffRequestSavesItsHeaderAndTheLinesWithAQuantity()
         MainWindow()
+        ClearCodes()
         Exec("INSERT INTO master_department (code, name) VALUES ('T6D', 'T6 Gudang')")
         Try
             Dim frm As FrmSppk = Open(Of FrmSppk)("pksppk")
@@ -284,16 +304,14 @@ Public Class G6JobsTests
             Assert.AreEqual("Staf 2", ExecIn(StrdbPersonalia, "select group_concat(concat_ws(' ', pangkat, jlh)) from trdsppkfa where branch=@p0 and trno=@p1", strgbra, intno))
             frm.Close()
         Finally
-            ExecIn(StrdbPersonalia, "DELETE FROM trdsppkfa WHERE pangkat='Staf'")
-            ExecIn(StrdbPersonalia, "DELETE FROM trhsppkfa WHERE cd_dep='T6D'")
-            Exec("DELETE FROM master_department WHERE code='T6D'")
+            ClearCodes()
         End Try
     End Sub
 
     <Test>
     Public Sub ExitInterviewSavesTheEmployeesAnswers()
         MainWindow()
-        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Employee96004()
         Try
             Dim frm As FrmEi = Open(Of FrmEi)("pkei")
             frm.TBoxNik.Text = "96004"
@@ -316,7 +334,8 @@ Public Class G6JobsTests
     <Test>
     Public Sub TransferLetterSavesTheNewPlacement()
         MainWindow()
-        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Employee96004()
+        ClearCodes()
         Exec("INSERT INTO master_department (code, name) VALUES ('T6D', 'T6 Gudang')")
         Exec("INSERT INTO master_bagian (code, name) VALUES ('T6B', 'T6 Bongkar')")
         ExecIn(StrdbPersonalia, "INSERT INTO master_jabatan (code, name) VALUES ('T6J', 'T6 Kepala')")
@@ -342,17 +361,24 @@ Public Class G6JobsTests
         Finally
             ExecIn(StrdbPersonalia, "DELETE FROM trhsmfa WHERE nik='96004'")
             ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
-            Exec("DELETE FROM master_department WHERE code='T6D'")
-            Exec("DELETE FROM master_bagian WHERE code='T6B'")
-            ExecIn(StrdbPersonalia, "DELETE FROM master_jabatan WHERE code='T6J'")
-            Exec("DELETE FROM master_sales_level WHERE name='T6 Level'")
+            ClearCodes()
         End Try
+    End Sub
+
+    ''' <summary>Removes the T6 department, section, position and level, and the staff request of the department.</summary>
+    Private Sub ClearCodes()
+        ExecIn(StrdbPersonalia, "DELETE FROM trdsppkfa WHERE pangkat='Staf'")
+        ExecIn(StrdbPersonalia, "DELETE FROM trhsppkfa WHERE cd_dep='T6D'")
+        Exec("DELETE FROM master_department WHERE code='T6D'")
+        Exec("DELETE FROM master_bagian WHERE code='T6B'")
+        ExecIn(StrdbPersonalia, "DELETE FROM master_jabatan WHERE code='T6J'")
+        Exec("DELETE FROM master_sales_level WHERE name='T6 Level'")
     End Sub
 
     <Test>
     Public Sub AppraisalSavesTheEmployeesMarks()
         MainWindow()
-        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Employee96004()
         Try
             Dim frm As FrmMP = Open(Of FrmMP)("ppmp")
             Assert.IsEmpty(Messages(Sub()
@@ -377,7 +403,7 @@ Public Class G6JobsTests
     <Test>
     Public Sub EvaluationSavesTheEmployeesReview()
         MainWindow()
-        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, cd_dep, cd_jab, pelamar, tgl_mskkrj) VALUES (@p0, '96004', 'T6 Dedi', @p0, 'D1', 'J1', 1, '2000-01-01')", strgbra)
+        Employee96004()
         Try
             Dim frm As FrmEK = Open(Of FrmEK)("ppek")
             Assert.IsEmpty(Messages(Sub()
@@ -395,6 +421,109 @@ Public Class G6JobsTests
         Finally
             ExecIn(StrdbPersonalia, "DELETE FROM trhsekfa WHERE nik='96004'")
             ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
+
+    Private Sub ClearApplicant()
+        For Each strtable As String In {"apk_pformal", "apk_pbahasa", "apk_pribadi"}
+            ExecIn(StrdbPersonalia, "DELETE t FROM " & strtable & " t JOIN apk_pribadi p ON p.branch=t.branch AND p.nik=t.nik WHERE p.namek='T6 Pelamar'")
+        Next
+        ExecIn(StrdbPersonalia, "DELETE FROM master_sekolah WHERE code='T6S'")
+    End Sub
+
+    <Test>
+    Public Sub EmployeeApplicationSavesThePersonTheirFamilyAndTheirEducation()
+        MainWindow()
+        ClearApplicant()
+        ClearCodes()
+        Exec("INSERT INTO master_department (code, name) VALUES ('T6D', 'T6 Gudang')")
+        Exec("INSERT INTO master_bagian (code, name) VALUES ('T6B', 'T6 Bongkar')")
+        ExecIn(StrdbPersonalia, "INSERT INTO master_jabatan (code, name) VALUES ('T6J', 'T6 Kepala')")
+        ExecIn(StrdbPersonalia, "INSERT INTO master_sekolah (code, name) VALUES ('T6S', 'T6 SMA')")
+        Try
+            Dim frm As FrmAkj = Open(Of FrmAkj)("pkak")
+            Assert.IsEmpty(Messages(Sub()
+                                        ' Each tab a user types in turns red; Save writes the red tabs.
+                                        frm.TabCtrl.ActiveTab = frm.TabCtrl.Tabs(0)
+                                        frm.TBoxNama.Text = "T6 Pelamar"
+                                        frm.Tboxtmplhr.Text = "Medan"
+                                        PressKey(frm.Tboxtmplhr, Keys.A)
+                                        frm.DTPTgl.Value = New Date(1990, 5, 6)
+                                        frm.TboxKTP.Text = "1271"
+                                        frm.TBoxAlmt.Text = "Jl T6"
+                                        frm.TboxKeturunan.Text = "Batak"
+                                        frm.CBoxAgama.Text = "Islam"
+                                        frm.CBoKawin.Text = "Kawin"
+                                        frm.TBoxTelp.Text = "0812"
+                                        frm.cborumah.Text = "Sendiri"
+                                        frm.TboxHobby.Text = "Catur"
+                                        frm.cbopend.ActiveRow = Row(frm.cbopend, 1, "T6S")
+                                        frm.TboxKaos.Text = "L"
+                                        frm.TboxSaran.Text = "Teman"
+                                        frm.TBoxNama1.Text = "T6 Kakak"
+                                        frm.TBoxHubungan1.Text = "Kakak"
+                                        frm.TBoxAlamat1.Text = "Jl T6"
+                                        frm.TabCtrl.ActiveTab = frm.TabCtrl.Tabs(1)
+                                        frm.TabCtr1.ActiveTab = frm.TabCtr1.Tabs(0)
+                                        Dim drow As DataRow = frm.DtFormal.NewRow
+                                        drow(0) = 1
+                                        drow(8) = 1
+                                        frm.DtFormal.Rows.Add(drow)
+                                        TypeIn(frm.GrdFormal, 0, 1, "SMA")
+                                        TypeIn(frm.GrdFormal, 0, 2, "2005")
+                                        TypeIn(frm.GrdFormal, 0, 3, "2008")
+                                        TypeIn(frm.GrdFormal, 0, 4, "SMA T6")
+                                        frm.TabCtr1.ActiveTab = frm.TabCtr1.Tabs(2)
+                                        drow = frm.DtBahasa.NewRow
+                                        drow(0) = 1
+                                        drow(5) = 1
+                                        frm.DtBahasa.Rows.Add(drow)
+                                        TypeIn(frm.GrdBahasa, 0, 1, "Inggris")
+                                        frm.TabCtrl.ActiveTab = frm.TabCtrl.Tabs(2)
+                                        frm.TabCtr4.ActiveTab = frm.TabCtr4.Tabs(2)
+                                        frm.Cmblps.Text = "Kantor"
+                                        PressKey(frm.Cmblps, Keys.A)
+                                        frm.Cmbjpk.Text = "Admin"
+                                        frm.tboxket.Text = "Sehat"
+                                        For Each rbtn As RadioButton In {frm.Rbtshift1, frm.Rbtrotasi1, frm.Rbtlembur1, frm.Rbtkerjamlm2, frm.Rbtperjalanan1, frm.Rbtditempatkan2}
+                                            rbtn.Checked = True
+                                        Next
+                                        frm.TabCtrl.ActiveTab = frm.TabCtrl.Tabs(3)
+                                        frm.TabCtr3.ActiveTab = frm.TabCtr3.Tabs(0)
+                                        frm.tboxayah.Text = "T6 Ayah"
+                                        PressKey(frm.tboxayah, Keys.A)
+                                        frm.tboxibu.Text = "T6 Ibu"
+                                        For Each tbox As TextBox In {frm.tboxtlhrayah, frm.tboxsukuayah, frm.tboxpddayah, frm.tboxalmayah, frm.tboxtlhribu, frm.tboxsukuibu, frm.tboxpddibu, frm.tboxalmibu}
+                                            tbox.Text = "T6"
+                                        Next
+                                        frm.dtglayah.Value = New Date(1960, 1, 2)
+                                        frm.dtglibu.Value = New Date(1962, 3, 4)
+                                        frm.TabCtrl.ActiveTab = frm.TabCtrl.Tabs(6)
+                                        frm.tboxwawancara.Text = "T6 HRD"
+                                        PressKey(frm.tboxwawancara, Keys.A)
+                                        frm.tboxkeputusan.Text = "T6 Manajer"
+                                        frm.CBoxTHR.Text = "Lebaran"
+                                        frm.CBoxPPH.Text = "Ya"
+                                        frm.rbtnpelamar1.Checked = True
+                                        frm.rbtnstskaryawan1.Checked = True
+                                        frm.rbtnpercobaan1.Checked = True
+                                        frm.CboCab.ActiveRow = Row(frm.CboCab, 1, strgbra)
+                                        frm.CboDep.ActiveRow = Row(frm.CboDep, 1, "T6D")
+                                        frm.cbojab.ActiveRow = Row(frm.cbojab, 1, "T6J")
+                                        frm.CBoBag.ActiveRow = Row(frm.CBoBag, 1, "T6B")
+                                    End Sub))
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Dim strnik As Object = ExecIn(StrdbPersonalia, "select nik from apk_pribadi where branch=@p0 and namek='T6 Pelamar'", strgbra)
+            StringAssert.Contains("NIK=" & strnik.ToString & " ", texts(0))
+            Assert.AreEqual("Medan 1990-05-06 T6S Kantor 1 T6 Ayah T6 Ibu T6 HRD 1 1 T6D T6J T6B", ExecIn(StrdbPersonalia, "select concat_ws(' ', tmplahir, tgl_lhr, pend_thr, lingk_pekerjaan, kerja_shift, nm_ayah, nm_ibu, intv, pelamar, sts_kywn, cd_dep, cd_jab, cd_bagian) from apk_pribadi where branch=@p0 and nik=@p1", strgbra, strnik))
+            Assert.AreEqual("SMA 2005 2008 SMA T6", ExecIn(StrdbPersonalia, "select concat_ws(' ', pend, drpen, samppen, nm_pend) from apk_pformal where branch=@p0 and nik=@p1", strgbra, strnik))
+            Assert.AreEqual("Inggris", ExecIn(StrdbPersonalia, "select bahasa from apk_pbahasa where branch=@p0 and nik=@p1", strgbra, strnik))
+            frm.Close()
+        Finally
+            ClearApplicant()
+            ClearCodes()
         End Try
     End Sub
 End Class
