@@ -2,32 +2,11 @@
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class G1JobsTests
 
-    Private Function Open(ByVal strkey As String) As Form
-        Dim texts As List(Of String) = Nothing
-        Dim frm As Form = OpenScreens(strkey, texts).Single
-        Assert.IsEmpty(texts, strkey)
-        Return frm
-    End Function
-
     ''' <summary>Types into a box as a user does: the text, then the key up the screen listens to.</summary>
     Private Sub Typed(ByVal box As Control, ByVal strtext As String)
         box.Text = strtext
-        box.GetType.GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.A)})
+        PressKey(box, Keys.A)
     End Sub
-
-    ''' <summary>Clicks the toolbar tool of the form and returns the messages it showed.</summary>
-    Private Function Click(ByVal frm As Form, ByVal strtool As String) As List(Of String)
-        Dim item As ToolStripItem = Strips(frm).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)).First(Function(i) String.Equals(i.Name, strtool, StringComparison.OrdinalIgnoreCase))
-        Assert.IsTrue(item.Enabled, strtool & " enabled")
-        Return Messages(Sub()
-                            item.PerformClick()
-                            Application.DoEvents()
-                        End Sub)
-    End Function
-
-    Private Function Strips(ByVal ctl As Control) As IEnumerable(Of ToolStrip)
-        Return If(TypeOf ctl Is ToolStrip, {CType(ctl, ToolStrip)}, {}).Concat(ctl.Controls.Cast(Of Control).SelectMany(Function(c) Strips(c)))
-    End Function
 
     Private Function Saved(ByVal texts As List(Of String)) As Boolean
         Return texts.Count = 1 AndAlso texts(0).Contains("telah disimpan")
@@ -35,18 +14,18 @@ Public Class G1JobsTests
 
     <Test>
     Public Sub BankSavesANewAccountWithACodeOfItsOwn()
-        Dim frm As FrmCompanyBank = Open("bank")
+        Dim frm As FrmCompanyBank = OpenScreen(Of FrmCompanyBank)("bank")
         Try
             frm.BtnUNew.PerformClick()
             Typed(frm.TBoxNama, "T1 Bank")
             Typed(frm.TBoxNorek, "T1-001")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1-001", Exec("select norek from master_bank where branch=@p0 and name='T1 Bank'", strgbra))
             ' The grid lists it; picking it and deleting removes it.
             Dim row = frm.GrdBank.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(2).Text = "T1 Bank")
             frm.GrdBank.ActiveRow = row
-            texts = Click(frm, "delete")
+            texts = ClickTool(frm, "delete")
             Assert.IsTrue(texts.Single.Contains("telah dihapus"), String.Join("|", texts))
             Assert.AreEqual(0L, Exec("select count(*) from master_bank where name='T1 Bank'"))
         Finally
@@ -57,12 +36,12 @@ Public Class G1JobsTests
 
     <Test>
     Public Sub LokasiSavesANewLocationOfTheBranch()
-        Dim frm As FrmCompanyLokasi = Open("lokasi")
+        Dim frm As FrmCompanyLokasi = OpenScreen(Of FrmCompanyLokasi)("lokasi")
         Try
             frm.BtnUNew.PerformClick()
             Typed(frm.TBoxKode, "T1L")
             Typed(frm.TBoxNama, "T1 Gudang")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1 Gudang", Exec("select name from master_location where branch=@p0 and code='T1L'", strgbra))
         Finally
@@ -73,12 +52,12 @@ Public Class G1JobsTests
 
     <Test>
     Public Sub BagianSavesANewSection()
-        Dim frm As FrmCompanyBagian = Open("bagian")
+        Dim frm As FrmCompanyBagian = OpenScreen(Of FrmCompanyBagian)("bagian")
         Try
             frm.BtnUNew.PerformClick()
             Typed(frm.TBoxKode, "T1B")
             Typed(frm.TBoxNama, "T1 Bagian")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1 Bagian", Exec("select name from master_bagian where code='T1B'"))
         Finally
@@ -89,12 +68,12 @@ Public Class G1JobsTests
 
     <Test>
     Public Sub JabatanSavesANewPosition()
-        Dim frm As FrmCompanyJabatan = Open("jabatan")
+        Dim frm As FrmCompanyJabatan = OpenScreen(Of FrmCompanyJabatan)("jabatan")
         Try
             frm.BtnUNew.PerformClick()
             Typed(frm.TBoxKode, "T1J")
             Typed(frm.TBoxNama, "T1 Jabatan")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1 Jabatan", ExecIn(StrdbPersonalia, "select name from master_jabatan where code='T1J'"))
         Finally
@@ -105,18 +84,18 @@ Public Class G1JobsTests
 
     <Test>
     Public Sub SekolahSavesASchoolAndAMajorOnItsTwoTabs()
-        Dim frm As FrmSekolah = Open("sekolah")
+        Dim frm As FrmSekolah = OpenScreen(Of FrmSekolah)("sekolah")
         Try
             frm.BtnUNew.PerformClick()
             Typed(frm.TBoxKode, "T1S")
             Typed(frm.TBoxNama, "T1 Sekolah")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             frm.TabCtr.SelectedTab = frm.TabCtr.Tabs("1")
             frm.BtnUNew1.PerformClick()
             Typed(frm.TBoxKode1, "T1M")
             Typed(frm.TBoxNama1, "T1 Jurusan")
-            texts = Click(frm, "save")
+            texts = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1 Sekolah", ExecIn(StrdbPersonalia, "select name from master_sekolah where code='T1S'"))
             Assert.AreEqual("T1 Jurusan", ExecIn(StrdbPersonalia, "select name from master_jurusan where code='T1M'"))
@@ -128,7 +107,7 @@ Public Class G1JobsTests
     End Sub
     <Test>
     Public Sub UserSavesANewUserWhoCanThenLogInAndDeletesHim()
-        Dim frm As FrmUser = Open("userid")
+        Dim frm As FrmUser = OpenScreen(Of FrmUser)("userid")
         Try
             frm.BtnUNew.PerformClick()
             frm.TBoxKode.Text = "t1user"
@@ -137,14 +116,14 @@ Public Class G1JobsTests
             frm.CBoxGrp.SelectedIndex = 1
             frm.TBoxPass.Text = "t1pass"
             frm.TBoxCPass.Text = "t1pass"
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1 User", Exec("select name from master_user where userid='t1user'"))
             Using con As New MySqlConnection("server=" & Strsvr & ";user id=t1user;pwd=t1pass;database=" & StrdbMain)
                 con.Open()
             End Using
             frm.GrdUser.ActiveRow = frm.GrdUser.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "t1user")
-            texts = Click(frm, "delete")
+            texts = ClickTool(frm, "delete")
             Assert.IsTrue(texts.Single.Contains("telah dihapus"), String.Join("|", texts))
             Assert.AreEqual(0L, Exec("select count(*) from master_user where userid='t1user'"))
             Assert.AreEqual(0L, Exec("select count(*) from mysql.user where user='t1user'"))
@@ -157,13 +136,13 @@ Public Class G1JobsTests
 
     <Test>
     Public Sub GroupSavesANewGroup()
-        Dim frm As FrmGroup = Open("group")
+        Dim frm As FrmGroup = OpenScreen(Of FrmGroup)("group")
         Try
             frm.BtnGNew.PerformClick()
             frm.TBoxGGroup.Text = "T1G"
             frm.TBoxGnm.Text = "T1 Group"
             frm.ChkBoxGAccess.Checked = True
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1 Group", Exec("select name from master_group where code='T1G' and FullAccess=1"))
         Finally
@@ -174,12 +153,12 @@ Public Class G1JobsTests
 
     <Test>
     Public Sub CompanySavesANewCompany()
-        Dim frm As FrmCompany = Open("perusahaanid")
+        Dim frm As FrmCompany = OpenScreen(Of FrmCompany)("perusahaanid")
         Try
             Typed(frm.TBoxkode, "T1C")
             Typed(frm.TBoxNama, "T1 Company")
             Typed(frm.TBoxKota, "Jakarta")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("Jakarta", Exec("select city from master_company where code='T1C' and name='T1 Company'"))
         Finally
@@ -190,11 +169,11 @@ Public Class G1JobsTests
 
     <Test>
     Public Sub CabangSavesANewBranch()
-        Dim frm As FrmCompanyCab = Open("cabang")
+        Dim frm As FrmCompanyCab = OpenScreen(Of FrmCompanyCab)("cabang")
         Try
             Typed(frm.TBoxkode, "T1K")
             Typed(frm.TBoxNama, "T1 Cabang")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("1", Exec("select jenis from master_branch where branch=@p0 and code='T1K' and name='T1 Cabang'", strgbra).ToString)
         Finally
@@ -205,19 +184,19 @@ Public Class G1JobsTests
 
     <Test>
     Public Sub RegionSavesARegionAndTheBranchesInIt()
-        Dim frm As FrmCompanyRegion = Open("region")
+        Dim frm As FrmCompanyRegion = OpenScreen(Of FrmCompanyRegion)("region")
         Try
             frm.BtnUNew.PerformClick()
             Typed(frm.TBoxKode, "T1R")
             Typed(frm.TBoxNama, "T1 Region")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1 Region", Exec("select name from master_region where code='T1R'"))
             frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("1")
             frm.CboRegion.ActiveRow = frm.CboRegion.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1R")
             Dim i As Integer = Enumerable.Range(0, frm.ChkLBoxBra.Items.Count).First(Function(n) Strings.Left(frm.ChkLBoxBra.Items(n).ToString, 20).Trim = strgbra)
             frm.ChkLBoxBra.SetItemChecked(i, True)
-            texts = Click(frm, "save")
+            texts = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual(strgbra, Exec("select kd_branch from master_region_detail where kd_region='T1R'"))
         Finally
@@ -232,11 +211,11 @@ Public Class G1JobsTests
 
     <Test>
     Public Sub SupplierSavesANewSupplierUnderTheNextRunningNumber()
-        Dim frm As FrmSupplier = Open("nsupplier")
+        Dim frm As FrmSupplier = OpenScreen(Of FrmSupplier)("nsupplier")
         Try
             frm.BtnUNew.PerformClick()
             Typed(frm.TBoxNama, "T1 Supplier")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Dim strcode As String = Exec("select code from master_supplier where branch=@p0 and name='T1 Supplier'", strgbra)
             Assert.AreEqual(Exec("select lpad(`no`,5,'0') from master_run_no where branch=@p0 and formcode='SUP'", strgbra), strcode)
@@ -250,10 +229,10 @@ Public Class G1JobsTests
     Public Sub SupplierWithAnInvoiceIsNotDeleted()
         Exec("insert into master_supplier(branch,code,name) values(@p0,'T1SU','T1 Supplier')", strgbra)
         Exec("insert into trhinvfa(branch,trno,trdate,type_sales,cd_sales) values(@p0,-91,curdate(),'2','T1SU')", strgbra)
-        Dim frm As FrmSupplier = Open("nsupplier")
+        Dim frm As FrmSupplier = OpenScreen(Of FrmSupplier)("nsupplier")
         Try
             frm.GrdSup.ActiveRow = Row(frm.GrdSup, 1, "T1SU")
-            Dim texts As List(Of String) = Click(frm, "delete")
+            Dim texts As List(Of String) = ClickTool(frm, "delete")
             Assert.IsEmpty(texts)
             Assert.AreEqual(1L, Exec("select count(*) from master_supplier where code='T1SU'"))
             StringAssert.Contains("tidak bisa dihapus", frm.ErrProv.GetError(frm.TBoxKode))
@@ -270,7 +249,7 @@ Public Class G1JobsTests
         Exec("insert into master_category_supplier(code,name) values('91','T1 Kategori')")
         Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
         Exec("insert into master_wilayah(branch,code,name) values(@p0,'T1WL','T1 Wilayah')", strgbra)
-        Dim frm As FrmCus = Open("npelanggan")
+        Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
         Try
             frm.BtnUNew.PerformClick()
             Typed(frm.TBoxNama, "T1 Pelanggan")
@@ -278,7 +257,7 @@ Public Class G1JobsTests
             frm.CBoxKat.SelectedIndex = frm.CBoxKat.FindString("T1 Kategori")
             frm.CBoxWil.SelectedIndex = frm.CBoxWil.FindString("T1WL")
             frm.DtSev.Rows.Add(1, "RSc", "T1-0811", "T1-0812", 1, 0)
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1SL|91|T1WL", Exec("select concat(sales,'|',category,'|',wilayah) from master_customer where branch=@p0 and name='T1 Pelanggan'", strgbra))
             ' Its service number row (type RSc is stored as 2) is kept under the new code.
@@ -295,11 +274,11 @@ Public Class G1JobsTests
 
     <Test>
     Public Sub ProdukSavesANewProduct()
-        Dim frm As FrmProduk = Open("nproduk")
+        Dim frm As FrmProduk = OpenScreen(Of FrmProduk)("nproduk")
         Try
             Typed(frm.TBoxkode, "T1P")
             Typed(frm.TBoxNama, "T1 Produk")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1 Produk", Exec("select `desc` from master_product where product='T1P'"))
         Finally
@@ -309,12 +288,12 @@ Public Class G1JobsTests
     End Sub
     <Test>
     Public Sub SalesSavesALevelAndASalesmanOfThatLevel()
-        Dim frm As FrmSales = Open("nsales")
+        Dim frm As FrmSales = OpenScreen(Of FrmSales)("nsales")
         Try
             frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("1")
             frm.BtnLNew.PerformClick()
             frm.TBoxLNama.Text = "T1 Level"
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Dim strlevel As String = Exec("select code from master_sales_level where branch=@p0 and name='T1 Level'", strgbra).ToString
             frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("0")
@@ -322,7 +301,7 @@ Public Class G1JobsTests
             frm.TBoxkode.Text = "T1SL"
             frm.TBoxNama.Text = "T1 Sales"
             frm.CBoxLevel.SelectedIndex = frm.CBoxLevel.FindString("T1 Level")
-            texts = Click(frm, "save")
+            texts = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual(strlevel, Exec("select level from master_sales where branch=@p0 and code='T1SL' and name='T1 Sales'", strgbra))
         Finally
@@ -333,12 +312,12 @@ Public Class G1JobsTests
     End Sub
     <Test>
     Public Sub WilayahSavesANewArea()
-        Dim frm As FrmWilayah = Open("wilayah")
+        Dim frm As FrmWilayah = OpenScreen(Of FrmWilayah)("wilayah")
         Try
             frm.BtnUNew.PerformClick()
             Typed(frm.TBoxKode, "T1W")
             Typed(frm.TBoxNama, "T1 Wilayah")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1 Wilayah", Exec("select name from master_wilayah where branch=@p0 and code='T1W'", strgbra))
         Finally
@@ -350,15 +329,15 @@ Public Class G1JobsTests
     <Test>
     Public Sub TkodeSetsAndClearsTheConstantOfATransaction()
         Exec("insert into master_transaction(code,name) values('T1X','T1 Transaksi')")
-        Dim frm As FrmTransaksi = Open("tkode")
+        Dim frm As FrmTransaksi = OpenScreen(Of FrmTransaksi)("tkode")
         Try
             frm.GrdTransaksi.ActiveRow = Row(frm.GrdTransaksi, 1, "T1X")
             Typed(frm.TBoxKode, "TQ1")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("TQ1", Exec("select constanta from master_transaction where code='T1X'"))
             frm.GrdTransaksi.ActiveRow = Row(frm.GrdTransaksi, 1, "T1X")
-            texts = Click(frm, "delete")
+            texts = ClickTool(frm, "delete")
             Assert.IsTrue(texts.Single.Contains("telah dihapus"), String.Join("|", texts))
             Assert.AreEqual("", Exec("select constanta from master_transaction where code='T1X'"))
         Finally
@@ -370,12 +349,12 @@ Public Class G1JobsTests
     Public Sub TeamSavesANewTeamWithItsLeader()
         Exec("insert into master_sales_level(branch,name) values(@p0,'T1 Level')", strgbra)
         Exec("insert into master_sales(branch,code,name,level) select branch,'T1LD','T1 Leader',code from master_sales_level where name='T1 Level'")
-        Dim frm As FrmSalesTeam = Open("team")
+        Dim frm As FrmSalesTeam = OpenScreen(Of FrmSalesTeam)("team")
         Try
             frm.BtnTNew.PerformClick()
             Typed(frm.TBoxNama, "T1 Team")
             frm.CBoxSales.SelectedIndex = frm.CBoxSales.FindString("T1LD")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1LD", Exec("select leader from master_sales_team where branch=@p0 and name='T1 Team'", strgbra))
         Finally
@@ -387,13 +366,13 @@ Public Class G1JobsTests
     End Sub
     <Test>
     Public Sub SevSavesANewDealer()
-        Dim frm As FrmSEV = Open("msev")
+        Dim frm As FrmSEV = OpenScreen(Of FrmSEV)("msev")
         Try
             frm.BtnTNew.PerformClick()
             Typed(frm.TBoxTKode, "0819100001")
             Typed(frm.TBoxTNama, "T1 Dealer")
             Typed(frm.TBoxTKota, "Bogor")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("Bogor", Exec("select city from master_sev_tld where branch=@p0 and msisdn='0819100001' and name='T1 Dealer'", strgbra))
         Finally
@@ -403,12 +382,12 @@ Public Class G1JobsTests
     End Sub
     <Test>
     Public Sub PriceplanSavesANewPlanWithItsProductPrices()
-        Dim frm As FrmProductPricePlan = Open("npelangganprice")
+        Dim frm As FrmProductPricePlan = OpenScreen(Of FrmProductPricePlan)("npelangganprice")
         Try
             frm.BtnUNew.PerformClick()
             frm.TBoxNama.Text = "T1 Plan"
             frm.DtPHarga.Rows.Add(1, "T1P", 5000D, 1, 1, 0)
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Dim intplan As Integer = Exec("select code from master_product_price_plan where branch=@p0 and name='T1 Plan' and status=1", strgbra)
             Assert.AreEqual(5000D, Exec("select hrg_jual from master_product_price_plan_detail where branch=@p0 and cd_plan=@p1 and product='T1P'", strgbra, intplan))
@@ -420,13 +399,13 @@ Public Class G1JobsTests
     End Sub
     <Test>
     Public Sub KalenderSavesAHoliday()
-        Dim frm As FrmPersonaliaHari = Open("kalender")
+        Dim frm As FrmPersonaliaHari = OpenScreen(Of FrmPersonaliaHari)("kalender")
         Try
             frm.TabCtr.SelectedTab = frm.TabCtr.Tabs("2")
             frm.BtnUNew2.PerformClick()
             frm.DTPLibur.Value = New Date(2031, 12, 25)
             frm.TBoxKetLibur.Text = "T1 Libur"
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1 Libur", ExecIn(StrdbPersonalia, "select keterangan from master_hari_libur where branch=@p0 and date='2031-12-25'", strgbra))
         Finally
@@ -438,7 +417,7 @@ Public Class G1JobsTests
     Public Sub GroupRightsSavedOnTheSecondTabAreTheRightsTheScreensGet()
         MainWindow()
         Exec("insert into master_group(code,name) values('T1G','T1 Group')")
-        Dim frm As FrmGroup = Open("group")
+        Dim frm As FrmGroup = OpenScreen(Of FrmGroup)("group")
         Dim intfull As Short = intfullaccess
         Try
             frm.GrdGroup.ActiveRow = Row(frm.GrdGroup, 1, "T1G")
@@ -446,7 +425,7 @@ Public Class G1JobsTests
             frm.TreeHGroup.ActiveNode = frm.TreeHGroup.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Single(Function(n) n.Key = Exec("select code from master_module where screen_key='bank'"))
             frm.ChkBoxCreate.Checked = True
             frm.ChkBoxPrint.Checked = True
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             intfullaccess = 0
             Call New NorneMexUser().F_frmrights("T1G", "bank")
@@ -460,21 +439,13 @@ Public Class G1JobsTests
             Exec("delete from master_group where code='T1G'")
         End Try
     End Sub
-    ''' <summary>Types text into a cell of the grid's editor, as a user does.</summary>
-    Private Sub TypeIn(ByVal ugrid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal introw As Integer, ByVal intcol As Integer, ByVal strtext As String)
-        Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ugrid), DataGridView)
-        dgv.CurrentCell = dgv.Rows(introw).Cells(intcol)
-        dgv.BeginEdit(True)
-        dgv.EditingControl.Text = strtext
-        dgv.EndEdit()
-    End Sub
 
     <Test>
     Public Sub ProdukSavesAPriceTierACostAndAnOpeningStock()
         MainWindow()
         Exec("insert into master_product(product,`desc`) values('T1P','T1 Produk')")
         Exec("insert into master_stock_detail(branch,location,product,colli) values(@p0,'T1L','T1P','T1C')", strgbra)
-        Dim frm As FrmProduk = Open("nproduk")
+        Dim frm As FrmProduk = OpenScreen(Of FrmProduk)("nproduk")
         Try
             Dim texts As List(Of String) = Messages(Sub() frm.GrdProduk.ActiveRow = Row(frm.GrdProduk, 1, "T1P"))
             Assert.IsEmpty(texts)
@@ -492,7 +463,7 @@ Public Class G1JobsTests
             TypeIn(frm.GridHJual, 0, 1, "1")
             TypeIn(frm.GridHJual, 0, 2, "10")
             TypeIn(frm.GridHJual, 0, 3, "5000")
-            texts = Click(frm, "save")
+            texts = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("1|10|5000.00", Exec("select concat(jumlah1,'|',jumlah2,'|',hrg_jual) from master_product_price where branch=@p0 and product='T1P'", strgbra))
             ' The opening stock of its location and colli.
@@ -500,7 +471,7 @@ Public Class G1JobsTests
             Dim introw As Integer = Row(frm.GrdSa, 1, "T1P").Index
             TypeIn(frm.GrdSa, introw, 5, "7")
             TypeIn(frm.GrdSa, introw, 6, "70000")
-            texts = Click(frm, "save")
+            texts = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("7.00|70000.00", Exec("select concat(bbq,'|',bbq_rp) from master_stock_detail where branch=@p0 and product='T1P'", strgbra))
         Finally
@@ -515,18 +486,18 @@ Public Class G1JobsTests
     Public Sub GroupBranchesAreSavedOnlyWithADefaultBranch()
         MainWindow()
         Exec("insert into master_group(code,name) values('T1G','T1 Group')")
-        Dim frm As FrmGroup = Open("group")
+        Dim frm As FrmGroup = OpenScreen(Of FrmGroup)("group")
         Try
             frm.GrdGroup.ActiveRow = Row(frm.GrdGroup, 1, "T1G")
             frm.TabSCtl.SelectedTab = frm.TabSCtl.Tabs("3")
             Dim node As Infragistics.Win.UltraWinTree.UltraTreeNode = frm.TreeCGroup.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Single(Function(n) n.Key = strgbra)
             node.CheckedState = CheckState.Checked
             frm.TreeCGroup.ActiveNode = node
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             StringAssert.Contains("Cabang Default Belum dipilih", texts.Single)
             Assert.AreEqual(0L, Exec("select count(*) from master_group_branch where `group`='T1G'"))
             frm.ChkBoxCDefault.Checked = True
-            texts = Click(frm, "save")
+            texts = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual(1, Exec("select `default` from master_group_branch where `group`='T1G' and branch=@p0", strgbra))
         Finally
@@ -542,13 +513,13 @@ Public Class G1JobsTests
         Exec("insert into master_product(product,`desc`,category) values('T1U','T1 Voucher','3')")
         Dim shtspecial As Short = intspecial
         intspecial = 1
-        Dim frm As FrmSales = Open("nsales")
+        Dim frm As FrmSales = OpenScreen(Of FrmSales)("nsales")
         Try
             frm.GrdSales.ActiveRow = frm.GrdSales.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1SU")
             frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("5")
             Dim introw As Integer = frm.GrdUnit.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1U").Index
             TypeIn(frm.GrdUnit, introw, 2, "7")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual(7D, Exec("select qty from api_sales_saldo_unit where branch=@p0 and code='T1SU' and product='T1U'", strgbra))
         Finally
@@ -566,7 +537,7 @@ Public Class G1JobsTests
         Exec("insert into master_product(product,`desc`,category) values('T1U','T1 Voucher','3')")
         Dim shtspecial As Short = intspecial
         intspecial = 1
-        Dim frm As FrmCus = Open("npelanggan")
+        Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
         Try
             frm.RbtnT1.Checked = True
             frm.BtnRefresh.PerformClick()
@@ -574,7 +545,7 @@ Public Class G1JobsTests
             frm.GrdCus.ActiveRow = frm.GrdCus.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1C")
             Dim introw As Integer = frm.GrdUnit.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1U").Index
             TypeIn(frm.GrdUnit, introw, 2, "9")
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual(9D, Exec("select qty from master_customer_max_unit where branch=@p0 and cd_cust='T1C' and product='T1U'", strgbra))
         Finally
@@ -592,12 +563,12 @@ Public Class G1JobsTests
         Exec("insert into master_sales(branch,code,name,level) select branch,'T1SM','T1 Member',code from master_sales_level where name='T1 Level'")
         Exec("insert into master_sales_team(branch,name) values(@p0,'T1 Team')", strgbra)
         Dim strteam As String = Exec("select code from master_sales_team where name='T1 Team'").ToString
-        Dim frm As FrmSalesTeam = Open("team")
+        Dim frm As FrmSalesTeam = OpenScreen(Of FrmSalesTeam)("team")
         Try
             frm.GrdTeam.ActiveRow = Row(frm.GrdTeam, 1, strteam)
             frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("1")
             frm.TreeUser.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Single(Function(n) n.Key = "T1SM").CheckedState = CheckState.Checked
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual(strteam, Exec("select team from master_sales where code='T1SM'"))
         Finally
@@ -612,7 +583,7 @@ Public Class G1JobsTests
         MainWindow()
         Exec("insert into master_sales(branch,code,name) values(@p0,'T1JS','T1 JP Sales')", strgbra)
         Exec("insert into master_customer(branch,code,name,sales) values(@p0,'T1JC','T1 JP Cust','T1JS')", strgbra)
-        Dim frm As FrmSalesJP = Open("sales3")
+        Dim frm As FrmSalesJP = OpenScreen(Of FrmSalesJP)("sales3")
         Try
             Assert.IsEmpty(Messages(Sub() frm.CboSales.Text = "T1 JP Sales"))
             Assert.AreEqual("T1JC", frm.DtJP.Rows.Cast(Of DataRow).Single()(14))
@@ -621,7 +592,7 @@ Public Class G1JobsTests
             ' The visit day picked in the grid, flagged as edited the way its CellChange does.
             frm.DtJP.Rows(0)(13) = "RABU"
             frm.DtJP.Rows(0)(15) = 1
-            Dim texts As List(Of String) = Click(frm, "save")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("T1CL|T1SC", Exec("select concat(cluster,'|',subcluster) from master_sales where code='T1JS'"))
             Assert.AreEqual("RABU", Exec("select jp_hari from master_customer where code='T1JC'"))

@@ -23,21 +23,6 @@ Public Class G2JobsTests
         Next
     End Sub
 
-    ''' <summary>Clicks the screen's toolbar item of the tool key and returns the messages it raised.</summary>
-    Private Function ClickTool(ByVal frm As Form, ByVal strkey As String) As List(Of String)
-        Dim item As ToolStripItem = Strips(frm).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)).First(Function(i) String.Equals(i.Name, strkey, StringComparison.OrdinalIgnoreCase))
-        Assert.IsTrue(item.Enabled, strkey & " is not enabled")
-        Return Messages(Sub()
-                            item.PerformClick()
-                            Application.DoEvents()
-                        End Sub)
-    End Function
-
-    Private Function Strips(ByVal ctl As Control) As IEnumerable(Of ToolStrip)
-        Dim own As IEnumerable(Of ToolStrip) = If(TypeOf ctl Is ToolStrip, {CType(ctl, ToolStrip)}, {})
-        Return own.Concat(ctl.Controls.Cast(Of Control).SelectMany(Function(c) Strips(c)))
-    End Function
-
     ''' <summary>The table of that name the report viewer shows (what the report was handed).</summary>
     Private Function ReportTable(ByVal viewer As Control, ByVal strtable As String) As DataTable
         For Each grid As DataGridView In Grids(viewer)
@@ -53,25 +38,13 @@ Public Class G2JobsTests
         Return own.Concat(ctl.Controls.Cast(Of Control).SelectMany(Function(c) Grids(c)))
     End Function
 
-    ''' <summary>The user presses and lets go of the key in the control.</summary>
-    Private Sub PressKey(ByVal ctl As Control, ByVal key As Keys)
-        ctl.GetType.GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(key)})
-    End Sub
-
-    Private Function Screen(Of T As Form)(ByVal strkey As String) As T
-        Dim texts As List(Of String) = Nothing
-        Dim frm As Form = OpenScreens(strkey, texts).Single
-        Assert.IsEmpty(texts)
-        Return CType(frm, T)
-    End Function
-
     ''' <summary>A purchase order is saved only with the head office's authorisation code for this
     ''' computer (FrmLoginE); closed without one, nothing is written.</summary>
     <Test>
     Public Sub PurchaseOrderSaveWaitsForHeadOfficeAuthorisation()
         Exec("INSERT INTO master_supplier (branch, code, name) VALUES ('01', 'T2S1', 'T2 Supplier')")
         Try
-            Dim frm As FrmPO = Screen(Of FrmPO)("pof")
+            Dim frm As FrmPO = OpenScreen(Of FrmPO)("pof")
             frm.TBoxPO.Text = "T2PO-1"
             frm.CboAlm.Text = "Pusat"
             frm.CboSup.Text = "T2 Supplier"
@@ -95,7 +68,7 @@ Public Class G2JobsTests
         Exec("INSERT INTO trhpofa (branch, trno, trdate, po_no, cd_sup, cd_addr, dt_del, jenis_po) VALUES ('01', 9201, @p0, 'T2PO-3', 'T2S1', '01', @p0, '1')", Now.Date)
         Exec("INSERT INTO trdpofa (branch, trno, product, qty, price) VALUES ('01', 9201, 'T2P1', 4, 250)")
         Try
-            Dim frm As FrmPO = Screen(Of FrmPO)("pof")
+            Dim frm As FrmPO = OpenScreen(Of FrmPO)("pof")
             Dim before As Form() = MainWindow().MdiChildren
             Assert.IsEmpty(ClickTool(frm, "Print"))
             Dim print As FrmPOPrint = MainWindow().MdiChildren.Except(before).OfType(Of FrmPOPrint).Single
@@ -118,7 +91,7 @@ Public Class G2JobsTests
     Public Sub ElectricOrderSavesItsBill()
         Exec("INSERT INTO master_supplier (branch, code, name) VALUES ('01', 'T2S1', 'T2 Supplier')")
         Try
-            Dim frm As FrmPOS = Screen(Of FrmPOS)("pos")
+            Dim frm As FrmPOS = OpenScreen(Of FrmPOS)("pos")
             frm.TBoxPO.Text = "T2POS-1"
             frm.CboAlm.Text = "Pusat"
             frm.CboSup.Text = "T2 Supplier"
@@ -137,7 +110,7 @@ Public Class G2JobsTests
     <Test>
     Public Sub DepositSavesOneLinePerBranch()
         Try
-            Dim frm As FrmDepositSP = Screen(Of FrmDepositSP)("podeposit")
+            Dim frm As FrmDepositSP = OpenScreen(Of FrmDepositSP)("podeposit")
             PressKey(frm.MTBoxNo, Keys.Enter)
             frm.RBtn1.Checked = True
             frm.TBoxKet.Text = "T2 deposit"
@@ -156,7 +129,7 @@ Public Class G2JobsTests
     <Test>
     Public Sub OpeningBalanceSavesItsLines()
         Try
-            Dim frm As FrmSA = Screen(Of FrmSA)("srnsa")
+            Dim frm As FrmSA = OpenScreen(Of FrmSA)("srnsa")
             PressKey(frm.TBoxNo, Keys.Enter)
             frm.TBoxRem.Text = "T2 saldo awal"
             Dim row As DataRow = frm.DTsa.NewRow
@@ -175,7 +148,7 @@ Public Class G2JobsTests
     <Test>
     Public Sub RpTransferSavesItsAmount()
         Try
-            Dim frm As FrmKeluarRp = Screen(Of FrmKeluarRp)("sinrp")
+            Dim frm As FrmKeluarRp = OpenScreen(Of FrmKeluarRp)("sinrp")
             PressKey(frm.TBoxNo, Keys.Enter)
             frm.RBtn1.Checked = True
             frm.CBoProduk.Text = "T2P1"
@@ -194,7 +167,7 @@ Public Class G2JobsTests
         Exec("INSERT INTO master_transaction_tipe (form_code, code, name) VALUES ('WPB', '002', 'T2 Retur')")
         Exec("INSERT INTO master_location (branch, code, name) VALUES ('01', 'T2L', 'T2 Gudang')")
         Try
-            Dim frm As FrmMasuk = Screen(Of FrmMasuk)("srn")
+            Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
             PressKey(frm.TBoxNo, Keys.Enter)
             frm.CboTipe.Text = "T2 Retur"
             PressKey(frm.CboTipe, Keys.Space)
@@ -222,7 +195,7 @@ Public Class G2JobsTests
     Public Sub GoodsOutSavesHeaderAndLines()
         Exec("INSERT INTO master_transaction_tipe (form_code, code, name) VALUES ('WKB', '002', 'T2 Keluar')")
         Try
-            Dim frm As FrmKeluar = Screen(Of FrmKeluar)("sin")
+            Dim frm As FrmKeluar = OpenScreen(Of FrmKeluar)("sin")
             PressKey(frm.TBoxNo, Keys.Enter)
             frm.CboTipe.Text = "T2 Keluar"
             frm.CboCons.Text = "WKB"
@@ -249,7 +222,7 @@ Public Class G2JobsTests
         Exec("INSERT INTO master_transaction_tipe (form_code, code, name) VALUES ('WPS', '001', 'T2 Beli')")
         Exec("INSERT INTO master_supplier (branch, code, name) VALUES ('01', 'T2S1', 'T2 Supplier')")
         Try
-            Dim frm As FrmMasukSEV = Screen(Of FrmMasukSEV)("srnsev")
+            Dim frm As FrmMasukSEV = OpenScreen(Of FrmMasukSEV)("srnsev")
             PressKey(frm.TBoxNo, Keys.Enter)
             frm.CBoTipe.Text = "T2 Beli"
             frm.CboDari.Text = "T2 Supplier"
@@ -271,7 +244,7 @@ Public Class G2JobsTests
     <Test>
     Public Sub ElectricOutSavesItsAmount()
         Try
-            Dim frm As FrmKeluarSEV = Screen(Of FrmKeluarSEV)("sinsev")
+            Dim frm As FrmKeluarSEV = OpenScreen(Of FrmKeluarSEV)("sinsev")
             PressKey(frm.TBoxNo, Keys.Enter)
             frm.RBtn1.Checked = True
             frm.Cboke.Text = "Pusat"
@@ -300,7 +273,7 @@ Public Class G2JobsTests
         Exec("INSERT INTO trhsinfa (branch, trno, trdate, Remarks) VALUES ('01', 9205, @p0, 'T2 sop')", Now.Date)
         Exec("INSERT INTO trdsinfa (branch, trno, product, colli, qty) VALUES ('01', 9205, 'T2P1', 'PCS', 4)")
         Try
-            Dim frm As FrmSOP = Screen(Of FrmSOP)("so")
+            Dim frm As FrmSOP = OpenScreen(Of FrmSOP)("so")
             Assert.AreEqual({": test"}, ClickTool(frm, "Hitung"))
             Dim row As DataRow = frm.DTsop.Rows.Cast(Of DataRow).Single(Function(r) r(21).ToString = "T2P1")
             Assert.AreEqual({"PCS", 700D, 12D}, {row(2), row(3), row(4)})
@@ -330,7 +303,7 @@ Public Class G2JobsTests
     Public Sub StockSavesAreRefusedInAClosedPeriod()
         Exec("UPDATE master_periode SET status='C' WHERE branch='01' AND year=@p0 AND month=@p1", Now.Year, Now.Month)
         For Each strkey As String In {"srn", "sin", "srnsev", "sinsev"}
-            Dim frm As Form = Screen(Of Form)(strkey)
+            Dim frm As Form = OpenScreen(Of Form)(strkey)
             PressKey(CType(frm.Controls.Find("TBoxNo", True).Single, Control), Keys.Enter)
             Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.AreEqual(1, texts.Count, strkey & ": " & String.Join(vbLf, texts))
@@ -344,8 +317,8 @@ Public Class G2JobsTests
     Public Sub StockOpnameIsGeneratedOncePerDay()
         Exec("INSERT INTO trhsopfa (branch, trno, trdate, Remarks) VALUES ('01', 9206, @p0, 'T2 sop')", Now.Date)
         Try
-            Dim frm As FrmSOP = Screen(Of FrmSOP)("so")
-            Dim item As ToolStripItem = Strips(frm).SelectMany(Function(st) st.Items.Cast(Of ToolStripItem)).First(Function(i) i.Name = "Hitung")
+            Dim frm As FrmSOP = OpenScreen(Of FrmSOP)("so")
+            Dim item As ToolStripItem = ToolItem(frm, "Hitung")
             Assert.IsFalse(item.Enabled)
         Finally
             Exec("DELETE FROM trhsopfa WHERE trno=9206")

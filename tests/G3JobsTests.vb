@@ -4,34 +4,6 @@ Imports Infragistics.Win.UltraWinGrid
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class G3JobsTests
 
-    ''' <summary>Clicks the tool of the screen's toolbar whose key is strkey, as a user does.</summary>
-    Private Shared Function ClickTool(ByVal frm As Form, ByVal strkey As String) As List(Of String)
-        Dim item As ToolStripItem = ToolItems(frm).First(Function(i) i.Name = strkey)
-        Assert.IsTrue(item.Enabled, strkey & " is not enabled")
-        Return Messages(Sub()
-                            item.PerformClick()
-                            Application.DoEvents()
-                        End Sub)
-    End Function
-
-    Private Shared Function ToolItems(ByVal ctl As Control) As IEnumerable(Of ToolStripItem)
-        Dim own As IEnumerable(Of ToolStripItem) = If(TypeOf ctl Is ToolStrip, CType(ctl, ToolStrip).Items.Cast(Of ToolStripItem), Enumerable.Empty(Of ToolStripItem))
-        Return own.Concat(ctl.Controls.Cast(Of Control).SelectMany(Function(c) ToolItems(c)))
-    End Function
-
-    ''' <summary>Types text into a cell of the grid's editor, as a user does.</summary>
-    Private Shared Sub TypeIn(ByVal ugrid As UltraGrid, ByVal introw As Integer, ByVal intcol As Integer, ByVal strtext As String)
-        Dim dgv As DataGridView = CType(GetType(UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ugrid), DataGridView)
-        dgv.CurrentCell = dgv.Rows(introw).Cells(intcol)
-        dgv.BeginEdit(True)
-        dgv.EditingControl.Text = strtext
-        dgv.EndEdit()
-    End Sub
-
-    Private Shared Sub PressKey(ByVal ctl As Control, ByVal key As Keys)
-        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(key)})
-    End Sub
-
     ''' <summary>A customer, salesperson, area, location and product with 10 in stock, and the open
     ''' period of the current month (as seeded), for branch '01'.</summary>
     Private Shared Sub SalesData()

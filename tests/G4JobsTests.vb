@@ -18,32 +18,9 @@ Public Class G4JobsTests
         Next
     End Sub
 
-    ''' <summary>Clicks the screen's toolbar item of the tool key and returns the messages it raised.</summary>
-    Private Function ClickTool(ByVal frm As Form, ByVal strkey As String) As List(Of String)
-        Dim item As ToolStripItem = Strips(frm).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)).First(Function(i) i.Name = strkey)
-        Assert.IsTrue(item.Enabled, strkey & " is not enabled")
-        Return Messages(Sub()
-                            item.PerformClick()
-                            Application.DoEvents()
-                        End Sub)
-    End Function
-
-    Private Function Strips(ByVal ctl As Control) As IEnumerable(Of ToolStrip)
-        Dim own As IEnumerable(Of ToolStrip) = If(TypeOf ctl Is ToolStrip, {CType(ctl, ToolStrip)}, {})
-        Return own.Concat(ctl.Controls.Cast(Of Control).SelectMany(Function(c) Strips(c)))
-    End Function
-
     ''' <summary>Releases a key on the control, as the user does, and returns the messages it raised.</summary>
     Private Function KeyUp(ByVal ctl As Control, ByVal key As Keys) As List(Of String)
-        Dim onKeyUp As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Return Messages(Sub() onKeyUp.Invoke(ctl, {New KeyEventArgs(key)}))
-    End Function
-
-    Private Function Screen(Of T As Form)(ByVal strkey As String) As T
-        Dim texts As List(Of String) = Nothing
-        Dim frm As Form = OpenScreens(strkey, texts).Single
-        Assert.IsEmpty(texts)
-        Return CType(frm, T)
+        Return Messages(Sub() PressKey(ctl, key))
     End Function
 
     <Test>
@@ -51,7 +28,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO master_supplier (branch, code, name) VALUES ('01', 'T4S1', 'T4 Supplier')")
         Exec("INSERT INTO trhpofa (branch, trno, trdate, po_no, cd_sup, tagihan, dt_due_pay) VALUES ('01', 940001, @p0, 'T4PO', 'T4S1', 500000, @p1)", Now.Date, Now.Date.AddDays(30))
         Try
-            Dim frm As FrmPembayaran = Screen(Of FrmPembayaran)("bayar")
+            Dim frm As FrmPembayaran = OpenScreen(Of FrmPembayaran)("bayar")
             Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
             frm.TboxPO.Text = "940001"
             Assert.IsEmpty(KeyUp(frm.TboxPO, Keys.Enter))
@@ -73,7 +50,7 @@ Public Class G4JobsTests
     Public Sub OpeningReceivableIsSavedAndDeleted()
         Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
         Try
-            Dim frm As FrmSaAr = Screen(Of FrmSaAr)("saar")
+            Dim frm As FrmSaAr = OpenScreen(Of FrmSaAr)("saar")
             Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
             frm.CboSales.Text = "T4 Sales"
             frm.CEdtTagih.Value = 750000D
@@ -100,7 +77,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
         Exec("INSERT INTO trharsafa (branch, trno, trdate, cd_sales, tagihan, penerimaan) VALUES ('01', 940001, @p0, 'T4SL', 300000, 100000)", Now.Date)
         Try
-            Dim frm As FrmPenerimaan = Screen(Of FrmPenerimaan)("terima")
+            Dim frm As FrmPenerimaan = OpenScreen(Of FrmPenerimaan)("terima")
             Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
             Assert.IsEmpty(Messages(Sub() frm.CboSales.Text = "T4 Sales"))
             Assert.AreEqual(1, frm.DTAR.Rows.Count)
@@ -123,7 +100,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO master_bank (branch, code, name, norek) VALUES ('01', 9401, 'T4 Bank', 'T4REK1')")
         Exec("INSERT INTO msbbkfa (branch, trdate, norek, bbq, ebq) VALUES ('01', @p0, 'T4REK1', 0, 1000000)", Now.Date.AddDays(-1))
         Try
-            Dim frm As FrmBukuBank = Screen(Of FrmBukuBank)("bukubank")
+            Dim frm As FrmBukuBank = OpenScreen(Of FrmBukuBank)("bukubank")
             Assert.IsEmpty(Messages(Sub() frm.CboRekening.Text = "T4REK1"))
             Assert.AreEqual(1000000D, frm.CEdtSA.Value)
             frm.TBoxRem.Text = "T4 buku"
@@ -152,7 +129,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO trharfa (branch, trno, trdate, cd_sales, cash, penerimaan) VALUES ('01', 940001, @p0, 'T4SL', 150000, 150000)", Now.Date)
         Exec("INSERT INTO trdarfa (branch, trno, cash, pembayaran, inv_cons, inv_no, type_cust, cd_cust) VALUES ('01', 940001, 150000, 150000, 'APA', 940002, '4', 'T4SL')")
         Try
-            Dim frm As FrmSetoranBank = Screen(Of FrmSetoranBank)("setorbank")
+            Dim frm As FrmSetoranBank = OpenScreen(Of FrmSetoranBank)("setorbank")
             Assert.AreEqual(1, frm.DTSetor.Rows.Count)
             Assert.AreEqual(150000D, frm.CEdtSetor.Value)
             Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
@@ -190,7 +167,7 @@ Public Class G4JobsTests
             Exec("INSERT INTO trhinvfa (branch, trno, trdate, type_cust, cd_cust, cd_sales, tagihan, penerimaan) VALUES ('01', @p0, @p1, '3', 'T4C1', 'T4SL', @p2, 100)", 940100 + age, dtto.AddDays(-age), 1000 + age)
         Next
         Try
-            Dim frm As FrmARAging = Screen(Of FrmARAging)("lappiutangaraging")
+            Dim frm As FrmARAging = OpenScreen(Of FrmARAging)("lappiutangaraging")
             frm.DTPTgl1.Value = dtto
             Assert.IsEmpty(Messages(Sub()
                                         frm.CboSales.Text = "T4 Sales"
@@ -215,7 +192,7 @@ Public Class G4JobsTests
         Exec("UPDATE master_periode SET status='C' WHERE branch='01' AND year=@p0 AND month=@p1", Now.Year, Now.Month)
         Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
         Try
-            Dim frm As FrmSaAr = Screen(Of FrmSaAr)("saar")
+            Dim frm As FrmSaAr = OpenScreen(Of FrmSaAr)("saar")
             Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
             frm.CboSales.Text = "T4 Sales"
             frm.CEdtTagih.Value = 750000D
@@ -229,18 +206,13 @@ Public Class G4JobsTests
             Exec("DELETE FROM master_sales WHERE code='T4SL'")
         End Try
     End Sub
-    ''' <summary>The data the screen's report viewer was handed (the stand-in report keeps a copy).</summary>
-    Private Function ReportData(ByVal viewer As CrystalDecisions.Windows.Forms.CrystalReportViewer) As DataSet
-        Dim report As Object = viewer.ReportSource
-        Return CType(report.GetType.GetProperty("Data", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(report), DataSet)
-    End Function
 
     <Test>
     Public Sub OpeningReceivablePrintListsTheChosenEntries()
         Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
         Exec("INSERT INTO trharsafa (branch, trno, trdate, cd_sales, jenis, tagihan, Remarks) VALUES ('01', 940001, @p0, 'T4SL', '2', 300000, 'T4 admin')", Now.Date)
         Try
-            Dim frm As FrmSaAr = Screen(Of FrmSaAr)("saar")
+            Dim frm As FrmSaAr = OpenScreen(Of FrmSaAr)("saar")
             Dim before As Form() = MainWindow().MdiChildren
             Assert.IsEmpty(ClickTool(frm, "print"))
             Dim prn As FrmSaArPrint = MainWindow().MdiChildren.Except(before).OfType(Of FrmSaArPrint).Single
@@ -262,7 +234,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO trharfa (branch, trno, trdate, cd_sales, cash, penerimaan, remarks) VALUES ('01', 940001, @p0, 'T4SL', 150000, 150000, 'T4 terima')", Now.Date)
         Exec("INSERT INTO trdarfa (branch, trno, cash, pembayaran, inv_cons, inv_no, type_cust, cd_cust, dt_due_pay) VALUES ('01', 940001, 150000, 150000, 'APA', 940002, '4', 'T4SL', @p0)", Now.Date)
         Try
-            Dim frm As FrmPenerimaan = Screen(Of FrmPenerimaan)("terima")
+            Dim frm As FrmPenerimaan = OpenScreen(Of FrmPenerimaan)("terima")
             Dim before As Form() = MainWindow().MdiChildren
             Assert.IsEmpty(ClickTool(frm, "print"))
             Dim prn As FrmPenerimaanPrint = MainWindow().MdiChildren.Except(before).OfType(Of FrmPenerimaanPrint).Single
@@ -286,7 +258,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO trhpofa (branch, trno, trdate, po_no, cd_sup, tagihan) VALUES ('01', 940001, @p0, 'T4PO', 'T4S1', 500000)", Now.Date)
         Exec("INSERT INTO trhapfa (branch, trno, trdate, po_cons, po_no, cd_sup, pembayaran) VALUES ('01', 940002, @p0, 'POF', '940001', 'T4S1', 200000)", Now.Date)
         Try
-            Dim frm As FrmAP = Screen(Of FrmAP)("LapHutangAp")
+            Dim frm As FrmAP = OpenScreen(Of FrmAP)("LapHutangAp")
             frm.DTPTgl1.Value = New Date(Now.Year, Now.Month, 1)
             frm.DTPTgl2.Value = Now.Date
             Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
@@ -307,7 +279,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO api_sales_deposit (branch, trno, tgl, jenis, kd_sls, deposit) VALUES ('01', 940001, @p0, '1', 'T4SL', 50000), ('01', 940002, @p0, '2', 'T4SL', 20000)", Now.Date)
         Exec("INSERT INTO sdb_sms (branch, trno, tgl, cd_sls, total, status) VALUES ('01', 940001, @p0, 'T4SL', 30000, 'S'), ('01', 940002, @p0, 'T4S2', 10000, 'S'), ('01', 940003, @p0, 'T4S2', 5000, 'G')", Now.Date)
         Try
-            Dim frm As FrmApiSDDepositPrint = Screen(Of FrmApiSDDepositPrint)("apisd1")
+            Dim frm As FrmApiSDDepositPrint = OpenScreen(Of FrmApiSDDepositPrint)("apisd1")
             frm.Dtp1.Value = Now.Date
             frm.Dtp2.Value = Now.Date
             Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
@@ -329,7 +301,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO trharfa (branch, trno, trdate, cd_sales, cash, penerimaan) VALUES ('01', 940002, @p0, 'T4SL', 100000, 100000)", Now.Date)
         Exec("INSERT INTO trdarfa (branch, trno, cash, pembayaran, inv_cons, inv_no, type_cust, cd_cust) VALUES ('01', 940002, 100000, 100000, 'APA', 940001, '4', 'T4SL')")
         Try
-            Dim frm As FrmLapPiuSAAR = Screen(Of FrmLapPiuSAAR)("LapPiutangSaar")
+            Dim frm As FrmLapPiuSAAR = OpenScreen(Of FrmLapPiuSAAR)("LapPiutangSaar")
             frm.RBtn1.Checked = True
             Assert.IsEmpty(Messages(Sub()
                                         frm.CboSales.Text = "T4 Sales"
@@ -351,7 +323,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
         Exec("INSERT INTO trhsbkfa (branch, trno, trdate, penyetor, tgl_setor, setoran) VALUES ('01', 940001, @p0, 'T4SL', @p0, 150000), ('01', 940002, @p1, 'T4SL', @p1, 70000)", Now.Date, Now.Date.AddDays(-10))
         Try
-            Dim frm As FrmLapPiuSetBank = Screen(Of FrmLapPiuSetBank)("LapPiutangSetBank")
+            Dim frm As FrmLapPiuSetBank = OpenScreen(Of FrmLapPiuSetBank)("LapPiutangSetBank")
             frm.DTPTgl1.Value = Now.Date.AddDays(-1)
             frm.DTPTgl2.Value = Now.Date
             Assert.IsEmpty(Messages(Sub()
@@ -373,7 +345,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO trhbbkfa (branch, trdate, norek, debet, credit) VALUES ('01', @p0, 'T4REK1', 250000, 100000)", Now.Date)
         Exec("INSERT INTO trdbbkfa (branch, trdate, norek, nourut, debet, credit, Remarks) VALUES ('01', @p0, 'T4REK1', '1', 250000, 0, 'T4 masuk'), ('01', @p0, 'T4REK1', '2', 0, 100000, 'T4 keluar')", Now.Date)
         Try
-            Dim frm As FrmBukuBank = Screen(Of FrmBukuBank)("bukubank")
+            Dim frm As FrmBukuBank = OpenScreen(Of FrmBukuBank)("bukubank")
             Dim before As Form() = MainWindow().MdiChildren
             Assert.IsEmpty(ClickTool(frm, "print"))
             Dim prn As FrmBukuBankPrint = MainWindow().MdiChildren.Except(before).OfType(Of FrmBukuBankPrint).Single
@@ -399,7 +371,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO master_supplier (branch, code, name) VALUES ('01', 'T4S1', 'T4 Supplier')")
         Exec("INSERT INTO trhapfa (branch, trno, trdate, po_cons, po_no, po_sup, cd_sup, pembayaran, Remarks, dt_due_pay) VALUES ('01', 940002, @p0, 'POF', '940001', 'T4PO', 'T4S1', 200000, 'T4 bayar', @p0)", Now.Date)
         Try
-            Dim frm As FrmPembayaran = Screen(Of FrmPembayaran)("bayar")
+            Dim frm As FrmPembayaran = OpenScreen(Of FrmPembayaran)("bayar")
             Dim before As Form() = MainWindow().MdiChildren
             Assert.IsEmpty(ClickTool(frm, "print"))
             Dim prn As FrmPembayaranPrint = MainWindow().MdiChildren.Except(before).OfType(Of FrmPembayaranPrint).Single
@@ -422,7 +394,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO trhpofa (branch, trno, trdate, cd_sup, jenis_po) VALUES ('01', 940001, @p0, 'T4S1', '1')", Now.Date)
         Exec("INSERT INTO trdpofa (branch, trno, product, qty, price, qty_del, qty_issue, qty_receive) VALUES ('01', 940001, 'T4P1', 10, 5000, 2, 3, 1), ('01', 940001, 'T4P2', 10, 5000, 2, 3, 5)")
         Try
-            Dim frm As FrmLapOutStanding = Screen(Of FrmLapOutStanding)("LapPembelian1")
+            Dim frm As FrmLapOutStanding = OpenScreen(Of FrmLapOutStanding)("LapPembelian1")
             frm.Dtp1.Value = Now.Date
             frm.Dtp2.Value = Now.Date
             Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
@@ -441,7 +413,7 @@ Public Class G4JobsTests
     Public Sub SmsRequestRecapListsTheDaysRequestsByDenomination()
         Exec("INSERT INTO sdb_sms (branch, trno, tgl, nm_sls, hp, rs, namars, m5, m12, m100, saldo, h5, h12, h100, total) VALUES ('01', 940001, @p0, 'T4 Sales', '0811', 'T4RS', 'T4 Outlet', 2, 3, 1, 50000, 10000, 36000, 98000, 194000), ('01', 940002, @p1, 'T4 Sales', '0812', 'T4RS', 'T4 Outlet', 9, 9, 9, 0, 0, 0, 0, 0)", Now.Date, Now.Date.AddDays(-1))
         Try
-            Dim frm As FrmApiSDRekap = Screen(Of FrmApiSDRekap)("apisd3")
+            Dim frm As FrmApiSDRekap = OpenScreen(Of FrmApiSDRekap)("apisd3")
             frm.Dtp1.Value = Now.Date
             Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
             Dim rows As DataRow() = ReportData(frm.CRptV).Tables("DtMinta").Rows.Cast(Of DataRow).Where(Function(r) r("rs").Equals("T4RS")).ToArray
@@ -460,7 +432,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO trharfa (branch, trno, trdate, cd_sales, cash, penerimaan) VALUES ('01', 940002, @p0, 'T4SL', 200000, 200000)", Now.Date)
         Exec("INSERT INTO trdarfa (branch, trno, cash, pembayaran, inv_cons, inv_no, type_cust, cd_cust) VALUES ('01', 940002, 200000, 200000, 'INV', 940001, '3', 'T4C1')")
         Try
-            Dim frm As FrmAR = Screen(Of FrmAR)("LapPiutangAR")
+            Dim frm As FrmAR = OpenScreen(Of FrmAR)("LapPiutangAR")
             frm.DTPTgl1.Value = Now.Date
             frm.DTPTgl2.Value = Now.Date
             Assert.IsEmpty(Messages(Sub()
@@ -488,7 +460,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO trharfa (branch, trno, trdate, cd_sales, cash, penerimaan) VALUES ('01', 940002, @p0, 'T4SL', 150000, 150000)", Now.Date)
         Exec("INSERT INTO trdarfa (branch, trno, cash, pembayaran, inv_cons, inv_no, type_cust, cd_cust) VALUES ('01', 940002, 100000, 100000, 'INV', 940001, '3', 'T4C1'), ('01', 940002, 50000, 50000, 'INV', 940003, '3', 'T4C1')")
         Try
-            Dim frm As FrmLapRekapTunaiHarian = Screen(Of FrmLapRekapTunaiHarian)("LapPiutangRekapHarian")
+            Dim frm As FrmLapRekapTunaiHarian = OpenScreen(Of FrmLapRekapTunaiHarian)("LapPiutangRekapHarian")
             frm.DTPTgl1.Value = Now.Date
             frm.DTPTgl2.Value = Now.Date
             Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
@@ -512,7 +484,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO trhinvfa (branch, trno, trdate, type_cust, cd_cust, disc) VALUES ('01', 940001, @p0, '3', 'T4C1', 10)", Now.Date)
         Exec("INSERT INTO trdinvfa (branch, trno, product, qty, price, disca) VALUES ('01', 940001, 'T4P1', 3, 15000, 1000)")
         Try
-            Dim frm As FrmARHpLrk = Screen(Of FrmARHpLrk)("LapPiutangHpLrk")
+            Dim frm As FrmARHpLrk = OpenScreen(Of FrmARHpLrk)("LapPiutangHpLrk")
             frm.DTPTgl1.Value = Now.Date
             frm.DTPTgl2.Value = Now.Date
             Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
@@ -530,7 +502,7 @@ Public Class G4JobsTests
     Public Sub SmsTransactionSearchCountsAndTotalsTheDaysTransactions()
         Exec("INSERT INTO sdb_sms (branch, trno, tgl, rs, status, total, m5, saldo) VALUES ('01', 940001, @p0, 'T4RS1', 'S', 30000, 2, 0), ('01', 940002, @p0, 'T4RS2', 'P', 15000, 1, 5000), ('01', 940003, @p0, 'T4RS1', 'G', 0, 0, 0), ('01', 940004, @p1, 'T4RS1', 'S', 99000, 9, 0)", Now.Date, Now.Date.AddDays(-1))
         Try
-            Dim frm As FrmApiSdTrx = Screen(Of FrmApiSdTrx)("apisd2")
+            Dim frm As FrmApiSdTrx = OpenScreen(Of FrmApiSdTrx)("apisd2")
             frm.DtpTrx.Value = Now.Date
             frm.TBoxHp.Text = "T4RS%"
             Assert.IsEmpty(Messages(Sub() frm.BtnSearch.PerformClick()))

@@ -29,36 +29,6 @@ Public Class G6JobsTests
         End Try
     End Sub
 
-    Private Function Open(Of T As Form)(ByVal strkey As String) As T
-        Dim texts As List(Of String) = Nothing
-        Dim frm As Form = OpenScreens(strkey, texts).Single
-        Assert.IsEmpty(texts, strkey)
-        Return CType(frm, T)
-    End Function
-
-    ''' <summary>Types text into a cell of the grid's editor, as a user does.</summary>
-    Private Sub TypeIn(ByVal ugrid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal introw As Integer, ByVal intcol As Integer, ByVal strtext As String)
-        Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ugrid), DataGridView)
-        dgv.CurrentCell = dgv.Rows(introw).Cells(intcol)
-        dgv.BeginEdit(True)
-        dgv.EditingControl.Text = strtext
-        dgv.EndEdit()
-    End Sub
-
-    ''' <summary>Clicks the toolbar tool of the form and returns the messages it showed.</summary>
-    Private Function ClickTool(ByVal frm As Form, ByVal strtool As String) As List(Of String)
-        Dim item As ToolStripItem = Strips(frm).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)).First(Function(i) i.Name = strtool)
-        Assert.IsTrue(item.Enabled, strtool & " enabled")
-        Return Messages(Sub()
-                            item.PerformClick()
-                            Application.DoEvents()
-                        End Sub)
-    End Function
-
-    Private Function Strips(ByVal ctl As Control) As IEnumerable(Of ToolStrip)
-        Return If(TypeOf ctl Is ToolStrip, {CType(ctl, ToolStrip)}, {}).Concat(ctl.Controls.Cast(Of Control).SelectMany(Function(c) Strips(c)))
-    End Function
-
     <Test>
     Public Sub AttendanceGeneratesTheDayForEachEmployeeStillWorking()
         MainWindow()
@@ -66,7 +36,7 @@ Public Class G6JobsTests
         ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_dep, sts_kywn, pelamar, tgl_mskkrj, tgl_klrkrj) VALUES (@p0, '96001', 'T6 Ani', 'D1', '1', 1, '2000-01-01', NULL), (@p0, '96003', 'T6 Cici', 'D1', '1', 1, '2000-01-01', '2025-02-28')", strgbra)
         ExecIn(StrdbPersonalia, "INSERT INTO master_jam_kerja (branch, hari, jam_msk, jam_klr) VALUES (@p0, '2', '0800', '1700')", strgbra)
         Try
-            Dim frm As FrmAbensi = Open(Of FrmAbensi)("paea")
+            Dim frm As FrmAbensi = OpenScreen(Of FrmAbensi)("paea")
             frm.DTPTgl.Value = New Date(2025, 3, 4)
             Dim texts As List(Of String) = Messages(Sub() frm.BtnGen.PerformClick())
             Assert.IsEmpty(texts)
@@ -138,7 +108,7 @@ Public Class G6JobsTests
         MainWindow()
         PayData(New Date(2020, 1, 1))
         Try
-            Dim frm As FrmGaji = Open(Of FrmGaji)("pgaji")
+            Dim frm As FrmGaji = OpenScreen(Of FrmGaji)("pgaji")
             frm.CBoHitGjPeriod.ActiveRow = frm.CBoHitGjPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "2025" AndAlso r.Cells(2).Text = "3")
             Dim texts As List(Of String) = ClickConfirmed(frm.BtnHitGjHitung, "Konfirmasi Hitung Gaji")
             Assert.AreEqual(1, texts.Count, String.Join("|", texts))
@@ -162,7 +132,7 @@ Public Class G6JobsTests
         MainWindow()
         PayData(New Date(2024, 9, 15))
         Try
-            Dim frm As FrmGaji = Open(Of FrmGaji)("pgaji")
+            Dim frm As FrmGaji = OpenScreen(Of FrmGaji)("pgaji")
             frm.CBoxTHR.Text = "Lebaran"
             frm.DtpHitThr.Value = New Date(2025, 3, 20)
             frm.DtpHitThrbyr.Value = New Date(2025, 3, 25)
@@ -189,10 +159,6 @@ Public Class G6JobsTests
         Next
     End Sub
 
-    Private Sub PressKey(ByVal ctl As Control, ByVal key As Keys)
-        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(key)})
-    End Sub
-
     Private Function Row(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGridBase, ByVal intcell As Integer, ByVal strtext As String) As Infragistics.Win.UltraWinGrid.UltraGridRow
         Return grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells(intcell).Text.Trim = strtext)
     End Function
@@ -202,7 +168,7 @@ Public Class G6JobsTests
         MainWindow()
         Employee96004()
         Try
-            Dim frm As FrmSPD = Open(Of FrmSPD)("paspd")
+            Dim frm As FrmSPD = OpenScreen(Of FrmSPD)("paspd")
             frm.TBoxNik.Text = "96004"
             PressKey(frm.TBoxNik, Keys.Enter)
             frm.CboBra.ActiveRow = Row(frm.CboBra, 1, strgbra)
@@ -224,7 +190,7 @@ Public Class G6JobsTests
         MainWindow()
         Employee96004()
         Try
-            Dim spik As FrmSPIK = Open(Of FrmSPIK)("paspithk")
+            Dim spik As FrmSPIK = OpenScreen(Of FrmSPIK)("paspithk")
             spik.TBoxNik.Text = "96004"
             PressKey(spik.TBoxNik, Keys.Enter)
             spik.RBtn2.PerformClick()
@@ -237,7 +203,7 @@ Public Class G6JobsTests
             spik.Close()
 
             ' A loan of 1,200,000 paid in 12 instalments: each is 100,000.
-            Dim spp As FrmSPP = Open(Of FrmSPP)("pspp")
+            Dim spp As FrmSPP = OpenScreen(Of FrmSPP)("pspp")
             spp.TBoxNik.Text = "96004"
             PressKey(spp.TBoxNik, Keys.Enter)
             spp.RBtnT1.PerformClick()
@@ -263,7 +229,7 @@ Public Class G6JobsTests
         MainWindow()
         Employee96004()
         Try
-            Dim frm As FrmSP = Open(Of FrmSP)("pksp")
+            Dim frm As FrmSP = OpenScreen(Of FrmSP)("pksp")
             frm.TBoxNik.Text = "96004"
             PressKey(frm.TBoxNik, Keys.Enter)
             frm.TBoxnama.Text = "T6 Usaha"
@@ -287,7 +253,7 @@ Public Class G6JobsTests
         ClearCodes()
         Exec("INSERT INTO master_department (code, name) VALUES ('T6D', 'T6 Gudang')")
         Try
-            Dim frm As FrmSppk = Open(Of FrmSppk)("pksppk")
+            Dim frm As FrmSppk = OpenScreen(Of FrmSppk)("pksppk")
             frm.CboDep.Text = "T6 Gudang"
             frm.TBoxKet.Text = "T6 musim ramai"
             Dim row As DataRow = frm.DtSppk.NewRow
@@ -313,7 +279,7 @@ Public Class G6JobsTests
         MainWindow()
         Employee96004()
         Try
-            Dim frm As FrmEi = Open(Of FrmEi)("pkei")
+            Dim frm As FrmEi = OpenScreen(Of FrmEi)("pkei")
             frm.TBoxNik.Text = "96004"
             PressKey(frm.TBoxNik, Keys.Enter)
             frm.RBtn1.PerformClick()
@@ -341,7 +307,7 @@ Public Class G6JobsTests
         ExecIn(StrdbPersonalia, "INSERT INTO master_jabatan (code, name) VALUES ('T6J', 'T6 Kepala')")
         Exec("INSERT INTO master_sales_level (branch, name) VALUES (@p0, 'T6 Level')", strgbra)
         Try
-            Dim frm As FrmSM = Open(Of FrmSM)("pkpromosi")
+            Dim frm As FrmSM = OpenScreen(Of FrmSM)("pkpromosi")
             Assert.IsEmpty(Messages(Sub()
                                         frm.TBoxNik.Text = "96004"
                                         PressKey(frm.TBoxNik, Keys.Enter)
@@ -380,7 +346,7 @@ Public Class G6JobsTests
         MainWindow()
         Employee96004()
         Try
-            Dim frm As FrmMP = Open(Of FrmMP)("ppmp")
+            Dim frm As FrmMP = OpenScreen(Of FrmMP)("ppmp")
             Assert.IsEmpty(Messages(Sub()
                                         frm.TBoxNik.Text = "96004"
                                         PressKey(frm.TBoxNik, Keys.Enter)
@@ -405,7 +371,7 @@ Public Class G6JobsTests
         MainWindow()
         Employee96004()
         Try
-            Dim frm As FrmEK = Open(Of FrmEK)("ppek")
+            Dim frm As FrmEK = OpenScreen(Of FrmEK)("ppek")
             Assert.IsEmpty(Messages(Sub()
                                         frm.TBoxNik.Text = "96004"
                                         PressKey(frm.TBoxNik, Keys.Enter)
@@ -441,7 +407,7 @@ Public Class G6JobsTests
         ExecIn(StrdbPersonalia, "INSERT INTO master_jabatan (code, name) VALUES ('T6J', 'T6 Kepala')")
         ExecIn(StrdbPersonalia, "INSERT INTO master_sekolah (code, name) VALUES ('T6S', 'T6 SMA')")
         Try
-            Dim frm As FrmAkj = Open(Of FrmAkj)("pkak")
+            Dim frm As FrmAkj = OpenScreen(Of FrmAkj)("pkak")
             Assert.IsEmpty(Messages(Sub()
                                         ' Each tab a user types in turns red; Save writes the red tabs.
                                         frm.TabCtrl.ActiveTab = frm.TabCtrl.Tabs(0)

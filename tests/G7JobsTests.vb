@@ -9,16 +9,7 @@ Public Class G7JobsTests
 
     ''' <summary>Clicks the toolbar tool of that index the way a user does: its item on the form's tool strips.</summary>
     Private Shared Function ClickTool(ByVal frm As Form, ByVal mgr As UltraToolbarsManager, ByVal index As Integer) As List(Of String)
-        Dim strkey As String = mgr.Tools(index).Key
-        Dim item As ToolStripItem = Strips(frm).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)).First(Function(i) i.Name = strkey)
-        Return Messages(Sub()
-                            item.PerformClick()
-                            Application.DoEvents()
-                        End Sub)
-    End Function
-
-    Private Shared Function Strips(ByVal ctl As Control) As IEnumerable(Of ToolStrip)
-        Return ctl.Controls.Cast(Of Control).SelectMany(Function(c) If(TypeOf c Is ToolStrip, {CType(c, ToolStrip)}, Strips(c)))
+        Return TestDb.ClickTool(frm, mgr.Tools(index).Key)
     End Function
 
     ''' <summary>Runs the action answering Yes to the question it asks; returns the texts of the other boxes.</summary>
@@ -44,11 +35,6 @@ Public Class G7JobsTests
         ExecIn(StrdbGL, "INSERT INTO master_periode (branch,`year`,`month`,date_from,date_to,status) VALUES ('01',@p0,@p1,@p2,@p3,@p4)",
                Now.Year, Now.Month, New Date(Now.Year, Now.Month, 1), New Date(Now.Year, Now.Month, 1).AddMonths(1).AddDays(-1), strstatus)
     End Sub
-
-    ''' <summary>The data the screen handed to the report its viewer shows.</summary>
-    Private Shared Function ReportData(ByVal viewer As CrystalDecisions.Windows.Forms.CrystalReportViewer) As DataSet
-        Return CType(viewer.ReportSource.GetType.GetProperty("Data", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(viewer.ReportSource), DataSet)
-    End Function
 
     ''' <summary>The profit formulas and the branch's current-year profit account (equity), and a cash account (D) with an opening balance of 1000 and a journal of 300 against income (K), this month.</summary>
     Private Shared Sub SeedLedger()

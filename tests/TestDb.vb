@@ -95,4 +95,52 @@ Public Module TestDb
                          End Sub)
         Return FMain.MdiChildren.Except(before).ToArray
     End Function
+
+    ''' <summary>The screen the menu key opens, with no message box on the way.</summary>
+    Public Function OpenScreen(Of T As Form)(ByVal strkey As String) As T
+        Dim texts As List(Of String) = Nothing
+        Dim frm As Form = OpenScreens(strkey, texts).Single
+        Assert.IsEmpty(texts, strkey)
+        Return CType(frm, T)
+    End Function
+
+    ''' <summary>The item of the form's tool strips that stands for its toolbar tool of that key.</summary>
+    Public Function ToolItem(ByVal frm As Control, ByVal strkey As String) As ToolStripItem
+        Return ToolStrips(frm).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)).First(Function(i) String.Equals(i.Name, strkey, StringComparison.OrdinalIgnoreCase))
+    End Function
+
+    Private Function ToolStrips(ByVal ctl As Control) As IEnumerable(Of ToolStrip)
+        Return If(TypeOf ctl Is ToolStrip, {CType(ctl, ToolStrip)}, {}).Concat(ctl.Controls.Cast(Of Control).SelectMany(Function(c) ToolStrips(c)))
+    End Function
+
+    ''' <summary>Clicks the screen's toolbar tool of that key, as a user does, and returns the
+    ''' messages it raised.</summary>
+    Public Function ClickTool(ByVal frm As Form, ByVal strkey As String) As List(Of String)
+        Dim item As ToolStripItem = ToolItem(frm, strkey)
+        Assert.IsTrue(item.Enabled, strkey & " is not enabled")
+        Return Messages(Sub()
+                            item.PerformClick()
+                            Application.DoEvents()
+                        End Sub)
+    End Function
+
+    ''' <summary>The user lets go of the key in the control.</summary>
+    Public Sub PressKey(ByVal ctl As Control, ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(key)})
+    End Sub
+
+    ''' <summary>Types text into a cell of the grid's editor, as a user does.</summary>
+    Public Sub TypeIn(ByVal ugrid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal introw As Integer, ByVal intcol As Integer, ByVal strtext As String)
+        Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ugrid), DataGridView)
+        dgv.CurrentCell = dgv.Rows(introw).Cells(intcol)
+        dgv.BeginEdit(True)
+        dgv.EditingControl.Text = strtext
+        dgv.EndEdit()
+    End Sub
+
+    ''' <summary>The data the screen handed to the report its viewer shows (the stand-in report keeps a copy).</summary>
+    Public Function ReportData(ByVal viewer As CrystalDecisions.Windows.Forms.CrystalReportViewer) As DataSet
+        Dim report As Object = viewer.ReportSource
+        Return CType(report.GetType.GetProperty("Data", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(report), DataSet)
+    End Function
 End Module
