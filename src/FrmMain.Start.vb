@@ -80,15 +80,17 @@ Partial Public Class FrmMain
             MessageBox.Show("Pemakai atau Kata Sandi salah, silahkan ulangi lagi", "Informasi Login", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         End Try
-        strusr = struser
-        strpass = strpassword
-        StBar.Panels(1).Text = strusr
-        StBar.Panels(2).Text = strgrp
+        ' The branch list is filled before the session starts, so that picking the user's branch
+        ' leaves the marquee to PSession instead of building it twice.
         TSCBoxBra.Items.Clear()
         For Each drw As DataRow In DtBra.Rows
             TSCBoxBra.Items.Add(drw("name"))
             If drw("branch") = strgbra Then TSCBoxBra.SelectedIndex = TSCBoxBra.Items.Count - 1
         Next
+        strusr = struser
+        strpass = strpassword
+        StBar.Panels(1).Text = strusr
+        StBar.Panels(2).Text = strgrp
         PSession(True)
         Return True
     End Function
