@@ -95,35 +95,14 @@ Namespace Infragistics.Win.UltraWinStatusBar
     End Class
 
     Public Class PanelsCollection
-        Implements IEnumerable
+        Inherits KeyedItems(Of UltraStatusPanel)
 
-        Private ReadOnly _list As New List(Of UltraStatusPanel)
         Private ReadOnly _bar As UltraStatusBar
 
         Friend Sub New(bar As UltraStatusBar)
+            MyBase.New(Function(p) p.Key)
             _bar = bar
         End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _list.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(index As Integer) As UltraStatusPanel
-            Get
-                Return _list(index)
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(key As String) As UltraStatusPanel
-            Get
-                For Each p As UltraStatusPanel In _list
-                    If String.Equals(p.Key, key, StringComparison.OrdinalIgnoreCase) Then Return p
-                Next
-                Throw New KeyNotFoundException("Key not found: " & key)
-            End Get
-        End Property
 
         Public Function Add(key As String) As UltraStatusPanel
             Dim p As New UltraStatusPanel With {.Key = key}
@@ -133,14 +112,10 @@ Namespace Infragistics.Win.UltraWinStatusBar
 
         Public Sub AddRange(panels As UltraStatusPanel())
             For Each p As UltraStatusPanel In panels
-                _list.Add(p)
+                Items.Add(p)
                 _bar.Items.Add(p.Label)
             Next
         End Sub
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _list.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>A status strip showing its panels.</summary>

@@ -138,43 +138,14 @@ Namespace Infragistics.Win.UltraWinTabControl
     End Class
 
     Public Class UltraTabsCollection
-        Implements IEnumerable
+        Inherits KeyedItems(Of UltraTab)
 
-        Private ReadOnly _list As New List(Of UltraTab)
         Private ReadOnly _owner As UltraTabControl
 
         Friend Sub New(owner As UltraTabControl)
+            MyBase.New(Function(t) t.Key)
             _owner = owner
         End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _list.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(index As Integer) As UltraTab
-            Get
-                Return _list(index)
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(key As String) As UltraTab
-            Get
-                For Each t As UltraTab In _list
-                    If String.Equals(t.Key, key, StringComparison.OrdinalIgnoreCase) Then Return t
-                Next
-                Throw New KeyNotFoundException("Key not found: " & key)
-            End Get
-        End Property
-
-        Public Function IndexOf(tab As UltraTab) As Integer
-            Return _list.IndexOf(tab)
-        End Function
-
-        Public Function Exists(key As String) As Boolean
-            Return _list.Exists(Function(t) String.Equals(t.Key, key, StringComparison.OrdinalIgnoreCase))
-        End Function
 
         Public Function Add(key As String, text As String) As UltraTab
             Dim t As New UltraTab(key) With {.Text = text, .TabPage = New UltraTabPageControl()}
@@ -186,14 +157,10 @@ Namespace Infragistics.Win.UltraWinTabControl
         Public Sub AddRange(tabs As UltraTab())
             For Each t As UltraTab In tabs
                 t.Owner = _owner
-                _list.Add(t)
+                Items.Add(t)
             Next
             _owner.SyncPages()
         End Sub
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _list.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>A TabControl whose pages follow its Tabs collection.</summary>

@@ -185,12 +185,12 @@ Namespace Infragistics.Win.UltraWinToolbars
 
     ''' <summary>Tools of a manager, a toolbar or a popup menu.</summary>
     Public Class ToolsCollection
-        Implements IEnumerable
+        Inherits KeyedItems(Of ToolBase)
 
-        Private ReadOnly _list As New List(Of ToolBase)
         Private ReadOnly _owner As Object
 
         Friend Sub New(owner As Object)
+            MyBase.New(Function(t) t.Key)
             _owner = owner
         End Sub
 
@@ -203,52 +203,17 @@ Namespace Infragistics.Win.UltraWinToolbars
             End Get
         End Property
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _list.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(index As Integer) As ToolBase
-            Get
-                Return _list(index)
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(key As String) As ToolBase
-            Get
-                Dim t As ToolBase = Find(key)
-                If t Is Nothing Then Throw New KeyNotFoundException("Key not found: " & key)
-                Return t
-            End Get
-        End Property
-
-        Public Function Exists(key As String) As Boolean
-            Return Find(key) IsNot Nothing
-        End Function
-
-        Public Function IndexOf(tool As ToolBase) As Integer
-            Return _list.IndexOf(tool)
-        End Function
-
-        Private Function Find(key As String) As ToolBase
-            For Each t As ToolBase In _list
-                If String.Equals(t.Key, key, StringComparison.OrdinalIgnoreCase) Then Return t
-            Next
-            Return Nothing
-        End Function
-
         Public Function Add(tool As ToolBase) As Integer
             tool.Owner = Me
-            _list.Add(tool)
+            Items.Add(tool)
             Changed()
-            Return _list.Count - 1
+            Return Items.Count - 1
         End Function
 
         Public Sub AddRange(tools As ToolBase())
             For Each t As ToolBase In tools
                 t.Owner = Me
-                _list.Add(t)
+                Items.Add(t)
             Next
             Changed()
         End Sub
@@ -269,16 +234,16 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Sub
 
         Public Sub Remove(tool As ToolBase)
-            _list.Remove(tool)
+            Items.Remove(tool)
             tool.Owner = Nothing
             Changed()
         End Sub
 
         Public Sub Clear()
-            For Each t As ToolBase In _list
+            For Each t As ToolBase In Items
                 t.Owner = Nothing
             Next
-            _list.Clear()
+            Items.Clear()
             Changed()
         End Sub
 
@@ -286,10 +251,6 @@ Namespace Infragistics.Win.UltraWinToolbars
             Dim m As UltraToolbarsManager = Manager
             If m IsNot Nothing Then m.Rebuild()
         End Sub
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _list.GetEnumerator()
-        End Function
     End Class
 
     Public Class UltraToolbar
@@ -348,35 +309,14 @@ Namespace Infragistics.Win.UltraWinToolbars
     End Class
 
     Public Class UltraToolbarsCollection
-        Implements IEnumerable
+        Inherits KeyedItems(Of UltraToolbar)
 
-        Private ReadOnly _list As New List(Of UltraToolbar)
         Private ReadOnly _manager As UltraToolbarsManager
 
         Friend Sub New(manager As UltraToolbarsManager)
+            MyBase.New(Function(tb) tb.Key)
             _manager = manager
         End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _list.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(index As Integer) As UltraToolbar
-            Get
-                Return _list(index)
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(key As String) As UltraToolbar
-            Get
-                For Each tb As UltraToolbar In _list
-                    If String.Equals(tb.Key, key, StringComparison.OrdinalIgnoreCase) Then Return tb
-                Next
-                Throw New KeyNotFoundException("Key not found: " & key)
-            End Get
-        End Property
 
         Public Function Add(key As String) As UltraToolbar
             Dim tb As New UltraToolbar(key)
@@ -387,14 +327,10 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public Sub AddRange(toolbars As UltraToolbar())
             For Each tb As UltraToolbar In toolbars
                 tb.Manager = _manager
-                _list.Add(tb)
+                Items.Add(tb)
             Next
             _manager.Rebuild()
         End Sub
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return _list.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>Keeps the tools and toolbars and shows them as a MenuStrip / ToolStrips on DockWithinContainer.</summary>

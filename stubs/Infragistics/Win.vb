@@ -320,4 +320,49 @@ Namespace Infragistics.Win
         End Function
     End Class
 
+    ''' <summary>What the tabs, toolbars, tools and panels collections share: their items in order,
+    ''' found by index or, ignoring case, by key.</summary>
+    Public MustInherit Class KeyedItems(Of T)
+        Implements IEnumerable
+
+        Protected ReadOnly Items As New List(Of T)
+        Private ReadOnly _keyOf As Func(Of T, String)
+
+        Protected Sub New(keyOf As Func(Of T, String))
+            _keyOf = keyOf
+        End Sub
+
+        Public ReadOnly Property Count As Integer
+            Get
+                Return Items.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(index As Integer) As T
+            Get
+                Return Items(index)
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(key As String) As T
+            Get
+                Dim i As Integer = Items.FindIndex(Function(x) String.Equals(_keyOf(x), key, StringComparison.OrdinalIgnoreCase))
+                If i < 0 Then Throw New KeyNotFoundException("Key not found: " & key)
+                Return Items(i)
+            End Get
+        End Property
+
+        Public Function Exists(key As String) As Boolean
+            Return Items.Exists(Function(x) String.Equals(_keyOf(x), key, StringComparison.OrdinalIgnoreCase))
+        End Function
+
+        Public Function IndexOf(value As T) As Integer
+            Return Items.IndexOf(value)
+        End Function
+
+        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return Items.GetEnumerator()
+        End Function
+    End Class
+
 End Namespace
