@@ -473,6 +473,8 @@ CREATE TABLE `trdinvfc` (
   `tagihan` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`line`),
   KEY (`branch`, `trno`)
 );

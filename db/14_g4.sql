@@ -128,6 +128,8 @@ CREATE TABLE `trdinvfb` (
   `eop` INT NOT NULL DEFAULT 0,
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`line`),
   KEY (`branch`, `trno`)
 );
