@@ -44,7 +44,7 @@ for f in "$HERE"/*.sql; do
 done
 
 # The program's users are MariaDB accounts; anonymous accounts would shadow them on 127.0.0.1.
-# admin connects to "mysql" to change its own password.
+# admin connects to "mysql" to change its own password, and sets other users' (FrmUser: SET PASSWORD FOR).
 $SQL <<EOF
 DROP USER IF EXISTS ''@'localhost';
 DROP USER IF EXISTS ''@'$(hostname)';
@@ -52,7 +52,7 @@ DROP USER IF EXISTS 'admin'@'%';
 CREATE USER 'admin'@'%' IDENTIFIED BY 'admin';
 -- The three databases and the monthly ones named after the main one (nornemex + yyyyMM).
 GRANT ALL ON \`nornemex%\`.* TO 'admin'@'%' WITH GRANT OPTION;
-GRANT SELECT ON \`mysql\`.* TO 'admin'@'%' WITH GRANT OPTION;
+GRANT SELECT, UPDATE ON \`mysql\`.* TO 'admin'@'%' WITH GRANT OPTION;
 GRANT CREATE USER ON *.* TO 'admin'@'%';
 FLUSH PRIVILEGES;
 EOF

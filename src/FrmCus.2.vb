@@ -300,6 +300,8 @@ Partial Public Class FrmCus
         CBoxKat.Text = ""
         CBoxSales.Text = ""
         CBoxWil.Text = ""
+        ' Under Mono an emptied text keeps the old index, and picking that item again would show nothing.
+        CBoxKat.SelectedIndex = -1 : CBoxSales.SelectedIndex = -1 : CBoxWil.SelectedIndex = -1
         TBoxNPWP.Text = ""
         TBoxAlamat.Text = ""
         TBoxKota.Text = ""
@@ -419,6 +421,8 @@ Partial Public Class FrmCus
         DTPPTLhr.Value = Now
         CBoxPJk.Text = ""
         CBoxWil.Text = ""
+        ' Under Mono an emptied text keeps the old index, and picking that item again would show nothing.
+        CBoxKat.SelectedIndex = -1 : CBoxSales.SelectedIndex = -1 : CBoxWil.SelectedIndex = -1
         CBoxPAgama.Text = ""
         TBoxPIbu.Text = ""
         TBoxIDOpr.Text = ""

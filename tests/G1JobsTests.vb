@@ -135,6 +135,27 @@ Public Class G1JobsTests
     End Sub
 
     <Test>
+    Public Sub UserGivesAUserANewPasswordThatHeThenLogsInWith()
+        Exec("insert into master_user(userid,name,branch,`group`) values('t1user','T1 User',@p0,@p1)", strgbra, strgrp)
+        Exec("CREATE USER 't1user'@'%' IDENTIFIED BY 't1pass'")
+        Dim frm As FrmUser = OpenScreen(Of FrmUser)("userid")
+        Try
+            frm.GrdUser.ActiveRow = frm.GrdUser.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "t1user")
+            frm.TBoxPass.Text = "t1new"
+            frm.TBoxCPass.Text = "t1new"
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Using con As New MySqlConnection("server=" & Strsvr & ";user id=t1user;pwd=t1new")
+                con.Open()
+            End Using
+        Finally
+            frm.Close()
+            Exec("delete from master_user where userid='t1user'")
+            Exec("DROP USER IF EXISTS 't1user'@'%'")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub GroupSavesANewGroup()
         Dim frm As FrmGroup = OpenScreen(Of FrmGroup)("group")
         Try
@@ -266,6 +287,41 @@ Public Class G1JobsTests
             frm.Close()
             Exec("delete from master_customer_sev where msisdn1='T1-0811'")
             Exec("delete from master_customer where name='T1 Pelanggan'")
+            Exec("delete from master_category_supplier where code='91'")
+            Exec("delete from master_sales where code='T1SL'")
+            Exec("delete from master_wilayah where code='T1WL'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub PelangganMakesTwoNewCustomersOneAfterTheOtherThenEditsOneAndDeletesOne()
+        MainWindow()
+        Exec("insert into master_category_supplier(code,name) values('91','T1 Kategori')")
+        Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
+        Exec("insert into master_wilayah(branch,code,name) values(@p0,'T1WL','T1 Wilayah')", strgbra)
+        Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
+        Try
+            For Each strname As String In {"T1 Toko Maju", "T1 Kios Sejahtera"}
+                Assert.IsEmpty(ClickTool(frm, "new"))
+                Typed(frm.TBoxNama, strname)
+                frm.CBoxSales.SelectedIndex = frm.CBoxSales.FindString("T1SL")
+                frm.CBoxKat.SelectedIndex = frm.CBoxKat.FindString("T1 Kategori")
+                frm.CBoxWil.SelectedIndex = frm.CBoxWil.FindString("T1WL")
+                Dim texts As List(Of String) = ClickTool(frm, "save")
+                Assert.IsTrue(Saved(texts), strname & ": " & String.Join("|", texts))
+            Next
+            Dim strcode As String = Exec("select code from master_customer where branch=@p0 and name='T1 Toko Maju'", strgbra).ToString
+            Assert.AreEqual(1L, Exec("select count(*) from master_customer where branch=@p0 and name='T1 Kios Sejahtera'", strgbra))
+            frm.GrdCus.ActiveRow = frm.GrdCus.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = strcode)
+            Typed(frm.TBoxNama, "T1 Toko Maju Jaya")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Toko Maju Jaya", Exec("select name from master_customer where branch=@p0 and code=@p1", strgbra, strcode))
+            frm.GrdCus.ActiveRow = frm.GrdCus.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = strcode)
+            ClickTool(frm, "delete")
+            Assert.AreEqual(0L, Exec("select count(*) from master_customer where branch=@p0 and code=@p1", strgbra, strcode))
+        Finally
+            frm.Close()
+            Exec("delete from master_customer where name like 'T1 %'")
             Exec("delete from master_category_supplier where code='91'")
             Exec("delete from master_sales where code='T1SL'")
             Exec("delete from master_wilayah where code='T1WL'")
