@@ -276,10 +276,10 @@ CREATE TABLE `absensi` (
   PRIMARY KEY (`branch`, `trdate`, `nik`)
 );
 
--- Salary components of a branch.
+-- Salary components of a branch; a new one (saved with code 0) takes the next code.
 CREATE TABLE `master_komponen_sal` (
   `branch` VARCHAR(10) NOT NULL,
-  `code` INT NOT NULL,
+  `code` INT NOT NULL AUTO_INCREMENT,
   `Nama` VARCHAR(100) NOT NULL DEFAULT '',
   `faktor` VARCHAR(2) NOT NULL DEFAULT '',
   `hitung_hr_kerja` VARCHAR(2) NOT NULL DEFAULT '',
@@ -288,7 +288,8 @@ CREATE TABLE `master_komponen_sal` (
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   `user_update` VARCHAR(20) NOT NULL DEFAULT '',
   `grpu` VARCHAR(10) NOT NULL DEFAULT '',
-  PRIMARY KEY (`branch`, `code`)
+  PRIMARY KEY (`branch`, `code`),
+  KEY (`code`)
 );
 
 -- The employees a branch pays, and how (hitung).

@@ -373,7 +373,7 @@ Partial Public Class FrmGaji
                 End If
 
                 ' The list behind CBoHitGjPeriod is rebuilt so that cell 6 reflects the cleared
-                ' flag. The column order 0 to 7 must match the cell indexes used by the period
+                ' flag. The column order 0 to 9 must match the cell indexes used by the period
                 ' checks and by this handler.
                 DtPeriodeHitung.Clear()
                 mySQL = "select `year`,`month`,`date_from`,`date_to`,`tgl_hitung_gaji`,`tgl_proses_hitung_gaji`,`user_proses_hitung_gaji` from master_periode_salary where branch=@branch order by `year`,`month`"
@@ -417,6 +417,8 @@ Partial Public Class FrmGaji
                     newrow(5) = d_tgl_hitung_gaji
                     newrow(6) = tgproses
                     newrow(7) = myuser
+                    newrow(8) = d_from.ToString("yyyyMMdd")
+                    newrow(9) = d_to.ToString("yyyyMMdd")
                     DtPeriodeHitung.Rows.Add(newrow)
 
                 End While

@@ -117,7 +117,7 @@ Partial Public Class FrmGaji
                     tgl_proses = dtstart_proses_gaji.ToString
                 Catch ex As Exception
                 End Try
-                ' Column order 0 to 7 must match the schema of DtPeriodeHitung. Column 0 is the
+                ' Column order 0 to 9 must match the schema of DtPeriodeHitung. Column 0 is the
                 ' display text and the rest hold the raw values.
                 dtRow = DtPeriodeHitung.NewRow
                 dtRow(0) = yr & Microsoft.VisualBasic.Right("00" & bln, 2) & "  (" & dtdate_from & " s/d " & dtdate_to & ")   " & _
@@ -132,6 +132,8 @@ Partial Public Class FrmGaji
                 dtRow(5) = (dtstart_hitung_gaji)
                 dtRow(6) = tgl_proses
                 dtRow(7) = (user_edit)
+                dtRow(8) = dtdate_from.ToString("yyyyMMdd")
+                dtRow(9) = dtdate_to.ToString("yyyyMMdd")
                 DtPeriodeHitung.Rows.Add(dtRow)
             End While
             ' The reader is closed before the connection. A reader left open would block further

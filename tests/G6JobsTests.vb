@@ -8,7 +8,8 @@ Public Class G6JobsTests
     Public Sub Pph21TaxesEachSliceOfIncomeAtItsBracketRate()
         Dim intyr As Integer = Now.Year
         MainWindow()
-        ExecIn(StrdbPersonalia, "DELETE FROM master_pph_iuran WHERE tahun=@p0", intyr)
+        ' The seeded brackets of the year are set aside (as year -yyyy) and put back afterwards.
+        ExecIn(StrdbPersonalia, "UPDATE master_pph_iuran SET tahun=-tahun WHERE tahun=@p0", intyr)
         For Each b As Integer() In {New Integer() {0, 50000000, 5}, New Integer() {50000000, 250000000, 15}, New Integer() {250000000, 500000000, 25}, New Integer() {500000000, -1, 30}}
             ExecIn(StrdbPersonalia, "INSERT INTO master_pph_iuran (tahun, batas1, batas2, iuran_npwp, iuran_non_npwp) VALUES (@p0, @p1, @p2, @p3, 20)", intyr, b(0), b(1), b(2))
         Next
@@ -26,6 +27,7 @@ Public Class G6JobsTests
             frm.Close()
         Finally
             ExecIn(StrdbPersonalia, "DELETE FROM master_pph_iuran WHERE tahun=@p0", intyr)
+            ExecIn(StrdbPersonalia, "UPDATE master_pph_iuran SET tahun=-tahun WHERE tahun=-@p0", intyr)
         End Try
     End Sub
 
@@ -65,7 +67,7 @@ Public Class G6JobsTests
 
     ''' <summary>Clicks the button and answers OK to the screen's OK/Cancel question (title starting
     ''' with strtitle); returns the texts of the other message boxes it showed.</summary>
-    Private Function ClickConfirmed(ByVal btn As Control, ByVal strtitle As String) As List(Of String)
+    Friend Shared Function ClickConfirmed(ByVal btn As Control, ByVal strtitle As String) As List(Of String)
         Dim answer As New Timer With {.Interval = 30}
         AddHandler answer.Tick, Sub()
                                     For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.Text.StartsWith(strtitle)).ToList

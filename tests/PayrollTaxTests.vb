@@ -1,0 +1,115 @@
+''' <summary>
+''' Payroll jobs of issue 20: salary components, THR after a salary run, the extra pay for tax and
+''' PPh 21 by PTKP status, on the seeded components, PTKP and brackets.
+''' </summary>
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class PayrollTaxTests
+
+    ''' <summary>Employees 20001 (TK/0) and 20002 (K/2) of the branch with a tax number, paid a fixed
+    ''' 10,000,000 of component 1, and the pay period January of this year.</summary>
+    Private Sub Staff()
+        ClearStaff()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, cd_branch, sts_kywn, pelamar, tgl_mskkrj, pph, npwp) VALUES " &
+               "(@p0, '20001', 'T20 Ani', @p0, '1', 1, '2000-01-01', 'TK/0', '01.234.567.8-901.000'), (@p0, '20002', 'T20 Budi', @p0, '1', 1, '2000-01-01', 'K/2', '02.345.678.9-012.000')", strgbra)
+        ExecIn(StrdbPersonalia, "INSERT INTO krwn_sal (branch, nik, hitung) VALUES (@p0, '20001', '1'), (@p0, '20002', '1')", strgbra)
+        ExecIn(StrdbPersonalia, "INSERT INTO krwn_sal_nilai (branch, nik, cd_kom, kom_faktor, nilai, dt_efective) VALUES (@p0, '20001', 1, '+', 10000000, '2000-01-01'), (@p0, '20002', 1, '+', 10000000, '2000-01-01')", strgbra)
+        ExecIn(StrdbPersonalia, "INSERT INTO master_periode_salary (branch, `year`, `month`, date_from, date_to, tgl_hitung_gaji) VALUES (@p0, @p1, 1, @p2, @p3, @p2)", strgbra, Now.Year, New Date(Now.Year, 1, 1), New Date(Now.Year, 1, 31))
+    End Sub
+
+    Private Sub ClearStaff()
+        For Each strtable As String In {"apk_pribadi", "krwn_sal", "krwn_sal_nilai", "krwn_sal_byr", "absensi1", "krwn_sal_byr_pjk", "krwn_pjk_byr"}
+            ExecIn(StrdbPersonalia, "DELETE FROM " & strtable & " WHERE nik IN ('20001', '20002')")
+        Next
+        ExecIn(StrdbPersonalia, "DELETE FROM master_periode_salary WHERE `year`=@p0 AND `month`=1", Now.Year)
+    End Sub
+
+    <Test>
+    Public Sub NewSalaryComponentsTakeTheCodesAfterTheFixedOnes()
+        MainWindow()
+        ExecIn(StrdbPersonalia, "DELETE FROM master_komponen_sal WHERE Nama LIKE 'T20 %'")
+        Try
+            Dim frm As FrmGaji = OpenScreen(Of FrmGaji)("pgaji")
+            frm.TabCtr1.ActiveTab = frm.TabCtr1.Tabs("3")
+            For Each strname As String In {"T20 Uang Makan", "T20 Uang Lembur"}
+                Assert.IsEmpty(ClickTool(frm, "New"))
+                frm.TBoxSetKompNama.Text = strname
+                PressKey(frm.TBoxSetKompNama, Keys.A)
+                Dim texts As List(Of String) = ClickTool(frm, "Save")
+                Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+                StringAssert.Contains("telah disimpan", texts(0))
+            Next
+            Dim intcode As Integer = CInt(ExecIn(StrdbPersonalia, "select code from master_komponen_sal where branch=@p0 and Nama='T20 Uang Makan'", strgbra))
+            Assert.Greater(intcode, 42)
+            Assert.AreEqual(intcode + 1, ExecIn(StrdbPersonalia, "select code from master_komponen_sal where branch=@p0 and Nama='T20 Uang Lembur'", strgbra))
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM master_komponen_sal WHERE Nama LIKE 'T20 %'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub ThrAfterASalaryRunIsWrittenInThePeriodOfItsPayDate()
+        MainWindow()
+        Staff()
+        Try
+            Dim frm As FrmGaji = OpenScreen(Of FrmGaji)("pgaji")
+            frm.CBoHitGjPeriod.ActiveRow = frm.CBoHitGjPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = CStr(Now.Year) AndAlso r.Cells(2).Text = "1")
+            Dim texts As List(Of String) = G6JobsTests.ClickConfirmed(frm.BtnHitGjHitung, "Konfirmasi Hitung Gaji")
+            StringAssert.Contains("Perhitungan Gaji Selesai", String.Join("|", texts))
+            frm.CBoxTHR.Text = "Lebaran"
+            frm.DtpHitThr.Value = New Date(Now.Year, 1, 20)
+            frm.DtpHitThrbyr.Value = New Date(Now.Year, 1, 25)
+            texts = G6JobsTests.ClickConfirmed(frm.BtnTHRHitGjHitung, "Konfirmasi Hitung THR")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("Perhitungan THR Selesai", texts(0))
+            Assert.AreEqual(Now.Year & "/1 10000000", ExecIn(StrdbPersonalia, "select concat(`year`, '/', `month`, ' ', round(total)) from krwn_sal_byr where nik='20001' and cd_kom=25 and keterangan='Lebaran'"))
+            frm.Close()
+        Finally
+            ClearStaff()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub ExtraPayForTaxIsSavedUnderItsComponentAndPeriod()
+        MainWindow()
+        Staff()
+        Try
+            Dim frm As FrmGajiPajak = OpenScreen(Of FrmGajiPajak)("PayrollPajak1")
+            frm.CBoGjPeriod.SelectedItem = Now.Year & "01"
+            Assert.IsEmpty(Messages(Sub() frm.CBoGjKd.ActiveRow = frm.CBoGjKd.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text = "Premi")))
+            Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow = frm.GrdGaji.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text.Trim = "20001")
+            TypeIn(frm.GrdGaji, row.Index, 3, "750000")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Assert.AreEqual("17 + 750000", ExecIn(StrdbPersonalia, "select concat_ws(' ', cd_kom, kom_faktor, round(total)) from krwn_sal_byr_pjk where branch=@p0 and `year`=@p1 and `month`=1 and nik='20001'", strgbra, Now.Year))
+            frm.Close()
+        Finally
+            ClearStaff()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub Pph21OfTheMonthFollowsEachStaffsPtkpStatus()
+        MainWindow()
+        Staff()
+        ExecIn(StrdbPersonalia, "INSERT INTO krwn_sal_byr (branch, `year`, `month`, nik, cd_kom, kom_faktor, total) VALUES (@p0, @p1, 1, '20001', 1, '+', 10000000), (@p0, @p1, 1, '20002', 1, '+', 10000000)", strgbra, Now.Year)
+        Try
+            Dim frm As FrmHitungPajak = OpenScreen(Of FrmHitungPajak)("PayrollPajak2")
+            frm.CboPeriod.ActiveRow = frm.CboPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text = Now.Year & "01")
+            Assert.IsEmpty(Messages(Sub() frm.BtnPphGrossup.PerformClick()))
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("Telah disimpan", texts(0))
+            ' Grossed up, the tax paid as an allowance is taxed too: a year's 120,000,000 plus the tax,
+            ' less 6,000,000 job costs and the PTKP, taxed 5% to 60,000,000 and 15% above, by the
+            ' month. TK/0: 63,529,412 taxed 3,529,412; K/2: 48,947,368 taxed 2,447,368.
+            Dim strtax As String = "select concat_ws(' ', st, `1`, `5`, `6`, `10`) from krwn_pjk_byr where branch=@p0 and `year`=@p1 and `month`=1 and nik=@p2"
+            Assert.AreEqual("TK/0 10000000 294118 294118 4500000", ExecIn(StrdbPersonalia, strtax, strgbra, Now.Year, "20001"))
+            Assert.AreEqual("K/2 10000000 203947 203947 5625000", ExecIn(StrdbPersonalia, strtax, strgbra, Now.Year, "20002"))
+            frm.Close()
+        Finally
+            ClearStaff()
+        End Try
+    End Sub
+End Class
