@@ -173,6 +173,7 @@ INSERT INTO `master_transaction` (`code`, `name`, `constanta`) VALUES
 ('JPB', 'Jurnal Kas Bank', 'JPB'),
 ('JPJ', 'Jurnal Tahun Lalu', 'JPJ'),
 ('JVC', 'Jurnal Voucher', 'JVC'),
+('MMM', 'Lain-lain', 'MMM'),
 ('POF', 'Purchase Order', 'POF'),
 ('POS', 'Purchase Order Electric', 'POS'),
 ('WKB', 'Pengeluaran Barang', 'WKB'),
