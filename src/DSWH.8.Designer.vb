@@ -2155,6 +2155,8 @@ Partial Public Class DSWH
             Me.TableName = "DtSA"
             Me.BeginInit
             Me.InitClass
+            ' FrmSAPrint writes the product's code (product1) after trnoxx, at 13.
+            Me.Columns.Add("product1", GetType(String)).SetOrdinal(13)
             Me.EndInit
         End Sub
 

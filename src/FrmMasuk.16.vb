@@ -273,7 +273,7 @@ Partial Public Class FrmMasuk
             End While
             reader1.Close()
             'master so
-            strsql = "select a.`trdate`,b.`product`,b.`qty`,b.`colli`,b.`location` from trhsafa a,trdsafa b where  a.`branch`=b.`branch` AND a.`trno`=b.`trno` AND a.`branch`=@cab AND (a.`trdate` BETWEEN @dtfrom AND @dtto) order by a.`trno`"
+            strsql = "select a.`trdate`,b.`product`,b.`qty`,b.`colli`,b.`location`,c.`desc`,b.`price` from trhsafa a,trdsafa b,master_product c where  a.`branch`=b.`branch` AND a.`trno`=b.`trno` AND b.`product`= c.`product` AND a.`branch`=@cab AND (a.`trdate` BETWEEN @dtfrom AND @dtto) order by a.`trno`"
             ' Stock opname lines add to the opening columns 5/6, valued at qty times price divided
             ' by 1.1.
             strcmd1 = New MySqlCommand(strsql, conn1)
