@@ -407,7 +407,7 @@ CREATE TABLE `trhinvfa` (
   `type_sales` VARCHAR(1) NOT NULL DEFAULT '',
   `cd_wil` VARCHAR(20) NOT NULL DEFAULT '',
   `top` INT NOT NULL DEFAULT 0,
-  `dt_due_pay` DATE AS (`trdate` + INTERVAL `top` DAY) STORED,
+  `dt_due_pay` DATE NULL,
   `disc` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `disca` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `pay_cash` DECIMAL(18,2) NOT NULL DEFAULT 0,

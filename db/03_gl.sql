@@ -2,19 +2,20 @@
 -- their tables here.
 USE `nornemex_gl`;
 
--- The ledger's running numbers per branch and form code (ObteNiaTra.F_GenerateGL).
-CREATE TABLE `master_run_no` (
+-- The ledger's running numbers per branch and form code (ObteNiaTra.F_GenerateGL, and the
+-- journal import FrmTrxImport, which reads and moves them itself).
+CREATE TABLE `master_running_number` (
   `branch` VARCHAR(10) NOT NULL,
   `formcode` VARCHAR(10) NOT NULL,
-  `no` INT NOT NULL DEFAULT 0,
+  `number` INT NOT NULL DEFAULT 0,
   PRIMARY KEY (`branch`, `formcode`)
 );
 
 DELIMITER //
 CREATE PROCEDURE `sp_run_no`(IN cbranch VARCHAR(10), IN cformcode VARCHAR(10), OUT intno INT)
 BEGIN
-  INSERT INTO `master_run_no` (`branch`, `formcode`, `no`) VALUES (cbranch, cformcode, LAST_INSERT_ID(1))
-    ON DUPLICATE KEY UPDATE `no` = LAST_INSERT_ID(`no` + 1);
+  INSERT INTO `master_running_number` (`branch`, `formcode`, `number`) VALUES (cbranch, cformcode, LAST_INSERT_ID(1))
+    ON DUPLICATE KEY UPDATE `number` = LAST_INSERT_ID(`number` + 1);
   SET intno = LAST_INSERT_ID();
 END //
 DELIMITER ;

@@ -53,6 +53,8 @@ CREATE USER 'admin'@'%' IDENTIFIED BY 'admin';
 -- The three databases and the monthly ones named after the main one (nornemex + yyyyMM).
 GRANT ALL ON \`nornemex%\`.* TO 'admin'@'%' WITH GRANT OPTION;
 GRANT SELECT ON \`mysql\`.* TO 'admin'@'%' WITH GRANT OPTION;
+-- The month closing's archives, the branch and yyyyMM (01202612): it drops, makes and fills them.
+GRANT ALL ON \`%20____\`.* TO 'admin'@'%';
 GRANT CREATE USER ON *.* TO 'admin'@'%';
 FLUSH PRIVILEGES;
 EOF

@@ -50,9 +50,9 @@ Partial Public Class FrmGLRekening
                 strinsupdel = "DELETE FROM master_rek WHERE `kd_tbl_rek`=@kd_tbl_rek and `code`=@code"
 
                 My_Command = New MySqlCommand(strinsupdel, My_Connection)
-                ' The table code comes from the second cell of the selected combo row, not the
-                ' combo text, so a row must be active.
-                My_Command.Parameters.AddWithValue("@kd_tbl_rek", CBoRKode.ActiveRow.Cells(1).Text)
+                ' The table code comes from the first cell (Rekening) of the selected combo row,
+                ' not the combo text, so a row must be active.
+                My_Command.Parameters.AddWithValue("@kd_tbl_rek", CBoRKode.ActiveRow.Cells(0).Text)
                 My_Command.Parameters.AddWithValue("@code", TBoxRNo.Text)
                 My_Command.ExecuteNonQuery()
 
@@ -86,7 +86,7 @@ Partial Public Class FrmGLRekening
                     ' placeholder either statement may use.
                     My_Command.Parameters.AddWithValue("@user", strusr)
                     My_Command.Parameters.AddWithValue("@grp", strgrp)
-                    My_Command.Parameters.AddWithValue("@kd_tbl_rek", CBoRKode.ActiveRow.Cells(1).Text)
+                    My_Command.Parameters.AddWithValue("@kd_tbl_rek", CBoRKode.ActiveRow.Cells(0).Text)
                     My_Command.Parameters.AddWithValue("@code", TBoxRNo.Text)
                     My_Command.Parameters.AddWithValue("@name", TBoxRNama.Text)
                     My_Command.ExecuteNonQuery()

@@ -25,9 +25,9 @@ Partial Public Class FrmHitPrestasi
         Dim strfull1 As String
         Dim strdbGrbra As String
         Me.Cursor = Cursors.WaitCursor
-        ' First-period transactions are read from a database named StrdbMain followed by the
-        ' yyyyMM of dtf1.
-        strdbGrbra = StrdbMain & dtf1.ToString("yyyyMM")
+        ' First-period transactions are read from the archive that the month closing made: the
+        ' branch code followed by the yyyyMM of dtf1.
+        strdbGrbra = strgbra & dtf1.ToString("yyyyMM")
         ' DaysInMonth is always 28 to 31, so strfull is always an eight-digit yyyyMMdd value for
         ' the last day of dtf1's month. strfull1 is the first day of dtf2's month.
         strfull = dtf1.ToString("yyyyMM") & System.DateTime.DaysInMonth(dtf1.Year, dtf1.Month)

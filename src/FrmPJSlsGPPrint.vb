@@ -462,12 +462,12 @@ Public Class FrmPJSlsGPPrint
             Dtp2.Value = Dtp1.Value
             DtPeriod.Rows.Clear()
             Dim branch As String = ""
-            ' The database prefix is "nornemex" whenever the combo has text and empty otherwise.
+            ' The database prefix is the branch's code whenever the combo has text and empty otherwise.
             ' An exception here, such as no active combo row, is caught silently and leaves
             ' DtPeriod empty.
             If CboBra.Text.Trim <> "" Then
                 If CboBra.ActiveRow.Cells(1).Text.Trim = CboBra.ActiveRow.Cells(1).Text.Trim Then
-                    branch = "nornemex"
+                    branch = strgbra
                 Else
                     branch = CboBra.ActiveRow.Cells(1).Text.Trim
                 End If
@@ -480,7 +480,8 @@ Public Class FrmPJSlsGPPrint
                 ' dates.
                 If Dtp2.Value.ToString("yyyyMM") >= Dtp1.Value.ToString("yyyyMM") Then
                     ' One period row per month, all in Dtp1's year. March to May 2013 gives
-                    ' 201303, 201304 and 201305, with databases nornemex201303 and so on.
+                    ' 201303, 201304 and 201305, with the closing's archives 01201303 and so on
+                    ' for branch 01.
                     For i = Dtp1.Value.Month To Dtp2.Value.Month
                         RowT = DtPeriod.NewRow
                         RowT(0) = Dtp1.Value.Year & Microsoft.VisualBasic.Right("0" & i, 2) : RowT(1) = branch.Trim & RowT(0) : DtPeriod.Rows.Add(RowT)
@@ -518,7 +519,7 @@ Public Class FrmPJSlsGPPrint
             Dim branch As String = ""
             If CboBra.Text.Trim <> "" Then
                 If CboBra.ActiveRow.Cells(1).Text.Trim = CboBra.ActiveRow.Cells(1).Text.Trim Then
-                    branch = "nornemex"
+                    branch = strgbra
                 Else
                     branch = CboBra.ActiveRow.Cells(1).Text.Trim
                 End If

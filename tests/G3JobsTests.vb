@@ -359,8 +359,8 @@ Public Class G3JobsTests
         MainWindow()
         Dim intyear As Integer = Now.Year - 1
         Dim strperiode As String = intyear & "11"
-        ' The period's first month is read from its monthly database (the main one's name and yyyyMM).
-        Dim strdbmonth As String = StrdbMain & strperiode
+        ' The period's first month is read from the month closing's archive (the branch and yyyyMM).
+        Dim strdbmonth As String = strgbra & strperiode
         Dim CleanUp = Sub()
                           Exec("DROP DATABASE IF EXISTS `" & strdbmonth & "`")
                           Exec("DELETE FROM `master_sales` WHERE `code`='T3K'")

@@ -1,0 +1,47 @@
+-- The month closing (FrmClosing), the ledger's account settings (FrmGLRekening) and the POS
+-- journal import (FrmTrxImport).
+USE `nornemex`;
+
+-- What of a goods receipt or issue line is already used; the closing keeps a document while
+-- qty - qty2 is left.
+ALTER TABLE `trdsrnfa` ADD COLUMN IF NOT EXISTS `qty2` DECIMAL(18,2) NOT NULL DEFAULT 0 AFTER `qty`;
+ALTER TABLE `trdsinfa` ADD COLUMN IF NOT EXISTS `qty2` DECIMAL(18,2) NOT NULL DEFAULT 0 AFTER `qty`;
+
+-- The amount of an electric sale's line, that the POS journal import posts.
+ALTER TABLE `trdinvfb` ADD COLUMN IF NOT EXISTS `tagihan` DECIMAL(18,2) NOT NULL DEFAULT 0;
+
+-- An invoice falls due `top` days after its date: set on every write rather than generated, so
+-- that the closing's archive takes the column's value as it takes every other.
+CREATE TRIGGER `trhinvfa_bi` BEFORE INSERT ON `trhinvfa` FOR EACH ROW SET NEW.`dt_due_pay` = NEW.`trdate` + INTERVAL NEW.`top` DAY;
+CREATE TRIGGER `trhinvfa_bu` BEFORE UPDATE ON `trhinvfa` FOR EACH ROW SET NEW.`dt_due_pay` = NEW.`trdate` + INTERVAL NEW.`top` DAY;
+
+-- The canvassers' sales from the 21st to the end of a month, per salesperson and product, as the
+-- opening balance of the next commission period (strperiod, yyyyMM) that FrmHitKomisi adds to
+-- that period's own invoices. Run by the month closing; a second run replaces the period's rows.
+DELIMITER //
+CREATE PROCEDURE `sp_mu_saldo_awal`(IN strbra VARCHAR(10), IN strperiod VARCHAR(6), IN strtgl1 DATE, IN strtgl2 DATE)
+BEGIN
+  DELETE FROM `mu_saldo_awal` WHERE `branch` = strbra AND `period` = strperiod;
+  INSERT INTO `mu_saldo_awal` (`branch`, `period`, `cd_sls`, `product`, `jlh`, `total_sev`)
+  SELECT a.`branch`, strperiod, a.`cd_sales`, b.`product`, SUM(b.`qty`), SUM(b.`qty` * b.`price` - b.`disca`)
+  FROM `trhinvfa` a JOIN `trdinvfc` b ON a.`branch` = b.`branch` AND a.`trno` = b.`trno`
+  WHERE a.`branch` = strbra AND a.`type_sales` = '4' AND a.`type` IN ('002','003','006','009','010','011')
+    AND a.`trdate` BETWEEN strtgl1 AND strtgl2
+  GROUP BY a.`cd_sales`, b.`product`;
+END //
+DELIMITER ;
+
+USE `nornemex_gl`;
+
+-- The ledger accounts of a product in a branch: stock, sales and cost of sales.
+CREATE TABLE `product_rekening` (
+  `branch` VARCHAR(10) NOT NULL,
+  `product` VARCHAR(20) NOT NULL,
+  `rek_persediaan` VARCHAR(20) NOT NULL DEFAULT '',
+  `rek_penjualan` VARCHAR(20) NOT NULL DEFAULT '',
+  `rek_hpp` VARCHAR(20) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `product`)
+);
+
+-- The days the journal import has posted, per kind of transaction (INV, APN, WPB, WKB, DPU).
+CREATE TABLE `master_closing_harian` LIKE `nornemex`.`master_closing_harian`;

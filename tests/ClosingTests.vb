@@ -1,0 +1,207 @@
+''' <summary>
+''' The month closing and its archive, the ledger closing, the chart of accounts' codes and product
+''' accounts, and the POS journal import, each driven from its menu key.
+''' </summary>
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class ClosingTests
+
+    ''' <summary>Runs the action answering Yes to every question; returns the texts of the other boxes.</summary>
+    Private Shared Function AnsweringYes(ByVal action As Action) As List(Of String)
+        Dim yes As New Timer With {.Interval = 50}
+        AddHandler yes.Tick, Sub()
+                                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
+                                     Dim btn As Button = frm.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                                     If frm.Modal AndAlso btn IsNot Nothing Then btn.PerformClick()
+                                 Next
+                             End Sub
+        yes.Start()
+        Try
+            Return Messages(action)
+        Finally
+            yes.Stop()
+        End Try
+    End Function
+
+    Private Shared ReadOnly ThisMonth As New Date(Now.Year, Now.Month, 1)
+    Private Shared ReadOnly Archive As String = "01" & ThisMonth.ToString("yyyyMM")
+
+    ''' <summary>This month open and the next one not yet, in both databases, as the seed leaves them.</summary>
+    Private Shared Sub ReopenThisMonth()
+        For Each strdb As String In {StrdbMain, StrdbGL}
+            ExecIn(strdb, "UPDATE master_periode SET status=IF(date_from=@p0,'O','') WHERE branch='01' AND date_from>=@p0", ThisMonth)
+        Next
+    End Sub
+
+    ''' <summary>The ledger account (account number, name) of a group, with its account and sub-account levels.</summary>
+    Private Shared Sub SeedAccount(ByVal straccount As String, ByVal strname As String)
+        ExecIn(StrdbGL, "INSERT IGNORE INTO master_rek_sub (kd_tbl_rek,kd_rek,code,name) VALUES (LEFT(@p0,1),MID(@p0,2,2),MID(@p0,4,3),'T17 Sub')", straccount)
+        ExecIn(StrdbGL, "INSERT INTO master_rek_sub2 (kd_tbl_rek,kd_rek,sub_kd_rek,code,name,account) VALUES (LEFT(@p0,1),MID(@p0,2,2),MID(@p0,4,3),RIGHT(@p0,4),@p1,@p0)", straccount, strname)
+    End Sub
+
+    <SetUp>
+    Public Sub Start()
+        MainWindow()
+    End Sub
+
+    <TearDown>
+    Public Sub CleanUp()
+        For Each frm As Form In MainWindow().MdiChildren
+            frm.Close()
+        Next
+        ReopenThisMonth()
+        Exec("DROP DATABASE IF EXISTS `" & Archive & "`")
+        If IO.Directory.Exists(Folder) Then IO.Directory.Delete(Folder, True)
+        For Each strfile As String In IO.Directory.GetFiles(Environment.CurrentDirectory, "01*-*.txt")
+            IO.File.Delete(strfile)
+        Next
+        Exec("DELETE FROM trhinvfa WHERE cd_sales='T17S'")
+        Exec("DELETE FROM trdinvfc WHERE product='T17P'")
+        Exec("DELETE FROM trdinvfa WHERE product='T17P'")
+        Exec("DELETE FROM mu_saldo_awal WHERE cd_sls='T17S'")
+        Exec("DELETE FROM master_sales WHERE code='T17S'")
+        Exec("DELETE FROM master_customer WHERE code='T17C'")
+        Exec("DELETE FROM master_product WHERE product='T17P'")
+        ExecIn(StrdbPersonalia, "DELETE FROM master_periode_salary WHERE branch='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month)
+        For Each strtable As String In {"master_tabel_rek", "master_rek", "master_rek_sub", "master_rek_sub2"}
+            ExecIn(StrdbGL, "DELETE FROM " & strtable & " WHERE name LIKE 'T17%'")
+        Next
+        ExecIn(StrdbGL, "DELETE FROM trdjvfa WHERE norek LIKE '_97%' OR trno IN (SELECT trno FROM trhjvfa WHERE branch='01' AND trdate=@p0)", ThisMonth.AddDays(2))
+        ExecIn(StrdbGL, "DELETE FROM trhjvfa WHERE Remarks LIKE 'T17%' OR trdate=@p0", ThisMonth.AddDays(2))
+        ExecIn(StrdbGL, "DELETE FROM master_setup")
+        ExecIn(StrdbGL, "DELETE FROM master_setup1 WHERE branch='01'")
+        ExecIn(StrdbGL, "DELETE FROM product_rekening WHERE product='T17P'")
+        ExecIn(StrdbGL, "DELETE FROM master_running_number WHERE branch='01' AND formcode='JVC'")
+        ExecIn(StrdbGL, "DELETE FROM master_closing_harian WHERE branch='01'")
+    End Sub
+
+    Private Shared ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath, "ClosingTests")
+
+    <Test>
+    Public Sub MonthClosingEndsAndLeavesItsArchiveForHitungTargetAndSalesAndGP()
+        Exec("INSERT INTO master_sales (branch,code,name,status,level,nik) VALUES ('01','T17S','T17 Canvas',1,'1','T17N')")
+        Exec("INSERT INTO trhinvfa (branch,trno,trdate,type,type_sales,cd_sales,tagihan_sev) VALUES ('01',97017,@p0,'002','4','T17S',250)", ThisMonth.AddDays(21))
+        Exec("INSERT INTO trdinvfc (branch,trno,product,qty,price,disca) VALUES ('01',97017,'T17P',5,50,0)")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmClosing = CType(OpenScreens("Closing", texts).Single, FrmClosing)
+        Assert.IsEmpty(texts)
+        ' The setting closingbackup=1 (Myconfig.xml) makes the closing move the month to its archive.
+        frm.StrClosingBackup = "1"
+        IO.Directory.CreateDirectory(Folder)
+        frm.TBoxLokasi.Text = Folder
+        frm.CboPeriode.ActiveRow = frm.CboPeriode.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(3).Value = ThisMonth)
+        texts = AnsweringYes(Sub() frm.BtnOk.PerformClick())
+        ' Without 7za.exe the transfer files before and after the closing are not packed: "Error code" twice, the closing goes on.
+        Assert.That(texts, Has.None.Contains("Gagal").And.None.Contains("procedure"), String.Join(vbLf, texts))
+        Assert.AreEqual("Closing Selesai", frm.Label3.Text)
+        Assert.AreEqual("C", Exec("SELECT status FROM master_periode WHERE branch='01' AND date_from=@p0", ThisMonth))
+        Assert.AreEqual("O", Exec("SELECT status FROM master_periode WHERE branch='01' AND date_from=@p0", ThisMonth.AddMonths(1)))
+        Assert.AreEqual(250D, Exec("SELECT total_sev FROM mu_saldo_awal WHERE branch='01' AND period=@p0 AND cd_sls='T17S'", ThisMonth.AddMonths(1).ToString("yyyyMM")), "the canvassers' sales from the 21st open the next commission period")
+        Assert.AreEqual(250D, ExecIn(Archive, "SELECT tagihan_sev FROM trhinvfa WHERE trno=97017"), "the month's sale in its archive")
+
+        ExecIn(StrdbPersonalia, "INSERT INTO master_periode_salary (branch,`year`,`month`,date_from,date_to) VALUES ('01',@p0,@p1,@p2,@p3)", Now.Year, Now.Month, ThisMonth.AddDays(20), ThisMonth.AddMonths(1).AddDays(19))
+        Dim hit As FrmHitPrestasi = CType(OpenScreens("penjualan54", texts).Single, FrmHitPrestasi)
+        texts = Messages(Sub()
+                             hit.CboPeriod.Text = ThisMonth.ToString("yyyyMM")
+                             hit.BtnHit.PerformClick()
+                         End Sub)
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Assert.AreEqual(250D, hit.DtSales.Select("cd_sls='T17S'").Single()(12), "the sales of the period's first month, from the archive")
+
+        Dim gp As FrmPJSlsGPPrint = CType(OpenScreens("lappjlslsgp", texts).Single, FrmPJSlsGPPrint)
+        gp.Dtp1.Value = ThisMonth
+        Assert.AreEqual(Archive, gp.DtPeriod.Rows(0)(1), "the Database cell names the archive")
+    End Sub
+
+    <Test>
+    Public Sub LedgerClosingOpensTheNextMonth()
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmClosingGL = CType(OpenScreens("GL4", texts).Single, FrmClosingGL)
+        frm.CboPeriode.ActiveRow = frm.CboPeriode.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Value = Now.Year AndAlso r.Cells(2).Value = Now.Month)
+        texts = AnsweringYes(Sub() frm.BtnOk.PerformClick())
+        Assert.That(texts, Has.Some.Contains("Closing Selesai"))
+        Assert.AreEqual("C", ExecIn(StrdbGL, "SELECT status FROM master_periode WHERE branch='01' AND date_from=@p0", ThisMonth))
+        Assert.AreEqual("O", ExecIn(StrdbGL, "SELECT status FROM master_periode WHERE branch='01' AND date_from=@p0", ThisMonth.AddMonths(1)))
+        Assert.AreEqual("O", New ObteNiaTra().F_PeriodGl(ThisMonth.AddMonths(1)), "an entry of the next month can be saved")
+    End Sub
+
+    <Test>
+    Public Sub AccountSavedUnderItsGroupShowsInProfitAndLossAndBalanceSheet()
+        ExecIn(StrdbGL, "INSERT INTO master_tabel_rek (code,name,jenis_rek,jenis_sal) VALUES ('2','T17 Kewajiban','N','K'),('4','T17 Pendapatan','R','K')")
+        ExecIn(StrdbGL, "INSERT INTO master_setup (rumus_rlkotor,rumus_rlusaha,rumus_rlpbersih) VALUES ('4-5','6','7-8')")
+        ExecIn(StrdbGL, "INSERT INTO master_setup1 (branch,kode_rek_equitas) VALUES ('01','3')")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLRekening = CType(OpenScreens("MasterGL2", texts).Single, FrmGLRekening)
+        frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("1")
+        For Each strgroup As String In {"2", "4"}
+            frm.BtnRNew.PerformClick()
+            frm.CBoRKode.ActiveRow = frm.CBoRKode.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text = strgroup)
+            frm.TBoxRNo.Text = "97"
+            frm.TBoxRNama.Text = "T17 Rekening " & strgroup
+            texts = ClickTool(frm, frm.TBarM.Tools(1).Key)
+            Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Next
+        Assert.AreEqual("2,4", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(kd_tbl_rek ORDER BY kd_tbl_rek) FROM master_rek WHERE code='97' AND name LIKE 'T17%'"))
+        SeedAccount("297700010001", "T17 Hutang Cab")
+        SeedAccount("497700010001", "T17 Jasa Cab")
+        ExecIn(StrdbGL, "INSERT INTO trhjvfa (branch,trno,trdate,Remarks,debet,kredit) VALUES ('01','97017',@p0,'T17 jurnal',300,300)", Now.Date)
+        ExecIn(StrdbGL, "INSERT INTO trdjvfa (branch,trno,norek,debet,kredit) VALUES ('01','97017','297700010001',300,0),('01','97017','497700010001',0,300)")
+
+        Dim rl As FrmGLRugiLaba = CType(OpenScreens("LapGL31", texts).Single, FrmGLRugiLaba)
+        rl.CboPeriod.ActiveRow = rl.CboPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = Now.ToString("yyyyMM"))
+        rl.Rbtn1.Checked = True
+        texts = Messages(Sub() rl.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts, "RUGI / LABA")
+        Assert.AreEqual({"497700"}, ReportData(rl.CRptV).Tables("DtRugiLaba").Select().Select(Function(r) r(5)).ToArray)
+        Dim nr As FrmGLNeraca = CType(OpenScreens("LapGL21", texts).Single, FrmGLNeraca)
+        nr.CboPeriod.ActiveRow = nr.CboPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = Now.ToString("yyyyMM"))
+        texts = Messages(Sub() nr.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts, "Neraca")
+        Assert.AreEqual("T17 Rekening 2", ReportData(nr.CRptV).Tables("DtNeracat").Select("lvl3='297700'").Single()("lvl2nm"))
+    End Sub
+
+    <Test>
+    Public Sub ProductAccountsSettingSaves()
+        Exec("INSERT INTO master_product (product,`desc`) VALUES ('T17P','T17 Voucher')")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLRekening = CType(OpenScreens("MasterGL2", texts).Single, FrmGLRekening)
+        texts = Messages(Sub() frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("4"))
+        Assert.IsEmpty(texts)
+        Dim introw As Integer = frm.DtPenting.Rows.IndexOf(frm.DtPenting.Select("product='T17P'").Single)
+        TypeIn(frm.GrdProduk, introw, 1, "197700010001")
+        TypeIn(frm.GrdProduk, introw, 2, "497700010001")
+        TypeIn(frm.GrdProduk, introw, 3, "597700010001")
+        texts = ClickTool(frm, frm.TBarM.Tools(1).Key)
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Assert.AreEqual("197700010001|497700010001|597700010001", ExecIn(StrdbGL, "SELECT CONCAT_WS('|',rek_persediaan,rek_penjualan,rek_hpp) FROM product_rekening WHERE branch='01' AND product='T17P'"))
+    End Sub
+
+    <Test>
+    Public Sub PosSalesImportMakesJournalsOfTheirOwnWithAnAccountOnEveryLine()
+        Dim dtsale As Date = ThisMonth.AddDays(2)
+        Exec("INSERT INTO master_sales (branch,code,name,status,level) VALUES ('01','T17S','T17 Sales',1,'1')")
+        Exec("INSERT INTO master_customer (branch,code,name,rek_piutang_dagang) VALUES ('01','T17C','T17 Toko','197-700-01-0002')")
+        Exec("INSERT INTO trhinvfa (branch,trno,trdate,type,type_cust,cd_cust,cd_sales,tagihan) VALUES ('01',97018,@p0,'002','3','T17C','T17S',110)", dtsale)
+        Exec("INSERT INTO trdinvfa (branch,trno,product,qty,harga_modal,tagihan) VALUES ('01',97018,'T17P',1,55,110)")
+        For Each strname As String In {"197700010001 T17 Persediaan", "197700010002 T17 Piutang", "297700010001 T17 PPN", "497700010001 T17 Penjualan", "597700010001 T17 HPP"}
+            SeedAccount(strname.Substring(0, 12), strname.Substring(13))
+        Next
+        ExecIn(StrdbGL, "INSERT INTO master_setup1 (branch,rek_ppn_keluaran) VALUES ('01','297-700-01-0001')")
+        ExecIn(StrdbGL, "INSERT INTO product_rekening (branch,product,rek_persediaan,rek_penjualan,rek_hpp) VALUES ('01','T17P','197700010001','497700010001','597700010001')")
+        ' Voucher 1, entered earlier on GL2.
+        ExecIn(StrdbGL, "INSERT INTO master_running_number (branch,formcode,`number`) VALUES ('01','JVC',1)")
+        ExecIn(StrdbGL, "INSERT INTO trhjvfa (branch,trno,trdate,Remarks) VALUES ('01','1',@p0,'T17 voucher')", dtsale)
+        ExecIn(StrdbGL, "INSERT INTO trdjvfa (branch,trno,norek) VALUES ('01','1','T17')")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmTrxImport = CType(OpenScreens("GL5", texts).Single, FrmTrxImport)
+        frm.ChkLBox.SetItemChecked(frm.ChkLBox.Items.IndexOf(dtsale.Day), True)
+        texts = AnsweringYes(Sub() frm.BtnProses.PerformClick())
+        Assert.IsEmpty(texts)
+        texts = AnsweringYes(Sub() frm.BtnSave.PerformClick())
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("selesai di Posting"))
+        Assert.AreEqual(1L, ExecIn(StrdbGL, "SELECT COUNT(*) FROM trdjvfa WHERE branch='01' AND trno='1'"), "voucher 1 keeps its own line")
+        Assert.AreEqual("1;2:110.00/110.00;3:50.00/50.00", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(trno,IF(trno='1','',CONCAT(':',debet,'/',kredit)) ORDER BY trno SEPARATOR ';') FROM trhjvfa WHERE branch='01' AND trdate=@p0", dtsale))
+        Assert.AreEqual("197700010001,197700010002,297700010001,497700010001,597700010001", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(norek ORDER BY norek) FROM trdjvfa WHERE branch='01' AND trno IN ('2','3')"))
+        Assert.AreEqual(3, ExecIn(StrdbGL, "SELECT `number` FROM master_running_number WHERE branch='01' AND formcode='JVC'"))
+        Assert.IsFalse(frm.ChkLBox.Items.Contains(dtsale.Day), "the posted day is not offered again")
+    End Sub
+End Class
