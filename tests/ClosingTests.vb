@@ -5,23 +5,6 @@
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class ClosingTests
 
-    ''' <summary>Runs the action answering Yes to every question; returns the texts of the other boxes.</summary>
-    Private Shared Function AnsweringYes(ByVal action As Action) As List(Of String)
-        Dim yes As New Timer With {.Interval = 50}
-        AddHandler yes.Tick, Sub()
-                                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
-                                     Dim btn As Button = frm.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
-                                     If frm.Modal AndAlso btn IsNot Nothing Then btn.PerformClick()
-                                 Next
-                             End Sub
-        yes.Start()
-        Try
-            Return Messages(action)
-        Finally
-            yes.Stop()
-        End Try
-    End Function
-
     Private Shared ReadOnly ThisMonth As New Date(Now.Year, Now.Month, 1)
     Private Shared ReadOnly Archive As String = "01" & ThisMonth.ToString("yyyyMM")
 
@@ -41,6 +24,7 @@ Public Class ClosingTests
     <SetUp>
     Public Sub Start()
         MainWindow()
+        ReopenThisMonth()
     End Sub
 
     <TearDown>

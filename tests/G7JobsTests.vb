@@ -12,23 +12,6 @@ Public Class G7JobsTests
         Return TestDb.ClickTool(frm, mgr.Tools(index).Key)
     End Function
 
-    ''' <summary>Runs the action answering Yes to the question it asks; returns the texts of the other boxes.</summary>
-    Private Shared Function AnsweringYes(ByVal action As Action) As List(Of String)
-        Dim yes As New Timer With {.Interval = 50}
-        AddHandler yes.Tick, Sub()
-                                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
-                                     Dim btn As Button = frm.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
-                                     If frm.Modal AndAlso btn IsNot Nothing Then btn.PerformClick()
-                                 Next
-                             End Sub
-        yes.Start()
-        Try
-            Return Messages(action)
-        Finally
-            yes.Stop()
-        End Try
-    End Function
-
     ''' <summary>Opens the ledger period of branch '01' holding today, with that status.</summary>
     Private Shared Sub SetPeriod(ByVal strstatus As String)
         ExecIn(StrdbGL, "DELETE FROM master_periode WHERE branch='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month)

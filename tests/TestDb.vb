@@ -61,6 +61,23 @@ Public Module TestDb
         Return texts
     End Function
 
+    ''' <summary>Runs the action answering Yes to the questions it asks; returns the texts of the other boxes.</summary>
+    Public Function AnsweringYes(ByVal action As Action) As List(Of String)
+        Dim yes As New Timer With {.Interval = 50}
+        AddHandler yes.Tick, Sub()
+                                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
+                                     Dim btn As Button = frm.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                                     If frm.Modal AndAlso btn IsNot Nothing Then btn.PerformClick()
+                                 Next
+                             End Sub
+        yes.Start()
+        Try
+            Return Messages(action)
+        Finally
+            yes.Stop()
+        End Try
+    End Function
+
     Private FMain As FrmMain
     Private MenuItemsByKey As Dictionary(Of String, ToolStripItem)
 
