@@ -2,8 +2,8 @@
 -- ledger (GL) masters, entries and reports. Tables hold the columns the screens' queries use.
 USE `nornemex`;
 
--- The days of a branch that are closed, per kind of transaction (jenis_trx '' = all, from
--- FrmClosingD; INV, APN, ... from the import).
+-- The days of a branch that are closed (FrmClosingD, jenis_trx ''); the ledger database has a
+-- copy of its own for the days the journal import posted (24_closing.sql).
 CREATE TABLE `master_closing_harian` (
   `branch` VARCHAR(10) NOT NULL,
   `date` DATE NOT NULL,

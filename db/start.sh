@@ -50,7 +50,7 @@ DROP USER IF EXISTS ''@'localhost';
 DROP USER IF EXISTS ''@'$(hostname)';
 DROP USER IF EXISTS 'admin'@'%';
 CREATE USER 'admin'@'%' IDENTIFIED BY 'admin';
--- The three databases and the monthly ones named after the main one (nornemex + yyyyMM).
+-- The three databases.
 GRANT ALL ON \`nornemex%\`.* TO 'admin'@'%' WITH GRANT OPTION;
 GRANT SELECT ON \`mysql\`.* TO 'admin'@'%' WITH GRANT OPTION;
 -- The month closing's archives, the branch and yyyyMM (01202612): it drops, makes and fills them.
