@@ -251,6 +251,7 @@ CREATE TABLE `api_sales_ar_limit` (
   `branch` VARCHAR(10) NOT NULL,
   `code` VARCHAR(20) NOT NULL,
   `deposit_bbq` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `deposit_limit` DECIMAL(18,2) NOT NULL DEFAULT 0,
   PRIMARY KEY (`branch`, `code`)
 );
 

@@ -235,6 +235,9 @@ Partial Public Class DSLapPembelian
             MyBase.Columns.Add(Me.column1sev_rp)
             Me.columngroup = New Global.System.Data.DataColumn("group", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columngroup)
+            For Each col As Global.System.Data.DataColumn In MyBase.Columns
+                If col.DataType Is GetType(Decimal) Then col.DefaultValue = CType(0,Decimal)
+            Next
         End Sub
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _

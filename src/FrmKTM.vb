@@ -481,10 +481,10 @@ Public Class FrmKTM
     End Sub
 
     ''' <summary>
-    ''' Every change of the date text reloads the grid, and errors from the reload are swallowed
+    ''' Every change of the date reloads the grid, and errors from the reload are swallowed
     ''' here.
     ''' </summary>
-    Private Sub DTPTgl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTPTgl.TextChanged
+    Private Sub DTPTgl_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTPTgl.ValueChanged
         Try
             PTampil()
         Catch ex As Exception

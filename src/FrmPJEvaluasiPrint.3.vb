@@ -60,6 +60,7 @@ Partial Public Class FrmPJEvaluasiPrint
         Dim DC24Sl_Kd_Nik As New DataColumn
         DC1Br_Nm.Caption = "Kode"
         DC2Br_Kd.Caption = "Nama"
+        DC2Br_Kd.ColumnName = "Nama"
 
         DC1Sl_Kd.Caption = "Kode"
         DC1Sl_Kd.ColumnName = "Kode"

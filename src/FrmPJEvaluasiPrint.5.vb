@@ -43,13 +43,13 @@ Partial Public Class FrmPJEvaluasiPrint
             End Try
             Dim RptPjEvaluasiPrint1 As New RptPjEvaluasiPrint
             Dim myPrintDocument As New System.Drawing.Printing.PrintDocument()
-            ' The printer name is set first so that PaperSizes below lists the sizes of this
-            ' printer.
-            myPrintDocument.PrinterSettings.PrinterName = "Microsoft XPS Document Writer"
+            ' The printer name is set first, when that printer is installed, so that PaperSizes
+            ' below lists the sizes of this printer; with no valid printer no size is looked up.
+            If Printing.PrinterSettings.InstalledPrinters.Cast(Of String).Contains("Microsoft XPS Document Writer") Then myPrintDocument.PrinterSettings.PrinterName = "Microsoft XPS Document Writer"
             Dim iSize As Integer
             Dim iPaper As Integer
             Dim strprinted As String
-            For iSize = 0 To myPrintDocument.PrinterSettings.PaperSizes.Count - 1
+            For iSize = 0 To If(myPrintDocument.PrinterSettings.IsValid, myPrintDocument.PrinterSettings.PaperSizes.Count, 0) - 1
                 If myPrintDocument.PrinterSettings.PaperSizes(iSize).PaperName = "14x120in" Then
                     ' The paper's numeric code is read from the non-public "kind" field of the
                     ' matching PaperSize, then cast to the Crystal paper size. Only a paper named

@@ -290,11 +290,11 @@ Partial Public Class FrmPJSumPrint
                 CRptV.ReportSource = R_List
 
                 Dim rdoc As New System.Drawing.Printing.PrintDocument
-                rdoc.PrinterSettings.PrinterName = "Microsoft XPS Document Writer"
+                If Printing.PrinterSettings.InstalledPrinters.Cast(Of String).Contains("Microsoft XPS Document Writer") Then rdoc.PrinterSettings.PrinterName = "Microsoft XPS Document Writer"
                 Dim x As Integer
                 ' This looks for the "14x120in" form on the XPS Document Writer. If the form is
                 ' not listed, the report keeps its own paper size.
-                For x = 0 To rdoc.PrinterSettings.PaperSizes.Count - 1
+                For x = 0 To If(rdoc.PrinterSettings.IsValid, rdoc.PrinterSettings.PaperSizes.Count, 0) - 1
                     If rdoc.PrinterSettings.PaperSizes.Item(x).PaperName = "14x120in" Then
                         ' The number comes from the private "kind" field rather than the Kind
                         ' property. That property reports Custom for sizes outside the PaperKind
@@ -313,9 +313,9 @@ Partial Public Class FrmPJSumPrint
                 CRptV.Visible = True
                 CRptV.ReportSource = R_List
                 Dim rdoc As New System.Drawing.Printing.PrintDocument
-                rdoc.PrinterSettings.PrinterName = "Microsoft XPS Document Writer"
+                If Printing.PrinterSettings.InstalledPrinters.Cast(Of String).Contains("Microsoft XPS Document Writer") Then rdoc.PrinterSettings.PrinterName = "Microsoft XPS Document Writer"
                 Dim x As Integer
-                For x = 0 To rdoc.PrinterSettings.PaperSizes.Count - 1
+                For x = 0 To If(rdoc.PrinterSettings.IsValid, rdoc.PrinterSettings.PaperSizes.Count, 0) - 1
                     If rdoc.PrinterSettings.PaperSizes.Item(x).PaperName = "14x120in" Then
                         Dim r As Integer = CInt(rdoc.PrinterSettings.PaperSizes.Item(x).GetType().GetField("kind", (System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic)).GetValue(rdoc.PrinterSettings.PaperSizes.Item(x)))
                         R_List.PrintOptions.PaperSize = CType(r, CrystalDecisions.Shared.PaperSize)
@@ -328,9 +328,9 @@ Partial Public Class FrmPJSumPrint
         ElseIf StrProgramProduk.Trim.ToLower = "axis" Then
             Dim R_List As New RPTPjSumary_axis
             Dim rdoc As New System.Drawing.Printing.PrintDocument
-            rdoc.PrinterSettings.PrinterName = "Microsoft XPS Document Writer"
+            If Printing.PrinterSettings.InstalledPrinters.Cast(Of String).Contains("Microsoft XPS Document Writer") Then rdoc.PrinterSettings.PrinterName = "Microsoft XPS Document Writer"
             Dim x As Integer
-            For x = 0 To rdoc.PrinterSettings.PaperSizes.Count - 1
+            For x = 0 To If(rdoc.PrinterSettings.IsValid, rdoc.PrinterSettings.PaperSizes.Count, 0) - 1
                 If rdoc.PrinterSettings.PaperSizes.Item(x).PaperName = "14x120in" Then
                     Dim r As Integer = CInt(rdoc.PrinterSettings.PaperSizes.Item(x).GetType().GetField("kind", (System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic)).GetValue(rdoc.PrinterSettings.PaperSizes.Item(x)))
                     R_List.PrintOptions.PaperSize = CType(r, CrystalDecisions.Shared.PaperSize)

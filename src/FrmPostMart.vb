@@ -377,7 +377,7 @@ Public Class FrmPostMart
     ''' <summary>
     ''' Every change of the date reloads the grid; errors escaping PTampil are discarded here.
     ''' </summary>
-    Private Sub DTPTgl_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTPTgl.TextChanged
+    Private Sub DTPTgl_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DTPTgl.ValueChanged
         Try
             PTampil()
         Catch ex As Exception
