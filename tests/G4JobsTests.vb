@@ -256,7 +256,7 @@ Public Class G4JobsTests
     Public Sub PayablesReportShowsThePurchaseAndItsPayment()
         Exec("INSERT INTO master_supplier (branch, code, name, category) VALUES ('01', 'T4S1', 'T4 Supplier', 94)")
         Exec("INSERT INTO trhpofa (branch, trno, trdate, po_no, cd_sup, tagihan) VALUES ('01', 940001, @p0, 'T4PO', 'T4S1', 500000)", Now.Date)
-        Exec("INSERT INTO trhapfa (branch, trno, trdate, po_cons, po_no, cd_sup, pembayaran) VALUES ('01', 940002, @p0, 'POF', '940001', 'T4S1', 200000)", Now.Date)
+        Exec("INSERT INTO trhapfa (branch, trno, trdate, po_cons, po_no, cd_sup, pembayaran) VALUES ('01', 940002, @p0, 'AAF', '940001', 'T4S1', 200000)", Now.Date)
         Try
             Dim frm As FrmAP = OpenScreen(Of FrmAP)("LapHutangAp")
             frm.DTPTgl1.Value = New Date(Now.Year, Now.Month, 1)
@@ -264,7 +264,7 @@ Public Class G4JobsTests
             Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
             Dim rows As DataRow() = ReportData(frm.CRptV).Tables("dtap").Rows.Cast(Of DataRow).Where(Function(r) r(5).Equals("T4PO")).ToArray
             Assert.AreEqual(1, rows.Length)
-            Assert.AreEqual({"POF.940001", "T4 Supplier"}, {rows(0)(3), rows(0)(12)})
+            Assert.AreEqual({"AAF.940001", "T4 Supplier"}, {rows(0)(3), rows(0)(12)})
             Assert.AreEqual({500000D, 200000D}, {rows(0)("rpbeli"), rows(0)("rpbank")})
         Finally
             Exec("DELETE FROM trhapfa WHERE trno=940002")

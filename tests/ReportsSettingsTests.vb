@@ -147,6 +147,40 @@ Public Class ReportsSettingsTests
     End Sub
 
     <Test>
+    Public Sub PurchaseRecapListsTheReceiptsFromTheBranchSuppliers()
+        Dim intcat As Object = Exec("insert into master_product_category (`name`) values ('T15 Cat'); select last_insert_id()")
+        Dim inttipe As Object = Exec("insert into master_product_tipe (`name`) values ('T15 Tipe'); select last_insert_id()")
+        Exec("insert into master_product (`product`,`desc`,`category`,`tipe`) values ('T15P','T15 Product',@p0,@p1)", intcat, inttipe)
+        ' A supplier of the branch suppliers' category, which the branch's setup row holds (0).
+        Exec("insert into master_supplier (`branch`,`code`,`name`) values ('01','T15SUP','T15 Cabang')")
+        Exec("insert into trhpofa (`branch`,`trno`,`trdate`,`po_no`) values ('01',95170,@p0,'T15PO')", Today)
+        Exec("insert into trdpofa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95170,'T15P',5,1000)")
+        Exec("insert into trhsrnfa (`branch`,`trno`,`trdate`,`jenis_srn`,`type`,`ref_cons`,`ref_no`,`sjno`,`cd_from`) values ('01',95171,@p0,'1','001',@p1,'95170','T15SJ','T15SUP')", Today, Constanta("POF"))
+        Exec("insert into trdsrnfa (`branch`,`trno`,`product`,`qty`) values ('01',95171,'T15P',3)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim rpt As ReportDocument = Preview(Of FrmPblnRekap)("LapPblRekap", msgs, Sub(frm)
+                                                                                      Today2(frm, "DTPTgl1", "DTPTgl2")
+                                                                                      frm.RbtnJenis2.Checked = True
+                                                                                  End Sub)
+            Assert.IsEmpty(msgs)
+            Dim row As DataRow = Table(rpt, "DtRekapBeli").Single(Function(r) r(4).ToString = "T15PO")
+            Assert.AreEqual({"T15 Cat", "T15SJ", "WPB.95171", "T15P"}, {row(3), row(5), row(6), row(9)})
+            ' 3 received at the order's 1000.
+            Assert.AreEqual({3D, 3000D}, {CDec(row(10)), CDec(row(11))})
+        Finally
+            Exec("delete from trdsrnfa where branch='01' and trno=95171")
+            Exec("delete from trhsrnfa where branch='01' and trno=95171")
+            Exec("delete from trdpofa where branch='01' and trno=95170")
+            Exec("delete from trhpofa where branch='01' and trno=95170")
+            Exec("delete from master_supplier where branch='01' and code='T15SUP'")
+            Exec("delete from master_product where product='T15P'")
+            Exec("delete from master_product_tipe where name='T15 Tipe'")
+            Exec("delete from master_product_category where name='T15 Cat'")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub DepositStarterPackTotalsTheDepositsOfTheRegionsBranches()
         Exec("insert into master_region (`code`,`name`) values ('T15R','T15 Region')")
         Exec("insert into master_region_detail (`kd_region`,`kd_branch`,`bbq_deposit`) values ('T15R','T15B',100)")
