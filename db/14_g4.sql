@@ -244,7 +244,7 @@ CREATE TABLE `trdsbkfa` (
 -- The form code of the bank deposit screen.
 INSERT INTO `master_transaction` (`code`, `name`, `constanta`) VALUES ('APK', 'Setoran Bank', 'APK');
 
--- The SD (server) API: each salesperson's opening deposit, the deposits made and the top-up
+-- The SD (server) API: each salesperson's opening deposit and deposit limit, the deposits made and the top-up
 -- orders received by SMS (status 'G' failed, 'P' in progress; m*/h* the counts and values per
 -- denomination).
 CREATE TABLE `api_sales_ar_limit` (
