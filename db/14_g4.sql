@@ -244,13 +244,14 @@ CREATE TABLE `trdsbkfa` (
 -- The form code of the bank deposit screen.
 INSERT INTO `master_transaction` (`code`, `name`, `constanta`) VALUES ('APK', 'Setoran Bank', 'APK');
 
--- The SD (server) API: each salesperson's opening deposit, the deposits made and the top-up
+-- The SD (server) API: each salesperson's opening deposit and deposit limit, the deposits made and the top-up
 -- orders received by SMS (status 'G' failed, 'P' in progress; m*/h* the counts and values per
 -- denomination).
 CREATE TABLE `api_sales_ar_limit` (
   `branch` VARCHAR(10) NOT NULL,
   `code` VARCHAR(20) NOT NULL,
   `deposit_bbq` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `deposit_limit` DECIMAL(18,2) NOT NULL DEFAULT 0,
   PRIMARY KEY (`branch`, `code`)
 );
 
