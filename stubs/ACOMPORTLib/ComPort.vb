@@ -1,4 +1,5 @@
-' Stand-in for the ACOMPORTLib COM serial-port/modem component (no COM here): ComPort over System.IO.Ports.SerialPort.
+' Stand-in for the ACOMPORTLib COM serial-port/modem component (no COM here): ComPort over System.IO.Ports.SerialPort,
+' or over the modem stand-in SimModem when the port is named SimModem.PortName.
 Imports System.IO.Ports
 
 Namespace ACOMPORTLib
@@ -7,6 +8,7 @@ Namespace ACOMPORTLib
         Private ReadOnly m_port As New SerialPort
         Private m_lastError As Integer
         Private m_lastMessage As String = ""
+        Private m_modem As SimModem
 
         Public Const ERROR_OPEN As Integer = 1
         Public Const ERROR_NOT_OPEN As Integer = 2
@@ -33,7 +35,7 @@ Namespace ACOMPORTLib
 
         Public ReadOnly Property IsOpened() As Boolean
             Get
-                Return m_port.IsOpen
+                Return m_port.IsOpen OrElse m_modem IsNot Nothing
             End Get
         End Property
 
@@ -45,7 +47,7 @@ Namespace ACOMPORTLib
 
         Public Sub Open()
             Try
-                m_port.Open()
+                If m_port.PortName = SimModem.PortName Then m_modem = New SimModem Else m_port.Open()
                 SetError(0, "")
             Catch ex As Exception
                 SetError(ERROR_OPEN, ex.Message)
@@ -54,14 +56,15 @@ Namespace ACOMPORTLib
 
         Public Sub Close()
             If m_port.IsOpen Then m_port.Close()
+            m_modem = Nothing
             SetError(0, "")
         End Sub
 
         ' Sends the text followed by a carriage return, as a modem command line ends.
         Public Sub WriteString(ByVal text As String)
-            If Not m_port.IsOpen Then SetError(ERROR_NOT_OPEN, "Port is not open") : Return
+            If Not IsOpened Then SetError(ERROR_NOT_OPEN, "Port is not open") : Return
             Try
-                m_port.Write(text & vbCr)
+                If m_modem IsNot Nothing Then m_modem.Receive(text & vbCr) Else m_port.Write(text & vbCr)
                 SetError(0, "")
             Catch ex As Exception
                 SetError(ERROR_IO, ex.Message)
@@ -70,9 +73,15 @@ Namespace ACOMPORTLib
 
         ' Returns what the port has received so far without waiting; "" when nothing came.
         Public Function ReadString() As String
-            If Not m_port.IsOpen Then SetError(ERROR_NOT_OPEN, "Port is not open") : Return ""
+            If Not IsOpened Then SetError(ERROR_NOT_OPEN, "Port is not open") : Return ""
             Try
-                Dim received As String = m_port.ReadExisting()
+                Dim received As String = ""
+                ' Mono's ReadExisting waits when nothing has come, so it is asked only when bytes are there.
+                If m_modem IsNot Nothing Then
+                    received = m_modem.Read()
+                ElseIf m_port.BytesToRead > 0 Then
+                    received = m_port.ReadExisting()
+                End If
                 SetError(0, "")
                 Return received
             Catch ex As Exception
