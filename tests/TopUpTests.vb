@@ -120,11 +120,14 @@ Public Class TopUpTests
         Assert.AreEqual({": Tidak boleh transfer lagi, Transaksi sudah sukses"}, ClickButton(frm.GridInv, 1, 12))
     End Sub
 
-    ''' <summary>A port with nothing behind it gives nothing to read: Connect ends each command
-    ''' in "Modem Timeout" and runs to its end instead of waiting for good.</summary>
+    ''' <summary>On the first port the screen offers, with nothing behind it, there is nothing to
+    ''' read: Connect ends each command in "Modem Timeout" and runs to its end instead of
+    ''' waiting for good.</summary>
     <Test>
     Public Sub ConnectToAPortWithNoModemTimesOut()
-        Dim frm As FrmInvTSev = ConnectedScreen(Of FrmInvTSev)("inv", "/dev/ttyS0", "200")
+        Dim strport As String = IO.Ports.SerialPort.GetPortNames().FirstOrDefault
+        Assume.That(strport, [Is].Not.Null, "this machine has no serial port")
+        Dim frm As FrmInvTSev = ConnectedScreen(Of FrmInvTSev)("inv", strport, "200")
         StringAssert.Contains("Open: SUCCESS", frm.RTBoxAt.Text)
         StringAssert.Contains("Modem Timeout", frm.RTBoxAt.Text)
     End Sub
