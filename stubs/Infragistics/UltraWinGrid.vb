@@ -8,7 +8,25 @@ Namespace Infragistics.Win.UltraWinGrid
         Inherits Control
         Implements ISupportInitialize
 
-        Friend ReadOnly Grid As New DataGridView
+        Friend ReadOnly Grid As New EditGrid
+
+        ''' <summary>Mono's DataGridView adds a row to a bound view badly (the new item gets two rows, and ending a cell's edit
+        ''' jumps to yet another new row): entering the new row adds the data row here, and the current cell steps onto it.</summary>
+        Friend Class EditGrid
+            Inherits DataGridView
+
+            Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
+                Dim view = TryCast(CType(BindingContext(DataSource, DataMember), CurrencyManager).List, DataView)
+                If view Is Nothing Then
+                    MyBase.OnUserAddedRow(e)
+                    Return
+                End If
+                Dim row = view.Table.NewRow()
+                view.Table.Rows.Add(row)
+                Dim i = view.Cast(Of DataRowView)().ToList().FindIndex(Function(v) v.Row Is row)
+                If i >= 0 Then CurrentCell = Rows(i).Cells(CurrentCell.ColumnIndex)
+            End Sub
+        End Class
         Private ReadOnly _layout As New UltraGridLayout
         Private ReadOnly _rows As RowsCollection
         Private ReadOnly _rowCache As New Dictionary(Of Object, UltraGridRow)
@@ -137,6 +155,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 If _ds IsNot Nothing Then
                     Grid.DataMember = member
                     Grid.DataSource = _ds
+                    ' Mono's DataGridView clears its member when the source is set after its handle exists.
+                    Grid.DataMember = member
                     AddHandler _manager.ListChanged, AddressOf ManagerListChanged
                 End If
                 ApplyAll()
@@ -554,8 +574,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property ActiveRow As UltraGridRow
             Get
                 Dim c = Grid.CurrentCell
-                If c Is Nothing OrElse c.RowIndex < 0 OrElse c.RowIndex >= Rows.Count Then Return Nothing
-                Return Rows(c.RowIndex)
+                Dim i = If(c IsNot Nothing, c.RowIndex, If(Manager Is Nothing, -1, Manager.Position))
+                If i < 0 OrElse i >= Rows.Count Then Return Nothing
+                Return Rows(i)
             End Get
             Set(value As UltraGridRow)
                 ActivateRow(value, Nothing)
