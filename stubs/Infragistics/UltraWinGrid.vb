@@ -10,21 +10,33 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Friend ReadOnly Grid As New EditGrid
 
-        ''' <summary>Mono's DataGridView adds a row to a bound view badly (the new item gets two rows, and ending a cell's edit
-        ''' jumps to yet another new row): entering the new row adds the data row here, and the current cell steps onto it.</summary>
+        ''' <summary>Mono's DataGridView adds a row to a bound view badly when its new row is entered (the new item gets two
+        ''' rows, and ending a cell's edit jumps to yet another new row): here the first key typed into the new row adds
+        ''' the data row, and the edit goes on in it.</summary>
         Friend Class EditGrid
             Inherits DataGridView
 
+            Private Function View() As DataView
+                Return If(DataSource Is Nothing, Nothing, TryCast(CType(BindingContext(DataSource, DataMember), CurrencyManager).List, DataView))
+            End Function
+
             Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
-                Dim view = TryCast(CType(BindingContext(DataSource, DataMember), CurrencyManager).List, DataView)
-                If view Is Nothing Then
-                    MyBase.OnUserAddedRow(e)
+                If View() Is Nothing Then MyBase.OnUserAddedRow(e)
+            End Sub
+
+            Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
+                Dim v = View()
+                If v Is Nothing OrElse e.RowIndex <> NewRowIndex Then
+                    MyBase.OnCellBeginEdit(e)
                     Return
                 End If
-                Dim row = view.Table.NewRow()
-                view.Table.Rows.Add(row)
-                Dim i = view.Cast(Of DataRowView)().ToList().FindIndex(Function(v) v.Row Is row)
-                If i >= 0 Then CurrentCell = Rows(i).Cells(CurrentCell.ColumnIndex)
+                e.Cancel = True
+                Dim row = v.Table.NewRow()
+                v.Table.Rows.Add(row)
+                Dim i = v.Cast(Of DataRowView)().ToList().FindIndex(Function(x) x.Row Is row)
+                If i < 0 Then Return
+                CurrentCell = Rows(i).Cells(e.ColumnIndex)
+                BeginEdit(True)
             End Sub
         End Class
         Private ReadOnly _layout As New UltraGridLayout
