@@ -8,7 +8,37 @@ Namespace Infragistics.Win.UltraWinGrid
         Inherits Control
         Implements ISupportInitialize
 
-        Friend ReadOnly Grid As New DataGridView
+        Friend ReadOnly Grid As New EditGrid
+
+        ''' <summary>Mono's DataGridView adds a row to a bound view badly when its new row is entered (the new item gets two
+        ''' rows, and ending a cell's edit jumps to yet another new row): here the first key typed into the new row adds
+        ''' the data row, and the edit goes on in it.</summary>
+        Friend Class EditGrid
+            Inherits DataGridView
+
+            Private Function View() As DataView
+                Return If(DataSource Is Nothing, Nothing, TryCast(CType(BindingContext(DataSource, DataMember), CurrencyManager).List, DataView))
+            End Function
+
+            Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
+                If View() Is Nothing Then MyBase.OnUserAddedRow(e)
+            End Sub
+
+            Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
+                Dim v = View()
+                If v Is Nothing OrElse e.RowIndex <> NewRowIndex Then
+                    MyBase.OnCellBeginEdit(e)
+                    Return
+                End If
+                e.Cancel = True
+                Dim row = v.Table.NewRow()
+                v.Table.Rows.Add(row)
+                Dim i = v.Cast(Of DataRowView)().ToList().FindIndex(Function(x) x.Row Is row)
+                If i < 0 Then Return
+                CurrentCell = Rows(i).Cells(e.ColumnIndex)
+                BeginEdit(True)
+            End Sub
+        End Class
         Private ReadOnly _layout As New UltraGridLayout
         Private ReadOnly _rows As RowsCollection
         Private ReadOnly _rowCache As New Dictionary(Of Object, UltraGridRow)
@@ -137,6 +167,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 If _ds IsNot Nothing Then
                     Grid.DataMember = member
                     Grid.DataSource = _ds
+                    ' Mono's DataGridView clears its member when the source is set after its handle exists.
+                    Grid.DataMember = member
                     AddHandler _manager.ListChanged, AddressOf ManagerListChanged
                 End If
                 ApplyAll()
@@ -554,8 +586,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property ActiveRow As UltraGridRow
             Get
                 Dim c = Grid.CurrentCell
-                If c Is Nothing OrElse c.RowIndex < 0 OrElse c.RowIndex >= Rows.Count Then Return Nothing
-                Return Rows(c.RowIndex)
+                Dim i = If(c IsNot Nothing, c.RowIndex, If(Manager Is Nothing, -1, Manager.Position))
+                If i < 0 OrElse i >= Rows.Count Then Return Nothing
+                Return Rows(i)
             End Get
             Set(value As UltraGridRow)
                 ActivateRow(value, Nothing)
