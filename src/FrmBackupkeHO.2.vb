@@ -289,6 +289,19 @@ Partial Public Class FrmBackupkeHO
         Exit Sub
     End Sub
 
+    ''' <summary>
+    ''' Sends the zip to the head office's ftp server of the ftp settings, under the given name.
+    ''' </summary>
+    Sub PKirimFtp(ByVal strfile As String, ByVal strnama As String)
+        Try
+            Dim wc As New System.Net.WebClient
+            wc.Credentials = New System.Net.NetworkCredential(StrFtpServerUser, StrFtpServerPassw)
+            wc.UploadFile("ftp://" & StrFtpServerName & ":" & IntFtpServerPort & "/" & strnama, strfile)
+        Catch ex As Exception
+            MessageBox.Show("Error code " & ex.Message)
+        End Try
+    End Sub
+
     Private Sub CMBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMBackup.Click
         Dim str As String
         ' Stores the current folder as the hobackup setting, which Load reads back to prefill this

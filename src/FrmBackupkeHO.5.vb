@@ -238,6 +238,7 @@ lnjt:
             MessageBox.Show("Backup Berhasil " & flnzbackup)
         End If
         If RBtn2.Checked Then
+            PKirimFtp(flnzbackup, flnz)
             MessageBox.Show("Backup Berhasil & sukses ditransfer ke HO (kecuali diatas ada muncul error)" & flnzbackup)
         End If
         BtnBackup.Enabled = True

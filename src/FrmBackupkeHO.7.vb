@@ -195,6 +195,7 @@ Lanjut1:
         End If
 
         If RBtn2.Checked = True Then
+            PKirimFtp(strnmzip, strnmzipdel)
             MessageBox.Show("Backup Berhasil & sukses ditransfer ke HO (kecuali diatas ada muncul error)" + strnmzip)
         End If
 
