@@ -238,6 +238,8 @@ CREATE TABLE IF NOT EXISTS `trhppjfa` (
   `dst` VARCHAR(3) NOT NULL DEFAULT '',
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`, `trno`)
 );
 
@@ -258,6 +260,8 @@ CREATE TABLE IF NOT EXISTS `trdppjfa` (
   `user_edit_sa` VARCHAR(20) NOT NULL DEFAULT '',
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`line`),
   KEY (`branch`, `trno`)
 );

@@ -168,7 +168,7 @@ Partial Public Class FrmInv
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub BtnFaktur_Click(sender As Object, e As EventArgs)
+    Private Sub BtnFaktur_Click(sender As Object, e As EventArgs) Handles BtnFaktur.Click
         Dim FrmB As New FrmInvAllPrint
         Dim MDIParent1 As FrmMain = CType(Me.MdiParent, FrmMain)
         ' Passes the print setting to the print form before it is shown.
@@ -203,7 +203,7 @@ Partial Public Class FrmInv
         End If
     End Sub
 
-    Private Sub BtnExcel_Click(sender As Object, e As EventArgs)
+    Private Sub BtnExcel_Click(sender As Object, e As EventArgs) Handles BtnExcel.Click
         Dim FrmB As New FrmInvExcel
         Dim mdi As FrmMain = CType(Me.MdiParent, FrmMain)
         FrmB.MdiParent = mdi
@@ -212,7 +212,7 @@ Partial Public Class FrmInv
         FrmB.Show()
     End Sub
 
-    Private Sub BtnExcel1_Click(sender As Object, e As EventArgs)
+    Private Sub BtnExcel1_Click(sender As Object, e As EventArgs) Handles BtnExcel1.Click
         Dim FrmB As New FrmInvExcel1
         Dim mdi As FrmMain = CType(Me.MdiParent, FrmMain)
         FrmB.MdiParent = mdi
@@ -288,7 +288,7 @@ Partial Public Class FrmInv
         End Try
     End Sub
 
-    Private Sub BtnBulk_Click(sender As Object, e As EventArgs)
+    Private Sub BtnBulk_Click(sender As Object, e As EventArgs) Handles BtnBulk.Click
         Dim FrmB As New FrmInvBulk
         Dim MDIParent1 As FrmMain = CType(Me.MdiParent, FrmMain)
         FrmB.MdiParent = MDIParent1

@@ -80,6 +80,7 @@ Partial Public Class FrmInv
 
 
                 DTpTgl.Value = OldDTPTgl
+                CboCons.Text = OldStrCons
                 TboxRef.Text = OldStrRefno
                 TBoxKet.Text = OldStrKet
                 TBoxKet1.Text = OldStrKet1

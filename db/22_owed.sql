@@ -1,0 +1,71 @@
+-- What is owed (issue 14): receipt lines (trdarfa) lower what their invoice (trhinvfa) or, for
+-- type_cust '4', their opening AR (trharsafa) owes; a payment (trhapfa) lowers what its PO owes
+-- (trhposfa when its po_cons is the POS constant, else trhpofa). Edits and deletes undo it, and a
+-- deleted receipt header takes its lines. Also the invoice Excel screens' SD check and the bulk
+-- top-up queue of the invoice screen.
+USE `nornemex`;
+
+DELIMITER //
+CREATE PROCEDURE `sp_owed_ar`(IN cbranch VARCHAR(10), IN ctype VARCHAR(1), IN intno INT, IN decamt DECIMAL(18,2))
+BEGIN
+  IF ctype = '4' THEN
+    UPDATE `trharsafa` SET `penerimaan` = `penerimaan` + decamt WHERE `branch` = cbranch AND `trno` = intno;
+  ELSE
+    UPDATE `trhinvfa` SET `penerimaan` = `penerimaan` + decamt WHERE `branch` = cbranch AND `trno` = intno;
+  END IF;
+END //
+CREATE TRIGGER `trdarfa_ai` AFTER INSERT ON `trdarfa` FOR EACH ROW
+  CALL `sp_owed_ar`(NEW.`branch`, NEW.`type_cust`, NEW.`inv_no`, NEW.`pembayaran`) //
+CREATE TRIGGER `trdarfa_au` AFTER UPDATE ON `trdarfa` FOR EACH ROW
+BEGIN
+  CALL `sp_owed_ar`(OLD.`branch`, OLD.`type_cust`, OLD.`inv_no`, -OLD.`pembayaran`);
+  CALL `sp_owed_ar`(NEW.`branch`, NEW.`type_cust`, NEW.`inv_no`, NEW.`pembayaran`);
+END //
+CREATE TRIGGER `trdarfa_ad` AFTER DELETE ON `trdarfa` FOR EACH ROW
+  CALL `sp_owed_ar`(OLD.`branch`, OLD.`type_cust`, OLD.`inv_no`, -OLD.`pembayaran`) //
+CREATE TRIGGER `trharfa_ad` AFTER DELETE ON `trharfa` FOR EACH ROW
+  DELETE FROM `trdarfa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno` //
+
+CREATE PROCEDURE `sp_owed_ap`(IN cbranch VARCHAR(10), IN ccons VARCHAR(10), IN cpo VARCHAR(30), IN decamt DECIMAL(18,2))
+BEGIN
+  IF (SELECT `code` FROM `master_transaction` WHERE `constanta` = ccons LIMIT 1) = 'POS' THEN
+    UPDATE `trhposfa` SET `pembayaran` = `pembayaran` + decamt WHERE `branch` = cbranch AND `trno` = cpo;
+  ELSE
+    UPDATE `trhpofa` SET `pembayaran` = `pembayaran` + decamt WHERE `branch` = cbranch AND `trno` = cpo;
+  END IF;
+END //
+CREATE TRIGGER `trhapfa_ai` AFTER INSERT ON `trhapfa` FOR EACH ROW
+  CALL `sp_owed_ap`(NEW.`branch`, NEW.`po_cons`, NEW.`po_no`, NEW.`pembayaran`) //
+CREATE TRIGGER `trhapfa_au` AFTER UPDATE ON `trhapfa` FOR EACH ROW
+BEGIN
+  CALL `sp_owed_ap`(OLD.`branch`, OLD.`po_cons`, OLD.`po_no`, -OLD.`pembayaran`);
+  CALL `sp_owed_ap`(NEW.`branch`, NEW.`po_cons`, NEW.`po_no`, NEW.`pembayaran`);
+END //
+CREATE TRIGGER `trhapfa_ad` AFTER DELETE ON `trhapfa` FOR EACH ROW
+  CALL `sp_owed_ap`(OLD.`branch`, OLD.`po_cons`, OLD.`po_no`, -OLD.`pembayaran`) //
+
+-- The SD that sends a reseller's (RS) electric: the customer's SD number (master_customer_sev
+-- jenis '2', msisdn1 in master_sev_sd) for that RS number (msisdn2). strhasil, when not empty,
+-- refuses the RS: its customer is not active. No SD gives an empty str_sd.
+CREATE PROCEDURE `sp_api_chk_inv2`(IN strbra VARCHAR(10), IN strphrs VARCHAR(20), OUT strhasil VARCHAR(100), OUT str_sd VARCHAR(20))
+BEGIN
+  SET strhasil = '', str_sd = '';
+  SELECT IF(c.`status` = 1, '', 'RS tidak aktif'), a.`msisdn1` INTO strhasil, str_sd
+  FROM `master_customer_sev` a
+  JOIN `master_sev_sd` b ON b.`branch` = a.`branch` AND b.`msisdn` = a.`msisdn1`
+  JOIN `master_customer` c ON c.`branch` = a.`branch` AND c.`code` = a.`cd_cust`
+  WHERE a.`branch` = strbra AND a.`msisdn2` = strphrs AND a.`jenis` = '2'
+  ORDER BY c.`status` = 1 DESC LIMIT 1;
+END //
+DELIMITER ;
+
+-- Bulk top-up messages queued for a canvasser's phone (the invoice screen's Bulk Topup).
+CREATE TABLE `api_bulk` (
+  `id` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL,
+  `nohp` VARCHAR(30) NOT NULL DEFAULT '',
+  `msg` VARCHAR(500) NOT NULL DEFAULT '',
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`id`)
+);

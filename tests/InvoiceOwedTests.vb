@@ -1,0 +1,260 @@
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' Issue 14: an invoice's lines and their amounts, what a receipt or payment leaves owing, the
+''' invoice screen's buttons and the screens they open, and editing a daily request; driven
+''' through the screens as the main window opens them.
+''' </summary>
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class InvoiceOwedTests
+
+    <SetUp>
+    Public Sub Seed()
+        MainWindow()
+        Clean()
+        Exec("INSERT INTO master_transaction_tipe (form_code, code, name) VALUES ('INV', '003', 'T14 Tunai')")
+        Exec("INSERT INTO master_customer (branch, code, name, status, category) VALUES ('01', 'T14C', 'T14 Pelanggan', 1, 1)")
+        Exec("INSERT INTO master_sales (branch, code, name, status, level, hp) VALUES ('01', 'T14S', 'T14 Sales', 1, 'T3', '0814001')")
+        Exec("INSERT INTO master_wilayah (branch, code, name) VALUES ('01', 'T14W', 'T14 Wilayah')")
+        Exec("INSERT INTO master_location (branch, code, name) VALUES ('01', 'T14L', 'T14 Gudang')")
+        Exec("INSERT INTO master_supplier (branch, code, name) VALUES ('01', 'T14U', 'T14 Supplier')")
+        Exec("INSERT INTO master_product (product, `desc`) VALUES ('T14A', 'T14 Produk A'), ('T14B', 'T14 Produk B')")
+        Exec("INSERT INTO master_stock_detail (branch, location, product, colli, qty) VALUES ('01', 'T14L', 'T14A', '', 10), ('01', 'T14L', 'T14B', '', 10)")
+        Exec("INSERT INTO master_product_price (branch, product, jumlah1, jumlah2, hrg_jual) VALUES ('01', 'T14B', 1, 99, 500)")
+    End Sub
+
+    <TearDown>
+    Public Sub Clean()
+        For Each frm As Form In MainWindow().MdiChildren
+            frm.Close()
+        Next
+        For Each strsql As String In {"DELETE FROM trhinvfa WHERE cd_cust='T14C'", "DELETE FROM trdinvfc WHERE to_MSISDN='0814RS'",
+                                      "DELETE FROM trharfa WHERE cd_sales='T14S'", "DELETE FROM trharsafa WHERE cd_sales='T14S'",
+                                      "DELETE FROM trhapfa WHERE cd_sup='T14U'", "DELETE FROM trhpofa WHERE cd_sup='T14U'",
+                                      "DELETE FROM trdppjfa WHERE product LIKE 'T14%'", "DELETE FROM trhppjfa WHERE sales='T14S'",
+                                      "DELETE FROM trdppjfb WHERE product LIKE 'T14%'", "DELETE FROM api_bulk WHERE nohp='0814001'",
+                                      "DELETE FROM master_transaction_tipe WHERE name='T14 Tunai'", "DELETE FROM master_customer WHERE code LIKE 'T14%'",
+                                      "DELETE FROM master_customer_sev WHERE cd_cust LIKE 'T14%'", "DELETE FROM master_sev_sd WHERE msisdn='0814SD'",
+                                      "DELETE FROM master_stock_detail1 WHERE msisdn='0814SD'", "DELETE FROM master_sales WHERE code='T14S'",
+                                      "DELETE FROM master_wilayah WHERE code='T14W'", "DELETE FROM master_location WHERE code='T14L'",
+                                      "DELETE FROM master_supplier WHERE code='T14U'", "DELETE FROM master_product WHERE product LIKE 'T14%'",
+                                      "DELETE FROM master_stock_detail WHERE product LIKE 'T14%'", "DELETE FROM master_product_price WHERE product LIKE 'T14%'"}
+            Exec(strsql)
+        Next
+    End Sub
+
+    Private Shared Function KeyUp(ByVal ctl As Control, ByVal key As Keys) As List(Of String)
+        Return Messages(Sub() PressKey(ctl, key))
+    End Function
+
+    Private Shared Function Owed(ByVal strtable As String, ByVal strcol As String, ByVal trno As Object) As Object
+        Return Exec("SELECT `" & strcol & "` FROM `" & strtable & "` WHERE branch='01' AND trno=@p0", trno)
+    End Function
+
+    ''' <summary>A goods line of the invoice grid as a user enters it.</summary>
+    Private Shared Sub AddLine(ByVal frm As FrmInv, ByVal strname As String, ByVal strcode As String, ByVal decqty As Decimal, ByVal decprice As Decimal, ByVal decdisc As Decimal)
+        Dim row As DataRow = frm.DTINV.NewRow
+        row("Produk") = strname : row("produk1") = strcode : row("Colli") = "" : row("Lokasi") = "T14L"
+        row("Harga") = decprice : row("Quantity") = decqty : row("Total") = decqty * decprice : row("DiscT") = decdisc
+        row("Netto") = decqty * decprice - decdisc : row("harga_asli") = decprice : row("new") = 1S
+        frm.DTINV.Rows.Add(row)
+    End Sub
+
+    <Test>
+    Public Sub InvoiceWithTwoProductsSavesOpensEditsAndDeletes()
+        Dim frm As FrmInv = OpenScreen(Of FrmInv)("inv")
+        Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+        frm.CboTipe.Text = "T14 Tunai"
+        frm.CboCons.Text = "INV"
+        frm.CboPelanggan.Text = "T14 Pelanggan"
+        frm.CboSales.Text = "T14 Sales"
+        frm.CBoWilayah.Text = "T14 Wilayah"
+        frm.TBoxNoFaktur.Text = "T14-0001"
+        frm.TBoxNoFaktur1.Text = "TG"
+        AddLine(frm, "T14 Produk A", "T14A", 3, 1000, 100)
+        AddLine(frm, "T14 Produk B", "T14B", 2, 500, 0)
+        frm.CEdtTotal.Value = 3900D
+        frm.CEdtCredit.Value = 3900D
+        frm.CEdtCash.Value = 0D
+        Dim texts As List(Of String) = ClickTool(frm, "save")
+        StringAssert.Contains("telah disimpan", String.Join(vbLf, texts))
+        Dim trno As Object = Exec("SELECT trno FROM trhinvfa WHERE branch='01' AND cd_cust='T14C'")
+        Assert.AreEqual(2900D, Exec("SELECT tagihan FROM trdinvfa WHERE branch='01' AND trno=@p0 AND product='T14A'", trno))
+        Assert.AreEqual(1000D, Exec("SELECT tagihan FROM trdinvfa WHERE branch='01' AND trno=@p0 AND product='T14B'", trno))
+
+        frm.TBoxNo.Text = trno.ToString
+        texts = KeyUp(frm.TBoxNo, Keys.Enter)
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Assert.AreEqual(2, frm.DTINV.Rows.Count)
+        Dim introw As Integer = frm.GridInv.Rows.Cast(Of UltraGridRow).Single(Function(r) r.Cells(10).Text = "T14B").Index
+        texts = Messages(Sub() TypeIn(frm.GridInv, introw, 5, "4"))
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        texts = ClickTool(frm, "save")
+        StringAssert.Contains("telah disimpan", String.Join(vbLf, texts))
+        Assert.AreEqual(4D, Exec("SELECT qty FROM trdinvfa WHERE branch='01' AND trno=@p0 AND product='T14B'", trno))
+        Assert.AreEqual(2000D, Exec("SELECT tagihan FROM trdinvfa WHERE branch='01' AND trno=@p0 AND product='T14B'", trno))
+        Assert.AreEqual(6D, Exec("SELECT qty FROM master_stock_detail WHERE branch='01' AND product='T14B'"))
+        Assert.AreEqual(4900D, Owed("trhinvfa", "tagihan", trno))
+
+        frm.TBoxNo.Text = trno.ToString
+        Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+        texts = ClickTool(frm, "delete")
+        StringAssert.Contains("telah dihapus", String.Join(vbLf, texts))
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdinvfa WHERE branch='01' AND trno=@p0", trno))
+        Assert.AreEqual(10D, Exec("SELECT qty FROM master_stock_detail WHERE branch='01' AND product='T14B'"))
+    End Sub
+
+    <Test>
+    Public Sub ReceiptLowersWhatItsInvoiceAndOpeningArOweAndItsDeletePutsItBack()
+        Exec("INSERT INTO trhinvfa (branch, trno, trdate, type_cust, cd_cust, type_sales, cd_sales, no_faktur, tagihan, pay_credit) VALUES ('01', 940141, @p0, '3', 'T14C', '4', 'T14S', 'T14F', 4000, 4000)", Now.Date)
+        Exec("INSERT INTO trdinvfa (branch, trno, product, location, qty, price) VALUES ('01', 940141, 'T14A', 'T14L', 4, 1000)")
+        Exec("INSERT INTO trharsafa (branch, trno, trdate, cd_sales, tagihan) VALUES ('01', 940142, @p0, 'T14S', 750000)", Now.Date)
+        Dim frm As FrmPenerimaan = OpenScreen(Of FrmPenerimaan)("terima")
+        Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+        Assert.IsEmpty(Messages(Sub() frm.CboSales.Text = "T14 Sales"))
+        Assert.AreEqual(2, frm.DTAR.Rows.Count)
+        Dim texts As List(Of String) = ClickTool(frm, "save")
+        StringAssert.Contains("telah disimpan", String.Join(vbLf, texts))
+        Assert.AreEqual(4000D, Owed("trhinvfa", "penerimaan", 940141))
+        Assert.AreEqual(750000D, Owed("trharsafa", "penerimaan", 940142))
+        Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+        Assert.IsEmpty(Messages(Sub() frm.CboSales.Text = "T14 Sales"))
+        Assert.AreEqual(0, frm.DTAR.Rows.Count)
+
+        frm.TBoxNo.Text = Exec("SELECT trno FROM trharfa WHERE branch='01' AND cd_sales='T14S'").ToString
+        Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+        texts = ClickTool(frm, "delete")
+        StringAssert.Contains("telah dihapus", String.Join(vbLf, texts))
+        Assert.AreEqual(0D, Owed("trhinvfa", "penerimaan", 940141))
+        Assert.AreEqual(0D, Owed("trharsafa", "penerimaan", 940142))
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdarfa WHERE branch='01' AND inv_no IN (940141, 940142)"))
+    End Sub
+
+    ''' <summary>Enters a payment of the amount on PO 940143 and saves it.</summary>
+    Private Shared Sub Pay(ByVal frm As FrmPembayaran, ByVal decamt As Decimal)
+        Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+        frm.TboxPO.Text = "940143"
+        Assert.IsEmpty(KeyUp(frm.TboxPO, Keys.Enter))
+        frm.CEdtBayar.Value = decamt
+        Assert.IsEmpty(KeyUp(frm.CEdtBayar, Keys.D0))
+        StringAssert.Contains("telah disimpan", String.Join(vbLf, ClickTool(frm, "save")))
+    End Sub
+
+    <Test>
+    Public Sub PaymentsLowerWhatTheirPoOwesAndEditAndDeletePutItBack()
+        Exec("INSERT INTO trhpofa (branch, trno, trdate, po_no, cd_sup, tagihan, dt_due_pay) VALUES ('01', 940143, @p0, 'T14PO', 'T14U', 800000, @p0)", Now.Date)
+        Dim frm As FrmPembayaran = OpenScreen(Of FrmPembayaran)("bayar")
+        Pay(frm, 300000D)
+        Pay(frm, 200000D)
+        Assert.AreEqual(500000D, Owed("trhpofa", "pembayaran", 940143))
+        Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+        frm.TboxPO.Text = "940143"
+        Assert.IsEmpty(KeyUp(frm.TboxPO, Keys.Enter))
+        Assert.AreEqual(300000D, frm.CEdtTagih.Value)
+
+        Dim trno As Object = Exec("SELECT trno FROM trhapfa WHERE branch='01' AND cd_sup='T14U' AND pembayaran=200000")
+        frm.TBoxNo.Text = trno.ToString
+        Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+        frm.CEdtBayar.Value = 250000D
+        Assert.IsEmpty(KeyUp(frm.CEdtBayar, Keys.D0))
+        StringAssert.Contains("telah disimpan", String.Join(vbLf, ClickTool(frm, "save")))
+        Assert.AreEqual(550000D, Owed("trhpofa", "pembayaran", 940143))
+
+        frm.TBoxNo.Text = trno.ToString
+        Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+        StringAssert.Contains("telah dihapus", String.Join(vbLf, ClickTool(frm, "delete")))
+        Assert.AreEqual(300000D, Owed("trhpofa", "pembayaran", 940143))
+    End Sub
+
+    ''' <summary>Clicks a button of the invoice screen and returns the screen it opened.</summary>
+    Private Shared Function OpenFromInvoice(Of T As Form)(ByVal btn As Func(Of FrmInv, Button)) As T
+        Dim frm As FrmInv = OpenScreen(Of FrmInv)("inv")
+        Dim before As Form() = MainWindow().MdiChildren
+        Dim texts As List(Of String) = Messages(Sub()
+                                                    btn(frm).PerformClick()
+                                                    Application.DoEvents()
+                                                End Sub)
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Return MainWindow().MdiChildren.Except(before).OfType(Of T).Single
+    End Function
+
+    <Test>
+    Public Sub TaxInvoiceAndExcelButtonsOpenTheirScreens()
+        Assert.IsNotNull(OpenFromInvoice(Of FrmInvAllPrint)(Function(f) f.BtnFaktur))
+        Assert.IsNotNull(OpenFromInvoice(Of FrmInvExcel1)(Function(f) f.BtnExcel1))
+    End Sub
+
+    <Test>
+    Public Sub BulkTopupQueuesEachLineForTheCanvasser()
+        Dim frm As FrmInvBulk = OpenFromInvoice(Of FrmInvBulk)(Function(f) f.BtnBulk)
+        frm.TBoxHpBulk.Text = "0814001"
+        frm.TBoxPesanBulk.Text = "T14 satu" & vbCrLf & vbCrLf & "T14 dua"
+        ' The screen asks whether to go on: the user answers Yes.
+        Dim yes As New Timer With {.Interval = 1}
+        AddHandler yes.Tick, Sub()
+                                 For Each box As Form In Application.OpenForms.Cast(Of Form).ToList.Where(Function(f) f.Modal)
+                                     box.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick()
+                                 Next
+                             End Sub
+        yes.Start()
+        Dim texts As List(Of String) = Messages(Sub() frm.BtnBulk.PerformClick())
+        yes.Stop()
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Assert.AreEqual("T14 satu|T14 dua", Exec("SELECT GROUP_CONCAT(msg ORDER BY id SEPARATOR '|') FROM api_bulk WHERE branch='01' AND nohp='0814001'"))
+    End Sub
+
+    ''' <summary>A reseller number typed into the Excel screen's grid, as the sheet would give it.</summary>
+    Private Shared Function ExcelRow(ByVal frm As FrmInvExcel, ByVal strrs As String) As DataRow
+        Dim row As DataRow = frm.DTIndosat.NewRow
+        row(0) = frm.DTIndosat.Rows.Count + 1 : row(1) = strrs : row(3) = 2 : row(11) = "T14S"
+        frm.DTIndosat.Rows.Add(row)
+        Return row
+    End Function
+
+    <Test>
+    Public Sub ExcelInvoiceIsMadeThroughTheResellersSdAndRefusedWithoutOne()
+        Exec("INSERT INTO master_customer (branch, code, name, status, category) VALUES ('01', 'T14X', 'T14 Tutup', 0, 1)")
+        Exec("INSERT INTO master_sev_sd (branch, msisdn, jenis, name) VALUES ('01', '0814SD', '1', 'T14 SD')")
+        Exec("INSERT INTO master_customer_sev (branch, cd_cust, msisdn2, jenis, msisdn1) VALUES ('01', 'T14C', '0814RS', '2', '0814SD'), ('01', 'T14X', '0814XX', '2', '0814SD')")
+        Exec("INSERT INTO master_stock_detail1 (branch, msisdn, product, qty) VALUES ('01', '0814SD', '5', 10)")
+        Dim frm As FrmInvExcel = OpenFromInvoice(Of FrmInvExcel)(Function(f) f.BtnExcel)
+        frm.TBoxC5.Text = "4900"
+        Dim good As DataRow = ExcelRow(frm, "0814RS")
+        Dim closed As DataRow = ExcelRow(frm, "0814XX")
+        Dim unknown As DataRow = ExcelRow(frm, "0814ZZ")
+        Dim texts As List(Of String) = Messages(Sub() frm.BtnInv.PerformClick())
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Assert.AreEqual({"SUKSES", "0814SD"}, {good(10), good(12)})
+        Assert.AreEqual("RS tidak aktif", closed(10))
+        Assert.AreEqual("SD tidak ketemu", unknown(10))
+        Assert.AreEqual(9800D, Exec("SELECT tagihan FROM trdinvfc WHERE branch='01' AND trno=@p0 AND from_MSISDN='0814SD' AND to_MSISDN='0814RS' AND product='5'", good(8)))
+    End Sub
+
+    <Test>
+    Public Sub DailyRequestEditsItsRemarksAndOpeningLine()
+        Exec("INSERT INTO master_product_category (code, name) VALUES (9914, 'T14 Kategori')")
+        Exec("UPDATE master_product SET category=9914 WHERE product='T14A'")
+        Exec("INSERT INTO trdppjfb (branch, product, name) VALUES ('01', 'T14A', 'T14')")
+        Exec("INSERT INTO trhppjfa (branch, trno, trdate, type_sales, sales, Remarks) VALUES ('01', 940144, @p0, '4', 'T14S', 'T14 awal')", Now.Date)
+        Exec("INSERT INTO trdppjfa (branch, trno, location, product, colli, saldo_awal) VALUES ('01', 940144, 'T14L', 'T14A', '', 2)")
+        Try
+            Dim frm As FrmJualHarian = OpenScreen(Of FrmJualHarian)("sinjual")
+            frm.TBoxNo.Text = "940144"
+            Dim texts As List(Of String) = KeyUp(frm.TBoxNo, Keys.Enter)
+            Assert.IsEmpty(texts, String.Join(vbLf, texts))
+            frm.TBoxKet.Text = "T14 ubah"
+            texts = Messages(Sub()
+                                 TypeIn(frm.Gridsa, 0, 4, "3")
+                                 PressKey(frm.Gridsa, Keys.Right)
+                             End Sub)
+            texts.AddRange(ClickTool(frm, "save"))
+            StringAssert.Contains("telah disimpan", String.Join(vbLf, texts))
+            Assert.AreEqual("T14 ubah", Exec("SELECT Remarks FROM trhppjfa WHERE branch='01' AND trno=940144"))
+            Assert.AreEqual(TestUser, Exec("SELECT user_update FROM trhppjfa WHERE branch='01' AND trno=940144"))
+            Assert.AreEqual(3D, Exec("SELECT saldo_awal FROM trdppjfa WHERE branch='01' AND trno=940144 AND product='T14A'"))
+            Assert.AreEqual(TestUser, Exec("SELECT user_update FROM trdppjfa WHERE branch='01' AND trno=940144 AND product='T14A'"))
+        Finally
+            Exec("DELETE FROM master_product_category WHERE code=9914")
+        End Try
+    End Sub
+End Class
