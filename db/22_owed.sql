@@ -1,8 +1,8 @@
 -- What is owed (issue 14): receipt lines (trdarfa) lower what their invoice (trhinvfa) or, for
 -- type_cust '4', their opening AR (trharsafa) owes; a payment (trhapfa) lowers what its PO owes
 -- (trhposfa when its po_cons is the POS constant, else trhpofa). Edits and deletes undo it, and a
--- deleted receipt header takes its lines. Also the invoice Excel screens' SD check and the bulk
--- top-up queue of the invoice screen.
+-- deleted receipt header takes its lines. Also what the invoice screen's buttons open need: the
+-- Excel screens' SD check, the bulk top-up queue and the tax invoices.
 USE `nornemex`;
 
 DELIMITER //
@@ -68,4 +68,28 @@ CREATE TABLE `api_bulk` (
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`id`)
+);
+
+-- The month's tax invoices (faktur pajak) that the invoice screen's Print Faktur Pajak generates:
+-- one per customer (pbkp_name its type_cust, pbkp_addr its code), numbered noseri, signed by ttd.
+CREATE TABLE `trhfakfa` (
+  `branch` VARCHAR(10) NOT NULL,
+  `noseri` VARCHAR(30) NOT NULL,
+  `trno` INT NOT NULL DEFAULT 0,
+  `tgl_ttd` VARCHAR(100) NOT NULL DEFAULT '',
+  `ttd` VARCHAR(100) NOT NULL DEFAULT '',
+  `pkp_name` VARCHAR(100) NOT NULL DEFAULT '',
+  `pkp_addr` VARCHAR(200) NOT NULL DEFAULT '',
+  `pkp_city` VARCHAR(50) NOT NULL DEFAULT '',
+  `pkp_npwp` VARCHAR(30) NOT NULL DEFAULT '',
+  `pbkp_name` VARCHAR(100) NOT NULL DEFAULT '',
+  `pbkp_addr` VARCHAR(200) NOT NULL DEFAULT '',
+  `pbkp_npwp` VARCHAR(30) NULL,
+  `pay_sp` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `pay_fsk` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `pay_sev` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `pay_total` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `noseri`)
 );

@@ -179,26 +179,72 @@ Public Class InvoiceOwedTests
     End Function
 
     <Test>
-    Public Sub TaxInvoiceAndExcelButtonsOpenTheirScreens()
-        Assert.IsNotNull(OpenFromInvoice(Of FrmInvAllPrint)(Function(f) f.BtnFaktur))
-        Assert.IsNotNull(OpenFromInvoice(Of FrmInvExcel1)(Function(f) f.BtnExcel1))
+    Public Sub TaxInvoicesOfTheMonthAreGeneratedAndListed()
+        Exec("UPDATE master_product SET category='2' WHERE product='T14A'")
+        Exec("INSERT INTO trhinvfa (branch, trno, trdate, type, type_cust, cd_cust, tagihan) VALUES ('01', 940145, @p0, '001', '3', 'T14C', 4000)", Now.Date)
+        Exec("INSERT INTO trdinvfa (branch, trno, product, location, qty, price) VALUES ('01', 940145, 'T14A', 'T14L', 4, 1000)")
+        Dim frm As FrmInvAllPrint = OpenFromInvoice(Of FrmInvAllPrint)(Function(f) f.BtnFaktur)
+        frm.RBtn2.Checked = True
+        Dim texts As List(Of String) = Answering({"40", "T14 Ttd", "30-04-2010"}, Sub() frm.BtnGenerate.PerformClick())
+        Assert.AreEqual({"Proses Generate Sudah selesai"}, texts.ToArray)
+        Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+        Dim row As DataRow = ReportData(frm.CRptV).Tables("DtFakturPajak").Rows.Cast(Of DataRow).Single(Function(r) r(5).ToString = "T14C")
+        Assert.AreEqual({"00000041", "30-04-2010", "T14 Ttd"}, {row(0), row(11), row(12)})
+        Assert.AreEqual({4000D, 4000D}, {row(7), row(10)})
+        Exec("DELETE FROM trhfakfa")
     End Sub
+
+    ''' <summary>Reseller 0814RS of customer T14C, whose SD 0814SD holds 10 of denomination 5, and
+    ''' 0814XX of an inactive customer through the same SD.</summary>
+    Private Shared Sub SeedResellers()
+        Exec("INSERT INTO master_customer (branch, code, name, status, category) VALUES ('01', 'T14X', 'T14 Tutup', 0, 1)")
+        Exec("INSERT INTO master_sev_sd (branch, msisdn, jenis, name) VALUES ('01', '0814SD', '1', 'T14 SD')")
+        Exec("INSERT INTO master_customer_sev (branch, cd_cust, msisdn2, jenis, msisdn1) VALUES ('01', 'T14C', '0814RS', '2', '0814SD'), ('01', 'T14X', '0814XX', '2', '0814SD')")
+        Exec("INSERT INTO master_stock_detail1 (branch, msisdn, product, qty) VALUES ('01', '0814SD', '5', 10)")
+    End Sub
+
+    <Test>
+    Public Sub ExcelBcInvoiceIsMadeFromTheSheetsRowThroughTheResellersSd()
+        SeedResellers()
+        Dim frm As FrmInvExcel1 = OpenFromInvoice(Of FrmInvExcel1)(Function(f) f.BtnExcel1)
+        ' The rows the sheet gives (the Excel read itself has no host here).
+        Dim row As DataRow = frm.DTIndosat.NewRow
+        row(0) = 1 : row(1) = "0814RS" : row(2) = "T14S" : row(5) = 2 : row(17) = 4900 : row(26) = 4800
+        frm.DTIndosat.Rows.Add(row)
+        Dim texts As List(Of String) = Messages(Sub() frm.BtnInv.PerformClick())
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Assert.AreEqual({"SUKSES", "0814SD"}, {row(33), row(12)})
+        Assert.AreEqual(9800D, Exec("SELECT tagihan FROM trdinvfc WHERE branch='01' AND trno=@p0 AND from_MSISDN='0814SD' AND product='5' AND harga_modal=4800", row(14)))
+    End Sub
+
+    ''' <summary>Runs the action as a user who answers Yes to each question and types the answers, in
+    ''' turn, into each input box; returns the texts of the other boxes, which the user closes.</summary>
+    Private Shared Function Answering(ByVal answers As String(), ByVal action As Action) As List(Of String)
+        Dim queue As New Queue(Of String)(answers)
+        Dim texts As New List(Of String)
+        Dim user As New Timer With {.Interval = 20}
+        AddHandler user.Tick, Sub()
+                                  For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList
+                                      Dim input As TextBox = box.Controls.OfType(Of TextBox).FirstOrDefault
+                                      Dim yes As Button = box.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = If(input Is Nothing, "Yes", "OK"))
+                                      If input IsNot Nothing Then input.Text = queue.Dequeue
+                                      If yes IsNot Nothing Then yes.PerformClick() : Continue For
+                                      texts.Add(CStr(box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+                                      box.Close()
+                                  Next
+                              End Sub
+        user.Start()
+        action()
+        user.Stop()
+        Return texts
+    End Function
 
     <Test>
     Public Sub BulkTopupQueuesEachLineForTheCanvasser()
         Dim frm As FrmInvBulk = OpenFromInvoice(Of FrmInvBulk)(Function(f) f.BtnBulk)
         frm.TBoxHpBulk.Text = "0814001"
         frm.TBoxPesanBulk.Text = "T14 satu" & vbCrLf & vbCrLf & "T14 dua"
-        ' The screen asks whether to go on: the user answers Yes.
-        Dim yes As New Timer With {.Interval = 1}
-        AddHandler yes.Tick, Sub()
-                                 For Each box As Form In Application.OpenForms.Cast(Of Form).ToList.Where(Function(f) f.Modal)
-                                     box.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick()
-                                 Next
-                             End Sub
-        yes.Start()
-        Dim texts As List(Of String) = Messages(Sub() frm.BtnBulk.PerformClick())
-        yes.Stop()
+        Dim texts As List(Of String) = Answering({}, Sub() frm.BtnBulk.PerformClick())
         Assert.IsEmpty(texts, String.Join(vbLf, texts))
         Assert.AreEqual("T14 satu|T14 dua", Exec("SELECT GROUP_CONCAT(msg ORDER BY id SEPARATOR '|') FROM api_bulk WHERE branch='01' AND nohp='0814001'"))
     End Sub
@@ -213,10 +259,7 @@ Public Class InvoiceOwedTests
 
     <Test>
     Public Sub ExcelInvoiceIsMadeThroughTheResellersSdAndRefusedWithoutOne()
-        Exec("INSERT INTO master_customer (branch, code, name, status, category) VALUES ('01', 'T14X', 'T14 Tutup', 0, 1)")
-        Exec("INSERT INTO master_sev_sd (branch, msisdn, jenis, name) VALUES ('01', '0814SD', '1', 'T14 SD')")
-        Exec("INSERT INTO master_customer_sev (branch, cd_cust, msisdn2, jenis, msisdn1) VALUES ('01', 'T14C', '0814RS', '2', '0814SD'), ('01', 'T14X', '0814XX', '2', '0814SD')")
-        Exec("INSERT INTO master_stock_detail1 (branch, msisdn, product, qty) VALUES ('01', '0814SD', '5', 10)")
+        SeedResellers()
         Dim frm As FrmInvExcel = OpenFromInvoice(Of FrmInvExcel)(Function(f) f.BtnExcel)
         frm.TBoxC5.Text = "4900"
         Dim good As DataRow = ExcelRow(frm, "0814RS")
