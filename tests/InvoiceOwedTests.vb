@@ -38,7 +38,9 @@ Public Class InvoiceOwedTests
                                       "DELETE FROM master_stock_detail1 WHERE msisdn='0814SD'", "DELETE FROM master_sales WHERE code='T14S'",
                                       "DELETE FROM master_wilayah WHERE code='T14W'", "DELETE FROM master_location WHERE code='T14L'",
                                       "DELETE FROM master_supplier WHERE code='T14U'", "DELETE FROM master_product WHERE product LIKE 'T14%'",
-                                      "DELETE FROM master_stock_detail WHERE product LIKE 'T14%'", "DELETE FROM master_product_price WHERE product LIKE 'T14%'"}
+                                      "DELETE FROM master_stock_detail WHERE product LIKE 'T14%'", "DELETE FROM master_product_price WHERE product LIKE 'T14%'",
+                                      "DELETE FROM master_product_category WHERE code=9914", "DELETE FROM trdinvfb WHERE to_MSISDN='0814RS'",
+                                      "DELETE FROM trhposfa WHERE cd_sup='T14U'", "DELETE FROM trhfakfa WHERE pbkp_addr='T14C'"}
             Exec(strsql)
         Next
     End Sub
@@ -47,7 +49,7 @@ Public Class InvoiceOwedTests
         Return Messages(Sub() PressKey(ctl, key))
     End Function
 
-    Private Shared Function Owed(ByVal strtable As String, ByVal strcol As String, ByVal trno As Object) As Object
+    Private Shared Function Header(ByVal strtable As String, ByVal strcol As String, ByVal trno As Object) As Object
         Return Exec("SELECT `" & strcol & "` FROM `" & strtable & "` WHERE branch='01' AND trno=@p0", trno)
     End Function
 
@@ -94,7 +96,7 @@ Public Class InvoiceOwedTests
         Assert.AreEqual(4D, Exec("SELECT qty FROM trdinvfa WHERE branch='01' AND trno=@p0 AND product='T14B'", trno))
         Assert.AreEqual(2000D, Exec("SELECT tagihan FROM trdinvfa WHERE branch='01' AND trno=@p0 AND product='T14B'", trno))
         Assert.AreEqual(6D, Exec("SELECT qty FROM master_stock_detail WHERE branch='01' AND product='T14B'"))
-        Assert.AreEqual(4900D, Owed("trhinvfa", "tagihan", trno))
+        Assert.AreEqual(4900D, Header("trhinvfa", "tagihan", trno))
 
         frm.TBoxNo.Text = trno.ToString
         Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
@@ -102,6 +104,25 @@ Public Class InvoiceOwedTests
         StringAssert.Contains("telah dihapus", String.Join(vbLf, texts))
         Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdinvfa WHERE branch='01' AND trno=@p0", trno))
         Assert.AreEqual(10D, Exec("SELECT qty FROM master_stock_detail WHERE branch='01' AND product='T14B'"))
+    End Sub
+
+    <Test>
+    Public Sub SalesDetailReportShowsTheNetAmountOfGoodsAndElectricLines()
+        Exec("INSERT INTO trhinvfa (branch, trno, trdate, type, type_cust, cd_cust, cd_sales, tagihan) VALUES ('01', 940146, @p0, '001', '3', 'T14C', 'T14S', 7800)", Now.Date)
+        Exec("INSERT INTO trdinvfa (branch, trno, product, location, qty, price, disca) VALUES ('01', 940146, 'T14A', 'T14L', 3, 1000, 100)")
+        Exec("INSERT INTO trdinvfb (branch, trno, topup_type, from_MSISDN, to_MSISDN, Qty, bayar) VALUES ('01', 940146, '1', '0814SD', '0814RS', 5000, 4900)")
+        Dim frm As FrmPjCabangPrint = OpenScreen(Of FrmPjCabangPrint)("LapPjlPenjualanCabang")
+        frm.DTpTglA.Value = Now.Date
+        frm.DTpTglB.Value = Now.Date
+        frm.CboTampilan.Text = "DETAIL"
+        frm.ChkFisik.Checked = True
+        frm.ChkSev.Checked = True
+        frm.ChkLPlg.SetItemChecked(frm.ChkLPlg.Items.IndexOf("All"), True)
+        Dim texts As List(Of String) = Messages(Sub() frm.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Dim rows As DataRow() = ReportData(frm.CRptV).Tables("DTPenjualan").Select("no_inv1='940146'", "Produk")
+        Assert.AreEqual({"0814RS", "T14A"}, rows.Select(Function(r) r(7)).ToArray)
+        Assert.AreEqual({4900D, 2900D}, rows.Select(Function(r) CDec(r(12))).ToArray)
     End Sub
 
     <Test>
@@ -115,8 +136,8 @@ Public Class InvoiceOwedTests
         Assert.AreEqual(2, frm.DTAR.Rows.Count)
         Dim texts As List(Of String) = ClickTool(frm, "save")
         StringAssert.Contains("telah disimpan", String.Join(vbLf, texts))
-        Assert.AreEqual(4000D, Owed("trhinvfa", "penerimaan", 940141))
-        Assert.AreEqual(750000D, Owed("trharsafa", "penerimaan", 940142))
+        Assert.AreEqual(4000D, Header("trhinvfa", "penerimaan", 940141))
+        Assert.AreEqual(750000D, Header("trharsafa", "penerimaan", 940142))
         Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
         Assert.IsEmpty(Messages(Sub() frm.CboSales.Text = "T14 Sales"))
         Assert.AreEqual(0, frm.DTAR.Rows.Count)
@@ -125,15 +146,16 @@ Public Class InvoiceOwedTests
         Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
         texts = ClickTool(frm, "delete")
         StringAssert.Contains("telah dihapus", String.Join(vbLf, texts))
-        Assert.AreEqual(0D, Owed("trhinvfa", "penerimaan", 940141))
-        Assert.AreEqual(0D, Owed("trharsafa", "penerimaan", 940142))
+        Assert.AreEqual(0D, Header("trhinvfa", "penerimaan", 940141))
+        Assert.AreEqual(0D, Header("trharsafa", "penerimaan", 940142))
         Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdarfa WHERE branch='01' AND inv_no IN (940141, 940142)"))
     End Sub
 
-    ''' <summary>Enters a payment of the amount on PO 940143 and saves it.</summary>
-    Private Shared Sub Pay(ByVal frm As FrmPembayaran, ByVal decamt As Decimal)
+    ''' <summary>Enters a payment of the amount on the PO of that type and number and saves it.</summary>
+    Private Shared Sub Pay(ByVal frm As FrmPembayaran, ByVal strcons As String, ByVal strpo As String, ByVal decamt As Decimal)
         Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
-        frm.TboxPO.Text = "940143"
+        frm.CboCons.Text = strcons
+        frm.TboxPO.Text = strpo
         Assert.IsEmpty(KeyUp(frm.TboxPO, Keys.Enter))
         frm.CEdtBayar.Value = decamt
         Assert.IsEmpty(KeyUp(frm.CEdtBayar, Keys.D0))
@@ -144,9 +166,9 @@ Public Class InvoiceOwedTests
     Public Sub PaymentsLowerWhatTheirPoOwesAndEditAndDeletePutItBack()
         Exec("INSERT INTO trhpofa (branch, trno, trdate, po_no, cd_sup, tagihan, dt_due_pay) VALUES ('01', 940143, @p0, 'T14PO', 'T14U', 800000, @p0)", Now.Date)
         Dim frm As FrmPembayaran = OpenScreen(Of FrmPembayaran)("bayar")
-        Pay(frm, 300000D)
-        Pay(frm, 200000D)
-        Assert.AreEqual(500000D, Owed("trhpofa", "pembayaran", 940143))
+        Pay(frm, "POF", "940143", 300000D)
+        Pay(frm, "POF", "940143", 200000D)
+        Assert.AreEqual(500000D, Header("trhpofa", "pembayaran", 940143))
         Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
         frm.TboxPO.Text = "940143"
         Assert.IsEmpty(KeyUp(frm.TboxPO, Keys.Enter))
@@ -158,12 +180,17 @@ Public Class InvoiceOwedTests
         frm.CEdtBayar.Value = 250000D
         Assert.IsEmpty(KeyUp(frm.CEdtBayar, Keys.D0))
         StringAssert.Contains("telah disimpan", String.Join(vbLf, ClickTool(frm, "save")))
-        Assert.AreEqual(550000D, Owed("trhpofa", "pembayaran", 940143))
+        Assert.AreEqual(550000D, Header("trhpofa", "pembayaran", 940143))
 
         frm.TBoxNo.Text = trno.ToString
         Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
         StringAssert.Contains("telah dihapus", String.Join(vbLf, ClickTool(frm, "delete")))
-        Assert.AreEqual(300000D, Owed("trhpofa", "pembayaran", 940143))
+        Assert.AreEqual(300000D, Header("trhpofa", "pembayaran", 940143))
+
+        Exec("INSERT INTO trhposfa (branch, trno, trdate, po_no, cd_sup, tagihan, dt_due_pay) VALUES ('01', 940147, @p0, 'T14POS', 'T14U', 90000, @p0)", Now.Date)
+        Pay(frm, "POS", "940147", 90000D)
+        Assert.AreEqual(90000D, Header("trhposfa", "pembayaran", 940147))
+        Assert.AreEqual(300000D, Header("trhpofa", "pembayaran", 940143))
     End Sub
 
     ''' <summary>Clicks a button of the invoice screen and returns the screen it opened.</summary>
@@ -191,7 +218,6 @@ Public Class InvoiceOwedTests
         Dim row As DataRow = ReportData(frm.CRptV).Tables("DtFakturPajak").Rows.Cast(Of DataRow).Single(Function(r) r(5).ToString = "T14C")
         Assert.AreEqual({"00000041", "30-04-2010", "T14 Ttd"}, {row(0), row(11), row(12)})
         Assert.AreEqual({4000D, 4000D}, {row(7), row(10)})
-        Exec("DELETE FROM trhfakfa")
     End Sub
 
     ''' <summary>Reseller 0814RS of customer T14C, whose SD 0814SD holds 10 of denomination 5, and
@@ -249,7 +275,7 @@ Public Class InvoiceOwedTests
         Assert.AreEqual("T14 satu|T14 dua", Exec("SELECT GROUP_CONCAT(msg ORDER BY id SEPARATOR '|') FROM api_bulk WHERE branch='01' AND nohp='0814001'"))
     End Sub
 
-    ''' <summary>A reseller number typed into the Excel screen's grid, as the sheet would give it.</summary>
+    ''' <summary>A row of the Excel screen's grid, as the user types it: 2 of denomination 5 to the reseller.</summary>
     Private Shared Function ExcelRow(ByVal frm As FrmInvExcel, ByVal strrs As String) As DataRow
         Dim row As DataRow = frm.DTIndosat.NewRow
         row(0) = frm.DTIndosat.Rows.Count + 1 : row(1) = strrs : row(3) = 2 : row(11) = "T14S"
@@ -280,24 +306,21 @@ Public Class InvoiceOwedTests
         Exec("INSERT INTO trdppjfb (branch, product, name) VALUES ('01', 'T14A', 'T14')")
         Exec("INSERT INTO trhppjfa (branch, trno, trdate, type_sales, sales, Remarks) VALUES ('01', 940144, @p0, '4', 'T14S', 'T14 awal')", Now.Date)
         Exec("INSERT INTO trdppjfa (branch, trno, location, product, colli, saldo_awal) VALUES ('01', 940144, 'T14L', 'T14A', '', 2)")
-        Try
-            Dim frm As FrmJualHarian = OpenScreen(Of FrmJualHarian)("sinjual")
-            frm.TBoxNo.Text = "940144"
-            Dim texts As List(Of String) = KeyUp(frm.TBoxNo, Keys.Enter)
-            Assert.IsEmpty(texts, String.Join(vbLf, texts))
-            frm.TBoxKet.Text = "T14 ubah"
-            texts = Messages(Sub()
-                                 TypeIn(frm.Gridsa, 0, 4, "3")
-                                 PressKey(frm.Gridsa, Keys.Right)
-                             End Sub)
-            texts.AddRange(ClickTool(frm, "save"))
-            StringAssert.Contains("telah disimpan", String.Join(vbLf, texts))
-            Assert.AreEqual("T14 ubah", Exec("SELECT Remarks FROM trhppjfa WHERE branch='01' AND trno=940144"))
-            Assert.AreEqual(TestUser, Exec("SELECT user_update FROM trhppjfa WHERE branch='01' AND trno=940144"))
-            Assert.AreEqual(3D, Exec("SELECT saldo_awal FROM trdppjfa WHERE branch='01' AND trno=940144 AND product='T14A'"))
-            Assert.AreEqual(TestUser, Exec("SELECT user_update FROM trdppjfa WHERE branch='01' AND trno=940144 AND product='T14A'"))
-        Finally
-            Exec("DELETE FROM master_product_category WHERE code=9914")
-        End Try
+        Dim frm As FrmJualHarian = OpenScreen(Of FrmJualHarian)("sinjual")
+        frm.TBoxNo.Text = "940144"
+        Dim texts As List(Of String) = KeyUp(frm.TBoxNo, Keys.Enter)
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        frm.TBoxKet.Text = "T14 ubah"
+        ' A changed opening quantity is approved as the user leaves the cell (admin may approve).
+        texts = Messages(Sub()
+                             TypeIn(frm.Gridsa, 0, 4, "3")
+                             PressKey(frm.Gridsa, Keys.Right)
+                         End Sub)
+        texts.AddRange(ClickTool(frm, "save"))
+        StringAssert.Contains("telah disimpan", String.Join(vbLf, texts))
+        Assert.AreEqual("T14 ubah", Exec("SELECT Remarks FROM trhppjfa WHERE branch='01' AND trno=940144"))
+        Assert.AreEqual(TestUser, Exec("SELECT user_update FROM trhppjfa WHERE branch='01' AND trno=940144"))
+        Assert.AreEqual(3D, Exec("SELECT saldo_awal FROM trdppjfa WHERE branch='01' AND trno=940144 AND product='T14A'"))
+        Assert.AreEqual(TestUser, Exec("SELECT user_update FROM trdppjfa WHERE branch='01' AND trno=940144 AND product='T14A'"))
     End Sub
 End Class
