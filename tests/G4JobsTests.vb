@@ -297,7 +297,7 @@ Public Class G4JobsTests
     <Test>
     Public Sub OpeningReceivableReportShowsTheBalanceAndItsReceipt()
         Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
-        Exec("INSERT INTO trharsafa (branch, trno, trdate, cd_sales, jenis, tagihan, penerimaan) VALUES ('01', 940001, @p0, 'T4SL', '1', 300000, 100000), ('01', 940003, @p0, 'T4SL', '2', 50000, 0)", Now.Date)
+        Exec("INSERT INTO trharsafa (branch, trno, trdate, cd_sales, jenis, tagihan, penerimaan) VALUES ('01', 940001, @p0, 'T4SL', '1', 300000, 0), ('01', 940003, @p0, 'T4SL', '2', 50000, 0)", Now.Date)
         Exec("INSERT INTO trharfa (branch, trno, trdate, cd_sales, cash, penerimaan) VALUES ('01', 940002, @p0, 'T4SL', 100000, 100000)", Now.Date)
         Exec("INSERT INTO trdarfa (branch, trno, cash, pembayaran, inv_cons, inv_no, type_cust, cd_cust) VALUES ('01', 940002, 100000, 100000, 'APA', 940001, '4', 'T4SL')")
         Try
