@@ -151,10 +151,11 @@ Public Class InvoiceOwedTests
         Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdarfa WHERE branch='01' AND inv_no IN (940141, 940142)"))
     End Sub
 
-    ''' <summary>Enters a payment of the amount on the PO of that type and number and saves it.</summary>
-    Private Shared Sub Pay(ByVal frm As FrmPembayaran, ByVal strcons As String, ByVal strpo As String, ByVal decamt As Decimal)
+    ''' <summary>Enters a payment of the amount on the PO of that form code (its constant is the PO type
+    ''' the user picks) and number, and saves it.</summary>
+    Private Shared Sub Pay(ByVal frm As FrmPembayaran, ByVal strcode As String, ByVal strpo As String, ByVal decamt As Decimal)
         Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
-        frm.CboCons.Text = strcons
+        frm.CboCons.Text = CStr(Exec("SELECT constanta FROM master_transaction WHERE code=@p0", strcode))
         frm.TboxPO.Text = strpo
         Assert.IsEmpty(KeyUp(frm.TboxPO, Keys.Enter))
         frm.CEdtBayar.Value = decamt
