@@ -1,11 +1,28 @@
 -- What is owed (issue 14): receipt lines (trdarfa) lower what their invoice (trhinvfa) or, for
 -- type_cust '4', their opening AR (trharsafa) owes; a payment (trhapfa) lowers what its PO owes
 -- (trhposfa when its po_cons is the POS constant, else trhpofa). Edits and deletes undo it, and a
--- deleted receipt header takes its lines. Also what the invoice screen's buttons open need: the
--- Excel screens' SD check, the bulk top-up queue and the tax invoices.
+-- deleted receipt header takes its lines. Also the invoice lines' amounts, and what the invoice
+-- screen's buttons open need: the Excel screens' SD check, the bulk top-up queue and the tax
+-- invoices.
 USE `nornemex`;
 
+-- An invoice line's amount (tagihan), as the sales reports read it: its quantity times its price
+-- less its discount amount, or what an electric line (trdinvfb) pays; worked out when a line is
+-- saved without it and whenever the line changes.
 DELIMITER //
+CREATE TRIGGER `trdinvfa_bi` BEFORE INSERT ON `trdinvfa` FOR EACH ROW
+  IF NEW.`tagihan` = 0 THEN SET NEW.`tagihan` = NEW.`qty` * NEW.`price` - NEW.`disca`; END IF //
+CREATE TRIGGER `trdinvfa_bu` BEFORE UPDATE ON `trdinvfa` FOR EACH ROW
+  SET NEW.`tagihan` = NEW.`qty` * NEW.`price` - NEW.`disca` //
+CREATE TRIGGER `trdinvfc_bi` BEFORE INSERT ON `trdinvfc` FOR EACH ROW
+  IF NEW.`tagihan` = 0 THEN SET NEW.`tagihan` = NEW.`qty` * NEW.`price` - NEW.`disca`; END IF //
+CREATE TRIGGER `trdinvfc_bu` BEFORE UPDATE ON `trdinvfc` FOR EACH ROW
+  SET NEW.`tagihan` = NEW.`qty` * NEW.`price` - NEW.`disca` //
+CREATE TRIGGER `trdinvfb_bi` BEFORE INSERT ON `trdinvfb` FOR EACH ROW
+  IF NEW.`tagihan` = 0 THEN SET NEW.`tagihan` = NEW.`bayar`; END IF //
+CREATE TRIGGER `trdinvfb_bu` BEFORE UPDATE ON `trdinvfb` FOR EACH ROW
+  SET NEW.`tagihan` = NEW.`bayar` //
+
 CREATE PROCEDURE `sp_owed_ar`(IN cbranch VARCHAR(10), IN ctype VARCHAR(1), IN intno INT, IN decamt DECIMAL(18,2))
 BEGIN
   IF ctype = '4' THEN
