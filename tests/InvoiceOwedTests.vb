@@ -213,8 +213,8 @@ Public Class InvoiceOwedTests
         Exec("INSERT INTO trdinvfa (branch, trno, product, location, qty, price) VALUES ('01', 940145, 'T14A', 'T14L', 4, 1000)")
         Dim frm As FrmInvAllPrint = OpenFromInvoice(Of FrmInvAllPrint)(Function(f) f.BtnFaktur)
         frm.RBtn2.Checked = True
-        Dim texts As List(Of String) = Answering({"40", "T14 Ttd", "30-04-2010"}, Sub() frm.BtnGenerate.PerformClick())
-        Assert.AreEqual({"Proses Generate Sudah selesai"}, texts.ToArray)
+        Dim texts As List(Of String) = AnsweringYes(Sub() frm.BtnGenerate.PerformClick(), "40", "T14 Ttd", "30-04-2010")
+        Assert.AreEqual({": Proses Generate Sudah selesai"}, texts.ToArray)
         Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
         Dim row As DataRow = ReportData(frm.CRptV).Tables("DtFakturPajak").Rows.Cast(Of DataRow).Single(Function(r) r(5).ToString = "T14C")
         Assert.AreEqual({"00000041", "30-04-2010", "T14 Ttd"}, {row(0), row(11), row(12)})
@@ -244,34 +244,12 @@ Public Class InvoiceOwedTests
         Assert.AreEqual(9800D, Exec("SELECT tagihan FROM trdinvfc WHERE branch='01' AND trno=@p0 AND from_MSISDN='0814SD' AND product='5' AND harga_modal=4800", row(14)))
     End Sub
 
-    ''' <summary>Runs the action as a user who answers Yes to each question and types the answers, in
-    ''' turn, into each input box; returns the texts of the other boxes, which the user closes.</summary>
-    Private Shared Function Answering(ByVal answers As String(), ByVal action As Action) As List(Of String)
-        Dim queue As New Queue(Of String)(answers)
-        Dim texts As New List(Of String)
-        Dim user As New Timer With {.Interval = 20}
-        AddHandler user.Tick, Sub()
-                                  For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList
-                                      Dim input As TextBox = box.Controls.OfType(Of TextBox).FirstOrDefault
-                                      Dim yes As Button = box.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = If(input Is Nothing, "Yes", "OK"))
-                                      If input IsNot Nothing Then input.Text = queue.Dequeue
-                                      If yes IsNot Nothing Then yes.PerformClick() : Continue For
-                                      texts.Add(CStr(box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
-                                      box.Close()
-                                  Next
-                              End Sub
-        user.Start()
-        action()
-        user.Stop()
-        Return texts
-    End Function
-
     <Test>
     Public Sub BulkTopupQueuesEachLineForTheCanvasser()
         Dim frm As FrmInvBulk = OpenFromInvoice(Of FrmInvBulk)(Function(f) f.BtnBulk)
         frm.TBoxHpBulk.Text = "0814001"
         frm.TBoxPesanBulk.Text = "T14 satu" & vbCrLf & vbCrLf & "T14 dua"
-        Dim texts As List(Of String) = Answering({}, Sub() frm.BtnBulk.PerformClick())
+        Dim texts As List(Of String) = AnsweringYes(Sub() frm.BtnBulk.PerformClick())
         Assert.IsEmpty(texts, String.Join(vbLf, texts))
         Assert.AreEqual("T14 satu|T14 dua", Exec("SELECT GROUP_CONCAT(msg ORDER BY id SEPARATOR '|') FROM api_bulk WHERE branch='01' AND nohp='0814001'"))
     End Sub

@@ -36,12 +36,31 @@ Public Module TestDb
     ''' <summary>Runs the action and returns the text of every message box it showed and of every
     ''' exception that reached the message loop.</summary>
     Public Function Messages(ByVal action As Action) As List(Of String)
+        Return Watching(action, Nothing)
+    End Function
+
+    ''' <summary>Runs the action as a user who answers Yes to each question and types the answers, in
+    ''' turn, into each input box; returns the texts of the other boxes, as Messages does.</summary>
+    Public Function AnsweringYes(ByVal action As Action, ParamArray answers() As String) As List(Of String)
+        Return Watching(action, New Queue(Of String)(answers))
+    End Function
+
+    Private Function Watching(ByVal action As Action, ByVal answers As Queue(Of String)) As List(Of String)
         Dim texts As New List(Of String)
         Dim known As New List(Of Form)(Application.OpenForms.Cast(Of Form))
         Dim watcher As New Timer With {.Interval = 100}
         AddHandler watcher.Tick, Sub()
                                      For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
                                          If Not known.Contains(frm) AndAlso frm.Modal Then
+                                             If answers IsNot Nothing Then
+                                                 Dim input As TextBox = frm.Controls.OfType(Of TextBox).FirstOrDefault
+                                                 Dim btn As Button = frm.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = If(input Is Nothing, "Yes", "OK"))
+                                                 If btn IsNot Nothing Then
+                                                     If input IsNot Nothing Then input.Text = answers.Dequeue
+                                                     btn.PerformClick()
+                                                     Continue For
+                                                 End If
+                                             End If
                                              ' Mono's message box draws its text itself and keeps it in a field of its own.
                                              Dim textField As Reflection.FieldInfo = frm.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                              texts.Add(frm.Text & ": " & If(textField Is Nothing, String.Join(" ", frm.Controls.Cast(Of Control).Select(Function(c) c.Text)), textField.GetValue(frm)))
@@ -59,23 +78,6 @@ Public Module TestDb
             RemoveHandler Application.ThreadException, onException
         End Try
         Return texts
-    End Function
-
-    ''' <summary>Runs the action answering Yes to the questions it asks; returns the texts of the other boxes.</summary>
-    Public Function AnsweringYes(ByVal action As Action) As List(Of String)
-        Dim yes As New Timer With {.Interval = 50}
-        AddHandler yes.Tick, Sub()
-                                 For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
-                                     Dim btn As Button = frm.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
-                                     If frm.Modal AndAlso btn IsNot Nothing Then btn.PerformClick()
-                                 Next
-                             End Sub
-        yes.Start()
-        Try
-            Return Messages(action)
-        Finally
-            yes.Stop()
-        End Try
     End Function
 
     Private FMain As FrmMain
