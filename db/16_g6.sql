@@ -493,17 +493,17 @@ BEGIN
   END IF;
 END //
 
--- THR (holiday bonus, component 25) paid on dtnow in period strperiode (yyyyMM): the fixed monthly
--- pay ('+' components with no per-day count) effective by dtnow, times the months served out of 12
--- (a full month's pay from 12 months on); employees under a month get none. A rerun of the same
--- date and kind replaces its rows.
+-- THR (holiday bonus, component 11, which PPh 21 taxes as THR) paid on dtnow in period strperiode
+-- (yyyyMM): the fixed monthly pay ('+' components with no per-day count) effective by dtnow, times
+-- the months served out of 12 (a full month's pay from 12 months on); employees under a month get
+-- none. A rerun of the same date and kind replaces its rows.
 CREATE PROCEDURE `sp_hitung_thr`(IN strbra VARCHAR(10), IN strusr VARCHAR(20), IN strgrp VARCHAR(10), IN strnik VARCHAR(30),
                                  IN dtnow DATE, IN strperiode VARCHAR(6), IN strjenisthr VARCHAR(50))
 BEGIN
-  DELETE FROM `krwn_sal_byr` WHERE `branch` = strbra AND `tgl_thr` = dtnow AND `cd_kom` = 25 AND `tambahan` = 0
+  DELETE FROM `krwn_sal_byr` WHERE `branch` = strbra AND `tgl_thr` = dtnow AND `cd_kom` = 11 AND `tambahan` = 0
     AND `keterangan` = strjenisthr AND (IFNULL(strnik, '') = '' OR `nik` = strnik);
   INSERT INTO `krwn_sal_byr` (`user_edit`, `grpe`, `branch`, `year`, `month`, `nik`, `cd_kom`, `kom_faktor`, `total`, `keterangan`, `tgl_thr`)
-  SELECT strusr, strgrp, k.`branch`, LEFT(strperiode, 4), RIGHT(strperiode, 2), k.`nik`, 25, '+',
+  SELECT strusr, strgrp, k.`branch`, LEFT(strperiode, 4), RIGHT(strperiode, 2), k.`nik`, 11, '+',
          ROUND(SUM(n.`nilai`) * LEAST(TIMESTAMPDIFF(MONTH, p.`tgl_mskkrj`, dtnow), 12) / 12), strjenisthr, dtnow
   FROM `krwn_sal` k
   JOIN `apk_pribadi` p ON p.`branch` = k.`branch` AND p.`nik` = k.`nik`

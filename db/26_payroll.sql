@@ -64,13 +64,13 @@ CREATE TABLE `krwn_pjk_byr1` (
 -- The seeded branch's components whose codes the program takes as fixed, named as the screens
 -- that use them: basic pay (1, 27) on Hitung Pph 21; allowances (12-16, 28, 29), premi (17) and
 -- honorer pay (30-36) on Entri Tambahan Gaji untuk Pajak; commission (23) from Hitung Komisi; THR
--- (25); the compliance penalty to MU (37) and incentive (42) of Hitung Gaji. New components take
--- the codes after them.
+-- from Hitung THR (11) and added by hand (25); the compliance penalty to MU (37) and incentive (42)
+-- of Hitung Gaji. New components take the codes after them.
 INSERT INTO `master_komponen_sal` (`branch`, `code`, `Nama`, `faktor`, `status`) VALUES
   ('01', 1, 'Gaji Pokok', '+', 'A'), ('01', 27, 'Gaji Pokok 2', '+', 'A'),
   ('01', 12, 'Tunjangan 1', '+', 'A'), ('01', 13, 'Tunjangan 2', '+', 'A'), ('01', 14, 'Tunjangan 3', '+', 'A'),
   ('01', 15, 'Tunjangan 4', '+', 'A'), ('01', 16, 'Tunjangan 5', '+', 'A'), ('01', 28, 'Tunjangan 6', '+', 'A'),
-  ('01', 29, 'Tunjangan 7', '+', 'A'), ('01', 17, 'Premi', '+', 'A'), ('01', 23, 'Komisi', '+', 'A'),
+  ('01', 29, 'Tunjangan 7', '+', 'A'), ('01', 17, 'Premi', '+', 'A'), ('01', 23, 'Komisi', '+', 'A'), ('01', 11, 'THR', '+', 'A'),
   ('01', 25, 'THR', '+', 'A'), ('01', 30, 'Honorer 1', '+', 'A'), ('01', 31, 'Honorer 2', '+', 'A'),
   ('01', 32, 'Honorer 3', '+', 'A'), ('01', 33, 'Honorer 4', '+', 'A'), ('01', 34, 'Honorer 5', '+', 'A'),
   ('01', 35, 'Honorer 6', '+', 'A'), ('01', 36, 'Honorer 7', '+', 'A'),

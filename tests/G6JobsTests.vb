@@ -142,7 +142,7 @@ Public Class G6JobsTests
             Assert.AreEqual(1, texts.Count, String.Join("|", texts))
             StringAssert.Contains("Perhitungan THR Selesai", texts(0))
             ' Six months served of a fixed 3,000,000: half of it, in the period of the payment date.
-            Assert.AreEqual("2025/3 1500000 Lebaran", ExecIn(StrdbPersonalia, "select concat(`year`, '/', `month`, ' ', round(total), ' ', keterangan) from krwn_sal_byr where nik='96002' and cd_kom=25 and tgl_thr='2025-03-20'"))
+            Assert.AreEqual("2025/3 1500000 Lebaran", ExecIn(StrdbPersonalia, "select concat(`year`, '/', `month`, ' ', round(total), ' ', keterangan) from krwn_sal_byr where nik='96002' and cd_kom=11 and tgl_thr='2025-03-20'"))
             frm.Close()
         Finally
             ClearPayData()

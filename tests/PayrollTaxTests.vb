@@ -48,7 +48,7 @@ Public Class PayrollTaxTests
     End Sub
 
     <Test>
-    Public Sub ThrAfterASalaryRunIsWrittenInThePeriodOfItsPayDate()
+    Public Sub ThrAfterASalaryRunIsWrittenInThePeriodOfItsPayDateAndTaxedAsThr()
         MainWindow()
         Staff()
         Try
@@ -62,8 +62,26 @@ Public Class PayrollTaxTests
             texts = G6JobsTests.ClickConfirmed(frm.BtnTHRHitGjHitung, "Konfirmasi Hitung THR")
             Assert.AreEqual(1, texts.Count, String.Join("|", texts))
             StringAssert.Contains("Perhitungan THR Selesai", texts(0))
-            Assert.AreEqual(Now.Year & "/1 10000000", ExecIn(StrdbPersonalia, "select concat(`year`, '/', `month`, ' ', round(total)) from krwn_sal_byr where nik='20001' and cd_kom=25 and keterangan='Lebaran'"))
+            Assert.AreEqual(Now.Year & "/1 10000000", ExecIn(StrdbPersonalia, "select concat(`year`, '/', `month`, ' ', round(total)) from krwn_sal_byr where nik='20001' and cd_kom=11 and keterangan='Lebaran'"))
             frm.Close()
+            Dim frmpajak As FrmHitungPajak = OpenScreen(Of FrmHitungPajak)("PayrollPajak2")
+            frmpajak.CboPeriod.ActiveRow = frmpajak.CboPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text = Now.Year & "01")
+            Assert.IsEmpty(Messages(Sub() frmpajak.BtnPphGrossup.PerformClick()))
+            texts = ClickTool(frmpajak, "save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("Telah disimpan", texts(0))
+            ' By the year, grossed up (the tax T is paid as an allowance and taxed too), 6,000,000 job
+            ' costs: the pay's tax is 1/12 of the tax on 120,000,000 + T, the THR's tax is the tax on
+            ' 130,000,000 + T less that on 120,000,000 + T. TK/0 (PTKP 54,000,000): T = 3,000,000 +
+            ' 15% of (T + 0) = 3,529,412, with the THR 3,000,000 + 15% of (T + 10,000,000) = 5,294,118.
+            ' K/2 (67,500,000): T = 5% of (T + 46,500,000) = 2,447,368, with the THR 5% of
+            ' (T + 56,500,000) = 2,973,684. Nothing is other income (`12`).
+            Const TaxOnPayTK0 As Integer = 294118, TaxOnThrTK0 As Integer = 1764706
+            Const TaxOnPayK2 As Integer = 203947, TaxOnThrK2 As Integer = 526316
+            Dim strtax As String = "select concat_ws(' ', st, `1`, `4`, `6`, `7`, `12`) from krwn_pjk_byr where branch=@p0 and `year`=@p1 and `month`=1 and nik=@p2"
+            Assert.AreEqual("TK/0 10000000 10000000 " & TaxOnPayTK0 & " " & TaxOnThrTK0 & " 0", ExecIn(StrdbPersonalia, strtax, strgbra, Now.Year, "20001"))
+            Assert.AreEqual("K/2 10000000 10000000 " & TaxOnPayK2 & " " & TaxOnThrK2 & " 0", ExecIn(StrdbPersonalia, strtax, strgbra, Now.Year, "20002"))
+            frmpajak.Close()
         Finally
             ClearStaff()
         End Try
