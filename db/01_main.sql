@@ -442,6 +442,7 @@ CREATE TABLE `trdinvfa` (
   `user` VARCHAR(20) NOT NULL DEFAULT '',
   `harga_modal` DECIMAL(18,2) NOT NULL DEFAULT 0,
   `tagihan` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `eop` INT NOT NULL DEFAULT 0,
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   `user_update` VARCHAR(20) NOT NULL DEFAULT '',

@@ -163,22 +163,29 @@ CREATE TABLE `trhsrnefb` (
 );
 
 -- The goods an invoice sells leave the stock of their location and colli; a deleted invoice
--- (its header) takes its lines with it and gives their stock back.
+-- (its header) takes its lines with it and gives their stock back. Not the goods of an invoice on
+-- a goods issue (types 007 to 011 and 013, ref_no the issue's number): they left the stock on the
+-- issue (trdsinfa). A line the month closing removes (eop 1) gives nothing back.
 DELIMITER //
+CREATE PROCEDURE `sp_inv_move`(IN strbranch VARCHAR(10), IN inttrno INT, IN strloc VARCHAR(10), IN strproduct VARCHAR(20),
+                               IN strcolli VARCHAR(10), IN decqty DECIMAL(18,2))
+  UPDATE `master_stock_detail` SET `qty` = `qty` + decqty
+  WHERE `branch` = strbranch AND `location` = strloc AND `product` = strproduct AND `colli` = strcolli
+    AND NOT EXISTS (SELECT 1 FROM `trhinvfa` h WHERE h.`branch` = strbranch AND h.`trno` = inttrno
+                    AND h.`type` IN ('007', '008', '009', '010', '011', '013') AND h.`ref_no` > 0) //
 CREATE TRIGGER `trdinvfa_ai` AFTER INSERT ON `trdinvfa` FOR EACH ROW
-  UPDATE `master_stock_detail` SET `qty` = `qty` - NEW.`qty`
-  WHERE `branch` = NEW.`branch` AND `location` = NEW.`location` AND `product` = NEW.`product` AND `colli` = NEW.`colli` //
+  CALL `sp_inv_move`(NEW.`branch`, NEW.`trno`, NEW.`location`, NEW.`product`, NEW.`colli`, -NEW.`qty`) //
 CREATE TRIGGER `trdinvfa_au` AFTER UPDATE ON `trdinvfa` FOR EACH ROW
 BEGIN
-  UPDATE `master_stock_detail` SET `qty` = `qty` + OLD.`qty`
-  WHERE `branch` = OLD.`branch` AND `location` = OLD.`location` AND `product` = OLD.`product` AND `colli` = OLD.`colli`;
-  UPDATE `master_stock_detail` SET `qty` = `qty` - NEW.`qty`
-  WHERE `branch` = NEW.`branch` AND `location` = NEW.`location` AND `product` = NEW.`product` AND `colli` = NEW.`colli`;
+  CALL `sp_inv_move`(OLD.`branch`, OLD.`trno`, OLD.`location`, OLD.`product`, OLD.`colli`, OLD.`qty`);
+  CALL `sp_inv_move`(NEW.`branch`, NEW.`trno`, NEW.`location`, NEW.`product`, NEW.`colli`, -NEW.`qty`);
 END //
 CREATE TRIGGER `trdinvfa_ad` AFTER DELETE ON `trdinvfa` FOR EACH ROW
-  UPDATE `master_stock_detail` SET `qty` = `qty` + OLD.`qty`
-  WHERE `branch` = OLD.`branch` AND `location` = OLD.`location` AND `product` = OLD.`product` AND `colli` = OLD.`colli` //
-CREATE TRIGGER `trhinvfa_ad` AFTER DELETE ON `trhinvfa` FOR EACH ROW
+  IF OLD.`eop` = 0 THEN
+    CALL `sp_inv_move`(OLD.`branch`, OLD.`trno`, OLD.`location`, OLD.`product`, OLD.`colli`, OLD.`qty`);
+  END IF //
+-- Before the header goes: its lines still find its type.
+CREATE TRIGGER `trhinvfa_bd` BEFORE DELETE ON `trhinvfa` FOR EACH ROW
   DELETE FROM `trdinvfa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno` //
 DELIMITER ;
 

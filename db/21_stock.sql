@@ -98,6 +98,20 @@ END //
 CREATE TRIGGER `trhsrnefa_ad` AFTER DELETE ON `trhsrnefa` FOR EACH ROW
   CALL `sp_srnsev_move`(OLD.`branch`, OLD.`type`, OLD.`Refno`, OLD.`to`, OLD.`to_MSISDN`, -OLD.`Qty`) //
 
+-- Electric commission (WOS): onto the number it is paid to (`to` its kind); what the month
+-- closing removes (eop 1) stays.
+CREATE TRIGGER `trhsrnefb_ai` AFTER INSERT ON `trhsrnefb` FOR EACH ROW
+  CALL `sp_sev_move`(NEW.`branch`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`) //
+CREATE TRIGGER `trhsrnefb_au` AFTER UPDATE ON `trhsrnefb` FOR EACH ROW
+BEGIN
+  CALL `sp_sev_move`(OLD.`branch`, OLD.`to`, OLD.`to_MSISDN`, -OLD.`Qty`);
+  CALL `sp_sev_move`(NEW.`branch`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`);
+END //
+CREATE TRIGGER `trhsrnefb_ad` AFTER DELETE ON `trhsrnefb` FOR EACH ROW
+  IF OLD.`eop` = 0 THEN
+    CALL `sp_sev_move`(OLD.`branch`, OLD.`to`, OLD.`to_MSISDN`, -OLD.`Qty`);
+  END IF //
+
 CREATE TRIGGER `trhsinefa_ai` AFTER INSERT ON `trhsinefa` FOR EACH ROW
   CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`) //
 CREATE TRIGGER `trhsinefa_au` AFTER UPDATE ON `trhsinefa` FOR EACH ROW

@@ -163,6 +163,8 @@ Public Class G3JobsTests
         StringAssert.Contains("telah disimpan", texts(0))
         Dim trno As Object = Exec("SELECT `trno` FROM `trhsrnefb` WHERE `branch`='01' AND `cd_from`='T3SUP' AND `to`='1' AND `to_MSISDN`='T3081' AND `Qty`=50000")
         Assert.IsNotNull(trno)
+        ' The number has passed on all but 40,000 of its saldo.
+        Exec("UPDATE `master_sev_tld` SET `saldo`=40000 WHERE `msisdn`='T3081'")
         frm.TBoxNo.Text = trno.ToString
         texts = Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter))
         Assert.IsEmpty(texts, String.Join(vbLf, texts))

@@ -28,7 +28,7 @@ Public Class StockMovesTests
         For Each frm As Form In MainWindow().MdiChildren
             frm.Close()
         Next
-        For Each strtable As String In {"trhsrnfa", "trhsafa", "trhsinfa", "trhsrnefa", "trhsinefa", "trdpofa", "trhpofa", "trhposfa"}
+        For Each strtable As String In {"trhsrnfa", "trhsafa", "trhsinfa", "trhsrnefa", "trhsinefa", "trdpofa", "trhpofa", "trhposfa", "trhsrnefb", "trhinvfa"}
             Exec("DELETE FROM " & strtable & " WHERE branch='01'")
         Next
         Exec("DELETE FROM master_stock_detail WHERE product IN ('P001', 'P002')")
@@ -38,6 +38,9 @@ Public Class StockMovesTests
         Exec("DELETE FROM master_sev_tld WHERE msisdn='0811000111'")
         Exec("DELETE FROM master_sev_sd WHERE msisdn='0812000222'")
         Exec("DELETE FROM master_transaction_tipe WHERE code IN ('001', '002') AND form_code IN ('WPB', 'WKB', 'WPS')")
+        Exec("DELETE FROM master_customer WHERE code='T24C'")
+        Exec("DELETE FROM master_sales WHERE code='T24S'")
+        Exec("DELETE FROM master_wilayah WHERE code='T24W'")
     End Sub
 
     ''' <summary>The stock of a product at L01, colli PCS; Nothing when there is no row.</summary>
@@ -226,6 +229,67 @@ Public Class StockMovesTests
                                          End Sub,
                        Function() {Exec("SELECT saldo FROM master_sev_tld WHERE msisdn='0811000111'"), Exec("SELECT saldo FROM master_sev_sd WHERE msisdn='0812000222'")},
                        {750000D, 250000D}, {700000D, 300000D}, {1000000D, 0D})
+    End Sub
+
+    ''' <summary>Commission WOS.1 of 100,000 from S01 to TLD 0811000111 raises its saldo; edited to
+    ''' 150,000 it follows; deleted, the saldo is back to 0.</summary>
+    <Test>
+    Public Sub CommissionMovesTheSaldo()
+        Dim frm As FrmKomisiSEV = OpenScreen(Of FrmKomisiSEV)("komisisev")
+        PressKey(frm.TBoxNo, Keys.Enter)
+        frm.CboDari.Text = "Pemasok Satu"
+        frm.RBtn1.Checked = True
+        frm.CBOMSIDNKe.Text = "0811000111"
+        frm.CEdtJlh.Value = 100000
+        PressKey(frm.CEdtJlh, Keys.D0)
+        SaveEditDelete(frm, "trhsrnefb", Sub()
+                                             frm.CEdtJlh.Value = 150000
+                                             PressKey(frm.CEdtJlh, Keys.D0)
+                                         End Sub,
+                       Function() Exec("SELECT saldo FROM master_sev_tld WHERE msisdn='0811000111'"), 100000D, 150000D, 0D)
+    End Sub
+
+    ''' <summary>Goods issue WKB.1 (type 002) took 3 of P001's 10 at L01; an invoice of type 007 on
+    ''' it, its line picked from the issue, leaves the stock at 7 when saved and when deleted.</summary>
+    <Test>
+    Public Sub InvoiceOnAGoodsIssueLeavesTheStock()
+        Exec("INSERT IGNORE INTO master_transaction_tipe (form_code, code, name) VALUES ('INV', '007', 'Meminjamkan')") ' until issue 27's seed
+        Exec("INSERT INTO master_customer (branch, code, name, status, category) VALUES ('01', 'T24C', 'T24 Pelanggan', 1, 1)")
+        Exec("INSERT INTO master_sales (branch, code, name, status, level) VALUES ('01', 'T24S', 'T24 Sales', 1, 'T3')")
+        Exec("INSERT INTO master_wilayah (branch, code, name) VALUES ('01', 'T24W', 'T24 Wilayah')")
+        Exec("INSERT INTO trhsafa (branch, trno, trdate) VALUES ('01', 1, CURDATE())")
+        Exec("INSERT INTO trdsafa (branch, trno, product, colli, location, qty) VALUES ('01', 1, 'P001', 'PCS', 'L01', 10)")
+        Exec("INSERT INTO trhsinfa (branch, trno, trdate, type) VALUES ('01', 1, CURDATE(), '002')")
+        Exec("INSERT INTO trdsinfa (branch, trno, product, colli, location, qty) VALUES ('01', 1, 'P001', 'PCS', 'L01', 3)")
+        Dim frm As FrmInv = OpenScreen(Of FrmInv)("inv")
+        PressKey(frm.TBoxNo, Keys.Enter)
+        frm.CboTipe.Text = "Meminjamkan"
+        PressKey(frm.CboTipe, Keys.Space)
+        Assert.AreEqual("WKB", frm.CboCons.Text)
+        frm.TboxRef.Text = "1"
+        frm.CboPelanggan.Text = "T24 Pelanggan"
+        frm.CboSales.Text = "T24 Sales"
+        frm.CBoWilayah.Text = "T24 Wilayah"
+        frm.TBoxNoFaktur.Text = "T24-0001"
+        frm.TBoxNoFaktur1.Text = "TG"
+        Dim row As DataRow = frm.DTINV.NewRow
+        row("Produk") = "Produk Satu" : row("produk1") = "P001" : row("Colli") = "PCS" : row("Lokasi") = "L01"
+        row("Harga") = 1000D : row("Quantity") = 3D : row("Total") = 3000D : row("Netto") = 3000D : row("harga_asli") = 1000D : row("new") = 1S
+        ' the issue's open quantity and its line, as picking the line from the issue fills them
+        row(18) = 3D : row(25) = Exec("SELECT line FROM trdsinfa WHERE branch='01' AND trno=1")
+        frm.DTINV.Rows.Add(row)
+        frm.CEdtTotal.Value = 3000D
+        frm.CEdtCredit.Value = 3000D
+        frm.CEdtCash.Value = 0D
+        ClickDone(frm, "save", "telah disimpan")
+        Dim trno As Object = Exec("SELECT trno FROM trhinvfa WHERE branch='01' AND cd_cust='T24C'")
+        Assert.AreEqual(3D, Exec("SELECT qty FROM trdinvfa WHERE branch='01' AND trno=@p0", trno))
+        Assert.AreEqual(7D, Stock("P001"), "saved")
+        frm.TBoxNo.Text = trno.ToString
+        Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
+        ClickDone(frm, "delete", "telah dihapus")
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdinvfa WHERE branch='01' AND trno=@p0", trno))
+        Assert.AreEqual(7D, Stock("P001"), "deleted")
     End Sub
 
     ''' <summary>Rekon Stok on the goods-in screen runs through a period that holds an opening balance
