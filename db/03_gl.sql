@@ -1,6 +1,6 @@
 -- Ledger database (Myconfig.xml: StrdbGL). start.sh creates it; the screens that use it add
 -- their tables here.
-USE `nornemex_gl`;
+USE `gl`;
 
 -- The ledger's running numbers per branch and form code (ObteNiaTra.F_GenerateGL, and the
 -- journal import FrmTrxImport, which reads and moves them itself).

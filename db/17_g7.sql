@@ -21,7 +21,7 @@ BEGIN
 END //
 DELIMITER ;
 
-USE `nornemex_gl`;
+USE `gl`;
 
 -- Projects / branches of the ledger: `cab` is the branch the project belongs to.
 CREATE TABLE `master_proyek` (

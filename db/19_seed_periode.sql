@@ -7,6 +7,6 @@ INSERT INTO `master_periode` (`branch`, `year`, `month`, `date_from`, `date_to`,
 SELECT '01', YEAR(d), MONTH(d), d, LAST_DAY(d), IF(d < m, 'C', IF(d = m, 'O', ''))
 FROM (SELECT MAKEDATE(YEAR(CURDATE()), 1) + INTERVAL seq MONTH AS d, CURDATE() - INTERVAL DAYOFMONTH(CURDATE()) - 1 DAY AS m FROM seq_0_to_23) p;
 
-USE `nornemex_gl`;
+USE `gl`;
 INSERT INTO `master_periode` (`branch`, `year`, `month`, `date_from`, `date_to`, `status`)
 SELECT `branch`, `year`, `month`, `date_from`, `date_to`, `status` FROM `nornemex`.`master_periode`;

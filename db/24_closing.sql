@@ -31,7 +31,7 @@ BEGIN
 END //
 DELIMITER ;
 
-USE `nornemex_gl`;
+USE `gl`;
 
 -- The ledger accounts of a product in a branch: stock, sales and cost of sales.
 CREATE TABLE `product_rekening` (

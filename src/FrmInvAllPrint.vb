@@ -125,9 +125,9 @@ Public Class FrmInvAllPrint
             Dim rptpj As New RptFakturPajak
             Dim dt As New Printing.PrintDocument
             Dim intcari As Integer = 2
-            dt.PrinterSettings.PrinterName = "Microsoft XPS Document Writer"
+            If Printing.PrinterSettings.InstalledPrinters.Cast(Of String).Contains("Microsoft XPS Document Writer") Then dt.PrinterSettings.PrinterName = "Microsoft XPS Document Writer"
             Dim i As Integer
-            For i = 0 To dt.PrinterSettings.PaperSizes.Count - 1
+            For i = 0 To If(dt.PrinterSettings.IsValid, dt.PrinterSettings.PaperSizes.Count, 0) - 1
                 ' Looks for the custom paper named "5.5x4.75" on the XPS writer; if none is found
                 ' the report keeps its own paper size.
                 If dt.PrinterSettings.PaperSizes.Item(i).PaperName = "5.5x4.75" Then

@@ -64,9 +64,9 @@ Partial Public Class FrmTrxImport
       Ldate = rwhdr(2)
       For Each rwDP As DataRow In DtTrxd.Select("no=" & rwhdr(0), "no")
         If Sqlstr1 = "" Then
-          Sqlstr1 = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "','』," & rwDP.Item(2) & "," & rwDP.Item(3) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
+          Sqlstr1 = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "',''," & rwDP.Item(2) & "," & rwDP.Item(3) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
         Else
-          Sqlstr1 = Sqlstr1 & " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "','』," & rwDP.Item(2) & "," & rwDP.Item(3) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
+          Sqlstr1 = Sqlstr1 & " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "',''," & rwDP.Item(2) & "," & rwDP.Item(3) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
         End If
         LDebit += rwDP(2)
         lkredit += rwDP(3)
@@ -151,9 +151,9 @@ Partial Public Class FrmTrxImport
       Ldate = rwhdr(2)
       For Each rwDP As DataRow In DtTrxd.Select("no=" & rwhdr(0), "no")
         If Sqlstr1 = "" Then
-          Sqlstr1 = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "','』," & rwDP.Item(2) + rwDP.Item(3) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
+          Sqlstr1 = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "',''," & rwDP.Item(2) + rwDP.Item(3) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
         Else
-          Sqlstr1 = Sqlstr1 & " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "','』," & rwDP.Item(2) + rwDP.Item(3) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
+          Sqlstr1 = Sqlstr1 & " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "',''," & rwDP.Item(2) + rwDP.Item(3) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
         End If
         LDebit += rwDP(2)
         lkredit += rwDP(3)

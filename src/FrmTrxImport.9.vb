@@ -47,9 +47,9 @@ Partial Public Class FrmTrxImport
             For Each itm In ChkLBox.CheckedItems
 
                 If strsql = "" Then
-                    strsql = " ('" & strusr & "','" & DTPPeriod.Value.ToString("yyyyMM") & "','" & Microsoft.VisualBasic.Right("0" & itm, 2) & "','" & strgbra & "','WPB') "
+                    strsql = " ('" & strusr & "','" & DTPPeriod.Value.ToString("yyyyMM") & Microsoft.VisualBasic.Right("0" & itm, 2) & "','" & strgbra & "','WPB') "
                 Else
-                    strsql = strsql & "," & vbCrLf & " ('" & strusr & "','" & DTPPeriod.Value.ToString("yyyyMM") & "','" & Microsoft.VisualBasic.Right("0" & itm, 2) & "','" & strgbra & "','WPB') "
+                    strsql = strsql & "," & vbCrLf & " ('" & strusr & "','" & DTPPeriod.Value.ToString("yyyyMM") & Microsoft.VisualBasic.Right("0" & itm, 2) & "','" & strgbra & "','WPB') "
                 End If
             Next
 
@@ -143,9 +143,9 @@ Partial Public Class FrmTrxImport
             For Each itm In ChkLBox.CheckedItems
 
                 If strsql = "" Then
-                    strsql = " ('" & strusr & "','" & DTPPeriod.Value.ToString("yyyyMM") & "','" & Microsoft.VisualBasic.Right("0" & itm, 2) & "','" & strgbra & "','WKB') "
+                    strsql = " ('" & strusr & "','" & DTPPeriod.Value.ToString("yyyyMM") & Microsoft.VisualBasic.Right("0" & itm, 2) & "','" & strgbra & "','WKB') "
                 Else
-                    strsql = strsql & "," & vbCrLf & " ('" & strusr & "','" & DTPPeriod.Value.ToString("yyyyMM") & "','" & Microsoft.VisualBasic.Right("0" & itm, 2) & "','" & strgbra & "','WKB') "
+                    strsql = strsql & "," & vbCrLf & " ('" & strusr & "','" & DTPPeriod.Value.ToString("yyyyMM") & Microsoft.VisualBasic.Right("0" & itm, 2) & "','" & strgbra & "','WKB') "
                 End If
             Next
 

@@ -206,19 +206,31 @@ Public Class InvoiceOwedTests
         Return MainWindow().MdiChildren.Except(before).OfType(Of T).Single
     End Function
 
-    <Test>
-    Public Sub TaxInvoicesOfTheMonthAreGeneratedAndListed()
+    ''' <summary>Print Faktur Pajak with the month's tax invoices generated from an invoice to T14C,
+    ''' numbered on from 40: the layout chosen is previewed, and its row of T14C returned.</summary>
+    Private Shared Function PreviewTaxInvoices(ByVal rbtn As Func(Of FrmInvAllPrint, RadioButton)) As DataRow
         Exec("UPDATE master_product SET category='2' WHERE product='T14A'")
         Exec("INSERT INTO trhinvfa (branch, trno, trdate, type, type_cust, cd_cust, tagihan) VALUES ('01', 940145, @p0, '001', '3', 'T14C', 4000)", Now.Date)
         Exec("INSERT INTO trdinvfa (branch, trno, product, location, qty, price) VALUES ('01', 940145, 'T14A', 'T14L', 4, 1000)")
         Dim frm As FrmInvAllPrint = OpenFromInvoice(Of FrmInvAllPrint)(Function(f) f.BtnFaktur)
-        frm.RBtn2.Checked = True
+        rbtn(frm).Checked = True
         Dim texts As List(Of String) = AnsweringYes(Sub() frm.BtnGenerate.PerformClick(), "40", "T14 Ttd", "30-04-2010")
         Assert.AreEqual({": Proses Generate Sudah selesai"}, texts.ToArray)
         Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
-        Dim row As DataRow = ReportData(frm.CRptV).Tables("DtFakturPajak").Rows.Cast(Of DataRow).Single(Function(r) r(5).ToString = "T14C")
+        Return ReportData(frm.CRptV).Tables("DtFakturPajak").Rows.Cast(Of DataRow).Single(Function(r) r(5).ToString = "T14C")
+    End Function
+
+    <Test>
+    Public Sub TaxInvoicesOfTheMonthAreGeneratedAndListed()
+        Dim row As DataRow = PreviewTaxInvoices(Function(f) f.RBtn2)
         Assert.AreEqual({"00000041", "30-04-2010", "T14 Ttd"}, {row(0), row(11), row(12)})
         Assert.AreEqual({4000D, 4000D}, {row(7), row(10)})
+    End Sub
+
+    <Test>
+    Public Sub TaxInvoiceIsPreviewedWithItsWholeSerial()
+        Dim row As DataRow = PreviewTaxInvoices(Function(f) f.RBtn1)
+        Assert.AreEqual({"010.000." & Now.ToString("yy") & "-00000041", "Jakarta, 30-04-2010", "T14 Ttd"}, {row(0), row(11), row(12)})
     End Sub
 
     ''' <summary>Reseller 0814RS of customer T14C, whose SD 0814SD holds 10 of denomination 5, and
