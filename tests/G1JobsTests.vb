@@ -267,7 +267,6 @@ Public Class G1JobsTests
     <Test>
     Public Sub PelangganSavesANewCustomerWithItsSalesAreaAndCategory()
         MainWindow()
-        Exec("insert into master_category_supplier(code,name) values('91','T1 Kategori')")
         Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
         Exec("insert into master_wilayah(branch,code,name) values(@p0,'T1WL','T1 Wilayah')", strgbra)
         Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
@@ -275,19 +274,18 @@ Public Class G1JobsTests
             frm.BtnUNew.PerformClick()
             Typed(frm.TBoxNama, "T1 Pelanggan")
             frm.CBoxSales.SelectedIndex = frm.CBoxSales.FindString("T1SL")
-            frm.CBoxKat.SelectedIndex = frm.CBoxKat.FindString("T1 Kategori")
+            frm.CBoxKat.SelectedIndex = frm.CBoxKat.FindString("Pelanggan")
             frm.CBoxWil.SelectedIndex = frm.CBoxWil.FindString("T1WL")
             frm.DtSev.Rows.Add(1, "RSc", "T1-0811", "T1-0812", 1, 0)
             Dim texts As List(Of String) = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
-            Assert.AreEqual("T1SL|91|T1WL", Exec("select concat(sales,'|',category,'|',wilayah) from master_customer where branch=@p0 and name='T1 Pelanggan'", strgbra))
+            Assert.AreEqual("T1SL|3|T1WL", Exec("select concat(sales,'|',category,'|',wilayah) from master_customer where branch=@p0 and name='T1 Pelanggan'", strgbra))
             ' Its service number row (type RSc is stored as 2) is kept under the new code.
             Assert.AreEqual("2|T1-0811|T1-0812", Exec("select concat(b.jenis,'|',b.msisdn1,'|',b.msisdn2) from master_customer a join master_customer_sev b on b.branch=a.branch and b.cd_cust=a.code where a.branch=@p0 and a.name='T1 Pelanggan'", strgbra))
         Finally
             frm.Close()
             Exec("delete from master_customer_sev where msisdn1='T1-0811'")
             Exec("delete from master_customer where name='T1 Pelanggan'")
-            Exec("delete from master_category_supplier where code='91'")
             Exec("delete from master_sales where code='T1SL'")
             Exec("delete from master_wilayah where code='T1WL'")
         End Try
@@ -296,7 +294,6 @@ Public Class G1JobsTests
     <Test>
     Public Sub PelangganMakesTwoNewCustomersOneAfterTheOtherThenEditsOneAndDeletesOne()
         MainWindow()
-        Exec("insert into master_category_supplier(code,name) values('91','T1 Kategori')")
         Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
         Exec("insert into master_wilayah(branch,code,name) values(@p0,'T1WL','T1 Wilayah')", strgbra)
         Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
@@ -305,7 +302,7 @@ Public Class G1JobsTests
                 Assert.IsEmpty(ClickTool(frm, "new"))
                 Typed(frm.TBoxNama, strname)
                 frm.CBoxSales.SelectedIndex = frm.CBoxSales.FindString("T1SL")
-                frm.CBoxKat.SelectedIndex = frm.CBoxKat.FindString("T1 Kategori")
+                frm.CBoxKat.SelectedIndex = frm.CBoxKat.FindString("Pelanggan")
                 frm.CBoxWil.SelectedIndex = frm.CBoxWil.FindString("T1WL")
                 Dim texts As List(Of String) = ClickTool(frm, "save")
                 Assert.IsTrue(Saved(texts), strname & ": " & String.Join("|", texts))
@@ -322,8 +319,37 @@ Public Class G1JobsTests
         Finally
             frm.Close()
             Exec("delete from master_customer where name like 'T1 %'")
-            Exec("delete from master_category_supplier where code='91'")
             Exec("delete from master_sales where code='T1SL'")
+            Exec("delete from master_wilayah where code='T1WL'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub PelangganHistoryListsEachChangeOfTheSalesman()
+        MainWindow()
+        Exec("insert into master_sales(branch,code,name) values(@p0,'T1SA','T1 Sales A'),(@p0,'T1SB','T1 Sales B'),(@p0,'T1SC','T1 Sales C')", strgbra)
+        Exec("insert into master_wilayah(branch,code,name) values(@p0,'T1WL','T1 Wilayah')", strgbra)
+        Exec("insert into master_customer(branch,code,name,sales,wilayah,category) values(@p0,'T1C','T1 Pelanggan','T1SA','T1WL',3)", strgbra)
+        Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
+        Try
+            frm.RbtnT1.Checked = True
+            frm.BtnRefresh.PerformClick()
+            For Each strsales As String In {"T1SB", "T1SC"}
+                frm.GrdCus.ActiveRow = Nothing
+                frm.GrdCus.ActiveRow = Row(frm.GrdCus, 1, "T1C")
+                frm.CBoxSales.SelectedIndex = frm.CBoxSales.FindString(strsales)
+                Dim texts As List(Of String) = ClickTool(frm, "save")
+                Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Next
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("4")
+            frm.GrdCus.ActiveRow = Nothing
+            Assert.IsEmpty(Messages(Sub() frm.GrdCus.ActiveRow = Row(frm.GrdCus, 1, "T1C")))
+            Assert.AreEqual({"T1SB", "T1SC"}, frm.DtHistori.Rows.Cast(Of DataRow).Select(Function(r) r(2)).ToArray)
+        Finally
+            frm.Close()
+            Exec("delete from master_customer_history where cust='T1C'")
+            Exec("delete from master_customer where code='T1C'")
+            Exec("delete from master_sales where code in ('T1SA','T1SB','T1SC')")
             Exec("delete from master_wilayah where code='T1WL'")
         End Try
     End Sub
@@ -363,6 +389,30 @@ Public Class G1JobsTests
         Finally
             frm.Close()
             Exec("delete from master_sales where code='T1SL'")
+            Exec("delete from master_sales_level where name='T1 Level'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub SalesHistoryListsEachChangeOfThePhone()
+        MainWindow()
+        Exec("insert into master_sales_level(branch,name) values(@p0,'T1 Level')", strgbra)
+        Exec("insert into master_sales(branch,code,name,level,hp) select branch,'T1SH','T1 Sales',code,'0811' from master_sales_level where name='T1 Level'")
+        Dim frm As FrmSales = OpenScreen(Of FrmSales)("nsales")
+        Try
+            For Each strhp As String In {"0812", "0813"}
+                frm.GrdSales.ActiveRow = Nothing
+                frm.GrdSales.ActiveRow = Row(frm.GrdSales, 1, "T1SH")
+                Typed(frm.TBoxHP, strhp)
+                Dim texts As List(Of String) = ClickTool(frm, "save")
+                Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Next
+            frm.GrdSales.ActiveRow = Row(frm.GrdSales, 1, "T1SH")
+            Assert.IsEmpty(Messages(Sub() frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("3")))
+            Assert.AreEqual({"0812", "0813"}, frm.DtHP.Rows.Cast(Of DataRow).Select(Function(r) r(2)).ToArray)
+        Finally
+            frm.Close()
+            Exec("delete from master_sales_history where sales='T1SH'")
+            Exec("delete from master_sales where code='T1SH'")
             Exec("delete from master_sales_level where name='T1 Level'")
         End Try
     End Sub
@@ -522,6 +572,7 @@ Public Class G1JobsTests
             texts = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("1|10|5000.00", Exec("select concat(jumlah1,'|',jumlah2,'|',hrg_jual) from master_product_price where branch=@p0 and product='T1P'", strgbra))
+            Assert.AreEqual("1|10|1234.00|5000.00", Exec("select concat(jumlah1,'|',jumlah2,'|',hrg_modal,'|',hrg_jual) from master_product_price_log where branch=@p0 and product='T1P'", strgbra))
             ' The opening stock of its location and colli.
             Assert.IsEmpty(Messages(Sub() frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("8")))
             Dim introw As Integer = Row(frm.GrdSa, 1, "T1P").Index
@@ -535,6 +586,7 @@ Public Class G1JobsTests
             Exec("delete from master_product where product='T1P'")
             Exec("delete from master_product_modal where product='T1P'")
             Exec("delete from master_product_price where product='T1P'")
+            Exec("delete from master_product_price_log where product='T1P'")
             Exec("delete from master_stock_detail where product='T1P'")
         End Try
     End Sub

@@ -164,12 +164,11 @@ Public Class G2JobsTests
     End Sub
     <Test>
     Public Sub GoodsInSavesHeaderAndLines()
-        Exec("INSERT INTO master_transaction_tipe (form_code, code, name) VALUES ('WPB', '002', 'T2 Retur')")
         Exec("INSERT INTO master_location (branch, code, name) VALUES ('01', 'T2L', 'T2 Gudang')")
         Try
             Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
             PressKey(frm.TBoxNo, Keys.Enter)
-            frm.CboTipe.Text = "T2 Retur"
+            frm.CboTipe.Text = "Terima Pinjaman"
             PressKey(frm.CboTipe, Keys.Space)
             frm.TboxRef.Text = "T2REF"
             frm.CboDari.Text = "Cabang"
@@ -188,16 +187,14 @@ Public Class G2JobsTests
             Exec("DELETE d FROM trdsrnfa d JOIN trhsrnfa h ON h.branch=d.branch AND h.trno=d.trno WHERE h.Remarks LIKE 'T2%'")
             Exec("DELETE FROM trhsrnfa WHERE Remarks LIKE 'T2%'")
             Exec("DELETE FROM master_location WHERE code='T2L'")
-            Exec("DELETE FROM master_transaction_tipe WHERE form_code='WPB' AND code='002'")
         End Try
     End Sub
     <Test>
     Public Sub GoodsOutSavesHeaderAndLines()
-        Exec("INSERT INTO master_transaction_tipe (form_code, code, name) VALUES ('WKB', '002', 'T2 Keluar')")
         Try
             Dim frm As FrmKeluar = OpenScreen(Of FrmKeluar)("sin")
             PressKey(frm.TBoxNo, Keys.Enter)
-            frm.CboTipe.Text = "T2 Keluar"
+            frm.CboTipe.Text = "Meminjamkan Barang"
             frm.CboCons.Text = "WKB"
             frm.TboxRef.Text = "9202"
             frm.CboKe.Text = "Cabang"
@@ -214,17 +211,15 @@ Public Class G2JobsTests
         Finally
             Exec("DELETE d FROM trdsinfa d JOIN trhsinfa h ON h.branch=d.branch AND h.trno=d.trno WHERE h.Remarks LIKE 'T2%'")
             Exec("DELETE FROM trhsinfa WHERE Remarks LIKE 'T2%'")
-            Exec("DELETE FROM master_transaction_tipe WHERE form_code='WKB' AND code='002'")
         End Try
     End Sub
     <Test>
     Public Sub ElectricInSavesItsAmount()
-        Exec("INSERT INTO master_transaction_tipe (form_code, code, name) VALUES ('WPS', '001', 'T2 Beli')")
         Exec("INSERT INTO master_supplier (branch, code, name) VALUES ('01', 'T2S1', 'T2 Supplier')")
         Try
             Dim frm As FrmMasukSEV = OpenScreen(Of FrmMasukSEV)("srnsev")
             PressKey(frm.TBoxNo, Keys.Enter)
-            frm.CBoTipe.Text = "T2 Beli"
+            frm.CBoTipe.Text = "Supplier"
             frm.CboDari.Text = "T2 Supplier"
             frm.TboxRef.Text = "9203"
             frm.RBtnKe1.Checked = True
@@ -238,7 +233,6 @@ Public Class G2JobsTests
         Finally
             Exec("DELETE FROM trhsrnefa WHERE Remarks LIKE 'T2%'")
             Exec("DELETE FROM master_supplier WHERE code='T2S1'")
-            Exec("DELETE FROM master_transaction_tipe WHERE form_code='WPS' AND code='001'")
         End Try
     End Sub
     <Test>

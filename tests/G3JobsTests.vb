@@ -11,7 +11,6 @@ Public Class G3JobsTests
         CleanSalesData()
         Exec("DELETE FROM `master_periode` WHERE `branch`='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month)
         Exec("INSERT INTO `master_periode` (`branch`,`year`,`month`,`date_from`,`date_to`,`status`) VALUES ('01',@p0,@p1,@p2,@p3,'O')", Now.Year, Now.Month, Now.Date.AddDays(1 - Now.Day), Now.Date.AddDays(1 - Now.Day).AddMonths(1).AddDays(-1))
-        Exec("INSERT INTO `master_transaction_tipe` (`form_code`,`code`,`name`) VALUES ('INV','001','T3 Tunai')")
         Exec("INSERT INTO `master_customer` (`branch`,`code`,`name`,`status`) VALUES ('01','T3C','T3 Pelanggan',1)")
         Exec("INSERT INTO `master_sales` (`branch`,`code`,`name`,`status`,`level`) VALUES ('01','T3S','T3 Sales',1,'T3')")
         Exec("INSERT INTO `master_wilayah` (`branch`,`code`,`name`) VALUES ('01','T3W','T3 Wilayah')")
@@ -23,7 +22,6 @@ Public Class G3JobsTests
     Private Shared Sub CleanSalesData()
         Exec("DELETE FROM `trhinvfa` WHERE `branch`='01' AND `cd_cust`='T3C'")
         Exec("UPDATE `master_periode` SET `status`='O' WHERE `branch`='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month)
-        Exec("DELETE FROM `master_transaction_tipe` WHERE `form_code`='INV' AND `name`='T3 Tunai'")
         Exec("DELETE FROM `master_customer` WHERE `code`='T3C'")
         Exec("DELETE FROM `master_sales` WHERE `code`='T3S'")
         Exec("DELETE FROM `master_wilayah` WHERE `code`='T3W'")
@@ -50,7 +48,7 @@ Public Class G3JobsTests
         Dim frm As FrmInv = CType(OpenScreens("inv", texts).Single, FrmInv)
         Assert.IsEmpty(texts)
         PressKey(frm.TBoxNo, Keys.Enter)
-        frm.CboTipe.Text = "T3 Tunai"
+        frm.CboTipe.Text = "D1 / Grosir"
         frm.CboCons.Text = "INV"
         frm.CboPelanggan.Text = "T3 Pelanggan"
         frm.CboSales.Text = "T3 Sales"

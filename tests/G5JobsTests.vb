@@ -42,13 +42,6 @@ Public Class G5JobsTests
     ''' <summary>Two invoices of today by a salesperson of its own: 95001 an operator sale (type 004),
     ''' 95004 a gathering sale (type 010); runs the test and removes what it added.</summary>
     Private Sub WithInvoices(ByVal test As Action)
-        Dim added As New List(Of String)
-        For Each strtype As String In {"004", "010"}
-            If CInt(Exec("select count(*) from master_transaction_tipe where form_code='INV' and code=@p0", strtype)) = 0 Then
-                Exec("insert into master_transaction_tipe (`form_code`,`code`,`name`) values ('INV',@p0,@p0)", strtype)
-                added.Add(strtype)
-            End If
-        Next
         AddSales()
         Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type`,`cd_sales`,`tagihan`,`disca`) values ('01',95001,@p0,'004','T5S',90000,10000),('01',95004,@p0,'010','T5S',30000,0)", Today)
         Try
@@ -56,9 +49,6 @@ Public Class G5JobsTests
         Finally
             Exec("delete from trhinvfa where branch='01' and trno in (95001,95004)")
             Exec("delete from master_sales where branch='01' and code='T5S'")
-            For Each strtype As String In added
-                Exec("delete from master_transaction_tipe where form_code='INV' and code=@p0", strtype)
-            Next
         End Try
     End Sub
 
@@ -141,8 +131,6 @@ Public Class G5JobsTests
 
     <Test>
     Public Sub PurchaseReportValuesTheReceiptsAtTheirOrderPrice()
-        Dim hadType As Boolean = CInt(Exec("select count(*) from master_transaction_tipe where form_code='WPB' and code='001'")) > 0
-        If Not hadType Then Exec("insert into master_transaction_tipe (`form_code`,`code`,`name`) values ('WPB','001','PEMBELIAN')")
         Exec("insert into master_product (`product`,`desc`) values ('T5P','T5 Product')")
         Exec("insert into trhpofa (`branch`,`trno`,`trdate`,`po_no`) values ('01',95010,@p0,'T5PO')", Today)
         Exec("insert into trdpofa (`branch`,`trno`,`product`,`qty`,`price`,`disc`) values ('01',95010,'T5P',5,1000,10)")
@@ -162,7 +150,6 @@ Public Class G5JobsTests
             Exec("delete from trdpofa where branch='01' and trno=95010")
             Exec("delete from trhpofa where branch='01' and trno=95010")
             Exec("delete from master_product where product='T5P'")
-            If Not hadType Then Exec("delete from master_transaction_tipe where form_code='WPB' and code='001'")
         End Try
     End Sub
 

@@ -485,6 +485,8 @@ Public Class G6JobsTests
             StringAssert.Contains("telah disimpan", texts(0))
             Dim strnik As Object = ExecIn(StrdbPersonalia, "select nik from apk_pribadi where branch=@p0 and namek='T6 Pelamar'", strgbra)
             StringAssert.Contains("NIK=" & strnik.ToString & " ", texts(0))
+            ' The running number, branch 01's personnel code, then the month and year of joining.
+            StringAssert.EndsWith("01" & frm.dtglmskkerja.Value.ToString("MMyy"), strnik.ToString)
             Assert.AreEqual("Medan 1990-05-06 T6S Kantor 1 T6 Ayah T6 Ibu T6 HRD 1 1 T6D T6J T6B", ExecIn(StrdbPersonalia, "select concat_ws(' ', tmplahir, tgl_lhr, pend_thr, lingk_pekerjaan, kerja_shift, nm_ayah, nm_ibu, intv, pelamar, sts_kywn, cd_dep, cd_jab, cd_bagian) from apk_pribadi where branch=@p0 and nik=@p1", strgbra, strnik))
             Assert.AreEqual("SMA 2005 2008 SMA T6", ExecIn(StrdbPersonalia, "select concat_ws(' ', pend, drpen, samppen, nm_pend) from apk_pformal where branch=@p0 and nik=@p1", strgbra, strnik))
             Assert.AreEqual("Inggris", ExecIn(StrdbPersonalia, "select bahasa from apk_pbahasa where branch=@p0 and nik=@p1", strgbra, strnik))

@@ -12,7 +12,6 @@ Public Class InvoiceOwedTests
     Public Sub Seed()
         MainWindow()
         Clean()
-        Exec("INSERT INTO master_transaction_tipe (form_code, code, name) VALUES ('INV', '003', 'T14 Tunai')")
         Exec("INSERT INTO master_customer (branch, code, name, status, category) VALUES ('01', 'T14C', 'T14 Pelanggan', 1, 1)")
         Exec("INSERT INTO master_sales (branch, code, name, status, level, hp) VALUES ('01', 'T14S', 'T14 Sales', 1, 'T3', '0814001')")
         Exec("INSERT INTO master_wilayah (branch, code, name) VALUES ('01', 'T14W', 'T14 Wilayah')")
@@ -33,7 +32,7 @@ Public Class InvoiceOwedTests
                                       "DELETE FROM trhapfa WHERE cd_sup='T14U'", "DELETE FROM trhpofa WHERE cd_sup='T14U'",
                                       "DELETE FROM trdppjfa WHERE product LIKE 'T14%'", "DELETE FROM trhppjfa WHERE sales='T14S'",
                                       "DELETE FROM trdppjfb WHERE product LIKE 'T14%'", "DELETE FROM api_bulk WHERE nohp='0814001'",
-                                      "DELETE FROM master_transaction_tipe WHERE name='T14 Tunai'", "DELETE FROM master_customer WHERE code LIKE 'T14%'",
+                                      "DELETE FROM master_customer WHERE code LIKE 'T14%'",
                                       "DELETE FROM master_customer_sev WHERE cd_cust LIKE 'T14%'", "DELETE FROM master_sev_sd WHERE msisdn='0814SD'",
                                       "DELETE FROM master_stock_detail1 WHERE msisdn='0814SD'", "DELETE FROM master_sales WHERE code='T14S'",
                                       "DELETE FROM master_wilayah WHERE code='T14W'", "DELETE FROM master_location WHERE code='T14L'",
@@ -66,7 +65,7 @@ Public Class InvoiceOwedTests
     Public Sub InvoiceWithTwoProductsSavesOpensEditsAndDeletes()
         Dim frm As FrmInv = OpenScreen(Of FrmInv)("inv")
         Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
-        frm.CboTipe.Text = "T14 Tunai"
+        frm.CboTipe.Text = "End User"
         frm.CboCons.Text = "INV"
         frm.CboPelanggan.Text = "T14 Pelanggan"
         frm.CboSales.Text = "T14 Sales"

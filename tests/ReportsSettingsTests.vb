@@ -206,13 +206,6 @@ Public Class ReportsSettingsTests
 
     <Test>
     Public Sub StockDetailListsTheInvoicesAndTakesTheirReturnsBack()
-        Dim added As New List(Of String)
-        For Each strtype As String In {"004", "008"}
-            If CInt(Exec("select count(*) from master_transaction_tipe where form_code='INV' and code=@p0", strtype)) = 0 Then
-                Exec("insert into master_transaction_tipe (`form_code`,`code`,`name`) values ('INV',@p0,@p0)", strtype)
-                added.Add(strtype)
-            End If
-        Next
         Exec("insert into master_product (`product`,`desc`) values ('T15P','T15 Product')")
         ' An ordinary invoice, which refers to nothing, and a return of 4 that refers to it.
         Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type`) values ('01',95158,@p0,'004')", Today)
@@ -231,9 +224,6 @@ Public Class ReportsSettingsTests
             Exec("delete from trdinvfa where branch='01' and trno in (95158,95159)")
             Exec("delete from trhinvfa where branch='01' and trno in (95158,95159)")
             Exec("delete from master_product where product='T15P'")
-            For Each strtype As String In added
-                Exec("delete from master_transaction_tipe where form_code='INV' and code=@p0", strtype)
-            Next
         End Try
     End Sub
 

@@ -6,7 +6,7 @@
 Public Class StockMovesTests
 
     ''' <summary>The open period of this month, location L01, products P001 and P002, a TLD and an
-    ''' SDe number and the document types the tests use.</summary>
+    ''' SDe number.</summary>
     <SetUp>
     Public Sub StockData()
         MainWindow()
@@ -19,8 +19,6 @@ Public Class StockMovesTests
         Exec("INSERT INTO master_supplier (branch, code, name) VALUES ('01', 'S01', 'Pemasok Satu')")
         Exec("INSERT INTO master_sev_tld (branch, msisdn, name) VALUES ('01', '0811000111', 'TLD Satu')")
         Exec("INSERT INTO master_sev_sd (branch, msisdn, name, jenis, msisdn_tld) VALUES ('01', '0812000222', 'SDe Satu', '1', '0811000111')")
-        Exec("INSERT INTO master_transaction_tipe (form_code, code, name) VALUES ('WPB', '001', 'Pengadaan Barang'), ('WPB', '002', 'Mutasi Masuk'), " &
-             "('WKB', '001', 'Retur Pembelian'), ('WKB', '002', 'Mutasi Keluar'), ('WPS', '001', 'Pembelian Electric')")
     End Sub
 
     <TearDown>
@@ -37,7 +35,6 @@ Public Class StockMovesTests
         Exec("DELETE FROM master_supplier WHERE code='S01'")
         Exec("DELETE FROM master_sev_tld WHERE msisdn='0811000111'")
         Exec("DELETE FROM master_sev_sd WHERE msisdn='0812000222'")
-        Exec("DELETE FROM master_transaction_tipe WHERE code IN ('001', '002') AND form_code IN ('WPB', 'WKB', 'WPS')")
     End Sub
 
     ''' <summary>The stock of a product at L01, colli PCS; Nothing when there is no row.</summary>
@@ -90,7 +87,7 @@ Public Class StockMovesTests
     Public Sub GoodsInMovesTheStock()
         Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
         PressKey(frm.TBoxNo, Keys.Enter)
-        frm.CboTipe.Text = "Mutasi Masuk"
+        frm.CboTipe.Text = "Terima Pinjaman"
         PressKey(frm.CboTipe, Keys.Space)
         frm.TboxRef.Text = "1"
         frm.CboDari.Text = "Cabang"
@@ -137,7 +134,7 @@ Public Class StockMovesTests
         Exec("INSERT INTO trdsafa (branch, trno, product, colli, location, qty) VALUES ('01', 1, 'P001', 'PCS', 'L01', 10)")
         Dim frm As FrmKeluar = OpenScreen(Of FrmKeluar)("sin")
         PressKey(frm.TBoxNo, Keys.Enter)
-        frm.CboTipe.Text = "Mutasi Keluar"
+        frm.CboTipe.Text = "Meminjamkan Barang"
         PressKey(frm.CboTipe, Keys.Space)
         Assert.AreEqual("MMM", frm.CboCons.Text)
         frm.TboxRef.Text = "1"
@@ -190,7 +187,7 @@ Public Class StockMovesTests
         Exec("INSERT INTO trhposfa (branch, trno, trdate, cd_sup, qty, price) VALUES ('01', 1, CURDATE(), 'S01', 2000000, 1)")
         Dim frm As FrmMasukSEV = OpenScreen(Of FrmMasukSEV)("srnsev")
         PressKey(frm.TBoxNo, Keys.Enter)
-        frm.CBoTipe.Text = "Pembelian Electric"
+        frm.CBoTipe.Text = "Supplier"
         frm.TboxRef.Text = "1"
         Assert.IsEmpty(Messages(Sub() PressKey(frm.TboxRef, Keys.Enter)))
         frm.RBtnKe1.Checked = True
