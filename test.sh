@@ -5,6 +5,10 @@ cd "$(dirname "$0")"
 bash db/start.sh
 dotnet build tests/NorneMex.Tests.vbproj -v q -nologo
 export MONO_IOMAP=all
+# The program keeps its own copy of Myconfig.xml in ApplicationData (~/.config/NorneMex) once it has
+# run: the tests start from the shipped one, in a folder of their own.
+export XDG_CONFIG_HOME="$PWD/tests/bin/config"
+rm -rf "$XDG_CONFIG_HOME"
 # The runner runs from the tests' folder, so that the program's Application.StartupPath holds its
 # files (Myconfig.xml, tabel.txt) as it does beside NorneMex.exe.
 cp -r ~/.nuget/packages/nunit.consolerunner/3.16.3/tools/. tests/bin/Debug/net48/
