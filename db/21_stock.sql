@@ -1,6 +1,7 @@
 -- The stock and electric balances that the goods and electric documents move, as the invoice
 -- lines do (13_g3.sql): a saved line moves them, an edit undoes the old line and moves the new
--- one, a delete undoes it; a deleted header takes its lines with it.
+-- one, a delete undoes it; a deleted header takes its lines with it. What the month closing
+-- removes (eop 1, a header's flag passed to its lines) moves nothing: the carry-forward holds it.
 USE `nornemex`;
 
 DELIMITER //
@@ -59,10 +60,15 @@ BEGIN
   CALL `sp_srn_move`(NEW.`branch`, NEW.`trno`, NEW.`location`, NEW.`product`, NEW.`colli`, NEW.`qty`);
 END //
 CREATE TRIGGER `trdsrnfa_ad` AFTER DELETE ON `trdsrnfa` FOR EACH ROW
-  CALL `sp_srn_move`(OLD.`branch`, OLD.`trno`, OLD.`location`, OLD.`product`, OLD.`colli`, -OLD.`qty`) //
+  IF OLD.`eop` = 0 THEN
+    CALL `sp_srn_move`(OLD.`branch`, OLD.`trno`, OLD.`location`, OLD.`product`, OLD.`colli`, -OLD.`qty`);
+  END IF //
 -- Before the header goes: its lines still find it, and give back what they counted on the order.
 CREATE TRIGGER `trhsrnfa_bd` BEFORE DELETE ON `trhsrnfa` FOR EACH ROW
-  DELETE FROM `trdsrnfa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno` //
+BEGIN
+  UPDATE `trdsrnfa` SET `eop` = 1 WHERE OLD.`eop` = 1 AND `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
+  DELETE FROM `trdsrnfa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
+END //
 
 CREATE TRIGGER `trdsafa_ai` AFTER INSERT ON `trdsafa` FOR EACH ROW
   CALL `sp_stock_move`(NEW.`branch`, NEW.`location`, NEW.`product`, NEW.`colli`, NEW.`qty`) //
@@ -72,9 +78,14 @@ BEGIN
   CALL `sp_stock_move`(NEW.`branch`, NEW.`location`, NEW.`product`, NEW.`colli`, NEW.`qty`);
 END //
 CREATE TRIGGER `trdsafa_ad` AFTER DELETE ON `trdsafa` FOR EACH ROW
-  CALL `sp_stock_move`(OLD.`branch`, OLD.`location`, OLD.`product`, OLD.`colli`, -OLD.`qty`) //
+  IF OLD.`eop` = 0 THEN
+    CALL `sp_stock_move`(OLD.`branch`, OLD.`location`, OLD.`product`, OLD.`colli`, -OLD.`qty`);
+  END IF //
 CREATE TRIGGER `trhsafa_ad` AFTER DELETE ON `trhsafa` FOR EACH ROW
-  DELETE FROM `trdsafa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno` //
+BEGIN
+  UPDATE `trdsafa` SET `eop` = 1 WHERE OLD.`eop` = 1 AND `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
+  DELETE FROM `trdsafa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
+END //
 
 CREATE TRIGGER `trdsinfa_ai` AFTER INSERT ON `trdsinfa` FOR EACH ROW
   CALL `sp_stock_move`(NEW.`branch`, NEW.`location`, NEW.`product`, NEW.`colli`, -NEW.`qty`) //
@@ -84,9 +95,14 @@ BEGIN
   CALL `sp_stock_move`(NEW.`branch`, NEW.`location`, NEW.`product`, NEW.`colli`, -NEW.`qty`);
 END //
 CREATE TRIGGER `trdsinfa_ad` AFTER DELETE ON `trdsinfa` FOR EACH ROW
-  CALL `sp_stock_move`(OLD.`branch`, OLD.`location`, OLD.`product`, OLD.`colli`, OLD.`qty`) //
+  IF OLD.`eop` = 0 THEN
+    CALL `sp_stock_move`(OLD.`branch`, OLD.`location`, OLD.`product`, OLD.`colli`, OLD.`qty`);
+  END IF //
 CREATE TRIGGER `trhsinfa_ad` AFTER DELETE ON `trhsinfa` FOR EACH ROW
-  DELETE FROM `trdsinfa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno` //
+BEGIN
+  UPDATE `trdsinfa` SET `eop` = 1 WHERE OLD.`eop` = 1 AND `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
+  DELETE FROM `trdsinfa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
+END //
 
 CREATE TRIGGER `trhsrnefa_ai` AFTER INSERT ON `trhsrnefa` FOR EACH ROW
   CALL `sp_srnsev_move`(NEW.`branch`, NEW.`type`, NEW.`Refno`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`) //
@@ -96,7 +112,9 @@ BEGIN
   CALL `sp_srnsev_move`(NEW.`branch`, NEW.`type`, NEW.`Refno`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`);
 END //
 CREATE TRIGGER `trhsrnefa_ad` AFTER DELETE ON `trhsrnefa` FOR EACH ROW
-  CALL `sp_srnsev_move`(OLD.`branch`, OLD.`type`, OLD.`Refno`, OLD.`to`, OLD.`to_MSISDN`, -OLD.`Qty`) //
+  IF OLD.`eop` = 0 THEN
+    CALL `sp_srnsev_move`(OLD.`branch`, OLD.`type`, OLD.`Refno`, OLD.`to`, OLD.`to_MSISDN`, -OLD.`Qty`);
+  END IF //
 
 CREATE TRIGGER `trhsinefa_ai` AFTER INSERT ON `trhsinefa` FOR EACH ROW
   CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`) //
@@ -106,5 +124,7 @@ BEGIN
   CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`);
 END //
 CREATE TRIGGER `trhsinefa_ad` AFTER DELETE ON `trhsinefa` FOR EACH ROW
-  CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`) //
+  IF OLD.`eop` = 0 THEN
+    CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`);
+  END IF //
 DELIMITER ;

@@ -1,9 +1,9 @@
 -- What is owed (issue 14): receipt lines (trdarfa) lower what their invoice (trhinvfa) or, for
 -- type_cust '4', their opening AR (trharsafa) owes; a payment (trhapfa) lowers what its PO owes
--- (trhposfa when its po_cons is the POS constant, else trhpofa). Edits and deletes undo it, and a
--- deleted receipt header takes its lines. Also the invoice lines' amounts, and what the invoice
--- screen's buttons open need: the Excel screens' SD check, the bulk top-up queue and the tax
--- invoices.
+-- (trhposfa when its po_cons is the POS constant, else trhpofa). Edits and deletes undo it (not
+-- what the month closing removes, eop 1), and a deleted receipt header takes its lines. Also the
+-- invoice lines' amounts, and what the invoice screen's buttons open need: the Excel screens' SD
+-- check, the bulk top-up queue and the tax invoices.
 USE `nornemex`;
 
 -- An invoice line's amount (tagihan), as the sales reports read it: its quantity times its price
@@ -39,9 +39,14 @@ BEGIN
   CALL `sp_owed_ar`(NEW.`branch`, NEW.`type_cust`, NEW.`inv_no`, NEW.`pembayaran`);
 END //
 CREATE TRIGGER `trdarfa_ad` AFTER DELETE ON `trdarfa` FOR EACH ROW
-  CALL `sp_owed_ar`(OLD.`branch`, OLD.`type_cust`, OLD.`inv_no`, -OLD.`pembayaran`) //
+  IF OLD.`eop` = 0 THEN
+    CALL `sp_owed_ar`(OLD.`branch`, OLD.`type_cust`, OLD.`inv_no`, -OLD.`pembayaran`);
+  END IF //
 CREATE TRIGGER `trharfa_ad` AFTER DELETE ON `trharfa` FOR EACH ROW
-  DELETE FROM `trdarfa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno` //
+BEGIN
+  UPDATE `trdarfa` SET `eop` = 1 WHERE OLD.`eop` = 1 AND `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
+  DELETE FROM `trdarfa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
+END //
 
 CREATE PROCEDURE `sp_owed_ap`(IN cbranch VARCHAR(10), IN ccons VARCHAR(10), IN cpo VARCHAR(30), IN decamt DECIMAL(18,2))
 BEGIN
@@ -59,7 +64,9 @@ BEGIN
   CALL `sp_owed_ap`(NEW.`branch`, NEW.`po_cons`, NEW.`po_no`, NEW.`pembayaran`);
 END //
 CREATE TRIGGER `trhapfa_ad` AFTER DELETE ON `trhapfa` FOR EACH ROW
-  CALL `sp_owed_ap`(OLD.`branch`, OLD.`po_cons`, OLD.`po_no`, -OLD.`pembayaran`) //
+  IF OLD.`eop` = 0 THEN
+    CALL `sp_owed_ap`(OLD.`branch`, OLD.`po_cons`, OLD.`po_no`, -OLD.`pembayaran`);
+  END IF //
 
 -- The SD that sends a reseller's (RS) electric: the customer's SD number (master_customer_sev
 -- jenis '2', msisdn1 in master_sev_sd) for that RS number (msisdn2). strhasil, when not empty,

@@ -10,6 +10,43 @@ ALTER TABLE `trdsinfa` ADD COLUMN IF NOT EXISTS `qty2` DECIMAL(18,2) NOT NULL DE
 -- The amount of an electric sale's line, that the POS journal import posts.
 ALTER TABLE `trdinvfb` ADD COLUMN IF NOT EXISTS `tagihan` DECIMAL(18,2) NOT NULL DEFAULT 0;
 
+-- What the closing and the serial number screens read and clear: the serial numbers of a
+-- product in stock (flag 'N' free, 'Y' taken by a daily sale), the products the stock aging
+-- counts, the day's SMS summary, and the electric invoice headers (trdate, from and to number).
+CREATE TABLE `master_stock_serial` (
+  `branch` VARCHAR(10) NOT NULL,
+  `location` VARCHAR(10) NOT NULL DEFAULT '',
+  `product` VARCHAR(20) NOT NULL,
+  `colli` VARCHAR(10) NOT NULL DEFAULT '',
+  `sn` VARCHAR(50) NOT NULL,
+  `flag` VARCHAR(1) NOT NULL DEFAULT 'N',
+  PRIMARY KEY (`branch`, `location`, `product`, `colli`, `sn`)
+);
+
+CREATE TABLE `master_stock_aging` (
+  `branch` VARCHAR(10) NOT NULL,
+  `product` VARCHAR(20) NOT NULL,
+  `colli` VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `product`, `colli`)
+);
+
+CREATE TABLE `api_sms_sum` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL DEFAULT '',
+  `tanggal` DATE NOT NULL,
+  PRIMARY KEY (`line`),
+  KEY (`branch`, `tanggal`)
+);
+
+CREATE TABLE `trhinvfc` (
+  `branch` VARCHAR(10) NOT NULL,
+  `trno` INT NOT NULL,
+  `trdate` DATE NOT NULL,
+  `from_MSISDN` VARCHAR(30) NOT NULL DEFAULT '',
+  `to_MSISDN` VARCHAR(30) NOT NULL DEFAULT '',
+  PRIMARY KEY (`branch`, `trno`)
+);
+
 -- An invoice falls due `top` days after its date: set on every write rather than generated, so
 -- that the closing's archive takes the column's value as it takes every other.
 CREATE TRIGGER `trhinvfa_bi` BEFORE INSERT ON `trhinvfa` FOR EACH ROW SET NEW.`dt_due_pay` = NEW.`trdate` + INTERVAL NEW.`top` DAY;

@@ -45,6 +45,14 @@ Public Class ClosingTests
         Exec("DELETE FROM master_sales WHERE code='T17S'")
         Exec("DELETE FROM master_customer WHERE code='T17C'")
         Exec("DELETE FROM master_product WHERE product='T17P'")
+        For Each strtable As String In {"trhsinfa", "trhsrnfa", "trhsinefa", "trhppjfa", "trdppjfa"}
+            Exec("DELETE FROM " & strtable & " WHERE branch='01' AND trno=97024")
+        Next
+        Exec("DELETE FROM master_stock_branch WHERE product='T24P'")
+        Exec("DELETE FROM master_stock_detail WHERE product='T24P'")
+        Exec("DELETE FROM master_product WHERE product='T24P'")
+        Exec("DELETE FROM master_sev_tld WHERE msisdn='T24TLD'")
+        Exec("DELETE FROM master_sev_sd WHERE msisdn='T24SD'")
         ExecIn(StrdbPersonalia, "DELETE FROM master_periode_salary WHERE branch='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month)
         For Each strtable As String In {"master_tabel_rek", "master_rek", "master_rek_sub", "master_rek_sub2"}
             ExecIn(StrdbGL, "DELETE FROM " & strtable & " WHERE name LIKE 'T17%'")
@@ -69,7 +77,6 @@ Public Class ClosingTests
         Dim frm As FrmClosing = CType(OpenScreens("Closing", texts).Single, FrmClosing)
         Assert.IsEmpty(texts)
         ' The setting closingbackup=1 (Myconfig.xml) makes the closing move the month to its archive.
-        frm.StrClosingBackup = "1"
         IO.Directory.CreateDirectory(Folder)
         frm.TBoxLokasi.Text = Folder
         frm.CboPeriode.ActiveRow = frm.CboPeriode.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(3).Value = ThisMonth)
@@ -94,6 +101,41 @@ Public Class ClosingTests
         Dim gp As FrmPJSlsGPPrint = CType(OpenScreens("lappjlslsgp", texts).Single, FrmPJSlsGPPrint)
         gp.Dtp1.Value = ThisMonth
         Assert.AreEqual(Archive, gp.DtPeriod.Rows(0)(1), "the Database cell names the archive")
+    End Sub
+
+    <Test>
+    Public Sub MonthClosingCarriesStockAndSaldosForwardAndWhatItRemovesKeepsItsMove()
+        Exec("INSERT INTO master_product (product,`desc`,category) VALUES ('T24P','T24 Kartu','1')")
+        Exec("INSERT INTO master_stock_detail (branch,location,product,colli,qty,bbq) VALUES ('01','L24','T24P','',10,10)")
+        Exec("INSERT INTO master_sev_tld (branch,msisdn,name,saldo,bbq) VALUES ('01','T24TLD','T24 TLD',1000,1000)")
+        Exec("INSERT INTO master_sev_sd (branch,msisdn,jenis,name) VALUES ('01','T24SD','1','T24 SD')")
+        ' A goods out of 4 and a goods in of 3, each used in full (qty2), and a transfer of 300 from
+        ' the TLD to the SD: the closing carries them forward and then removes them.
+        Exec("INSERT INTO trhsinfa (branch,trno,trdate,jenis_sin,type) VALUES ('01',97024,@p0,'1','002')", ThisMonth.AddDays(3))
+        Exec("INSERT INTO trdsinfa (branch,trno,location,product,qty,qty2) VALUES ('01',97024,'L24','T24P',4,4)")
+        Exec("INSERT INTO trhsrnfa (branch,trno,trdate,jenis_srn,type,location) VALUES ('01',97024,@p0,'1','002','L24')", ThisMonth.AddDays(4))
+        Exec("INSERT INTO trdsrnfa (branch,trno,location,product,qty,qty2) VALUES ('01',97024,'L24','T24P',3,3)")
+        Exec("INSERT INTO trhsinefa (branch,trno,trdate,jenis,branch1,from_MSISDN,to_MSISDN,Qty) VALUES ('01',97024,@p0,'1','01','T24TLD','T24SD',300)", ThisMonth.AddDays(5))
+        ' A daily request whose lines are settled.
+        Exec("INSERT INTO trhppjfa (branch,trno,trdate) VALUES ('01',97024,@p0)", ThisMonth.AddDays(5))
+        Exec("INSERT INTO trdppjfa (branch,trno,product,saldo_awal,jual) VALUES ('01',97024,'T24P',2,2)")
+        Assert.AreEqual("9.00/700.00/300.00", Exec("SELECT CONCAT_WS('/',(SELECT qty FROM master_stock_detail WHERE product='T24P'),(SELECT saldo FROM master_sev_tld WHERE msisdn='T24TLD'),(SELECT saldo FROM master_sev_sd WHERE msisdn='T24SD'))"))
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmClosing = CType(OpenScreens("Closing", texts).Single, FrmClosing)
+        IO.Directory.CreateDirectory(Folder)
+        frm.TBoxLokasi.Text = Folder
+        frm.CboPeriode.ActiveRow = frm.CboPeriode.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(3).Value = ThisMonth)
+        texts = AnsweringYes(Sub() frm.BtnOk.PerformClick())
+        Assert.That(texts, Has.None.Contains("error").IgnoreCase.And.None.Contains("Gagal"), String.Join(vbLf, texts))
+        Assert.AreEqual("Closing Selesai", frm.Label3.Text)
+        Assert.AreEqual("9.00/9.00", Exec("SELECT CONCAT(qty,'/',bbq) FROM master_stock_branch WHERE branch='01' AND product='T24P'"), "the branch's stock rebuilt from the carry-forward")
+        Assert.AreEqual("9.00/9.00", Exec("SELECT CONCAT(qty,'/',bbq) FROM master_stock_detail WHERE product='T24P'"))
+        Assert.AreEqual("700.00/700.00", Exec("SELECT CONCAT(saldo,'/',bbq) FROM master_sev_tld WHERE msisdn='T24TLD'"))
+        Assert.AreEqual("300.00/300.00", Exec("SELECT CONCAT(saldo,'/',bbq) FROM master_sev_sd WHERE msisdn='T24SD'"))
+        For Each strtable As String In {"trhsinfa", "trdsinfa", "trhsrnfa", "trdsrnfa", "trhsinefa", "trhppjfa"}
+            Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM " & strtable & " WHERE branch='01' AND trno=97024"), strtable & " removed")
+            Assert.AreEqual(1L, ExecIn(Archive, "SELECT COUNT(*) FROM " & strtable & " WHERE branch='01' AND trno=97024"), strtable & " in the archive")
+        Next
     End Sub
 
     <Test>
