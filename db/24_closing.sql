@@ -38,6 +38,16 @@ CREATE TABLE `api_sms_sum` (
   KEY (`branch`, `tanggal`)
 );
 
+-- The incoming SMS, which the closing empties with the outgoing queue.
+CREATE TABLE `api_sms_in` (
+  `line` INT NOT NULL AUTO_INCREMENT,
+  `branch` VARCHAR(10) NOT NULL DEFAULT '',
+  `tanggal` DATE NOT NULL,
+  `msisdn` VARCHAR(30) NOT NULL DEFAULT '',
+  `msg` VARCHAR(500) NOT NULL DEFAULT '',
+  PRIMARY KEY (`line`)
+);
+
 CREATE TABLE `trhinvfc` (
   `branch` VARCHAR(10) NOT NULL,
   `trno` INT NOT NULL,

@@ -119,6 +119,7 @@ Public Class ClosingTests
         ' A daily request whose lines are settled.
         Exec("INSERT INTO trhppjfa (branch,trno,trdate) VALUES ('01',97024,@p0)", ThisMonth.AddDays(5))
         Exec("INSERT INTO trdppjfa (branch,trno,product,saldo_awal,jual) VALUES ('01',97024,'T24P',2,2)")
+        Exec("INSERT INTO api_sms_out (branch,tanggal,msisdn) VALUES ('01',@p0,'T24SD')", ThisMonth.AddDays(5))
         Assert.AreEqual("9.00/700.00/300.00", Exec("SELECT CONCAT_WS('/',(SELECT qty FROM master_stock_detail WHERE product='T24P'),(SELECT saldo FROM master_sev_tld WHERE msisdn='T24TLD'),(SELECT saldo FROM master_sev_sd WHERE msisdn='T24SD'))"))
         Dim texts As List(Of String) = Nothing
         Dim frm As FrmClosing = CType(OpenScreens("Closing", texts).Single, FrmClosing)
@@ -136,6 +137,7 @@ Public Class ClosingTests
             Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM " & strtable & " WHERE branch='01' AND trno=97024"), strtable & " removed")
             Assert.AreEqual(1L, ExecIn(Archive, "SELECT COUNT(*) FROM " & strtable & " WHERE branch='01' AND trno=97024"), strtable & " in the archive")
         Next
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM api_sms_out"), "the SMS queues emptied")
     End Sub
 
     <Test>
