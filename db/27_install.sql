@@ -135,17 +135,16 @@ CREATE TRIGGER `master_customer_au` AFTER UPDATE ON `master_customer` FOR EACH R
   END IF //
 
 -- A tier added or changed is logged with the product's cost (FrmProduk's Harga Modal).
-CREATE TRIGGER `master_product_price_ai` AFTER INSERT ON `master_product_price` FOR EACH ROW
+CREATE PROCEDURE `sp_product_price_log`(IN strbranch VARCHAR(10), IN strproduct VARCHAR(20), IN intjumlah1 INT,
+                                        IN intjumlah2 INT, IN dechrg DECIMAL(18,2))
   INSERT INTO `master_product_price_log` (`branch`, `product`, `date`, `jumlah1`, `jumlah2`, `hrg_modal`, `hrg_jual`)
-  VALUES (NEW.`branch`, NEW.`product`, NOW(), NEW.`jumlah1`, NEW.`jumlah2`,
-          IFNULL((SELECT `hrg_modal` FROM `master_product_modal` WHERE `branch` = NEW.`branch` AND `product` = NEW.`product`), 0),
-          NEW.`hrg_jual`) //
+  VALUES (strbranch, strproduct, NOW(), intjumlah1, intjumlah2,
+          IFNULL((SELECT `hrg_modal` FROM `master_product_modal` WHERE `branch` = strbranch AND `product` = strproduct), 0), dechrg) //
+CREATE TRIGGER `master_product_price_ai` AFTER INSERT ON `master_product_price` FOR EACH ROW
+  CALL `sp_product_price_log`(NEW.`branch`, NEW.`product`, NEW.`jumlah1`, NEW.`jumlah2`, NEW.`hrg_jual`) //
 CREATE TRIGGER `master_product_price_au` AFTER UPDATE ON `master_product_price` FOR EACH ROW
   IF NEW.`jumlah1` <> OLD.`jumlah1` OR NEW.`jumlah2` <> OLD.`jumlah2` OR NEW.`hrg_jual` <> OLD.`hrg_jual` THEN
-    INSERT INTO `master_product_price_log` (`branch`, `product`, `date`, `jumlah1`, `jumlah2`, `hrg_modal`, `hrg_jual`)
-    VALUES (NEW.`branch`, NEW.`product`, NOW(), NEW.`jumlah1`, NEW.`jumlah2`,
-            IFNULL((SELECT `hrg_modal` FROM `master_product_modal` WHERE `branch` = NEW.`branch` AND `product` = NEW.`product`), 0),
-            NEW.`hrg_jual`);
+    CALL `sp_product_price_log`(NEW.`branch`, NEW.`product`, NEW.`jumlah1`, NEW.`jumlah2`, NEW.`hrg_jual`);
   END IF //
 
 -- A level change dates the level; a team change dates the joining, or the leaving when the
