@@ -62,6 +62,21 @@ CREATE TABLE `trhinvfc` (
 CREATE TRIGGER `trhinvfa_bi` BEFORE INSERT ON `trhinvfa` FOR EACH ROW SET NEW.`dt_due_pay` = NEW.`trdate` + INTERVAL NEW.`top` DAY;
 CREATE TRIGGER `trhinvfa_bu` BEFORE UPDATE ON `trhinvfa` FOR EACH ROW SET NEW.`dt_due_pay` = NEW.`trdate` + INTERVAL NEW.`top` DAY;
 
+-- The closing flags the sales headers of the month (eop 1) and then removes the lines that carry
+-- the flag: a header's flag passes to its lines.
+DELIMITER //
+CREATE TRIGGER `trhinvfa_au` AFTER UPDATE ON `trhinvfa` FOR EACH ROW
+  IF NEW.`eop` = 1 AND OLD.`eop` = 0 THEN
+    UPDATE `trdinvfa` SET `eop` = 1 WHERE `branch` = NEW.`branch` AND `trno` = NEW.`trno`;
+    UPDATE `trdinvfb` SET `eop` = 1 WHERE `branch` = NEW.`branch` AND `trno` = NEW.`trno`;
+    UPDATE `trdinvfc` SET `eop` = 1 WHERE `branch` = NEW.`branch` AND `trno` = NEW.`trno`;
+  END IF //
+CREATE TRIGGER `trharfa_au` AFTER UPDATE ON `trharfa` FOR EACH ROW
+  IF NEW.`eop` = 1 AND OLD.`eop` = 0 THEN
+    UPDATE `trdarfa` SET `eop` = 1 WHERE `branch` = NEW.`branch` AND `trno` = NEW.`trno`;
+  END IF //
+DELIMITER ;
+
 -- The canvassers' sales from the 21st to the end of a month, per salesperson and product, as the
 -- opening balance of the next commission period (strperiod, yyyyMM) that FrmHitKomisi adds to
 -- that period's own invoices. Run by the month closing; a second run replaces the period's rows.

@@ -45,7 +45,7 @@ Public Class ClosingTests
         Exec("DELETE FROM master_sales WHERE code='T17S'")
         Exec("DELETE FROM master_customer WHERE code='T17C'")
         Exec("DELETE FROM master_product WHERE product='T17P'")
-        For Each strtable As String In {"trhsinfa", "trhsrnfa", "trhsinefa", "trhppjfa", "trdppjfa"}
+        For Each strtable As String In {"trhsinfa", "trhsrnfa", "trhsinefa", "trhppjfa", "trdppjfa", "trhinvfa", "trharfa"}
             Exec("DELETE FROM " & strtable & " WHERE branch='01' AND trno=97024")
         Next
         Exec("DELETE FROM master_stock_branch WHERE product='T24P'")
@@ -120,7 +120,12 @@ Public Class ClosingTests
         Exec("INSERT INTO trhppjfa (branch,trno,trdate) VALUES ('01',97024,@p0)", ThisMonth.AddDays(5))
         Exec("INSERT INTO trdppjfa (branch,trno,product,saldo_awal,jual) VALUES ('01',97024,'T24P',2,2)")
         Exec("INSERT INTO api_sms_out (branch,tanggal,msisdn) VALUES ('01',@p0,'T24SD')", ThisMonth.AddDays(5))
-        Assert.AreEqual("9.00/700.00/300.00", Exec("SELECT CONCAT_WS('/',(SELECT qty FROM master_stock_detail WHERE product='T24P'),(SELECT saldo FROM master_sev_tld WHERE msisdn='T24TLD'),(SELECT saldo FROM master_sev_sd WHERE msisdn='T24SD'))"))
+        ' An invoice of 1 that takes the stock to 8, paid in full by a receipt.
+        Exec("INSERT INTO trhinvfa (branch,trno,trdate,type,tagihan) VALUES ('01',97024,@p0,'001',100)", ThisMonth.AddDays(6))
+        Exec("INSERT INTO trdinvfa (branch,trno,location,product,qty,price) VALUES ('01',97024,'L24','T24P',1,100)")
+        Exec("INSERT INTO trharfa (branch,trno,trdate,penerimaan) VALUES ('01',97024,@p0,100)", ThisMonth.AddDays(7))
+        Exec("INSERT INTO trdarfa (branch,trno,pembayaran,inv_no) VALUES ('01',97024,100,97024)")
+        Assert.AreEqual("8.00/700.00/300.00", Exec("SELECT CONCAT_WS('/',(SELECT qty FROM master_stock_detail WHERE product='T24P'),(SELECT saldo FROM master_sev_tld WHERE msisdn='T24TLD'),(SELECT saldo FROM master_sev_sd WHERE msisdn='T24SD'))"))
         Dim texts As List(Of String) = Nothing
         Dim frm As FrmClosing = CType(OpenScreens("Closing", texts).Single, FrmClosing)
         IO.Directory.CreateDirectory(Folder)
@@ -129,11 +134,12 @@ Public Class ClosingTests
         texts = AnsweringYes(Sub() frm.BtnOk.PerformClick())
         Assert.That(texts, Has.None.Contains("error").IgnoreCase.And.None.Contains("Gagal"), String.Join(vbLf, texts))
         Assert.AreEqual("Closing Selesai", frm.Label3.Text)
-        Assert.AreEqual("9.00/9.00", Exec("SELECT CONCAT(qty,'/',bbq) FROM master_stock_branch WHERE branch='01' AND product='T24P'"), "the branch's stock rebuilt from the carry-forward")
-        Assert.AreEqual("9.00/9.00", Exec("SELECT CONCAT(qty,'/',bbq) FROM master_stock_detail WHERE product='T24P'"))
+        Assert.AreEqual("8.00/8.00", Exec("SELECT CONCAT(qty,'/',bbq) FROM master_stock_branch WHERE branch='01' AND product='T24P'"), "the branch's stock rebuilt from the carry-forward")
+        Assert.AreEqual("8.00/8.00", Exec("SELECT CONCAT(qty,'/',bbq) FROM master_stock_detail WHERE product='T24P'"))
+        Assert.AreEqual(100D, Exec("SELECT penerimaan FROM trhinvfa WHERE branch='01' AND trno=97024"), "what the invoice was paid")
         Assert.AreEqual("700.00/700.00", Exec("SELECT CONCAT(saldo,'/',bbq) FROM master_sev_tld WHERE msisdn='T24TLD'"))
         Assert.AreEqual("300.00/300.00", Exec("SELECT CONCAT(saldo,'/',bbq) FROM master_sev_sd WHERE msisdn='T24SD'"))
-        For Each strtable As String In {"trhsinfa", "trdsinfa", "trhsrnfa", "trdsrnfa", "trhsinefa", "trhppjfa"}
+        For Each strtable As String In {"trhsinfa", "trdsinfa", "trhsrnfa", "trdsrnfa", "trhsinefa", "trhppjfa", "trdinvfa", "trdarfa"}
             Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM " & strtable & " WHERE branch='01' AND trno=97024"), strtable & " removed")
             Assert.AreEqual(1L, ExecIn(Archive, "SELECT COUNT(*) FROM " & strtable & " WHERE branch='01' AND trno=97024"), strtable & " in the archive")
         Next
