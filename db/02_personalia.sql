@@ -1,3 +1,3 @@
 -- Personnel database (Myconfig.xml: StrdbPersonalia). start.sh creates it; the screens that
 -- use it add their tables here.
-USE `nornemex_personalia`;
+USE `personalia`;

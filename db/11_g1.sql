@@ -156,7 +156,7 @@ CREATE TABLE `master_sev_rs_price` (
   KEY (`branch`, `topup`)
 );
 
-USE `nornemex_personalia`;
+USE `personalia`;
 
 -- Working hours of a branch per day (hari = DayOfWeek number) and its holidays.
 CREATE TABLE `master_jam_kerja` (

@@ -354,7 +354,7 @@ CREATE TABLE `mu_hit_prestasi` (
   PRIMARY KEY (`branch`, `periode`, `cd_sls`)
 );
 
-USE `nornemex_personalia`;
+USE `personalia`;
 
 -- Pay periods of a branch.
 CREATE TABLE `master_periode_salary` (

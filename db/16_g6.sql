@@ -35,7 +35,7 @@ CREATE TABLE `mu_ds` (
   `denda` DECIMAL(18,2) NOT NULL DEFAULT 0
 );
 
-USE `nornemex_personalia`;
+USE `personalia`;
 
 -- Positions (jabatan).
 CREATE TABLE `master_jabatan` (

@@ -1,7 +1,7 @@
 -- Payroll tax: the extra pay entered for tax (PayrollPajak1), the PPh 21 computed per month and per
 -- year (PayrollPajak2), and the seeds the payroll reads: the components whose codes the screens
 -- take as fixed, the PTKP of the current year and the PPh 21 brackets.
-USE `nornemex_personalia`;
+USE `personalia`;
 
 -- Extra taxable pay of an employee per component and pay period (components 12-17, 25, 28-36).
 CREATE TABLE `krwn_sal_byr_pjk` (

@@ -171,7 +171,7 @@ CREATE TRIGGER `master_sales_team_au` AFTER UPDATE ON `master_sales_team` FOR EA
   END IF //
 DELIMITER ;
 
-USE `nornemex_personalia`;
+USE `personalia`;
 
 -- A new employee's NIK carries this code between its running number and MMyy (FrmAkj).
 INSERT INTO `master_setup` (`branch`, `kd_cbg_personalia`) VALUES ('01', '01');

@@ -35,7 +35,7 @@ if ! mariadb-admin --socket="$SOCK" --user="$OSUSER" ping > /dev/null 2>&1; then
     done
 fi
 
-for db in nornemex nornemex_personalia gl; do
+for db in nornemex personalia gl; do
     $SQL -e "DROP DATABASE IF EXISTS \`$db\`; CREATE DATABASE \`$db\` CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;"
 done
 
@@ -52,6 +52,7 @@ DROP USER IF EXISTS 'admin'@'%';
 CREATE USER 'admin'@'%' IDENTIFIED BY 'admin';
 -- The three databases.
 GRANT ALL ON \`nornemex%\`.* TO 'admin'@'%' WITH GRANT OPTION;
+GRANT ALL ON \`personalia\`.* TO 'admin'@'%' WITH GRANT OPTION;
 GRANT ALL ON \`gl\`.* TO 'admin'@'%' WITH GRANT OPTION;
 GRANT SELECT, UPDATE ON \`mysql\`.* TO 'admin'@'%' WITH GRANT OPTION;
 -- The month closing's archives, the branch and yyyyMM (01202612): it drops, makes and fills them.
@@ -60,4 +61,4 @@ GRANT CREATE USER ON *.* TO 'admin'@'%';
 FLUSH PRIVILEGES;
 EOF
 
-echo "MariaDB on 127.0.0.1:$PORT (data $DIR), databases nornemex, nornemex_personalia, gl loaded"
+echo "MariaDB on 127.0.0.1:$PORT (data $DIR), databases nornemex, personalia, gl loaded"
