@@ -10,6 +10,8 @@ CREATE TABLE `master_running_number` (
   `number` INT NOT NULL DEFAULT 0,
   PRIMARY KEY (`branch`, `formcode`)
 );
+-- Branch 01's journal numbers (vouchers JVC, bank journals JBK), which the journal import only updates.
+INSERT INTO `master_running_number` (`branch`, `formcode`, `number`) VALUES ('01', 'JVC', 0), ('01', 'JBK', 0);
 
 DELIMITER //
 CREATE PROCEDURE `sp_run_no`(IN cbranch VARCHAR(10), IN cformcode VARCHAR(10), OUT intno INT)

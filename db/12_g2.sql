@@ -2,10 +2,10 @@
 -- electric in/out, Rp. transfer, opening balance, stock opname).
 USE `nornemex`;
 
--- Every branch of the company, one row each (the branches' own rows of master_branch).
+-- Every branch of the company, one row each (the branches' own rows of master_branch), all active (status 1).
 CREATE VIEW `master_branch_all` AS
   SELECT `code`, `name`, `jenis`, `manager`, `addr`, `city`, `zip`, `phone`, `fax`, `website`, `email`,
-         `npwp`, `dt_pkp`, `no_pkp`, `dt_born`, `remarks`, `branch1`
+         `npwp`, `dt_pkp`, `no_pkp`, `dt_born`, `remarks`, `branch1`, 1 AS `status`
   FROM `master_branch` WHERE `code` = `branch`;
 
 -- The transaction types a form code offers (form_code WPB, WKB, WPS, WKS, ...).
@@ -284,13 +284,25 @@ CREATE TABLE `trdserfa` (
   `sn` VARCHAR(50) NOT NULL DEFAULT '',
   `po_no` VARCHAR(30) NOT NULL DEFAULT '',
   `type` VARCHAR(10) NOT NULL DEFAULT '',
-  `flag` INT NOT NULL DEFAULT 0,
+  `flag` VARCHAR(1) NOT NULL DEFAULT 'N',
   `sales_area` VARCHAR(10) NOT NULL DEFAULT '',
   `area` VARCHAR(10) NOT NULL DEFAULT '',
   `eop` INT NOT NULL DEFAULT 0,
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   KEY (`branch`, `form_code`, `trno`)
+);
+
+-- srn's online stock recount: a branch's closing stock of a day per product (and the number it
+-- is held against), qty and value.
+CREATE TABLE `ol_stock` (
+  `branch` VARCHAR(10) NOT NULL,
+  `tgl` DATE NOT NULL,
+  `product` VARCHAR(20) NOT NULL DEFAULT '',
+  `qty` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `qty_rp` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `msisdn` VARCHAR(20) NOT NULL DEFAULT '',
+  KEY (`branch`, `tgl`)
 );
 
 -- Rp. transfers out (form code WKR): one amount (rp) per entry of a product (jenis '1') or an

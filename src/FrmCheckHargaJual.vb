@@ -285,7 +285,7 @@ Public Class FrmCheckHargaJual
                 MyConn.Open()
                 ' SDc customers are those with a master_customer_sev row of jenis '1'. RSc
                 ' customers use jenis '2'.
-                mySQL = "select a.`code`, b.`name` from `master_customer` a,`master_customer_sev` b where a.`branch`=b.`branch` and a.`code`=b.`cd_cust` and b.`jenis`='1' and a.`branch`=@branch order by a.`name`"
+                mySQL = "select a.`code`, a.`name` from `master_customer` a,`master_customer_sev` b where a.`branch`=b.`branch` and a.`code`=b.`cd_cust` and b.`jenis`='1' and a.`branch`=@branch order by a.`name`"
                 myCommand = New MySqlCommand(mySQL, MyConn)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 Dim DtReader As MySqlDataReader
@@ -311,7 +311,7 @@ Public Class FrmCheckHargaJual
             Me.DtCus.Rows.Clear()
             Try
                 MyConn.Open()
-                mySQL = "select a.`code`, b.`name` from `master_customer` a,`master_customer_sev` b where a.`branch`=b.`branch` and a.`code`=b.`cd_cust` and b.`jenis`='2' and a.`branch`=@branch order by a.`name`"
+                mySQL = "select a.`code`, a.`name` from `master_customer` a,`master_customer_sev` b where a.`branch`=b.`branch` and a.`code`=b.`cd_cust` and b.`jenis`='2' and a.`branch`=@branch order by a.`name`"
                 myCommand = New MySqlCommand(mySQL, MyConn)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 Dim DtReader As MySqlDataReader

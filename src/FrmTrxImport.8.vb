@@ -51,9 +51,9 @@ Partial Public Class FrmTrxImport
             Trdate = CDate(row(2))
             For Each r As DataRow In DtTrxd.Select("no=" & row(0), "no")
                 If Query = "" Then
-                    Query = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "','','," & r(2) + r(3) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
+                    Query = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "',''," & r(2) + r(3) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
                 Else
-                    Query += " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "','','," & r(2) + r(3) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
+                    Query += " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "',''," & r(2) + r(3) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
                 End If
                 Jumlahd += r(2)
                 Jumlahk += r(3)
@@ -128,9 +128,9 @@ Partial Public Class FrmTrxImport
             Trdate = CDate(row(2))
             For Each r As DataRow In DtTrxd.Select("no=" & row(0), "no")
                 If Query = "" Then
-                    Query = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "','','," & r(2) & "," & r(3) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
+                    Query = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "',''," & r(2) & "," & r(3) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
                 Else
-                    Query += " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "','','," & r(2) & "," & r(3) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
+                    Query += " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "',''," & r(2) & "," & r(3) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
                 End If
                 Jumlahd += r(2)
                 Jumlahk += r(3)

@@ -104,4 +104,25 @@ Public Class BackupTests
         AssertHoldsTables(Dump(strzip, "ARCHIVE_PASSWORD"), "tabel.txt")
         frm.Close()
     End Sub
+
+    ''' <summary>Backup's table backup of the personnel database holds its procedures (those the
+    ''' server keeps under the database's name).</summary>
+    <Test>
+    Public Sub PersonnelTableBackupHoldsItsProcedures()
+        Dim strdir As String = NewFolder("personalia")
+        Dim frm As FrmBackupRestore = OpenScreen(Of FrmBackupRestore)("Backup")
+        frm.TabCtrl.Tabs(2).Selected = True
+        frm.TBoxLokasi2.Text = strdir
+        frm.RBtnB1.Checked = True
+        frm.RBtnUD2.Checked = True
+        Dim texts As List(Of String) = Messages(Sub() frm.BtnBackup.PerformClick())
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Backup Tabel Berhasil"))
+        Dim strdump As String = File.ReadAllText(Path.Combine(strdir, StrdbPersonalia & "_table.sql"))
+        Dim strprocs As String() = CStr(ExecIn(StrdbPersonalia, "SELECT GROUP_CONCAT(name) FROM mysql.proc WHERE db=DATABASE() AND type='PROCEDURE'")).Split(","c)
+        Assert.AreEqual(3, strprocs.Length)
+        For Each strsp As String In strprocs
+            StringAssert.Contains("PROCEDURE `" & strsp & "`", strdump)
+        Next
+        frm.Close()
+    End Sub
 End Class

@@ -62,7 +62,7 @@ Public Class ClosingTests
         ExecIn(StrdbGL, "DELETE FROM master_setup")
         ExecIn(StrdbGL, "DELETE FROM master_setup1 WHERE branch='01'")
         ExecIn(StrdbGL, "DELETE FROM product_rekening WHERE product='T17P'")
-        ExecIn(StrdbGL, "DELETE FROM master_running_number WHERE branch='01' AND formcode='JVC'")
+        ExecIn(StrdbGL, "UPDATE master_running_number SET `number`=0 WHERE branch='01' AND formcode='JVC'")
         ExecIn(StrdbGL, "DELETE FROM master_closing_harian WHERE branch='01'")
     End Sub
 
@@ -222,7 +222,7 @@ Public Class ClosingTests
         ExecIn(StrdbGL, "INSERT INTO master_setup1 (branch,rek_ppn_keluaran) VALUES ('01','297-700-01-0001')")
         ExecIn(StrdbGL, "INSERT INTO product_rekening (branch,product,rek_persediaan,rek_penjualan,rek_hpp) VALUES ('01','T17P','197700010001','497700010001','597700010001')")
         ' Voucher 1, entered earlier on GL2.
-        ExecIn(StrdbGL, "INSERT INTO master_running_number (branch,formcode,`number`) VALUES ('01','JVC',1)")
+        ExecIn(StrdbGL, "UPDATE master_running_number SET `number`=1 WHERE branch='01' AND formcode='JVC'")
         ExecIn(StrdbGL, "INSERT INTO trhjvfa (branch,trno,trdate,Remarks) VALUES ('01','1',@p0,'T17 voucher')", dtsale)
         ExecIn(StrdbGL, "INSERT INTO trdjvfa (branch,trno,norek) VALUES ('01','1','T17')")
         Dim texts As List(Of String) = Nothing

@@ -306,6 +306,81 @@ Public Class G2JobsTests
         Next
     End Sub
 
+    ''' <summary>Clicks the serial button of the goods-in grid's first line; the serial dialog it opens
+    ''' (FrmNoSeri) is used and closed with Keluar. Returns the texts of any other box.</summary>
+    Private Function SerialDialog(ByVal frm As FrmMasuk, ByVal use As Action(Of FrmNoSeri)) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim driver As New Timer With {.Interval = 50}
+        AddHandler driver.Tick, Sub()
+                                    For Each dlg As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.Visible).ToList
+                                        driver.Stop()
+                                        If TypeOf dlg Is FrmNoSeri Then
+                                            use(CType(dlg, FrmNoSeri))
+                                            CType(dlg, FrmNoSeri).Btn3.PerformClick()
+                                        Else
+                                            texts.Add(dlg.GetType.Name & ": " & dlg.Text)
+                                            dlg.Close()
+                                            driver.Start()
+                                        End If
+                                    Next
+                                End Sub
+        Dim dgv As DataGridView = Grids(frm.GridMasuk).First
+        dgv.CurrentCell = dgv.Rows(0).Cells("seri1")
+        driver.Start()
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New DataGridViewCellEventArgs(dgv.CurrentCell.ColumnIndex, 0)})
+        driver.Stop()
+        Return texts
+    End Function
+
+    ''' <summary>Serials generated and chosen in the goods-in line's serial dialog are stored for the
+    ''' document (trdserfa, not yet taken: flag N) and listed as chosen when the dialog opens again.</summary>
+    <Test>
+    Public Sub GoodsInSerialsAreSavedAndReadBack()
+        Exec("INSERT INTO master_location (branch, code, name) VALUES ('01', 'T2L', 'T2 Gudang')")
+        Try
+            Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
+            PressKey(frm.TBoxNo, Keys.Enter)
+            frm.CboTipe.Text = "Terima Pinjaman"
+            PressKey(frm.CboTipe, Keys.Space)
+            frm.CboKe.Text = "T2 Gudang"
+            Dim row As DataRow = frm.DTMasuk.NewRow
+            row("No") = 1 : row("Produk") = "T2 Produk" : row("Colli") = "PCS" : row("Quantity") = 2D : row("produk1") = "T2P1" : row("new") = 1 : row("seri") = 1
+            frm.DTMasuk.Rows.Add(row)
+            Assert.IsEmpty(SerialDialog(frm, Sub(dlg)
+                                                 dlg.TBoxSeri.Text = "92001, 92002"
+                                                 dlg.BtnGenerate.PerformClick()
+                                                 dlg.Btn22.PerformClick()
+                                             End Sub))
+            Assert.AreEqual("92001 N T2L T2P1 PCS,92002 N T2L T2P1 PCS", Exec("SELECT GROUP_CONCAT(CONCAT_WS(' ',sn,flag,location,product,colli) ORDER BY sn) FROM trdserfa WHERE branch='01' AND form_code='WPB' AND trno=@p0", frm.TBoxNo.Text))
+            Dim chosen As String() = Nothing
+            Assert.IsEmpty(SerialDialog(frm, Sub(dlg) chosen = dlg.LBox2.Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray))
+            Assert.AreEqual({"92001", "92002"}, chosen)
+        Finally
+            Exec("DELETE FROM trdserfa WHERE sn IN ('92001', '92002')")
+            Exec("DELETE FROM master_location WHERE code='T2L'")
+        End Try
+    End Sub
+
+    ''' <summary>srn's Rekon Online Stok stores each branch's closing stock of the day in ol_stock: a
+    ''' goods in of 6 at 1,100 (its value without tax, 6,000).</summary>
+    <Test>
+    Public Sub OnlineRecountStoresTheBranchsClosingStock()
+        Exec("INSERT INTO master_product (product, `desc`, category) VALUES ('T2P1', 'T2 Produk', '1')")
+        Exec("INSERT INTO trhsrnfa (branch, trno, trdate, jenis_srn, type, Remarks) VALUES ('01', 9207, @p0, '1', '002', 'T2 rekon')", Now.Date)
+        Exec("INSERT INTO trdsrnfa (branch, trno, product, colli, location, qty, price) VALUES ('01', 9207, 'T2P1', 'PCS', 'G1', 6, 1100)")
+        Try
+            Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
+            Dim texts As List(Of String) = AnsweringYes(Sub() frm.Btnonline.PerformClick(), Now.ToString("yyyyMMdd"))
+            Assert.AreEqual({": Rekon Stok Online Selesai untuk cabang 01"}, texts.ToArray)
+            Assert.AreEqual("T2P1 6.00 6000.00 ", Exec("SELECT GROUP_CONCAT(product,' ',qty,' ',qty_rp,' ',msisdn) FROM ol_stock WHERE branch='01' AND tgl=CURDATE()"))
+        Finally
+            Exec("DELETE FROM ol_stock WHERE branch='01'")
+            Exec("DELETE FROM trhsrnfa WHERE trno=9207")
+            Exec("DELETE FROM master_stock_detail WHERE product='T2P1'")
+            Exec("DELETE FROM master_product WHERE product='T2P1'")
+        End Try
+    End Sub
+
     ''' <summary>Once the day's stock opname sheet exists, Hitung is not offered again.</summary>
     <Test>
     Public Sub StockOpnameIsGeneratedOncePerDay()

@@ -67,6 +67,8 @@ Public Class G7JobsTests
         Exec("DELETE FROM trdpofa WHERE branch='97'")
         Exec("DELETE FROM trhpofa WHERE branch='97'")
         Exec("DELETE FROM master_closing_harian WHERE branch='01' AND YEAR(`date`)=2031")
+        Exec("DELETE FROM master_customer_sev WHERE cd_cust IN ('T7SD','T7RS')")
+        Exec("DELETE FROM master_customer WHERE code IN ('T7SD','T7RS')")
     End Sub
 
     <Test>
@@ -321,5 +323,19 @@ Public Class G7JobsTests
         Assert.AreEqual(1, rows.Length, "the sale at the plan's price is not listed")
         Assert.AreEqual("97002", rows(0)(0))
         Assert.AreEqual(" Jlh = 1 s/d 10 ; Hrg =100", rows(0)(5).ToString.Replace(".00", ""))
+    End Sub
+
+    ''' <summary>The price check's SDc and RSc choices list the customers with SEV numbers of that kind
+    ''' (jenis 1, 2) by their names.</summary>
+    <Test>
+    Public Sub PriceCheckListsSDcAndRScCustomersByName()
+        Exec("INSERT INTO master_customer (branch,code,name) VALUES ('01','T7SD','T7 Toko SD'),('01','T7RS','T7 Toko RS')")
+        Exec("INSERT INTO master_customer_sev (branch,cd_cust,msisdn2,jenis) VALUES ('01','T7SD','0897001','1'),('01','T7RS','0897002','2')")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmCheckHargaJual = CType(OpenScreens("MtoolsHrgJual", texts).Single, FrmCheckHargaJual)
+        For Each choice As KeyValuePair(Of RadioButton, String) In {New KeyValuePair(Of RadioButton, String)(frm.RBtn2, "T7 Toko SD|T7SD"), New KeyValuePair(Of RadioButton, String)(frm.RBtn3, "T7 Toko RS|T7RS")}
+            choice.Key.PerformClick()
+            Assert.AreEqual(choice.Value, String.Join(",", frm.CboPelanggan.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) r.Cells(0).Text & "|" & r.Cells(1).Text)), choice.Key.Text)
+        Next
     End Sub
 End Class

@@ -116,4 +116,30 @@ Public Class TrxImportTests
         Exec("INSERT INTO api_sales_deposit (branch,trno,tgl,jenis,kd_sls,deposit) VALUES ('01',926101,@p0,'1','T26D',50000),('01',926102,@p0,'1','T26D',75000)", Day)
         AssertPosted(Import("Deposit SDB", True), "DPU", "126000010005 50000.00 = 226000010002 50000.00; 126000010005 75000.00 = 226000010002 75000.00")
     End Sub
+
+    ''' <summary>Issue 33: on a fresh seed the second kind's journals follow the first's numbers.</summary>
+    <Test>
+    Public Sub TwoKindsInARowTakeTheirOwnJournalNumbers()
+        Exec("INSERT INTO trhsrnfa (branch,trno,trdate,jenis_srn,type,cd_from) VALUES ('01',926201,@p0,'1','006','T26B')", Day)
+        Exec("INSERT INTO trdsrnfa (branch,trno,product,qty) VALUES ('01',926201,'T26P',10)")
+        Exec("INSERT INTO trhsinfa (branch,trno,trdate,jenis_sin,type,cd_to) VALUES ('01',926301,@p0,'1','006','T26B')", Day)
+        Exec("INSERT INTO trdsinfa (branch,trno,product,qty) VALUES ('01',926301,'T26P',10)")
+        Import("Mutasi Masuk", True)
+        Import("Mutasi Keluar", True)
+        Assert.AreEqual(2L, ExecIn(StrdbGL, "SELECT COUNT(DISTINCT trno) FROM trhjvfa WHERE branch='01' AND trdate=@p0", Day))
+    End Sub
+
+    ''' <summary>Issue 34: the Excel tab's SAVE (Umum) posts the rows in its grid, as the sheet's reader puts them there.</summary>
+    <Test>
+    Public Sub ExcelTabSavesABalancedJournalFromItsGridRows()
+        Dim frm As FrmTrxImport = OpenScreen(Of FrmTrxImport)("GL5")
+        frm.TabC.Tabs(1).Selected = True
+        frm.CBoxEJenis.SelectedItem = "Umum"
+        frm.Dttrx.Rows.Add(1, 0, Day, "T26-X1", "", "T26 excel", 0D, "1")
+        frm.DtTrxd.Rows.Add("126-000-01-0001", "T26 Kas Kecil", 500D, 0D, "kas", 0, 1, "R1")
+        frm.DtTrxd.Rows.Add("126-000-01-0002", "T26 Piutang Dagang", 0D, 500D, "", 0, 1, "R1")
+        Dim texts As List(Of String) = AnsweringYes(Sub() frm.BtnESave.PerformClick())
+        Assert.AreEqual({": Data telah selesai di Posting"}, texts.ToArray)
+        Assert.AreEqual("500.00/500.00 = 126000010001 500.00/0.00,126000010002 0.00/500.00", Journals())
+    End Sub
 End Class
