@@ -2,9 +2,9 @@
 -- the tables of the Transaksi List views and of the outlets' opening balances.
 USE `nornemex`;
 
--- The branch's setup row: Setting Insentif updates its minimums, PRINT REKAP PEMBELIAN reads the
--- category of the branch suppliers.
-INSERT INTO `master_setup` (`branch`) VALUES ('01');
+-- The branch's setup row: Setting Insentif updates its minimums; the AP and AR screens, PRINT
+-- REKAP PEMBELIAN and the closing read the category of the branch suppliers, 1 "Cabang".
+INSERT INTO `master_setup` (`branch`, `kode_category_supplier_cabang`) VALUES ('01', 1);
 
 -- The incentive targets (Setting Insentif): the points per line that the incentive calculation
 -- reads by line number.

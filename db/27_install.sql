@@ -76,16 +76,20 @@ CREATE TABLE `master_customer_history` (
   KEY (`branch`, `cust`)
 );
 
--- A product's price tiers with the cost of the day, by date (FrmProduk).
-CREATE TABLE `master_product_price_log` (
+-- A product's cost by date as each insert (C), change (U) or delete (D) of
+-- master_product_modal_detail left it, and when (FrmProduk's Histori Harga Modal).
+CREATE TABLE `backup_master_product_modal_detail` (
   `line` INT NOT NULL AUTO_INCREMENT,
   `branch` VARCHAR(10) NOT NULL,
   `product` VARCHAR(20) NOT NULL,
-  `date` DATETIME NULL,
-  `jumlah1` INT NOT NULL DEFAULT 0,
-  `jumlah2` INT NOT NULL DEFAULT 0,
+  `date` DATE NOT NULL,
   `hrg_modal` DECIMAL(18,2) NOT NULL DEFAULT 0,
-  `hrg_jual` DECIMAL(18,2) NOT NULL DEFAULT 0,
+  `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
+  `tgl_transaksi` DATETIME NOT NULL,
+  `status_transaksi` VARCHAR(1) NOT NULL,
   PRIMARY KEY (`line`),
   KEY (`branch`, `product`)
 );
@@ -134,18 +138,21 @@ CREATE TRIGGER `master_customer_au` AFTER UPDATE ON `master_customer` FOR EACH R
     VALUES (NEW.`branch`, NEW.`code`, NEW.`sales`, NOW());
   END IF //
 
--- A tier added or changed is logged with the product's cost (FrmProduk's Harga Modal).
-CREATE PROCEDURE `sp_product_price_log`(IN strbranch VARCHAR(10), IN strproduct VARCHAR(20), IN intjumlah1 INT,
-                                        IN intjumlah2 INT, IN dechrg DECIMAL(18,2))
-  INSERT INTO `master_product_price_log` (`branch`, `product`, `date`, `jumlah1`, `jumlah2`, `hrg_modal`, `hrg_jual`)
-  VALUES (strbranch, strproduct, NOW(), intjumlah1, intjumlah2,
-          IFNULL((SELECT `hrg_modal` FROM `master_product_modal` WHERE `branch` = strbranch AND `product` = strproduct), 0), dechrg) //
-CREATE TRIGGER `master_product_price_ai` AFTER INSERT ON `master_product_price` FOR EACH ROW
-  CALL `sp_product_price_log`(NEW.`branch`, NEW.`product`, NEW.`jumlah1`, NEW.`jumlah2`, NEW.`hrg_jual`) //
-CREATE TRIGGER `master_product_price_au` AFTER UPDATE ON `master_product_price` FOR EACH ROW
-  IF NEW.`jumlah1` <> OLD.`jumlah1` OR NEW.`jumlah2` <> OLD.`jumlah2` OR NEW.`hrg_jual` <> OLD.`hrg_jual` THEN
-    CALL `sp_product_price_log`(NEW.`branch`, NEW.`product`, NEW.`jumlah1`, NEW.`jumlah2`, NEW.`hrg_jual`);
-  END IF //
+CREATE TRIGGER `master_product_modal_detail_ai` AFTER INSERT ON `master_product_modal_detail` FOR EACH ROW
+  INSERT INTO `backup_master_product_modal_detail` (`branch`, `product`, `date`, `hrg_modal`, `user_edit`, `grpe`,
+    `user_update`, `grpu`, `tgl_transaksi`, `status_transaksi`)
+  VALUES (NEW.`branch`, NEW.`product`, NEW.`date`, NEW.`hrg_modal`, NEW.`user_edit`, NEW.`grpe`,
+          NEW.`user_update`, NEW.`grpu`, NOW(), 'C') //
+CREATE TRIGGER `master_product_modal_detail_au` AFTER UPDATE ON `master_product_modal_detail` FOR EACH ROW
+  INSERT INTO `backup_master_product_modal_detail` (`branch`, `product`, `date`, `hrg_modal`, `user_edit`, `grpe`,
+    `user_update`, `grpu`, `tgl_transaksi`, `status_transaksi`)
+  VALUES (NEW.`branch`, NEW.`product`, NEW.`date`, NEW.`hrg_modal`, NEW.`user_edit`, NEW.`grpe`,
+          NEW.`user_update`, NEW.`grpu`, NOW(), 'U') //
+CREATE TRIGGER `master_product_modal_detail_ad` AFTER DELETE ON `master_product_modal_detail` FOR EACH ROW
+  INSERT INTO `backup_master_product_modal_detail` (`branch`, `product`, `date`, `hrg_modal`, `user_edit`, `grpe`,
+    `user_update`, `grpu`, `tgl_transaksi`, `status_transaksi`)
+  VALUES (OLD.`branch`, OLD.`product`, OLD.`date`, OLD.`hrg_modal`, OLD.`user_edit`, OLD.`grpe`,
+          OLD.`user_update`, OLD.`grpu`, NOW(), 'D') //
 
 -- A level change dates the level; a team change dates the joining, or the leaving when the
 -- salesman is left without a team ('' or '0').

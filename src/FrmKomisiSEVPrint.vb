@@ -355,29 +355,29 @@ Public Class FrmKomisiSEVPrint
                 ' value leaves the number without a suffix and the recipient name empty.
                 Select Case myrs
                     Case "1"
-                        mytlps += " ( TLD )"
                         For j = 0 To DtTLD.Rows.Count - 1
                             If mytlps = DtTLD.Rows(j)(0) Then
                                 mytlp = DtTLD.Rows(j)(1)
                                 Exit For
                             End If
                         Next
+                        mytlps += " ( TLD )"
                     Case "2"
-                        mytlps += " ( SDe )"
                         For l = 0 To DtSDe.Rows.Count - 1
                             If mytlps = DtSDe.Rows(l)(0) Then
                                 mytlp = DtSDe.Rows(l)(1)
                                 Exit For
                             End If
                         Next
+                        mytlps += " ( SDe )"
                     Case "3"
-                        mytlps += " ( RS )"
                         For m = 0 To DtRS.Rows.Count - 1
                             If mytlps = DtRS.Rows(m)(0) Then
                                 mytlp = DtRS.Rows(m)(1)
                                 Exit For
                             End If
                         Next
+                        mytlps += " ( RS )"
                 End Select
                 MyRow = rptdt.Tables("dtkomisisev").NewRow
                 MyRow(0) = myinvc

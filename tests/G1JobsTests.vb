@@ -572,7 +572,6 @@ Public Class G1JobsTests
             texts = ClickTool(frm, "save")
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Assert.AreEqual("1|10|5000.00", Exec("select concat(jumlah1,'|',jumlah2,'|',hrg_jual) from master_product_price where branch=@p0 and product='T1P'", strgbra))
-            Assert.AreEqual("1|10|1234.00|5000.00", Exec("select concat(jumlah1,'|',jumlah2,'|',hrg_modal,'|',hrg_jual) from master_product_price_log where branch=@p0 and product='T1P'", strgbra))
             ' The opening stock of its location and colli.
             Assert.IsEmpty(Messages(Sub() frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("8")))
             Dim introw As Integer = Row(frm.GrdSa, 1, "T1P").Index
@@ -586,8 +585,36 @@ Public Class G1JobsTests
             Exec("delete from master_product where product='T1P'")
             Exec("delete from master_product_modal where product='T1P'")
             Exec("delete from master_product_price where product='T1P'")
-            Exec("delete from master_product_price_log where product='T1P'")
             Exec("delete from master_stock_detail where product='T1P'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub ProdukCostHistoryListsEachChangeOfTheCost()
+        MainWindow()
+        Exec("insert into master_product(product,`desc`) values('T1H','T1 Produk')")
+        Dim frm As FrmProduk = OpenScreen(Of FrmProduk)("nproduk")
+        Try
+            Assert.IsEmpty(Messages(Sub()
+                                        frm.GrdProduk.ActiveRow = Row(frm.GrdProduk, 1, "T1H")
+                                        frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("5")
+                                    End Sub))
+            ' A click on the empty cost grid starts today's cost, saved, then changed and saved.
+            GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.GrdHarga, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+            For Each strcost As String In {"1500", "1600"}
+                TypeIn(frm.GrdHarga, 0, 2, strcost)
+                Dim texts As List(Of String) = ClickTool(frm, "save")
+                Assert.IsTrue(Saved(texts), String.Join("|", texts))
+                frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("0")
+                frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("5")
+            Next
+            Assert.AreEqual(1600D, Exec("select hrg_modal from master_product_modal_detail where branch=@p0 and product='T1H'", strgbra))
+            Assert.IsEmpty(Messages(Sub() frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("9")))
+            Assert.AreEqual({1500D, "C", 1600D, "U"}, frm.DtHistHargaMod.Rows.Cast(Of DataRow).SelectMany(Function(r) {r(5), r(6)}).ToArray)
+        Finally
+            frm.Close()
+            Exec("delete from master_product_modal_detail where product='T1H'")
+            Exec("delete from backup_master_product_modal_detail where product='T1H'")
+            Exec("delete from master_product where product='T1H'")
         End Try
     End Sub
     <Test>

@@ -180,6 +180,27 @@ Public Class G3JobsTests
     End Sub
 
     <Test>
+    Public Sub CommissionPreviewNamesTheNumberItWasPaidTo()
+        MainWindow()
+        Exec("INSERT INTO `master_sev_tld` (`branch`,`msisdn`,`name`) VALUES ('01','T3082','T3 TLD')")
+        Exec("INSERT INTO `trhsrnefb` (`branch`,`trno`,`trdate`,`to`,`to_MSISDN`,`Qty`) VALUES ('01',930001,@p0,'1','T3082',50000)", Now.Date)
+        Try
+            Dim texts As List(Of String) = Nothing
+            Dim frm As FrmKomisiSEV = CType(OpenScreens("komisisev", texts).Single, FrmKomisiSEV)
+            Assert.IsEmpty(ClickTool(frm, "print"))
+            Dim frmp As FrmKomisiSEVPrint = MainWindow().MdiChildren.OfType(Of FrmKomisiSEVPrint).Single
+            frmp.TBoxNo1.Text = "930001"
+            frmp.TBoxNo2.Text = "930001"
+            Assert.IsEmpty(Messages(Sub() frmp.BtnPreview.PerformClick()))
+            Dim row As DataRow = ReportData(frmp.CRptV).Tables("dtkomisisev").Rows.Cast(Of DataRow).Single
+            Assert.AreEqual({"T3082 ( TLD )", "T3 TLD"}, {row(4), row(5)})
+        Finally
+            Exec("DELETE FROM `trhsrnefb` WHERE `branch`='01' AND `trno`=930001")
+            Exec("DELETE FROM `master_sev_tld` WHERE `msisdn`='T3082'")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub TierPriceIsTheFirstTierHoldingTheQuantityElseZero()
         SalesData()
         Exec("INSERT INTO `master_product_price` (`branch`,`product`,`jumlah1`,`jumlah2`,`hrg_jual`) VALUES ('01','T3P',1,9,1000),('01','T3P',10,99,900),('01','T3P',50,200,800)")

@@ -273,6 +273,18 @@ Public Class G4JobsTests
         End Try
     End Sub
     <Test>
+    Public Sub PayablesScreenListsTheSuppliersOfTheBranchCategoryAsBranches()
+        Exec("INSERT INTO master_supplier (branch, code, name, category) VALUES ('01', 'T4S1', 'T4 Cabang', 1), ('01', 'T4S2', 'T4 Supplier', DEFAULT)")
+        Try
+            Dim frm As FrmAP = OpenScreen(Of FrmAP)("LapHutangAp")
+            Dim codes As Object() = CType(frm.CboBra1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r(1)).ToArray
+            Assert.Contains("T4S1", codes)
+            CollectionAssert.DoesNotContain(codes, "T4S2")
+        Finally
+            Exec("DELETE FROM master_supplier WHERE code IN ('T4S1', 'T4S2')")
+        End Try
+    End Sub
+    <Test>
     Public Sub DepositReportBalancesEachSalespersonsDepositsAndUsage()
         Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1), ('01', 'T4S2', 'T4 Sales 2', 1)")
         Exec("INSERT INTO api_sales_ar_limit (branch, code, deposit_bbq) VALUES ('01', 'T4SL', 100000)")

@@ -151,8 +151,8 @@ Public Class ReportsSettingsTests
         Dim intcat As Object = Exec("insert into master_product_category (`name`) values ('T15 Cat'); select last_insert_id()")
         Dim inttipe As Object = Exec("insert into master_product_tipe (`name`) values ('T15 Tipe'); select last_insert_id()")
         Exec("insert into master_product (`product`,`desc`,`category`,`tipe`) values ('T15P','T15 Product',@p0,@p1)", intcat, inttipe)
-        ' A supplier of the branch suppliers' category, which the branch's setup row holds (0).
-        Exec("insert into master_supplier (`branch`,`code`,`name`) values ('01','T15SUP','T15 Cabang')")
+        ' A supplier of the branch suppliers' category, which the branch's setup row holds (1).
+        Exec("insert into master_supplier (`branch`,`code`,`name`,`category`) values ('01','T15SUP','T15 Cabang',1)")
         Exec("insert into trhpofa (`branch`,`trno`,`trdate`,`po_no`) values ('01',95170,@p0,'T15PO')", Today)
         Exec("insert into trdpofa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95170,'T15P',5,1000)")
         Exec("insert into trhsrnfa (`branch`,`trno`,`trdate`,`jenis_srn`,`type`,`ref_cons`,`ref_no`,`sjno`,`cd_from`) values ('01',95171,@p0,'1','001',@p1,'95170','T15SJ','T15SUP')", Today, Constanta("POF"))
