@@ -31,7 +31,7 @@ Partial Public Class FrmKeluarSEV
                 Case 4  'Close
                     Me.Close()
                 Case 5  'Set Up SEV
-                    Dim FrmK As New FrmKeluarTSev
+                    Dim FrmK As New FrmKeluarSEVTSev
                     Dim Mn As FrmMain = Me.MdiParent
                     FrmK.MdiParent = Mn
                     FrmK.Show()

@@ -8,7 +8,7 @@ Partial Public Class FrmKeluarTSev
     ''' Updatedatabase, strhp is the number being topped up, and strhpcab is a comma-separated list
     ''' of branch numbers that get the summary text.
     ''' </summary>
-    Sub Topup(ByVal intrx As Integer, ByVal strhp As String, ByVal strhpcab As String)
+    Overridable Sub Topup(ByVal intrx As Integer, ByVal strhp As String, ByVal strhpcab As String)
         ' BooTopup stays True while the modem dialogue is running, and each modem-error exit sets
         ' it back to False.
         BooTopup = True

@@ -150,7 +150,7 @@ Partial Public Class FrmKeluarTSev
     ''' Lists the lines of the electric stock-outs sent from the chosen number in the date range. A
     ''' line with a reference number counts as done, one with only a top-up hour as pending.
     ''' </summary>
-    Private Sub BtnRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnRefresh.Click
+    Protected Overridable Sub BtnRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnRefresh.Click
         DTSEV.Rows.Clear()
         If CboSDe.Text.Trim = "" Then
             ErrProv.SetError(CboSDe, "Pilih nomor pengirim")
@@ -357,6 +357,14 @@ Partial Public Class FrmKeluarTSev
                 rows.Cells(11).Value = strnoref
             End If
         Next
+        PSaveResult(intno, lines, strstatus, strkete, strnoref, strhour)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the result to the stock-out: a done or pending line gets its top-up hour, a done one
+    ''' also its reference; the note goes to the header's Remarks.
+    ''' </summary>
+    Protected Overridable Sub PSaveResult(ByVal intno As Integer, ByVal lines As List(Of Object), ByVal strstatus As String, ByVal strkete As String, ByVal strnoref As String, ByVal strhour As String)
         Dim mycon As New MySqlConnection
         mycon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         Try

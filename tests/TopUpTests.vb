@@ -25,7 +25,7 @@ Public Class TopUpTests
 
     ''' <summary>The screen that the tool "Transfer" of the screen of that menu key opens, connected
     ''' to the modem port with that wait limit and no extra delays, as a user sets them.</summary>
-    Private Shared Function ConnectedScreen(Of T As Form)(ByVal strkey As String, ByVal strport As String, ByVal strwait As String) As T
+    Friend Shared Function ConnectedScreen(Of T As Form)(ByVal strkey As String, ByVal strport As String, ByVal strwait As String) As T
         Dim texts As List(Of String) = Nothing
         Dim frmkey As Form = OpenScreens(strkey, texts).Single
         Dim before As Form() = MainWindow().MdiChildren
@@ -42,7 +42,7 @@ Public Class TopUpTests
     End Function
 
     ''' <summary>Clicks the button cell of the grid's row, as a user does.</summary>
-    Private Shared Function ClickButton(ByVal ugrid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal introw As Integer, ByVal intcol As Integer) As List(Of String)
+    Friend Shared Function ClickButton(ByVal ugrid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal introw As Integer, ByVal intcol As Integer) As List(Of String)
         Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ugrid), DataGridView)
         dgv.CurrentCell = dgv.Rows(introw).Cells(intcol)
         Return Messages(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New DataGridViewCellEventArgs(intcol, introw)}))
@@ -108,7 +108,7 @@ Public Class TopUpTests
         For Each strline As String In {"'5', 2", "'10', 1"}
             Exec("INSERT INTO trdsinfa (branch, trno, product, qty) VALUES ('01', 92101, " & strline & ")")
         Next
-        Dim frm As FrmKeluarTSev = ConnectedScreen(Of FrmKeluarTSev)("sinsev", "SIMMODEM", "5")
+        Dim frm As FrmKeluarTSev = ConnectedScreen(Of FrmKeluarTSev)("sin", "SIMMODEM", "5")
         frm.TBoxPin.Text = "1234"
         frm.CboSDe.Text = Tld
         Assert.IsEmpty(Messages(AddressOf frm.BtnRefresh.PerformClick))
