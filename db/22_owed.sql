@@ -16,11 +16,11 @@ CREATE TRIGGER `trdinvfa_bu` BEFORE UPDATE ON `trdinvfa` FOR EACH ROW
   SET NEW.`tagihan` = NEW.`qty` * NEW.`price` - NEW.`disca` //
 CREATE TRIGGER `trdinvfc_bi` BEFORE INSERT ON `trdinvfc` FOR EACH ROW
   IF NEW.`tagihan` = 0 THEN SET NEW.`tagihan` = NEW.`qty` * NEW.`price` - NEW.`disca`; END IF //
-CREATE TRIGGER `trdinvfc_bu` BEFORE UPDATE ON `trdinvfc` FOR EACH ROW
+CREATE TRIGGER `trg_trdinvfc_update` BEFORE UPDATE ON `trdinvfc` FOR EACH ROW
   SET NEW.`tagihan` = NEW.`qty` * NEW.`price` - NEW.`disca` //
 CREATE TRIGGER `trdinvfb_bi` BEFORE INSERT ON `trdinvfb` FOR EACH ROW
   IF NEW.`tagihan` = 0 THEN SET NEW.`tagihan` = NEW.`bayar`; END IF //
-CREATE TRIGGER `trdinvfb_bu` BEFORE UPDATE ON `trdinvfb` FOR EACH ROW
+CREATE TRIGGER `trg_trdinvfb_update` BEFORE UPDATE ON `trdinvfb` FOR EACH ROW
   SET NEW.`tagihan` = NEW.`bayar` //
 
 CREATE PROCEDURE `sp_owed_ar`(IN cbranch VARCHAR(10), IN ctype VARCHAR(1), IN intno INT, IN decamt DECIMAL(18,2))
