@@ -113,7 +113,7 @@ CREATE TABLE `master_branch` (
   `no_pkp` VARCHAR(30) NOT NULL DEFAULT '',
   `dt_born` DATE NULL,
   `remarks` VARCHAR(200) NOT NULL DEFAULT '',
-  `branch1` VARCHAR(10) NOT NULL DEFAULT '',
+  `branch1` VARCHAR(10) NULL,
   `rek_piutang_dagang` VARCHAR(20) NOT NULL DEFAULT '',
   `rek_hutang_dagang` VARCHAR(20) NOT NULL DEFAULT '',
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',

@@ -184,9 +184,14 @@ CREATE TRIGGER `trdinvfa_ad` AFTER DELETE ON `trdinvfa` FOR EACH ROW
   IF OLD.`eop` = 0 THEN
     CALL `sp_inv_move`(OLD.`branch`, OLD.`trno`, OLD.`location`, OLD.`product`, OLD.`colli`, OLD.`qty`);
   END IF //
--- Before the header goes: its lines still find its type.
+-- Before the header goes: its lines still find its type. Its electric lines (trdinvfb, trdinvfc)
+-- go with it and give back what they took (21_stock.sql, 22_owed.sql).
 CREATE TRIGGER `trhinvfa_bd` BEFORE DELETE ON `trhinvfa` FOR EACH ROW
-  DELETE FROM `trdinvfa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno` //
+BEGIN
+  DELETE FROM `trdinvfa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
+  DELETE FROM `trdinvfb` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
+  DELETE FROM `trdinvfc` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
+END //
 DELIMITER ;
 
 -- Daily visit, sell and survey counts of a salesperson (the commission calculation's Sis).

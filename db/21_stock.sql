@@ -23,6 +23,14 @@ BEGIN
   UPDATE `master_sev_rs` SET `saldo` = `saldo` + decamount WHERE strkind = '3' AND `branch` = strbranch AND `msisdn` = strmsisdn;
 END //
 
+-- Adds a quantity (less when negative) to the vouchers a number holds of a product
+-- (master_stock_detail1), making the row where there is none.
+CREATE PROCEDURE `sp_stock1_move`(IN strbranch VARCHAR(10), IN strmsisdn VARCHAR(20), IN strproduct VARCHAR(20),
+                                  IN decqty DECIMAL(18,2))
+  INSERT INTO `master_stock_detail1` (`branch`, `msisdn`, `product`, `qty`)
+  VALUES (strbranch, strmsisdn, strproduct, decqty)
+  ON DUPLICATE KEY UPDATE `qty` = `qty` + decqty //
+
 -- A goods-in line: into the stock of its location; against a purchase order (type 001, ref_no
 -- the order's number) it counts as delivered on the order's line of the product.
 CREATE PROCEDURE `sp_srn_move`(IN strbranch VARCHAR(10), IN inttrno INT, IN strloc VARCHAR(10), IN strproduct VARCHAR(20),
@@ -45,12 +53,23 @@ END //
 
 -- Electric transfer: from the sending number to the receiving one, their kinds by the transfer's
 -- jenis (1 TLD->SDe, 2 SDe->RSe, 3 SDe->SDe, 4 TLD->SDc, 5 SDe->SDc, 6 SDe->RSc, 7 RSe->RSc).
-CREATE PROCEDURE `sp_sinsev_move`(IN strbranch VARCHAR(10), IN strjenis VARCHAR(1), IN strfrom VARCHAR(20),
-                                  IN strto VARCHAR(20), IN decqty DECIMAL(18,2))
+-- The receiving number is credited as the month closing credits it: jenis 1 to 3 to a number of
+-- this branch (branch1, the receiving branch, the transfer's own).
+CREATE PROCEDURE `sp_sinsev_move`(IN strbranch VARCHAR(10), IN strjenis VARCHAR(1), IN strbranch1 VARCHAR(10),
+                                  IN strfrom VARCHAR(20), IN strto VARCHAR(20), IN decqty DECIMAL(18,2))
 BEGIN
   CALL `sp_sev_move`(strbranch, CASE WHEN strjenis IN ('1', '4') THEN '1' WHEN strjenis = '7' THEN '3' ELSE '2' END, strfrom, -decqty);
-  CALL `sp_sev_move`(strbranch, IF(strjenis IN ('2', '6', '7'), '3', '2'), strto, decqty);
+  IF strbranch1 = strbranch AND strjenis IN ('1', '2', '3') THEN
+    CALL `sp_sev_move`(strbranch, IF(strjenis = '2', '3', '2'), strto, decqty);
+  END IF;
 END //
+
+-- An invoice's electric line (trdinvfb) out of its sending number, the number's kind by the line's
+-- topup_type as the invoice screen reads its saldo: 1, 2, 7 TLD; 3, 4, 6, 8 SDe; 5 RS.
+CREATE PROCEDURE `sp_invsev_move`(IN strbranch VARCHAR(10), IN strtopup VARCHAR(1), IN strmsisdn VARCHAR(30),
+                                  IN decamount DECIMAL(18,2))
+  CALL `sp_sev_move`(strbranch, CASE WHEN strtopup IN ('1', '2', '7') THEN '1' WHEN strtopup IN ('3', '4', '6', '8') THEN '2'
+                                     WHEN strtopup = '5' THEN '3' ELSE '' END, strmsisdn, decamount) //
 
 CREATE TRIGGER `trdsrnfa_ai` AFTER INSERT ON `trdsrnfa` FOR EACH ROW
   CALL `sp_srn_move`(NEW.`branch`, NEW.`trno`, NEW.`location`, NEW.`product`, NEW.`colli`, NEW.`qty`) //
@@ -131,14 +150,14 @@ CREATE TRIGGER `trhsrnefb_ad` AFTER DELETE ON `trhsrnefb` FOR EACH ROW
   END IF //
 
 CREATE TRIGGER `trhsinefa_ai` AFTER INSERT ON `trhsinefa` FOR EACH ROW
-  CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`) //
+  CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`branch1`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`) //
 CREATE TRIGGER `trg_trhsinefa_update` AFTER UPDATE ON `trhsinefa` FOR EACH ROW
 BEGIN
-  CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`);
-  CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`);
+  CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`branch1`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`);
+  CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`branch1`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`);
 END //
 CREATE TRIGGER `trhsinefa_ad` AFTER DELETE ON `trhsinefa` FOR EACH ROW
   IF OLD.`eop` = 0 THEN
-    CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`);
+    CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`branch1`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`);
   END IF //
 DELIMITER ;

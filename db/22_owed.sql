@@ -17,11 +17,37 @@ CREATE TRIGGER `trdinvfa_bu` BEFORE UPDATE ON `trdinvfa` FOR EACH ROW
 CREATE TRIGGER `trdinvfc_bi` BEFORE INSERT ON `trdinvfc` FOR EACH ROW
   IF NEW.`tagihan` = 0 THEN SET NEW.`tagihan` = NEW.`qty` * NEW.`price` - NEW.`disca`; END IF //
 CREATE TRIGGER `trg_trdinvfc_update` BEFORE UPDATE ON `trdinvfc` FOR EACH ROW
-  SET NEW.`tagihan` = NEW.`qty` * NEW.`price` - NEW.`disca` //
+BEGIN
+  SET NEW.`tagihan` = NEW.`qty` * NEW.`price` - NEW.`disca`;
+  CALL `sp_stock1_move`(OLD.`branch`, OLD.`from_MSISDN`, OLD.`product`, OLD.`qty`);
+  CALL `sp_stock1_move`(NEW.`branch`, NEW.`from_MSISDN`, NEW.`product`, -NEW.`qty`);
+END //
 CREATE TRIGGER `trdinvfb_bi` BEFORE INSERT ON `trdinvfb` FOR EACH ROW
   IF NEW.`tagihan` = 0 THEN SET NEW.`tagihan` = NEW.`bayar`; END IF //
 CREATE TRIGGER `trg_trdinvfb_update` BEFORE UPDATE ON `trdinvfb` FOR EACH ROW
-  SET NEW.`tagihan` = NEW.`bayar` //
+BEGIN
+  SET NEW.`tagihan` = NEW.`bayar`;
+  CALL `sp_invsev_move`(OLD.`branch`, OLD.`topup_type`, OLD.`from_MSISDN`, OLD.`Qty`);
+  CALL `sp_invsev_move`(NEW.`branch`, NEW.`topup_type`, NEW.`from_MSISDN`, -NEW.`Qty`);
+END //
+
+-- The electric lines leave what they sell as the month closing counts it: an electric line
+-- (trdinvfb) its amount out of the sending number's saldo, an electric-unit line (trdinvfc) its
+-- vouchers out of the sending number's stock of the product. The update triggers above move the
+-- difference (one update trigger a table, by the names the SD replacement drops them by); a delete
+-- gives it back, but not for a line the closing removes (eop 1).
+CREATE TRIGGER `trdinvfb_ai` AFTER INSERT ON `trdinvfb` FOR EACH ROW
+  CALL `sp_invsev_move`(NEW.`branch`, NEW.`topup_type`, NEW.`from_MSISDN`, -NEW.`Qty`) //
+CREATE TRIGGER `trdinvfb_ad` AFTER DELETE ON `trdinvfb` FOR EACH ROW
+  IF OLD.`eop` = 0 THEN
+    CALL `sp_invsev_move`(OLD.`branch`, OLD.`topup_type`, OLD.`from_MSISDN`, OLD.`Qty`);
+  END IF //
+CREATE TRIGGER `trdinvfc_ai` AFTER INSERT ON `trdinvfc` FOR EACH ROW
+  CALL `sp_stock1_move`(NEW.`branch`, NEW.`from_MSISDN`, NEW.`product`, -NEW.`qty`) //
+CREATE TRIGGER `trdinvfc_ad` AFTER DELETE ON `trdinvfc` FOR EACH ROW
+  IF OLD.`eop` = 0 THEN
+    CALL `sp_stock1_move`(OLD.`branch`, OLD.`from_MSISDN`, OLD.`product`, OLD.`qty`);
+  END IF //
 
 CREATE PROCEDURE `sp_owed_ar`(IN cbranch VARCHAR(10), IN ctype VARCHAR(1), IN intno INT, IN decamt DECIMAL(18,2))
 BEGIN
