@@ -24,12 +24,11 @@ BEGIN
 END //
 
 -- Adds a quantity (less when negative) to the vouchers a number holds of a product
--- (master_stock_detail1), making the row where there is none.
-CREATE PROCEDURE `sp_stock1_move`(IN strbranch VARCHAR(10), IN strmsisdn VARCHAR(20), IN strproduct VARCHAR(20),
+-- (master_stock_detail1), as an invoice line sells them: from a stock the number has.
+CREATE PROCEDURE `sp_stock1_move`(IN strbranch VARCHAR(10), IN strmsisdn VARCHAR(30), IN strproduct VARCHAR(20),
                                   IN decqty DECIMAL(18,2))
-  INSERT INTO `master_stock_detail1` (`branch`, `msisdn`, `product`, `qty`)
-  VALUES (strbranch, strmsisdn, strproduct, decqty)
-  ON DUPLICATE KEY UPDATE `qty` = `qty` + decqty //
+  UPDATE `master_stock_detail1` SET `qty` = `qty` + decqty
+  WHERE `branch` = strbranch AND `msisdn` = strmsisdn AND `product` = strproduct //
 
 -- A goods-in line: into the stock of its location; against a purchase order (type 001, ref_no
 -- the order's number) it counts as delivered on the order's line of the product.
