@@ -23,6 +23,13 @@ BEGIN
   UPDATE `master_sev_rs` SET `saldo` = `saldo` + decamount WHERE strkind = '3' AND `branch` = strbranch AND `msisdn` = strmsisdn;
 END //
 
+-- Adds a quantity (less when negative) to the vouchers a number holds of a product
+-- (master_stock_detail1), as an invoice line sells them: from a stock the number has.
+CREATE PROCEDURE `sp_stock1_move`(IN strbranch VARCHAR(10), IN strmsisdn VARCHAR(30), IN strproduct VARCHAR(20),
+                                  IN decqty DECIMAL(18,2))
+  UPDATE `master_stock_detail1` SET `qty` = `qty` + decqty
+  WHERE `branch` = strbranch AND `msisdn` = strmsisdn AND `product` = strproduct //
+
 -- A goods-in line: into the stock of its location; against a purchase order (type 001, ref_no
 -- the order's number) it counts as delivered on the order's line of the product.
 CREATE PROCEDURE `sp_srn_move`(IN strbranch VARCHAR(10), IN inttrno INT, IN strloc VARCHAR(10), IN strproduct VARCHAR(20),
@@ -45,12 +52,23 @@ END //
 
 -- Electric transfer: from the sending number to the receiving one, their kinds by the transfer's
 -- jenis (1 TLD->SDe, 2 SDe->RSe, 3 SDe->SDe, 4 TLD->SDc, 5 SDe->SDc, 6 SDe->RSc, 7 RSe->RSc).
-CREATE PROCEDURE `sp_sinsev_move`(IN strbranch VARCHAR(10), IN strjenis VARCHAR(1), IN strfrom VARCHAR(20),
-                                  IN strto VARCHAR(20), IN decqty DECIMAL(18,2))
+-- The receiving number is credited as the month closing credits it: jenis 1 to 3 to a number of
+-- this branch (branch1, the receiving branch, the transfer's own).
+CREATE PROCEDURE `sp_sinsev_move`(IN strbranch VARCHAR(10), IN strjenis VARCHAR(1), IN strbranch1 VARCHAR(10),
+                                  IN strfrom VARCHAR(20), IN strto VARCHAR(20), IN decqty DECIMAL(18,2))
 BEGIN
   CALL `sp_sev_move`(strbranch, CASE WHEN strjenis IN ('1', '4') THEN '1' WHEN strjenis = '7' THEN '3' ELSE '2' END, strfrom, -decqty);
-  CALL `sp_sev_move`(strbranch, IF(strjenis IN ('2', '6', '7'), '3', '2'), strto, decqty);
+  IF strbranch1 = strbranch AND strjenis IN ('1', '2', '3') THEN
+    CALL `sp_sev_move`(strbranch, IF(strjenis = '2', '3', '2'), strto, decqty);
+  END IF;
 END //
+
+-- An invoice's electric line (trdinvfb) out of its sending number, the number's kind by the line's
+-- topup_type as the invoice screen reads its saldo: 1, 2, 7 TLD; 3, 4, 6, 8 SDe; 5 RS.
+CREATE PROCEDURE `sp_invsev_move`(IN strbranch VARCHAR(10), IN strtopup VARCHAR(1), IN strmsisdn VARCHAR(30),
+                                  IN decamount DECIMAL(18,2))
+  CALL `sp_sev_move`(strbranch, CASE WHEN strtopup IN ('1', '2', '7') THEN '1' WHEN strtopup IN ('3', '4', '6', '8') THEN '2'
+                                     WHEN strtopup = '5' THEN '3' ELSE '' END, strmsisdn, decamount) //
 
 CREATE TRIGGER `trdsrnfa_ai` AFTER INSERT ON `trdsrnfa` FOR EACH ROW
   CALL `sp_srn_move`(NEW.`branch`, NEW.`trno`, NEW.`location`, NEW.`product`, NEW.`colli`, NEW.`qty`) //
@@ -106,7 +124,7 @@ END //
 
 CREATE TRIGGER `trhsrnefa_ai` AFTER INSERT ON `trhsrnefa` FOR EACH ROW
   CALL `sp_srnsev_move`(NEW.`branch`, NEW.`type`, NEW.`Refno`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`) //
-CREATE TRIGGER `trhsrnefa_au` AFTER UPDATE ON `trhsrnefa` FOR EACH ROW
+CREATE TRIGGER `trg_trhsrnefa_update` AFTER UPDATE ON `trhsrnefa` FOR EACH ROW
 BEGIN
   CALL `sp_srnsev_move`(OLD.`branch`, OLD.`type`, OLD.`Refno`, OLD.`to`, OLD.`to_MSISDN`, -OLD.`Qty`);
   CALL `sp_srnsev_move`(NEW.`branch`, NEW.`type`, NEW.`Refno`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`);
@@ -120,7 +138,7 @@ CREATE TRIGGER `trhsrnefa_ad` AFTER DELETE ON `trhsrnefa` FOR EACH ROW
 -- closing removes (eop 1) stays.
 CREATE TRIGGER `trhsrnefb_ai` AFTER INSERT ON `trhsrnefb` FOR EACH ROW
   CALL `sp_sev_move`(NEW.`branch`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`) //
-CREATE TRIGGER `trhsrnefb_au` AFTER UPDATE ON `trhsrnefb` FOR EACH ROW
+CREATE TRIGGER `trg_trhsrnefb_update` AFTER UPDATE ON `trhsrnefb` FOR EACH ROW
 BEGIN
   CALL `sp_sev_move`(OLD.`branch`, OLD.`to`, OLD.`to_MSISDN`, -OLD.`Qty`);
   CALL `sp_sev_move`(NEW.`branch`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`);
@@ -131,14 +149,14 @@ CREATE TRIGGER `trhsrnefb_ad` AFTER DELETE ON `trhsrnefb` FOR EACH ROW
   END IF //
 
 CREATE TRIGGER `trhsinefa_ai` AFTER INSERT ON `trhsinefa` FOR EACH ROW
-  CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`) //
-CREATE TRIGGER `trhsinefa_au` AFTER UPDATE ON `trhsinefa` FOR EACH ROW
+  CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`branch1`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`) //
+CREATE TRIGGER `trg_trhsinefa_update` AFTER UPDATE ON `trhsinefa` FOR EACH ROW
 BEGIN
-  CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`);
-  CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`);
+  CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`branch1`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`);
+  CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`branch1`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`);
 END //
 CREATE TRIGGER `trhsinefa_ad` AFTER DELETE ON `trhsinefa` FOR EACH ROW
   IF OLD.`eop` = 0 THEN
-    CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`);
+    CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`branch1`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`);
   END IF //
 DELIMITER ;
