@@ -2,7 +2,7 @@
 -- screens' Load reads.
 USE `nornemex`;
 
--- The SEV numbers (msisdn2) of a customer.
+-- The SEV numbers (msisdn2) of a customer, each under the SD it stands under (msisdn1).
 CREATE TABLE `master_customer_sev` (
   `branch` VARCHAR(10) NOT NULL,
   `cd_cust` VARCHAR(20) NOT NULL,
@@ -12,7 +12,7 @@ CREATE TABLE `master_customer_sev` (
   `dst` VARCHAR(3) NOT NULL DEFAULT '',
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
-  PRIMARY KEY (`branch`, `cd_cust`, `msisdn2`)
+  PRIMARY KEY (`branch`, `cd_cust`, `msisdn2`, `msisdn1`)
 );
 
 -- Incentive per product for sales and team leader.

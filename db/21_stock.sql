@@ -23,16 +23,39 @@ BEGIN
   UPDATE `master_sev_rs` SET `saldo` = `saldo` + decamount WHERE strkind = '3' AND `branch` = strbranch AND `msisdn` = strmsisdn;
 END //
 
+-- Adds a quantity (less when negative) to the vouchers a number holds of a product
+-- (master_stock_detail1), making the row where there is none.
+CREATE PROCEDURE `sp_stock1_move`(IN strbranch VARCHAR(10), IN strmsisdn VARCHAR(20), IN strproduct VARCHAR(20),
+                                  IN decqty DECIMAL(18,2))
+  INSERT INTO `master_stock_detail1` (`branch`, `msisdn`, `product`, `qty`)
+  VALUES (strbranch, strmsisdn, strproduct, decqty)
+  ON DUPLICATE KEY UPDATE `qty` = `qty` + decqty //
+
 -- A goods-in line: into the stock of its location; against a purchase order (type 001, ref_no
 -- the order's number) it counts as delivered on the order's line of the product.
+-- Electric Unit (jenis_srn 2) goes onto the vouchers of the header's number instead.
 CREATE PROCEDURE `sp_srn_move`(IN strbranch VARCHAR(10), IN inttrno INT, IN strloc VARCHAR(10), IN strproduct VARCHAR(20),
                                IN strcolli VARCHAR(10), IN decqty DECIMAL(18,2))
 BEGIN
-  CALL `sp_stock_move`(strbranch, strloc, strproduct, strcolli, decqty);
+  DECLARE strjenis VARCHAR(1);
+  DECLARE strmsisdn VARCHAR(20);
+  SELECT `jenis_srn`, `msisdn` INTO strjenis, strmsisdn FROM `trhsrnfa` WHERE `branch` = strbranch AND `trno` = inttrno;
+  CALL `sp_srn_stock`(strbranch, strjenis, strmsisdn, strloc, strproduct, strcolli, decqty);
   UPDATE `trdpofa` d JOIN `trhsrnfa` h ON h.`branch` = d.`branch` AND h.`ref_no` = d.`trno`
   SET d.`qty_del` = d.`qty_del` + decqty
   WHERE h.`branch` = strbranch AND h.`trno` = inttrno AND h.`type` = '001' AND d.`product` = strproduct;
 END //
+
+-- A goods or voucher quantity (less when negative) where a document of this jenis puts it: jenis
+-- 2 (Electric Unit) onto the vouchers of its number, as the month closing counts them, else into
+-- the stock of the line's location.
+CREATE PROCEDURE `sp_srn_stock`(IN strbranch VARCHAR(10), IN strjenis VARCHAR(1), IN strmsisdn VARCHAR(20), IN strloc VARCHAR(10),
+                                IN strproduct VARCHAR(20), IN strcolli VARCHAR(10), IN decqty DECIMAL(18,2))
+  IF strjenis = '2' THEN
+    CALL `sp_stock1_move`(strbranch, strmsisdn, strproduct, decqty);
+  ELSE
+    CALL `sp_stock_move`(strbranch, strloc, strproduct, strcolli, decqty);
+  END IF //
 
 -- Electric in: onto the receiving number (`to` its kind); against an electric order (type 001,
 -- Refno the order's number) it counts as delivered.
@@ -63,6 +86,18 @@ CREATE TRIGGER `trdsrnfa_ad` AFTER DELETE ON `trdsrnfa` FOR EACH ROW
   IF OLD.`eop` = 0 THEN
     CALL `sp_srn_move`(OLD.`branch`, OLD.`trno`, OLD.`location`, OLD.`product`, OLD.`colli`, -OLD.`qty`);
   END IF //
+-- A header's number (or jenis) changed: its lines' stock moves with it. The body stays on one line,
+-- as msev's SD replacement saves and re-creates this table's UPDATE trigger line by line.
+CREATE PROCEDURE `sp_srn_header_move`(IN strbranch VARCHAR(10), IN inttrno INT, IN strjenis0 VARCHAR(1), IN strmsisdn0 VARCHAR(20),
+                                      IN strjenis1 VARCHAR(1), IN strmsisdn1 VARCHAR(20))
+  IF (strjenis0, strmsisdn0) <> (strjenis1, strmsisdn1) THEN
+    FOR l IN (SELECT `location`, `product`, `colli`, `qty` FROM `trdsrnfa` WHERE `branch` = strbranch AND `trno` = inttrno) DO
+      CALL `sp_srn_stock`(strbranch, strjenis0, strmsisdn0, l.`location`, l.`product`, l.`colli`, -l.`qty`);
+      CALL `sp_srn_stock`(strbranch, strjenis1, strmsisdn1, l.`location`, l.`product`, l.`colli`, l.`qty`);
+    END FOR;
+  END IF //
+CREATE TRIGGER `trg_trhsrnfa_update` AFTER UPDATE ON `trhsrnfa` FOR EACH ROW
+  CALL `sp_srn_header_move`(OLD.`branch`, OLD.`trno`, OLD.`jenis_srn`, OLD.`msisdn`, NEW.`jenis_srn`, NEW.`msisdn`) //
 -- Before the header goes: its lines still find it, and give back what they counted on the order.
 CREATE TRIGGER `trhsrnfa_bd` BEFORE DELETE ON `trhsrnfa` FOR EACH ROW
 BEGIN
@@ -87,18 +122,57 @@ BEGIN
   DELETE FROM `trdsafa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
 END //
 
+-- A goods-out line: out of the stock of its location; number to number (jenis_sin 2) out of the
+-- sending number's vouchers and, where the month closing credits it (to a branch, this one, types
+-- 001-003), onto the receiving number's.
+CREATE PROCEDURE `sp_sin_stock`(IN strbranch VARCHAR(10), IN strjenis VARCHAR(1), IN strtype VARCHAR(3), IN strtypeto VARCHAR(1),
+                                IN strcdto VARCHAR(20), IN strfrom VARCHAR(20), IN strto VARCHAR(20), IN strloc VARCHAR(10),
+                                IN strproduct VARCHAR(20), IN strcolli VARCHAR(10), IN decqty DECIMAL(18,2))
+  IF strjenis = '2' THEN
+    CALL `sp_stock1_move`(strbranch, strfrom, strproduct, -decqty);
+    IF strtypeto = '1' AND strcdto = strbranch AND strtype IN ('001', '002', '003') THEN
+      CALL `sp_stock1_move`(strbranch, strto, strproduct, decqty);
+    END IF;
+  ELSE
+    CALL `sp_stock_move`(strbranch, strloc, strproduct, strcolli, -decqty);
+  END IF //
+CREATE PROCEDURE `sp_sin_move`(IN strbranch VARCHAR(10), IN inttrno INT, IN strloc VARCHAR(10), IN strproduct VARCHAR(20),
+                               IN strcolli VARCHAR(10), IN decqty DECIMAL(18,2))
+BEGIN
+  DECLARE strjenis, strtypeto VARCHAR(1);
+  DECLARE strtype VARCHAR(3);
+  DECLARE strcdto, strfrom, strto VARCHAR(20);
+  SELECT `jenis_sin`, `type`, `type_to`, `cd_to`, `fr_msisdn`, `to_msisdn` INTO strjenis, strtype, strtypeto, strcdto, strfrom, strto
+  FROM `trhsinfa` WHERE `branch` = strbranch AND `trno` = inttrno;
+  CALL `sp_sin_stock`(strbranch, strjenis, strtype, strtypeto, strcdto, strfrom, strto, strloc, strproduct, strcolli, decqty);
+END //
+
 CREATE TRIGGER `trdsinfa_ai` AFTER INSERT ON `trdsinfa` FOR EACH ROW
-  CALL `sp_stock_move`(NEW.`branch`, NEW.`location`, NEW.`product`, NEW.`colli`, -NEW.`qty`) //
+  CALL `sp_sin_move`(NEW.`branch`, NEW.`trno`, NEW.`location`, NEW.`product`, NEW.`colli`, NEW.`qty`) //
 CREATE TRIGGER `trdsinfa_au` AFTER UPDATE ON `trdsinfa` FOR EACH ROW
 BEGIN
-  CALL `sp_stock_move`(OLD.`branch`, OLD.`location`, OLD.`product`, OLD.`colli`, OLD.`qty`);
-  CALL `sp_stock_move`(NEW.`branch`, NEW.`location`, NEW.`product`, NEW.`colli`, -NEW.`qty`);
+  CALL `sp_sin_move`(OLD.`branch`, OLD.`trno`, OLD.`location`, OLD.`product`, OLD.`colli`, -OLD.`qty`);
+  CALL `sp_sin_move`(NEW.`branch`, NEW.`trno`, NEW.`location`, NEW.`product`, NEW.`colli`, NEW.`qty`);
 END //
 CREATE TRIGGER `trdsinfa_ad` AFTER DELETE ON `trdsinfa` FOR EACH ROW
   IF OLD.`eop` = 0 THEN
-    CALL `sp_stock_move`(OLD.`branch`, OLD.`location`, OLD.`product`, OLD.`colli`, OLD.`qty`);
+    CALL `sp_sin_move`(OLD.`branch`, OLD.`trno`, OLD.`location`, OLD.`product`, OLD.`colli`, -OLD.`qty`);
   END IF //
-CREATE TRIGGER `trhsinfa_ad` AFTER DELETE ON `trhsinfa` FOR EACH ROW
+-- A header's numbers (or what decides where its lines go) changed: its lines' stock moves with it
+-- (the trigger's body on one line, as trhsrnfa's).
+CREATE PROCEDURE `sp_sin_header_move`(IN strbranch VARCHAR(10), IN inttrno INT,
+    IN strjenis0 VARCHAR(1), IN strtype0 VARCHAR(3), IN strtypeto0 VARCHAR(1), IN strcdto0 VARCHAR(20), IN strfrom0 VARCHAR(20), IN strto0 VARCHAR(20),
+    IN strjenis1 VARCHAR(1), IN strtype1 VARCHAR(3), IN strtypeto1 VARCHAR(1), IN strcdto1 VARCHAR(20), IN strfrom1 VARCHAR(20), IN strto1 VARCHAR(20))
+  IF (strjenis0, strtype0, strtypeto0, strcdto0, strfrom0, strto0) <> (strjenis1, strtype1, strtypeto1, strcdto1, strfrom1, strto1) THEN
+    FOR l IN (SELECT `location`, `product`, `colli`, `qty` FROM `trdsinfa` WHERE `branch` = strbranch AND `trno` = inttrno) DO
+      CALL `sp_sin_stock`(strbranch, strjenis0, strtype0, strtypeto0, strcdto0, strfrom0, strto0, l.`location`, l.`product`, l.`colli`, -l.`qty`);
+      CALL `sp_sin_stock`(strbranch, strjenis1, strtype1, strtypeto1, strcdto1, strfrom1, strto1, l.`location`, l.`product`, l.`colli`, l.`qty`);
+    END FOR;
+  END IF //
+CREATE TRIGGER `trg_trhsinfa_update` AFTER UPDATE ON `trhsinfa` FOR EACH ROW
+  CALL `sp_sin_header_move`(OLD.`branch`, OLD.`trno`, OLD.`jenis_sin`, OLD.`type`, OLD.`type_to`, OLD.`cd_to`, OLD.`fr_msisdn`, OLD.`to_msisdn`, NEW.`jenis_sin`, NEW.`type`, NEW.`type_to`, NEW.`cd_to`, NEW.`fr_msisdn`, NEW.`to_msisdn`) //
+-- Before the header goes: its lines still find it.
+CREATE TRIGGER `trhsinfa_bd` BEFORE DELETE ON `trhsinfa` FOR EACH ROW
 BEGIN
   UPDATE `trdsinfa` SET `eop` = 1 WHERE OLD.`eop` = 1 AND `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
   DELETE FROM `trdsinfa` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno`;
@@ -141,4 +215,30 @@ CREATE TRIGGER `trhsinefa_ad` AFTER DELETE ON `trhsinefa` FOR EACH ROW
   IF OLD.`eop` = 0 THEN
     CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`);
   END IF //
+
+-- The branch's total of a product (master_stock_branch, the product screen's Saldo: qty + qop)
+-- follows the goods stock and the vouchers the numbers hold, from which the month closing rebuilds
+-- it; a row that moves nothing makes none. (master_stock_detail1's UPDATE trigger on one line, as
+-- trhsrnfa's.)
+CREATE PROCEDURE `sp_stock_branch_move`(IN strbranch VARCHAR(10), IN strproduct VARCHAR(20), IN decqty DECIMAL(18,2),
+                                        IN decqop DECIMAL(18,2))
+  IF decqty <> 0 OR decqop <> 0 THEN
+    INSERT INTO `master_stock_branch` (`branch`, `product`, `qty`, `qop`) VALUES (strbranch, strproduct, decqty, decqop)
+    ON DUPLICATE KEY UPDATE `qty` = `qty` + decqty, `qop` = `qop` + decqop;
+  END IF //
+CREATE TRIGGER `master_stock_detail_ai` AFTER INSERT ON `master_stock_detail` FOR EACH ROW
+  CALL `sp_stock_branch_move`(NEW.`branch`, NEW.`product`, NEW.`qty`, NEW.`qop`) //
+CREATE TRIGGER `master_stock_detail_au` AFTER UPDATE ON `master_stock_detail` FOR EACH ROW
+BEGIN
+  CALL `sp_stock_branch_move`(OLD.`branch`, OLD.`product`, -OLD.`qty`, -OLD.`qop`);
+  CALL `sp_stock_branch_move`(NEW.`branch`, NEW.`product`, NEW.`qty`, NEW.`qop`);
+END //
+CREATE TRIGGER `master_stock_detail_ad` AFTER DELETE ON `master_stock_detail` FOR EACH ROW
+  CALL `sp_stock_branch_move`(OLD.`branch`, OLD.`product`, -OLD.`qty`, -OLD.`qop`) //
+CREATE TRIGGER `master_stock_detail1_ai` AFTER INSERT ON `master_stock_detail1` FOR EACH ROW
+  CALL `sp_stock_branch_move`(NEW.`branch`, NEW.`product`, NEW.`qty`, NEW.`qop`) //
+CREATE TRIGGER `trg_master_stock_detail1_update` AFTER UPDATE ON `master_stock_detail1` FOR EACH ROW
+  BEGIN CALL `sp_stock_branch_move`(OLD.`branch`, OLD.`product`, -OLD.`qty`, -OLD.`qop`); CALL `sp_stock_branch_move`(NEW.`branch`, NEW.`product`, NEW.`qty`, NEW.`qop`); END //
+CREATE TRIGGER `master_stock_detail1_ad` AFTER DELETE ON `master_stock_detail1` FOR EACH ROW
+  CALL `sp_stock_branch_move`(OLD.`branch`, OLD.`product`, -OLD.`qty`, -OLD.`qop`) //
 DELIMITER ;

@@ -130,10 +130,10 @@ Partial Public Class FrmSEV
                      " and `to`='3' and `from_msisdn`=@dari; "
 
         mySQL += " UPDATE trhsinfa set `to_msisdn`=CONCAT('1',trim(to_msisdn)) where branch=@branch" & _
-                    " and (jenis='2' or jenis='6') and from_msisdn=@dari; "
+                    " and (type='002' or type='006') and fr_msisdn=@dari; "
 
         mySQL += " UPDATE trhsrnfa set `msisdn`=CONCAT('1',trim(msisdn)) where branch=@branch" & _
-                    " and `to`='3' and `msisdn`=@dari; "
+                    " and `jenis_sev`='3' and `msisdn`=@dari; "
 
 
         mySQL += " UPDATE trhsrnefb set `to_msisdn`=CONCAT('1',trim(to_msisdn)) where branch=@branch" & _
