@@ -192,10 +192,7 @@ END //
 CREATE TRIGGER `trhsrnefa_ai` AFTER INSERT ON `trhsrnefa` FOR EACH ROW
   CALL `sp_srnsev_move`(NEW.`branch`, NEW.`type`, NEW.`Refno`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`) //
 CREATE TRIGGER `trg_trhsrnefa_update` AFTER UPDATE ON `trhsrnefa` FOR EACH ROW
-BEGIN
-  CALL `sp_srnsev_move`(OLD.`branch`, OLD.`type`, OLD.`Refno`, OLD.`to`, OLD.`to_MSISDN`, -OLD.`Qty`);
-  CALL `sp_srnsev_move`(NEW.`branch`, NEW.`type`, NEW.`Refno`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`);
-END //
+  BEGIN CALL `sp_srnsev_move`(OLD.`branch`, OLD.`type`, OLD.`Refno`, OLD.`to`, OLD.`to_MSISDN`, -OLD.`Qty`); CALL `sp_srnsev_move`(NEW.`branch`, NEW.`type`, NEW.`Refno`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`); END //
 CREATE TRIGGER `trhsrnefa_ad` AFTER DELETE ON `trhsrnefa` FOR EACH ROW
   IF OLD.`eop` = 0 THEN
     CALL `sp_srnsev_move`(OLD.`branch`, OLD.`type`, OLD.`Refno`, OLD.`to`, OLD.`to_MSISDN`, -OLD.`Qty`);
@@ -206,10 +203,7 @@ CREATE TRIGGER `trhsrnefa_ad` AFTER DELETE ON `trhsrnefa` FOR EACH ROW
 CREATE TRIGGER `trhsrnefb_ai` AFTER INSERT ON `trhsrnefb` FOR EACH ROW
   CALL `sp_sev_move`(NEW.`branch`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`) //
 CREATE TRIGGER `trg_trhsrnefb_update` AFTER UPDATE ON `trhsrnefb` FOR EACH ROW
-BEGIN
-  CALL `sp_sev_move`(OLD.`branch`, OLD.`to`, OLD.`to_MSISDN`, -OLD.`Qty`);
-  CALL `sp_sev_move`(NEW.`branch`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`);
-END //
+  BEGIN CALL `sp_sev_move`(OLD.`branch`, OLD.`to`, OLD.`to_MSISDN`, -OLD.`Qty`); CALL `sp_sev_move`(NEW.`branch`, NEW.`to`, NEW.`to_MSISDN`, NEW.`Qty`); END //
 CREATE TRIGGER `trhsrnefb_ad` AFTER DELETE ON `trhsrnefb` FOR EACH ROW
   IF OLD.`eop` = 0 THEN
     CALL `sp_sev_move`(OLD.`branch`, OLD.`to`, OLD.`to_MSISDN`, -OLD.`Qty`);
@@ -218,10 +212,7 @@ CREATE TRIGGER `trhsrnefb_ad` AFTER DELETE ON `trhsrnefb` FOR EACH ROW
 CREATE TRIGGER `trhsinefa_ai` AFTER INSERT ON `trhsinefa` FOR EACH ROW
   CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`branch1`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`) //
 CREATE TRIGGER `trg_trhsinefa_update` AFTER UPDATE ON `trhsinefa` FOR EACH ROW
-BEGIN
-  CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`branch1`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`);
-  CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`branch1`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`);
-END //
+  BEGIN CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`branch1`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`); CALL `sp_sinsev_move`(NEW.`branch`, NEW.`jenis`, NEW.`branch1`, NEW.`from_MSISDN`, NEW.`to_MSISDN`, NEW.`Qty`); END //
 CREATE TRIGGER `trhsinefa_ad` AFTER DELETE ON `trhsinefa` FOR EACH ROW
   IF OLD.`eop` = 0 THEN
     CALL `sp_sinsev_move`(OLD.`branch`, OLD.`jenis`, OLD.`branch1`, OLD.`from_MSISDN`, OLD.`to_MSISDN`, -OLD.`Qty`);

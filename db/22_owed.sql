@@ -17,19 +17,11 @@ CREATE TRIGGER `trdinvfa_bu` BEFORE UPDATE ON `trdinvfa` FOR EACH ROW
 CREATE TRIGGER `trdinvfc_bi` BEFORE INSERT ON `trdinvfc` FOR EACH ROW
   IF NEW.`tagihan` = 0 THEN SET NEW.`tagihan` = NEW.`qty` * NEW.`price` - NEW.`disca`; END IF //
 CREATE TRIGGER `trg_trdinvfc_update` BEFORE UPDATE ON `trdinvfc` FOR EACH ROW
-BEGIN
-  SET NEW.`tagihan` = NEW.`qty` * NEW.`price` - NEW.`disca`;
-  CALL `sp_stock1_move`(OLD.`branch`, OLD.`from_MSISDN`, OLD.`product`, OLD.`qty`);
-  CALL `sp_stock1_move`(NEW.`branch`, NEW.`from_MSISDN`, NEW.`product`, -NEW.`qty`);
-END //
+  BEGIN SET NEW.`tagihan` = NEW.`qty` * NEW.`price` - NEW.`disca`; CALL `sp_stock1_move`(OLD.`branch`, OLD.`from_MSISDN`, OLD.`product`, OLD.`qty`); CALL `sp_stock1_move`(NEW.`branch`, NEW.`from_MSISDN`, NEW.`product`, -NEW.`qty`); END //
 CREATE TRIGGER `trdinvfb_bi` BEFORE INSERT ON `trdinvfb` FOR EACH ROW
   IF NEW.`tagihan` = 0 THEN SET NEW.`tagihan` = NEW.`bayar`; END IF //
 CREATE TRIGGER `trg_trdinvfb_update` BEFORE UPDATE ON `trdinvfb` FOR EACH ROW
-BEGIN
-  SET NEW.`tagihan` = NEW.`bayar`;
-  CALL `sp_invsev_move`(OLD.`branch`, OLD.`topup_type`, OLD.`from_MSISDN`, OLD.`Qty`);
-  CALL `sp_invsev_move`(NEW.`branch`, NEW.`topup_type`, NEW.`from_MSISDN`, -NEW.`Qty`);
-END //
+  BEGIN SET NEW.`tagihan` = NEW.`bayar`; CALL `sp_invsev_move`(OLD.`branch`, OLD.`topup_type`, OLD.`from_MSISDN`, OLD.`Qty`); CALL `sp_invsev_move`(NEW.`branch`, NEW.`topup_type`, NEW.`from_MSISDN`, -NEW.`Qty`); END //
 
 -- The electric lines leave what they sell as the month closing counts it: an electric line
 -- (trdinvfb) its amount out of the sending number's saldo, an electric-unit line (trdinvfc) its

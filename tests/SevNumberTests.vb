@@ -134,14 +134,14 @@ Public Class SevNumberTests
     End Sub
 
     ''' <summary>The triggers as SHOW TRIGGERS lists them, without the time and user they were made
-    ''' by, a body's line ends as CRLF: msev's PUpdate_koreksi re-creates the triggers it saved line by line.</summary>
+    ''' by.</summary>
     Private Shared Function Triggers() As List(Of String)
         Dim list As New List(Of String)
         Using con As New MySqlConnection("server=" & Strsvr & ";user id=" & TestUser & ";pwd=" & TestPass & ";database=" & StrdbMain)
             con.Open()
             Using dr As MySqlDataReader = New MySqlCommand("SHOW TRIGGERS", con).ExecuteReader
                 While dr.Read
-                    list.Add(String.Join("|", dr("Trigger"), dr("Timing"), dr("Event"), dr("Table"), dr("Statement").ToString.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)))
+                    list.Add(String.Join("|", dr("Trigger"), dr("Timing"), dr("Event"), dr("Table"), dr("Statement")))
                 End While
             End Using
         End Using
