@@ -70,10 +70,11 @@ CREATE TABLE `master_jurusan` (
   PRIMARY KEY (`code`)
 );
 
--- Per-branch personnel settings.
+-- Per-branch personnel settings; kom_jht the JHT component that the salary run writes.
 CREATE TABLE `master_setup` (
   `branch` VARCHAR(10) NOT NULL,
   `kd_cbg_personalia` VARCHAR(10) NOT NULL DEFAULT '',
+  `kom_jht` INT NULL,
   PRIMARY KEY (`branch`)
 );
 
@@ -394,7 +395,8 @@ CREATE TABLE `krwn_sal_nilai` (
   PRIMARY KEY (`branch`, `nik`, `cd_kom`, `dt_efective`)
 );
 
--- What a pay period (or a THR on tgl_thr) pays an employee per component; tambahan 1 = entered by hand.
+-- What a pay period (or a THR on tgl_thr) pays an employee per component; tambahan 1 = entered by hand;
+-- total_gaji_jht the pay the JHT row's share is worked from.
 CREATE TABLE `krwn_sal_byr` (
   `id` INT NOT NULL AUTO_INCREMENT,
   `branch` VARCHAR(10) NOT NULL,
@@ -408,6 +410,7 @@ CREATE TABLE `krwn_sal_byr` (
   `hari_bayar` INT NOT NULL DEFAULT 0,
   `tgl_thr` DATE NULL,
   `tambahan` INT NOT NULL DEFAULT 0,
+  `total_gaji_jht` DECIMAL(15,2) NOT NULL DEFAULT 0,
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
   `user_update` VARCHAR(20) NOT NULL DEFAULT '',
@@ -433,23 +436,27 @@ CREATE TABLE `absensi1` (
   PRIMARY KEY (`branch`, `tahun`, `bulan`, `nik`)
 );
 
--- Loan instalments of an employee: due on tgl, paid by the payroll on dt_byr, or put off (tunda).
+-- Loan instalments of an employee (of loan trno): due on tgl, paid by the payroll on dt_byr, or put off (tunda).
 CREATE TABLE `trhsppfb` (
   `branch` VARCHAR(10) NOT NULL,
   `nik` VARCHAR(30) NOT NULL,
+  `trno` INT NOT NULL DEFAULT 0,
   `tgl` DATE NOT NULL,
   `jlh_bayar` DECIMAL(15,2) NOT NULL DEFAULT 0,
   `dt_byr` DATE NULL,
   `no_tunda` VARCHAR(30) NOT NULL DEFAULT '',
   `tunda_tgl` DATE NULL,
-  PRIMARY KEY (`branch`, `nik`, `tgl`)
+  PRIMARY KEY (`branch`, `trno`, `tgl`),
+  KEY (`branch`, `nik`)
 );
 
 DELIMITER //
 -- Pay of a period for a branch (or one nik): the attendance of dtfrom..dtto summed into absensi1
 -- (rows already there keep the counts the screen just wrote), the period's computed rows replaced by
--- each component's value effective by dtto (times its days for a per-day component), the loan
--- instalments due by dtto deducted and marked paid, and the period flagged as processed.
+-- each component's value effective by dtto (times its days for a per-day component), for an employee
+-- with JHT ticked the branch's JHT component (2% of the fixed pay, as Hitung THR takes it, that pay in
+-- total_gaji_jht), the loan instalments due by dtto deducted and marked paid, and the period flagged
+-- as processed.
 CREATE PROCEDURE `sp_hitung_gaji`(IN strbra VARCHAR(10), IN strusr VARCHAR(20), IN strgrp VARCHAR(10),
                                   IN strperiode VARCHAR(6), IN strnik VARCHAR(30), IN dtfrom DATE, IN dtto DATE,
                                   IN dtnow DATE, IN intyear INT, IN intmonth INT)
@@ -478,6 +485,17 @@ BEGIN
         WHERE n.`branch` = strbra AND (IFNULL(strnik, '') = '' OR n.`nik` = strnik)
           AND n.`dt_efective` = (SELECT MAX(x.`dt_efective`) FROM `krwn_sal_nilai` x WHERE x.`branch` = n.`branch`
                                  AND x.`nik` = n.`nik` AND x.`cd_kom` = n.`cd_kom` AND x.`dt_efective` <= dtto)) t;
+
+  INSERT INTO `krwn_sal_byr` (`user_edit`, `grpe`, `branch`, `year`, `month`, `nik`, `cd_kom`, `kom_faktor`, `total`, `total_gaji_jht`)
+  SELECT strusr, strgrp, k.`branch`, intyear, intmonth, k.`nik`, s.`kom_jht`, '-', SUM(n.`nilai`) * 2 / 100, SUM(n.`nilai`)
+  FROM `krwn_sal` k
+  JOIN `apk_pribadi` p ON p.`branch` = k.`branch` AND p.`nik` = k.`nik` AND p.`jht` = '1'
+  JOIN `master_setup` s ON s.`branch` = k.`branch` AND s.`kom_jht` IS NOT NULL
+  JOIN `krwn_sal_nilai` n ON n.`branch` = k.`branch` AND n.`nik` = k.`nik` AND n.`kom_faktor` = '+' AND n.`hitung_hr_kerja` = ''
+   AND n.`dt_efective` = (SELECT MAX(x.`dt_efective`) FROM `krwn_sal_nilai` x WHERE x.`branch` = n.`branch`
+                          AND x.`nik` = n.`nik` AND x.`cd_kom` = n.`cd_kom` AND x.`dt_efective` <= dtto)
+  WHERE k.`branch` = strbra AND (IFNULL(strnik, '') = '' OR k.`nik` = strnik)
+  GROUP BY k.`branch`, k.`nik`, s.`kom_jht`;
 
   INSERT INTO `krwn_sal_byr` (`user_edit`, `grpe`, `branch`, `year`, `month`, `nik`, `kom_faktor`, `total`, `keterangan`)
   SELECT strusr, strgrp, p.`branch`, intyear, intmonth, p.`nik`, '-', SUM(p.`jlh_bayar`), 'Cicilan Pinjaman'
@@ -584,6 +602,31 @@ CREATE TABLE `trhsppfa` (
   `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`, `trno`)
 );
+
+-- A loan cut from pay in instalments (jenis 1, cara_byr 3, pembayran 2) keeps them in trhsppfb:
+-- Lama_cicil of jlh_cicil, the last with the rest (sisa_cicil), one a month from its first payment
+-- date (dt_byr_tunda, "Tgl mulai bayar"). A change replaces those not yet paid; a deleted loan
+-- takes them all.
+DELIMITER //
+CREATE PROCEDURE `sp_spp_cicilan`(IN strbra VARCHAR(10), IN inttrno INT, IN strnik VARCHAR(30), IN dtmulai DATE,
+                                  IN intlama INT, IN deccicil DECIMAL(15,2), IN decsisa DECIMAL(15,2))
+  INSERT IGNORE INTO `trhsppfb` (`branch`, `trno`, `nik`, `tgl`, `jlh_bayar`)
+  SELECT strbra, inttrno, strnik, dtmulai + INTERVAL `seq` MONTH, deccicil + IF(`seq` = intlama - 1, decsisa, 0)
+  FROM `seq_0_to_99` WHERE `seq` < intlama //
+CREATE TRIGGER `trhsppfa_ai` AFTER INSERT ON `trhsppfa` FOR EACH ROW
+  IF NEW.`jenis` = '1' AND NEW.`cara_byr` = '3' AND NEW.`pembayran` = '2' THEN
+    CALL `sp_spp_cicilan`(NEW.`branch`, NEW.`trno`, NEW.`nik`, NEW.`dt_byr_tunda`, NEW.`Lama_cicil`, NEW.`jlh_cicil`, NEW.`sisa_cicil`);
+  END IF //
+CREATE TRIGGER `trhsppfa_au` AFTER UPDATE ON `trhsppfa` FOR EACH ROW
+BEGIN
+  DELETE FROM `trhsppfb` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno` AND `dt_byr` IS NULL;
+  IF NEW.`jenis` = '1' AND NEW.`cara_byr` = '3' AND NEW.`pembayran` = '2' THEN
+    CALL `sp_spp_cicilan`(NEW.`branch`, NEW.`trno`, NEW.`nik`, NEW.`dt_byr_tunda`, NEW.`Lama_cicil`, NEW.`jlh_cicil`, NEW.`sisa_cicil`);
+  END IF;
+END //
+CREATE TRIGGER `trhsppfa_ad` AFTER DELETE ON `trhsppfa` FOR EACH ROW
+  DELETE FROM `trhsppfb` WHERE `branch` = OLD.`branch` AND `trno` = OLD.`trno` //
+DELIMITER ;
 
 -- Staff requests of a department (SPPK): the header and its lines (line numbered per request).
 CREATE TABLE `trhsppkfa` (

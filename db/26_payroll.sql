@@ -65,7 +65,8 @@ CREATE TABLE `krwn_pjk_byr1` (
 -- that use them: basic pay (1, 27) on Hitung Pph 21; allowances (12-16, 28, 29), premi (17) and
 -- honorer pay (30-36) on Entri Tambahan Gaji untuk Pajak; commission (23) from Hitung Komisi; THR
 -- from Hitung THR (11) and added by hand (25); the compliance penalty to MU (37) and incentive (42)
--- of Hitung Gaji. New components take the codes after them.
+-- of Hitung Gaji; JHT (43), the employee's share the salary run deducts, named in branch 01's
+-- setup row (master_setup.kom_jht) for the JAMSOSTEK print. New components take the codes after them.
 INSERT INTO `master_komponen_sal` (`branch`, `code`, `Nama`, `faktor`, `status`) VALUES
   ('01', 1, 'Gaji Pokok', '+', 'A'), ('01', 27, 'Gaji Pokok 2', '+', 'A'),
   ('01', 12, 'Tunjangan 1', '+', 'A'), ('01', 13, 'Tunjangan 2', '+', 'A'), ('01', 14, 'Tunjangan 3', '+', 'A'),
@@ -74,7 +75,7 @@ INSERT INTO `master_komponen_sal` (`branch`, `code`, `Nama`, `faktor`, `status`)
   ('01', 25, 'THR', '+', 'A'), ('01', 30, 'Honorer 1', '+', 'A'), ('01', 31, 'Honorer 2', '+', 'A'),
   ('01', 32, 'Honorer 3', '+', 'A'), ('01', 33, 'Honorer 4', '+', 'A'), ('01', 34, 'Honorer 5', '+', 'A'),
   ('01', 35, 'Honorer 6', '+', 'A'), ('01', 36, 'Honorer 7', '+', 'A'),
-  ('01', 37, 'Penalti MU', '-', 'A'), ('01', 42, 'Insentif Compliance', '+', 'A');
+  ('01', 37, 'Penalti MU', '-', 'A'), ('01', 42, 'Insentif Compliance', '+', 'A'), ('01', 43, 'JHT', '-', 'A');
 
 -- PTKP of the current year (PMK 101/PMK.010/2016): 54,000,000 for oneself, 4,500,000 more when
 -- married (K) and for each of up to three dependants, by the statuses Aplikasi Kerja offers.

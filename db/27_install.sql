@@ -173,5 +173,6 @@ DELIMITER ;
 
 USE `personalia`;
 
--- A new employee's NIK carries this code between its running number and MMyy (FrmAkj).
-INSERT INTO `master_setup` (`branch`, `kd_cbg_personalia`) VALUES ('01', '01');
+-- A new employee's NIK carries this code between its running number and MMyy (FrmAkj); kom_jht the
+-- JHT component (db/26_payroll.sql) the salary run writes and the JAMSOSTEK print reads.
+INSERT INTO `master_setup` (`branch`, `kd_cbg_personalia`, `kom_jht`) VALUES ('01', '01', 43);

@@ -875,6 +875,8 @@ Partial Public Class DSPayroll
 
         Private columnalm_comp As Global.System.Data.DataColumn
 
+        Private columnpphbyr As Global.System.Data.DataColumn
+
         Public Event Dtpph21RowChanging As Dtpph21RowChangeEventHandler
 
         Public Event Dtpph21RowChanged As Dtpph21RowChangeEventHandler
@@ -1069,6 +1071,12 @@ Partial Public Class DSPayroll
             End Get
         End Property
 
+        Public ReadOnly Property pphbyrColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnpphbyr
+            End Get
+        End Property
+
         Public ReadOnly Property Count() As Integer
             Get
                 Return Me.Rows.Count
@@ -1123,6 +1131,7 @@ Partial Public Class DSPayroll
             Me.columnalamat = MyBase.Columns("alamat")
             Me.columnnpwp_comp = MyBase.Columns("npwp_comp")
             Me.columnalm_comp = MyBase.Columns("alm_comp")
+            Me.columnpphbyr = MyBase.Columns("pphbyr")
         End Sub
 
         Private Sub InitClass()
@@ -1180,6 +1189,8 @@ Partial Public Class DSPayroll
             MyBase.Columns.Add(Me.columnnpwp_comp)
             Me.columnalm_comp = New Global.System.Data.DataColumn("alm_comp", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnalm_comp)
+            Me.columnpphbyr = New Global.System.Data.DataColumn("pphbyr", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnpphbyr)
         End Sub
 
         Public Function NewDtpph21Row() As Dtpph21Row

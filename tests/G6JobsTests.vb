@@ -227,6 +227,54 @@ Public Class G6JobsTests
     End Sub
 
     <Test>
+    Public Sub LoanCutFromPayInInstalmentsLowersTheNextSalaryRunByOneAndShowsAsDebt()
+        MainWindow()
+        ClearLoanPay()
+        Employee96004()
+        ExecIn(StrdbPersonalia, "INSERT INTO krwn_sal (branch, nik, hitung) VALUES (@p0, '96004', '1')", strgbra)
+        ExecIn(StrdbPersonalia, "INSERT INTO krwn_sal_nilai (branch, nik, cd_kom, kom_faktor, nilai, dt_efective) VALUES (@p0, '96004', 1, '+', 5000000, '2020-01-01')", strgbra)
+        ExecIn(StrdbPersonalia, "INSERT INTO master_periode_salary (branch, `year`, `month`, date_from, date_to, tgl_hitung_gaji) VALUES (@p0, 2025, 3, '2025-03-01', '2025-03-31', '2025-03-25')", strgbra)
+        Try
+            ' 3,000,000 cut from pay in 3 instalments, the first on 10 March.
+            Dim spp As FrmSPP = OpenScreen(Of FrmSPP)("pspp")
+            spp.TBoxNik.Text = "96004"
+            PressKey(spp.TBoxNik, Keys.Enter)
+            spp.RBtnT1.PerformClick()
+            spp.TBoxPinjam.Value = 3000000D
+            spp.RBtnCP3.PerformClick()
+            spp.RBtnP2.PerformClick()
+            spp.NUDCicil.Value = 3
+            spp.DtpBayar.Value = New Date(2025, 3, 10)
+            Dim texts As List(Of String) = ClickTool(spp, "Save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            spp.Close()
+            Dim frm As FrmGaji = OpenScreen(Of FrmGaji)("pgaji")
+            frm.CBoHitGjPeriod.ActiveRow = frm.CBoHitGjPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "2025" AndAlso r.Cells(2).Text = "3")
+            texts = ClickConfirmed(frm.BtnHitGjHitung, "Konfirmasi Hitung Gaji")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            Assert.AreEqual("+5000000 -1000000", ExecIn(StrdbPersonalia, "select group_concat(concat(kom_faktor, round(total)) order by cd_kom desc separator ' ') from krwn_sal_byr where nik='96004' and `year`=2025 and `month`=3"))
+            ' The debt tab: March's paid (L), April's and May's owed (B).
+            frm.TabCtr2.ActiveTab = frm.TabCtr2.Tabs("2")
+            Assert.IsEmpty(Messages(Sub() frm.GrdFormal.ActiveRow = Row(frm.GrdFormal, 4, "96004")))
+            Dim folder As Infragistics.Win.UltraWinTree.UltraTreeNode = frm.TreeGjHutang.Nodes("2025")
+            StringAssert.EndsWith("TOTAL (SISA = 2,000,000) (BAYAR = 1,000,000)", folder.Text)
+            Assert.AreEqual({"(L) 03-10-2025", "(B) 04-10-2025", "(B) 05-10-2025"}, folder.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).Select(Function(n) n.Text.Substring(0, 14)).ToArray)
+            frm.Close()
+        Finally
+            ClearLoanPay()
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
+
+    Private Sub ClearLoanPay()
+        For Each strtable As String In {"trhsppfa", "krwn_sal", "krwn_sal_nilai", "krwn_sal_byr", "absensi1"}
+            ExecIn(StrdbPersonalia, "DELETE FROM " & strtable & " WHERE nik='96004'")
+        Next
+        ExecIn(StrdbPersonalia, "DELETE FROM master_periode_salary WHERE `year`=2025 AND `month`=3")
+    End Sub
+
+    <Test>
     Public Sub WarningLetterSavesUnderTheBranchsNextNumber()
         MainWindow()
         Employee96004()

@@ -17,7 +17,7 @@ Public Class PayrollTaxTests
     End Sub
 
     Private Sub ClearStaff()
-        For Each strtable As String In {"apk_pribadi", "krwn_sal", "krwn_sal_nilai", "krwn_sal_byr", "absensi1", "krwn_sal_byr_pjk", "krwn_pjk_byr"}
+        For Each strtable As String In {"apk_pribadi", "krwn_sal", "krwn_sal_nilai", "krwn_sal_byr", "absensi1", "krwn_sal_byr_pjk", "krwn_pjk_byr", "krwn_pjk_byr1"}
             ExecIn(StrdbPersonalia, "DELETE FROM " & strtable & " WHERE nik IN ('20001', '20002')")
         Next
         ExecIn(StrdbPersonalia, "DELETE FROM master_periode_salary WHERE `year`=@p0 AND `month`=1", Now.Year)
@@ -125,6 +125,54 @@ Public Class PayrollTaxTests
             Dim strtax As String = "select concat_ws(' ', st, `1`, `5`, `6`, `10`) from krwn_pjk_byr where branch=@p0 and `year`=@p1 and `month`=1 and nik=@p2"
             Assert.AreEqual("TK/0 10000000 294118 294118 4500000", ExecIn(StrdbPersonalia, strtax, strgbra, Now.Year, "20001"))
             Assert.AreEqual("K/2 10000000 203947 203947 5625000", ExecIn(StrdbPersonalia, strtax, strgbra, Now.Year, "20002"))
+            frm.Close()
+        Finally
+            ClearStaff()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub A1PrintHandsTheEmployeesYearToTheForm()
+        MainWindow()
+        Staff()
+        ExecIn(StrdbPersonalia, "INSERT INTO krwn_pjk_byr1 (branch, `year`, nik, st, `1`, `6`, masa, lama) VALUES (@p0, @p1, '20001', 'TK/0', 120000000, 3529412, '0112', 12)", strgbra, Now.Year)
+        Try
+            Dim frm As FrmHitungPajak = OpenScreen(Of FrmHitungPajak)("PayrollPajak2")
+            frm.TabCtr3.ActiveTab = frm.TabCtr3.Tabs("3")
+            Assert.IsEmpty(Messages(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.TabCtr3, {EventArgs.Empty})))
+            frm.TBoxPNama.Text = "T20 Penandatangan"
+            frm.TBoxPnpwp.Text = "01.234.567.8-901.000"
+            frm.TBoxPtempat.Text = "Medan"
+            ' The print button of the employee's row (column 14) hands the row, all 28 values, to the A1 form.
+            Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GridPph1), DataGridView)
+            dgv.CurrentCell = dgv.Rows(0).Cells(14)
+            Assert.IsEmpty(Messages(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New DataGridViewCellEventArgs(14, 0)})))
+            frm.Close()
+        Finally
+            ClearStaff()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub JamsostekListsTheSharesOfThePayOfAnEmployeeWithJht()
+        MainWindow()
+        Staff()
+        ExecIn(StrdbPersonalia, "UPDATE apk_pribadi SET jht='1' WHERE nik='20001'")
+        Try
+            Dim frm As FrmGaji = OpenScreen(Of FrmGaji)("pgaji")
+            frm.CBoHitGjPeriod.ActiveRow = frm.CBoHitGjPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = CStr(Now.Year) AndAlso r.Cells(2).Text = "1")
+            StringAssert.Contains("Perhitungan Gaji Selesai", String.Join("|", G6JobsTests.ClickConfirmed(frm.BtnHitGjHitung, "Konfirmasi Hitung Gaji")))
+            Dim before As Form() = frm.MdiParent.MdiChildren
+            Assert.IsEmpty(ClickTool(frm, "Print"))
+            Dim frmprint As FrmGajiPrint = CType(frm.MdiParent.MdiChildren.Except(before).Single, FrmGajiPrint)
+            frmprint.CboBra.ActiveRow = frmprint.CboBra.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = strgbra)
+            frmprint.CboPeriod.ActiveRow = frmprint.CboPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text.StartsWith(Now.Year & "  Januari"))
+            frmprint.RBtn6.Checked = True
+            Assert.IsEmpty(Messages(AddressOf frmprint.BtnPreview.PerformClick))
+            ' Of a fixed 10,000,000: the employee's 2% and the company's 3.7%, 0.24% and 0.3%.
+            Dim jht As DataRow = ReportData(frmprint.CRptV).Tables("DtJht").Rows.Cast(Of DataRow).Single
+            Assert.AreEqual("2-0001 T20 Ani 200000 370000 24000 30000 10000000", String.Join(" ", jht.ItemArray.Select(Function(o) If(TypeOf o Is Decimal, CDec(o).ToString("0"), o))))
+            frmprint.Close()
             frm.Close()
         Finally
             ClearStaff()

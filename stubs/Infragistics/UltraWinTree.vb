@@ -30,6 +30,10 @@ Namespace Infragistics.Win.UltraWinTree
         Public Property ActiveNodeAppearance As Appearance
     End Class
 
+    Public Class UltraTreeColumnSet
+        Public ReadOnly Property CellAppearance As New Appearance
+    End Class
+
     Public Class UltraTreeNode
         Inherits TreeNode
 
@@ -60,6 +64,9 @@ Namespace Infragistics.Win.UltraWinTree
         End Property
 
         Public ReadOnly Property Override As New Override
+
+        ''' <summary>The columns the node shows, with its cells' appearance.</summary>
+        Public ReadOnly Property DisplayColumnSetResolved As New UltraTreeColumnSet
 
         Public Shadows ReadOnly Property Nodes As TreeNodesCollection
             Get
