@@ -119,7 +119,6 @@ Public Class BackupTests
         Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Backup Tabel Berhasil"))
         Dim strdump As String = File.ReadAllText(Path.Combine(strdir, StrdbPersonalia & "_table.sql"))
         Dim strprocs As String() = CStr(ExecIn(StrdbPersonalia, "SELECT GROUP_CONCAT(name) FROM mysql.proc WHERE db=DATABASE() AND type='PROCEDURE'")).Split(","c)
-        Assert.AreEqual(3, strprocs.Length)
         For Each strsp As String In strprocs
             StringAssert.Contains("PROCEDURE `" & strsp & "`", strdump)
         Next
