@@ -144,9 +144,7 @@ Public Class PayrollTaxTests
             frm.TBoxPnpwp.Text = "01.234.567.8-901.000"
             frm.TBoxPtempat.Text = "Medan"
             ' The print button of the employee's row (column 14) hands the row, all 28 values, to the A1 form.
-            Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GridPph1), DataGridView)
-            dgv.CurrentCell = dgv.Rows(0).Cells(14)
-            Assert.IsEmpty(Messages(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New DataGridViewCellEventArgs(14, 0)})))
+            Assert.IsEmpty(TopUpTests.ClickButton(frm.GridPph1, 0, 14))
             frm.Close()
         Finally
             ClearStaff()

@@ -45,22 +45,6 @@ Public Class SevNumberTests
         Return Exec("SELECT qty FROM master_stock_detail1 WHERE branch='01' AND msisdn=@p0 AND product='T31E'", strmsisdn)
     End Function
 
-    Private Shared Sub ClickSaved(ByVal frm As Form)
-        Dim texts As List(Of String) = ClickTool(frm, "save")
-        Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
-        StringAssert.Contains("telah disimpan", texts(0))
-    End Sub
-
-    Private Shared Sub AddLine(ByVal table As DataTable, ByVal strproduct As String, ByVal decqty As Decimal, ParamArray values() As Object)
-        Dim row As DataRow = table.NewRow
-        row("No") = table.Rows.Count + 1 : row("Produk") = Exec("SELECT `desc` FROM master_product WHERE product=@p0", strproduct)
-        row("Quantity") = decqty : row("produk1") = strproduct : row("new") = 1
-        For i As Integer = 0 To values.Length - 1 Step 2
-            row(CStr(values(i))) = values(i + 1)
-        Next
-        table.Rows.Add(row)
-    End Sub
-
     ''' <summary>srn, Electric Unit: vouchers T31E from branch Pusat onto SDe 0812001.</summary>
     Private Shared Sub GoodsInToNumber(ByVal decqty As Decimal)
         Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
@@ -72,8 +56,8 @@ Public Class SevNumberTests
         frm.CboDari1.Text = "Pusat"
         frm.RBtnKe2.Checked = True
         frm.CboKe.Text = "0812001"
-        AddLine(frm.DTMasuk, "T31E", decqty)
-        ClickSaved(frm)
+        StockMovesTests.AddLine(frm.DTMasuk, "T31E", decqty)
+        StockMovesTests.ClickDone(frm, "save", "telah disimpan")
         frm.Close()
     End Sub
 
@@ -95,16 +79,16 @@ Public Class SevNumberTests
         frm.CboKe1.Text = "Pusat"
         frm.CboDrM.Text = "0812001"
         frm.CboKeM.Text = "0812002"
-        AddLine(frm.DTKeluar, "T31E", 0D)
+        StockMovesTests.AddLine(frm.DTKeluar, "T31E", 0D)
         Assert.IsEmpty(Messages(Sub() TypeIn(frm.GridKeluar, 0, 4, "2")))
-        ClickSaved(frm)
+        StockMovesTests.ClickDone(frm, "save", "telah disimpan")
         Assert.AreEqual({3D, 2D}, {Vouchers("0812001"), Vouchers("0812002")})
         Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM master_stock_detail WHERE product='T31E'"))
 
         frm.TBoxNo.Text = Exec("SELECT trno FROM trhsinfa WHERE branch='01'").ToString
         Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
         frm.CboKeM.Text = "0812001"
-        ClickSaved(frm)
+        StockMovesTests.ClickDone(frm, "save", "telah disimpan")
         Assert.AreEqual({5D, 0D}, {Vouchers("0812001"), Vouchers("0812002")})
     End Sub
 
@@ -120,8 +104,8 @@ Public Class SevNumberTests
         frm.CboDari.Text = "Cabang"
         frm.CboDari1.Text = "Pusat"
         frm.CboKe.Text = "Gudang L31"
-        AddLine(frm.DTMasuk, "T31P", 4D, "Colli", "PCS", "Harga", 900D)
-        ClickSaved(frm)
+        StockMovesTests.AddLine(frm.DTMasuk, "T31P", 4D, "Harga", 900D)
+        StockMovesTests.ClickDone(frm, "save", "telah disimpan")
         frm.Close()
         GoodsInToNumber(5D)
 

@@ -46,7 +46,7 @@ Public Class StockMovesTests
     End Function
 
     ''' <summary>Clicks the tool and expects the one message that tells it was done.</summary>
-    Private Shared Sub ClickDone(ByVal frm As Form, ByVal strtool As String, ByVal strdone As String)
+    Friend Shared Sub ClickDone(ByVal frm As Form, ByVal strtool As String, ByVal strdone As String)
         Dim texts As List(Of String) = ClickTool(frm, strtool)
         Assert.AreEqual(1, texts.Count, String.Join(vbLf, texts))
         StringAssert.Contains(strdone, texts(0))
@@ -74,7 +74,7 @@ Public Class StockMovesTests
     End Sub
 
     ''' <summary>A goods line as a user picks it: the product, its colli, location and quantity.</summary>
-    Private Shared Sub AddLine(ByVal table As DataTable, ByVal strproduct As String, ByVal decqty As Decimal, ParamArray values() As Object)
+    Friend Shared Sub AddLine(ByVal table As DataTable, ByVal strproduct As String, ByVal decqty As Decimal, ParamArray values() As Object)
         Dim row As DataRow = table.NewRow
         row("No") = table.Rows.Count + 1 : row("Produk") = Exec("SELECT `desc` FROM master_product WHERE product=@p0", strproduct)
         row("Colli") = "PCS" : row("Quantity") = decqty : row("produk1") = strproduct : row("new") = 1
