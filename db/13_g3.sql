@@ -12,6 +12,8 @@ CREATE TABLE `master_customer_sev` (
   `dst` VARCHAR(3) NOT NULL DEFAULT '',
   `user_edit` VARCHAR(20) NOT NULL DEFAULT '',
   `grpe` VARCHAR(10) NOT NULL DEFAULT '',
+  `user_update` VARCHAR(20) NOT NULL DEFAULT '',
+  `grpu` VARCHAR(10) NOT NULL DEFAULT '',
   PRIMARY KEY (`branch`, `cd_cust`, `msisdn2`, `msisdn1`)
 );
 

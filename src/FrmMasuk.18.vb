@@ -286,7 +286,7 @@ Partial Public Class FrmMasuk
 
             ' Lines from trhsafa in the range are added into the opening bucket 5/6 of an
             ' existing row, valued at qty * price / 1.1.
-            sqlCmd = "select a.`trdate`,b.`product`,b.`qty`,b.`colli`,b.`location`,b.`price` from trhsafa a,trdsafa b where  a.`branch`=b.`branch` AND a.`trno`=b.`trno` AND a.`branch`=@cab AND (a.`trdate` BETWEEN @dtfrom AND @dtto) order by a.`trno`"
+            sqlCmd = "select a.`trdate`,b.`product`,b.`qty`,b.`colli`,b.`location`,c.`desc`,b.`price` from trhsafa a,trdsafa b,master_product c where  a.`branch`=b.`branch` AND a.`trno`=b.`trno` AND b.`product`= c.`product` AND a.`branch`=@cab AND (a.`trdate` BETWEEN @dtfrom AND @dtto) order by a.`trno`"
             xSqlCmd = New MySqlCommand(sqlCmd, MyConnection)
             xSqlCmd.Parameters.AddWithValue("@cab", strcab)
             xSqlCmd.Parameters.AddWithValue("@dtfrom", strdtfrom)

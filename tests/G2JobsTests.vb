@@ -373,8 +373,15 @@ Public Class G2JobsTests
             Dim texts As List(Of String) = AnsweringYes(Sub() frm.Btnonline.PerformClick(), Now.ToString("yyyyMMdd"))
             Assert.AreEqual({": Rekon Stok Online Selesai untuk cabang 01"}, texts.ToArray)
             Assert.AreEqual("T2P1 6.00 6000.00 ", Exec("SELECT GROUP_CONCAT(product,' ',qty,' ',qty_rp,' ',msisdn) FROM ol_stock WHERE branch='01' AND tgl=CURDATE()"))
+            ' An opening balance of 5 dated in the month is counted in when the button is pressed again.
+            Exec("INSERT INTO trhsafa (branch, trno, trdate, Remarks) VALUES ('01', 9207, @p0, 'T2 rekon')", Now.Date)
+            Exec("INSERT INTO trdsafa (branch, trno, product, colli, location, qty, price) VALUES ('01', 9207, 'T2P1', 'PCS', 'G1', 5, 1100)")
+            AnsweringYes(Sub() frm.Btnonline.PerformClick(), Now.ToString("yyyyMMdd"))
+            Assert.AreEqual("T2P1 11.00 11000.00 ", Exec("SELECT GROUP_CONCAT(product,' ',qty,' ',qty_rp,' ',msisdn) FROM ol_stock WHERE branch='01' AND tgl=CURDATE()"))
         Finally
             Exec("DELETE FROM ol_stock WHERE branch='01'")
+            Exec("DELETE FROM trdsafa WHERE trno=9207")
+            Exec("DELETE FROM trhsafa WHERE trno=9207")
             Exec("DELETE FROM trhsrnfa WHERE trno=9207")
             Exec("DELETE FROM master_stock_detail WHERE product='T2P1'")
             Exec("DELETE FROM master_product WHERE product='T2P1'")
