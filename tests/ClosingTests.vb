@@ -29,9 +29,7 @@ Public Class ClosingTests
 
     <TearDown>
     Public Sub CleanUp()
-        For Each frm As Form In MainWindow().MdiChildren
-            frm.Close()
-        Next
+        CloseOpenScreens()
         ReopenThisMonth()
         Exec("DROP DATABASE IF EXISTS `" & Archive & "`")
         If IO.Directory.Exists(Folder) Then IO.Directory.Delete(Folder, True)

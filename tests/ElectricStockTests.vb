@@ -26,9 +26,7 @@ Public Class ElectricStockTests
 
     <TearDown>
     Public Sub Clean()
-        For Each frm As Form In MainWindow().MdiChildren
-            frm.Close()
-        Next
+        CloseOpenScreens()
         For Each strsql As String In {"DELETE FROM trhinvfa WHERE cd_cust='T31C'", "DELETE FROM trhsinefa WHERE from_MSISDN='0831000'",
                                       "DELETE FROM master_customer WHERE code='T31C'", "DELETE FROM master_sales WHERE code='T31S'",
                                       "DELETE FROM master_wilayah WHERE code='T31W'", "DELETE FROM master_product WHERE product LIKE 'T31%'",

@@ -18,9 +18,7 @@ Public Class G2JobsTests
     <TearDown>
     Public Sub ClosePeriod()
         OpenPeriod()
-        For Each frm As Form In MainWindow().MdiChildren
-            frm.Close()
-        Next
+        CloseOpenScreens()
     End Sub
 
     ''' <summary>The table of that name the report viewer shows (what the report was handed).</summary>

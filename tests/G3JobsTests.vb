@@ -35,9 +35,7 @@ Public Class G3JobsTests
 
     <TearDown>
     Public Sub Clean()
-        For Each frm As Form In MainWindow().MdiChildren
-            frm.Close()
-        Next
+        CloseOpenScreens()
         CleanSalesData()
     End Sub
 

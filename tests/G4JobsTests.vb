@@ -13,9 +13,7 @@ Public Class G4JobsTests
 
     <TearDown>
     Public Sub CloseScreens()
-        For Each frm As Form In MainWindow().MdiChildren
-            frm.Close()
-        Next
+        CloseOpenScreens()
     End Sub
 
     ''' <summary>Releases a key on the control, as the user does, and returns the messages it raised.</summary>

@@ -39,9 +39,7 @@ Public Class G7JobsTests
 
     <TearDown>
     Public Sub CleanUp()
-        For Each frm As Form In MainWindow().MdiChildren
-            frm.Close()
-        Next
+        CloseOpenScreens()
         ExecIn(StrdbGL, "DELETE FROM master_tabel_rek WHERE code LIKE 'T7%' OR name LIKE 'T7%'")
         ExecIn(StrdbGL, "DELETE FROM master_rek WHERE name LIKE 'T7%'")
         ExecIn(StrdbGL, "DELETE FROM master_rek_sub WHERE name LIKE 'T7%'")

@@ -58,7 +58,7 @@ Public Class GridStandInTests
 
     <TearDown>
     Public Sub CleanUp()
-        Array.ForEach(MainWindow().MdiChildren, Sub(frm) frm.Close())
+        CloseOpenScreens()
         Exec("DELETE FROM sdb_sms WHERE trno BETWEEN 160001 AND 160004; DELETE FROM master_group WHERE code LIKE 'T16%'")
         ExecIn(StrdbGL, "DELETE d, h FROM trdjvfa d JOIN trhjvfa h ON d.branch=h.branch AND d.trno=h.trno WHERE h.Remarks LIKE 'T16%'; " &
                "DELETE d, h FROM trdjbfa d JOIN trhjbfa h ON d.branch=h.branch AND d.trno=h.trno WHERE h.Remarks LIKE 'T16%'")

@@ -24,9 +24,7 @@ Public Class InvoiceOwedTests
 
     <TearDown>
     Public Sub Clean()
-        For Each frm As Form In MainWindow().MdiChildren
-            frm.Close()
-        Next
+        CloseOpenScreens()
         For Each strsql As String In {"DELETE FROM trhinvfa WHERE cd_cust='T14C'", "DELETE FROM trdinvfc WHERE to_MSISDN='0814RS'",
                                       "DELETE FROM trharfa WHERE cd_sales='T14S'", "DELETE FROM trharsafa WHERE cd_sales='T14S'",
                                       "DELETE FROM trhapfa WHERE cd_sup='T14U'", "DELETE FROM trhpofa WHERE cd_sup='T14U'",

@@ -20,9 +20,7 @@ Public Class SevNumberTests
 
     <TearDown>
     Public Sub Clean()
-        For Each frm As Form In MainWindow().MdiChildren
-            frm.Close()
-        Next
+        CloseOpenScreens()
         For Each strtable As String In {"trhsrnfa", "trhsinfa", "trhsinefa", "trdinvfb"}
             Exec("DELETE FROM " & strtable & " WHERE branch='01'")
         Next
@@ -96,14 +94,7 @@ Public Class SevNumberTests
     ''' onto a number.</summary>
     <Test>
     Public Sub ProductScreenShowsTheStockAfterAGoodsIn()
-        Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
-        PressKey(frm.TBoxNo, Keys.Enter)
-        frm.CboTipe.Text = "Terima Pinjaman"
-        PressKey(frm.CboTipe, Keys.Space)
-        frm.TboxRef.Text = "1"
-        frm.CboDari.Text = "Cabang"
-        frm.CboDari1.Text = "Pusat"
-        frm.CboKe.Text = "Gudang L31"
+        Dim frm As FrmMasuk = StockMovesTests.NewGoodsIn("Gudang L31")
         StockMovesTests.AddLine(frm.DTMasuk, "T31P", 4D, "Harga", 900D)
         StockMovesTests.ClickDone(frm, "save", "telah disimpan")
         frm.Close()

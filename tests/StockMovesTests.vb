@@ -23,9 +23,7 @@ Public Class StockMovesTests
 
     <TearDown>
     Public Sub Clean()
-        For Each frm As Form In MainWindow().MdiChildren
-            frm.Close()
-        Next
+        CloseOpenScreens()
         For Each strtable As String In {"trhsrnfa", "trhsafa", "trhsinfa", "trhsrnefa", "trhsinefa", "trdpofa", "trhpofa", "trhposfa", "trhsrnefb", "trhinvfa"}
             Exec("DELETE FROM " & strtable & " WHERE branch='01'")
         Next
@@ -73,6 +71,20 @@ Public Class StockMovesTests
         Assert.AreEqual(expected(2), balances(), "deleted")
     End Sub
 
+    ''' <summary>srn with a new goods in WPB.1 (Terima Pinjaman, reference 1, from branch Pusat) into
+    ''' the location picked as strke.</summary>
+    Friend Shared Function NewGoodsIn(ByVal strke As String) As FrmMasuk
+        Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
+        PressKey(frm.TBoxNo, Keys.Enter)
+        frm.CboTipe.Text = "Terima Pinjaman"
+        PressKey(frm.CboTipe, Keys.Space)
+        frm.TboxRef.Text = "1"
+        frm.CboDari.Text = "Cabang"
+        frm.CboDari1.Text = "Pusat"
+        frm.CboKe.Text = strke
+        Return frm
+    End Function
+
     ''' <summary>A goods line as a user picks it: the product, its colli, location and quantity.</summary>
     Friend Shared Sub AddLine(ByVal table As DataTable, ByVal strproduct As String, ByVal decqty As Decimal, ParamArray values() As Object)
         Dim row As DataRow = table.NewRow
@@ -88,14 +100,7 @@ Public Class StockMovesTests
     ''' again, P001 edited to 5 leaves 5; deleted, the stock is back to 0.</summary>
     <Test>
     Public Sub GoodsInMovesTheStock()
-        Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
-        PressKey(frm.TBoxNo, Keys.Enter)
-        frm.CboTipe.Text = "Terima Pinjaman"
-        PressKey(frm.CboTipe, Keys.Space)
-        frm.TboxRef.Text = "1"
-        frm.CboDari.Text = "Cabang"
-        frm.CboDari1.Text = "Pusat"
-        frm.CboKe.Text = "Gudang L01"
+        Dim frm As FrmMasuk = NewGoodsIn("Gudang L01")
         AddLine(frm.DTMasuk, "P001", 3D, "Harga", 900D)
         AddLine(frm.DTMasuk, "P002", 4D, "Harga", 900D)
         SaveEditDelete(frm, "trhsrnfa", Sub() TypeIn(frm.GridMasuk, 0, 3, "5"), Function() {Stock("P001"), Stock("P002")}, {3D, 4D}, {5D, 4D}, {0D, 0D})

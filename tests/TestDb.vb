@@ -104,6 +104,13 @@ Public Module TestDb
         Return FMain
     End Function
 
+    ''' <summary>Closes every screen open inside the main window.</summary>
+    Public Sub CloseOpenScreens()
+        For Each frm As Form In MainWindow().MdiChildren
+            frm.Close()
+        Next
+    End Sub
+
     ''' <summary>Clicks a menu key of the main window and returns the screens it opened inside it,
     ''' with the texts of the message boxes and exceptions on the way.</summary>
     Public Function OpenScreens(ByVal strkey As String, ByRef texts As List(Of String)) As Form()

@@ -13,9 +13,7 @@ Public Class TopUpTests
 
     <TearDown>
     Public Sub Clean()
-        For Each frm As Form In MainWindow().MdiChildren
-            frm.Close()
-        Next
+        CloseOpenScreens()
         Exec("DELETE FROM master_sev_tld WHERE name='T21 TLD'")
         Exec("DELETE FROM master_customer_sev WHERE cd_cust='T21C'")
         For Each strtable As String In {"trhinvfa", "trdinvfc", "trhsinfa", "trdsinfa"}

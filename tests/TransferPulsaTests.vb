@@ -13,9 +13,7 @@ Public Class TransferPulsaTests
 
     <TearDown>
     Public Sub Clean()
-        For Each frm As Form In MainWindow().MdiChildren
-            frm.Close()
-        Next
+        CloseOpenScreens()
         Exec("DELETE FROM trhsinefa WHERE branch='01' AND from_MSISDN=@p0", Tld)
         Exec("DELETE FROM master_sev_tld WHERE msisdn=@p0", Tld)
     End Sub

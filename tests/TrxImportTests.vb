@@ -24,9 +24,7 @@ Public Class TrxImportTests
 
     <TearDown>
     Public Sub Clean()
-        For Each frm As Form In MainWindow().MdiChildren
-            frm.Close()
-        Next
+        CloseOpenScreens()
         For Each strsql As String In {"DELETE FROM trharfa WHERE trno BETWEEN 926000 AND 926999", "DELETE FROM trhinvfa WHERE trno BETWEEN 926000 AND 926999",
                                       "DELETE FROM trhsrnfa WHERE trno BETWEEN 926000 AND 926999", "DELETE FROM trhsinfa WHERE trno BETWEEN 926000 AND 926999",
                                       "DELETE FROM api_sales_deposit WHERE trno BETWEEN 926000 AND 926999", "DELETE FROM master_stock_detail WHERE product='T26P'",
