@@ -20,15 +20,15 @@ Partial Public Class FrmSEV
         Dim strsde As String = Microsoft.VisualBasic.Right(CBoxkeSDe.Text, 15).Trim
         Dim mySQL As String
         ' The update triggers are dropped before any marking so that prefixing numbers in these
-        ' tables does not fire them. The errors are ignored because after the first merged number
-        ' the triggers are already gone.
-        Dim mySQLtrig As String = "drop trigger `trg_trdinvfb_update`; " & _
-                "drop trigger `trg_trdinvfc_update`; " & _
-                "drop trigger `trg_trhsinefa_update`; " & _
-                "drop trigger `trg_trhsrnfa_update`; " & _
-                "drop trigger `trg_trhsinfa_update`; " & _
-                "drop trigger `trg_trhsrnefa_update`; " & _
-                "drop trigger `trg_trhsrnefb_update`; " & _
+        ' tables does not fire them. IF EXISTS, because after the first merged number the triggers
+        ' are already gone.
+        Dim mySQLtrig As String = "drop trigger if exists `trg_trdinvfb_update`; " & _
+                "drop trigger if exists `trg_trdinvfc_update`; " & _
+                "drop trigger if exists `trg_trhsinefa_update`; " & _
+                "drop trigger if exists `trg_trhsrnfa_update`; " & _
+                "drop trigger if exists `trg_trhsinfa_update`; " & _
+                "drop trigger if exists `trg_trhsrnefa_update`; " & _
+                "drop trigger if exists `trg_trhsrnefb_update`; " & _
                 "COMMIT; "
         Try
             mycn.Open()
@@ -55,6 +55,10 @@ Partial Public Class FrmSEV
             myCommand.ExecuteNonQuery()
 
         Catch ex As Exception
+            MessageBox.Show("Error code " & ex.Message)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Return True
         End Try
 
         ' Only the old rows match, because the copies now have msisdn1 = @sde, and the click
@@ -86,6 +90,10 @@ Partial Public Class FrmSEV
             myCommand.ExecuteNonQuery()
 
         Catch ex As Exception
+            MessageBox.Show("Error code " & ex.Message)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Return True
         End Try
 
 
@@ -108,9 +116,9 @@ Partial Public Class FrmSEV
                     " and (topup_type='3' or topup_type='4') and from_msisdn=@dari; "
 
         ' This subquery reads master_sev_rs after the outlet update above, so it sees msisdn
-        ' values that already carry the '1' prefix.
+        ' values that already carry the '1' prefix, and is matched with the prefix added.
         mySQL += " UPDATE trdinvfb set from_msisdn=CONCAT('1',trim(from_msisdn)) where branch=@branch" & _
-                    " and topup_type='5' and from_msisdn in (select msisdn from master_sev_rs" _
+                    " and topup_type='5' and CONCAT('1',trim(from_msisdn)) in (select msisdn from master_sev_rs" _
                      & " where branch=@branch" & _
                     " and msisdn_sd=@dari); "
 
@@ -119,7 +127,7 @@ Partial Public Class FrmSEV
                             " and (topup_type='3' or topup_type='4') and from_msisdn=@dari; "
 
         mySQL += " UPDATE trdinvfc set from_msisdn=CONCAT('1',trim(from_msisdn)) where branch=@branch" & _
-                    " and topup_type='5' and from_msisdn in (select msisdn from master_sev_rs" _
+                    " and topup_type='5' and CONCAT('1',trim(from_msisdn)) in (select msisdn from master_sev_rs" _
                      & " where branch=@branch" & _
                     " and msisdn_sd=@dari); "
 
@@ -137,12 +145,12 @@ Partial Public Class FrmSEV
 
 
         mySQL += " UPDATE trhsrnefb set `to_msisdn`=CONCAT('1',trim(to_msisdn)) where branch=@branch" & _
-                  " and `to`='3' and `to_msisdn` in (select msisdn from master_sev_rs" _
+                  " and `to`='3' and CONCAT('1',trim(to_msisdn)) in (select msisdn from master_sev_rs" _
                    & " where branch=@branch" & _
                   " and msisdn_sd=@dari); COMMIT;"
 
-        ' All transaction-table updates go in one command. A failure here is the only one in this
-        ' function that is shown to the user.
+        ' All transaction-table updates go in one command. A failure here is shown to the user, as
+        ' are the failures of the two copies above.
         Try
             myCommand = New MySqlCommand(mySQL, mycn)
             myCommand.CommandTimeout = 1000000
@@ -239,6 +247,10 @@ Partial Public Class FrmSEV
 
 
         Catch ex As Exception
+            mycn.Close()
+            SW.Close()
+            Me.Cursor = Cursors.Default
+            Return False
         End Try
         mycn.Close()
         SW.Close()
@@ -317,6 +329,10 @@ Partial Public Class FrmSEV
 
 
         Catch ex As Exception
+            mycn.Close()
+            SW.Close()
+            Me.Cursor = Cursors.Default
+            Return False
         End Try
         mycn.Close()
         SW.Close()
@@ -361,11 +377,12 @@ Partial Public Class FrmSEV
                     RTBox.Text += line + vbCrLf
 
                     Try
-                        ' A failing chunk is skipped silently and the text buffer is still
+                        ' A failing chunk is reported and skipped, and the text buffer is still
                         ' cleared, so one bad trigger does not stop the others.
                         myCom = New MySqlCommand(RTBox.Text, mycn)
                         myCom.ExecuteNonQuery()
                     Catch ex As Exception
+                        MessageBox.Show("Error Code : " & ex.Message)
                     End Try
                     RTBox.Text = ""
 
@@ -383,6 +400,7 @@ Partial Public Class FrmSEV
                     myCom = New MySqlCommand(RTBox.Text, mycn)
                     myCom.ExecuteNonQuery()
                 Catch ex As Exception
+                    MessageBox.Show("Error Code : " & ex.Message)
                 End Try
             End If
 
