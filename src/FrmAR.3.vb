@@ -42,7 +42,7 @@ Partial Public Class FrmAR
         End If
         Dim emp As String = ""
 
-        If CBoSales.Text <> "" Then
+        If CBoSales.Text <> "" AndAlso CBoSales.ActiveRow IsNot Nothing Then
             emp = CBoSales.ActiveRow.Cells(1).Text
         End If
         ' strCabang stays empty when no sub-branch is picked or its name is not found in DtBra1.
@@ -242,7 +242,7 @@ Partial Public Class FrmAR
                 sls = Row("sales")
                 ' saho and sacab are replaced by columns 2 and 3 of the first dtar row for this
                 ' salesperson. With no match, the merged sums stay.
-                For Each DrAR As DataRow In dtar.Select("sales='" & sls & "'", "sales")
+                For Each DrAR As DataRow In dtar.Select("sales='" & sls.Replace("'", "''") & "'", "sales")
                     Row("saho") = DrAR(2)
                     Row("sacab") = DrAR(3)
                     Exit For
