@@ -101,8 +101,8 @@ Partial Public Class FrmAR
                     xinvar = noinvar & "." & IIf(IsDBNull(dataReader.Item("trno")), "", dataReader.Item("trno"))
                     dtTgl = dataReader.GetDateTime("trdate")
                     strCdSales = IIf(IsDBNull(dataReader.Item("cd_sales")), "", dataReader.Item("cd_sales"))
-                    dblTagihan = IIf(IsDBNull(dataReader.GetDecimal("tagihan")), 0, dataReader.GetDecimal("tagihan"))
-                    dblPenerimaan = IIf(IsDBNull(dataReader.GetDecimal("penerimaan")), 0, dataReader.GetDecimal("penerimaan"))
+                    dblTagihan = IIf(IsDBNull(dataReader.Item("tagihan")), 0, dataReader.Item("tagihan"))
+                    dblPenerimaan = IIf(IsDBNull(dataReader.Item("penerimaan")), 0, dataReader.Item("penerimaan"))
                     adbl = False
                     For Each roar As DataRow In DSKas1.Tables("DtAr").Rows
                         Try
@@ -199,12 +199,12 @@ Partial Public Class FrmAR
                 Loop
                 dataReader.Close()
 
-                ' This pass takes APA invoices that have a receipt dated inside the period, even
-                ' when the invoice itself is older. A row already loaded under the same key and
-                ' date is merged rather than duplicated.
+                ' This pass takes APA invoices dated outside the period that have a receipt dated
+                ' inside the period, since those dated inside it are already loaded. A row already
+                ' loaded under the same key and date is merged rather than duplicated.
                 noinvar = NorneMexTra1.F_formcode("APA")
 
-                strPar = "select distinct a.`trno`,a.`trdate`,a.`cd_sales`,a.`tagihan`,a.`penerimaan` from `trharsafa` a,`trharfa` d,`trdarfa` e where a.`branch`=d.`branch` AND d.`branch`=e.`branch` AND d.`trno`=e.`trno` AND e.`inv_no`=a.`trno` and a.`branch`=@branch and (d.`trdate` BETWEEN @tgl1 AND @tgl2) and e.`inv_cons`=@invcons"
+                strPar = "select distinct a.`trno`,a.`trdate`,a.`cd_sales`,a.`tagihan`,a.`penerimaan` from `trharsafa` a,`trharfa` d,`trdarfa` e where a.`branch`=d.`branch` AND d.`branch`=e.`branch` AND d.`trno`=e.`trno` AND e.`inv_no`=a.`trno` and a.`branch`=@branch and (d.`trdate` BETWEEN @tgl1 AND @tgl2) and e.`inv_cons`=@invcons and NOT (a.`trdate` BETWEEN @tgl1 AND @tgl2)"
                 If strSales <> "" Then
                     strPar = strPar & " and a.`cd_sales`=@sales"
                 End If
@@ -259,7 +259,7 @@ Partial Public Class FrmAR
                 ' no_faktur into column 5.
                 noinvar = NorneMexTra1.F_formcode("INV")
 
-                strPar = "select distinct a.`trno`,a.`trdate`,a.`no_faktur`,a.`type_sales`,a.`cd_sales`,a.`tagihan`,a.`penerimaan` from `trhinvfa` a,`trharfa` d,`trdarfa` e  where a.`branch`=d.`branch` AND d.`branch`=e.`branch` AND d.`trno`=e.`trno` AND e.`inv_no`=a.`trno` and a.`branch`=@branch and (d.`trdate` BETWEEN @tgl1 AND @tgl2) and e.`inv_cons`=@invcons"
+                strPar = "select distinct a.`trno`,a.`trdate`,a.`no_faktur`,a.`type_sales`,a.`cd_sales`,a.`tagihan`,a.`penerimaan` from `trhinvfa` a,`trharfa` d,`trdarfa` e  where a.`branch`=d.`branch` AND d.`branch`=e.`branch` AND d.`trno`=e.`trno` AND e.`inv_no`=a.`trno` and a.`branch`=@branch and (d.`trdate` BETWEEN @tgl1 AND @tgl2) and e.`inv_cons`=@invcons and NOT (a.`trdate` BETWEEN @tgl1 AND @tgl2)"
                 If strSales <> "" Then
                     strPar = strPar & " and a.`cd_sales`=@sales"
                 End If
@@ -398,7 +398,7 @@ Partial Public Class FrmAR
                                     Else
                                         roar(10) = dtTgl
                                         roar(11) += dblsetoran
-                                        dblsetoran = dblsetoran - 0
+                                        dblsetoran = 0
                                     End If
                                 Else
                                     Exit For
