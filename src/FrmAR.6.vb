@@ -465,11 +465,6 @@ Partial Public Class FrmAR
 
                         dr2(9) = po
                     End If
-                    If setoran > 0 Then
-
-                        dr2("tglbank") = Tgl_Setor
-                        dr2("rpbank") += setoran
-                    End If
                     If (cash + ebank > 0 And setoran = 0) Or (cash + ebank > 0 And Dt_Bayar.ToString("yyyyMMdd") < DTPTgl1.Value.ToString("yyyyMMdd")) Then
                         If Dt_Bayar.ToString("yyyyMM") = DTPTgl1.Value.ToString("yyyyMM") Then
                             dr2("tglkas") = Dt_Bayar
@@ -481,6 +476,11 @@ Partial Public Class FrmAR
                             dr2("tglbank") = Dt_Bayar
                             dr2("rpbank") = ebank
                         End If
+                    End If
+                    If setoran > 0 Then
+
+                        dr2("tglbank") = Tgl_Setor
+                        dr2("rpbank") += setoran
                     End If
 
                     dr2("no_inv") = NoTrx
