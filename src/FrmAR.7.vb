@@ -20,7 +20,7 @@ Partial Public Class FrmAR
         ' An empty salesperson box means all salespeople. Otherwise the code comes from cell 1 of
         ' the selected row.
         If CBoSales.Text.Trim = "" Then
-        Else
+        ElseIf CBoSales.ActiveRow IsNot Nothing Then
             strkodesales = CBoSales.ActiveRow.Cells(1).Text
         End If
         Try
@@ -348,9 +348,9 @@ Partial Public Class FrmAR
                             drbaru("tglbank") = tgl_bank
                             drbaru("rpbank") += rpsbk
                         End If
-                        ' Unlike the matched-row case above, a deposit row whose receipt date is
-                        ' before the chosen date also records its cash and bank here.
-                        If (rphkas + rphbank > 0 And rpsbk = 0) Or (rphkas + rphbank > 0 And tgl_kas.ToString("yyyyMMdd") < DTPTgl1.Value.ToString("yyyyMMdd")) Then
+                        ' As in the matched-row case above, cash and bank are recorded only from
+                        ' rows with no deposit amount.
+                        If ((rphkas + rphbank > 0 And rpsbk = 0) Or (rphkas + rphbank > 0 And tgl_kas.ToString("yyyyMMdd") < DTPTgl1.Value.ToString("yyyyMMdd"))) AndAlso rpsbk = 0 Then
                             drbaru("tglkas") = tgl_kas
                             drbaru("rpkas") = rphkas + rphbank
                             If rphbank > 0 Then
