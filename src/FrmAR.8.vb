@@ -229,27 +229,27 @@ Partial Public Class FrmAR
                     codeinv = ETR.F_formcode("APA")
                     ' Payable parts return cd_sales as type_sales and noref as no_faktur. The
                     ' equal pair is what the loop uses to send them to the DtSales lookup.
-                    sSql = sSql & " union select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`cd_sales` as `type_sales`,a.`cd_sales`,e.`noref` as `no_faktur`,e.`cash`,e.`ebank`,date(now()) as `tgl_setor`,0 as `jlh_setor`" _
+                    sSql = sSql & " union all select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`cd_sales` as `type_sales`,a.`cd_sales`,e.`noref` as `no_faktur`,e.`cash`,e.`ebank`,date(now()) as `tgl_setor`,0 as `jlh_setor`" _
                     & " from trharsafa a,`trharfa` d,`trdarfa` e" _
                     & " where a.`branch`=d.`branch` AND d.`branch`=e.`branch` AND d.`trno`=e.`trno` AND e.`inv_no`=a.`trno` AND a.`branch`=@branch" _
                     & " AND d.`trdate`<@tgl4 and e.`inv_cons`='" & codeinv & "' AND e.`cash`+e.`ebank`>0"
 
                     'sett 2.
                     codeinv = ETR.F_formcode("INV")
-                    sSql = sSql & " union select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`type_sales`,a.`cd_sales`,a.`no_faktur`,e.`cash`,e.`ebank`,g.`tgl_setor`,f.`setoran` as `jlh_setor` " _
+                    sSql = sSql & " union all select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`type_sales`,a.`cd_sales`,a.`no_faktur`,e.`cash`,e.`ebank`,g.`tgl_setor`,f.`setoran` as `jlh_setor` " _
                     & "from trhinvfa a,`trharfa` d,`trdarfa` e,trdsbkfa f,trhsbkfa g " _
                     & "where  a.`branch`=d.`branch` AND d.`branch`=e.`branch` AND d.`branch`=f.`branch` AND d.`branch`=g.`branch` AND d.`trno`=e.`trno` AND f.`trno`=g.`trno`" _
                     & " AND e.`inv_no`=a.`trno` AND e.`inv_no`=f.`inv_no` AND e.`inv_cons`=f.`inv_cons` AND d.`trno`=f.`no_terima` AND a.`branch`=@branch" _
                     & " and a.`type_cust`<>'1' AND g.`tgl_setor`<@tgl4 and e.`inv_cons`='" & codeinv & "' AND e.`cash`+e.`ebank`>0"
 
                     codeinv = ETR.F_formcode("APA")
-                    sSql = sSql & " union select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`cd_sales` as `type_sales`,a.`cd_sales`,e.`noref` as `no_faktur`,e.`cash`,e.`ebank`,g.`tgl_setor`,f.`setoran` as `jlh_setor` " _
+                    sSql = sSql & " union all select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`cd_sales` as `type_sales`,a.`cd_sales`,e.`noref` as `no_faktur`,e.`cash`,e.`ebank`,g.`tgl_setor`,f.`setoran` as `jlh_setor` " _
                     & "from trharsafa a,`trharfa` d,`trdarfa` e,trdsbkfa f,trhsbkfa g " _
                     & "where a.`branch`=d.`branch` AND d.`branch`=e.`branch` AND d.`branch`=f.`branch` AND d.`branch`=g.`branch` AND d.`trno`=e.`trno` AND f.`trno`=g.`trno`" _
                     & " AND e.`inv_no`=a.`trno` AND e.`inv_no`=f.`inv_no` AND e.`inv_cons`=f.`inv_cons` AND d.`trno`=f.`no_terima` AND a.`branch`=@branch" _
                     & " AND g.`tgl_setor`<@tgl4 and e.`inv_cons`='" & codeinv & "' AND e.`cash`+e.`ebank`>0"
 
-                    ' UNION drops rows that are fully identical. The sort groups each trno and
+                    ' UNION ALL keeps rows that are fully identical. The sort groups each trno and
                     ' brings later payment and deposit dates last, so the last date written to
                     ' tglkas or tglbank wins.
                     sSql = sSql & " Order by `trno`,`trdate`,`dt_bayar`,`tgl_setor`"
@@ -267,7 +267,7 @@ Partial Public Class FrmAR
 
                     'sett 2.
                     codeinv = ETR.F_formcode("INV")
-                    sSql = sSql & " union select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`type_sales`,a.`cd_sales`,a.`no_faktur`,e.`cash`,e.`ebank`,g.`tgl_setor`,f.`setoran` as `jlh_setor` " _
+                    sSql = sSql & " union all select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`type_sales`,a.`cd_sales`,a.`no_faktur`,e.`cash`,e.`ebank`,g.`tgl_setor`,f.`setoran` as `jlh_setor` " _
                     & "from trhinvfa a,`trharfa` d,`trdarfa` e,trdsbkfa f,trhsbkfa g " _
                     & "where  a.`branch`=d.`branch` AND d.`branch`=e.`branch` AND d.`branch`=f.`branch` AND d.`branch`=g.`branch` AND d.`trno`=e.`trno` AND f.`trno`=g.`trno`" _
                     & " AND e.`inv_no`=a.`trno` AND e.`inv_no`=f.`inv_no` AND e.`inv_cons`=f.`inv_cons` AND d.`trno`=f.`no_terima` AND a.`branch`=@branch" _
@@ -288,21 +288,21 @@ Partial Public Class FrmAR
 
                     'payable....
                     codeinv = ETR.F_formcode("APA")
-                    sSql = sSql & " union select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`cd_sales` as `type_sales`,a.`cd_sales`,e.`noref` as `no_faktur`,e.`cash`,e.`ebank`,date(now()) as `tgl_setor`,0 as `jlh_setor`" _
+                    sSql = sSql & " union all select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`cd_sales` as `type_sales`,a.`cd_sales`,e.`noref` as `no_faktur`,e.`cash`,e.`ebank`,date(now()) as `tgl_setor`,0 as `jlh_setor`" _
                     & " from trharsafa a,`trharfa` d,`trdarfa` e" _
                     & " where a.`branch`=d.`branch` AND d.`branch`=e.`branch` AND d.`trno`=e.`trno` AND e.`inv_no`=a.`trno` AND a.`branch`=@branch" _
                     & " and a.`cd_sales`=@nosup AND d.`trdate`<@tgl4 and e.`inv_cons`='" & codeinv & "' AND e.`cash`+e.`ebank`>0"
 
                     'sett 2.
                     codeinv = ETR.F_formcode("INV")
-                    sSql = sSql & " union select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`type_sales`,a.`cd_sales`,a.`no_faktur`,e.`cash`,e.`ebank`,g.`tgl_setor`,f.`setoran` as `jlh_setor` " _
+                    sSql = sSql & " union all select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`type_sales`,a.`cd_sales`,a.`no_faktur`,e.`cash`,e.`ebank`,g.`tgl_setor`,f.`setoran` as `jlh_setor` " _
                     & "from trhinvfa a,`trharfa` d,`trdarfa` e ,trdsbkfa f,trhsbkfa g " _
                     & "where  a.`branch`=d.`branch` AND d.`branch`=e.`branch` AND d.`branch`=f.`branch` AND d.`branch`=g.`branch` AND d.`trno`=e.`trno` AND e.`inv_no`=a.`trno`" _
                     & " AND f.`trno`=g.`trno` AND e.`inv_no`=f.`inv_no` AND e.`inv_cons`=f.`inv_cons` AND d.`trno`=f.`no_terima` AND a.`branch`=@branch" _
                     & " and a.`type_cust`<>'1' and a.`cd_sales`=@nosup AND g.`tgl_setor`<@tgl4 and e.`inv_cons`='" & codeinv & "' AND e.`cash`+e.`ebank`>0"
 
                     codeinv = ETR.F_formcode("APA")
-                    sSql = sSql & " union select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`cd_sales` as `type_sales`,a.`cd_sales`,e.`noref` as `no_faktur`,e.`cash`,e.`ebank`,g.`tgl_setor`,f.`setoran` as `jlh_setor` " _
+                    sSql = sSql & " union all select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`cd_sales` as `type_sales`,a.`cd_sales`,e.`noref` as `no_faktur`,e.`cash`,e.`ebank`,g.`tgl_setor`,f.`setoran` as `jlh_setor` " _
                     & "from trharsafa a,`trharfa` d,`trdarfa` e,trdsbkfa f,trhsbkfa g " _
                     & "where a.`branch`=d.`branch` AND d.`branch`=e.`branch` AND d.`branch`=f.`branch` AND d.`branch`=g.`branch` AND d.`trno`=e.`trno` AND f.`trno`=g.`trno`" _
                     & " AND e.`inv_no`=a.`trno` AND e.`inv_no`=f.`inv_no` AND e.`inv_cons`=f.`inv_cons` AND d.`trno`=f.`no_terima` AND a.`branch`=@branch" _
@@ -321,7 +321,7 @@ Partial Public Class FrmAR
 
                     'Settlement 2
                     codeinv = ETR.F_formcode("INV")
-                    sSql = sSql & " union select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`type_sales`,a.`cd_sales`,a.`no_faktur`,e.`cash`,e.`ebank`,g.`tgl_setor`,f.`setoran` as `jlh_setor` " _
+                    sSql = sSql & " union all select e.`inv_cons`,a.`trno`,a.`trdate`,d.`trdate` as `dt_bayar`,a.`tagihan`,a.`type_sales`,a.`cd_sales`,a.`no_faktur`,e.`cash`,e.`ebank`,g.`tgl_setor`,f.`setoran` as `jlh_setor` " _
                     & "from trhinvfa a,`trharfa` d,`trdarfa` e ,trdsbkfa f,trhsbkfa g " _
                     & "where  a.`branch`=d.`branch` AND d.`branch`=e.`branch` AND d.`branch`=f.`branch` AND d.`branch`=g.`branch` AND d.`trno`=e.`trno` AND e.`inv_no`=a.`trno`" _
                     & " AND f.`trno`=g.`trno` AND e.`inv_no`=f.`inv_no` AND e.`inv_cons`=f.`inv_cons` AND d.`trno`=f.`no_terima` AND a.`branch`=@branch" _
@@ -355,10 +355,10 @@ Partial Public Class FrmAR
                 norefs = IIf(IsDBNull(Reader.Item("no_faktur")), "", Reader.Item("no_faktur"))
                 typesales = IIf(IsDBNull(Reader.Item("type_sales")), "", Reader.Item("type_sales"))
                 sales = IIf(IsDBNull(Reader.Item("cd_sales")), "", Reader.Item("cd_sales"))
-                nilai = IIf(IsDBNull(Reader.GetDecimal("tagihan")), 0, Reader.GetDecimal("tagihan"))
-                cashs = IIf(IsDBNull(Reader.GetDecimal("cash")), 0, Reader.GetDecimal("cash"))
-                bank = IIf(IsDBNull(Reader.GetDecimal("ebank")), 0, Reader.GetDecimal("ebank"))
-                jlhsetor = IIf(IsDBNull(Reader.GetDecimal("jlh_setor")), 0, Reader.GetDecimal("jlh_setor"))
+                nilai = If(IsDBNull(Reader.Item("tagihan")), 0D, Reader.GetDecimal("tagihan"))
+                cashs = If(IsDBNull(Reader.Item("cash")), 0D, Reader.GetDecimal("cash"))
+                bank = If(IsDBNull(Reader.Item("ebank")), 0D, Reader.GetDecimal("ebank"))
+                jlhsetor = If(IsDBNull(Reader.Item("jlh_setor")), 0D, Reader.GetDecimal("jlh_setor"))
 
                 ' Only the payable parts return cd_sales as type_sales. Here they are treated as
                 ' type 4, so the name comes from DtSales.
@@ -441,11 +441,6 @@ Partial Public Class FrmAR
                     DRow2.Item(8) = trdate
                     DRow2.Item(9) = nilai
 
-                    If jlhsetor > 0 Then
-                        DRow2.Item("tglbank") = tanggal2
-                        DRow2.Item("rpbank") += jlhsetor
-                    End If
-
                     If cashs + bank > 0 And jlhsetor = 0 Or cashs + bank > 0 And tanggal1.ToString("yyyyMMdd") < DTPTgl1.Value.ToString("yyyyMMdd") Then
                         DRow2.Item("tglkas") = tanggal1
                         ' Plain assignment, because this is the first payment for the new row.
@@ -456,6 +451,11 @@ Partial Public Class FrmAR
                         End If
                     End If
 
+                    If jlhsetor > 0 Then
+                        DRow2.Item("tglbank") = tanggal2
+                        DRow2.Item("rpbank") += jlhsetor
+                    End If
+
                     DRow2.Item("no_inv") = tranno
                     DSKas1.Tables("DtAr").Rows.Add(DRow2)
                 End If
@@ -464,6 +464,8 @@ Partial Public Class FrmAR
             Reader.Close()
         Catch myerror As Exception
             MessageBox.Show("Error Code " & myerror.Message)
+            CN.Close()
+            Exit Sub
         End Try
         CN.Close()
 
@@ -534,7 +536,7 @@ Partial Public Class FrmAR
                     nrow = 0
                     ' Select returns only current rows, so rows deleted for an earlier salesperson
                     ' are not summed again.
-                    For Each DRow2 In DSKas1.Tables("DtAr").Select("sales='" & nmsales & "'", "cabang,sales")
+                    For Each DRow2 In DSKas1.Tables("DtAr").Select("sales='" & nmsales.Replace("'", "''") & "'", "cabang,sales")
                         nrow = nrow + 1
                         saldo1 += DRow2.Item("rpjual")
                         saldo2 += DRow2.Item("rpbank")
@@ -561,7 +563,7 @@ Partial Public Class FrmAR
                 ketemu = False
                 ' An existing dtar row for the salesperson is overwritten rather than added to, so
                 ' repeated rows for one name leave a single balance.
-                For Each DRow6 In dtar.Select("sales='" & nmsales & "'", "sales")
+                For Each DRow6 In dtar.Select("sales='" & nmsales.Replace("'", "''") & "'", "sales")
                     DRow6.Item(2) = saldoakhir1
                     DRow6.Item(3) = saldoakhir2
                     ketemu = True
