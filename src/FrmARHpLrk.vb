@@ -152,7 +152,7 @@ Public Class FrmARHpLrk
             myReader = myCommand.ExecuteReader
             While myReader.Read
                 Dim vprod As String = IIf(IsDBNull(myReader!product) = True, "", myReader!product)
-                Dim vhrg As Decimal = IIf(IsDBNull(myReader.GetDecimal("hrg_modal")) = True, 0, myReader.GetDecimal("hrg_modal"))
+                Dim vhrg As Decimal = IIf(IsDBNull(myReader!hrg_modal) = True, 0, myReader!hrg_modal)
                 Dim vtgl As DateTime = myReader.GetDateTime("date")
                 Dim tgl As String = ""
                 Try
@@ -398,6 +398,7 @@ Public Class FrmARHpLrk
         If CboBra.Visible = True And CboBra.Text = "" Then
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         If CboBra.Visible = True Then
@@ -480,7 +481,8 @@ Public Class FrmARHpLrk
                 End If
             Next
             Dim ocs1, ocs2, ocs3, ocs4, ttl1, ttl2, ttl3, ttl4 As Decimal
-            ' Running sums collect every row until a "TTL " row. If the text after "TTL " matches
+            ' Running sums collect every row that has a group in column 16 until a "TTL " row;
+            ' a row with no group goes straight into the grand totals. If the text after "TTL " matches
             ' that row's group in column 16, the sums are written into it and added to the grand
             ' totals. The sums are reset at every "TTL " row, whether or not it matched. For
             ' example, detail rows with 100 and 200 in column 8 put 300 into the group's TTL row.
@@ -501,6 +503,11 @@ Public Class FrmARHpLrk
                     ocs2 = 0
                     ocs3 = 0
                     ocs4 = 0
+                ElseIf itm(16).ToString.Trim = "" Then
+                    ttl1 += itm(8)
+                    ttl2 += itm(10)
+                    ttl3 += itm(12)
+                    ttl4 += itm(14)
                 Else
                     ocs1 += itm(8)
                     ocs2 += itm(10)
@@ -509,7 +516,7 @@ Public Class FrmARHpLrk
                 End If
 
             Next
-            ' The grand total sums only the group TTL rows that matched, after a blank row with
+            ' The grand total sums the group TTL rows that matched and the rows with no group, after a blank row with
             ' flag 1. Nothing is added when the table is empty.
             If DSKas1.Tables("DtHpLrk").Rows.Count > 0 Then
                 Dim drkas As DataRow = DSKas1.Tables("DtHpLrk").NewRow
@@ -596,10 +603,10 @@ Public Class FrmARHpLrk
                 tgltrans = rb.GetDateTime("trdate")
                 strproduct = IIf(IsDBNull(rb!product) = True, "", rb!product)
                 strname = IIf(IsDBNull(rb!desc) = True, "", rb!desc)
-                qty = IIf(IsDBNull(rb.GetDecimal("qty")) = True, 0, rb.GetDecimal("qty"))
-                diskon = IIf(IsDBNull(rb.GetDecimal("disc")) = True, 0, rb.GetDecimal("disc"))
-                hrgdisc = IIf(IsDBNull(rb.GetDecimal("disca")) = True, 0, rb.GetDecimal("disca"))
-                price = IIf(IsDBNull(rb.GetDecimal("price")) = True, 0, rb.GetDecimal("price"))
+                qty = IIf(IsDBNull(rb!qty) = True, 0, rb!qty)
+                diskon = IIf(IsDBNull(rb!disc) = True, 0, rb!disc)
+                hrgdisc = IIf(IsDBNull(rb!disca) = True, 0, rb!disca)
+                price = IIf(IsDBNull(rb!price) = True, 0, rb!price)
                 ' The net sale is the line amount less the line discount amount, then less the
                 ' invoice-level percentage. For example, price 5000 × qty 3 − 1000 = 14000, and a
                 ' 10 percent disc leaves 12600.
