@@ -141,8 +141,8 @@ Public Class FrmAbensi
 
     ''' <summary>
     ''' Runs sp_gen_absensi with the current user, group, branch, the picked date and strnik. An
-    ''' empty strnik is passed as is. Any failure is swallowed, so the caller's reload is the only
-    ''' visible result.
+    ''' empty strnik is passed as is. Any failure is shown in a message box before the caller
+    ''' reloads.
     ''' </summary>
     Sub PGenAtt(ByVal strnik As String)
         Dim mycomm As New MySqlCommand
@@ -168,7 +168,7 @@ Public Class FrmAbensi
 
             mycomm.ExecuteNonQuery()
         Catch ex As Exception
-
+            MessageBox.Show("Error Code " & ex.Message)
         End Try
 
         mycon.Close()
@@ -251,7 +251,7 @@ Public Class FrmAbensi
                 ' Overwritten on every row, so only the last row's dst decides the lock for the
                 ' whole grid.
                 OldStrdst = IIf(IsDBNull(myReader.Item("dst")) = True, "", myReader.Item("dst"))
-                intlibur = IIf(IsDBNull(myReader.GetInt16("hr_libur")) = True, 0, myReader.GetInt16("hr_libur"))
+                intlibur = IIf(IsDBNull(myReader.Item("hr_libur")) = True, 0, myReader.Item("hr_libur"))
 
                 ' lnr is local and starts at 0, so numbering restarts at 1 on every load.
                 lnr = lnr + 1
@@ -453,7 +453,7 @@ Public Class FrmAbensi
                     ' From out1 the cursor jumps to column 13, Keterangan.
                     Me.GrdAbsen.ActiveRow.Cells(13).Activate()
                     SendKeys.Send("{F2}")
-                ElseIf strcol1 = "remarks" Then
+                ElseIf strcol1 = "keterangan" Then
                     Dim k As Integer
                     k = Me.GrdAbsen.ActiveCell.Column.Index
                     If Me.GrdAbsen.ActiveRow.Index < Me.GrdAbsen.Rows.Count - 1 Then
