@@ -371,7 +371,7 @@ Public Class FrmAbsensiPrint
             ' If the dates still match the chosen period exactly, the stored monthly summary is
             ' used. If the user edited either date, the totals are counted from the daily rows
             ' instead.
-            If CboPeriod.ActiveRow.Cells(1).Value = DTPTgl1.Value And CboPeriod.ActiveRow.Cells(2).Value = DTPTgl2.Value Then
+            If CboPeriod.ActiveRow IsNot Nothing AndAlso (CboPeriod.ActiveRow.Cells(1).Value = DTPTgl1.Value And CboPeriod.ActiveRow.Cells(2).Value = DTPTgl2.Value) Then
                 RekAbsensi()
             Else
                 RekAbsensi1()
@@ -532,14 +532,14 @@ Public Class FrmAbsensiPrint
                 cd_dep = IIf(IsDBNull(rd1("cd_dep")), "", rd1("cd_dep"))
                 nik = IIf(IsDBNull(rd1("nik")), "", rd1("nik"))
                 namek = IIf(IsDBNull(rd1("namek")), "", rd1("namek"))
-                jhadir = IIf(IsDBNull(rd1.GetInt16("jhadir")), "", rd1.GetInt16("jhadir"))
-                jsakit = IIf(IsDBNull(rd1.GetInt16("jsakit")), "", rd1.GetInt16("jsakit"))
-                jijin = IIf(IsDBNull(rd1.GetInt16("jijin")), "", rd1.GetInt16("jijin"))
-                jalpa = IIf(IsDBNull(rd1.GetInt16("jalpa")), "", rd1.GetInt16("jalpa"))
-                jtelat = IIf(IsDBNull(rd1.GetInt16("jlambat")), "", rd1.GetInt16("jlambat"))
-                jdinas = IIf(IsDBNull(rd1.GetInt16("jdinas")), "", rd1.GetInt16("jdinas"))
-                jcuti = IIf(IsDBNull(rd1.GetInt16("jcuti")), "", rd1.GetInt16("jcuti"))
-                jcutim = IIf(IsDBNull(rd1.GetInt16("jcutim")), "", rd1.GetInt16("jcutim"))
+                jhadir = If(IsDBNull(rd1("jhadir")), 0, rd1.GetInt16("jhadir"))
+                jsakit = If(IsDBNull(rd1("jsakit")), 0, rd1.GetInt16("jsakit"))
+                jijin = If(IsDBNull(rd1("jijin")), 0, rd1.GetInt16("jijin"))
+                jalpa = If(IsDBNull(rd1("jalpa")), 0, rd1.GetInt16("jalpa"))
+                jtelat = If(IsDBNull(rd1("jlambat")), 0, rd1.GetInt16("jlambat"))
+                jdinas = If(IsDBNull(rd1("jdinas")), 0, rd1.GetInt16("jdinas"))
+                jcuti = If(IsDBNull(rd1("jcuti")), 0, rd1.GetInt16("jcuti"))
+                jcutim = If(IsDBNull(rd1("jcutim")), 0, rd1.GetInt16("jcutim"))
                 For j = 0 To DtDep.Rows.Count - 1
                     If cd_dep.Trim = DtDep.Rows(j).Item(1).ToString.Trim Then
 
