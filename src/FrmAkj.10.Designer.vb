@@ -171,7 +171,7 @@ Partial Class FrmAkj
         Appearance40.Image = Global.NorneMex.My.Resources.Resources.gbrsave
         ButtonTool74.SharedPropsInternal.AppearancesLarge.Appearance = Appearance40
         ButtonTool74.SharedPropsInternal.Caption = "Simpan"
-        ButtonTool74.SharedPropsInternal.Shortcut = System.Windows.Forms.Shortcut.CtrlK
+        ButtonTool74.SharedPropsInternal.Shortcut = System.Windows.Forms.Shortcut.CtrlS
         ButtonTool74.SharedPropsInternal.ToolTipText = "Simpan"
         Appearance41.Image = Global.NorneMex.My.Resources.Resources.gbrdelete
         ButtonTool75.SharedPropsInternal.AppearancesLarge.Appearance = Appearance41
