@@ -24,12 +24,13 @@ Partial Public Class FrmAkj
             Else
                 ' Column 5 is 1 only on rows added in this form, so only rows with 0 are already
                 ' stored and need a database delete; new rows just leave the grid.
-                If GrdBahasa.ActiveRow.Cells(5).Value = 0 Then
+                For Each delRow As UltraGridRow In e.Rows
+                If delRow.Cells(5).Value = 0 Then
                     'tabel yang lain
                     strno = TBoxNik.Text.Trim
                     ' A stored row is found by branch, the trimmed NIK and the line number in
                     ' column 7, which must match the keys used when the row was saved.
-                    myLine = GrdBahasa.ActiveRow.Cells(7).Value
+                    myLine = delRow.Cells(7).Value
 
                     myConnection = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
                     Try
@@ -45,10 +46,13 @@ Partial Public Class FrmAkj
                         myCommand.ExecuteNonQuery()
                     Catch myerror As Exception
                         MessageBox.Show("Error Code " & myerror.Message)
+                        e.Cancel = True
                     End Try
                     ' This runs after the Try even when Open failed.
                     myConnection.Close()
+                    If e.Cancel Then Exit For
                 End If
+                Next
             End If
         End If
     End Sub
@@ -276,6 +280,7 @@ Partial Public Class FrmAkj
                         myCommand.ExecuteNonQuery()
                     Catch myerror As Exception
                         MessageBox.Show("Error Code " & myerror.Message)
+                        e.Cancel = True
                     End Try
                     myConnection.Close()
                 End If
