@@ -39,6 +39,7 @@ Partial Public Class FrmAkj
                     myCommand.ExecuteNonQuery()
                 Catch ex As Exception
                     MessageBox.Show("Error Code " & ex.Message)
+                    e.Cancel = True
                 End Try
                 ' This runs after the Try whether or not the delete succeeded, so the connection
                 ' is closed on both paths.
