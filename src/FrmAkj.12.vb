@@ -256,34 +256,45 @@ Partial Public Class FrmAkj
             e.Cancel = True
             Exit Sub
         End If
-        dlgdel = MessageBox.Show("Hapus baris " & grdsk.ActiveRow.Cells(0).Value & ", Lanjut ?", _
+        Dim nos As String = ""
+        For Each selRow As UltraGridRow In e.Rows
+            If nos <> "" Then nos &= ", "
+            nos &= selRow.Cells(0).Value
+        Next
+        dlgdel = MessageBox.Show("Hapus baris " & nos & ", Lanjut ?", _
                                   "Hapus Baris?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If DialogResult.No = dlgdel Then
             e.Cancel = True
-        ElseIf grdsk.ActiveRow.Cells(7).Value = 0 Then
-            Dim conn As MySqlConnection = New MySqlConnection
-            nik = TBoxNik.Text.Trim
-            ' Column 9 holds the row's saved line number, which identifies it for the employee,
-            ' together with the branch and the NIK typed in TBoxNik.
-            lin = grdsk.ActiveRow.Cells(9).Value
-            conn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
-            Try
-                conn.Open()
-                ' The values are passed as parameters rather than joined into the SQL text. The
-                ' line number is sent as a string.
-                mySQL = "DELETE FROM apkk_sdrkdg WHERE `branch`=@branch AND `nik`=@nik AND `line`=@line"
-                myCommand = New MySqlCommand(mySQL, conn)
-                myCommand.Parameters.AddWithValue("@branch", strgbra)
-                myCommand.Parameters.AddWithValue("@nik", nik)
-                myCommand.Parameters.AddWithValue("@line", CStr(lin))
-                myCommand.ExecuteNonQuery()
+        Else
+            For Each delRow As UltraGridRow In e.Rows
+                If delRow.Cells(7).Value = 0 Then
+                    Dim conn As MySqlConnection = New MySqlConnection
+                    nik = TBoxNik.Text.Trim
+                    ' Column 9 holds the row's saved line number, which identifies it for the employee,
+                    ' together with the branch and the NIK typed in TBoxNik.
+                    lin = delRow.Cells(9).Value
+                    conn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
+                    Try
+                        conn.Open()
+                        ' The values are passed as parameters rather than joined into the SQL text. The
+                        ' line number is sent as a string.
+                        mySQL = "DELETE FROM apkk_sdrkdg WHERE `branch`=@branch AND `nik`=@nik AND `line`=@line"
+                        myCommand = New MySqlCommand(mySQL, conn)
+                        myCommand.Parameters.AddWithValue("@branch", strgbra)
+                        myCommand.Parameters.AddWithValue("@nik", nik)
+                        myCommand.Parameters.AddWithValue("@line", CStr(lin))
+                        myCommand.ExecuteNonQuery()
 
-            Catch ex As Exception
-                MessageBox.Show("Error Code " & ex.Message)
-            End Try
-            ' The catch does not rethrow, so the connection is closed both after success and after
-            ' an error.
-            conn.Close()
+                    Catch ex As Exception
+                        MessageBox.Show("Error Code " & ex.Message)
+                        e.Cancel = True
+                    End Try
+                    ' The catch does not rethrow, so the connection is closed both after success and after
+                    ' an error.
+                    conn.Close()
+                    If e.Cancel Then Exit For
+                End If
+            Next
         End If
     End Sub
 
