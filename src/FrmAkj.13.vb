@@ -53,6 +53,7 @@ Partial Public Class FrmAkj
 
                 Catch ex As Exception
                     MessageBox.Show("Error Code " & ex.Message)
+                    e.Cancel = True
                 End Try
 
                 mysqlconn.Close()
@@ -291,6 +292,7 @@ Partial Public Class FrmAkj
 
                 Catch ex As Exception
                     MessageBox.Show("Error Code " & ex.Message)
+                    e.Cancel = True
                 End Try
 
                 mysqlconn.Close()
