@@ -201,6 +201,7 @@ Partial Public Class FrmAkj
 
 
         ErrProv.Clear()
+        If stats = True Then ErrProv.SetError(TBoxNama, "Nama tidak boleh kosong")
         ' Required-field checks run only when strstat is empty.
         If strstat = "" Then
             If Tboxtmplhr.Text.Trim = "" Then
@@ -572,6 +573,9 @@ Partial Public Class FrmAkj
                 End If
             Catch ex As Exception
                 MessageBox.Show("Error code: " & ex.Message.ToString)
+                Conn.Close()
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
             Conn.Close()
         End If
@@ -617,6 +621,7 @@ Partial Public Class FrmAkj
                 ' Leaves with the form intact so the record stays visible.
                 If intjlhabsensi > 0 Then
                     MessageBox.Show(TBoxNama.Text + " tidak bisa dihapus karna sudah ada absensi")
+                    Conn.Close()
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
@@ -864,7 +869,7 @@ Partial Public Class FrmAkj
                                 End If
                             End If
                             'hub_hub
-                            If TBoxHubungan1.Text <> oldsnm_hub Then
+                            If TBoxHubungan1.Text <> oldshub_hub Then
                                 If mySQL.Trim = "" Then
                                     mySQL = "`hub_hub`=" & Prm(TBoxHubungan1.Text)
                                 Else
@@ -1703,6 +1708,10 @@ Partial Public Class FrmAkj
                         myCommand.ExecuteNonQuery()
                     End If
                 Catch myerror As Exception
+                    MessageBox.Show("Error code: " & myerror.Message.ToString)
+                    Conn.Close()
+                    Me.Cursor = Cursors.Default
+                    Exit Sub
                 End Try
 
                 ' Detail grids are written after the main record, one statement per row. A row
