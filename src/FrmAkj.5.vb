@@ -532,13 +532,13 @@ Partial Public Class FrmAkj
                     jur = ""
                     ipk = ""
                     pend = IIf(IsDBNull(Dr1("pend")), "", Dr1("pend"))
-                    drpend = IIf(IsDBNull(Dr1.GetInt32("drpen")), 0, Dr1.GetInt32("drpen"))
-                    smppend = IIf(IsDBNull(Dr1.GetInt32("samppen")), 0, Dr1.GetInt32("samppen"))
+                    drpend = If(IsDBNull(Dr1("drpen")), 0, Dr1.GetInt32("drpen"))
+                    smppend = If(IsDBNull(Dr1("samppen")), 0, Dr1.GetInt32("samppen"))
                     sklhpend = IIf(IsDBNull(Dr1("nm_pend")), "", Dr1("nm_pend"))
                     lt = IIf(IsDBNull(Dr1("lt")), "", Dr1("lt"))
                     jur = IIf(IsDBNull(Dr1("jurusan")), "", Dr1("jurusan"))
                     ipk = IIf(IsDBNull(Dr1("ipk")), "", Dr1("ipk"))
-                    IntLine = IIf(IsDBNull(Dr1.GetInt16("line")), 0, Dr1.GetInt16("line"))
+                    IntLine = If(IsDBNull(Dr1("line")), 0, Dr1.GetInt16("line"))
                     ' Column 0 is a display number counting 1, 2, 3 in read order. It is
                     ' independent of the stored `line`, which is kept in column 10. Columns 8 and
                     ' 9 are not set here and stay at their defaults.
@@ -574,12 +574,12 @@ Partial Public Class FrmAkj
                     jur1 = ""
                     ket = ""
                     kursus = IIf(IsDBNull(Dr1("kursus")), "", Dr1("kursus"))
-                    drkus = IIf(IsDBNull(Dr1.GetInt32("drkur")), 0, Dr1.GetInt32("drkur"))
-                    smpkus = IIf(IsDBNull(Dr1.GetInt32("sampkur")), 0, Dr1.GetInt32("sampkur"))
+                    drkus = If(IsDBNull(Dr1("drkur")), 0, Dr1.GetInt32("drkur"))
+                    smpkus = If(IsDBNull(Dr1("sampkur")), 0, Dr1.GetInt32("sampkur"))
                     sklhkus = IIf(IsDBNull(Dr1("nm_pend")), "", Dr1("nm_pend"))
                     jur1 = IIf(IsDBNull(Dr1("cd_jurusan")), "", Dr1("cd_jurusan"))
                     ket = IIf(IsDBNull(Dr1("keterangan")), "", Dr1("keterangan"))
-                    IntLine = IIf(IsDBNull(Dr1.GetInt16("line")), 0, Dr1.GetInt16("line"))
+                    IntLine = If(IsDBNull(Dr1("line")), 0, Dr1.GetInt16("line"))
                     RbB += 1
                     Dim DRNew As DataRow = DtIFormal.NewRow()
                     DRNew(0) = RbB
@@ -608,7 +608,7 @@ Partial Public Class FrmAkj
                     kahliket = ""
                     kahli = IIf(IsDBNull(Dr1("skill")), "", Dr1("skill"))
                     kahliket = IIf(IsDBNull(Dr1("keterangan")), "", Dr1("keterangan"))
-                    IntLine = IIf(IsDBNull(Dr1.GetInt16("line")), 0, Dr1.GetInt16("line"))
+                    IntLine = If(IsDBNull(Dr1("line")), 0, Dr1.GetInt16("line"))
                     RbC += 1
                     Dim DRNew As DataRow = DtKeahlian.NewRow()
                     DRNew(0) = RbC
@@ -637,7 +637,7 @@ Partial Public Class FrmAkj
                     memb = IIf(IsDBNull(Dr1("membaca")), "", Dr1("membaca"))
                     bcr = IIf(IsDBNull(Dr1("berbicara")), "", Dr1("berbicara"))
                     mnls = IIf(IsDBNull(Dr1("menulis")), "", Dr1("menulis"))
-                    IntLine = IIf(IsDBNull(Dr1.GetInt16("line")), 0, Dr1.GetInt16("line"))
+                    IntLine = If(IsDBNull(Dr1("line")), 0, Dr1.GetInt16("line"))
                     RbD += 1
                     Dim DRNew As DataRow = DtBahasa.NewRow()
                     DRNew(0) = RbD
@@ -672,16 +672,16 @@ Partial Public Class FrmAkj
                     tgk1 = ""
                     ask = ""
                     nmcom = IIf(IsDBNull(Dr1("nm_com")), "", Dr1("nm_com"))
-                    tgcom = IIf(IsDBNull(Dr1.GetInt32("drpek")), 0, Dr1.GetInt32("drpek"))
-                    ssdcom = IIf(IsDBNull(Dr1.GetInt32("samp_p")), 0, Dr1.GetInt32("samp_p"))
+                    tgcom = If(IsDBNull(Dr1("drpek")), 0, Dr1.GetInt32("drpek"))
+                    ssdcom = If(IsDBNull(Dr1("samp_p")), 0, Dr1.GetInt32("samp_p"))
                     usaha = IIf(IsDBNull(Dr1("usaha")), "", Dr1("usaha"))
                     cdjab = IIf(IsDBNull(Dr1("cd_jab")), "", Dr1("cd_jab"))
                     cdjabak = IIf(IsDBNull(Dr1("cd_jabak")), "", Dr1("cd_jabak"))
-                    gjpk1 = IIf(IsDBNull(Dr1.GetInt32("gaj_p")), 0, Dr1.GetInt32("gaj_p"))
-                    gjakh1 = IIf(IsDBNull(Dr1.GetInt32("gaj_ak")), 0, Dr1.GetInt32("gaj_ak"))
+                    gjpk1 = If(IsDBNull(Dr1("gaj_p")), 0, Dr1.GetInt32("gaj_p"))
+                    gjakh1 = If(IsDBNull(Dr1("gaj_ak")), 0, Dr1.GetInt32("gaj_ak"))
                     tgk1 = IIf(IsDBNull(Dr1("tug_ak")), "", Dr1("tug_ak"))
                     ask = IIf(IsDBNull(Dr1("als_k")), "", Dr1("als_k"))
-                    IntLine = IIf(IsDBNull(Dr1.GetInt16("line")), 0, Dr1.GetInt16("line"))
+                    IntLine = If(IsDBNull(Dr1("line")), 0, Dr1.GetInt16("line"))
                     RbE += 1
                     Dim DRNew As DataRow = DtPengalaman.NewRow()
                     ' The column order differs from the SELECT. The company name goes to column 3,
@@ -718,7 +718,7 @@ Partial Public Class FrmAkj
                     ref = IIf(IsDBNull(Dr1("nama")), "", Dr1("nama"))
                     almrf = IIf(IsDBNull(Dr1("alamat")), "", Dr1("alamat"))
                     cdjabrf = IIf(IsDBNull(Dr1("cd_jab")), "", Dr1("cd_jab"))
-                    IntLine = IIf(IsDBNull(Dr1.GetInt16("line")), 0, Dr1.GetInt16("line"))
+                    IntLine = If(IsDBNull(Dr1("line")), 0, Dr1.GetInt16("line"))
                     RbF += 1
                     Dim DRNew As DataRow = DtReferensi.NewRow()
                     DRNew(0) = RbF
@@ -753,7 +753,7 @@ Partial Public Class FrmAkj
                     cdjabkel = IIf(IsDBNull(Dr1("cd_jab")), "", Dr1("cd_jab"))
                     pdkkel = IIf(IsDBNull(Dr1("cd_pend")), "", Dr1("cd_pend"))
                     pekerjaankel = IIf(IsDBNull(Dr1("pekerjaan")), "", Dr1("pekerjaan"))
-                    IntLine = IIf(IsDBNull(Dr1.GetInt16("line")), 0, Dr1.GetInt16("line"))
+                    IntLine = If(IsDBNull(Dr1("line")), 0, Dr1.GetInt16("line"))
                     RbG += 1
                     Dim DRNew As DataRow = DtKeluarga.NewRow()
                     DRNew(0) = RbG
@@ -789,7 +789,7 @@ Partial Public Class FrmAkj
                     ' crossing the names of the two locals.
                     hubungan = IIf(IsDBNull(Dr1("cd_jab")), "", Dr1("cd_jab"))
                     cd_jabkenalan = IIf(IsDBNull(Dr1("hubungan")), "", Dr1("hubungan"))
-                    IntLine = IIf(IsDBNull(Dr1.GetInt16("line")), 0, Dr1.GetInt16("line"))
+                    IntLine = If(IsDBNull(Dr1("line")), 0, Dr1.GetInt16("line"))
                     RbH += 1
                     Dim DRNew As DataRow = DtKenalan.NewRow()
                     DRNew(0) = RbH
@@ -821,14 +821,14 @@ Partial Public Class FrmAkj
                     jkeg = ""
                     cabkeg = ""
                     nmorg = IIf(IsDBNull(Dr1("nama")), "", Dr1("nama"))
-                    drorgiatan = IIf(IsDBNull(Dr1.GetInt32("dari")), 0, Dr1.GetInt32("dari"))
-                    smporgiatan = IIf(IsDBNull(Dr1.GetInt32("sampai")), 0, Dr1.GetInt32("sampai"))
+                    drorgiatan = If(IsDBNull(Dr1("dari")), 0, Dr1.GetInt32("dari"))
+                    smporgiatan = If(IsDBNull(Dr1("sampai")), 0, Dr1.GetInt32("sampai"))
                     lokasi = IIf(IsDBNull(Dr1("alamat")), "", Dr1("alamat"))
                     ' A NULL telephone becomes 0 and is stored as the text "0", not "".
                     telpkeg = IIf(IsDBNull(Dr1("telepon")), 0, Dr1("telepon"))
                     jkeg = IIf(IsDBNull(Dr1("jns_organisasi")), "", Dr1("jns_organisasi"))
                     cabkeg = IIf(IsDBNull(Dr1("cd_jab")), "", Dr1("cd_jab"))
-                    IntLine = IIf(IsDBNull(Dr1.GetInt16("line")), 0, Dr1.GetInt16("line"))
+                    IntLine = If(IsDBNull(Dr1("line")), 0, Dr1.GetInt16("line"))
                     RbJ += 1
                     Dim DRNew As DataRow = DtKegiatan.NewRow()
                     DRNew(0) = RbJ
