@@ -925,7 +925,7 @@ Partial Class FrmAkj
         '
         'DataColumn78
         '
-        Me.DataColumn78.ColumnName = "upd "
+        Me.DataColumn78.ColumnName = "upd"
         Me.DataColumn78.DataType = GetType(Short)
         Me.DataColumn78.DefaultValue = CType(0, Short)
         '
