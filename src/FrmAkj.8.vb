@@ -77,26 +77,31 @@ Partial Public Class FrmAkj
             Exit Sub
         End If
         Dim msstr As DialogResult
-        ' The prompt and the database key come from the active row, not from the row list in e.
+        ' The prompt comes from the active row. The database keys come from the row list in e.
         msstr = MessageBox.Show("Hapus baris " & GrdFormal.ActiveRow.Cells(0).Value & ", Lanjut ?", "Hapus Baris?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If msstr = Windows.Forms.DialogResult.No Then
             e.Cancel = True
-        ElseIf GrdFormal.ActiveRow.Cells(8).Value = 0 Then
+        Else
             Dim myConn As New MySqlConnection
             Dim ckNik As String = TBoxNik.Text.Trim
-            Dim ckNo As Integer = GrdFormal.ActiveRow.Cells(10).Value
             myConn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
             Try
-                myConn.Open()
-                mySQL = "DELETE FROM apk_pformal WHERE `branch`=@branch AND `nik`=@nik AND `line`=@line"
-                myCommand = New MySqlCommand(mySQL, myConn)
-                ' A missing branch is sent as an empty string rather than as a null parameter.
-                myCommand.Parameters.AddWithValue("@branch", If(strgbra, ""))
-                myCommand.Parameters.AddWithValue("@nik", ckNik)
-                myCommand.Parameters.AddWithValue("@line", CStr(ckNo))
-                myCommand.ExecuteNonQuery()
+                For Each delRow As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                    If delRow.Cells(8).Value = 0 Then
+                        Dim ckNo As Integer = delRow.Cells(10).Value
+                        If myConn.State <> ConnectionState.Open Then myConn.Open()
+                        mySQL = "DELETE FROM apk_pformal WHERE `branch`=@branch AND `nik`=@nik AND `line`=@line"
+                        myCommand = New MySqlCommand(mySQL, myConn)
+                        ' A missing branch is sent as an empty string rather than as a null parameter.
+                        myCommand.Parameters.AddWithValue("@branch", If(strgbra, ""))
+                        myCommand.Parameters.AddWithValue("@nik", ckNik)
+                        myCommand.Parameters.AddWithValue("@line", CStr(ckNo))
+                        myCommand.ExecuteNonQuery()
+                    End If
+                Next
             Catch MyerrSQL As Exception
                 MessageBox.Show("Error Code " & MyerrSQL.Message)
+                e.Cancel = True
             End Try
             ' This runs whether or not the delete failed, because the Catch does not exit.
             myConn.Close()
@@ -310,21 +315,26 @@ Partial Public Class FrmAkj
         msstr = MessageBox.Show("Hapus baris " & GrdIFormal.ActiveRow.Cells(0).Value & ", Lanjut ?", "Hapus Baris?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If msstr = Windows.Forms.DialogResult.No Then
             e.Cancel = True
-        ElseIf GrdIFormal.ActiveRow.Cells(7).Value = 0 Then
+        Else
             Dim myConn As New MySqlConnection
             Dim ckNik As String = TBoxNik.Text.Trim
-            Dim ckNo As Integer = GrdIFormal.ActiveRow.Cells(9).Value
             myConn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
             Try
-                myConn.Open()
-                mySQL = "DELETE FROM apk_pinformal WHERE `branch`=@branch AND `nik`=@nik AND `line`=@line"
-                myCommand = New MySqlCommand(mySQL, myConn)
-                myCommand.Parameters.AddWithValue("@branch", If(strgbra, ""))
-                myCommand.Parameters.AddWithValue("@nik", ckNik)
-                myCommand.Parameters.AddWithValue("@line", CStr(ckNo))
-                myCommand.ExecuteNonQuery()
+                For Each delRow As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                    If delRow.Cells(7).Value = 0 Then
+                        Dim ckNo As Integer = delRow.Cells(9).Value
+                        If myConn.State <> ConnectionState.Open Then myConn.Open()
+                        mySQL = "DELETE FROM apk_pinformal WHERE `branch`=@branch AND `nik`=@nik AND `line`=@line"
+                        myCommand = New MySqlCommand(mySQL, myConn)
+                        myCommand.Parameters.AddWithValue("@branch", If(strgbra, ""))
+                        myCommand.Parameters.AddWithValue("@nik", ckNik)
+                        myCommand.Parameters.AddWithValue("@line", CStr(ckNo))
+                        myCommand.ExecuteNonQuery()
+                    End If
+                Next
             Catch MyerrSQL As Exception
                 MessageBox.Show("Error Code " & MyerrSQL.Message)
+                e.Cancel = True
             End Try
             myConn.Close()
         End If
