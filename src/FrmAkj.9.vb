@@ -19,7 +19,7 @@ Partial Public Class FrmAkj
             If IsNothing(GrdIFormal.ActiveCell) And GrdIFormal.Rows.Count = 0 Then
                 Dim dr As DataRow
                 dr = DtIFormal.NewRow()
-                dr(5) = 1 'intlinekk
+                dr(0) = 1 'intlinekk
                 ' Column 7 is set to 1 on every row this form adds.
                 dr(7) = 1
                 DtIFormal.Rows.Add(dr)
@@ -212,6 +212,7 @@ Partial Public Class FrmAkj
                         myCommand.ExecuteNonQuery()
                     Catch Excep As Exception
                         MessageBox.Show("Error Code " & Excep.Message)
+                        e.Cancel = True
                     End Try
                     ' Runs after the Try whether or not the delete succeeded.
                     dbConn.Close()
