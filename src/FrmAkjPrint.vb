@@ -373,6 +373,7 @@ Public Class FrmAkjPrint
             strnik = TBoxNik1.Text.Trim
             Dim TglLahir, TglAwlKontrak, TglAhrKontrak, TglMskKrj As Date
             Dim TglAyah, TglIbu, TglSuami, TglIstri, TglAnak1, TglAnak2, TglAnak3 As Date
+            Try
             MyConA.Open()
 
             SqlSC = "select distinct `namek`,`tmplahir`,`jns_kl`,`agama`,`keturunan`,`tgl_lhr`,`warga_type`,`no_ktp`, `no_SIM`, `sts_kawin`, `alamat`, `tlp_hp`, `sts_rmh`, `hby`, `pend_thr`, `gelar`, `refensi`, `nm_hub`, `hub_hub`, `almt_hub`, `nm_hub2`, `hub_hub2`, `almt_hub2`,`lingk_pekerjaan`, `jns_pek`, `ket_kondisi`, `kerja_shift`, `alasan_shift`, `ganti_rotasi`, `alasan_ganti`, `lembur`," & _
@@ -461,15 +462,15 @@ Public Class FrmAkjPrint
                 ' A failing conversion here is swallowed and leaves the date variable holding its
                 ' earlier value.
                 Try
-                    strAwlKontrak = "1"
                     TglAwlKontrak = IIf(IsDBNull(RdX("tglawl_kontrak")), Now, RdX("tglawl_kontrak"))
+                    strAwlKontrak = "1"
                 Catch ex As Exception
 
                 End Try
                 strAhrKontrak = ""
                 Try
-                    strAhrKontrak = "1"
                     TglAhrKontrak = IIf(IsDBNull(RdX("tglahr_kontrak")), Now, RdX("tglahr_kontrak"))
+                    strAhrKontrak = "1"
                 Catch ex As Exception
 
                 End Try
@@ -788,8 +789,8 @@ Public Class FrmAkjPrint
             DsPA1.Tables("DtAkjPFormal").Rows.Add(Dr)
             While RdX.Read
                 strPend = IIf(IsDBNull(RdX("pend")), "", RdX("pend"))
-                strDrPen = IIf(IsDBNull(RdX.GetInt32("drpen")), 0, RdX.GetInt32("drpen"))
-                strSampPen = IIf(IsDBNull(RdX.GetInt32("samppen")), 0, RdX.GetInt32("samppen"))
+                strDrPen = If(IsDBNull(RdX("drpen")), 0, RdX.GetInt32("drpen"))
+                strSampPen = If(IsDBNull(RdX("samppen")), 0, RdX.GetInt32("samppen"))
                 strNmPend = IIf(IsDBNull(RdX("nm_pend")), "", RdX("nm_pend"))
                 strLt = IIf(IsDBNull(RdX("lt")), "", RdX("lt"))
                 strJurusan = IIf(IsDBNull(RdX("jurusan")), "", RdX("jurusan"))
@@ -897,13 +898,13 @@ Public Class FrmAkjPrint
             RdX = CmdX.ExecuteReader
             While RdX.Read
                 strNmCom = IIf(IsDBNull(RdX("nm_com")), "", RdX("nm_com"))
-                strDrPek = IIf(IsDBNull(RdX.GetInt16("drpek")), 0, RdX.GetInt16("drpek"))
-                strSampP = IIf(IsDBNull(RdX.GetInt16("samp_p")), 0, RdX.GetInt16("samp_p"))
+                strDrPek = If(IsDBNull(RdX("drpek")), 0, RdX.GetInt16("drpek"))
+                strSampP = If(IsDBNull(RdX("samp_p")), 0, RdX.GetInt16("samp_p"))
                 strUsaha = IIf(IsDBNull(RdX("usaha")), "", RdX("usaha"))
                 strJabatan = IIf(IsDBNull(RdX("cd_jab")), "", RdX("cd_jab"))
                 strJabAk = IIf(IsDBNull(RdX("cd_jabak")), "", RdX("cd_jabak"))
-                strGajP = IIf(IsDBNull(RdX.GetInt32("gaj_p")), 0, RdX.GetInt32("gaj_p"))
-                strGajAk = IIf(IsDBNull(RdX.GetInt32("gaj_ak")), 0, RdX.GetInt32("gaj_ak"))
+                strGajP = If(IsDBNull(RdX("gaj_p")), 0, RdX.GetInt32("gaj_p"))
+                strGajAk = If(IsDBNull(RdX("gaj_ak")), 0, RdX.GetInt32("gaj_ak"))
                 strTugAk = IIf(IsDBNull(RdX("tug_ak")), "", RdX("tug_ak"))
                 strAlsK = IIf(IsDBNull(RdX("als_k")), "", RdX("als_k"))
                 ' Work history uses blocks 6 wide over ten fields, columns 0 to 59 of DtAkjKer.
@@ -1016,8 +1017,8 @@ Public Class FrmAkjPrint
             DsPA1.Tables("DtAkjAK").Rows.Add(Dr)
             While RdX.Read
                 strNmOrg = IIf(IsDBNull(RdX("nama")), "", RdX("nama"))
-                strDari = IIf(IsDBNull(RdX.GetInt32("dari")), 0, RdX.GetInt32("dari"))
-                strSampai = IIf(IsDBNull(RdX.GetInt32("sampai")), 0, RdX.GetInt32("sampai"))
+                strDari = If(IsDBNull(RdX("dari")), 0, RdX.GetInt32("dari"))
+                strSampai = If(IsDBNull(RdX("sampai")), 0, RdX.GetInt32("sampai"))
                 strAlmtOrg = IIf(IsDBNull(RdX("alamat")), "", RdX("alamat"))
                 ' A missing phone becomes 0, so the address cell then ends in " , 0".
                 strTelepon = IIf(IsDBNull(RdX("telepon")), 0, RdX("telepon"))
@@ -1036,7 +1037,13 @@ Public Class FrmAkjPrint
             End While
             RdX.Close()
 
-            MyConA.Close()
+            Catch myerror As Exception
+                MessageBox.Show("Error code " & myerror.Message)
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            Finally
+                MyConA.Close()
+            End Try
 
 
             Dim MyRptP As New RptFrmAkj
