@@ -141,7 +141,7 @@ Public Class FrmApiSDDepositPrint
         Dim strbra As String = strgbra
         ' Ptampil1 counts the opening balance from the first of Dtp1's month, so both dates must
         ' share a month.
-        If Dtp1.Value.Month <> Dtp2.Value.Month Then
+        If Dtp1.Value.Month <> Dtp2.Value.Month Or Dtp1.Value.Year <> Dtp2.Value.Year Or Dtp2.Value.Date < Dtp1.Value.Date Then
             ErrProv.SetError(Dtp2, "Harus dalam bulan yang sama")
             Dtp2.Focus()
             Me.Cursor = Cursors.Default
