@@ -21,6 +21,7 @@ Public Class FrmApiSdTrx
     Public DtChip, DtSales, DtBra As New DataTable
     Dim mySQL As String
     Dim strpes As String
+    Dim strlistbra As String = ""
     Dim myCommand As MySqlCommand
     ''' <summary>
     ''' This is the server date, captured at load, that decides which context-menu actions are
@@ -114,6 +115,7 @@ Public Class FrmApiSdTrx
             Loop
             myreaderd.Close()
         Catch myerror As Exception
+            MessageBox.Show("Error Code " + myerror.Message)
         End Try
         mycn.Close()
         CBoChip.DataSource = DtChip
@@ -186,6 +188,7 @@ Public Class FrmApiSdTrx
         ' with the combo focused and no query run.
         If CboBra.Visible = True And CboBra.Text = "" Then
             CboBra.Focus()
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         ' The branch code is looked up from the displayed name. If no name matches, the user's own
@@ -199,6 +202,7 @@ Public Class FrmApiSdTrx
             Next
         End If
         cmdSearch.Parameters.AddWithValue("@bra", strbra)
+        strlistbra = strbra
         kbb = "a.`tgl`=@tgl"
         ' The date is sent as a yyyyMMdd string to match the stored tgl value.
         cmdSearch.Parameters.AddWithValue("@tgl", DtpTrx.Value.ToString("yyyyMMdd"))
@@ -471,6 +475,7 @@ Public Class FrmApiSdTrx
 
         If CboBra.Visible = True And CboBra.Text = "" Then
             CboBra.Focus()
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         If CboBra.Visible = True Then
@@ -615,6 +620,7 @@ Public Class FrmApiSdTrx
 
         If CboBra.Visible = True And CboBra.Text = "" Then
             CboBra.Focus()
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         If CboBra.Visible = True Then
@@ -626,6 +632,7 @@ Public Class FrmApiSdTrx
             Next
         End If
         cmdSearch.Parameters.AddWithValue("@bra", strbra)
+        strlistbra = strbra
         kbb = "`tanggal`=@tgl"
         cmdSearch.Parameters.AddWithValue("@tgl", DtpTrx.Value.ToString("yyyyMMdd"))
         If TBoxHp.Text.Trim <> "" Then
@@ -880,7 +887,7 @@ Public Class FrmApiSdTrx
                     strinfo = " Stok Anda : " & vbNewLine
                     If str.Contains("Stok anda") Then
                         Dim pss As Integer = InStr(str, ". Ref", CompareMethod.Text)
-                        str = Microsoft.VisualBasic.Left(str, str.Length - pss).Replace(".", "").Trim
+                        str = Microsoft.VisualBasic.Left(str, If(pss > 0, pss - 1, str.Length)).Replace(".", "").Trim
 
                         Dim sw1() = str.Split(",")
                         For i As Integer = 0 To sw1.Length - 1 Step 1
@@ -943,77 +950,77 @@ Public Class FrmApiSdTrx
 
                         If str.Contains("Stok anda") Then
                             Dim pss As Integer = InStr(str, ". Ref", CompareMethod.Text)
-                            str = Microsoft.VisualBasic.Left(str, str.Length - pss).Replace(".", "").Trim
+                            str = Microsoft.VisualBasic.Left(str, If(pss > 0, pss - 1, str.Length)).Replace(".", "").Trim
 
                             Dim sw1() = str.Split(",")
                             For i As Integer = 0 To sw1.Length - 1 Step 1
                                 If i > 0 Then
                                     Dim sw2() = sw1(i).Split(":")
                                     If sw2.Length = 2 Then
-                                        ' This index check can never pass once sw2 has exactly two
-                                        ' parts, so the "Stok anda" form never fills these values
-                                        ' and any such row counts as zero in the difference.
-                                        If IsNumeric(sw2(2)) Then
+                                        ' The value after the colon is read only when it is
+                                        ' numeric, and the item's position picks the
+                                        ' denomination it fills.
+                                        If IsNumeric(sw2(1)) Then
                                             Select Case i
                                                 Case 1
                                                     If ctr = 1 Then
-                                                        pp1 = Integer.Parse(sw2(2))
+                                                        pp1 = Integer.Parse(sw2(1))
                                                     Else
-                                                        pi1 = Integer.Parse(sw2(2))
+                                                        pi1 = Integer.Parse(sw2(1))
                                                     End If
                                                 Case 2
                                                     If ctr = 1 Then
-                                                        pp5 = Integer.Parse(sw2(2))
+                                                        pp5 = Integer.Parse(sw2(1))
                                                     Else
-                                                        pi5 = Integer.Parse(sw2(2))
+                                                        pi5 = Integer.Parse(sw2(1))
                                                     End If
                                                 Case 3
                                                     If ctr = 1 Then
-                                                        pp8 = Integer.Parse(sw2(2))
+                                                        pp8 = Integer.Parse(sw2(1))
                                                     Else
-                                                        pi8 = Integer.Parse(sw2(2))
+                                                        pi8 = Integer.Parse(sw2(1))
                                                     End If
                                                 Case 4
                                                     If ctr = 1 Then
-                                                        pp10 = Integer.Parse(sw2(2))
+                                                        pp10 = Integer.Parse(sw2(1))
                                                     Else
-                                                        pi10 = Integer.Parse(sw2(2))
+                                                        pi10 = Integer.Parse(sw2(1))
                                                     End If
                                                 Case 5
                                                     If ctr = 1 Then
-                                                        pp12 = Integer.Parse(sw2(2))
+                                                        pp12 = Integer.Parse(sw2(1))
                                                     Else
-                                                        pi12 = Integer.Parse(sw2(2))
+                                                        pi12 = Integer.Parse(sw2(1))
                                                     End If
                                                 Case 6
                                                     If ctr = 1 Then
-                                                        pp20 = Integer.Parse(sw2(2))
+                                                        pp20 = Integer.Parse(sw2(1))
                                                     Else
-                                                        pi20 = Integer.Parse(sw2(2))
+                                                        pi20 = Integer.Parse(sw2(1))
                                                     End If
                                                 Case 7
                                                     If ctr = 1 Then
-                                                        pp25 = Integer.Parse(sw2(2))
+                                                        pp25 = Integer.Parse(sw2(1))
                                                     Else
-                                                        pi25 = Integer.Parse(sw2(2))
+                                                        pi25 = Integer.Parse(sw2(1))
                                                     End If
                                                 Case 8
                                                     If ctr = 1 Then
-                                                        pp30 = Integer.Parse(sw2(2))
+                                                        pp30 = Integer.Parse(sw2(1))
                                                     Else
-                                                        pi30 = Integer.Parse(sw2(2))
+                                                        pi30 = Integer.Parse(sw2(1))
                                                     End If
                                                 Case 9
                                                     If ctr = 1 Then
-                                                        pp50 = Integer.Parse(sw2(2))
+                                                        pp50 = Integer.Parse(sw2(1))
                                                     Else
-                                                        pi50 = Integer.Parse(sw2(2))
+                                                        pi50 = Integer.Parse(sw2(1))
                                                     End If
                                                 Case 10
                                                     If ctr = 1 Then
-                                                        pp100 = Integer.Parse(sw2(2))
+                                                        pp100 = Integer.Parse(sw2(1))
                                                     Else
-                                                        pi100 = Integer.Parse(sw2(2))
+                                                        pi100 = Integer.Parse(sw2(1))
                                                     End If
                                             End Select
 
@@ -1201,7 +1208,7 @@ Public Class FrmApiSdTrx
                         mycn.Open()
                         mySQL = "select progress from sdb_sms where branch=@branch and trno=@trno"
                         myCommand = New MySqlCommand(mySQL, mycn)
-                        myCommand.Parameters.AddWithValue("@branch", strgbra)
+                        myCommand.Parameters.AddWithValue("@branch", strlistbra)
                         myCommand.Parameters.AddWithValue("@trno", GrdTrx.ActiveRow.Cells(2).Value)
                         Dim myreader As MySqlDataReader = myCommand.ExecuteReader()
                         Do While myreader.Read()
@@ -1218,7 +1225,7 @@ Public Class FrmApiSdTrx
                             mySQL = "UPDATE `api_sales_ar_limit` SET `deposit_limit`=`deposit_limit`+@total WHERE `branch`=@branch and `code`=@code"
                             myCommand = New MySqlCommand(mySQL, mycn)
                             myCommand.Parameters.AddWithValue("@total", GrdTrx.ActiveRow.Cells(7).Value)
-                            myCommand.Parameters.AddWithValue("@branch", strgbra)
+                            myCommand.Parameters.AddWithValue("@branch", strlistbra)
                             myCommand.Parameters.AddWithValue("@code", GrdTrx.ActiveRow.Cells(10).Text)
                             myCommand.ExecuteNonQuery()
                             ' The reply text is written into cell 18 first, because the sdb_sms
@@ -1235,7 +1242,7 @@ Public Class FrmApiSdTrx
                             myCommand.Parameters.AddWithValue("@action", strusr)
                             myCommand.Parameters.AddWithValue("@jamend", mylocTime)
                             myCommand.Parameters.AddWithValue("@balas", GrdTrx.ActiveRow.Cells(18).Text.Trim)
-                            myCommand.Parameters.AddWithValue("@branch", strgbra)
+                            myCommand.Parameters.AddWithValue("@branch", strlistbra)
                             myCommand.Parameters.AddWithValue("@trno", GrdTrx.ActiveRow.Cells(2).Value)
                             myCommand.ExecuteNonQuery()
                         End If
@@ -1268,7 +1275,7 @@ Public Class FrmApiSdTrx
                         mycn.Open()
                         mySQL = "select progress from sdb_sms where branch=@branch and trno=@trno"
                         myCommand = New MySqlCommand(mySQL, mycn)
-                        myCommand.Parameters.AddWithValue("@branch", strgbra)
+                        myCommand.Parameters.AddWithValue("@branch", strlistbra)
                         myCommand.Parameters.AddWithValue("@trno", GrdTrx.ActiveRow.Cells(2).Value)
                         Dim myreader As MySqlDataReader = myCommand.ExecuteReader()
                         Do While myreader.Read()
@@ -1282,7 +1289,7 @@ Public Class FrmApiSdTrx
                             mySQL = "UPDATE `api_sales_ar_limit` SET `deposit_limit`=`deposit_limit`-@total WHERE `branch`=@branch and `code`=@code"
                             myCommand = New MySqlCommand(mySQL, mycn)
                             myCommand.Parameters.AddWithValue("@total", GrdTrx.ActiveRow.Cells(7).Value)
-                            myCommand.Parameters.AddWithValue("@branch", strgbra)
+                            myCommand.Parameters.AddWithValue("@branch", strlistbra)
                             myCommand.Parameters.AddWithValue("@code", GrdTrx.ActiveRow.Cells(10).Text)
                             myCommand.ExecuteNonQuery()
 
@@ -1293,7 +1300,7 @@ Public Class FrmApiSdTrx
                             myCommand = New MySqlCommand(mySQL, mycn)
                             myCommand.Parameters.AddWithValue("@action", strusr)
                             myCommand.Parameters.AddWithValue("@jamend", mylocTime)
-                            myCommand.Parameters.AddWithValue("@branch", strgbra)
+                            myCommand.Parameters.AddWithValue("@branch", strlistbra)
                             myCommand.Parameters.AddWithValue("@trno", GrdTrx.ActiveRow.Cells(2).Value)
                             myCommand.ExecuteNonQuery()
                             GrdTrx.Refresh()
@@ -1329,7 +1336,7 @@ Public Class FrmApiSdTrx
                     ' taken from the hidden column 7.
                     mySQL = mySQL & " UPDATE api_sms_out SET status=0,sms_queue_id='',date_edit=now() where branch=@branch and line=@line; "
                     myCommand = New MySqlCommand(mySQL, mycn)
-                    myCommand.Parameters.AddWithValue("@branch", strgbra)
+                    myCommand.Parameters.AddWithValue("@branch", strlistbra)
                     myCommand.Parameters.AddWithValue("@line", GrdTrx.ActiveRow.Cells(7).Value)
                     myCommand.ExecuteNonQuery()
                     ' Only the grid cell is changed here. The list is not reloaded.
@@ -1352,8 +1359,8 @@ Public Class FrmApiSdTrx
                 Intdetik = Intdetik + 1
                 ' The timer ticks once a second (Interval 1000), so Intdetik counts seconds. With
                 ' NUDRefresh = 5, the reload happens when Intdetik reaches 300, since 300 / 60 =
-                ' 5. The division is not integer division, so only an exact multiple matches.
-                If Intdetik / 60 = NUDRefresh.Value Then
+                ' 5. The reload happens once Intdetik / 60 reaches or passes NUDRefresh.
+                If Intdetik / 60 >= NUDRefresh.Value Then
                     Intdetik = 0
                     GrdTrx.DataSource = Nothing
                     If RBtn1.Checked Then
