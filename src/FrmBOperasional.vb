@@ -7,6 +7,7 @@ Public Class FrmBOperasional
     Dim mySQL As String
     Dim strpes As String
     Dim myCommand As MySqlCommand
+    Dim boosimpan As Boolean
 
     Private Sub FrmBOperasional_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         EMCorpuser1.F_frmrights(strgrp, "penjualan531")
@@ -41,11 +42,11 @@ Public Class FrmBOperasional
             Case 0 'new
                 PClear()
                 Ptampil()
-            ' Every save or delete reloads the grid afterwards. This resets the new and upd flags
-            ' to their default of 0.
+            ' A delete, and a save that succeeded, reload the grid afterwards. This resets the new
+            ' and upd flags to their default of 0. A failed save keeps the edits to save again.
             Case 1 'save
                 PSaved("")
-                Ptampil()
+                If boosimpan Then Ptampil()
             Case 2 'delete
                 PSaved("D")
                 Ptampil()
@@ -105,9 +106,12 @@ Public Class FrmBOperasional
         Dim boo As Boolean = False
         Dim mycn As New MySqlConnection
         Dim cmd As New MySqlCommand
+        Dim trans As MySqlTransaction = Nothing
+        boosimpan = False
         mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         Try
             mycn.Open()
+            trans = mycn.BeginTransaction()
             Dim R As Infragistics.Win.UltraWinGrid.UltraGridRow
             Dim inew, iupd As Integer
             Dim mystr As String
@@ -121,7 +125,7 @@ Public Class FrmBOperasional
                     ' Insert and update are chosen by the hidden flags: new (cell 3) for rows
                     ' added in the grid, upd (cell 4) for loaded rows that were edited. A row with
                     ' neither flag set is not written.
-                    If inew = 1 Then
+                    If inew = 1 AndAlso intCreate = 1 Then
                         mystr = "INSERT INTO `mu_operational`(`user_edit`,`grpe`,`branch`,`jam1`,`jam2`,`nilai`)"
                         mystr = mystr & " VALUES(@user,@grp,@branch,@jam1,@jam2,@nilai)"
                     ElseIf iupd = 1 Then
@@ -130,7 +134,7 @@ Public Class FrmBOperasional
 
                     End If
                     If mystr <> "" Then
-                        myCommand = New MySqlCommand(mystr, mycn)
+                        myCommand = New MySqlCommand(mystr, mycn, trans)
                         myCommand.Parameters.AddWithValue("@user", strusr)
                         myCommand.Parameters.AddWithValue("@grp", strgrp)
                         myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -142,6 +146,8 @@ Public Class FrmBOperasional
                     End If
                 End If
             Next
+            trans.Commit()
+            boosimpan = True
             strpes = ""
             If strstat = "D" Then
                 MessageBox.Show(" Data telah dihapus ")
@@ -149,6 +155,12 @@ Public Class FrmBOperasional
                 MessageBox.Show(" Data telah disimpan")
             End If
         Catch ex As Exception
+            If trans IsNot Nothing Then
+                Try
+                    trans.Rollback()
+                Catch
+                End Try
+            End If
             MessageBox.Show("Error code: " & ex.Message.ToString)
         End Try
 
@@ -163,26 +175,31 @@ Public Class FrmBOperasional
             e.Cancel = True
             Exit Sub
         End If
-        ' Both the prompt and the delete act on the active row. The rows in the event arguments
-        ' are not read.
+        ' The prompt names the active row. The delete acts on every row in the event arguments.
         Dim result As DialogResult = MessageBox.Show("Hapus baris " & GridHJual.ActiveRow.Cells(0).Value & ", Lanjut ?", "Hapus Baris?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If result = DialogResult.No Then
             e.Cancel = True
         Else
             ' Only rows loaded from the table (new = 0) can be deleted. They are removed from the
-            ' database at once, by branch and line, not on the next save. Deleting an unsaved new
-            ' row is cancelled.
-            If GridHJual.ActiveRow.Cells(3).Value = 0 Then
+            ' database at once, by branch and line, not on the next save. Deleting when any
+            ' selected row is an unsaved new row is cancelled.
+            Dim allLoaded As Boolean = True
+            For Each dr As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                If dr.Cells(3).Value <> 0 Then allLoaded = False
+            Next
+            If allLoaded Then
                 Dim mycn As New MySqlConnection
-                Dim line As Integer = GridHJual.ActiveRow.Cells(5).Value
                 mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
                 Try
                     mycn.Open()
                     mySQL = "DELETE FROM mu_operational WHERE `branch`=@branch AND `line`=@line"
-                    myCommand = New MySqlCommand(mySQL, mycn)
-                    myCommand.Parameters.AddWithValue("@branch", strgbra)
-                    myCommand.Parameters.AddWithValue("@line", line)
-                    myCommand.ExecuteNonQuery()
+                    For Each dr As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                        Dim line As Integer = dr.Cells(5).Value
+                        myCommand = New MySqlCommand(mySQL, mycn)
+                        myCommand.Parameters.AddWithValue("@branch", strgbra)
+                        myCommand.Parameters.AddWithValue("@line", line)
+                        myCommand.ExecuteNonQuery()
+                    Next
                 Catch ex As Exception
                     MessageBox.Show("Error Code " & ex.Message)
                 End Try
