@@ -281,6 +281,7 @@ Public Class FrmBackupRestore
         '// Call Method to Decrypt the File
         '///////////////////////////////////////////////////////////////////////
         EncryptOrDecryptFile(TBoxLokasi1.Text, strfile, myByteKey, myByteIV, CryptoAction.ActionDecrypt)
+        If Not System.IO.File.Exists(strfile) Then Exit Sub
 
         PUpdate(strfile)
         TBoxLokasi1.Text = ""
@@ -613,17 +614,21 @@ Public Class FrmBackupRestore
             Encrypfile(strgbrall, strgbrall1)
             strgbrall = TBoxLokasi.Text & "Backup_" & strgbra.Trim & Microsoft.VisualBasic.Right("0" & Now.Day, 2) & Microsoft.VisualBasic.Right("0" & Now.Month, 2) & Now.Year & ".encrypt"
             strgbrall2 = System.Environment.CurrentDirectory.ToString & "\Backup_" & strgbra.Trim & Microsoft.VisualBasic.Right("0" & Now.Day, 2) & Microsoft.VisualBasic.Right("0" & Now.Month, 2) & Now.Year & ".encrypt"
-            If System.IO.File.Exists(strgbrall) Then
-                System.IO.File.Delete(strgbrall)
-            End If
-            System.IO.File.Copy(strgbrall2, strgbrall, True)
+            If String.Compare(Path.GetFullPath(strgbrall), Path.GetFullPath(strgbrall2), True) <> 0 Then
+                If System.IO.File.Exists(strgbrall) Then
+                    System.IO.File.Delete(strgbrall)
+                End If
+                System.IO.File.Copy(strgbrall2, strgbrall, True)
 
-            If System.IO.File.Exists(strgbrall2) Then
-                System.IO.File.Delete(strgbrall2)
+                If System.IO.File.Exists(strgbrall2) Then
+                    System.IO.File.Delete(strgbrall2)
+                End If
             End If
             MessageBox.Show("Backup Berhasil " & strgbrall)
 
         Catch myerror As Exception
+            If sw IsNot Nothing Then sw.Close()
+            Connection.Close()
             MessageBox.Show("Error Code : " + myerror.Message)
         End Try
 
@@ -642,8 +647,9 @@ Public Class FrmBackupRestore
 
         Dim newCommand As MySql.Data.MySqlClient.MySqlCommand
 
-        Dim sr As System.IO.StreamReader
+        Dim sr As System.IO.StreamReader = Nothing
         Dim bline As String
+        Dim intgagal As Integer = 0
 
         Try
             sr = New System.IO.StreamReader(strflname)
@@ -655,14 +661,17 @@ Public Class FrmBackupRestore
                     dttextfile.Rows.Add(drow)
                 ElseIf bline.Trim <> "" Then
                     With dttextfile.Rows(dttextfile.Rows.Count - 1)
-                        .Item(0) = .Item(0) & bline
+                        .Item(0) = .Item(0) & vbLf & bline
                     End With
                 End If
 
             Loop
             sr.Dispose()
         Catch ex As Exception
-
+            If sr IsNot Nothing Then sr.Dispose()
+            If System.IO.File.Exists(strflname) Then System.IO.File.Delete(strflname)
+            MessageBox.Show("Error Code : " + ex.Message)
+            Exit Sub
         End Try
 
         Connection = NorneMex1.F_con(TBoxServer.Text, TboxUserid.Text.ToLower, TBoxPass.Text, "mysql")
@@ -694,6 +703,7 @@ Public Class FrmBackupRestore
                             newCommand = New MySql.Data.MySqlClient.MySqlCommand(strflname1, Connection)
                             newCommand.ExecuteNonQuery()
                         Catch ex As Exception
+                            intgagal += 1
                         End Try
                     ElseIf strpar = "2" Then
                         strtable = Microsoft.VisualBasic.Right(strflname1, strflname1.Length - 3).Trim
@@ -704,7 +714,7 @@ Public Class FrmBackupRestore
                     ElseIf strpar = "4" Then
                         stringsql = Microsoft.VisualBasic.Right(strflname1, strflname1.Length - 3)
                         strflname1 = ""
-                        stringsql = stringsql.Replace("|", ",")
+                        stringsql = JoinFields(stringsql)
                         strflname1 = "INSERT INTO `" & strtable & "`(" & strvalues & ") VALUES(" & stringsql & ")"
 
                         If strflname1.Trim <> "" Then
@@ -713,7 +723,7 @@ Public Class FrmBackupRestore
                                 newCommand = New MySql.Data.MySqlClient.MySqlCommand(strflname1, Connection)
                                 newCommand.ExecuteNonQuery()
                             Catch ex As Exception
-
+                                intgagal += 1
                             End Try
                         End If
                     ElseIf strpar = "5" Then
@@ -724,7 +734,7 @@ Public Class FrmBackupRestore
                                 newCommand = New MySql.Data.MySqlClient.MySqlCommand(strflname1, Connection)
                                 newCommand.ExecuteNonQuery()
                             Catch ex As Exception
-
+                                intgagal += 1
                             End Try
                         End If
                     ElseIf strpar = "6" Then
@@ -735,7 +745,7 @@ Public Class FrmBackupRestore
                                 newCommand = New MySql.Data.MySqlClient.MySqlCommand(strflname1, Connection)
                                 newCommand.ExecuteNonQuery()
                             Catch ex As Exception
-
+                                intgagal += 1
                             End Try
                         End If
                     End If
@@ -747,6 +757,8 @@ Public Class FrmBackupRestore
                 Application.DoEvents()
             Next i
         Catch myerror As Exception
+            intgagal += 1
+            MessageBox.Show("Error Code : " + myerror.Message)
         End Try
         Connection.Close()
 
@@ -763,7 +775,7 @@ Public Class FrmBackupRestore
                             newCommand = New MySql.Data.MySqlClient.MySqlCommand(strflname1, Connection)
                             newCommand.ExecuteNonQuery()
                         Catch ex As Exception
-
+                            intgagal += 1
                         End Try
                         Application.DoEvents()
                     End If
@@ -772,6 +784,8 @@ Public Class FrmBackupRestore
 
             Next
         Catch myerror As Exception
+            intgagal += 1
+            MessageBox.Show("Error Code : " + myerror.Message)
         End Try
         Connection.Close()
 
@@ -779,7 +793,11 @@ Public Class FrmBackupRestore
             System.IO.File.Delete(strflname)
         End If
 
-        MessageBox.Show("Restore Berhasil ")
+        If intgagal > 0 Then
+            MessageBox.Show("Restore selesai dengan " & intgagal & " kesalahan")
+        Else
+            MessageBox.Show("Restore Berhasil ")
+        End If
         Me.Cursor = Cursors.Default
     End Sub
     Sub Encrypfile(ByVal strffrom As String, ByVal strfto As String)
@@ -791,6 +809,27 @@ Public Class FrmBackupRestore
     End Sub
     Private Shared Function QuoteText(ByVal value As String) As String
         Return "'" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(value).Replace(vbCr, "\r").Replace(vbLf, "\n") & "'"
+    End Function
+    Private Shared Function JoinFields(ByVal value As String) As String
+        Dim sb As New System.Text.StringBuilder(value.Length)
+        Dim inQuote As Boolean = False
+        Dim i As Integer = 0
+        Do While i < value.Length
+            Dim c As Char = value.Chars(i)
+            If inQuote AndAlso c = "\"c AndAlso i + 1 < value.Length Then
+                sb.Append(c).Append(value.Chars(i + 1))
+                i += 2
+                Continue Do
+            End If
+            If c = "'"c Then
+                inQuote = Not inQuote
+            ElseIf c = "|"c AndAlso Not inQuote Then
+                c = ","c
+            End If
+            sb.Append(c)
+            i += 1
+        Loop
+        Return sb.ToString
     End Function
     Private Function CreateKey(ByVal strPassword As String) As Byte()
         'Convert Password string to an array of characters
@@ -901,6 +940,7 @@ Public Class FrmBackupRestore
             fsInput.Close()
             fsOutput.Close()
             If Direction = CryptoAction.ActionDecrypt Then
+                If File.Exists(strOutputFile) Then File.Delete(strOutputFile)
                 MsgBox("Password tidak cocokpassword.", MsgBoxStyle.Exclamation, "Salah Password")
             Else
                 Dim objFileInfo As New IO.FileInfo(strInputFile)
@@ -1135,6 +1175,7 @@ Public Class FrmBackupRestore
         End If
 
         Dim strsql, strtabel0 As String
+        Dim blnGagal As Boolean = False
 
         'connection
         Connection = New MySql.Data.MySqlClient.MySqlConnection
@@ -1202,13 +1243,14 @@ Public Class FrmBackupRestore
             myReader.Close()
 
         Catch myerror As Exception
-
+            blnGagal = True
+            MessageBox.Show("Error Code : " + myerror.Message)
         End Try
         Connection.Close()
 
         sw.Close()
 
-        MessageBox.Show("Backup Triggers Berhasil " & strgbrall)
+        If Not blnGagal Then MessageBox.Show("Backup Triggers Berhasil " & strgbrall)
         BtnBackup.Enabled = True
         Me.Cursor = Cursors.Default
     End Sub
@@ -1232,6 +1274,7 @@ Public Class FrmBackupRestore
         If RBtnUD2.Checked = True Then
             strgbrall = TBoxLokasi2.Text & StrdbPersonalia & "_data.sql"
         End If
+        Dim blnGagal As Boolean = False
 
         If Not System.IO.File.Exists(strgbrall) Then
             Try
@@ -1380,14 +1423,15 @@ Public Class FrmBackupRestore
                 Application.DoEvents()
             Next
         Catch myerror As Exception
-
+            blnGagal = True
+            MessageBox.Show("Error Code : " + myerror.Message)
         End Try
         Connection.Close()
 
 
         sw.Close()
 
-        MessageBox.Show("Backup Berhasil " & strgbrall)
+        If Not blnGagal Then MessageBox.Show("Backup Berhasil " & strgbrall)
         BtnBackup.Enabled = True
         Me.Cursor = Cursors.Default
     End Sub
@@ -1396,6 +1440,7 @@ Public Class FrmBackupRestore
         If MessageBox.Show("Anda yakin, Triggers akan dihapus ??????????" & Chr(13) & Chr(10) & "Jika dihapus akan menyebakan program tidak bekerja/salah update", "Hapus Triggers", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         BtnBackup.Enabled = False
+        Dim blnGagal As Boolean = False
 
         Dim Connection As New MySql.Data.MySqlClient.MySqlConnection
         Dim NorneMex1 As New NorneMex
@@ -1435,10 +1480,12 @@ Public Class FrmBackupRestore
                 newCommand.ExecuteNonQuery()
             End If
         Catch myerror As Exception
+            blnGagal = True
+            MessageBox.Show("Error Code : " + myerror.Message)
         End Try
         Connection.Close()
 
-        MessageBox.Show("Hapus Triggers Berhasil ")
+        If Not blnGagal Then MessageBox.Show("Hapus Triggers Berhasil ")
         BtnBackup.Enabled = True
         Me.Cursor = Cursors.Default
     End Sub
