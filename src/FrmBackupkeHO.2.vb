@@ -105,6 +105,7 @@ Partial Public Class FrmBackupkeHO
                     End Select
                 End If
             End While
+            streams.Close()
         Catch ex As Exception
             MessageBox.Show("Error Code : " & ex.Message)
         End Try
@@ -160,6 +161,7 @@ Partial Public Class FrmBackupkeHO
                     End Select
                 End If
             End While
+            streams.Close()
         Catch ex As Exception
             MessageBox.Show("Error Code : " & ex.Message)
         End Try
@@ -227,8 +229,9 @@ Partial Public Class FrmBackupkeHO
     End Sub
 
     Private Sub Btnbrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnbrowse.Click
-        FBrwD.ShowDialog()
-        TBoxLokasi.Text = FBrwD.SelectedPath
+        If FBrwD.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            TBoxLokasi.Text = FBrwD.SelectedPath
+        End If
     End Sub
     Private Sub Btnbrowse1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnbrowse1.Click
         ' Resetting FileName keeps the previous choice out of the dialog. The text box changes
@@ -449,7 +452,7 @@ Partial Public Class FrmBackupkeHO
                                         Else
                                             ' Single quotes become spaces so the value can be
                                             ' wrapped in single quotes without ending early.
-                                            strisi = strisi.Replace("'", " ")
+                                            strisi = strisi.Replace("'", " ").Replace("|", " ")
                                             strisi = "'" & strisi & "'"
                                         End If
                                     Case "datetime"
@@ -529,6 +532,7 @@ Partial Public Class FrmBackupkeHO
 
         ' This runs after the catch, so the connection is closed and the button and cursor are
         ' restored even when the export failed.
+        If SW IsNot Nothing Then SW.Close()
         DBConn.Close()
         BtnOk.Enabled = True
         Me.Cursor = Cursors.Default
