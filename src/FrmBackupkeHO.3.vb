@@ -17,10 +17,11 @@ Partial Public Class FrmBackupkeHO
         Dim clsD As New NorneMex
         cn = clsD.F_con(Strsvr, strusr, strpass, StrdbMain)
         Dim cm As MySqlCommand
-        Dim sr As StreamReader
+        Dim sr As StreamReader = Nothing
         Dim strBaris As String
         Dim strsTable, IsiField, strValue, strTStatus As String
         Dim drow As DataRow
+        Dim intGagal As Integer = 0
         Try
             cn.Open()
             sr = New StreamReader(strflname)
@@ -82,7 +83,7 @@ Partial Public Class FrmBackupkeHO
                                 strInsert = "INSERT INTO `" & strsTable & "`("
                                 For yy As Integer = 0 To arrValue.Count - 1
                                     If (arrValue(yy).ToLower.Trim <> "status_transaksi") And (arrValue(yy).Trim.ToLower <> "tgl_transaksi") And (arrValue(yy).Trim.ToLower <> "transfer_date") Then
-                                        If yy = 0 Then
+                                        If strInsert.EndsWith("(") Then
                                             strInsert = strInsert & "`" & arrValue(yy).Trim & "`"
                                         Else
                                             strInsert = strInsert & ",`" & arrValue(yy).Trim & "`"
@@ -93,9 +94,9 @@ Partial Public Class FrmBackupkeHO
                                 For yy As Integer = 0 To arrStatus.Count - 1
                                     If (arrValue(yy).Trim.ToLower <> "status_transaksi") And (arrValue(yy).Trim.ToLower <> "tgl_transaksi") And (arrValue(yy).Trim.ToLower <> "transfer_date") Then
                                         If arrValue(yy).Trim.ToLower = "transfer" Then
-                                            strInsert = strInsert & "," & "1"
+                                            strInsert = strInsert & If(strInsert.EndsWith("VALUES("), "", ",") & "1"
                                         Else
-                                            If yy = 0 Then
+                                            If strInsert.EndsWith("VALUES(") Then
                                                 strInsert = strInsert & arrStatus(yy)
                                             Else
                                                 strInsert = strInsert & "," & arrStatus(yy)
@@ -109,9 +110,9 @@ Partial Public Class FrmBackupkeHO
                                 For yy As Integer = 0 To arrValue.Count - 1
                                     If (arrValue(yy).Trim.ToLower <> "status_transaksi") And (arrValue(yy).Trim.ToLower <> "tgl_transaksi") And (arrValue(yy).Trim.ToLower <> "transfer_date") Then
                                         If arrValue(yy).Trim.ToLower = "transfer" Then
-                                            strInsert = strInsert & ",`" & arrValue(yy).Trim & "`=1"
+                                            strInsert = strInsert & If(strInsert.EndsWith(" SET "), "`", ",`") & arrValue(yy).Trim & "`=1"
                                         Else
-                                            If yy = 0 Then
+                                            If strInsert.EndsWith(" SET ") Then
                                                 strInsert = strInsert & "`" & arrValue(yy).Trim & "`=" & arrStatus(yy)
                                             Else
                                                 strInsert = strInsert & ",`" & arrValue(yy).Trim & "`=" & arrStatus(yy)
@@ -154,7 +155,7 @@ Partial Public Class FrmBackupkeHO
                                 cm = New MySqlCommand(strInsert, cn)
                                 cm.ExecuteNonQuery()
                             Catch ex As Exception
-
+                                intGagal += 1
                             End Try
                         End If
                     End If
@@ -163,12 +164,17 @@ Partial Public Class FrmBackupkeHO
                 End If
             Next
             sr.Dispose()
-            MessageBox.Show("Update Berhasil " & strflname)
+            If intGagal > 0 Then
+                MessageBox.Show("Update gagal sebagian (" & intGagal & " perintah) " & strflname)
+            Else
+                MessageBox.Show("Update Berhasil " & strflname)
+            End If
 
         Catch ex As Exception
             MessageBox.Show("Error Code : " & ex.Message)
         End Try
         cn.Close()
+        If sr IsNot Nothing Then sr.Dispose()
         If File.Exists(strflname) Then
             File.Delete(strflname)
         End If
@@ -281,8 +287,11 @@ Partial Public Class FrmBackupkeHO
             If Direction = CryptoAction.ActionDecrypt Then
                 MsgBox("Password tidak cocokpassword.", MsgBoxStyle.Exclamation, "Salah Password")
             Else
-                Dim inFile As System.IO.FileInfo = New System.IO.FileInfo(strInputFile)
-                inFile.Delete()
+                Try
+                    Dim inFile As System.IO.FileInfo = New System.IO.FileInfo(strOutputFile)
+                    inFile.Delete()
+                Catch
+                End Try
                 MsgBox("File gagal di Encryp", MsgBoxStyle.Exclamation, "File Terkunci")
             End If
         End Try
@@ -322,8 +331,8 @@ Partial Public Class FrmBackupkeHO
             cm.Parameters.AddWithValue("@branch", strgbra)
             dr = cm.ExecuteReader
             While dr.Read
-                thn = IIf(IsDBNull(dr.GetInt32("year")), 0, dr.GetInt32("year"))
-                bln = IIf(IsDBNull(dr.GetInt32("month")), 0, dr.GetInt32("month"))
+                thn = If(IsDBNull(dr("year")), 0, dr.GetInt32("year"))
+                bln = If(IsDBNull(dr("month")), 0, dr.GetInt32("month"))
             End While
             dr.Close()
         Catch ex As Exception
