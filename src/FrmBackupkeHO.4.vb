@@ -70,7 +70,7 @@ Partial Public Class FrmBackupkeHO
                 ' If one table's index scan fails, only that table loses its keys; the other
                 ' tables are still processed.
                 Try
-                    sql = "SHOW INDEX FROM " & Filename
+                    sql = "SHOW INDEX FROM `" & Filename.Replace("`", "``") & "`"
                     Cmd = New MySql.Data.MySqlClient.MySqlCommand(sql, conn)
                     Rs = Cmd.ExecuteReader()
                     Dim keyname, keytype, columname, seqinx, field As String
@@ -166,7 +166,7 @@ Partial Public Class FrmBackupkeHO
 
             sqldb = ""
             For y = 0 To dt.Rows.Count - 1
-                Ketdepart = "`" & FileNoDb.Trim.Replace("`", "``") & "`." & dt.Rows(y).Item(0).ToString.Trim
+                Ketdepart = "`" & FileNoDb.Trim.Replace("`", "``") & "`.`" & dt.Rows(y).Item(0).ToString.Trim.Replace("`", "``") & "`"
                 sqldb = ""
                 If dt.Rows(y).Item(1).ToString.Trim <> "" Then
                     sqldb = " ADD " & dt.Rows(y).Item(1).ToString.Trim
@@ -201,7 +201,7 @@ Partial Public Class FrmBackupkeHO
                 End If
                 ' CREATE TABLE … SELECT copies columns and data but no keys. The ALTER TABLE in
                 ' the same command adds them back.
-                sql = "CREATE TABLE " & Ketdepart & " SELECT * FROM " & dt.Rows(y).Item(0).ToString.Trim & "; "
+                sql = "CREATE TABLE " & Ketdepart & " SELECT * FROM `" & dt.Rows(y).Item(0).ToString.Trim.Replace("`", "``") & "`; "
                 If sqldb <> "" Then
                     sql = sql & vbCrLf & " ALTER TABLE " & Ketdepart & sqldb & ";"
                 End If
@@ -213,7 +213,7 @@ Partial Public Class FrmBackupkeHO
             dt.Rows.Clear()
             'Proses Funtion
 
-            sql = "select `name` from mysql.`proc` where db=@db"
+            sql = "select `name` from mysql.`proc` where db=@db and `type`='PROCEDURE'"
             Cmd = New MySql.Data.MySqlClient.MySqlCommand(sql, conn)
             ' Routines are listed from StrdbMain only.
             Cmd.Parameters.AddWithValue("@db", StrdbMain)
