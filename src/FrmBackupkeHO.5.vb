@@ -19,7 +19,7 @@ Partial Public Class FrmBackupkeHO
             fln = Application.StartupPath & "\" + strgbra.Trim + "BC" & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Now.Day, 2) & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Now.Month, 2) & Microsoft.VisualBasic.Now.Year & ".txt"
             flnzbackup = TBoxLokasi.Text + strgbra.Trim + "BC" & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Now.Day, 2) & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Now.Month, 2) & Microsoft.VisualBasic.Now.Year & ".zip"
             flnz = strgbra.Trim + "BC" & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Now.Day, 2) & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Now.Month, 2) & Microsoft.VisualBasic.Now.Year & ".zip"
-        ElseIf StrdbMain.ToLower.Contains(strgbra.Trim + "bc") Then
+        ElseIf StrdbMain.ToLower.Contains(strgbra.Trim.ToLower + "bc") Then
             fln = Application.StartupPath & "\_" + strgbra.Trim + "BC" & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Now.Day, 2) & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Now.Month, 2) & Microsoft.VisualBasic.Now.Year & ".txt"
             flnzbackup = TBoxLokasi.Text + "_" + strgbra.Trim + "BC" & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Now.Day, 2) & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Now.Month, 2) & Microsoft.VisualBasic.Now.Year & ".zip"
             flnz = "_" + strgbra.Trim + "BC" & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Now.Day, 2) & Microsoft.VisualBasic.Right("0" & Microsoft.VisualBasic.Now.Month, 2) & Microsoft.VisualBasic.Now.Year & ".zip"
@@ -156,6 +156,7 @@ Partial Public Class FrmBackupkeHO
                                         End If
                                         ' Single quotes become spaces so the value cannot end its
                                         ' SQL literal early.
+                                        If vfld.Contains("\") Then vfld = vfld.Replace("\", "\\")
                                         If vfld.Contains("'") Then vfld = vfld.Replace("'", " ")
                                         vfld = "'" & vfld & "'"
                                     Case "DateTime"
@@ -165,8 +166,14 @@ Partial Public Class FrmBackupkeHO
                                         ' The parts are not zero-padded, for example 2:05:09 is
                                         ' written as "2:5:9".
                                         vfld = "'" & dtpik.Value.Year & "-" & dtpik.Value.Month & "-" & dtpik.Value.Day & " " & dtpik.Value.Hour & ":" & dtpik.Value.Minute & ":" & dtpik.Value.Second & "'"
+                                    Case "TimeSpan", "Guid"
+                                        vfld = IIf(IsDBNull(Rd.Item(cnt)), "null", "'" & Convert.ToString(Rd.Item(cnt)) & "'")
+                                    Case "Byte[]"
+                                        ' DBNull cannot be cast to a byte array. The catch then writes null.
+                                        Dim byt As Byte() = DirectCast(Rd.Item(cnt), Byte())
+                                        vfld = IIf(byt.Length = 0, "''", "0x" & BitConverter.ToString(byt).Replace("-", ""))
                                     Case Else
-                                        vfld = IIf(IsDBNull(Rd.Item(cnt)), "null", Rd.Item(cnt))
+                                        vfld = IIf(IsDBNull(Rd.Item(cnt)), "null", Convert.ToString(Rd.Item(cnt), Globalization.CultureInfo.InvariantCulture))
 lnjt:
                                 End Select
                             Catch ex As Exception
@@ -200,6 +207,8 @@ lnjt:
                         wri.Write(vbNewLine)
                     End If
                 Catch ex As Exception
+                    If Rd IsNot Nothing AndAlso Not Rd.IsClosed Then Rd.Close()
+                    MessageBox.Show("Error code " & tblmaster & " : " & ex.Message)
                 End Try
                 Application.DoEvents()
             Next
@@ -209,6 +218,7 @@ lnjt:
         kon.Close()
         wri.Close()
         ''~~~~~~~~~~~~~~~~~~~zip
+        Dim zipOk As Boolean = False
         Try
             Dim myps As New Process
             Dim myp As New ProcessStartInfo
@@ -221,6 +231,9 @@ lnjt:
             ' Waits for the archive to be written so the text file is not deleted before it is
             ' packed.
             myps.WaitForExit()
+            ' A non-zero exit code means the archive was not written, so the text file is kept.
+            If myps.ExitCode <> 0 Then Throw New Exception("7za exit code " & myps.ExitCode & " : " & fln)
+            zipOk = True
 
             ' After packing, only the archive is left on disk.
             If IO.File.Exists(fln) Then
@@ -234,10 +247,10 @@ lnjt:
             MessageBox.Show("Error code " & ex.Message)
         End Try
         Application.DoEvents()
-        If RBtn1.Checked Then
+        If zipOk And RBtn1.Checked Then
             MessageBox.Show("Backup Berhasil " & flnzbackup)
         End If
-        If RBtn2.Checked Then
+        If zipOk And RBtn2.Checked Then
             PKirimFtp(flnzbackup, flnz)
             MessageBox.Show("Backup Berhasil & sukses ditransfer ke HO (kecuali diatas ada muncul error)" & flnzbackup)
         End If
