@@ -156,13 +156,16 @@ Partial Public Class FrmBackupkeHO
                             Try
                                 Select Case dreader.GetFieldType(xb).Name.ToString.ToLower.Trim
                                     Case "string"
-                                        datax = IIf(IsDBNull(dreader(xb)), "null", (dreader(xb)).ToString.Trim)
                                         ' A NULL string leaves datax as the unquoted word null.
-                                        If datax.Trim = "null" Then GoTo ignore1
+                                        If IsDBNull(dreader(xb)) Then
+                                            datax = "null"
+                                            GoTo ignore1
+                                        End If
+                                        datax = (dreader(xb)).ToString
                                         datax = datax.Replace("\", "\\")
-                                        ' Single quotes become a space rather than being escaped,
-                                        ' so the value cannot end its quotes early.
-                                        datax = datax.Replace("'", " ")
+                                        ' Single quotes are doubled so the value cannot end its
+                                        ' quotes early.
+                                        datax = datax.Replace("'", "''")
                                         datax = "'" & datax & "'"
                                         GoTo ignore2
                                     Case "datetime"
@@ -172,6 +175,8 @@ Partial Public Class FrmBackupkeHO
                                         dtm.Value = dreader(xb)
                                         datax = "'" & dtm.Value.Year & "-" & dtm.Value.Month & "-" & dtm.Value.Day & " " & dtm.Value.Hour & ":" & dtm.Value.Minute & ":" & dtm.Value.Second & "'"
                                         GoTo ignore2
+                                    Case "decimal", "double", "single"
+                                        datax = IIf(IsDBNull(dreader(xb)), "null", Convert.ToString(dreader(xb), System.Globalization.CultureInfo.InvariantCulture))
                                     Case Else
                                         ' Other types are written unquoted in their string form.
                                         datax = IIf(IsDBNull(dreader(xb)), "null", dreader(xb))
@@ -212,7 +217,8 @@ ignore2:
 
                     End If
                 Catch ex As Exception
-
+                    If dreader IsNot Nothing AndAlso Not dreader.IsClosed Then dreader.Close()
+                    MessageBox.Show("Error code " & namatable & " : " & ex.Message)
                 End Try
                 Application.DoEvents()
             Next
@@ -226,6 +232,7 @@ ignore2:
         x.Close()
 
 
+        Dim zipOk As Boolean = False
         Try
             Dim p1 As New System.Diagnostics.Process
             Dim es As New System.Diagnostics.ProcessStartInfo
@@ -237,8 +244,11 @@ ignore2:
             p1.Start()
             ' Wait for 7za to finish before deleting the text file it reads.
             p1.WaitForExit()
+            zipOk = (p1.ExitCode = 0)
 
-            If File.Exists(strname) Then
+            If p1.ExitCode <> 0 Then
+                MessageBox.Show("Error Code : 7za " & p1.ExitCode & " " & strname)
+            ElseIf File.Exists(strname) Then
                 Try
                     File.Delete(strname)
                 Catch ex As Exception
@@ -253,11 +263,11 @@ ignore2:
 
         Application.DoEvents()
 
-        If RBtn1.Checked Then
+        If zipOk And RBtn1.Checked Then
             MessageBox.Show("Backup Berhasil " & strnamezip)
         End If
 
-        If RBtn2.Checked Then
+        If zipOk And RBtn2.Checked Then
             MessageBox.Show("Backup Berhasil & sukses ditransfer ke HO (kecuali diatas ada muncul error)" & strnamezip)
         End If
 
