@@ -111,17 +111,21 @@ Partial Public Class FrmBackupkeHO
                                 Select Case Myrd.GetFieldType(x2).Name.ToString.ToLower.Trim
 
                                     Case "string"
-                                        strfld = IIf(IsDBNull(Myrd.Item(x2)) = True, "null", Myrd.Item(x2).ToString.Trim)
-                                        If strfld.Trim = "null" Then
+                                        If IsDBNull(Myrd.Item(x2)) = True Then
+                                            strfld = "null"
                                             GoTo Lanjut1
                                         End If
+                                        strfld = Myrd.Item(x2).ToString
                                         strfld = strfld.Replace("\", "\\")
-                                        strfld = strfld.Replace("'", " ")
+                                        strfld = strfld.Replace("'", "''")
                                         strfld = "'" + strfld + "'"
 
                                     Case "datetime"
                                         drpicker1.Value = CDate(Myrd.Item(x2))
                                         strfld = "'" + CStr(drpicker1.Value.Year) + "-" + CStr(drpicker1.Value.Month) + "-" + CStr(drpicker1.Value.Day) + " " + CStr(drpicker1.Value.Hour) + ":" + CStr(drpicker1.Value.Minute) + ":" + CStr(drpicker1.Value.Second) + "'"
+
+                                    Case "decimal", "double", "single"
+                                        strfld = IIf(IsDBNull(Myrd.Item(x2)) = True, "null", Convert.ToString(Myrd.Item(x2), System.Globalization.CultureInfo.InvariantCulture))
 
                                     Case Else
                                         strfld = IIf(IsDBNull(Myrd.Item(x2)) = True, "null", Myrd.Item(x2))
@@ -156,7 +160,8 @@ Lanjut1:
                     End If
 
                 Catch ex As Exception
-
+                    If Myrd IsNot Nothing AndAlso Not Myrd.IsClosed Then Myrd.Close()
+                    MessageBox.Show("Error code " + nmtbl.Trim + " : " + ex.Message)
                 End Try
 
                 Application.DoEvents()
@@ -308,7 +313,7 @@ Lanjut1:
                     RTBox.Text = ""
 
                 Else
-                    RTBox.Text += strnlFL
+                    RTBox.Text += strnlFL + vbLf
                 End If
 
             Loop
