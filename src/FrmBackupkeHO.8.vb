@@ -51,7 +51,7 @@ Partial Public Class FrmBackupkeHO
                 ' into separate commands.
                 If Microsoft.VisualBasic.Left(wk.Trim(), 16).ToUpper = "CREATE PROCEDURE" Then wpernah = True
                 If Microsoft.VisualBasic.Left(wk, 4).ToUpper = "USE " Then
-                    wnmdb = wk.Replace("USE", "").Trim
+                    wnmdb = Microsoft.VisualBasic.Mid(wk, 5).Trim
                 End If
                 ' And binds tighter than Or, so COMMIT ends a block only outside a CREATE
                 ' PROCEDURE body, while END; always ends one.
@@ -66,8 +66,8 @@ Partial Public Class FrmBackupkeHO
                             OcKarx.ConnectionString = "server=" & NorneMexMod.Strsvr & ";user id=" & NorneMexMod.strusr & ";pwd=" & NorneMexMod.strpass & ";database=" & wnmdb & ";Allow User Variables=true"
                             OcKarx.Open()
                         Catch ex As Exception
-                            MessageBox.Show("Error code " + ex.Message)
-                            Exit While
+                            Sr.Close()
+                            Throw
                         End Try
                     End If
                     RTBox.Text += wk & vbCrLf
@@ -86,13 +86,15 @@ Partial Public Class FrmBackupkeHO
 
                 Application.DoEvents()
             End While
-            ' Text left after the last COMMIT or END; still runs, and any error from it is not
-            ' shown.
+            ' Text left after the last COMMIT or END; still runs, and any error from it is
+            ' reported by the outer handler.
             If RTBox.Text.Trim <> "" Then
                 Try
                     cmd = New MySqlCommand(RTBox.Text, OcKarx)
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    Sr.Close()
+                    Throw
                 End Try
             End If
             MessageBox.Show("Koreksi Berhasil " + strflname)
