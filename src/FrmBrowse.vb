@@ -15,15 +15,15 @@ Public Class FrmBrowse
                     ' An empty mybrwcol1 skips this step and leaves mybrw2 unchanged. mybrw1 and
                     ' mybrw2 take the cell's display Text, while mybrw3 and mybrw4 take its raw
                     ' Value.
-                    If Not mybrwcol1 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol1 Then
+                    If Not mybrwcol1 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol1 Then
                         cell1 = Int(mybrwcol1)
                         mybrw2 = DtGrid.ActiveRow.Cells(cell1).Text
                     End If
-                    If Not mybrwcol2 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol2 Then
+                    If Not mybrwcol2 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol2 Then
                         cell2 = Int(mybrwcol2)
                         mybrw3 = DtGrid.ActiveRow.Cells(cell2).Value
                     End If
-                    If Not mybrwcol3 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol3 Then
+                    If Not mybrwcol3 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol3 Then
                         cell3 = Int(mybrwcol3)
                         mybrw4 = DtGrid.ActiveRow.Cells(cell3).Value
                     End If
@@ -44,15 +44,15 @@ Public Class FrmBrowse
     Private Sub DtGrid_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles DtGrid.DoubleClickRow
         Dim cell1, cell2, cell3 As Int16
         mybrw1 = DtGrid.ActiveRow.Cells(0).Text
-        If Not mybrwcol1 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol1 Then
+        If Not mybrwcol1 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol1 Then
             cell1 = Int(mybrwcol1)
             mybrw2 = DtGrid.ActiveRow.Cells(cell1).Text
         End If
-        If Not mybrwcol2 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol2 Then
+        If Not mybrwcol2 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol2 Then
             cell2 = Int(mybrwcol2)
             mybrw3 = DtGrid.ActiveRow.Cells(cell2).Value
         End If
-        If Not mybrwcol3 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol3 Then
+        If Not mybrwcol3 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol3 Then
             cell3 = Int(mybrwcol3)
             mybrw4 = DtGrid.ActiveRow.Cells(cell3).Value
         End If
@@ -66,17 +66,17 @@ Public Class FrmBrowse
             Case Keys.Enter
 
                 ' If the search box is empty, Enter closes without writing any values.
-                If Not TBoxCari.Text = "" Then
+                If Not TBoxCari.Text = "" AndAlso DtGrid.ActiveRow IsNot Nothing Then
                     mybrw1 = DtGrid.ActiveRow.Cells(0).Text
-                    If Not mybrwcol1 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol1 Then
+                    If Not mybrwcol1 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol1 Then
                         cell1 = Int(mybrwcol1)
                         mybrw2 = DtGrid.ActiveRow.Cells(cell1).Text
                     End If
-                    If Not mybrwcol2 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol2 Then
+                    If Not mybrwcol2 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol2 Then
                         cell2 = Int(mybrwcol2)
                         mybrw3 = DtGrid.ActiveRow.Cells(cell2).Value
                     End If
-                    If Not mybrwcol3 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol3 Then
+                    If Not mybrwcol3 = "" AndAlso DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol3 Then
                         cell3 = Int(mybrwcol3)
                         mybrw4 = DtGrid.ActiveRow.Cells(cell3).Value
                     End If
