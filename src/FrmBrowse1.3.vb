@@ -266,8 +266,8 @@ Partial Public Class FrmBrowse1
 
             For Each URow In DtGrid.Rows
                 For ix = 0 To DtTipe.Rows.Count - 1
-                    If URow.Cells(2).Text.Trim = DtTipe.Rows(ix).Item(0).ToString.Trim Then
-                        URow.Cells(2).Value = DtTipe.Rows(ix).Item(1)
+                    If URow.Cells(3).Text.Trim = DtTipe.Rows(ix).Item(0).ToString.Trim Then
+                        URow.Cells(3).Value = DtTipe.Rows(ix).Item(1)
                         Exit For
                     End If
                 Next
