@@ -83,11 +83,11 @@ Partial Public Class FrmBrowse1
                     Case "type"
                         fld = "Tipe"
                     Case "ref_cons"
-                    Case "nosj"
+                    Case "sjno"
                         fld = "No. SJ"
                     Case "name"
                         fld = "Dari"
-                    Case "remarks"
+                    Case "Remarks"
                         fld = "Keterangan"
 
                 End Select
@@ -350,7 +350,7 @@ Partial Public Class FrmBrowse1
                         fld = "Jenis Tujuan"
                     Case "name"
                         fld = "Tujuan"
-                    Case "remarks"
+                    Case "Remarks"
                         fld = "Keterangan"
                 End Select
                 ' Same positional rename as in the receipt list. j starts at 0.
