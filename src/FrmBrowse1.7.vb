@@ -185,8 +185,8 @@ Partial Public Class FrmBrowse1
                         Dr.Cells(2).Value = "(A\R) Admin"
                 End Select
                 For atm = 0 To DtSales.Rows.Count - 1
-                    If Dr.Cells(2).Text.Trim = DtSales.Rows(atm).Item(1).ToString.Trim Then
-                        Dr.Cells(2).Value = DtSales.Rows(atm).Item(0)
+                    If Dr.Cells(3).Text.Trim = DtSales.Rows(atm).Item(1).ToString.Trim Then
+                        Dr.Cells(3).Value = DtSales.Rows(atm).Item(0)
                         Exit For
                     End If
                 Next
