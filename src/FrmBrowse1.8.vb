@@ -85,11 +85,11 @@ Partial Public Class FrmBrowse1
                 End If
                 Dim a As Integer
                 For a = 0 To DtSales.Rows.Count - 1
-                    ' Matches the depositor code against DtSales column 0 and shows column 1
+                    ' Matches the depositor code against DtSales column 1 and shows column 0
                     ' instead. Only the first match is used, and with no match the code stays as
                     ' stored.
-                    If row.Cells(2).Text.Trim = DtSales.Rows(a).Item(0).ToString.Trim Then
-                        row.Cells(2).Value = DtSales.Rows(a).Item(1)
+                    If row.Cells(2).Text.Trim = DtSales.Rows(a).Item(1).ToString.Trim Then
+                        row.Cells(2).Value = DtSales.Rows(a).Item(0)
                         Exit For
                     End If
                 Next
@@ -183,8 +183,8 @@ Partial Public Class FrmBrowse1
                     row.CellAppearance.BackGradientStyle = GradientStyle.Vertical
                 End If
                 ' type_sales 4 looks the sales column up in DtSales and 1 looks it up in DtBra.
-                ' Any other type shows the stored value. Both lookups match on column 1 and
-                ' display column 0.
+                ' Any other type shows the stored value. Both lookups match on the code column
+                ' (1 in DtSales, 0 in DtBra) and display the name column.
                 Select Case row.Cells(2).Text
                     Case "4"
                         Dim a As Integer
@@ -197,8 +197,8 @@ Partial Public Class FrmBrowse1
                     Case "1"
                         Dim a As Integer
                         For a = 0 To DtBra.Rows.Count - 1
-                            If row.Cells(3).Text.Trim = DtBra.Rows(a).Item(1).ToString.Trim Then
-                                row.Cells(3).Value = DtBra.Rows(a).Item(0)
+                            If row.Cells(3).Text.Trim = DtBra.Rows(a).Item(0).ToString.Trim Then
+                                row.Cells(3).Value = DtBra.Rows(a).Item(1)
                                 Exit For
                             End If
                         Next
