@@ -163,9 +163,10 @@ Partial Public Class FrmBrowse1
             DtGrid.DisplayLayout.Bands(0).Columns(1).CellAppearance.ForeColor = Color.DarkGreen
             DtGrid.DisplayLayout.Bands(0).Columns(2).Width = 100
             DtGrid.DisplayLayout.Bands(0).Columns(3).Width = 200
-            DtGrid.DisplayLayout.Bands(0).Columns(4).MaskDisplayMode = Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeLiterals
+            DtGrid.DisplayLayout.Bands(0).Columns(8).MaskDisplayMode = Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeLiterals
             DtGrid.DisplayLayout.Bands(0).Columns(4).Width = 150
-            DtGrid.DisplayLayout.Bands(0).Columns(4).MaskInput = "{LOC}RP. nnn,nnn,nnn,nnn.nn"
+            DtGrid.DisplayLayout.Bands(0).Columns(8).Width = 150
+            DtGrid.DisplayLayout.Bands(0).Columns(8).MaskInput = "{LOC}RP. nnn,nnn,nnn,nnn.nn"
             DtGrid.DisplayLayout.Bands(0).Columns(5).MaskDisplayMode = Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeLiterals
             DtGrid.DisplayLayout.Bands(0).Columns(5).Width = 150
             DtGrid.DisplayLayout.Bands(0).Columns(5).MaskInput = "{LOC}RP. nnn,nnn,nnn,nnn.nn"
