@@ -59,7 +59,7 @@ Partial Class FrmBrowse1
         'DtpFrom
         '
         Me.DtpFrom.CustomFormat = "dd/MM/yyyy"
-        Me.DtpFrom.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DtpFrom.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DtpFrom.Location = New System.Drawing.Point(62, 8)
         Me.DtpFrom.Name = "DtpFrom"
         Me.DtpFrom.Size = New System.Drawing.Size(94, 20)
@@ -90,7 +90,7 @@ Partial Class FrmBrowse1
         'DtpTo
         '
         Me.DtpTo.CustomFormat = "dd/MM/yyyy"
-        Me.DtpTo.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DtpTo.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DtpTo.Location = New System.Drawing.Point(198, 8)
         Me.DtpTo.Name = "DtpTo"
         Me.DtpTo.Size = New System.Drawing.Size(94, 20)
