@@ -366,6 +366,7 @@ Public Class FrmBukuBank
         End If
 
         mySQL = ""
+        Dim trx As MySqlTransaction = Nothing
         Try
             ' mycn is the connection built by the last FTampil1 call; this method does not create
             ' one.
@@ -391,6 +392,7 @@ Public Class FrmBukuBank
                 myCommand.ExecuteNonQuery()
             Else              'insert / update
                 mySQL = ""
+                trx = mycn.BeginTransaction()
                 ' boobaru is True when no header row was found for the day, so the header is
                 ' inserted instead of updated.
                 If boobaru Then
@@ -441,7 +443,7 @@ Public Class FrmBukuBank
 
                 End If
                 If mySQL <> "" Then
-                    myCommand = New MySqlCommand(mySQL, mycn)
+                    myCommand = New MySqlCommand(mySQL, mycn, trx)
                     myCommand.Parameters.AddWithValue("@user", NorneMexMod.strusr)
                     myCommand.Parameters.AddWithValue("@grp", NorneMexMod.strgrp)
                     myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
@@ -455,7 +457,7 @@ Public Class FrmBukuBank
                 End If
                 Dim rchstr1 As New RichTextBox
                 rchstr1.Text = ""
-                Dim cmdDetail As New MySqlCommand("", mycn)
+                Dim cmdDetail As New MySqlCommand("", mycn, trx)
                 cmdDetail.Parameters.AddWithValue("@user", NorneMexMod.strusr)
                 cmdDetail.Parameters.AddWithValue("@grp", NorneMexMod.strgrp)
                 cmdDetail.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
@@ -531,6 +533,7 @@ Public Class FrmBukuBank
                     myCommand.CommandTimeout = 10000
                     myCommand.ExecuteNonQuery()
                 End If
+                trx.Commit()
             End If
             strmsg = ""
             If strstat = "D" Then
@@ -542,6 +545,10 @@ Public Class FrmBukuBank
 
             MessageBox.Show("Error code: " + ex.Message.ToString)
 
+            Try
+                If trx IsNot Nothing Then trx.Rollback()
+            Catch
+            End Try
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -668,21 +675,37 @@ Public Class FrmBukuBank
         ' Column 8 is the "new" flag. A row loaded from the database (flag 0) is deleted from
         ' trdbbkfa at once by its line number, and the header totals are rewritten. A row not yet
         ' saved is only removed from the grid.
-        If (GrdBuku.ActiveRow.Cells(8).Value = 0) Then
+        Dim delrow As Infragistics.Win.UltraWinGrid.UltraGridRow
+        Dim booloaded As Boolean = False
+        For Each delrow In e.Rows
+            If delrow.Cells(8).Value = 0 Then booloaded = True
+        Next
+        If booloaded Then
             Dim introw As Integer
             Dim cn As New MySqlConnection
-            introw = GrdBuku.ActiveRow.Cells(10).Value
             cn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
             Try
                 cn.Open()
-                mySQL = "DELETE FROM trdbbkfa WHERE `branch`=@branch AND `trdate`=@trdate AND `line`=@line and `norek`=@norek"
-                myCommand = New MySqlCommand(mySQL, cn)
-                myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
-                myCommand.Parameters.AddWithValue("@trdate", DTPTgl.Value.ToString("yyyyMMdd"))
-                myCommand.Parameters.AddWithValue("@line", introw)
-                myCommand.Parameters.AddWithValue("@norek", CboRekening.Text)
-                myCommand.ExecuteNonQuery()
+                For Each delrow In e.Rows
+                    If delrow.Cells(8).Value = 0 Then
+                        introw = delrow.Cells(10).Value
+                        mySQL = "DELETE FROM trdbbkfa WHERE `branch`=@branch AND `trdate`=@trdate AND `line`=@line and `norek`=@norek"
+                        myCommand = New MySqlCommand(mySQL, cn)
+                        myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
+                        myCommand.Parameters.AddWithValue("@trdate", DTPTgl.Value.ToString("yyyyMMdd"))
+                        myCommand.Parameters.AddWithValue("@line", introw)
+                        myCommand.Parameters.AddWithValue("@norek", CboRekening.Text)
+                        myCommand.ExecuteNonQuery()
+                    End If
+                Next
                 phitung()
+                For Each delrow In e.Rows
+                    If delrow.Cells(1).Text <> "" And (delrow.Cells(4).Value > 0 Or delrow.Cells(5).Value > 0) Then
+                        CEdtDebet.Value = CEdtDebet.Value - delrow.Cells(4).Value
+                        CEdtCredit.Value = CEdtCredit.Value - delrow.Cells(5).Value
+                    End If
+                Next
+                CEdtSak.Value = CEdtSA.Value + (CEdtDebet.Value - CEdtCredit.Value)
                 mySQL = "`user_update`=@user,`grpu`=@grp,`debet`=@debet,`credit`=@credit"
                 mySQL = "UPDATE `trhbbkfa` SET " & mySQL & " WHERE `branch`=@branch AND `trdate`=@trdate and `norek`=@norek"
                 myCommand = New MySqlCommand(mySQL, cn)
