@@ -227,13 +227,17 @@ Public Class FrmBukuBankPrint
 
         Mcrpt.SetDataSource(ds)
         Mcrpt.SetParameterValue("strprinted", Strpath)
-        Mcrpt.SetParameterValue("StrBank", CboRekening.ActiveRow.Cells(1).Text)
+        Mcrpt.SetParameterValue("StrBank", If(CboRekening.ActiveRow Is Nothing, "", CboRekening.ActiveRow.Cells(1).Text))
         Mcrpt.SetParameterValue("StrRek", CboRekening.Text)
         Mcrpt.SetParameterValue("StrPeriod", DTPTgl1.Value.ToString("dd-MM-yyyy") & " s/d " & DTPTgl2.Value.ToString("dd-MM-yyyy"))
         ' The opening balance goes in as a separate parameter, since no ledger row carries it.
         Mcrpt.SetParameterValue("DecSaldoAwal", intsaldoawal)
         Me.CRptV.Visible = True
+        Dim OldRpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(Me.CRptV.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
         Me.CRptV.ReportSource = Mcrpt
+        If OldRpt IsNot Nothing Then
+            OldRpt.Dispose()
+        End If
 
         ' Only a value of 1 shows the print button; any other value hides it.
         If intfprint = 1 Then
