@@ -151,6 +151,7 @@ Public Class FrmCanvasser
         If CboBra.Visible = True And CboBra.Text = "" Then
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
+            Cursor = Cursors.Default
             Exit Sub
         End If
         If CboBra.Visible = True Then
