@@ -194,6 +194,8 @@ Public Class FrmCheckHargaJual
     ''' </summary>
     Private Sub CboHarga_RowSelected(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowSelectedEventArgs) Handles CboHarga.RowSelected
         Dim myGridRow As Infragistics.Win.UltraWinGrid.UltraGridRow
+        ' Clearing or retyping the plan's text selects no row. The list then stays as it is.
+        If CboHarga.ActiveRow Is Nothing Then Exit Sub
 
         Dim MyConn As New MySqlConnection
         MyConn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
@@ -227,7 +229,7 @@ Public Class FrmCheckHargaJual
             DtReader1.Close()
 
         Catch ex As Exception
-
+            MessageBox.Show("Error Code " & ex.Message)
         End Try
         MyConn.Close()
 
@@ -270,7 +272,7 @@ Public Class FrmCheckHargaJual
                 End While
                 DtReader.Close()
             Catch ex As Exception
-
+                MessageBox.Show("Error Code " & ex.Message)
             End Try
             MyConn.Close()
         End If
@@ -298,7 +300,7 @@ Public Class FrmCheckHargaJual
                 End While
                 DtReader.Close()
             Catch ex As Exception
-
+                MessageBox.Show("Error Code " & ex.Message)
             End Try
             MyConn.Close()
         End If
@@ -324,7 +326,7 @@ Public Class FrmCheckHargaJual
                 End While
                 DtReader.Close()
             Catch ex As Exception
-
+                MessageBox.Show("Error Code " & ex.Message)
             End Try
             MyConn.Close()
         End If
@@ -352,7 +354,7 @@ Public Class FrmCheckHargaJual
                 End While
                 DtReader.Close()
             Catch ex As Exception
-
+                MessageBox.Show("Error Code " & ex.Message)
             End Try
             MyConn.Close()
         End If
@@ -680,9 +682,9 @@ Public Class FrmCheckHargaJual
 
         If Rbtn4.Checked Then
             If CboPelanggan.Text = "" Then
-                MyAdapter = New MySqlDataAdapter("select a.`trno`,a.`type_cust`,a.`cd_cust`,a.`type_sales`,a.`cd_sales`,b.`product`,b.`qty`,b.`price` from `trhinvfa` a,`trdinvfc` b, `master_customer` c where a.`branch`=b.`branch` and a.`trno`=b.`trno` and a.`branch`=b.`branch` and a.`cd_cust`=c.`code` and c.`category`='6' and a.`branch`=@branch and a.`trdate`=@trdate and b.`topup_type`='3' and a.`type_cust`='3'", MyConn)
+                MyAdapter = New MySqlDataAdapter("select a.`trno`,a.`type_cust`,a.`cd_cust`,a.`type_sales`,a.`cd_sales`,b.`product`,b.`qty`,b.`price` from `trhinvfa` a,`trdinvfc` b, `master_customer` c where a.`branch`=b.`branch` and a.`trno`=b.`trno` and a.`branch`=c.`branch` and a.`cd_cust`=c.`code` and c.`category`='6' and a.`branch`=@branch and a.`trdate`=@trdate and b.`topup_type`='3' and a.`type_cust`='3'", MyConn)
             Else
-                MyAdapter = New MySqlDataAdapter("select a.`trno`,a.`type_cust`,a.`cd_cust`,a.`type_sales`,a.`cd_sales`,b.`product`,b.`qty`,b.`price` from `trhinvfa` a,`trdinvfc` b, `master_customer` c where a.`branch`=b.`branch` and a.`trno`=b.`trno` and a.`branch`=b.`branch` and a.`cd_cust`=c.`code` and c.`category`='6' and a.`branch`=@branch and a.`trdate`=@trdate and a.`type_cust`='3' and a.`type_cust`='3' and a.`cd_cust`=@cust and b.`topup_type`='3' ", MyConn)
+                MyAdapter = New MySqlDataAdapter("select a.`trno`,a.`type_cust`,a.`cd_cust`,a.`type_sales`,a.`cd_sales`,b.`product`,b.`qty`,b.`price` from `trhinvfa` a,`trdinvfc` b, `master_customer` c where a.`branch`=b.`branch` and a.`trno`=b.`trno` and a.`branch`=c.`branch` and a.`cd_cust`=c.`code` and c.`category`='6' and a.`branch`=@branch and a.`trdate`=@trdate and a.`type_cust`='3' and a.`type_cust`='3' and a.`cd_cust`=@cust and b.`topup_type`='3' ", MyConn)
             End If
         End If
 
@@ -691,6 +693,11 @@ Public Class FrmCheckHargaJual
         ' of day is ignored.
         MyAdapter.SelectCommand.Parameters.AddWithValue("@trdate", DTPTgl.Value.ToString("yyyyMMdd"))
         If CboPelanggan.Text <> "" Then
+            If CboPelanggan.ActiveRow Is Nothing Then
+                Me.Cursor = Cursors.Default
+                MessageBox.Show("Pilih pelanggan dari daftar")
+                Exit Sub
+            End If
             ' Cells(1) of DtCus holds the customer code, because Load and the radio handlers put
             ' the name in column 0. Non-empty combo text therefore requires a selected row.
             MyAdapter.SelectCommand.Parameters.AddWithValue("@cust", CboPelanggan.ActiveRow.Cells(1).Text)
