@@ -167,10 +167,10 @@ Public Class FrmCheckPenjAntarCab
 
         ds = New DataSet
         Dim strsql As String
-        ' UNION, not UNION ALL, merges the two detail tables, so two lines that match in every
-        ' selected column show up only once.
+        ' UNION ALL merges the two detail tables, so two lines that match in every
+        ' selected column both show up.
         strsql = "select a.`trno`,a.`type_cust`,a.`cd_cust`,a.`cd_cust` as nama_cust,a.`ref_no`,b.`product`,b.`qty`,b.`price` from `trhinvfa` a,`trdinvfa` b where a.`branch`=b.`branch` and a.`trno`=b.`trno` and  a.type='005' and a.`branch`=@branch and a.`trdate`=@trdate " & _
-        " union select a.`trno`,a.`type_cust`,a.`cd_cust`,a.`cd_cust` as nama_cust,a.`ref_no`,b.`product`,b.`qty`,b.`price` from `trhinvfa` a,`trdinvfc` b where a.`branch`=b.`branch` and a.`trno`=b.`trno` and  a.type='005' and a.`branch`=@branch and a.`trdate`=@trdate "
+        " union all select a.`trno`,a.`type_cust`,a.`cd_cust`,a.`cd_cust` as nama_cust,a.`ref_no`,b.`product`,b.`qty`,b.`price` from `trhinvfa` a,`trdinvfc` b where a.`branch`=b.`branch` and a.`trno`=b.`trno` and  a.type='005' and a.`branch`=@branch and a.`trdate`=@trdate "
         Dim MyAdapter As New MySqlDataAdapter(strsql, MyConn)
         MyAdapter.SelectCommand.Parameters.AddWithValue("@branch", strgbra)
         ' The date is sent as an eight-digit string (year, then two-digit month and day) to be
@@ -275,7 +275,7 @@ Public Class FrmCheckPenjAntarCab
         ' Month and day are padded to two digits, e.g. month 3 gives "03".
         Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & _
         Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & _
-        "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
         Rpt.SetDataSource(DSMaster)
         Rpt.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
