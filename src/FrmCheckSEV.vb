@@ -178,6 +178,8 @@ Public Class FrmCheckSEV
                         ' index here and in the check routines.
                         Rows(0) = jumlah
                         Rows(1) = IIf(IsDBNull(Excrd("TRANS ID")), "", Excrd("TRANS ID"))
+                        Tgl = Nothing
+                        If IsDate(Excrd("DATE")) Then Tgl = CDate(Excrd("DATE"))
                         Rows(2) = Tgl
                         Rows(3) = Tgl
                         Rows(4) = MSISDNJ
@@ -185,12 +187,12 @@ Public Class FrmCheckSEV
                         Rows(6) = IIf(IsDBNull(Excrd("DENOMINATION")), "", Excrd("DENOMINATION"))
                         Rows(7) = ""
                         ' jumlah is an Integer column. A non-numeric AMOUNT throws here and the
-                        ' row is skipped without a message.
+                        ' row is skipped with a message.
                         Rows(8) = IIf(IsDBNull(Excrd("AMOUNT")), 0, Excrd("AMOUNT"))
                         Rows(10) = IIf(IsDBNull(Excrd("TARGET_NAME")), "", Excrd("TARGET_NAME"))
                         ' denom is a string column, so this comparison converts late-bound. 25000
                         ' becomes "25", 1500 becomes "1.5" and 1000 stays "1000". A non-numeric
-                        ' denomination throws, and the empty Catch drops the row.
+                        ' denomination throws, and the Catch reports and drops the row.
                         If Rows(6) > 1000 Then
                             Rows(6) = Rows(6) / 1000
                         End If
@@ -215,7 +217,7 @@ Public Class FrmCheckSEV
                         DTIndosat.Rows.Add(Rows)
 
                     Catch ex As Exception
-
+                        MessageBox.Show("Error Code " & ex.Message)
                     End Try
 
                 End If
@@ -417,7 +419,7 @@ Public Class FrmCheckSEV
                         DTIndosat.Rows.Add(Rows)
 
                     Catch ex As Exception
-
+                        MessageBox.Show("Error Code " & ex.Message)
                     End Try
 
                 End If
@@ -661,9 +663,9 @@ Public Class FrmCheckSEV
                     cewek = False
                     Dim cewk2() As DataRow
                     ' A POS row matches the first export row with the same noref, denom, both
-                    ' MSISDNs and quantity, and that row gets chk=1. chk is not part of the
-                    ' filter, so two identical POS rows both match the same export row.
-                    cewk2 = DTIndosat.Select("noref='" & rwmsa(6).ToString.Trim & "' and denom='" & rwmsa(4).ToString.Trim & "' and msisdn1='" & rwmsa(2).ToString.Trim & "' and msisdn2 ='" & rwmsa(3).ToString.Trim & "' and jumlah=" & rwmsa(5), "noref,denom,msisdn1,msisdn2,jumlah")
+                    ' MSISDNs and quantity, and that row gets chk=1. Only rows with chk=0 are
+                    ' matched, so two identical POS rows cannot match the same export row.
+                    cewk2 = DTIndosat.Select("noref='" & rwmsa(6).ToString.Trim & "' and denom='" & rwmsa(4).ToString.Trim & "' and msisdn1='" & rwmsa(2).ToString.Trim & "' and msisdn2 ='" & rwmsa(3).ToString.Trim & "' and jumlah=" & rwmsa(5) & " and chk=0", "noref,denom,msisdn1,msisdn2,jumlah")
                     For Each Rwsa2 As DataRow In cewk2
                         Rwsa2(9) = 1
                         cewek = True
@@ -709,7 +711,7 @@ Public Class FrmCheckSEV
 
 
         Catch ex As Exception
-
+            MessageBox.Show("Error Code " & ex.Message)
         End Try
         cn.Close()
 
@@ -756,9 +758,9 @@ Public Class FrmCheckSEV
         If RBtn1.Checked Then
             mySQL = "select a.`trno`,a.`topup_type`,a.`from_msisdn`,a.`to_msisdn`,a.`product`,a.`qty`,a.`noref`,a.`hour_topup` from `trdinvfc` a, `trhinvfa` b where a.`branch`=b.`branch` and a.`trno`=b.`trno` and a.`branch`=@branch and b.`trdate`=@trdate and (a.`topup_type`='1' OR a.`topup_type`='2')"
             ' The balance table trdinvfb joins with product fixed to 'SALDO', so it lines up with
-            ' the rows PXL turns into denom "SALDO". UNION drops identical rows, so two equal POS
-            ' transfers appear once.
-            mySQL = mySQL & " union select a.`trno`,a.`topup_type`,a.`from_msisdn`,a.`to_msisdn`,'SALDO' as `product`,a.`qty`,a.`noref`,a.`hour_topup` from `trdinvfb` a, `trhinvfa` b where a.`branch`=b.`branch` and a.`trno`=b.`trno` and a.`branch`=@branch and b.`trdate`=@trdate and (a.`topup_type`='1' OR a.`topup_type`='2')"
+            ' the rows PXL turns into denom "SALDO". UNION ALL keeps identical rows, so two equal
+            ' POS transfers appear twice.
+            mySQL = mySQL & " union all select a.`trno`,a.`topup_type`,a.`from_msisdn`,a.`to_msisdn`,'SALDO' as `product`,a.`qty`,a.`noref`,a.`hour_topup` from `trdinvfb` a, `trhinvfa` b where a.`branch`=b.`branch` and a.`trno`=b.`trno` and a.`branch`=@branch and b.`trdate`=@trdate and (a.`topup_type`='1' OR a.`topup_type`='2')"
             mySQL = mySQL & " order by `trno`,`from_msisdn`"
 
         End If
@@ -766,7 +768,7 @@ Public Class FrmCheckSEV
 
             mySQL = "select a.`trno`,a.`topup_type`,a.`from_msisdn`,a.`to_msisdn`,a.`product`,a.`qty`,a.`noref`,a.`hour_topup` from `trdinvfc` a, `trhinvfa` b where a.`branch`=b.`branch` and a.`trno`=b.`trno` and a.`branch`=@branch and b.`trdate`=@trdate and a.`topup_type`='3' "
             ' SD balance rows take topup_type 3 or 4, while SD sales take only 3.
-            mySQL = mySQL & " union select a.`trno`,a.`topup_type`,a.`from_msisdn`,a.`to_msisdn`,'SALDO' as `product`,a.`qty`,a.`noref`,a.`hour_topup` from `trdinvfb` a, `trhinvfa` b where a.`branch`=b.`branch` and a.`trno`=b.`trno` and a.`branch`=@branch and b.`trdate`=@trdate and (a.`topup_type`='3' or a.`topup_type`='4')"
+            mySQL = mySQL & " union all select a.`trno`,a.`topup_type`,a.`from_msisdn`,a.`to_msisdn`,'SALDO' as `product`,a.`qty`,a.`noref`,a.`hour_topup` from `trdinvfb` a, `trhinvfa` b where a.`branch`=b.`branch` and a.`trno`=b.`trno` and a.`branch`=@branch and b.`trdate`=@trdate and (a.`topup_type`='3' or a.`topup_type`='4')"
             mySQL = mySQL & " order by  `trno`,`from_msisdn`"
 
         End If
@@ -802,7 +804,7 @@ Public Class FrmCheckSEV
                     ' Same match as the Indosat check but without noref, so the XL transaction
                     ' sequence number is never compared. Any export row with equal denom, MSISDNs
                     ' and quantity counts.
-                    cewk2 = DTIndosat.Select("denom='" & rwmsa(4).ToString.Trim & "' and msisdn1='" & rwmsa(2).ToString.Trim & "' and msisdn2 ='" & rwmsa(3).ToString.Trim & "' and jumlah=" & rwmsa(5), "denom,msisdn1,msisdn2,jumlah")
+                    cewk2 = DTIndosat.Select("denom='" & rwmsa(4).ToString.Trim & "' and msisdn1='" & rwmsa(2).ToString.Trim & "' and msisdn2 ='" & rwmsa(3).ToString.Trim & "' and jumlah=" & rwmsa(5) & " and chk=0", "denom,msisdn1,msisdn2,jumlah")
                     For Each Rwsa2 As DataRow In cewk2
                         Rwsa2(9) = 1
                         cewek = True
@@ -845,7 +847,7 @@ Public Class FrmCheckSEV
 
 
         Catch ex As Exception
-
+            MessageBox.Show("Error Code " & ex.Message)
         End Try
         cn.Close()
 
