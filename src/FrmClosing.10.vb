@@ -368,7 +368,8 @@ Partial Public Class FrmClosing
             oReader.Close()
 
 
-            Strsql = "select a.`trdate`,b.`product`,b.`qty`,b.`colli`,b.`location`,b.`price` " & _
+            Strsql = "select a.`trdate`,b.`product`,b.`qty`,b.`colli`,b.`location`,b.`price`," & _
+                     "(select c.`desc` from master_product c where c.`product`=b.`product` limit 1) as `desc` " & _
                      "from trhsafa a,trdsafa b where  a.`branch`=b.`branch` AND a.`trno`=b.`trno` " & _
                      "AND a.`branch`=@cab" & _
                      " AND (a.`trdate` BETWEEN @dtfrom AND @dtto) order by a.`trno`"
@@ -410,9 +411,6 @@ Partial Public Class FrmClosing
                     drRowz(4) = tnproduct
                     drRowz(5) += tqty
                     drRowz(6) += Convert.ToDouble(tqty * thrg) / 1.1
-
-                    drRowz(9) += tqty
-                    drRowz(10) += Convert.ToDouble(tqty * thrg) / 1.1
 
                     drRowz(15) = drRowz(5) + drRowz(7) + drRowz(9) - (drRowz(11) + drRowz(13))
                     drRowz(16) = drRowz(6) + drRowz(8) + drRowz(10) - (drRowz(12) + drRowz(14))
@@ -1871,18 +1869,18 @@ Partial Public Class FrmClosing
                         If arrlist.Count >= 2 Then
 
                             ' bbq and qty both take the closing quantity, and bbq_rp the closing
-                            ' value. The numbers are inlined as text by CStr, and only the keys
-                            ' are parameters.
-                            RTBoxSql.AppendText(" update master_stock_detail1 set `bbq`=" & CStr(tqty) & ", `bbq_rp`=" & CStr(tdrbl) & _
-                                                ",`qty`=" & CStr(tqty) & " where `branch`=@cab and `product`=@prd" & CStr(icount) & " and" & _
+                            ' value. The numbers are inlined as invariant-culture text, and only
+                            ' the keys are parameters.
+                            RTBoxSql.AppendText(" update master_stock_detail1 set `bbq`=" & tqty.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", `bbq_rp`=" & tdrbl.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+                                                ",`qty`=" & tqty.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where `branch`=@cab and `product`=@prd" & CStr(icount) & " and" & _
                                                 " `msisdn`=@msd" & CStr(icount) & "; " & vbCrLf)
                             ObjCmd.Parameters.AddWithValue("@prd" & CStr(icount), arrlist(1))
                             ObjCmd.Parameters.AddWithValue("@msd" & CStr(icount), arrlist(0))
                             icount += 1
                         End If
                     Else
-                        RTBoxSql.AppendText(" update master_stock_detail set `bbq`=" & CStr(tqty) & ", `bbq_rp`=" & CStr(tdrbl) & _
-                                                                            ",`qty`=" & CStr(tqty) & " where `branch`=@cab and `location`=@loc" & CStr(icount) & " and" & _
+                        RTBoxSql.AppendText(" update master_stock_detail set `bbq`=" & tqty.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", `bbq_rp`=" & tdrbl.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+                                                                            ",`qty`=" & tqty.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where `branch`=@cab and `location`=@loc" & CStr(icount) & " and" & _
                                                                             " `product`=@prd" & CStr(icount) & " and `colli`=@col" & CStr(icount) & "; " & vbCrLf)
                         ObjCmd.Parameters.AddWithValue("@loc" & CStr(icount), tlokasi)
                         ObjCmd.Parameters.AddWithValue("@prd" & CStr(icount), tproduct)
@@ -1931,17 +1929,17 @@ Partial Public Class FrmClosing
                 '##############################################
                 'update data master stock branch
                 RTBoxSql.Text = ""
-                ' These statements have no branch condition, so they apply to qualifying rows of
-                ' every branch.
+                ' These statements apply to qualifying rows of this branch only.
                 RTBoxSql.AppendText("UPDATE `master_stock_branch` SET `user_update`=@usr," & _
-                                  "`grpu`=@grp,`bbq_mutasi`=`qty_mutasi` WHERE `qty_mutasi`>0; ")
+                                  "`grpu`=@grp,`bbq_mutasi`=`qty_mutasi` WHERE `branch`=@cab AND `qty_mutasi`>0; ")
 
                 RTBoxSql.AppendText(" UPDATE `master_stock_detail` SET `user_update`=@usr," & _
-                                  "`grpu`=@grp,`bbq_mutasi`=`qty_mutasi` WHERE `qty_mutasi`>0; ")
+                                  "`grpu`=@grp,`bbq_mutasi`=`qty_mutasi` WHERE `branch`=@cab AND `qty_mutasi`>0; ")
                 RTBoxSql.AppendText(" UPDATE `master_stock_detail1` SET `user_update`=@usr," & _
-                                "`grpu`=@grp,`bbq_mutasi`=`qty_mutasi` WHERE `qty_mutasi`>0; commit;")
+                                "`grpu`=@grp,`bbq_mutasi`=`qty_mutasi` WHERE `branch`=@cab AND `qty_mutasi`>0; commit;")
 
                 ObjCmd = New MySqlCommand(RTBoxSql.Text, DbConx1)
+                ObjCmd.Parameters.AddWithValue("@cab", strcab)
                 ObjCmd.Parameters.AddWithValue("@usr", strusr)
                 ObjCmd.Parameters.AddWithValue("@grp", strgrp)
                 ObjCmd.CommandTimeout = 1000
@@ -2004,8 +2002,8 @@ Partial Public Class FrmClosing
                 tdrbl = drRowz(16)
 
                 If drRowz(4) = "tld" Then
-                    RTBoxSql.Text = RTBoxSql.Text & " update master_sev_tld set `bbq`=" & CStr(tqty) & ", `bbq_rp`=" & CStr(tdrbl) & _
-                                                   ", `saldo`=" & CStr(tqty) & " where `branch`=@cab and `msisdn`=@msd" & CStr(icount) & "; " & vbCrLf
+                    RTBoxSql.Text = RTBoxSql.Text & " update master_sev_tld set `bbq`=" & tqty.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", `bbq_rp`=" & tdrbl.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+                                                   ", `saldo`=" & tqty.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where `branch`=@cab and `msisdn`=@msd" & CStr(icount) & "; " & vbCrLf
                     ObjCmd.Parameters.AddWithValue("@msd" & CStr(icount), tphone)
                     icount += 1
                 End If
@@ -2032,8 +2030,8 @@ Partial Public Class FrmClosing
                 ' Same write-back for rows marked "sd".
                 If drRowz(4) = "sd" Then
 
-                    RTBoxSql.Text = RTBoxSql.Text & " update master_sev_sd set `bbq`=" & CStr(tqty) & ", `bbq_rp`=" & CStr(tdrbl) & _
-                                                   ",`saldo`=" & CStr(tqty) & " where `branch`=@cab and `msisdn`=@msd" & CStr(icount) & "; " & vbCrLf
+                    RTBoxSql.Text = RTBoxSql.Text & " update master_sev_sd set `bbq`=" & tqty.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", `bbq_rp`=" & tdrbl.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+                                                   ",`saldo`=" & tqty.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where `branch`=@cab and `msisdn`=@msd" & CStr(icount) & "; " & vbCrLf
                     ObjCmd.Parameters.AddWithValue("@msd" & CStr(icount), tphone)
                     icount += 1
                 End If
@@ -2058,8 +2056,8 @@ Partial Public Class FrmClosing
 
                 ' Same write-back for rows marked "rs".
                 If drRowz(4) = "rs" Then
-                    RTBoxSql.Text = RTBoxSql.Text & " update master_sev_rs set `bbq`=" & CStr(tqty) & ", `bbq_rp`=" & CStr(tdrbl) & _
-                                                   ",`saldo`=" & CStr(tqty) & " where `branch`=@cab and `msisdn`=@msd" & CStr(icount) & "; " & vbCrLf
+                    RTBoxSql.Text = RTBoxSql.Text & " update master_sev_rs set `bbq`=" & tqty.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", `bbq_rp`=" & tdrbl.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+                                                   ",`saldo`=" & tqty.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where `branch`=@cab and `msisdn`=@msd" & CStr(icount) & "; " & vbCrLf
                     ObjCmd.Parameters.AddWithValue("@msd" & CStr(icount), tphone)
                     icount += 1
                 End If
