@@ -75,7 +75,7 @@ Partial Public Class FrmClosing
                 xTgl = DR.GetDateTime("tgl")
                 Strkode_cus = IIf(IsDBNull(DR("jenis")) = True, "", DR("jenis"))
                 xkode_sls_name = IIf(IsDBNull(DR("name")) = True, "", DR("name"))
-                xDeposit = IIf(IsDBNull(DR("deposit")) = True, "", DR("deposit"))
+                xDeposit = IIf(IsDBNull(DR("deposit")) = True, 0, DR("deposit"))
                 SameFound = False
                 For Each dr11 In DSapiSD.Tables("DtDep1").Select("sales='" & xkode_sls_name.Trim.Replace("'", "''") & "'", "sales")
                     ' Jenis "1" adds to deposits and "2" to withdrawals. Any other value changes
@@ -91,7 +91,7 @@ Partial Public Class FrmClosing
                 Next
                 If SameFound = False Then
                     dr22 = DSapiSD.Tables("DtDep1").NewRow
-                    dr22(0) = xkode_sls_name
+                    dr22(0) = xkode_sls_name.Trim
                     Select Case Strkode_cus.Trim
                         Case "1"
                             dr22(2) = xDeposit
@@ -119,7 +119,7 @@ Partial Public Class FrmClosing
             While DR.Read
                 xTgl = DR.GetDateTime("tgl")
                 xkode_sls_name = IIf(IsDBNull(DR("name")) = True, "", DR("name"))
-                xDeposit = IIf(IsDBNull(DR("total")) = True, "", DR("total"))
+                xDeposit = IIf(IsDBNull(DR("total")) = True, 0, DR("total"))
                 SameFound = False
                 For Each dr33 In DSapiSD.Tables("DtDep1").Select("sales='" & xkode_sls_name.Trim.Replace("'", "''") & "'", "sales")
                     dr33(4) += xDeposit
@@ -136,7 +136,7 @@ Partial Public Class FrmClosing
                     '7	kode sls
 
                     dr3 = DSapiSD.Tables("DtDep1").NewRow
-                    dr3(0) = xkode_sls_name
+                    dr3(0) = xkode_sls_name.Trim
                     dr3(4) = xDeposit
                     dr3(5) = xDeposit
                     dr3(6) = IIf(IsDBNull(DR("cd_sls")) = True, "", DR("cd_sls"))
