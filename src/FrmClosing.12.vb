@@ -19,7 +19,7 @@ Partial Public Class FrmClosing
     Sub backup()
         ' The chosen period must exist and its status cell (index 5) must read "O". Otherwise a
         ' tooltip says which condition failed, and nothing touches the database.
-        If CboPeriode.Text = "" Or (CboPeriode.ActiveRow.Cells(5).Text.Trim <> "O") Then
+        If CboPeriode.Text = "" OrElse (CboPeriode.ActiveRow.Cells(5).Text.Trim <> "O") Then
             If CboPeriode.Text = "" Then
                 TTips.SetToolTip(CboPeriode, "Periode Closing belum dipilih")
             Else
@@ -122,8 +122,8 @@ Partial Public Class FrmClosing
             End While
             sdr.Close()
             ' From here on, ada is reused as the settled flag of the grouped document loops. In
-            ' each group the inner loop sets it on its first pass, before it is read.
-            If ada Then
+            ' each group it is set before the inner loop, which clears it on any open line.
+            If ada AndAlso Not (Ns = CboPeriode.ActiveRow.Cells(1).Value And Nb = CboPeriode.ActiveRow.Cells(2).Value) Then
                 StrSql = "UPDATE `master_periode` SET `user_update`=@usr,`grpu`=@grp,`status`='O' WHERE branch=@branch and `year`=@year and `month`=@month"
                 scmd = New MySqlCommand(StrSql, cn)
                 scmd.Parameters.AddWithValue("@usr", strusr)
@@ -241,12 +241,12 @@ Partial Public Class FrmClosing
             While sdr.Read
 
                 ntrno = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
-                bayarx = IIf(IsDBNull(sdr.GetDecimal("tagihan")), 0, sdr.GetDecimal("tagihan"))
-                tagihanx = IIf(IsDBNull(sdr.GetDecimal("pembayaran")), 0, sdr.GetDecimal("pembayaran"))
-                qtyx = IIf(IsDBNull(sdr.GetDecimal("qty")), 0, sdr.GetDecimal("qty"))
-                deltx = IIf(IsDBNull(sdr.GetDecimal("qty_del")), 0, sdr.GetDecimal("qty_del"))
-                invoicex = IIf(IsDBNull(sdr.GetDecimal("qty_issue")), 0, sdr.GetDecimal("qty_issue"))
-                nerimax = IIf(IsDBNull(sdr.GetDecimal("qty_receive")), 0, sdr.GetDecimal("qty_receive"))
+                bayarx = If(IsDBNull(sdr("tagihan")), 0D, sdr.GetDecimal("tagihan"))
+                tagihanx = If(IsDBNull(sdr("pembayaran")), 0D, sdr.GetDecimal("pembayaran"))
+                qtyx = If(IsDBNull(sdr("qty")), 0D, sdr.GetDecimal("qty"))
+                deltx = If(IsDBNull(sdr("qty_del")), 0D, sdr.GetDecimal("qty_del"))
+                invoicex = If(IsDBNull(sdr("qty_issue")), 0D, sdr.GetDecimal("qty_issue"))
+                nerimax = If(IsDBNull(sdr("qty_receive")), 0D, sdr.GetDecimal("qty_receive"))
 
                 r = temp.NewRow
                 r(0) = ntrno
@@ -268,9 +268,10 @@ Partial Public Class FrmClosing
                 ' trnos 7,7,9 give one pass for 7 (rows 0 to 1) and one for 9 (row 2).
                 For nn = 0 To temp.Rows.Count - 1
                     ntrno = temp.Rows(nn).Item(0)
+                    ada = True
                     For mm = nn To temp.Rows.Count - 1
                         If ntrno = temp.Rows(mm).Item(0) Then
-                            If temp.Rows(mm).Item(1) <= 0 And temp.Rows(mm).Item(2) <= 0 Then
+                            If ada AndAlso temp.Rows(mm).Item(1) <= 0 And temp.Rows(mm).Item(2) <= 0 Then
                                 ada = True
                             Else
                                 ada = False
@@ -717,9 +718,10 @@ Partial Public Class FrmClosing
                 ' Same group walk as the asset PO loop. nn takes mm before mm is reused.
                 For nn = 0 To temp.Rows.Count - 1
                     ntrno = temp.Rows(nn).Item(0)
+                    ada = True
                     For mm = nn To temp.Rows.Count - 1
                         If ntrno = temp.Rows(mm).Item(0) Then
-                            If temp.Rows(mm).Item(1) <= 0 Then
+                            If ada AndAlso temp.Rows(mm).Item(1) <= 0 Then
                                 ada = True
                             Else
                                 ada = False
@@ -862,9 +864,10 @@ Partial Public Class FrmClosing
                 ' Same group walk as above. nn takes mm before the child lookups reuse mm.
                 For nn = 0 To temp.Rows.Count - 1
                     ntrno = temp.Rows(nn).Item(0)
+                    ada = True
                     For mm = nn To temp.Rows.Count - 1
                         If ntrno = temp.Rows(mm).Item(0) Then
-                            If temp.Rows(mm).Item(1) <= 0 Then
+                            If ada AndAlso temp.Rows(mm).Item(1) <= 0 Then
                                 ada = True
                             Else
                                 ada = False
@@ -1137,9 +1140,10 @@ Partial Public Class FrmClosing
                 ' Same group walk as above.
                 For nn = 0 To temp.Rows.Count - 1
                     ntrno = temp.Rows(nn).Item(0)
+                    ada = True
                     For mm = nn To temp.Rows.Count - 1
                         If ntrno = temp.Rows(mm).Item(0) Then
-                            If temp.Rows(mm).Item(1) <= 0 Then
+                            If ada AndAlso temp.Rows(mm).Item(1) <= 0 Then
                                 ada = True
                             Else
                                 ada = False
@@ -1391,9 +1395,10 @@ Partial Public Class FrmClosing
                 ' Same group walk as above.
                 For nn = 0 To temp.Rows.Count - 1
                     ntrno = temp.Rows(nn).Item(0)
+                    ada = True
                     For mm = nn To temp.Rows.Count - 1
                         If ntrno = temp.Rows(mm).Item(0) Then
-                            If temp.Rows(mm).Item(1) <= 0 Then
+                            If ada AndAlso temp.Rows(mm).Item(1) <= 0 Then
                                 ada = True
                             Else
                                 ada = False
