@@ -33,6 +33,7 @@ Partial Public Class FrmClosing
         Dim qty, tago, byr, dels, isis, recs As Decimal
         Dim Cmd2 As MySqlCommand
         Dim proses As Boolean
+        Dim nxt As Boolean
         Dim RdrSa, Rdr As MySqlDataReader
 
         Dim sdbarang, warnax As String
@@ -72,11 +73,12 @@ Partial Public Class FrmClosing
         ConnSa = TeModel.F_con(Strsvr, strusr, strpass, StrdbMain)
         ConnSa.Open()
         ' The button stays disabled while the closing runs, so it cannot be started twice. It is
-        ' enabled again only when the method reaches its end.
+        ' enabled again when the method leaves.
         BtnOk.Enabled = False
         Try
-            ' Closing the chosen period comes first. Any error here is ignored, and the archiving
-            ' below still runs.
+        Try
+            ' Closing the chosen period comes first. If it fails, the error is shown and nothing
+            ' below runs.
             StrSQL = "UPDATE `master_periode` SET `user_update`=?usr,`grpu`=?grp,`status`='C'" & _
             " WHERE `branch`=?bra and `year`=?yr" & _
             " and `month`=?mon"
@@ -89,7 +91,8 @@ Partial Public Class FrmClosing
             Cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
 
         proses = False
@@ -113,6 +116,7 @@ Partial Public Class FrmClosing
             ' loop reads one more row and then stops, so z and ln hold the period that follows it
             ' in year/month order.
             If proses Then
+                nxt = True
                 Exit While
             End If
             If z = CboPeriode.ActiveRow.Cells(1).Value And ln = CboPeriode.ActiveRow.Cells(2).Value Then
@@ -123,7 +127,7 @@ Partial Public Class FrmClosing
 
 
         ' Reopens the period found above, with status 'O'.
-        If proses Then
+        If nxt Then
             StrSQL = "UPDATE `master_periode` SET `user_update`=?usr,`grpu`=?grp,`status`='O'" & _
               " WHERE branch=?bra and `year`=?yr and `month`=?mon"
 
@@ -207,12 +211,12 @@ Partial Public Class FrmClosing
         While RdrSa.Read
             ' ln, which held the month above, now holds the order number.
             ln = IIf(IsDBNull(RdrSa.Item("trno")) = True, 0, RdrSa.Item("trno"))
-            tago = IIf(IsDBNull(RdrSa.GetDecimal("tagihan")) = True, 0, RdrSa.GetDecimal("tagihan"))
-            byr = IIf(IsDBNull(RdrSa.GetDecimal("pembayaran")) = True, 0, RdrSa.GetDecimal("pembayaran"))
-            qty = IIf(IsDBNull(RdrSa.GetDecimal("qty")) = True, 0, RdrSa.GetDecimal("qty"))
-            dels = IIf(IsDBNull(RdrSa.GetDecimal("qty_del")) = True, 0, RdrSa.GetDecimal("qty_del"))
-            isis = IIf(IsDBNull(RdrSa.GetDecimal("qty_issue")) = True, 0, RdrSa.GetDecimal("qty_issue"))
-            recs = IIf(IsDBNull(RdrSa.GetDecimal("qty_receive")) = True, 0, RdrSa.GetDecimal("qty_receive"))
+            tago = IIf(IsDBNull(RdrSa.Item("tagihan")) = True, 0, RdrSa.Item("tagihan"))
+            byr = IIf(IsDBNull(RdrSa.Item("pembayaran")) = True, 0, RdrSa.Item("pembayaran"))
+            qty = IIf(IsDBNull(RdrSa.Item("qty")) = True, 0, RdrSa.Item("qty"))
+            dels = IIf(IsDBNull(RdrSa.Item("qty_del")) = True, 0, RdrSa.Item("qty_del"))
+            isis = IIf(IsDBNull(RdrSa.Item("qty_issue")) = True, 0, RdrSa.Item("qty_issue"))
+            recs = IIf(IsDBNull(RdrSa.Item("qty_receive")) = True, 0, RdrSa.Item("qty_receive"))
 
             ' Each detail line stores its trno, the header's unpaid amount and the line's open
             ' quantity. Example: tagihan 1000 and pembayaran 1000 give 0; qty 10 with qty_del 6
@@ -240,7 +244,7 @@ Partial Public Class FrmClosing
                         ' A line reads as settled when both its unpaid amount and open quantity
                         ' are zero or below.
                         If Dtn.Rows(i).Item(1) <= 0 And Dtn.Rows(i).Item(2) <= 0 Then
-                            fld = True
+                            If i = idx Then fld = True
                         Else
                             fld = False
                         End If
@@ -256,6 +260,7 @@ Partial Public Class FrmClosing
                     ' The settled order is archived as "po" by its number in idox.
                     Try
                         Cmd.Connection = ConnSa
+                        Cmd.Parameters.Clear()
 
                         Cmd.CommandText = "sp_eop"
                         Cmd.CommandType = CommandType.StoredProcedure
@@ -366,6 +371,7 @@ Partial Public Class FrmClosing
                         For k = 0 To tbrd.Rows.Count - 1
                             Try
                                 cmd.Connection = ConnSa
+                                cmd.Parameters.Clear()
 
                                 cmd.CommandText = "sp_eop"
                                 cmd.CommandType = CommandType.StoredProcedure
@@ -434,6 +440,7 @@ Partial Public Class FrmClosing
                 ' for that document are skipped and the next document is tried.
                 Try
                     cmd.Connection = ConnSa
+                    cmd.Parameters.Clear()
 
                     cmd.CommandText = "sp_eop"
                     cmd.CommandType = CommandType.StoredProcedure
@@ -485,6 +492,7 @@ Partial Public Class FrmClosing
 
         Try
             Cmd.Connection = ConnSa
+            Cmd.Parameters.Clear()
 
             Cmd.CommandText = "sp_eop"
             Cmd.CommandType = CommandType.StoredProcedure
@@ -515,6 +523,7 @@ Partial Public Class FrmClosing
 
         Try
             Cmd.Connection = ConnSa
+            Cmd.Parameters.Clear()
 
             Cmd.CommandText = "sp_eop"
             Cmd.CommandType = CommandType.StoredProcedure
@@ -541,6 +550,7 @@ Partial Public Class FrmClosing
 
         Try
             Cmd.Connection = ConnSa
+            Cmd.Parameters.Clear()
 
             Cmd.CommandText = "sp_eop"
             Cmd.CommandType = CommandType.StoredProcedure
@@ -588,6 +598,7 @@ Partial Public Class FrmClosing
             For k = 0 To Dtn.Rows.Count - 1
                 Try
                     Cmd.Connection = ConnSa
+                    Cmd.Parameters.Clear()
 
                     Cmd.CommandText = "sp_eop"
                     Cmd.CommandType = CommandType.StoredProcedure
@@ -644,7 +655,7 @@ Partial Public Class FrmClosing
                 For i = idx To Dtn.Rows.Count - 1
                     If idox = Dtn.Rows(i).Item(0) Then
                         If Dtn.Rows(i).Item(1) <= 0 Then
-                            fld = True
+                            If i = idx Then fld = True
                         Else
                             fld = False
                         End If
@@ -764,7 +775,7 @@ Partial Public Class FrmClosing
                 For i = idx To Dtn.Rows.Count - 1
                     If idox = Dtn.Rows(i).Item(0) Then
                         If Dtn.Rows(i).Item(1) <= 0 Then
-                            fld = True
+                            If i = idx Then fld = True
                         Else
                             fld = False
                         End If
@@ -991,7 +1002,7 @@ Partial Public Class FrmClosing
                 For i = idx To Dtn.Rows.Count - 1
                     If idox = Dtn.Rows(i).Item(0) Then
                         If Dtn.Rows(i).Item(1) <= 0 Then
-                            fld = True
+                            If i = idx Then fld = True
                         Else
                             fld = False
                         End If
@@ -1215,7 +1226,7 @@ Partial Public Class FrmClosing
                 For i = idx To Dtn.Rows.Count - 1
                     If idox = Dtn.Rows(i).Item(0) Then
                         If Dtn.Rows(i).Item(1) <= 0 Then
-                            fld = True
+                            If i = idx Then fld = True
                         Else
                             fld = False
                         End If
@@ -1227,8 +1238,7 @@ Partial Public Class FrmClosing
                 idx = i
                 If fld Then
                     ' This step has no Try, so an error from any call in it leaves the method. The
-                    ' later steps, the final progress value and re-enabling the button then do not
-                    ' run.
+                    ' later steps and the final progress value then do not run.
                     Cmd.Connection = ConnSa
 
                     Cmd.CommandText = "sp_eop"
@@ -1463,6 +1473,7 @@ Partial Public Class FrmClosing
         If Dtn.Rows.Count > 0 Then
             For k = 0 To Dtn.Rows.Count - 1
                 Cmd.Connection = ConnSa
+                Cmd.Parameters.Clear()
 
                 Cmd.CommandText = "sp_eop"
                 Cmd.CommandType = CommandType.StoredProcedure
@@ -1641,12 +1652,14 @@ Partial Public Class FrmClosing
         ' to 100 here.
         PgrBar.Value = 100
 
+        Finally
         BtnOk.Enabled = True
 
-        ' The connection is closed only when the method reaches its end.
+        ' The connection is closed whenever the method leaves.
         ConnSa.Close()
         PgrBar.Visible = False
         Me.Cursor = Cursors.Default
+        End Try
     End Sub
 
 End Class
