@@ -131,6 +131,7 @@ Partial Public Class FrmClosing
 
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
 
