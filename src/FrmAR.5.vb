@@ -37,7 +37,7 @@ Partial Public Class FrmAR
         ' is the code matched against cd_sales.
         Dim kd_sales As String = ""
         If CBoSales.Text.Trim = "" Then
-        Else
+        ElseIf CBoSales.ActiveRow IsNot Nothing Then
             kd_sales = CBoSales.ActiveRow.Cells(1).Text
         End If
         Dim saleid As String
