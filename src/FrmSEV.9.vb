@@ -283,14 +283,14 @@ Partial Public Class FrmSEV
         ' Dropping these update triggers first means the renames below run without firing them.
         ' Each DROP commits on its own, so the drops stay in effect even if a later statement
         ' fails.
-        StrSqltrg = "drop trigger `trg_trdinvfb_update`; " & _
-                    "drop trigger `trg_trdinvfc_update`; " & _
-                    "drop trigger `trg_trhsinefa_update`; " & _
-                    "drop trigger `trg_trhsrnfa_update`; " & _
-                    "drop trigger `trg_trhsinfa_update`; " & _
-                    "drop trigger `trg_trhsrnefa_update`; " & _
-                    "drop trigger `trg_trhsrnefb_update`; " & _
-                    "drop trigger `trg_master_stock_detail1_update`; " & _
+        StrSqltrg = "drop trigger if exists `trg_trdinvfb_update`; " & _
+                    "drop trigger if exists `trg_trdinvfc_update`; " & _
+                    "drop trigger if exists `trg_trhsinefa_update`; " & _
+                    "drop trigger if exists `trg_trhsrnfa_update`; " & _
+                    "drop trigger if exists `trg_trhsinfa_update`; " & _
+                    "drop trigger if exists `trg_trhsrnefa_update`; " & _
+                    "drop trigger if exists `trg_trhsrnefb_update`; " & _
+                    "drop trigger if exists `trg_master_stock_detail1_update`; " & _
                     "COMMIT; "
         ' Every statement in the batch shares the same @baru, @branch and @lama values. Only rows
         ' in the current branch that match the old number are changed.
