@@ -460,6 +460,27 @@ Public Class G4JobsTests
             Exec("DELETE FROM master_sales WHERE code='T4SL'")
         End Try
     End Sub
+    ''' <summary>A typed salesperson that the list doesn't hold picks no row: the report runs for all
+    ''' salespeople.</summary>
+    <Test>
+    Public Sub ReceivablesReportTakesAllSalespeopleForAnUnlistedName()
+        Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
+        Exec("INSERT INTO trhinvfa (branch, trno, trdate, type_cust, cd_cust, type_sales, cd_sales, no_faktur, tagihan) VALUES ('01', 940001, @p0, '3', 'T4C1', '4', 'T4SL', 'T4F1', 500000)", Now.Date)
+        Try
+            Dim frm As FrmAR = OpenScreen(Of FrmAR)("LapPiutangAR")
+            frm.DTPTgl1.Value = Now.Date
+            frm.DTPTgl2.Value = Now.Date
+            Assert.IsEmpty(Messages(Sub()
+                                        frm.CBoSales.Text = "T4 Nobody"
+                                        frm.BtnPreview.PerformClick()
+                                    End Sub))
+            Dim rows As DataRow() = ReportData(frm.CRptV).Tables("DtAR").Rows.Cast(Of DataRow).Where(Function(r) r("no_inv").Equals("INV.940001")).ToArray
+            Assert.AreEqual({"T4 Sales"}, rows.Select(Function(r) r("sales")).ToArray)
+        Finally
+            Exec("DELETE FROM trhinvfa WHERE trno=940001")
+            Exec("DELETE FROM master_sales WHERE code='T4SL'")
+        End Try
+    End Sub
     ''' <summary>The daily cash recap counts a receipt for an invoice of the same day as a cash sale and
     ''' one for an older invoice as a paid-off receivable.</summary>
     <Test>
@@ -501,6 +522,27 @@ Public Class G4JobsTests
             Dim rows As DataRow() = ReportData(frm.CRptV).Tables("DtHpLrk").Rows.Cast(Of DataRow).Where(Function(r) r(6).Equals("T4P1")).ToArray
             Assert.AreEqual(1, rows.Length)
             Assert.AreEqual({3D, 30000D, 39600D, 10000D, 9600D, 3200D}, {rows(0)(19), rows(0)(10), rows(0)(22), rows(0)(11), rows(0)(14), rows(0)(15)})
+        Finally
+            Exec("DELETE FROM trdinvfa WHERE trno=940001")
+            Exec("DELETE FROM trhinvfa WHERE trno=940001")
+            Exec("DELETE FROM master_product_modal_detail WHERE product='T4P1'")
+            Exec("DELETE FROM master_product WHERE product='T4P1'")
+        End Try
+    End Sub
+    ''' <summary>A product sold that the branch's product tree doesn't hold counts in the grand total.</summary>
+    <Test>
+    Public Sub GrossProfitReportTotalsAProductOutsideTheTree()
+        Exec("INSERT INTO master_product (product, `desc`) VALUES ('T4P1', 'T4 Barang 1')")
+        Exec("INSERT INTO master_product_modal_detail (branch, product, `date`, hrg_modal) VALUES ('01', 'T4P1', @p0, 11000)", Now.Date.AddDays(-10))
+        Exec("INSERT INTO trhinvfa (branch, trno, trdate, type_cust, cd_cust) VALUES ('01', 940001, @p0, '3', 'T4C1')", Now.Date)
+        Exec("INSERT INTO trdinvfa (branch, trno, product, qty, price) VALUES ('01', 940001, 'T4P1', 3, 15000)")
+        Try
+            Dim frm As FrmARHpLrk = OpenScreen(Of FrmARHpLrk)("LapPiutangHpLrk")
+            frm.DTPTgl1.Value = Now.Date
+            frm.DTPTgl2.Value = Now.Date
+            Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+            Dim total As DataRow = ReportData(frm.CRptV).Tables("DtHpLrk").Rows.Cast(Of DataRow).Single(Function(r) r(7).ToString.Contains("T O T A L"))
+            Assert.AreEqual(30000D, total(10))
         Finally
             Exec("DELETE FROM trdinvfa WHERE trno=940001")
             Exec("DELETE FROM trhinvfa WHERE trno=940001")

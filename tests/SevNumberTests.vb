@@ -21,7 +21,7 @@ Public Class SevNumberTests
     <TearDown>
     Public Sub Clean()
         CloseOpenScreens()
-        For Each strtable As String In {"trhsrnfa", "trhsinfa", "trhsinefa", "trdinvfb"}
+        For Each strtable As String In {"trhsrnfa", "trhsinfa", "trhsinefa", "trdinvfb", "trhsrnefb"}
             Exec("DELETE FROM " & strtable & " WHERE branch='01'")
         Next
         Exec("DELETE FROM master_stock_detail1 WHERE product='T31E'")
@@ -181,5 +181,23 @@ Public Class SevNumberTests
         Assert.AreEqual({"0812001|10815031", "0812002|0815031"}, Exec("SELECT GROUP_CONCAT(msisdn1, '|', msisdn2 ORDER BY msisdn1) FROM master_customer_sev WHERE cd_cust='T31C'").ToString.Split(","c))
         Assert.AreEqual("10815031", Exec("SELECT to_msisdn FROM trhsinfa WHERE branch='01' AND trno=1"))
         Assert.AreEqual("10812001", Exec("SELECT msisdn FROM trhsrnfa WHERE branch='01' AND trno=1"))
+    End Sub
+
+    ''' <summary>"Gabung" of SD 0812001 into 0812002: the electric its RS number 0815031 sold (invoice
+    ''' line, topup type 5) and was paid as commission (WOS to an RS) is marked with a leading 1 too.</summary>
+    <Test>
+    Public Sub MergeMarksTheElectricOfTheRsNumbers()
+        Exec("INSERT INTO master_sev_rs (branch, msisdn, msisdn_sd, name, jenis) VALUES ('01', '0815031', '0812001', 'T31 RS', '1')")
+        Exec("INSERT INTO trdinvfb (branch, trno, topup_type, from_MSISDN, to_MSISDN, Qty, bayar) VALUES ('01', 1, '5', '0815031', '0816031', 10000, 10000)")
+        Exec("INSERT INTO trhsrnefb (branch, trno, trdate, `to`, to_MSISDN, Qty) VALUES ('01', 1, CURDATE(), '3', '0815031', 5000)")
+
+        Dim frm As FrmSEV = OpenScreen(Of FrmSEV)("msev")
+        frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("5")
+        frm.ChkLBoxSDE.SetItemChecked(frm.ChkLBoxSDE.Items.Cast(Of String).ToList.FindIndex(Function(s) s.EndsWith("0812001")), True)
+        frm.CBoxkeSDe.Text = frm.CBoxkeSDe.Items.Cast(Of String).Single(Function(s) s.EndsWith("0812002"))
+        Assert.AreEqual({": Proses Penggabungan Berhasil"}, AnsweringYes(Sub() frm.BtnGabung.PerformClick()))
+
+        Assert.AreEqual("10815031", Exec("SELECT from_msisdn FROM trdinvfb WHERE branch='01' AND trno=1"))
+        Assert.AreEqual("10815031", Exec("SELECT to_msisdn FROM trhsrnefb WHERE branch='01' AND trno=1"))
     End Sub
 End Class
