@@ -30,7 +30,9 @@ Partial Public Class FrmAkj
             If dr = Windows.Forms.DialogResult.No Then
                 e.Cancel = True
 
-            ElseIf grdkenalan.ActiveRow.Cells(5).Value = 0 Then
+            Else
+                For Each delRow As UltraGridRow In e.Rows
+                If delRow.Cells(5).Value = 0 Then
                 Dim mysqlconn As New MySqlConnection
                 Dim mynama As String
                 Dim myline As Integer
@@ -38,7 +40,7 @@ Partial Public Class FrmAkj
                 mynama = TBoxNik.Text.Trim
                 ' The database row is matched on branch, the trimmed NIK text box and the line
                 ' number in cell 7, not on the displayed No in cell 0.
-                myline = CInt(grdkenalan.ActiveRow.Cells(7).Value)
+                myline = CInt(delRow.Cells(7).Value)
 
                 mysqlconn = NorneMex1.F_con(strsvr, strusr, strpass, StrdbPersonalia)
 
@@ -57,6 +59,9 @@ Partial Public Class FrmAkj
                 End Try
 
                 mysqlconn.Close()
+                If e.Cancel Then Exit For
+                End If
+                Next
             End If
         End If
 
@@ -271,13 +276,15 @@ Partial Public Class FrmAkj
             If dr = Windows.Forms.DialogResult.No Then
                 e.Cancel = True
 
-            ElseIf grdkegiatan.ActiveRow.Cells(8).Value = 0 Then
+            Else
+                For Each delRow As UltraGridRow In e.Rows
+                If delRow.Cells(8).Value = 0 Then
                 Dim mysqlconn As New MySqlConnection
                 Dim mynama As String
                 Dim myline As Integer
 
                 mynama = TBoxNik.Text.Trim
-                myline = CInt(grdkegiatan.ActiveRow.Cells(10).Value)
+                myline = CInt(delRow.Cells(10).Value)
 
                 mysqlconn = NorneMex1.F_con(strsvr, strusr, strpass, StrdbPersonalia)
 
@@ -296,6 +303,9 @@ Partial Public Class FrmAkj
                 End Try
 
                 mysqlconn.Close()
+                If e.Cancel Then Exit For
+                End If
+                Next
             End If
         End If
     End Sub
