@@ -22,10 +22,11 @@ Partial Public Class FrmAkj
         Else
             ' Only rows whose column 4 is 0 are removed from apkp_refrensi. Rows with 1 there
             ' leave the grid without any database call.
-            If GrdRef.ActiveRow.Cells(4).Value = 0 Then
+            For Each delRow As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+            If delRow.Cells(4).Value = 0 Then
                 Dim DtCon As New MySqlConnection
                 Dim strnik As String = TBoxNik.Text.Trim
-                Dim intSeq As Integer = GrdRef.ActiveRow.Cells(6).Value
+                Dim intSeq As Integer = delRow.Cells(6).Value
                 DtCon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
                 Try
                     DtCon.Open()
@@ -44,7 +45,9 @@ Partial Public Class FrmAkj
                 ' This runs after the Try whether or not the delete succeeded, so the connection
                 ' is closed on both paths.
                 DtCon.Close()
+                If e.Cancel Then Exit For
             End If
+            Next
 
         End If
     End Sub
