@@ -260,11 +260,12 @@ Partial Public Class FrmAkj
             Else
                 ' Column 11 plays the same stored-or-new role here as column 5 does in GrdBahasa;
                 ' 0 means the row is already stored.
-                If GrdExp.ActiveRow.Cells(11).Value = 0 Then
+                For Each delRow As UltraGridRow In e.Rows
+                If delRow.Cells(11).Value = 0 Then
                     'tabel yang lain
                     strno = TBoxNik.Text.Trim
                     ' The line number for a stored experience row comes from column 13.
-                    myLine = GrdExp.ActiveRow.Cells(13).Value
+                    myLine = delRow.Cells(13).Value
 
                     myConnection = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
                     Try
@@ -283,7 +284,9 @@ Partial Public Class FrmAkj
                         e.Cancel = True
                     End Try
                     myConnection.Close()
+                    If e.Cancel Then Exit For
                 End If
+                Next
             End If
         End If
     End Sub
