@@ -185,20 +185,21 @@ Partial Public Class FrmAkj
         If NorneMexMod.intDelete = 0 Or OldStrdst = "006" Then
             e.Cancel = True
         Else
-            ' The prompt, the flag check and the database delete all read the active row, shown to
-            ' the user by its column 0 value.
+            ' The prompt reads the active row, shown to the user by its column 0 value; the flag
+            ' check and the database delete read each deleted row.
             Dim confirmResult As DialogResult = MessageBox.Show("Hapus baris " & Grdkeahilan.ActiveRow.Cells(0).Value & ", Lanjut ?", "Hapus Baris?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If confirmResult = DialogResult.No Then
                 e.Cancel = True
             Else
+                For Each delRow As UltraGridRow In e.Rows
                 ' Column 3 is set to 1 on every row added in this form. Only rows holding 0 here
                 ' are deleted from apk_pkeahlian; others leave the grid alone.
-                If Grdkeahilan.ActiveRow.Cells(3).Value = 0 Then 'db
+                If delRow.Cells(3).Value = 0 Then 'db
                     Dim dbConn As New MySqlConnection
                     Dim strnik As String = TBoxNik.Text.Trim
                     ' Column 5 holds the line number that, together with the branch and the NIK
                     ' text, picks the database row.
-                    Dim strline As Integer = Grdkeahilan.ActiveRow.Cells(5).Value
+                    Dim strline As Integer = delRow.Cells(5).Value
                     dbConn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbPersonalia)
                     Try
                         dbConn.Open()
@@ -216,7 +217,9 @@ Partial Public Class FrmAkj
                     End Try
                     ' Runs after the Try whether or not the delete succeeded.
                     dbConn.Close()
+                    If e.Cancel Then Exit For
                 End If
+                Next
             End If
         End If
     End Sub
