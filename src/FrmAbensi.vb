@@ -343,21 +343,25 @@ Public Class FrmAbensi
         End If
         Dim mycn As New MySqlConnection
         Dim strtgl As String = DTPTgl.Value.ToString("yyyyMMdd")
-        ' The record is taken from the active row and deleted in the database at once, before any
-        ' Save. The padding added in PTampil is trimmed off.
-        Dim strnik As String = (Me.GrdAbsen.ActiveRow.Cells.Item(1).Value).ToString.Trim
+        ' Each deleted row's record is deleted in the database at once, before any Save. The
+        ' padding added in PTampil is trimmed off.
+        Dim strnik As String
 
         mycn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbPersonalia)
         Try
             mycn.Open()
+            For Each delRow As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+            strnik = (delRow.Cells.Item(1).Value).ToString.Trim
             mySQL = "DELETE FROM `absensi` WHERE `branch`=?branch and `trdate`=?trdate and `nik`=?nik"
             myCommand = New MySqlCommand(mySQL, mycn)
             myCommand.Parameters.AddWithValue("?branch", NorneMexMod.strgbra)
             myCommand.Parameters.AddWithValue("?trdate", strtgl)
             myCommand.Parameters.AddWithValue("?nik", strnik)
             myCommand.ExecuteNonQuery()
+            Next
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)
+            e.Cancel = True
         End Try
 
         mycn.Close()
