@@ -59,6 +59,20 @@ Public Class G6JobsTests
         End Try
     End Sub
 
+    <Test>
+    Public Sub AttendanceRecapIsShownWhenTheMonthHasNoPayPeriod()
+        MainWindow()
+        Dim frm As FrmAbensi = OpenScreen(Of FrmAbensi)("paea")
+        Assert.IsEmpty(ClickTool(frm, "Print"))
+        ' The seed has no pay period, so the recap counts the picked dates' daily rows.
+        Dim frmp As FrmAbsensiPrint = MainWindow().MdiChildren.OfType(Of FrmAbsensiPrint).Single
+        frmp.RBtn2.Checked = True
+        Assert.IsEmpty(Messages(Sub() frmp.BtnPreview.PerformClick()))
+        Assert.IsNotNull(ReportData(frmp.CRptV).Tables("dtabsensi"))
+        frmp.Close()
+        frm.Close()
+    End Sub
+
     Private Sub ClearAttendance()
         ExecIn(StrdbPersonalia, "DELETE FROM absensi WHERE branch=@p0 AND trdate='2025-03-04'", strgbra)
         ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik IN ('96001', '96003')")
@@ -542,6 +556,33 @@ Public Class G6JobsTests
         Finally
             ClearApplicant()
             ClearCodes()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub EmployeeScreenDeletesEachSelectedStoredRow()
+        MainWindow()
+        ClearApplicant()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, sts_kywn, pelamar) VALUES (@p0, '96004', 'T6 Pelamar', '1', 1)", strgbra)
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pformal (branch, nik, pend, drpen, samppen, nm_pend) VALUES (@p0, '96004', 'SD', '1996', '2002', 'SD T6'), (@p0, '96004', 'SMP', '2002', '2005', 'SMP T6')", strgbra)
+        Try
+            Dim frm As FrmAkj = OpenScreen(Of FrmAkj)("pkak")
+            frm.TBoxNik.Text = "96004"
+            Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNik, Keys.Enter)))
+            frm.TabCtrl.ActiveTab = frm.TabCtrl.Tabs(1)
+            frm.TabCtr1.ActiveTab = frm.TabCtr1.Tabs(0)
+            Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GrdFormal), DataGridView)
+            Assert.AreEqual(2, dgv.Rows.Count)
+            ' The user selects both rows and presses Delete, then answers Yes.
+            dgv.CurrentCell = dgv.Rows(0).Cells(1)
+            dgv.Rows(0).Selected = True
+            dgv.Rows(1).Selected = True
+            Assert.IsEmpty(AnsweringYes(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New KeyEventArgs(Keys.Delete)})))
+            Assert.AreEqual(0, frm.GrdFormal.Rows.Count)
+            Assert.AreEqual(0L, ExecIn(StrdbPersonalia, "select count(*) from apk_pformal where branch=@p0 and nik='96004'", strgbra))
+            frm.Close()
+        Finally
+            ClearApplicant()
         End Try
     End Sub
 End Class
