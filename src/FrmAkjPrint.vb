@@ -827,8 +827,8 @@ Public Class FrmAkjPrint
             cno = 0
             While RdX.Read
                 strKursus = IIf(IsDBNull(RdX("kursus")), "", RdX("kursus"))
-                strDrKur = IIf(IsDBNull(RdX.GetInt16("drkur")), 0, RdX.GetInt16("drkur"))
-                strSampKur = IIf(IsDBNull(RdX.GetInt16("sampkur")), 0, RdX.GetInt16("sampkur"))
+                strDrKur = If(IsDBNull(RdX("drkur")), 0, RdX.GetInt16("drkur"))
+                strSampKur = If(IsDBNull(RdX("sampkur")), 0, RdX.GetInt16("sampkur"))
                 strNmKursus = IIf(IsDBNull(RdX("nm_pend")), "", RdX("nm_pend"))
                 strCdJurusan = IIf(IsDBNull(RdX("cd_jurusan")), "", RdX("cd_jurusan"))
                 strKeterangan = IIf(IsDBNull(RdX("keterangan")), "", RdX("keterangan"))
