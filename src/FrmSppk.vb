@@ -848,14 +848,15 @@ keluar4:
             ' Stored rows (new = 0) are deleted from trdsppkfa at once, by branch, number and
             ' stored line, without waiting for Save. Rows added in this session exist only in
             ' DtSppk and simply leave the table.
-            If GrdKar.ActiveRow.Cells(8).Value = 0 Then
+            For Each delRow As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+            If delRow.Cells(8).Value = 0 Then
 
                 Dim strstatus2 As String
                 Dim intline, inttrno2 As Integer
                 Dim mycn2 As New MySqlConnection
                 Dim strpr As String
                 inttrno2 = Integer.Parse(TBoxNo.Text)
-                intline = GrdKar.ActiveRow.Cells(6).Value
+                intline = delRow.Cells(6).Value
                 mycn2 = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
                 Try
                     mycn2.Open()
@@ -868,10 +869,13 @@ keluar4:
 
                 Catch myerror As Exception
                     MessageBox.Show("Error Code " & myerror.Message)
+                    e.Cancel = True
                 End Try
                 mycn2.Close()
+                If e.Cancel Then Exit For
 
             End If
+            Next
         End If
     End Sub
 
