@@ -288,9 +288,9 @@ Public Class FrmGajiPajak
 #Region "Grid"
 
     ''' <summary>
-    ''' Replaces the grid's own prompt with a per-row confirmation. The database row is removed
-    ''' before the grid removes its row. If the DELETE fails, only a message is shown and the grid
-    ''' row is still removed.
+    ''' Replaces the grid's own prompt with a per-row confirmation. The database row of each row in
+    ''' e.Rows is removed before the grid removes it. If a DELETE fails, a message is shown and the
+    ''' grid keeps the rows.
     ''' </summary>
     Private Sub GrdGaji_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles GrdGaji.BeforeRowsDeleted
         e.DisplayPromptMsg = False
@@ -306,10 +306,11 @@ Public Class FrmGajiPajak
         Else
             Dim mycn As New MySqlConnection
             Dim nik As String
-            nik = Me.GrdGaji.ActiveRow.Cells(1).Value.ToString.Trim
             mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
             Try
                 mycn.Open()
+                For Each delRow As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                nik = delRow.Cells(1).Value.ToString.Trim
                 mySQL = "DELETE FROM `krwn_sal_byr_pjk` WHERE `branch`=@branch and `year`=@year and `month`=@month and `nik`=@nik"
                 myCommand = New MySqlCommand(mySQL, mycn)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -317,8 +318,10 @@ Public Class FrmGajiPajak
                 myCommand.Parameters.AddWithValue("@month", Strings.Right(CBoGjPeriod.Text, 2))
                 myCommand.Parameters.AddWithValue("@nik", nik)
                 myCommand.ExecuteNonQuery()
+                Next
             Catch ex As Exception
                 MessageBox.Show("Error Code " & ex.Message)
+                e.Cancel = True
             End Try
             mycn.Close()
 
