@@ -210,11 +210,12 @@ Public Class Frmsis
             Dim strtgl As String
             Dim strnik, strkat, strbar As String
             strtgl = DTPTgl.Value.ToString("yyyyMMdd")
-            strnik = GrdAbsen.ActiveRow.Cells(1).Value.ToString.Trim()
 
             mycn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
             Try
                 mycn.Open()
+                For Each delRow As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                strnik = delRow.Cells(1).Value.ToString.Trim()
                 ' Both nik and cd_sls are in the key, so only the entry for that salesperson code
                 ' is removed.
                 mySQL = "DELETE FROM `mu_sis` WHERE `branch`=@bra" & _
@@ -224,10 +225,12 @@ Public Class Frmsis
                 myCommand.Parameters.AddWithValue("@bra", NorneMexMod.strgbra)
                 myCommand.Parameters.AddWithValue("@tgl", strtgl)
                 myCommand.Parameters.AddWithValue("@nik", strnik)
-                myCommand.Parameters.AddWithValue("@sls", GrdAbsen.ActiveRow.Cells(9).Value.ToString.Trim)
+                myCommand.Parameters.AddWithValue("@sls", delRow.Cells(9).Value.ToString.Trim)
                 myCommand.ExecuteNonQuery()
+                Next
             Catch err As Exception
                 MessageBox.Show("Error Code " & err.Message)
+                e.Cancel = True
             End Try
             mycn.Close()
 
