@@ -202,6 +202,7 @@ Public Class FrmBOperasional
                     Next
                 Catch ex As Exception
                     MessageBox.Show("Error Code " & ex.Message)
+                    e.Cancel = True
                 End Try
                 mycn.Close()
             Else
