@@ -25,6 +25,7 @@ Partial Public Class FrmDistribusi
         If CboBra.Visible = True And CboBra.Text = "" Then
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
+            Cursor = Cursors.Default
             Exit Sub
         End If
         ' Translates the name shown in the combo (column 0 of DtBra) to the branch code (column
