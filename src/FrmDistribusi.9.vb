@@ -34,6 +34,7 @@ Partial Public Class FrmDistribusi
         If CboBra.Visible = True And CboBra.Text = "" Then
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         ' Maps the selected branch name to its code. If no name matches, the default branch code
