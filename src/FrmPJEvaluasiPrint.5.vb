@@ -18,6 +18,7 @@ Partial Public Class FrmPJEvaluasiPrint
         If CboBra.Visible = True And CboBra.Text = "" Then
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         If CboBra.Visible = True Then
