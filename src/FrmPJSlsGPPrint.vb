@@ -351,7 +351,7 @@ Public Class FrmPJSlsGPPrint
         ' A branch is required only when the combo is shown.
         If CboBra.Visible And CboBra.Text = "" Then
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
-            CboBra.Focus() : Exit Sub
+            CboBra.Focus() : Me.Cursor = Cursors.Default : Exit Sub
         End If
         If CboBra.Visible Then
             For Each Rw As DataRow In DtBra.Rows
