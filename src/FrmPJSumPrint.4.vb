@@ -45,6 +45,7 @@ Partial Public Class FrmPJSumPrint
         If CboBra.Visible = True And CboBra.Text = "" Then
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
