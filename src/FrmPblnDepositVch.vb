@@ -112,7 +112,7 @@ Public Class FrmPblnDepositVch
         vbra = strgbra : rbra = strgbra : acperk = strgbra
 
         If CboBra.Visible = True And CboBra.Text = "" Then
-            ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong") : CboBra.Focus() : Exit Sub
+            ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong") : CboBra.Focus() : Cursor = Cursors.Default : Exit Sub
         End If
 
         If CboBra.Visible = True Then
