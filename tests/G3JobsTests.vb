@@ -233,6 +233,31 @@ Public Class G3JobsTests
     End Sub
 
     <Test>
+    Public Sub OperationalCostBandsSelectedTogetherAreDeleted()
+        MainWindow()
+        Exec("INSERT INTO `mu_operational` (`branch`,`jam1`,`jam2`,`nilai`) VALUES ('01','T3:11','T3:12',100),('01','T3:21','T3:22',200)")
+        Try
+            Dim texts As List(Of String) = Nothing
+            Dim frm As FrmBOperasional = CType(OpenScreens("penjualan531", texts).Single, FrmBOperasional)
+            Assert.IsEmpty(texts)
+            Dim dgv As DataGridView = CType(GetType(UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GridHJual), DataGridView)
+            Dim rows As UltraGridRow() = frm.GridHJual.Rows.Cast(Of UltraGridRow).Where(Function(r) {"T3:11", "T3:21"}.Contains(r.Cells(0).Text)).ToArray
+            Assert.AreEqual(2, rows.Length)
+            frm.GridHJual.ActiveRow = rows(0)
+            dgv.EndEdit()
+            dgv.ClearSelection()
+            For Each r As UltraGridRow In rows
+                dgv.Rows(r.Index).Selected = True
+            Next
+            texts = AnsweringYes(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New KeyEventArgs(Keys.Delete)}))
+            Assert.IsFalse(texts.Any(Function(m) m.Contains("Error")), String.Join("|", texts))
+            Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `mu_operational` WHERE `jam1` IN ('T3:11','T3:21')"))
+        Finally
+            Exec("DELETE FROM `mu_operational` WHERE `jam1` IN ('T3:11','T3:21')")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub ProductIncentiveIsSaved()
         MainWindow()
         CleanSalesData()

@@ -282,6 +282,33 @@ Public Class ReportsSettingsTests
     End Sub
 
     <Test>
+    Public Sub TransaksiListFailsAndTopsUpAnOrderOfTheBranchItLists()
+        Exec("insert into master_branch (`branch`,`code`,`name`) values ('01','T15B','T15 Cabang')")
+        Exec("insert into master_group_branch (`group`,`branch`) values ('ADM','T15B')")
+        Exec("insert into api_sales_ar_limit (`branch`,`code`,`deposit_limit`) values ('T15B','T15S',100000)")
+        Exec("insert into sdb_sms (branch, trno, tgl, rs, cd_sls, status, total) values ('T15B', 95162, @p0, 'T15RS', 'T15S', 'P', 30000)", Today.AddDays(-1))
+        Dim frm As FrmApiSdTrx = OpenScreen(Of FrmApiSdTrx)("apisd2")
+        Try
+            frm.DtpTrx.Value = Today.AddDays(-1)
+            frm.CboBra.Text = "T15 Cabang"
+            Dim msgs As List(Of String) = OrderAction(frm, frm.SetTransaksiGAGALToolStripMenuItem1)
+            Assert.IsFalse(msgs.Any(Function(m) m.Contains("Error")), String.Join("|", msgs))
+            Assert.AreEqual("G", Exec("select status from sdb_sms where branch='T15B' and trno=95162"))
+            Assert.AreEqual(130000D, Exec("select deposit_limit from api_sales_ar_limit where branch='T15B' and code='T15S'"))
+            msgs = OrderAction(frm, frm.SetReTopupToolStripMenuItem1)
+            Assert.IsFalse(msgs.Any(Function(m) m.Contains("Error")), String.Join("|", msgs))
+            Assert.AreEqual("P", Exec("select status from sdb_sms where branch='T15B' and trno=95162"))
+            Assert.AreEqual(100000D, Exec("select deposit_limit from api_sales_ar_limit where branch='T15B' and code='T15S'"))
+        Finally
+            frm.Close()
+            Exec("delete from sdb_sms where branch='T15B' and trno=95162")
+            Exec("delete from api_sales_ar_limit where branch='T15B' and code='T15S'")
+            Exec("delete from master_group_branch where `group`='ADM' and branch='T15B'")
+            Exec("delete from master_branch where code='T15B'")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub TransaksiListShowsTheGatewayTopUpsAndResendsAnSms()
         Exec("insert into api_isatgw_summary (`branch`,`notrx`,`tgl`,`time`,`msisdn`,`denom`,`status`) values ('01','T15X1',@p0,'10:00:00','0815162',5000,'SUKSES'),('01','T15X2',@p0,'10:05:00','0815162',10000,'GAGAL')", Today)
         Exec("insert into api_sms_out (`branch`,`tanggal`,`msisdn`,`msg`,`status`) values ('01',@p0,'0815162','T15 pesan',3)", Today)
