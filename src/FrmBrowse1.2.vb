@@ -279,13 +279,13 @@ Partial Public Class FrmBrowse1
                     ' string skips that value. For example, "2" copies the third cell, since
                     ' cell indexes start at 0.
                     If mybrwcol1 <> "" Then
-                        If DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol1 Then
+                        If DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol1 Then
                             inti1 = Int(mybrwcol1)
                             mybrw2 = DtGrid.ActiveRow.Cells(inti1).Text
                         End If
                     End If
                     If mybrwcol2 <> "" Then
-                        If DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol2 Then
+                        If DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol2 Then
                             inti2 = Int(mybrwcol2)
                             ' mybrw3 and mybrw4 take the raw cell Value, such as a number or a
                             ' date. mybrw1 and mybrw2 take the displayed Text instead.
@@ -294,7 +294,7 @@ Partial Public Class FrmBrowse1
                     End If
 
                     If mybrwcol3 <> "" Then
-                        If DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol3 Then
+                        If DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol3 Then
                             inti3 = Int(mybrwcol3)
                             mybrw4 = DtGrid.ActiveRow.Cells(inti3).Value
                         End If
@@ -324,20 +324,20 @@ Partial Public Class FrmBrowse1
         Dim inti1, inti2, inti3 As Short
         mybrw1 = DtGrid.ActiveRow.Cells(0).Text
         If mybrwcol1 <> "" Then
-            If DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol1 Then
+            If DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol1 Then
                 inti1 = Int(mybrwcol1)
                 mybrw2 = DtGrid.ActiveRow.Cells(inti1).Text
             End If
         End If
         If mybrwcol2 <> "" Then
-            If DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol2 Then
+            If DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol2 Then
                 inti2 = Int(mybrwcol2)
                 mybrw3 = DtGrid.ActiveRow.Cells(inti2).Value
 
             End If
         End If
         If mybrwcol3 <> "" Then
-            If DtGrid.DisplayLayout.Bands(0).Columns.Count >= mybrwcol3 Then
+            If DtGrid.DisplayLayout.Bands(0).Columns.Count > mybrwcol3 Then
                 inti3 = Int(mybrwcol3)
                 mybrw4 = DtGrid.ActiveRow.Cells(inti3).Value
             End If
