@@ -121,6 +121,28 @@ Public Class G4JobsTests
         End Try
     End Sub
     <Test>
+    Public Sub BankBookLinesDeletedFromALoadedDayLeaveItsTotals()
+        Exec("INSERT INTO master_bank (branch, code, name, norek) VALUES ('01', 9401, 'T4 Bank', 'T4REK1')")
+        Exec("INSERT INTO trhbbkfa (branch, trdate, norek, debet, credit) VALUES ('01', @p0, 'T4REK1', 350000, 50000)", Now.Date)
+        Exec("INSERT INTO trdbbkfa (branch, trdate, norek, nourut, debet, credit, Remarks) VALUES ('01', @p0, 'T4REK1', '1', 250000, 0, 'T4 a'), ('01', @p0, 'T4REK1', '2', 100000, 0, 'T4 b'), ('01', @p0, 'T4REK1', '3', 0, 50000, 'T4 c')", Now.Date)
+        Try
+            Dim frm As FrmBukuBank = OpenScreen(Of FrmBukuBank)("bukubank")
+            Assert.IsEmpty(Messages(Sub() frm.CboRekening.Text = "T4REK1"))
+            Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GrdBuku), DataGridView)
+            Assert.AreEqual(3, dgv.Rows.Count)
+            dgv.CurrentCell = dgv.Rows(1).Cells(1)
+            dgv.Rows(1).Selected = True
+            dgv.Rows(2).Selected = True
+            Assert.IsEmpty(AnsweringYes(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New KeyEventArgs(Keys.Delete)})))
+            Assert.AreEqual(1L, Exec("SELECT COUNT(*) FROM trdbbkfa WHERE norek='T4REK1'"))
+            Assert.AreEqual(1L, Exec("SELECT COUNT(*) FROM trhbbkfa h JOIN trdbbkfa d ON d.branch=h.branch AND d.trdate=h.trdate AND d.norek=h.norek WHERE h.norek='T4REK1' AND h.debet=d.debet AND h.credit=d.credit"))
+        Finally
+            Exec("DELETE FROM trdbbkfa WHERE norek='T4REK1'")
+            Exec("DELETE FROM trhbbkfa WHERE norek='T4REK1'")
+            Exec("DELETE FROM master_bank WHERE code=9401")
+        End Try
+    End Sub
+    <Test>
     Public Sub BankDepositOfTheDaysCashReceiptsIsSaved()
         Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
         Exec("INSERT INTO master_bank (branch, code, name, norek) VALUES ('01', 9401, 'T4 Bank', 'T4REK1')")
