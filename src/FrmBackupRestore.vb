@@ -943,7 +943,7 @@ Public Class FrmBackupRestore
                 If File.Exists(strOutputFile) Then File.Delete(strOutputFile)
                 MsgBox("Password tidak cocokpassword.", MsgBoxStyle.Exclamation, "Salah Password")
             Else
-                Dim objFileInfo As New IO.FileInfo(strInputFile)
+                Dim objFileInfo As New IO.FileInfo(strOutputFile)
                 objFileInfo.Delete()
                 MsgBox("File gagal di Encryp", MsgBoxStyle.Exclamation, "File Terkunci")
             End If
