@@ -184,8 +184,9 @@ Public Class FrmBackupRestore
 
 
     Private Sub Btnbrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnbrowse.Click
-        FBrwD.ShowDialog()
-        TBoxLokasi.Text = FBrwD.SelectedPath
+        If FBrwD.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            TBoxLokasi.Text = FBrwD.SelectedPath
+        End If
     End Sub
 
     Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
@@ -951,8 +952,9 @@ Public Class FrmBackupRestore
     End Sub
 
     Private Sub Btnbrowse2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnbrowse2.Click
-        FBrwD.ShowDialog()
-        TBoxLokasi2.Text = FBrwD.SelectedPath
+        If FBrwD.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            TBoxLokasi2.Text = FBrwD.SelectedPath
+        End If
     End Sub
 
     Private Sub BtnBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBackup.Click
