@@ -197,10 +197,9 @@ Partial Public Class FrmClosing
 
     End Sub
     Private Sub Btnbrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnbrowse.Click
-        FBrwD.ShowDialog()
-        ' The dialog result is not checked, so Cancel writes back whatever SelectedPath already
-        ' held.
-        TBoxLokasi.Text = FBrwD.SelectedPath
+        If FBrwD.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            TBoxLokasi.Text = FBrwD.SelectedPath
+        End If
 
     End Sub
 End Class
