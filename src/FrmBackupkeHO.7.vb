@@ -174,6 +174,7 @@ Lanjut1:
         Conect.Close()
         IO1.Close()
 
+        Dim zipOk As Boolean = False
         Try
             Dim Proses1 As New Process
             Dim ProsesInfo1 As New ProcessStartInfo
@@ -182,6 +183,8 @@ Lanjut1:
             Proses1.StartInfo = ProsesInfo1
             Proses1.Start()
             Proses1.WaitForExit()
+            If Proses1.ExitCode <> 0 Then Throw New Exception("7za exit code " + CStr(Proses1.ExitCode) + " : " + strfileuser)
+            zipOk = True
 
             If System.IO.File.Exists(strfileuser) = True Then
                 Try
@@ -195,11 +198,11 @@ Lanjut1:
         End Try
         Application.DoEvents()
 
-        If RBtn1.Checked = True Then
+        If zipOk And RBtn1.Checked = True Then
             MessageBox.Show("Backup Berhasil " + strnmzip)
         End If
 
-        If RBtn2.Checked = True Then
+        If zipOk And RBtn2.Checked = True Then
             PKirimFtp(strnmzip, strnmzipdel)
             MessageBox.Show("Backup Berhasil & sukses ditransfer ke HO (kecuali diatas ada muncul error)" + strnmzip)
         End If
