@@ -150,14 +150,14 @@ Partial Public Class FrmBackupkeHO
                                 Select Case Rd.GetFieldType(cnt).Name
                                     Case "String"
                                         vfld = IIf(IsDBNull(Rd.Item(cnt)), "null", Rd.Item(cnt))
-                                        If vfld.Trim = "null" Then
+                                        If IsDBNull(Rd.Item(cnt)) Then
                                             ' Skips the quoting so a null string stays unquoted.
                                             GoTo lnjt
                                         End If
-                                        ' Single quotes become spaces so the value cannot end its
+                                        ' Single quotes are doubled so the value cannot end its
                                         ' SQL literal early.
                                         If vfld.Contains("\") Then vfld = vfld.Replace("\", "\\")
-                                        If vfld.Contains("'") Then vfld = vfld.Replace("'", " ")
+                                        If vfld.Contains("'") Then vfld = vfld.Replace("'", "''")
                                         vfld = "'" & vfld & "'"
                                     Case "DateTime"
                                         ' Assigning DBNull, or a date outside DateTimePicker's
