@@ -124,4 +124,51 @@ Public Class BackupTests
         Next
         frm.Close()
     End Sub
+
+    ''' <summary>Koreksi runs a correction script in the database its lower-case use line names.</summary>
+    <Test>
+    Public Sub KoreksiRunsAScriptWithALowerCaseUseLine()
+        Dim frm As FrmBackupkeHO = OpenScreen(Of FrmBackupkeHO)("Transfer")
+        Dim strsql As String = Path.Combine(NewFolder("koreksi"), "koreksi.sql")
+        Dim strname As String = CStr(Exec("SELECT `name` FROM `master_branch` WHERE `branch`='01'"))
+        File.WriteAllText(strsql, "use " & StrdbMain & ";" & vbCrLf & "UPDATE `master_branch` SET `name`='Pusat Koreksi' WHERE `branch`='01';" & vbCrLf & "COMMIT;" & vbCrLf)
+        Try
+            frm.TabCtrl.Tabs(1).Selected = True
+            frm.TBoxLokasi2.Text = strsql
+            Dim texts As List(Of String) = Messages(Sub() frm.BtnKoreksi.PerformClick())
+            Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Koreksi Berhasil"))
+            Assert.AreEqual("Pusat Koreksi", Exec("SELECT `name` FROM `master_branch` WHERE `branch`='01'"))
+        Finally
+            Exec("UPDATE `master_branch` SET `name`=@p0 WHERE `branch`='01'", strname)
+            frm.Close()
+        End Try
+    End Sub
+
+    ''' <summary>An update from head office, whose text starts with its #database line, runs
+    ''' its first statements too.</summary>
+    <Test>
+    Public Sub UpdateFromHoRunsTheStatementsAfterItsDatabaseLine()
+        MainWindow()
+        Dim strdir As String = NewFolder("ho-update")
+        Dim strtxt As String = Path.Combine(strdir, "update.txt")
+        Dim strname As String = CStr(Exec("SELECT `name` FROM `master_branch` WHERE `branch`='01'"))
+        File.WriteAllText(strtxt, "#" & StrdbMain.ToLower & vbCrLf & "UPDATE `master_branch` SET `name`='Pusat HO' WHERE `branch`='01'; " & vbCrLf & "COMMIT; " & vbCrLf)
+        Process.Start(New ProcessStartInfo("7za", "a -pARCHIVE_PASSWORD """ & Path.Combine(strdir, "update.zip") & """ """ & strtxt & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}).WaitForExit()
+        Dim NorneMex1 As New NorneMex.NorneMex
+        Dim strall As String = NorneMex1.F_setting01("setting", "updateall", "", False)
+        NorneMex1.F_setting01("setting", "updateall", "1", True)
+        Dim frm As FrmBackupkeHO = Nothing
+        Try
+            frm = OpenScreen(Of FrmBackupkeHO)("Transfer")
+            frm.TabCtrl.Tabs(2).Selected = True
+            frm.TBoxLokasi1.Text = strdir & "\update.zip"
+            Dim texts As List(Of String) = Messages(Sub() frm.BtnUpdate.PerformClick())
+            Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Update Berhasil"))
+            Assert.AreEqual("Pusat HO", Exec("SELECT `name` FROM `master_branch` WHERE `branch`='01'"))
+        Finally
+            NorneMex1.F_setting01("setting", "updateall", strall, True)
+            Exec("UPDATE `master_branch` SET `name`=@p0 WHERE `branch`='01'", strname)
+            If frm IsNot Nothing Then frm.Close()
+        End Try
+    End Sub
 End Class
