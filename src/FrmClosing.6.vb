@@ -339,13 +339,13 @@ Partial Public Class FrmClosing
                                 Case "String"
                                     ' A database NULL becomes the text null and skips quoting.
                                     strdta = IIf(IsDBNull(MyRd.Item(i)) = True, "null", MyRd.Item(i))
-                                    If strdta.Trim = "null" Then
+                                    If IsDBNull(MyRd.Item(i)) = True Then
                                         GoTo StartDefault
                                     End If
-                                    ' Single quotes are replaced by a space, so the stored text
-                                    ' differs from the source.
+                                    ' Single quotes are doubled, so the stored text stays as in the
+                                    ' source.
                                     If strdta.Contains("'") Then
-                                        strdta = strdta.Replace("'", " ")
+                                        strdta = strdta.Replace("'", "''")
                                     End If
                                     ' Backslash must be doubled first. Otherwise the backslashes
                                     ' of \0, \r and \n added afterwards would be doubled too.
@@ -361,6 +361,9 @@ Partial Public Class FrmClosing
                                     ' padding.
                                     strdta = "'" & Dti.Value.Year & "-" & Dti.Value.Month & "-" & Dti.Value.Day & " " & Dti.Value.Hour & ":" & Dti.Value.Minute & ":" & Dti.Value.Second & "'"
 
+                                Case "Decimal", "Double", "Single"
+                                    strdta = "" & IIf(IsDBNull(MyRd.Item(i)) = True, "null", Convert.ToString(MyRd.Item(i), System.Globalization.CultureInfo.InvariantCulture))
+                                    GoTo StartDefault
                                 Case Else
                                     ' Other types are written unquoted in their default text form.
                                     strdta = "" & IIf(IsDBNull(MyRd.Item(i)) = True, "null", MyRd.Item(i))
