@@ -536,7 +536,7 @@ StartDefault:
                 ' A new database name closes and reopens the connection. If reopening fails, the
                 ' rest of the file is not run.
                 If Microsoft.VisualBasic.Strings.Left(line.Trim, 4).ToUpper = "USE " Then
-                    sdbnow = line.Trim.Replace("USE", "").Trim.Replace(";", "").Trim.Replace("`", "")
+                    sdbnow = Microsoft.VisualBasic.Mid(line.Trim, 5).Trim.Replace(";", "").Trim.Replace("`", "")
                     If sdbnow <> slastdb Then
                         slastdb = sdbnow
                         Try
