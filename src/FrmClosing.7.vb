@@ -196,12 +196,13 @@ Partial Public Class FrmClosing
                                 Select Case rdsql.GetFieldType(xx).Name
                                     Case "String"
                                         nextIsiS = IIf(IsDBNull(rdsql(xx)), "null", rdsql(xx))
-                                        If nextIsiS.Trim = "null" Then
+                                        If IsDBNull(rdsql(xx)) Then
                                         Else
+                                            nextIsiS = nextIsiS.Replace("\", "\\")
                                             If nextIsiS.Contains("'") Then
-                                                ' Single quotes become spaces so each text value
+                                                ' Single quotes are doubled so each text value
                                                 ' stays inside one quoted literal.
-                                                nextIsiS = nextIsiS.Replace("'", " ")
+                                                nextIsiS = nextIsiS.Replace("'", "''")
                                             End If
                                             nextIsiS = "'" & nextIsiS & "'"
                                         End If
@@ -213,6 +214,8 @@ Partial Public Class FrmClosing
                                         dtp.Value = rdsql(xx)
                                         ' The date parts are not zero-padded.
                                         nextIsiS = "'" & dtp.Value.Year & "-" & dtp.Value.Month & "-" & dtp.Value.Day & " " & dtp.Value.Hour & ":" & dtp.Value.Minute & ":" & dtp.Value.Second & "'"
+                                    Case "Decimal", "Double", "Single"
+                                        nextIsiS = IIf(IsDBNull(rdsql(xx)), "null", Convert.ToString(rdsql(xx), System.Globalization.CultureInfo.InvariantCulture))
                                     Case Else
                                         ' Other types are written unquoted, using their default
                                         ' string form.
