@@ -277,6 +277,7 @@ Partial Public Class FrmClosing
             ' Waiting here keeps the script file from being deleted before 7-Zip has finished
             ' reading it.
             myProcess.WaitForExit()
+            If myProcess.ExitCode <> 0 Then Throw New Exception("7za exit code " & myProcess.ExitCode & " : " & StrSave)
 
             If File.Exists(StrSave) Then
                 Try
