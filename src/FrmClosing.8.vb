@@ -152,7 +152,7 @@ Partial Public Class FrmClosing
                                     If strp3.Trim = "null" Then
                                     Else
                                         ' untuk string quote
-                                        strp3 = strp3.Replace("'", " ")
+                                        strp3 = strp3.Replace("'", " ").Replace("|", " ")
                                         ' Single quotes become spaces, so the quote wrapping each
                                         ' value never ends early.
                                         strp3 = "'" & strp3 & "'"
