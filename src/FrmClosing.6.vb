@@ -410,7 +410,7 @@ StartDefault:
 
 
         Catch ex As Exception
-
+            MessageBox.Show("Error Code : " & ex.Message)
         End Try
         MyCon.Close()
         sw.Close()
@@ -491,7 +491,7 @@ StartDefault:
             Loop
             MyRd.Close()
         Catch ex As Exception
-
+            MessageBox.Show("Error Code : " & ex.Message)
         End Try
         MyCon.Close()
         sw.Close()
