@@ -459,7 +459,7 @@ Lanjut1:
                     RTBox.Text = ""
 
                 Else
-                    RTBox.Text += strnlFL
+                    RTBox.Text += strnlFL + vbLf
                 End If
 
             Loop
