@@ -126,14 +126,15 @@ Partial Public Class FrmClosing
             For Each dr As DataRow In dtTabel.Rows
                 nmtbl = dr(0)
                 blnCRLF = True
-                ' An error in one table is ignored and the next table is still exported. Any
+                ' An error in one table is shown and the next table is still exported. Any
                 ' DELETE already written for that table stays in the script.
+                Dim rdsql As MySqlDataReader = Nothing
                 Try
                     Dim StrSql As String = "SELECT * FROM `" & nmtbl.Trim & "`"
                     Dim sqlcmd = New MySqlCommand(StrSql, ConMysql)
                     ' The timeout is in seconds, so large tables are not cut off while being read.
                     sqlcmd.CommandTimeout = 100000
-                    Dim rdsql As MySqlDataReader = sqlcmd.ExecuteReader()
+                    rdsql = sqlcmd.ExecuteReader()
                     kolom = 0
                     hitungGoresan = 0
                     isiValues = ""
@@ -255,6 +256,8 @@ Partial Public Class FrmClosing
 
                     End If
                 Catch x As Exception
+                    If rdsql IsNot Nothing AndAlso Not rdsql.IsClosed Then rdsql.Close()
+                    MessageBox.Show("Error code " & nmtbl & " : " & x.Message)
                 End Try
 
                 Application.DoEvents()
