@@ -1013,6 +1013,7 @@ Public Class FrmBackupRestore
         End If
 
         Dim strsp As String
+        Dim blnGagal As Boolean = False
 
         'connection
         Connection = New MySql.Data.MySqlClient.MySqlConnection
@@ -1137,13 +1138,14 @@ Public Class FrmBackupRestore
             sw.Write(vbCrLf)
 
         Catch myerror As Exception
+            blnGagal = True
             MessageBox.Show("error code " & myerror.Message)
         End Try
         Connection.Close()
 
         sw.Close()
 
-        MessageBox.Show("Backup Tabel Berhasil " & strgbrall)
+        If Not blnGagal Then MessageBox.Show("Backup Tabel Berhasil " & strgbrall)
         BtnBackup.Enabled = True
         Me.Cursor = Cursors.Default
     End Sub
