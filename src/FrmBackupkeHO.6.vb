@@ -33,7 +33,7 @@ Partial Public Class FrmBackupkeHO
             strnamezip = TBoxLokasi.Text & Trim(strgbra) & "BC" & Strings.Right("0" & Now.Day, 2) & Strings.Right("0" & Now.Month, 2) & Now.Year & ".zip"
             strnamezip2 = Trim(strgbra) & "BC" & Strings.Right("0" & Now.Day, 2) & Strings.Right("0" & Now.Month, 2) & Now.Year & ".zip"
         Else
-            If StrdbMain.ToLower().Contains(strgbra.Trim() & "bc") Then
+            If StrdbMain.ToLower().Contains(strgbra.Trim().ToLower() & "bc") Then
                 strname = Application.StartupPath & "\_" & Trim(strgbra) & "BC" & Strings.Right("0" & Now.Day, 2) & Strings.Right("0" & Now.Month, 2) & Now.Year & ".txt"
 
                 strnamezip = TBoxLokasi.Text & "_" & Trim(strgbra) & "BC" & Strings.Right("0" & Now.Day, 2) & Strings.Right("0" & Now.Month, 2) & Now.Year & ".zip"
