@@ -96,7 +96,7 @@ Public Class FrmBackupRestore
             Connection = NorneMex1.F_con(Strsvr, strusr, strpass, "mysql")
             Try
                 Connection.Open()
-                Sql = "select `name` from `proc` where db=@db"
+                Sql = "select `name` from `proc` where db=@db and `type`='PROCEDURE'"
                 myCommand = New MySql.Data.MySqlClient.MySqlCommand(Sql, Connection)
                 myCommand.Parameters.AddWithValue("@db", StrdbMain.ToLower)
                 myReader = myCommand.ExecuteReader()
@@ -155,7 +155,7 @@ Public Class FrmBackupRestore
             Connection = NorneMex1.F_con(Strsvr, strusr, strpass, "mysql")
             Try
                 Connection.Open()
-                Sql = "select `name` from `proc` where db='personalia'"
+                Sql = "select `name` from `proc` where db='personalia' and `type`='PROCEDURE'"
                 myCommand = New MySql.Data.MySqlClient.MySqlCommand(Sql, Connection)
                 myReader = myCommand.ExecuteReader()
                 Do While myReader.Read
