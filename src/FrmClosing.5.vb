@@ -297,7 +297,7 @@ Partial Public Class FrmClosing
 
             'prosedur
             Try
-                StrSQL = "select `name` from mysql.`proc` where db=@db"
+                StrSQL = "select `name` from mysql.`proc` where db=@db and `type`='PROCEDURE'"
                 cmd = New MySqlCommand(StrSQL, mycon)
                 cmd.Parameters.AddWithValue("@db", StrdbMain)
                 Drrd = cmd.ExecuteReader
