@@ -54,7 +54,7 @@ Partial Public Class FrmClosing
         Try
             MyCon.Open()
             Dim SQL1 As String
-            SQL1 = "select `name` from `proc` where db=@db"
+            SQL1 = "select `name` from `proc` where db=@db and `type`='PROCEDURE'"
 
             MyCmd = New MySqlCommand(SQL1, MyCon)
             MyCmd.Parameters.AddWithValue("@db", StrdbMain.ToLower)
