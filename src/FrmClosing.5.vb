@@ -109,7 +109,7 @@ Partial Public Class FrmClosing
                 For IntTbl = 0 To DtTable.Rows.Count - 1
                     tables = DtTable.Rows(IntTbl)(0).ToString.Trim
                     Try
-                        StrSQL = "SHOW INDEX FROM " & tables  'DATABASE_NAME.TABLE_NAME
+                        StrSQL = "SHOW INDEX FROM `" & tables.Replace("`", "``") & "`"  'DATABASE_NAME.TABLE_NAME
                         cmd = New MySqlCommand(StrSQL, mycon)
                         Drrd = cmd.ExecuteReader
                         strKeystr = ""
@@ -213,7 +213,7 @@ Partial Public Class FrmClosing
                     ' The target is qualified with the archive database. The source in the SELECT
                     ' is unqualified and resolves to StrdbMain, because the connection is still
                     ' open on it.
-                    tables = Strdbnew.Trim & "." & DtTable.Rows(IntTbl)(0).ToString.Trim
+                    tables = "`" & Strdbnew.Trim.Replace("`", "``") & "`.`" & DtTable.Rows(IntTbl)(0).ToString.Trim.Replace("`", "``") & "`"
                     STQ = ""
                     If DtTable.Rows(IntTbl)(1).ToString.Trim <> "" Then
                         STQ = " ADD " & DtTable.Rows(IntTbl)(1).ToString.Trim
@@ -250,7 +250,7 @@ Partial Public Class FrmClosing
                         ' CREATE TABLE ... SELECT copies columns and rows but no indexes. The
                         ' ALTER in the same command adds the keys collected above. Example: " ADD
                         ' PRIMARY KEY (`id`), ADD KEY (`code`)".
-                        StrSQL = "CREATE TABLE " & tables & " SELECT * FROM " & DtTable.Rows(IntTbl)(0).ToString.Trim & "; "
+                        StrSQL = "CREATE TABLE " & tables & " SELECT * FROM `" & DtTable.Rows(IntTbl)(0).ToString.Trim.Replace("`", "``") & "`; "
                         If STQ <> "" Then
                             StrSQL = StrSQL & vbNewLine & " ALTER TABLE " & tables & STQ & ";"
                         End If
