@@ -327,7 +327,7 @@ Partial Public Class FrmClosing
             End While
             rda.Close()
 
-            Strsql = "select a.`trdate`,b.`product`,b.`qty`,b.`colli`,b.`location` from trhsafa a,trdsafa b" & _
+            Strsql = "select a.`trdate`,b.`product`,b.`qty`,b.`colli`,b.`location`,b.`price`,(select c.`desc` from master_product c where c.`product`=b.`product` limit 1) as `desc` from trhsafa a,trdsafa b" & _
                          " where  a.`branch`=b.`branch` AND a.`trno`=b.`trno` AND a.`branch`=@cab AND (a.`trdate` BETWEEN @dtfrom AND @dtto) order by a.`trno`"
             cmda = New MySqlCommand(Strsql, mysqlconn)
             setpar(cmda)
@@ -364,8 +364,6 @@ Partial Public Class FrmClosing
                     rdx(4) = jnsproduk
                     rdx(5) += qty
                     rdx(6) += (qty * hrg_beli) / 1.1
-                    rdx(9) += qty
-                    rdx(10) += (qty * hrg_beli) / 1.1
                     rdx(15) = rdx(5) + rdx(7) + rdx(9) + rdx(21) - (rdx(11) + rdx(13) + rdx(23))
                     rdx(16) = rdx(6) + rdx(8) + rdx(10) + rdx(22) - (rdx(12) + rdx(14) + rdx(24))
                     DSLapInventory1.Tables("DtPersediaanGlobal").Rows.Add(rdx)
@@ -1787,13 +1785,14 @@ Partial Public Class FrmClosing
                 cmda.ExecuteNonQuery()
                 RtbInsSQL.Text = ""
 
-                ' These three updates have no branch condition, so they touch the rows of
-                ' every branch. bbq_mutasi takes qty_mutasi only where qty_mutasi is above 0.
-                RtbInsSQL.AppendText("UPDATE `master_stock_branch` SET `user_update`=@usr,`grpu`=@grp,`bbq_mutasi`=`qty_mutasi` WHERE `qty_mutasi`>0; ")
-                RtbInsSQL.AppendText(" UPDATE `master_stock_detail` SET `user_update`=@usr,`grpu`=@grp,`bbq_mutasi`=`qty_mutasi` WHERE `qty_mutasi`>0; ")
-                RtbInsSQL.AppendText(" UPDATE `master_stock_detail1` SET `user_update`=@usr,`grpu`=@grp,`bbq_mutasi`=`qty_mutasi` WHERE `qty_mutasi`>0; commit;")
+                ' These three updates touch the rows of this branch only. bbq_mutasi takes
+                ' qty_mutasi only where qty_mutasi is above 0.
+                RtbInsSQL.AppendText("UPDATE `master_stock_branch` SET `user_update`=@usr,`grpu`=@grp,`bbq_mutasi`=`qty_mutasi` WHERE `branch`=@cab AND `qty_mutasi`>0; ")
+                RtbInsSQL.AppendText(" UPDATE `master_stock_detail` SET `user_update`=@usr,`grpu`=@grp,`bbq_mutasi`=`qty_mutasi` WHERE `branch`=@cab AND `qty_mutasi`>0; ")
+                RtbInsSQL.AppendText(" UPDATE `master_stock_detail1` SET `user_update`=@usr,`grpu`=@grp,`bbq_mutasi`=`qty_mutasi` WHERE `branch`=@cab AND `qty_mutasi`>0; commit;")
 
                 cmda = New MySqlCommand(RtbInsSQL.Text, mysqlconn)
+                setpar(cmda)
                 cmda.Parameters.AddWithValue("@usr", strusr)
                 cmda.Parameters.AddWithValue("@grp", strgrp)
                 cmda.CommandTimeout = 1000
