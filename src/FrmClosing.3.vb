@@ -400,12 +400,12 @@ Partial Public Class FrmClosing
                             For I4 = 0 To DTab.Rows.Count - 1
                                 Tnomor = DTab.Rows.Item(I4)(0)
                                 J4 = 0
-                                Blanjut = False
+                                Blanjut = True
                                 For J4 = I4 To DTab.Rows.Count - 1
                                     If Tnomor = DTab.Rows.Item(J4)(0) Then
                                         ' A line counts as settled when both the open amount and
                                         ' the open quantity are zero or negative.
-                                        If DTab.Rows.Item(J4)(1) <= 0 And DTab.Rows.Item(J4)(2) <= 0 Then
+                                        If Blanjut AndAlso DTab.Rows.Item(J4)(1) <= 0 And DTab.Rows.Item(J4)(2) <= 0 Then
                                             Blanjut = True
                                         Else
                                             Blanjut = False
@@ -520,10 +520,10 @@ Partial Public Class FrmClosing
                             For I4 = 0 To DTab.Rows.Count - 1
                                 Tnomor = DTab.Rows.Item(I4)(0)
                                 J4 = 0
-                                Blanjut = False
+                                Blanjut = True
                                 For J4 = I4 To DTab.Rows.Count - 1
                                     If Tnomor = DTab.Rows.Item(J4)(0) Then
-                                        If DTab.Rows.Item(J4)(1) <= 0 Then
+                                        If Blanjut AndAlso DTab.Rows.Item(J4)(1) <= 0 Then
                                             Blanjut = True
                                         Else
                                             Blanjut = False
@@ -610,10 +610,10 @@ Partial Public Class FrmClosing
                             For I4 = 0 To DTab.Rows.Count - 1
                                 Tnomor = DTab.Rows.Item(I4)(0)
                                 J4 = 0
-                                Blanjut = False
+                                Blanjut = True
                                 For J4 = I4 To DTab.Rows.Count - 1
                                     If Tnomor = DTab.Rows.Item(J4)(0) Then
-                                        If DTab.Rows.Item(J4)(1) <= 0 Then
+                                        If Blanjut AndAlso DTab.Rows.Item(J4)(1) <= 0 Then
                                             Blanjut = True
                                         Else
                                             Blanjut = False
@@ -687,10 +687,10 @@ Partial Public Class FrmClosing
                             For I4 = 0 To DTab.Rows.Count - 1
                                 Tnomor = DTab.Rows.Item(I4)(0)
                                 J4 = 0
-                                Blanjut = False
+                                Blanjut = True
                                 For J4 = I4 To DTab.Rows.Count - 1
                                     If Tnomor = DTab.Rows.Item(J4)(0) Then
-                                        If DTab.Rows.Item(J4)(1) <= 0 Then
+                                        If Blanjut AndAlso DTab.Rows.Item(J4)(1) <= 0 Then
                                             Blanjut = True
                                         Else
                                             Blanjut = False
@@ -845,10 +845,10 @@ Partial Public Class FrmClosing
                     For I4 = 0 To DTab.Rows.Count - 1
                         Tnomor = DTab.Rows.Item(I4)(0)
                         J4 = 0
-                        Blanjut = False
+                        Blanjut = True
                         For J4 = I4 To DTab.Rows.Count - 1
                             If Tnomor = DTab.Rows.Item(J4)(0) Then
-                                If DTab.Rows.Item(J4)(1) <= 0 And DTab.Rows.Item(J4)(2) <= 0 Then
+                                If Blanjut AndAlso DTab.Rows.Item(J4)(1) <= 0 And DTab.Rows.Item(J4)(2) <= 0 Then
                                     Blanjut = True
                                 Else
                                     Blanjut = False
@@ -952,10 +952,10 @@ Partial Public Class FrmClosing
 
                         Tnomor = DTab.Rows.Item(I4)(0)
                         J4 = 0
-                        Blanjut = False
+                        Blanjut = True
                         For J4 = I4 To DTab.Rows.Count - 1
                             If Tnomor = DTab.Rows.Item(J4)(0) Then
-                                If DTab.Rows.Item(J4)(1) <= 0 Then
+                                If Blanjut AndAlso DTab.Rows.Item(J4)(1) <= 0 Then
                                     Blanjut = True
                                 Else
                                     Blanjut = False
@@ -1030,10 +1030,10 @@ Partial Public Class FrmClosing
                     For I4 = 0 To DTab.Rows.Count - 1
                         Tnomor = DTab.Rows.Item(I4)(0)
                         J4 = 0
-                        Blanjut = False
+                        Blanjut = True
                         For J4 = I4 To DTab.Rows.Count - 1
                             If Tnomor = DTab.Rows.Item(J4)(0) Then
-                                If DTab.Rows.Item(J4)(1) <= 0 Then
+                                If Blanjut AndAlso DTab.Rows.Item(J4)(1) <= 0 Then
                                     Blanjut = True
                                 Else
                                     Blanjut = False
@@ -1107,10 +1107,10 @@ Partial Public Class FrmClosing
 
                         Tnomor = DTab.Rows.Item(I4)(0)
                         J4 = 0
-                        Blanjut = False
+                        Blanjut = True
                         For J4 = I4 To DTab.Rows.Count - 1
                             If Tnomor = DTab.Rows.Item(J4)(0) Then
-                                If DTab.Rows.Item(J4)(1) <= 0 Then
+                                If Blanjut AndAlso DTab.Rows.Item(J4)(1) <= 0 Then
                                     Blanjut = True
                                 Else
                                     Blanjut = False
