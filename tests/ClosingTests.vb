@@ -43,7 +43,7 @@ Public Class ClosingTests
         Exec("DELETE FROM master_sales WHERE code='T17S'")
         Exec("DELETE FROM master_customer WHERE code='T17C'")
         Exec("DELETE FROM master_product WHERE product='T17P'")
-        For Each strtable As String In {"trhsinfa", "trhsrnfa", "trhsinefa", "trhppjfa", "trdppjfa", "trhinvfa", "trharfa"}
+        For Each strtable As String In {"trhsinfa", "trhsrnfa", "trhsinefa", "trhppjfa", "trdppjfa", "trhinvfa", "trharfa", "trhsafa", "trhpofa", "trdpofa"}
             Exec("DELETE FROM " & strtable & " WHERE branch='01' AND trno=97024")
         Next
         Exec("DELETE FROM master_stock_branch WHERE product='T24P'")
@@ -142,6 +142,39 @@ Public Class ClosingTests
             Assert.AreEqual(1L, ExecIn(Archive, "SELECT COUNT(*) FROM " & strtable & " WHERE branch='01' AND trno=97024"), strtable & " in the archive")
         Next
         Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM api_sms_out"), "the SMS queues emptied")
+    End Sub
+
+    ''' <summary>Closes this month from the menu key and returns the messages shown.</summary>
+    Private Shared Function CloseThisMonth() As List(Of String)
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmClosing = CType(OpenScreens("Closing", texts).Single, FrmClosing)
+        IO.Directory.CreateDirectory(Folder)
+        frm.TBoxLokasi.Text = Folder
+        frm.CboPeriode.ActiveRow = frm.CboPeriode.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(3).Value = ThisMonth)
+        texts = AnsweringYes(Sub() frm.BtnOk.PerformClick())
+        Assert.AreEqual("Closing Selesai", frm.Label3.Text)
+        Return texts
+    End Function
+
+    <Test>
+    Public Sub MonthClosingCountsTheMonthsOpeningStockEntry()
+        Exec("INSERT INTO master_product (product,`desc`,category) VALUES ('T24P','T24 Kartu','1')")
+        Exec("INSERT INTO master_stock_detail (branch,location,product,colli,qty,bbq) VALUES ('01','L24','T24P','',10,10)")
+        Exec("INSERT INTO trhsafa (branch,trno,trdate) VALUES ('01',97024,@p0)", ThisMonth.AddDays(3))
+        Exec("INSERT INTO trdsafa (branch,trno,location,product,qty,price) VALUES ('01',97024,'L24','T24P',5,110)")
+        Dim texts As List(Of String) = CloseThisMonth()
+        Assert.That(texts, Has.None.Contains("error").IgnoreCase, String.Join(vbLf, texts))
+        Assert.AreEqual("15.00/15.00", Exec("SELECT CONCAT(qty,'/',bbq) FROM master_stock_detail WHERE product='T24P'"))
+    End Sub
+
+    <Test>
+    Public Sub MonthClosingKeepsAnOrderWithAnOpenLine()
+        ' Paid in full; its first line still waits for 5, its last one is received.
+        Exec("INSERT INTO trhpofa (branch,trno,trdate) VALUES ('01',97024,@p0)", ThisMonth.AddDays(2))
+        Exec("INSERT INTO trdpofa (branch,trno,product,qty) VALUES ('01',97024,'T24P',5)")
+        Exec("INSERT INTO trdpofa (branch,trno,product,qty,qty_del) VALUES ('01',97024,'T24Q',2,2)")
+        CloseThisMonth()
+        Assert.AreEqual(1L, Exec("SELECT COUNT(*) FROM trhpofa WHERE branch='01' AND trno=97024"))
     End Sub
 
     <Test>
