@@ -11,7 +11,7 @@ Partial Public Class FrmClosing
     Sub BtnOk_Backup()
         ' The period must be picked and its status column (cell 5) must read "O". Closing an
         ' already closed period is refused here.
-        If CboPeriode.Text = "" Or CboPeriode.ActiveRow.Cells(5).Text.Trim <> "O" Then
+        If CboPeriode.Text = "" OrElse CboPeriode.ActiveRow.Cells(5).Text.Trim <> "O" Then
             If CboPeriode.Text = "" Then
                 TTips.SetToolTip(CboPeriode, "Periode Closing belum dipilih")
 
@@ -119,7 +119,7 @@ Partial Public Class FrmClosing
            
             Loop
             DR.Close()
-            If ok = True Then
+            If ok = True AndAlso Not (yr = CboPeriode.ActiveRow.Cells(1).Value And ms = CboPeriode.ActiveRow.Cells(2).Value) Then
                 ' That following period is reopened with status 'O'. yr and ms are integers, so
                 ' concatenating them into the SQL adds only digits.
                 sqlstr = "UPDATE `master_periode` SET `user_update`=@usr,`grpu`=@grp,`status`='O' " _
@@ -247,10 +247,10 @@ Partial Public Class FrmClosing
                 For i = 0 To dt3.Rows.Count - 1
                     nrurut = dt3.Rows.Item(i).Item(0)
                     ii = 0
-                    invook = False
+                    invook = True
                     For ii = i To dt3.Rows.Count - 1
                         If nrurut = dt3.Rows.Item(ii).Item(0) Then
-                            If dt3.Rows.Item(ii).Item(1) <= 0 And dt3.Rows.Item(ii).Item(2) <= 0 Then
+                            If invook AndAlso dt3.Rows.Item(ii).Item(1) <= 0 And dt3.Rows.Item(ii).Item(2) <= 0 Then
                                 invook = True
                             Else
                                 invook = False
@@ -379,11 +379,11 @@ Partial Public Class FrmClosing
                 For i = 0 To dt3.Rows.Count - 1
                     nrurut = dt3.Rows.Item(i).Item(0)
                     ii = 0
-                    invook = False
+                    invook = True
                     For ii = i To dt3.Rows.Count - 1
                         If nrurut = dt3.Rows.Item(ii).Item(0) Then
 
-                            If dt3.Rows.Item(ii).Item(1) <= 0 Then
+                            If invook AndAlso dt3.Rows.Item(ii).Item(1) <= 0 Then
                                 invook = True
 
                             Else
@@ -458,11 +458,11 @@ Partial Public Class FrmClosing
                 For i = 0 To dt3.Rows.Count - 1
                     nrurut = dt3.Rows.Item(i).Item(0)
                     ii = 0
-                    invook = False
+                    invook = True
                     For ii = i To dt3.Rows.Count - 1
                         If nrurut = dt3.Rows.Item(ii).Item(0) Then
 
-                            If dt3.Rows.Item(ii).Item(1) <= 0 Then
+                            If invook AndAlso dt3.Rows.Item(ii).Item(1) <= 0 Then
                                 invook = True
 
                             Else
@@ -542,11 +542,11 @@ Partial Public Class FrmClosing
                 For i = 0 To dt3.Rows.Count - 1
                     nrurut = dt3.Rows.Item(i).Item(0)
                     ii = 0
-                    invook = False
+                    invook = True
                     For ii = i To dt3.Rows.Count - 1
                         If nrurut = dt3.Rows.Item(ii).Item(0) Then
 
-                            If dt3.Rows.Item(ii).Item(1) <= 0 Then
+                            If invook AndAlso dt3.Rows.Item(ii).Item(1) <= 0 Then
                                 invook = True
 
                             Else
@@ -631,11 +631,11 @@ Partial Public Class FrmClosing
                 For i = 0 To dt3.Rows.Count - 1
                     nrurut = dt3.Rows.Item(i).Item(0)
                     ii = 0
-                    invook = False
+                    invook = True
                     For ii = i To dt3.Rows.Count - 1
                         If nrurut = dt3.Rows.Item(ii).Item(0) Then
 
-                            If dt3.Rows.Item(ii).Item(1) <= 0 Then
+                            If invook AndAlso dt3.Rows.Item(ii).Item(1) <= 0 Then
                                 invook = True
 
                             Else
