@@ -309,8 +309,6 @@ Partial Public Class FrmMasuk
                     rowx(4) = cns_desc
                     rowx(5) += cns_qty
                     rowx(6) += ((cns_qty * cns_price) / 1.1)
-                    rowx(9) += cns_qty
-                    rowx(10) += ((cns_qty * cns_price) / 1.1)
                     rowx(15) = rowx(5) + rowx(7) + rowx(9) + rowx(21) - (rowx(11) + rowx(13) + rowx(23))
                     rowx(16) = rowx(6) + rowx(8) + rowx(10) + rowx(22) - (rowx(12) + rowx(14) + rowx(24))
                     DSLapInventory1.Tables("DtPersediaanGlobal").Rows.Add(rowx)
