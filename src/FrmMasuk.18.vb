@@ -323,8 +323,6 @@ Partial Public Class FrmMasuk
                     noterow(4) = xproductname
                     noterow(5) += xjumlahtr
                     noterow(6) += xjumlahtr * xhrgmodal / 1.1
-                    noterow(9) += xjumlahtr
-                    noterow(10) += xjumlahtr * xhrgmodal / 1.1
                     noterow(15) = noterow(5) + noterow(7) + noterow(9) - (noterow(11) + noterow(13))
                     noterow(16) = noterow(6) + noterow(8) + noterow(10) - (noterow(12) + noterow(14))
                     DSLapInventory1.Tables("DtPersediaanGlobal").Rows.Add(noterow)
