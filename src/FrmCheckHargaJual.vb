@@ -837,9 +837,8 @@ Public Class FrmCheckHargaJual
         End Try
         MyConn.Close()
         gRepX = New RptFrmCheckHargaJual
-        ' The date part is zero-padded, but hours, minutes and seconds are not. For example,
-        ' 9:05:07 prints as 957.
-        Dim myfooter As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' The date and time parts are zero-padded. For example, 9:05:07 prints as 090507.
+        Dim myfooter As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
         gRepX.SetDataSource(DsX)
         gRepX.SetParameterValue("strprinted", myfooter)
         gRepX.SetParameterValue("tgl", DTPTgl.Value.ToString("dd-MM-yyyy"))
