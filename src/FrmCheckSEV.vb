@@ -718,10 +718,10 @@ Public Class FrmCheckSEV
         ' Reached even when the query or matching failed. The report is then built from whatever
         ' rows were added before the error.
         CR = New RptFrmCheckSEV
-        ' Date parts are zero-padded but the time parts are not, so 9:03:05 prints as "935".
+        ' Date and time parts are zero-padded, so 9:03:05 prints as "090305".
         strprinted = "Printed by: " + strusr.ToUpper.Trim + "\" _
-      + CStr(Now.Year) + "" + Strings.Right("00" & Now.Month, 2) + "" + Strings.Right("00" & Now.Day, 2) + "\" + Now.TimeOfDay.Hours.ToString + "" + _
-      Now.TimeOfDay.Minutes.ToString + "" + Now.TimeOfDay.Seconds.ToString
+      + CStr(Now.Year) + "" + Strings.Right("00" & Now.Month, 2) + "" + Strings.Right("00" & Now.Day, 2) + "\" + Strings.Right("00" & Now.TimeOfDay.Hours, 2) + "" + _
+      Strings.Right("00" & Now.TimeOfDay.Minutes, 2) + "" + Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         CR.SetDataSource(DST)
 
@@ -853,8 +853,8 @@ Public Class FrmCheckSEV
 
         CR = New RptFrmCheckSEV
         strprinted = "Printed by: " + strusr.ToUpper.Trim + "\" _
-      + CStr(Now.Year) + "" + Strings.Right("00" & Now.Month, 2) + "" + Strings.Right("00" & Now.Day, 2) + "\" + Now.TimeOfDay.Hours.ToString + "" + _
-      Now.TimeOfDay.Minutes.ToString + "" + Now.TimeOfDay.Seconds.ToString
+      + CStr(Now.Year) + "" + Strings.Right("00" & Now.Month, 2) + "" + Strings.Right("00" & Now.Day, 2) + "\" + Strings.Right("00" & Now.TimeOfDay.Hours, 2) + "" + _
+      Strings.Right("00" & Now.TimeOfDay.Minutes, 2) + "" + Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         CR.SetDataSource(DST)
 
