@@ -66,7 +66,11 @@ Public Class G7JobsTests
         Exec("DELETE FROM trhpofa WHERE branch='97'")
         Exec("DELETE FROM master_closing_harian WHERE branch='01' AND YEAR(`date`)=2031")
         Exec("DELETE FROM master_customer_sev WHERE cd_cust IN ('T7SD','T7RS')")
-        Exec("DELETE FROM master_customer WHERE code IN ('T7SD','T7RS')")
+        Exec("DELETE FROM master_customer WHERE code IN ('T7SD','T7RS','T7C')")
+        Exec("DELETE FROM trdinvfc WHERE product='T7X'")
+        Exec("DELETE FROM trdinvfb WHERE from_MSISDN='0897003'")
+        Exec("DELETE FROM trhinvfa WHERE trno=97003 AND cd_cust='T7C'")
+        Exec("DELETE FROM master_sev_tld WHERE msisdn='0897003'")
     End Sub
 
     <Test>
@@ -321,6 +325,70 @@ Public Class G7JobsTests
         Assert.AreEqual(1, rows.Length, "the sale at the plan's price is not listed")
         Assert.AreEqual("97002", rows(0)(0))
         Assert.AreEqual(" Jlh = 1 s/d 10 ; Hrg =100", rows(0)(5).ToString.Replace(".00", ""))
+    End Sub
+
+    <Test>
+    Public Sub InterBranchSalesCheckListsTwoEqualLinesOfAnInvoice()
+        Exec("INSERT INTO trhinvfa (branch,trno,trdate,type,type_cust,cd_cust,ref_no) VALUES ('01','97001',@p0,'005','1','97','97005')", Now.Date)
+        Exec("INSERT INTO trdinvfa (branch,trno,product,qty,price) VALUES ('01','97001','T7X',5,100),('01','97001','T7X',5,100)")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmCheckPenjAntarCab = CType(OpenScreens("MtoolsPenjAntarCab", texts).Single, FrmCheckPenjAntarCab)
+        frm.DTPTgl.Value = Now
+        texts = Messages(Sub() frm.BtnChk.PerformClick())
+        Assert.IsEmpty(texts)
+        Assert.AreEqual(2, ReportData(frm.CRptV).Tables("DtCinv").Select("trno='97001'").Length)
+    End Sub
+
+    ''' <summary>On the Server (RSc) channel, a category-6 customer whose code also stands in another
+    ''' branch lists its off-price line once.</summary>
+    <Test>
+    Public Sub PriceCheckOnTheServerChannelListsALineOnce()
+        Exec("INSERT INTO master_product_price_plan (branch,code,name) VALUES ('01',97,'T7 Plan')")
+        Exec("INSERT INTO master_product_price_plan_detail (branch,cd_plan,product,jumlah1,jumlah2,hrg_jual,line_price_plan) SELECT '01',97,'T7X',1,10,100,line FROM master_product_price_plan WHERE name='T7 Plan'")
+        Exec("INSERT INTO master_customer (branch,code,name,category) VALUES ('01','T7C','T7 Server',6),('97','T7C','T7 Server',6)")
+        Exec("INSERT INTO trhinvfa (branch,trno,trdate,type_cust,cd_cust) VALUES ('01','97001',@p0,'3','T7C')", Now.Date)
+        Exec("INSERT INTO trdinvfc (branch,trno,topup_type,product,qty,price) VALUES ('01','97001','3','T7X',5,120)")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmCheckHargaJual = CType(OpenScreens("MtoolsHrgJual", texts).Single, FrmCheckHargaJual)
+        frm.CboHarga.ActiveRow = frm.CboHarga.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text = "T7 Plan")
+        frm.Rbtn4.PerformClick()
+        frm.DTPTgl.Value = Now
+        texts = Messages(Sub() frm.BtnCheck.PerformClick())
+        Assert.IsEmpty(texts)
+        Assert.AreEqual(1, ReportData(frm.CRptV).Tables("DtHargaJual").Select("product='T7X'").Length)
+    End Sub
+
+    ''' <summary>A customer typed but not picked from the list is asked for again, not a crash.</summary>
+    <Test>
+    Public Sub PriceCheckAsksForACustomerFromTheList()
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmCheckHargaJual = CType(OpenScreens("MtoolsHrgJual", texts).Single, FrmCheckHargaJual)
+        frm.CboPelanggan.Text = "T7 Nobody"
+        texts = Messages(Sub() frm.BtnCheck.PerformClick())
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Pilih pelanggan"))
+        Assert.AreEqual(Cursors.Default, frm.Cursor)
+    End Sub
+
+    ''' <summary>The XL check pairs each POS balance transfer with one export row: two equal transfers
+    ''' of a TLD number, in POS and in the export, leave nothing to report.</summary>
+    <Test>
+    Public Sub SevCheckPairsTwoEqualBalanceTransfers()
+        Exec("INSERT INTO master_sev_tld (branch,msisdn,name) VALUES ('01','0897003','T7 TLD')")
+        Exec("INSERT INTO trhinvfa (branch,trno,trdate,type_cust,cd_cust) VALUES ('01',97003,@p0,'3','T7C')", Now.Date)
+        Exec("INSERT INTO trdinvfb (branch,trno,topup_type,from_MSISDN,to_MSISDN,Qty) VALUES ('01',97003,'1','0897003','0897004',50000),('01',97003,'1','0897003','0897004',50000)")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmCheckSEV = CType(OpenScreens("MtoolsCheckSev", texts).Single, FrmCheckSEV)
+        frm.RBtnOp2.Checked = True
+        frm.RBtn1.PerformClick()
+        frm.Dtlevel.Select("msisdnpos='0897003'").Single()("Pilih") = 1
+        ' The two rows that PXL reads from the operator's sheet (Jet is absent under Mono).
+        For i As Integer = 1 To 2
+            frm.DTIndosat.Rows.Add(i, "", Now, Now, "0897003", "0897004", "SALDO", "", 50000)
+        Next
+        frm.DTPTgl.Value = Now
+        texts = Messages(Sub() frm.BtnCheck.PerformClick())
+        Assert.IsEmpty(texts)
+        Assert.AreEqual(0, ReportData(frm.CRptV).Tables("DtSev").Rows.Count)
     End Sub
 
     ''' <summary>The price check's SDc and RSc choices list the customers with SEV numbers of that kind
