@@ -24,12 +24,12 @@ Partial Public Class FrmHitInsentif
         Try
             MyConn2.Open()
 
-            ' UNION merges the two detail tables and drops rows identical in every selected
-            ' column. Two lines of one invoice with the same product and qty count once.
+            ' UNION ALL merges the two detail tables, so two lines of one invoice with the same
+            ' product and qty both count.
             mySQL = "select a.`trno`,d.name as sales,d.`team`,d.`level`,b.`product`,b.`qty`,c.`tipe`,c.`category` from `trhinvfa` a,`trdinvfa` b,`master_product` c, master_sales d "
             mySQL = mySQL & " where a.`branch`=b.`branch` and a.`trno`=b.`trno` and a.type_sales='4' and a.`branch`=d.`branch` and a.cd_sales=d.`code` and b.`product`=c.`product` and a.`branch`=@branch and (a.trdate between @dtf1 and @dtf2) "
             mySQL = mySQL & " and (d.`level` BETWEEN 1 AND 4) and a.`type` in ('002','006','009','010','011') "
-            mySQL = mySQL & " union select a.`trno`,d.name as sales,d.`team`,d.`level`,b.`product`,b.`qty`,c.`tipe`,c.`category` from `trhinvfa` a,`trdinvfc` b,`master_product` c, master_sales d "
+            mySQL = mySQL & " union all select a.`trno`,d.name as sales,d.`team`,d.`level`,b.`product`,b.`qty`,c.`tipe`,c.`category` from `trhinvfa` a,`trdinvfc` b,`master_product` c, master_sales d "
             mySQL = mySQL & " where a.`branch`=b.`branch` and a.`trno`=b.`trno` and a.type_sales='4' and a.`branch`=d.`branch` and a.cd_sales=d.`code` and b.`product`=c.`product` and a.`branch`=@branch and (a.trdate between @dtf1 and @dtf2) "
             mySQL = mySQL & " and (d.`level` BETWEEN 1 AND 4) and a.`type` in ('002','006','009','010','011') "
 
