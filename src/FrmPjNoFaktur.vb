@@ -160,20 +160,20 @@ Public Class FrmPjNoFaktur
 
             ' Each union branch joins the display name from a different master table by type_cust:
             ' '1' master_branch, '2' master_supplier, '3' master_customer, '4' master_sales. UNION
-            ' drops rows that are identical in every selected column.
-            strSQL = strSQL & " union select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.product,b1.`desc`,b1.`category`,b.qty,b.price from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
+            ' ALL keeps rows that are identical in every selected column.
+            strSQL = strSQL & " union all select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.product,b1.`desc`,b1.`category`,b.qty,b.price from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
                               "left join master_supplier a2 on (a2.branch=a.branch and a2.code=a.cd_cust) ,trdinvfa b left join master_product b1 on (b1.product=b.product) " & _
                               "where a.branch=b.branch and a.trno=b.trno and a.`type_cust`='2' and a.branch=@branch and (a.trdate between " & _
                               Me.DTpTglA.Value.ToString("yyyyMMdd") & " and " & Me.DTpTglB.Value.ToString("yyyyMMdd") & " ) and " _
                               & strfilter
 
-            strSQL = strSQL & " union select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.product,b1.`desc`,b1.`category`,b.qty,b.price from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
+            strSQL = strSQL & " union all select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.product,b1.`desc`,b1.`category`,b.qty,b.price from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
                               "left join master_customer a2 on (a2.branch=a.branch and a2.code=a.cd_cust) ,trdinvfa b left join master_product b1 on (b1.product=b.product) " & _
                               "where a.branch=b.branch and a.trno=b.trno and a.`type_cust`='3' and a.branch=@branch and (a.trdate between " & _
                               Me.DTpTglA.Value.ToString("yyyyMMdd") & " and " & Me.DTpTglB.Value.ToString("yyyyMMdd") & " ) and " _
                               & strfilter
 
-            strSQL = strSQL & " union select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.product,b1.`desc`,b1.`category`,b.qty,b.price from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
+            strSQL = strSQL & " union all select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.product,b1.`desc`,b1.`category`,b.qty,b.price from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
                               "left join master_sales a2 on (a2.branch=a.branch and a2.code=a.cd_cust) ,trdinvfa b left join master_product b1 on (b1.product=b.product) " & _
                               "where a.branch=b.branch and a.trno=b.trno and a.`type_cust`='4' and a.branch=@branch and (a.trdate between " & _
                               Me.DTpTglA.Value.ToString("yyyyMMdd") & " and " & Me.DTpTglB.Value.ToString("yyyyMMdd") & " ) and " _
@@ -234,19 +234,19 @@ Public Class FrmPjNoFaktur
                         Me.DTpTglA.Value.ToString("yyyyMMdd") & " and " & Me.DTpTglB.Value.ToString("yyyyMMdd") & " ) and " _
                         & strfilter
 
-            strSQL = strSQL & " union select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.product,b1.`desc`,b1.`category`,b.qty,b.price,b.to_MSISDN from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
+            strSQL = strSQL & " union all select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.product,b1.`desc`,b1.`category`,b.qty,b.price,b.to_MSISDN from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
                                   "left join master_supplier a2 on (a2.branch=a.branch and a2.code=a.cd_cust) ,trdinvfc b left join master_product b1 on (b1.product=b.product) " & _
                                   "where a.branch=b.branch and a.trno=b.trno and a.`type_cust`='2' and a.branch=@branch and (a.trdate between " & _
                                   Me.DTpTglA.Value.ToString("yyyyMMdd") & " and " & Me.DTpTglB.Value.ToString("yyyyMMdd") & " ) and " _
                                   & strfilter
 
-            strSQL = strSQL & " union select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.product,b1.`desc`,b1.`category`,b.qty,b.price,b.to_MSISDN from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
+            strSQL = strSQL & " union all select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.product,b1.`desc`,b1.`category`,b.qty,b.price,b.to_MSISDN from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
                               "left join master_customer a2 on (a2.branch=a.branch and a2.code=a.cd_cust) ,trdinvfc b left join master_product b1 on (b1.product=b.product) " & _
                               "where a.branch=b.branch and a.trno=b.trno and a.`type_cust`='3' and a.branch=@branch and (a.trdate between " & _
                               Me.DTpTglA.Value.ToString("yyyyMMdd") & " and " & Me.DTpTglB.Value.ToString("yyyyMMdd") & " ) and " _
                               & strfilter
 
-            strSQL = strSQL & " union select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.product,b1.`desc`,b1.`category`,b.qty,b.price,b.to_MSISDN from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
+            strSQL = strSQL & " union all select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.product,b1.`desc`,b1.`category`,b.qty,b.price,b.to_MSISDN from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
                               "left join master_sales a2 on (a2.branch=a.branch and a2.code=a.cd_cust) ,trdinvfc b left join master_product b1 on (b1.product=b.product) " & _
                               "where a.branch=b.branch and a.trno=b.trno and a.`type_cust`='4' and a.branch=@branch and (a.trdate between " & _
                               Me.DTpTglA.Value.ToString("yyyyMMdd") & " and " & Me.DTpTglB.Value.ToString("yyyyMMdd") & " ) and " _
@@ -279,15 +279,15 @@ Public Class FrmPjNoFaktur
                             "left join master_branch a2 on (a2.branch=a.cd_cust) ,trdinvfb b where a.branch=b.branch and a.trno=b.trno and a.`type_cust`='1' and a.branch=@branch and (a.trdate between " & _
                             Me.DTpTglA.Value.ToString("yyyyMMdd") & " and " & Me.DTpTglB.Value.ToString("yyyyMMdd") & " ) "
 
-                strSQL = strSQL & " union select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.qty,b.to_MSISDN from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
+                strSQL = strSQL & " union all select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.qty,b.to_MSISDN from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
                                   "left join master_supplier a2 on (a2.branch=a.branch and a2.code=a.cd_cust) ,trdinvfb b  where a.branch=b.branch and a.trno=b.trno and a.`type_cust`='2' and a.branch=@branch and (a.trdate between " & _
                                   Me.DTpTglA.Value.ToString("yyyyMMdd") & " and " & Me.DTpTglB.Value.ToString("yyyyMMdd") & " ) "
 
-                strSQL = strSQL & " union select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.qty,b.to_MSISDN from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
+                strSQL = strSQL & " union all select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.qty,b.to_MSISDN from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
                                   "left join master_customer a2 on (a2.branch=a.branch and a2.code=a.cd_cust) ,trdinvfb b where a.branch=b.branch and a.trno=b.trno and a.`type_cust`='3' and a.branch=@branch and (a.trdate between " & _
                                   Me.DTpTglA.Value.ToString("yyyyMMdd") & " and " & Me.DTpTglB.Value.ToString("yyyyMMdd") & " )  "
 
-                strSQL = strSQL & " union select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.qty,b.to_MSISDN from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
+                strSQL = strSQL & " union all select b.user_edit,a.trno,a.trdate,a1.`name` as sales,a.cd_cust,a2.`name`,b.qty,b.to_MSISDN from trhinvfa a left join master_sales a1 on (a1.branch=a.branch and a1.code=a.cd_sales) " & _
                                   "left join master_sales a2 on (a2.branch=a.branch and a2.code=a.cd_cust) ,trdinvfb b where a.branch=b.branch and a.trno=b.trno and a.`type_cust`='4' and a.branch=@branch and (a.trdate between " & _
                                   Me.DTpTglA.Value.ToString("yyyyMMdd") & " and " & Me.DTpTglB.Value.ToString("yyyyMMdd") & " )  "
 
