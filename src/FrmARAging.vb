@@ -187,7 +187,7 @@ Public Class FrmARAging
             rptD = New RptARAging1
         End If
         Dim prnby As String
-        prnby = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & CStr(Now.Year) & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        prnby = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & CStr(Now.Year) & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         rptD.SetDataSource(Ds1)
         rptD.SetParameterValue("strprinted", prnby)
         Me.CRptV.Visible = True
