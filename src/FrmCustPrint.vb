@@ -588,9 +588,9 @@ Public Class FrmCustPrint
             Dim rptCode As New RptFrmCust1
             Dim strprinted As String = ""
 
-            ' The date parts are zero-padded, so month 3 becomes "03". The time parts are not
-            ' padded, so 9:05:03 prints as "953".
-            strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) + Microsoft.VisualBasic.Right("00" & Now.Day, 2) + "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' The date and time parts are zero-padded, so month 3 becomes "03" and 9:05:03 prints
+            ' as "090503".
+            strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) + Microsoft.VisualBasic.Right("00" & Now.Day, 2) + "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
             rptCode.SetDataSource(DSMaster1)
             rptCode.SetParameterValue("strprinted", strprinted)
@@ -600,7 +600,7 @@ Public Class FrmCustPrint
             Dim rptCode As New RptFrmCust
             Dim strtitle As String = ""
             Dim strprinted As String = ""
-            strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) + Microsoft.VisualBasic.Right("00" & Now.Day, 2) + "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) + Microsoft.VisualBasic.Right("00" & Now.Day, 2) + "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
             If RbtnT3.Checked = True Then
                 strtitle = "DAFTAR PELANGGAN SEV (Tgl Gabung: " & DtpMG1.Value.ToString("dd-MM-yy") & " s/d " & DtpMG2.Value.ToString("dd-MM-yy") & " SDe : " & CBoxTampil.Text & " )"
@@ -771,7 +771,7 @@ Public Class FrmCustPrint
         Dim rptCode As New RptFrmCustWil
         Dim strtitle As String = ""
         Dim strprinted As String = ""
-        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) + Microsoft.VisualBasic.Right("00" & Now.Day, 2) + "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) + Microsoft.VisualBasic.Right("00" & Now.Day, 2) + "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         rptCode.SetDataSource(DSMaster1)
         rptCode.SetParameterValue("strprinted", strprinted)
