@@ -582,9 +582,9 @@ Public Class FrmEkPrint
 
             repsales = New RptFrmEksales
             ' Value for the strprinted parameter: the user name in upper case, then the year with
-            ' zero-padded month and day, then hours, minutes and seconds without padding. A time
-            ' of 9:05:07 therefore prints as 957.
-            strprnt = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' zero-padded month and day, then zero-padded hours, minutes and seconds. A time of
+            ' 9:05:07 therefore prints as 090507.
+            strprnt = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             repsales.SetDataSource(dataset1)
             repsales.SetParameterValue("strprinted", strprnt)
             ' The viewer is made visible only in a branch that assigns a report.
@@ -601,7 +601,7 @@ Public Class FrmEkPrint
         ElseIf strtype = "2" Then
 
             rptnonsales = New RptFrmEknonsales
-            strprnt = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strprnt = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             rptnonsales.SetDataSource(dataset1)
             rptnonsales.SetParameterValue("strprinted", strprnt)
             CRptV.Visible = True
