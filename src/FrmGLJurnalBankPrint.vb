@@ -298,10 +298,10 @@ Public Class FrmGLJurnalBankPrint
         cn1.Close()
 
         Dim clReport As New RptFrmGlJurnalBK
-        ' Month and day are padded to two digits, but hours, minutes and seconds are not, so
-        ' 09:05:03 appears as "953".
+        ' Month, day, hours, minutes and seconds are padded to two digits, so 09:05:03 appears
+        ' as "090503".
         strSQLprint = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & _
-                        "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+                        "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         clReport.SetDataSource(DSGl1)
 
         clReport.SetParameterValue("strprinted", strSQLprint)
