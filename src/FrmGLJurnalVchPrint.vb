@@ -333,7 +333,7 @@ Public Class FrmGLJurnalVchPrint
         mycn.Close()
 
         myrpt = New RptFrmGlJurnalVoucher
-        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & CStr(Now.Year) & Strings.Right("00" & CStr(Now.Month), 2) & Strings.Right("00" & CStr(Now.Day), 2) & "\" & CStr(Now.TimeOfDay.Hours) & CStr(Now.TimeOfDay.Minutes) & CStr(Now.TimeOfDay.Seconds)
+        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & CStr(Now.Year) & Strings.Right("00" & CStr(Now.Month), 2) & Strings.Right("00" & CStr(Now.Day), 2) & "\" & Strings.Right("00" & CStr(Now.TimeOfDay.Hours), 2) & Strings.Right("00" & CStr(Now.TimeOfDay.Minutes), 2) & Strings.Right("00" & CStr(Now.TimeOfDay.Seconds), 2)
         myrpt.SetDataSource(DSGl1)
 
         myrpt.SetParameterValue("strprinted", strprinted)
@@ -485,7 +485,7 @@ Public Class FrmGLJurnalVchPrint
         mycn.Close()
 
         myrpt = New RptFrmGlJurnalVoucher
-        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & CStr(Now.Year) & Strings.Right("00" & CStr(Now.Month), 2) & Strings.Right("00" & CStr(Now.Day), 2) & "\" & CStr(Now.TimeOfDay.Hours) & CStr(Now.TimeOfDay.Minutes) & CStr(Now.TimeOfDay.Seconds)
+        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & CStr(Now.Year) & Strings.Right("00" & CStr(Now.Month), 2) & Strings.Right("00" & CStr(Now.Day), 2) & "\" & Strings.Right("00" & CStr(Now.TimeOfDay.Hours), 2) & Strings.Right("00" & CStr(Now.TimeOfDay.Minutes), 2) & Strings.Right("00" & CStr(Now.TimeOfDay.Seconds), 2)
 
         myrpt.SetDataSource(DSGl1)
 
