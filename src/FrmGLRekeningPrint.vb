@@ -146,9 +146,9 @@ Public Class FrmGLRekeningPrint
         End Try
 
         mycn.Close()
-        ' Month and day are padded to two digits, but the time parts are not, so 9:05:30 prints as
-        ' "9530".
-        Dim sprint As String = "Printed by: " & Trim(strusr.ToUpper) & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' Month, day and the time parts are padded to two digits, so 9:05:30 prints as
+        ' "090530".
+        Dim sprint As String = "Printed by: " & Trim(strusr.ToUpper) & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         If RBtn1.Checked = True Then
             Dim fr As New RptFrmGLRekeningPrint1
             fr.SetDataSource(DSMaster1)
