@@ -241,8 +241,8 @@ Public Class FrmGLSAPrint
         End Try
         mycn2.Close()
         crptform = New RptFrmGLSAPrint
-        ' Hours, minutes and seconds are not zero-padded, so 9:05:07 is stamped "957".
-        strprinted = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' Hours, minutes and seconds are zero-padded, so 9:05:07 is stamped "090507".
+        strprinted = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         crptform.SetDataSource(DSGl1)
         crptform.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
