@@ -536,9 +536,9 @@ Public Class FrmInvPrint
                 row.Item(19) = pay_credit
                 row.Item(20) = tagihan
                 row.Item(24) = nofaktur
-                ' The month and day are padded to two digits, but the hours, minutes and seconds
-                ' are not. A time of 09:07:05 appears as "975".
-                row.Item(23) = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year() & Microsoft.VisualBasic.Right("00" & Now.Month(), 2) & Microsoft.VisualBasic.Right("00" & Now.Day(), 2) & "\" & Now.TimeOfDay.Hours() & Now.TimeOfDay.Minutes() & Now.TimeOfDay.Seconds()
+                ' The month, day, hours, minutes and seconds are padded to two digits. A time of
+                ' 09:07:05 appears as "090705".
+                row.Item(23) = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year() & Microsoft.VisualBasic.Right("00" & Now.Month(), 2) & Microsoft.VisualBasic.Right("00" & Now.Day(), 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours(), 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes(), 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds(), 2)
                 DS_Penjualan.Tables("dtinv").Rows.Add(row)
             End While
             myReader.Close()
