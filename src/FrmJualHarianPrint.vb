@@ -584,10 +584,10 @@ Public Class FrmJualHarianPrint
         'Executing the report via CrystalViewer
         If Me.RBtn1.Checked = True Then
             Dim RptX As New RptFrmJualHarian
-            ' Month and day are padded to two digits but the time parts are not, so 09:05:07 gives
-            ' "957".
+            ' Month, day and the time parts are padded to two digits, so 09:05:07 gives
+            ' "090507".
             Dim strPerintah As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & _
-                         Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+                         Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
             RptX.SetDataSource(DtPrint)
             RptX.SetParameterValue("strprinted", strPerintah)
@@ -605,7 +605,7 @@ Public Class FrmJualHarianPrint
         If Me.RBtn2.Checked = True Then
             Dim RptX As New RptFrmJualHarian1
             Dim strPerintah As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & _
-                         Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+                         Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
             RptX.SetDataSource(DtPrint)
             RptX.SetParameterValue("strprinted", strPerintah)
@@ -622,7 +622,7 @@ Public Class FrmJualHarianPrint
         If Me.RBtn3.Checked = True Then
             Dim RptX As New RptFrmJualHarian2
             Dim strPerintah As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & _
-                         Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+                         Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
             RptX.SetDataSource(DtPrint)
             RptX.SetParameterValue("strprinted", strPerintah)
