@@ -851,14 +851,14 @@ Public Class FrmKeluarPrint
         ' The report is built even when the query failed, and it shows whatever rows were filled
         ' before the error.
         Dim report As New RptFrmKeluar
-        ' This builds a stamp "Printed by: USER\yyyymmdd\hms". Only month and day are zero-padded,
-        ' so 09:05:07 becomes "957".
+        ' This builds a stamp "Printed by: USER\yyyymmdd\hhmmss". Month, day and the time parts
+        ' are zero-padded, so 09:05:07 becomes "090507".
         strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & _
         Now.Year & _
          Microsoft.VisualBasic.Right("00" & Now.Month, 2) & _
             Microsoft.VisualBasic.Right("00" & Now.Day, 2) & _
-         "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & _
-        Now.TimeOfDay.Seconds
+         "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & _
+        Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         report.SetDataSource(dset)
         report.SetParameterValue("strprinted", strprinted)
