@@ -444,8 +444,8 @@ Public Class FrmKeluarRpPrint
         '**** REPORT ****
         Dim MyReportToPrint As New RptFrmKeluarRp
         Dim stQuery As String
-        ' The date part is zero-padded, but the time is not. For example, 9:05:07 becomes "957".
-        stQuery = "Printed by: " + strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' The date and time parts are zero-padded. For example, 9:05:07 becomes "090507".
+        stQuery = "Printed by: " + strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
         MyReportToPrint.SetDataSource(myDSRClock)
         MyReportToPrint.SetParameterValue("strprinted", stQuery)
         CRptV.Visible = True
