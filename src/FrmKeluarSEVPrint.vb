@@ -492,10 +492,10 @@ Public Class FrmKeluarSEVPrint
         mycn.Close()
 
         rptH = New RptFrmKeluarSEV
-        ' Month and day are zero-padded, but hours, minutes and seconds are not. At 09:05:03 the
-        ' time part reads "953".
+        ' Month, day, hours, minutes and seconds are zero-padded. At 09:05:03 the time part
+        ' reads "090503".
         Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & _
-                                    Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+                                    Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
         rptH.SetDataSource(ds)
         rptH.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
