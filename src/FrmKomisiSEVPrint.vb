@@ -400,10 +400,10 @@ Public Class FrmKomisiSEVPrint
         ' failure.
         MycnA.Close()
         Frmc1 = New RptFrmKomisiSEV
-        ' The date part uses two-digit month and day. Hours, minutes and seconds are not padded,
-        ' so 9:05:03 is written as "953".
+        ' The date part uses two-digit month and day. Hours, minutes and seconds are padded
+        ' too, so 9:05:03 is written as "090503".
         strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) &
-            Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         Frmc1.SetDataSource(rptdt)
         Frmc1.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
