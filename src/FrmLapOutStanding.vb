@@ -173,8 +173,8 @@ Public Class FrmLapOutStanding
         CnAcc.Close()
 
         Dim _Preview As New RptFrmOutSPembelianPrint
-        ' Hours, minutes and seconds are not zero-padded, so 9:05:07 prints as "957".
-        Dim MyPrinted As String = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' Hours, minutes and seconds are zero-padded, so 9:05:07 prints as "090507".
+        Dim MyPrinted As String = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
         Dim cPeriod As String = Dtp1.Value.ToString("dd-MMM-yyyy") & "  s/d  " & Dtp2.Value.ToString("dd-MMM-yyyy")
         _Preview.SetDataSource(DS)
         _Preview.SetParameterValue("strprinted", MyPrinted)
