@@ -222,9 +222,9 @@ Public Class FrmLapPemasukkanPrint
         Dim rptdoc As New RptLapFrmPemasukanPrint
 
         Dim vPrinted As String
-        ' The date is zero-padded as yyyyMMdd, but hours, minutes and seconds are not. For
-        ' example, 09:05:07 gives "957".
-        vPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' The date is zero-padded as yyyyMMdd, and hours, minutes and seconds are padded too.
+        ' For example, 09:05:07 gives "090507".
+        vPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         Dim vPeriod As String
         vPeriod = Dtp1.Value.ToString("dd-MMM-yyyy") & "  s/d  " & Dtp2.Value.ToString("dd-MMM-yyyy")
