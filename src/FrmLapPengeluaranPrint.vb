@@ -217,9 +217,9 @@ Public Class FrmLapPengeluaranPrint
 
         Dim RptFrmWIB As New RptLapFrmPengeluaranPrint
 
-        ' The month and day are padded to two digits, but the hour, minute and second are not. At
-        ' 09:05:03 the time part reads "953".
-        strprinted = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' The month, day, hour, minute and second are padded to two digits. At 09:05:03 the
+        ' time part reads "090503".
+        strprinted = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         strperiod = Dtp1.Value.ToString("dd-MMM-yyyy") & "  s/d  " & Dtp2.Value.ToString("dd-MMM-yyyy")
 
         RptFrmWIB.SetDataSource(RptInv)
