@@ -264,9 +264,9 @@ Public Class FrmLapPiuSAAR
         mycon.Close()
         Dim rptD As New RPTSaldoAwalAR
         Dim prnby As String
-        ' The month and day are padded to two digits, e.g. month 3 becomes "03". The hours,
-        ' minutes and seconds are not padded, so 9:05:03 becomes "953".
-        prnby = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & CStr(Now.Year) & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' The month, day and time parts are padded to two digits, e.g. month 3 becomes "03"
+        ' and 9:05:03 becomes "090503".
+        prnby = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & CStr(Now.Year) & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         rptD.SetDataSource(Ds1)
         rptD.SetParameterValue("strprinted", prnby)
         Me.CRptV.Visible = True
