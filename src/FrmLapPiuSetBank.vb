@@ -202,9 +202,9 @@ Lanjut:
         ' before the error, which may be none.
         RPTPiutangSetBank = New RPTSetoranBank
         Dim xPrinted As String
-        ' Month and day are padded to two digits, but hour, minute and second are not. For
-        ' example, 9:05:07 becomes "957".
-        xPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' Month, day, hour, minute and second are padded to two digits. For example, 9:05:07
+        ' becomes "090507".
+        xPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         RPTPiutangSetBank.SetDataSource(nr)
         RPTPiutangSetBank.SetParameterValue("strprinted", xPrinted)
