@@ -516,11 +516,11 @@ Public Class FrmMPPrint
         ' The report is built and shown even when the query failed or returned no rows. It then
         ' shows an empty dtmpp.
         myRPT = New RptFrmMP
-        ' The stamp is user, then yyyyMMdd, then the time, separated by backslashes. The month and
-        ' day are padded, but the hours, minutes and seconds are not, so 9:05:07 gives "957".
+        ' The stamp is user, then yyyyMMdd, then the time, separated by backslashes. The month,
+        ' day, hours, minutes and seconds are padded, so 9:05:07 gives "090507".
         strprintby = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year &
         Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) &
-        "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         myRPT.SetDataSource(DsP)
         myRPT.SetParameterValue("strprinted", strprintby)
         CRptV.Visible = True
