@@ -888,9 +888,9 @@ yudo:
 
         custreport = New RptFrmMasuk
         Dim strprinted As String
-        ' The date is yyyyMMdd, but hours, minutes and seconds are not padded, so 09:05:07 prints
-        ' as 957.
-        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' The date is yyyyMMdd, and hours, minutes and seconds are padded, so 09:05:07 prints
+        ' as 090507.
+        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         custreport.SetDataSource(DsSumTheBrgWHMsk)
         custreport.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
