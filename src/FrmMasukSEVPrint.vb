@@ -575,11 +575,11 @@ Exitsub:
         ' failed.
         mycn.Close()
         Dim F1 As New RptFrmMasukSEV
-        ' Month and day are padded to two digits, but hours, minutes and seconds are not. For
-        ' example, 09:05:07 gives "957", so the time part is not fixed width.
+        ' Month, day, hours, minutes and seconds are padded to two digits. For example,
+        ' 09:05:07 gives "090507", so the time part has a fixed width.
         Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & _
             Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & _
-            Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         F1.SetDataSource(DsTrans)
         F1.SetParameterValue("strprinted", strprinted)
