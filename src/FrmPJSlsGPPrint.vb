@@ -396,9 +396,9 @@ Public Class FrmPJSlsGPPrint
         If RBtn1.Checked Then
             strtitle1 = "LAPORAN SALES & GP " & "TAHUNAN" : strtitle2 = "Periode : " & Dtp1.Value.ToString(" MMM yyyy ") & " s/d " & Dtp2.Value.ToString(" MMM yyyy ")
             Dim rptHTL As New RptPjSlsGPPrint1
-            ' The date part is zero padded, so June 5 gives 0605. The time parts are not, so
-            ' 09:05:03 prints as 953.
-            Dim PrintTgl As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' The date part is zero padded, so June 5 gives 0605. The time parts are too, so
+            ' 09:05:03 prints as 090503.
+            Dim PrintTgl As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             rptHTL.SetDataSource(DSLapPenjualan1)
             rptHTL.SetParameterValue("strprinted", PrintTgl)
             rptHTL.SetParameterValue("strjdl1", strtitle1)
@@ -420,7 +420,7 @@ Public Class FrmPJSlsGPPrint
         If RBtn2.Checked Then
             strtitle1 = "LAPORAN SALES & GP " & "BULANAN" : strtitle2 = "Periode : " & Dtp1.Value.ToString(" dd MMM yyyy ") & " s/d " & Dtp2.Value.ToString(" dd MMM yyyy ")
             Dim rptHTL As New RptPjSlsGPPrint2
-            Dim PrintTgl As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            Dim PrintTgl As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             rptHTL.SetDataSource(DSLapPenjualan1)
             rptHTL.SetParameterValue("strprinted", PrintTgl)
             rptHTL.SetParameterValue("strjdl1", strtitle1)
