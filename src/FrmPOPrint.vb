@@ -392,12 +392,12 @@ Public Class FrmPOPrint
         dbcon1.Close()
 
         report = New RptFrmPO
-        ' The footer reads "Printed by: USER\yyyyMMdd\hms". Month and day are padded to two
-        ' digits, but the time is not. For example, 9:05:07 becomes "957".
+        ' The footer reads "Printed by: USER\yyyyMMdd\hhmmss". Month, day and the time parts
+        ' are padded to two digits. For example, 9:05:07 becomes "090507".
         strprint = _
             "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month(), 2) & _
             Microsoft.VisualBasic.Right("00" & Now.Day(), 2) & _
-            "\" & Now.TimeOfDay.Hours & "" & Now.TimeOfDay.Minutes & "" & Now.TimeOfDay.Seconds
+            "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         report.SetDataSource(DSCrystal)
         ' RptFrmPO must declare a parameter named "strprinted", or this call fails.
