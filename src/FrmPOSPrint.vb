@@ -292,9 +292,9 @@ Public Class FrmPOSPrint
         MyConn.Close()
         ' The report is built even after a caught error, so it may show partial or no rows.
         Dim rptd As New RptFrmPOS
-        ' Month and day are padded to two digits, time parts are not. For example 9:05:03 gives
-        ' "953".
-        StrPrint = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' Month, day and the time parts are padded to two digits. For example 9:05:03 gives
+        ' "090503".
+        StrPrint = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
         rptd.SetDataSource(dsp)
         rptd.SetParameterValue("strprinted", StrPrint)
         Me.CRptV.Visible = True
