@@ -253,9 +253,9 @@ Public Class FrmPbln
         Dim tglmulai, tglakhir As Date
 
         ReportPembelian = New RPTPembelian
-        ' Date parts are zero-padded to two digits, so month 3 gives "03", but the time parts are
-        ' not, so 9:05:07 prints as 957.
-        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' Date and time parts are zero-padded to two digits, so month 3 gives "03" and 9:05:07
+        ' prints as 090507.
+        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         ' The formatted text converts back to a Date at midnight, so these report parameters carry
         ' no time of day.
         tglmulai = DTpTglA.Value.ToString("yyyy-MM-dd")
