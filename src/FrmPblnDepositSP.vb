@@ -677,12 +677,12 @@ Public Class FrmPblnDepositSP
         ' The report is built even after an error, from whatever rows were filled before it.
         rpt = New RptDepositSP
 
-        ' The date part is zero-padded, but the hours, minutes and seconds are not. For example,
-        ' 9:05:07 prints as 957.
+        ' The date part and the hours, minutes and seconds are zero-padded. For example,
+        ' 9:05:07 prints as 090507.
         Dim strPrint As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & _
                                 Microsoft.VisualBasic.Right("00" & Now.Month, 2) & _
                                 Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & _
-                                Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+                                Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         rpt.SetDataSource(ds)
         rpt.SetParameterValue("strprinted", strPrint)
