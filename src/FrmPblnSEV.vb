@@ -620,9 +620,9 @@ Public Class FrmPblnSEV
 
         StrRpt = New RPTPembelianSEV
 
-        ' Stamp format is USER\yyyyMMdd\HMS. Month and day are padded to two digits; hours,
-        ' minutes and seconds are not. For example, 9:05:07 on 3 Feb gives "...\20xx0203\957".
-        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' Stamp format is USER\yyyyMMdd\hhmmss. Month, day, hours, minutes and seconds are
+        ' padded to two digits. For example, 9:05:07 on 3 Feb gives "...\20xx0203\090507".
+        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
         ' Converting the formatted string back to Date drops the time part, leaving midnight.
         tglDr = DTpTglA.Value.ToString("yyyy-MM-dd")
         tglKe = DTpTglB.Value.ToString("yyyy-MM-dd")
@@ -932,7 +932,7 @@ Public Class FrmPblnSEV
         StrRpt = New RPTPembelianSEVUnit
 
 
-        strfile = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        strfile = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
         tglDr = DTpTglA.Value.ToString("yyyy-MM-dd")
         tglKe = DTpTglB.Value.ToString("yyyy-MM-dd")
         StrDr = TBoxInvA.Text
