@@ -243,10 +243,10 @@ Public Class FrmPembayaranPrint
         cn.Close()
 
         rptCreditNote1 = New RptFrmPembayaran
-        ' The date parts are zero-padded but the time parts are not. Month 3, day 7 gives "0307",
-        ' and 9:05:07 gives "957".
-        strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours _
-                    & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' The date and time parts are zero-padded. Month 3, day 7 gives "0307", and 9:05:07
+        ' gives "090507".
+        strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) _
+                    & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         rptCreditNote1.SetDataSource(ds)
         rptCreditNote1.SetParameterValue("strprinted", strPrinted)
 
