@@ -452,9 +452,9 @@ Public Class FrmPenerimaanPrint
         ' Both layouts are fed the same DSAR dataset. Only the report class differs.
         If RBtn1.Checked = True Then
             Dim rpt1 As New RptFrmPenerimaan
-            ' Stamp format is user\yyyyMMdd\time. Month and day are padded to two digits, but
-            ' hours, minutes and seconds are not, so 9:05:07 becomes "957".
-            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year.ToString & Strings.Right("00" & Now.Month.ToString, 2) & Strings.Right("00" & Now.Day.ToString, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' Stamp format is user\yyyyMMdd\time. Month, day, hours, minutes and seconds are
+            ' padded to two digits, so 9:05:07 becomes "090507".
+            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year.ToString & Strings.Right("00" & Now.Month.ToString, 2) & Strings.Right("00" & Now.Day.ToString, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
             rpt1.SetDataSource(dsr)
             rpt1.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
@@ -469,7 +469,7 @@ Public Class FrmPenerimaanPrint
         End If
         If RBtn2.Checked = True Then
             Dim rpt2 As New RptFrmPenerimaan1
-            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year.ToString & Strings.Right("00" & Now.Month.ToString, 2) & Strings.Right("00" & Now.Day.ToString, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year.ToString & Strings.Right("00" & Now.Month.ToString, 2) & Strings.Right("00" & Now.Day.ToString, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
             rpt2.SetDataSource(dsr)
             rpt2.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
