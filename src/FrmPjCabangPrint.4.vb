@@ -249,7 +249,7 @@ Partial Public Class FrmPjCabangPrint
             Dim MaxDate As DateTime
             Dim MinDate As DateTime
             ' Month and day are padded to two digits, e.g. 7 March gives 0307 after the year.
-            strUsername = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strUsername = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             ' Formatting and converting back drops the time of day, so the report receives
             ' midnight dates. MaxDate comes from the start picker and feeds tglmulai. MinDate
             ' comes from the end picker and feeds tglAkhir.
@@ -617,7 +617,7 @@ Partial Public Class FrmPjCabangPrint
             Dim strUsername, InvA, InvB As String
             Dim MaxDate As DateTime
             Dim MinDate As DateTime
-            strUsername = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strUsername = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             MaxDate = CDate(DTpTglA.Value.ToString("yyyy-MM-dd"))
             MinDate = CDate(DTpTglB.Value.ToString("yyyy-MM-dd"))
             InvA = TBoxInvA.Text
