@@ -232,9 +232,9 @@ lanj:
             ' below is built in either case, possibly with no rows.
             conn.Close()
             Dim tagih As New RPTPjCabangGl
-            ' Month and day are padded to two digits, but hours, minutes and seconds are not. For
-            ' example, 1:15:07 and 11:05:07 both print as 1157.
-            Dim STRprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year.ToString & Strings.Right("00" & Now.Month.ToString, 2) & Strings.Right("00" & Now.Day.ToString, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' Month, day, hours, minutes and seconds are padded to two digits. For example,
+            ' 1:15:07 prints as 011507 and 11:05:07 as 110507.
+            Dim STRprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year.ToString & Strings.Right("00" & Now.Month.ToString, 2) & Strings.Right("00" & Now.Day.ToString, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
             ' Round-tripping through the formatted text drops the time of day, leaving only the
             ' picked date.
             Dim dari As Date = CDate(DTpTglA.Value.ToString("yyyy-MM-dd"))
@@ -597,7 +597,7 @@ lanj:
             ' Same parameters and button rules as the GLOBAL report, with the item-level report
             ' class.
             Dim tagih As New RPTPjCabangDt
-            Dim STRprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year.ToString & Strings.Right("00" & Now.Month.ToString, 2) & Strings.Right("00" & Now.Day.ToString, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            Dim STRprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year.ToString & Strings.Right("00" & Now.Month.ToString, 2) & Strings.Right("00" & Now.Day.ToString, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
             Dim dari As Date = CDate(DTpTglA.Value.ToString("yyyy-MM-dd"))
             Dim sampai As Date = CDate(DTpTglB.Value.ToString("yyyy-MM-dd"))
             Dim InvA As String = TBoxInvA.Text
