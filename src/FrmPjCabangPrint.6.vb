@@ -256,9 +256,9 @@ Partial Public Class FrmPjCabangPrint
 
             Dim Rptdt As New RPTPjCabangGl
 
-            ' Month and day are zero-padded to two digits, but hours, minutes and seconds are not.
-            ' Month 3, day 9 at 8:05:07 gives "0309" and "857", so the time part varies in width.
-            strprint = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Strings.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' Month, day, hours, minutes and seconds are zero-padded to two digits. Month 3, day 9
+            ' at 8:05:07 gives "0309" and "080507", so the time part has a fixed width.
+            strprint = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Strings.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Strings.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
             ' The round trip through yyyy-MM-dd turns the picker value into a Date with the time
             ' of day dropped before it reaches the report parameter.
             TAwal = (DTpTglA.Value.ToString("yyyy-MM-dd"))
@@ -687,8 +687,8 @@ Partial Public Class FrmPjCabangPrint
             MyCon3.Close()
 
             Dim Rptdt As New RPTPjCabangDt
-            ' Same printed-by stamp as the summary, with the same unpadded time part.
-            strprint = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Strings.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' Same printed-by stamp as the summary, with the same padded time part.
+            strprint = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Strings.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Strings.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
             TAwal = (DTpTglA.Value.ToString("yyyy-MM-dd"))
             TAkhir = (DTpTglB.Value.ToString("yyyy-MM-dd"))
 
