@@ -370,10 +370,10 @@ Partial Public Class FrmPjKgtPrint
             ' Closed after the Try, so the connection is also released after an error.
             concb.Close()
             rptppgkg = New RPTPjKgtGl
-            ' Stamps the user, date and time. The date parts are zero padded to yyyyMMdd, but
-            ' hours, minutes and seconds are not, so the time part varies in length. For
-            ' example, 9:05:07 gives 957 and 19:45:30 gives 194530.
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' Stamps the user, date and time. The date parts are zero padded to yyyyMMdd, and so
+            ' are hours, minutes and seconds, so the time part has a fixed length. For example,
+            ' 9:05:07 gives 090507 and 19:45:30 gives 194530.
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
             ' Converting the yyyy-MM-dd text back into a Date drops the time of day, so the
             ' report receives midnight of each picked day.
@@ -697,7 +697,7 @@ Partial Public Class FrmPjKgtPrint
             ' The detail view uses RPTPjKgtDt and the global view uses RPTPjKgtGl. Both
             ' receive the same parameter set.
             rptppdtkg = New RPTPjKgtDt
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
             awal = DTpTglA.Value.ToString("yyyy-MM-dd")
             akhir = DTpTglB.Value.ToString("yyyy-MM-dd")
