@@ -333,10 +333,10 @@ Partial Public Class FrmPjKgtPrint
             sqlconx.Close()
 
             Rpt = New RPTPjKgtGl
-            ' This is a stamp of the user, the date and the time, separated by backslashes. Month
-            ' and day are padded to two digits but hours, minutes and seconds are not, so 09:03:05
-            ' on day 5 of month 1 ends in "0105\935".
-            strPRinted = "Printed by: " & strusr.ToUpper().Trim() & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' This is a stamp of the user, the date and the time, separated by backslashes. Month,
+            ' day, hours, minutes and seconds are padded to two digits, so 09:03:05 on day 5 of
+            ' month 1 ends in "0105\090305".
+            strPRinted = "Printed by: " & strusr.ToUpper().Trim() & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
             ' Assigning the text back to a Date keeps only the chosen day for the report
             ' parameters.
@@ -697,7 +697,7 @@ Partial Public Class FrmPjKgtPrint
             End Try
             sqlconx.Close()
             Rptdtl = New RPTPjKgtDt
-            strPRinted = "Printed by: " & strusr.ToUpper().Trim() & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strPRinted = "Printed by: " & strusr.ToUpper().Trim() & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
             Tanggal = DTpTglA.Value.ToString("yyyy-MM-dd")
             TanggalAkhir = DTpTglB.Value.ToString("yyyy-MM-dd")
             XtrnoA = TBoxInvA.Text
