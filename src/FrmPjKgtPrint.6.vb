@@ -615,10 +615,10 @@ Partial Public Class FrmPjKgtPrint
             End Try
             conn.Close()
             Dim cryRpt As New RPTPjKgtGl
-            ' Month and day are padded to two digits, but hours, minutes and seconds are not, so a
-            ' time of 09:05:07 prints as 957.
+            ' Month, day, hours, minutes and seconds are padded to two digits, so a time of
+            ' 09:05:07 prints as 090507.
             Dim user As String = "Printed by: " + strusr.ToUpper.Trim + "\" & Now.Year &
-                Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) + "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+                Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) + "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             Dim str As Date
             Dim end1 As Date
             Dim invAw, InvBw As String
@@ -1084,7 +1084,7 @@ Partial Public Class FrmPjKgtPrint
             conn.Close()
             Dim cryRpt As New RPTPjKgtDt
             Dim user As String = "Printed by: " + strusr.ToUpper.Trim + "\" & Now.Year &
-                Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) + "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+                Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) + "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             Dim str As Date
             Dim end1 As Date
             Dim invAw, InvBw As String
