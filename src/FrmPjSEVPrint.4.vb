@@ -169,9 +169,9 @@ Partial Public Class FrmPjSEVPrint
         rptLapAKS1 = New RPTPjSevNALDt
 
         Dim strprint As String
-        ' The month and day are padded to two digits, but the time parts are not. For example,
-        ' 9:05:03 prints as "953".
-        strprint = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' The month, day and time parts are padded to two digits. For example, 9:05:03 prints
+        ' as "090503".
+        strprint = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         Dim dtstglmulai, dtstglakhir As Date
         Dim InvStart, InvEnd As String
