@@ -290,9 +290,9 @@ Partial Public Class FrmPjSEVPrint
         Dim RptPjSevNALCb As New RPTPjSevNALCbDt
         Dim strPrinted As String
 
-        ' The stamp is user\yyyyMMdd\time. The time has no separators or padding, so 9:05:03 gives
-        ' "953".
-        strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & CStr(Now.Month), 2) & Microsoft.VisualBasic.Right("00" & CStr(Now.Day), 2) & "\" & CStr(Now.TimeOfDay.Hours) & CStr(Now.TimeOfDay.Minutes) & CStr(Now.TimeOfDay.Seconds)
+        ' The stamp is user\yyyyMMdd\time. The time has no separators but is zero-padded, so
+        ' 9:05:03 gives "090503".
+        strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & CStr(Now.Month), 2) & Microsoft.VisualBasic.Right("00" & CStr(Now.Day), 2) & "\" & Microsoft.VisualBasic.Right("00" & CStr(Now.TimeOfDay.Hours), 2) & Microsoft.VisualBasic.Right("00" & CStr(Now.TimeOfDay.Minutes), 2) & Microsoft.VisualBasic.Right("00" & CStr(Now.TimeOfDay.Seconds), 2)
         Dim tglmuliA, tglmuliB As DateTime
 
         ' Turning the formatted text back into a date drops the time of day for the report header.
