@@ -318,8 +318,8 @@ Partial Public Class FrmPjSEVPrint
         '-------------------------------
         rptdoc = New RPTPjSevNALCbDtUnit
         Dim NmFile As String, TglInvA As Date, TglInvA1 As Date
-        ' The time parts are not zero-padded, so 09:05:07 prints as 957.
-        NmFile = "Printed by: " + strusr.ToUpper.Trim + "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' The time parts are zero-padded, so 09:05:07 prints as 090507.
+        NmFile = "Printed by: " + strusr.ToUpper.Trim + "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
         ' Going through text drops the time of day, so both parameters hold midnight of the picked
         ' dates.
         TglInvA = DTpTglA.Value.ToString("yyyy-MM-dd")
