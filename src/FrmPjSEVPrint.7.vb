@@ -334,9 +334,9 @@ Partial Public Class FrmPjSEVPrint
 
             Dim RptPSR As New RPTPjSevRekapSDe
             Dim StrPrinted As String
-            ' Month and day are padded to two digits, but hours, minutes and seconds are not. For
-            ' example, 9:05:03 prints as "953".
-            StrPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' Month, day, hours, minutes and seconds are padded to two digits. For example, 9:05:03
+            ' prints as "090503".
+            StrPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             RptPSR.SetDataSource(DSPjual)
             RptPSR.SetParameterValue("strprinted", StrPrinted)
             CRptV.ReportSource = RptPSR
