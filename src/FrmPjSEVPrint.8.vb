@@ -377,9 +377,9 @@ Partial Public Class FrmPjSEVPrint
 
         RPT = New RPTPjSevRekapSDeUnit
 
-        ' Month and day are padded to two digits, but hours, minutes and seconds are not. For
-        ' example, 9:03:05 becomes "935".
-        Dim strprint As String = "Printed by: " + strusr.ToUpper.Trim + "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' Month, day, hours, minutes and seconds are padded to two digits. For example, 9:03:05
+        ' becomes "090305".
+        Dim strprint As String = "Printed by: " + strusr.ToUpper.Trim + "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         RPT.SetDataSource(DS)
         RPT.SetParameterValue("strprinted", strprint)
