@@ -209,14 +209,14 @@ Partial Public Class FrmPjTunaiPrint
             Dim MyRpt As New RPTPjTunaiARTmGl
 
             ' The stamp is the user name in upper case, then the date as year, two-digit month and
-            ' two-digit day, then the time. Hours, minutes and seconds are not padded, so 09:05:07
-            ' appears as 957.
+            ' two-digit day, then the time. Hours, minutes and seconds are padded, so 09:05:07
+            ' appears as 090507.
             Dim strprinted As String = "Printed by: " & strusr.ToUpper.Trim &
                     "\" & Now.Year & Microsoft.VisualBasic.Right("00" & CType(Now.Month(), String), 2) &
                        Microsoft.VisualBasic.Right("00" & CType(Now.Day(), String), 2) &
-                       "\" & CType(Now.TimeOfDay.Hours, String) &
-                       CType(Now.TimeOfDay.Minutes, String) &
-                       CType(Now.TimeOfDay.Seconds, String)
+                       "\" & Strings.Right("00" & CType(Now.TimeOfDay.Hours, String), 2) &
+                       Strings.Right("00" & CType(Now.TimeOfDay.Minutes, String), 2) &
+                       Strings.Right("00" & CType(Now.TimeOfDay.Seconds, String), 2)
 
             ' Converting through a yyyy-MM-dd string drops the time part of the picker value, so
             ' the report parameters carry the date alone.
@@ -416,14 +416,14 @@ Partial Public Class FrmPjTunaiPrint
 
             Dim MyRpt2 As New RPTPjTunaiARTmDt
 
-            ' The stamp uses the same format as in the summary branch: the date is padded and the
-            ' time parts are not.
+            ' The stamp uses the same format as in the summary branch: the date and the time parts
+            ' are padded.
             Dim strprinted2 As String = "Printed by: " & strusr.ToUpper.Trim &
                     "\" & Now.Year & Microsoft.VisualBasic.Right("00" & CType(Now.Month(), String), 2) &
                        Microsoft.VisualBasic.Right("00" & CType(Now.Day(), String), 2) &
-                       "\" & CType(Now.TimeOfDay.Hours, String) &
-                       CType(Now.TimeOfDay.Minutes, String) &
-                       CType(Now.TimeOfDay.Seconds, String)
+                       "\" & Strings.Right("00" & CType(Now.TimeOfDay.Hours, String), 2) &
+                       Strings.Right("00" & CType(Now.TimeOfDay.Minutes, String), 2) &
+                       Strings.Right("00" & CType(Now.TimeOfDay.Seconds, String), 2)
 
             ' The dates are passed to the report without a time part, as in the summary branch.
             Dim tglMulai As Date = CDate(DTpTglA.Value.ToString("yyyy-MM-dd"))
