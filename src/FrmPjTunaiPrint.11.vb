@@ -238,9 +238,9 @@ Partial Public Class FrmPjTunaiPrint
             Dim DTB As String
             DTA = TBoxInvA.Text
             DTB = TBoxInvB.Text
-            ' The stamp reads "Printed by: USER\yyyyMMdd\time". Date parts are zero-padded but the
-            ' time parts are not, so 09:05:07 is written as 957.
-            STRJdl = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' The stamp reads "Printed by: USER\yyyyMMdd\time". Date and time parts are zero-padded,
+            ' so 09:05:07 is written as 090507.
+            STRJdl = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             ' Formatting to "yyyy-MM-dd" and parsing back drops the time of day, so the report
             ' receives midnight of each picked date.
             sdari = CDate(DTpTglA.Value.ToString("yyyy-MM-dd"))
@@ -456,7 +456,7 @@ Partial Public Class FrmPjTunaiPrint
             Dim DTB As String
             DTA = TBoxInvA.Text
             DTB = TBoxInvB.Text
-            STRJdl = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            STRJdl = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             sdari = CDate(DTpTglA.Value.ToString("yyyy-MM-dd"))
             ske = CDate(DTpTglB.Value.ToString("yyyy-MM-dd"))
             strprint = STRJdl
