@@ -190,10 +190,10 @@ Partial Public Class FrmPjTunaiPrint
             Dim aWaktu, AUser As String
             Dim tglMulai, tglAkhir As Date
             Dim InvA, InvB As String
-            ' The stamp has the form "Printed by: USER\yyyyMMdd\time". The month and day are
-            ' padded to two digits, but the hours, minutes and seconds are not. For example,
-            ' 09:05:07 is written as 957.
-            aWaktu = "Printed by: " & strusr.ToUpper().Trim() & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' The stamp has the form "Printed by: USER\yyyyMMdd\time". The month, day, hours,
+            ' minutes and seconds are padded to two digits. For example, 09:05:07 is written as
+            ' 090507.
+            aWaktu = "Printed by: " & strusr.ToUpper().Trim() & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             ' Converting through the yyyy-MM-dd text removes the time of day from the picker
             ' values passed to the report.
             tglMulai = CDate(DTpTglA.Value.ToString("yyyy-MM-dd"))
@@ -402,7 +402,7 @@ Partial Public Class FrmPjTunaiPrint
             Dim aWaktu, AUser As String
             Dim tglMulai, tglAkhir As Date
             Dim InvA, InvB As String
-            aWaktu = "Printed by: " & strusr.ToUpper().Trim() & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            aWaktu = "Printed by: " & strusr.ToUpper().Trim() & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             tglMulai = CDate(DTpTglA.Value.ToString("yyyy-MM-dd"))
             tglAkhir = CDate(DTpTglB.Value.ToString("yyyy-MM-dd"))
             InvA = TBoxInvA.Text
