@@ -200,11 +200,11 @@ Partial Public Class FrmPjTunaiPrint
 
             Dim LPPenjualan As New RPTPjTunaiTmGl
             Dim strIvCR, strIvDB As String
-            ' In this printed-by stamp, month and day are padded to two digits but hours, minutes
-            ' and seconds are not, so 09:05:07 becomes 957.
+            ' In this printed-by stamp, month, day, hours, minutes and seconds are padded to two
+            ' digits, so 09:05:07 becomes 090507.
             Dim strshuffle As String = "Printed by: " & strusr.ToUpper.Trim & "\" & _
                                      Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & _
-                                    Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+                                    Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             Dim tglmulai, tglAkhir As Date
             ' Round-tripping through yyyy-MM-dd drops the time of day, so the report parameters
             ' get midnight values.
@@ -421,7 +421,7 @@ Partial Public Class FrmPjTunaiPrint
             Dim LPPenjualanDtl As New RPTPjTunaiTmDt
             Dim strIvCR, strIvDB As String
             Dim strshuffle As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" _
-                                    & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+                                    & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             Dim tglmulai, tglAkhir As Date
             tglmulai = CDate(DTpTglA.Value.ToString("yyyy-MM-dd"))
             tglAkhir = CDate(DTpTglB.Value.ToString("yyyy-MM-dd"))
