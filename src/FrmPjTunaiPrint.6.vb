@@ -196,9 +196,9 @@ Partial Public Class FrmPjTunaiPrint
             Dim Awal, Akhir As Date
 
             ' The stamp is the user name upper-cased, then the date as yyyyMMdd, then the time as
-            ' hours, minutes and seconds with no padding. For example 09:05:07 gives "957", while
+            ' zero-padded hours, minutes and seconds. For example 09:05:07 gives "090507", and
             ' month 3 and day 7 give "0307".
-            StrPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            StrPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             ' The report gets the picker dates as its period start and end, independent of which
             ' rows were found.
             Akhir = DTpTglB.Value.ToString("yyyy-MM-dd") : Awal = DTpTglA.Value.ToString("yyyy-MM-dd")
@@ -413,7 +413,7 @@ Partial Public Class FrmPjTunaiPrint
             Dim strNoAw, strNoAk, StrPrinted As String
             Dim Awal, Akhir As Date
 
-            StrPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            StrPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             Akhir = DTpTglB.Value.ToString("yyyy-MM-dd") : Awal = DTpTglA.Value.ToString("yyyy-MM-dd")
             strNoAw = TBoxInvA.Text : strNoAk = TBoxInvB.Text
 
