@@ -204,9 +204,9 @@ Partial Public Class FrmPjTunaiPrint
             Dim PrdTglA, PrdTglB As Date
             Dim InvA, Invb As String
             Dim StrPrinted As String
-            ' The date part is padded to two digits but the time parts are not. So 9:05:07 prints
-            ' as "957", and different times can print the same.
-            StrPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' The date and time parts are padded to two digits. So 9:05:07 prints as "090507", and
+            ' different times print differently.
+            StrPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
             ' Round-tripping through "yyyy-MM-dd" drops the time of day, so the report gets
             ' midnight values.
             PrdTglA = CDate(DTpTglA.Value.ToString("yyyy-MM-dd"))
@@ -417,7 +417,7 @@ Partial Public Class FrmPjTunaiPrint
             Dim PrdTglA, PrdTglB As Date
             Dim InvA, Invb As String
             Dim StrPrinted As String
-            StrPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            StrPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
             PrdTglA = CDate(DTpTglA.Value.ToString("yyyy-MM-dd"))
             PrdTglB = CDate(DTpTglB.Value.ToString("yyyy-MM-dd"))
             InvA = TBoxInvA.Text
