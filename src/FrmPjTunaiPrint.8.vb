@@ -215,9 +215,9 @@ Partial Public Class FrmPjTunaiPrint
             Dim strprinted, strperiode, strtgl1, strtgl2, faktura, fakturb As String
             Dim Tgl1, Tgl2 As Date
             ' The stamp is the user name in upper case, then the date as yyyyMMdd with month and
-            ' day padded to two digits. Hours, minutes and seconds are not padded, so 09:05:03
-            ' prints as 953.
-            strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & "" & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & "" & Now.TimeOfDay.Minutes & "" & Now.TimeOfDay.Seconds
+            ' day padded to two digits. Hours, minutes and seconds are padded too, so 09:05:03
+            ' prints as 090503.
+            strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & "" & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             ' The string converts back to a Date at midnight, so the report receives the picker
             ' dates without their time part.
             Tgl1 = DTpTglA.Value.ToString("yyyy-MM-dd")
@@ -430,7 +430,7 @@ Partial Public Class FrmPjTunaiPrint
             Dim strprinted As String
             Dim strtgl1, strtgl2, faktura, fakturb As String
             Dim Tgl1, Tgl2 As Date
-            strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & "" & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & "" & Now.TimeOfDay.Minutes & "" & Now.TimeOfDay.Seconds
+            strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & "" & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             Tgl1 = DTpTglA.Value.ToString("yyyy-MM-dd")
             Tgl2 = DTpTglB.Value.ToString("yyyy-MM-dd")
             faktura = TBoxInvA.Text
