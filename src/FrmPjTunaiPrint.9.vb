@@ -206,9 +206,9 @@ Partial Public Class FrmPjTunaiPrint
             Dim lpr As New RPTPjARTmGl
             Dim tgl1, tgl2 As Date
             Dim nA, nB, strprinted As String
-            ' Month and day are padded to two digits, but the time parts are not. For user adm at
-            ' 14:05:09 the stamp ends in "ADM\" plus the yyyyMMdd date plus "\1459".
-            strprinted = "Printed by: " & (strusr.ToUpper).Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Date.Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Date.Now.Day, 2) & "\" & Date.Now.TimeOfDay.Hours & Date.Now.TimeOfDay.Minutes & Date.Now.TimeOfDay.Seconds
+            ' Month, day and the time parts are padded to two digits. For user adm at 14:05:09 the
+            ' stamp ends in "ADM\" plus the yyyyMMdd date plus "\140509".
+            strprinted = "Printed by: " & (strusr.ToUpper).Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Date.Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Date.Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Date.Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Date.Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Date.Now.TimeOfDay.Seconds, 2)
             ' The round trip through yyyy-MM-dd drops the time of day. Note the crossing: tgl2 is
             ' the start date and goes to tglmulai, tgl1 is the end date and goes to tglAkhir.
             tgl2 = Date.Parse(DTpTglA.Value.ToString("yyyy-MM-dd"))
@@ -423,7 +423,7 @@ Partial Public Class FrmPjTunaiPrint
             Dim lpr As New RPTPjARTmDt
             Dim tgl1, tgl2 As Date
             Dim nA, nB, strprinted As String
-            strprinted = "Printed by: " & (strusr.ToUpper).Trim & "\" & Date.Now.Year & Microsoft.VisualBasic.Right("00" & Date.Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Date.Now.Day, 2) & "\" & Date.Now.TimeOfDay.Hours & Date.Now.TimeOfDay.Minutes & Date.Now.TimeOfDay.Seconds
+            strprinted = "Printed by: " & (strusr.ToUpper).Trim & "\" & Date.Now.Year & Microsoft.VisualBasic.Right("00" & Date.Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Date.Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Date.Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Date.Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Date.Now.TimeOfDay.Seconds, 2)
             tgl2 = Date.Parse(DTpTglA.Value.ToString("yyyy-MM-dd"))
             tgl1 = Date.Parse(DTpTglB.Value.ToString("yyyy-MM-dd"))
             nA = TBoxInvA.Text : nB = TBoxInvB.Text
