@@ -385,9 +385,9 @@ Partial Public Class FrmPjUangTPrint
 
             Dim DSRpt As New RPTUangTerima
 
-            ' The stamp reads "Printed by: USER\yyyyMMdd\" plus the time. Month and day are padded
-            ' to two digits, but hours, minutes and seconds are not, so 9:05:07 gives "957".
-            Dim strPrint As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' The stamp reads "Printed by: USER\yyyyMMdd\" plus the time. Month, day, hours, minutes
+            ' and seconds are padded to two digits, so 9:05:07 gives "090507".
+            Dim strPrint As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
             ' The yyyy-MM-dd text is converted back to a DateTime, so the report receives the
             ' picker dates with the time set to midnight.
@@ -692,9 +692,8 @@ Partial Public Class FrmPjUangTPrint
             ' GLOBAL report.
             Dim DSRpt2 As New RPTUangTerimaFilter
 
-            ' This uses the same stamp format as GLOBAL. Hours, minutes and seconds are not
-            ' padded.
-            Dim strPrint As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' This uses the same stamp format as GLOBAL. Hours, minutes and seconds are padded.
+            Dim strPrint As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
             Dim StartDate As DateTime = DTpTglA.Value.ToString("yyyy-MM-dd")
             Dim EndDate As DateTime = DTpTglB.Value.ToString("yyyy-MM-dd")
