@@ -189,8 +189,8 @@ Partial Public Class FrmPjUangTPrint
             Dim rptV As New RPTUangTerima
             Dim strPrinted, InvA, InvB As String
             Dim tglmulai, tglAkhir As Date
-            ' Hours, minutes and seconds are not zero-padded, so 9:05:07 prints as "957".
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' Hours, minutes and seconds are zero-padded, so 9:05:07 prints as "090507".
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
             Dim DTA, DTB As String
             DTA = DTpTglA.Value.ToString("yyyy-MM-dd")
             DTB = DTpTglB.Value.ToString("yyyy-MM-dd")
@@ -328,7 +328,7 @@ Partial Public Class FrmPjUangTPrint
             Dim rptV As New RPTUangTerimaFilter
             Dim strPrinted, InvA, InvB As String
             Dim tglmulai, tglAkhir As Date
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
             Dim DTA, DTB As String
             DTA = DTpTglA.Value.ToString("yyyy-MM-dd")
             DTB = DTpTglB.Value.ToString("yyyy-MM-dd")
