@@ -326,11 +326,11 @@ Partial Public Class FrmPjUangTPrint
             mysqlConn.Close()
             Dim CryRpt As New RPTUangTerima
 
-            ' Year, month and day are padded, but hours, minutes and seconds are not, so 9:05:07
-            ' appears as 957.
+            ' Year, month, day, hours, minutes and seconds are padded, so 9:05:07 appears as
+            ' 090507.
             Dim ST As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year _
              & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" _
-             & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+             & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             Dim StrTmp As String
             Dim dtTmp As Date
             Dim StrTmp1 As String
@@ -584,7 +584,7 @@ Partial Public Class FrmPjUangTPrint
 
             Dim ST As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year _
              & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" _
-             & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+             & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             Dim StrTmpDtl As String
             Dim dtTmpDtl As Date
             Dim StrTmp1Dtl As String
