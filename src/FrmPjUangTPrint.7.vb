@@ -288,12 +288,12 @@ Partial Public Class FrmPjUangTPrint
 
         RPT = New RPTUangTerimaFilter
 
-        ' The stamp is the upper-cased user, then yyyyMMdd, then the time. Month and day are
-        ' padded to two digits, so month 3 gives "03". Hours, minutes and seconds are not padded,
-        ' so 9:05:07 prints as "957".
+        ' The stamp is the upper-cased user, then yyyyMMdd, then the time. Month, day, hours,
+        ' minutes and seconds are padded to two digits, so month 3 gives "03" and 9:05:07
+        ' prints as "090507".
         strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & _
-        Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & _
-        Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & _
+        Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
 
         Dim DtxInv1, DtxInv2 As String
