@@ -122,9 +122,9 @@ Partial Public Class FrmPjUangTPrint
                             + CStr(Now.Year) _
                             + Microsoft.VisualBasic.Strings.Right("00" + CStr(Now.Month), 2) _
                             + Microsoft.VisualBasic.Strings.Right("00" + CStr(Now.Day), 2) + "\" _
-                            + CStr(Now.TimeOfDay.Hours) _
-                            + CStr(Now.TimeOfDay.Minutes) _
-                            + CStr(Now.TimeOfDay.Seconds)
+                            + Microsoft.VisualBasic.Strings.Right("00" & CStr(Now.TimeOfDay.Hours), 2) _
+                            + Microsoft.VisualBasic.Strings.Right("00" & CStr(Now.TimeOfDay.Minutes), 2) _
+                            + Microsoft.VisualBasic.Strings.Right("00" & CStr(Now.TimeOfDay.Seconds), 2)
         Dim tglmulai As Date
         Dim tglakhir As Date
         Dim Inva, InvB As String
@@ -258,9 +258,9 @@ Partial Public Class FrmPjUangTPrint
                             + CStr(Now.Year) _
                             + Microsoft.VisualBasic.Strings.Right("00" + CStr(Now.Month), 2) _
                             + Microsoft.VisualBasic.Strings.Right("00" + CStr(Now.Day), 2) + "\" _
-                            + CStr(Now.TimeOfDay.Hours) _
-                            + CStr(Now.TimeOfDay.Minutes) _
-                            + CStr(Now.TimeOfDay.Seconds)
+                            + Microsoft.VisualBasic.Strings.Right("00" & CStr(Now.TimeOfDay.Hours), 2) _
+                            + Microsoft.VisualBasic.Strings.Right("00" & CStr(Now.TimeOfDay.Minutes), 2) _
+                            + Microsoft.VisualBasic.Strings.Right("00" & CStr(Now.TimeOfDay.Seconds), 2)
         Dim tglmulai As Date
         Dim tglakhir As Date
         Dim Inva, InvB As String
