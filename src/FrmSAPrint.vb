@@ -408,8 +408,8 @@ Public Class FrmSAPrint
         Dim Strfp_name, strdt As String
         Dim rptCrip As New RptFrmSA
         ' User name uppercased, then the date as yyyyMMdd with padding. Hours, minutes and seconds
-        ' are not padded, so 09:05:07 becomes "957".
-        Strfp_name = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & "" & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & "" & Now.TimeOfDay.Minutes & "" & Now.TimeOfDay.Seconds
+        ' are padded too, so 09:05:07 becomes "090507".
+        Strfp_name = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & "" & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & "" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         rptCrip.SetDataSource(Dset)
         rptCrip.SetParameterValue("strprinted", Strfp_name)
 
