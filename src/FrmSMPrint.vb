@@ -495,9 +495,9 @@ Public Class FrmSMPrint
         ' This runs even after a query error. The report then shows only the rows added before the
         ' error, or none.
         rptdocument = New RptFrmSM
-        ' The result has the form USER\yyyyMMdd\time. Month and day are padded to two digits, but
-        ' hours, minutes and seconds are not: 09:05:07 gives "957".
-        Dim strprinted As String = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' The result has the form USER\yyyyMMdd\time. Month, day, hours, minutes and seconds are
+        ' padded to two digits: 09:05:07 gives "090507".
+        Dim strprinted As String = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         rptdocument.SetDataSource(DSPersonalia)
         rptdocument.SetParameterValue("strprinted", strprinted)
