@@ -281,10 +281,10 @@ Public Class FrmSOPPrint
 
         ' The report is built even after a query error, so a failed read shows an empty report.
         MyReport1 = New RptFrmSOP
-        ' Stamp is user\yyyyMMdd\time. Month and day are zero-padded, but hours, minutes and
-        ' seconds are not, so 9:05:07 gives "957".
+        ' Stamp is user\yyyyMMdd\time. Month, day, hours, minutes and seconds are zero-padded,
+        ' so 9:05:07 gives "090507".
         aastr = "Printed by: " & strusr.ToUpper.Trim & "\" & CStr(Now.Year) & Strings.Right("00" & CStr(Now.Month), 2) & Strings.Right("00" & CStr(Now.Day), 2) & _
-        "\" & CStr(Now.TimeOfDay.Hours) & CStr(Now.TimeOfDay.Minutes) & CStr(Now.TimeOfDay.Seconds)
+        "\" & Strings.Right("00" & CStr(Now.TimeOfDay.Hours), 2) & Strings.Right("00" & CStr(Now.TimeOfDay.Minutes), 2) & Strings.Right("00" & CStr(Now.TimeOfDay.Seconds), 2)
 
         MyReport1.SetDataSource(Dx)
         MyReport1.SetParameterValue("strprinted", aastr)
