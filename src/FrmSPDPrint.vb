@@ -389,12 +389,12 @@ Public Class FrmSPDPrint
         Con.Close()
 
         Dim rptDepos As New RptFrmSPD
-        ' The month and day are padded to two digits, but the time parts are not, so 9:05:03 is
-        ' written as "953".
+        ' The month, day and time parts are padded to two digits, so 9:05:03 is written as
+        ' "090503".
         Dim str As String = "Printed by: " & strusr.ToUpper.Trim & "\" &
                 CStr(Now().Year) & Microsoft.VisualBasic.Right("00" & CStr(Now().Month), 2) &
                 Microsoft.VisualBasic.Right("00" & CStr(Now().Day), 2) & "\" &
-                CStr(Now.TimeOfDay.Hours) & CStr(Now.TimeOfDay.Minutes) & CStr(Now.TimeOfDay.Seconds)
+                Strings.Right("00" & CStr(Now.TimeOfDay.Hours), 2) & Strings.Right("00" & CStr(Now.TimeOfDay.Minutes), 2) & Strings.Right("00" & CStr(Now.TimeOfDay.Seconds), 2)
 
         rptDepos.SetDataSource(dsx)
         ' "strprinted" must match the name of a parameter in RptFrmSPD.
