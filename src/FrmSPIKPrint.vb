@@ -374,12 +374,12 @@ Public Class FrmSPIKPrint
         ConMain.Close()
 
         Dim rptda As New RptFrnSPIK
-        ' The date part is zero-padded to yyyyMMdd, but hours, minutes and seconds are not padded.
-        ' For example, 9:05:07 is written as "957".
+        ' The date part is zero-padded to yyyyMMdd, and hours, minutes and seconds are padded.
+        ' For example, 9:05:07 is written as "090507".
         Dim fprinted As String = "Printed by: " & strusr.ToUpper.Trim & "\" & CStr(Now.Year) & Microsoft.VisualBasic.Right("00" & CStr(Now.Month), 2) & _
                                                                                     Microsoft.VisualBasic.Right("00" & CStr(Now.Day), 2) & _
-                                                                                    "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & _
-                                                                                    Now.TimeOfDay.Seconds
+                                                                                    "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & _
+                                                                                    Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         rptda.SetDataSource(Ds)
         rptda.SetParameterValue("strprinted", fprinted)
         CRptV.Visible = True
