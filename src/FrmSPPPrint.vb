@@ -415,11 +415,11 @@ Public Class FrmSPPPrint
         If RBtnT1.Checked = True Then
             Dim rpt As New RtpFrmSPP1
             Dim strprint As String
-            ' The date part is zero-padded, but the time parts are not. 9:05:07 becomes "957", so
-            ' the time part has no fixed width.
+            ' The date and time parts are zero-padded. 9:05:07 becomes "090507", so the time part
+            ' has a fixed width.
             strprint = "Printed by: " & strusr.ToUpper.Trim & "\" & _
                     Year(Now) & Strings.Right("00" & Month(Now), 2) & Strings.Right("00" & Now.Day, 2) & "\" & _
-                    (Now.TimeOfDay.Hours) & (Now.TimeOfDay.Minutes) & (Now.TimeOfDay.Seconds)
+                    (Strings.Right("00" & Now.TimeOfDay.Hours, 2)) & (Strings.Right("00" & Now.TimeOfDay.Minutes, 2)) & (Strings.Right("00" & Now.TimeOfDay.Seconds, 2))
             rpt.SetDataSource(ds)
             rpt.SetParameterValue("strprinted", strprint)
             Me.CRptV.Visible = True
@@ -438,7 +438,7 @@ Public Class FrmSPPPrint
             Dim strprint As String
             strprint = "Printed by: " & strusr.ToUpper.Trim & "\" & _
                     Year(Now) & Strings.Right("00" & Month(Now), 2) & Strings.Right("00" & Now.Day, 2) & "\" & _
-                    (Now.TimeOfDay.Hours) & (Now.TimeOfDay.Minutes) & (Now.TimeOfDay.Seconds)
+                    (Strings.Right("00" & Now.TimeOfDay.Hours, 2)) & (Strings.Right("00" & Now.TimeOfDay.Minutes, 2)) & (Strings.Right("00" & Now.TimeOfDay.Seconds, 2))
             rpt.SetDataSource(ds)
             rpt.SetParameterValue("strprinted", strprint)
             Me.CRptV.Visible = True
