@@ -427,9 +427,9 @@ Public Class FrmSPPrint
         If txts3.Text = "SP I" And txts4.Text = "SP1" Then
             Dim RptS As New RptFrmSp1
             ' The stamp is the upper-cased user name, then the date as year, two-digit month and
-            ' two-digit day, then hours, minutes and seconds without padding. At 9:05:07 the stamp
-            ' ends in "\957".
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' two-digit day, then zero-padded hours, minutes and seconds. At 9:05:07 the stamp
+            ' ends in "\090507".
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
@@ -443,7 +443,7 @@ Public Class FrmSPPrint
             Me.Cursor = Cursors.Default
         ElseIf txts3.Text = "SP II" And txts4.Text = "SP2" Then
             Dim RptS As New RptFrmSp2
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
@@ -455,7 +455,7 @@ Public Class FrmSPPrint
             Me.Cursor = Cursors.Default
         ElseIf txts3.Text = "SP III Terakhir" And txts4.Text = "SP3" Then
             Dim RptS As New RptFrmSp3
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
@@ -467,7 +467,7 @@ Public Class FrmSPPrint
             Me.Cursor = Cursors.Default
         ElseIf txts3.Text = "Peringatan Kedua" And txts4.Text = "P2" Then
             Dim RptS As New RptFrmSp4
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
@@ -479,7 +479,7 @@ Public Class FrmSPPrint
             Me.Cursor = Cursors.Default
         ElseIf txts3.Text = "Peringatan Ketiga" And txts4.Text = "P3" Then
             Dim RptS As New RptFrmSp5
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
@@ -494,7 +494,7 @@ Public Class FrmSPPrint
         ' cleared by a click on the number box.
         If txts.Text = "SP I" And txts2.Text = "SP1" Then
             Dim RptS As New RptFrmSp1
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
@@ -506,7 +506,7 @@ Public Class FrmSPPrint
             Me.Cursor = Cursors.Default
         ElseIf txts.Text = "SP II" And txts2.Text = "SP2" Then
             Dim RptS As New RptFrmSp2
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
@@ -518,7 +518,7 @@ Public Class FrmSPPrint
             Me.Cursor = Cursors.Default
         ElseIf txts.Text = "SP III Terakhir" And txts2.Text = "SP3" Then
             Dim RptS As New RptFrmSp3
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
@@ -530,7 +530,7 @@ Public Class FrmSPPrint
             Me.Cursor = Cursors.Default
         ElseIf txts.Text = "Peringatan Kedua" And txts2.Text = "P2" Then
             Dim RptS As New RptFrmSp4
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
@@ -542,7 +542,7 @@ Public Class FrmSPPrint
             Me.Cursor = Cursors.Default
         ElseIf txts.Text = "Peringatan Ketiga" And txts2.Text = "P3" Then
             Dim RptS As New RptFrmSp5
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
