@@ -265,11 +265,11 @@ Public Class FrmSaArPrint
         ' the failure, possibly none.
         mycn.Close()
         myRpt = New RptFrmSAAR
-        ' Year, month and day are zero-padded, but hours, minutes and seconds are not. For
-        ' example, 9:05:07 becomes "957".
+        ' Year, month, day, hours, minutes and seconds are zero-padded. For example, 9:05:07
+        ' becomes "090507".
         strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & _
-            Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & _
-            Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & _
+            Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
         myRpt.SetDataSource(myDs)
         myRpt.SetParameterValue("strprinted", strPrinted)
         CRptV.Visible = True
