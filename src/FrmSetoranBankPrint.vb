@@ -328,9 +328,9 @@ Public Class FrmSetoranBankPrint
         mycn1.Close()
 
         rptMain = New RptFrmSetoranBank
-        ' Month and day are padded to two digits, but hours, minutes and seconds are not. For
-        ' example, 9:05:07 becomes "957".
-        strtmp = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' Month, day, hours, minutes and seconds are padded to two digits. For example, 9:05:07
+        ' becomes "090507".
+        strtmp = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         rptMain.SetDataSource(dsQ1)
         rptMain.SetParameterValue("strprinted", strtmp)
         CRptV.Visible = True
