@@ -319,7 +319,7 @@ Public Class FrmSppkPrint
 
         Dim Rpt As New RptFrmSPPK
         ' Month and day are padded to two digits. Month 3 becomes "03".
-        strprinted = "Printed by: " + strusr.ToUpper.Trim + "\" + CStr(Now.Year) + Strings.Right("00" + CStr(Now.Month), 2) + Strings.Right("00" + CStr(Now.Day), 2) + "\" + CStr(Now.TimeOfDay.Hours) + CStr(Now.TimeOfDay.Minutes) + CStr(Now.TimeOfDay.Seconds)
+        strprinted = "Printed by: " + strusr.ToUpper.Trim + "\" + CStr(Now.Year) + Strings.Right("00" + CStr(Now.Month), 2) + Strings.Right("00" + CStr(Now.Day), 2) + "\" + Strings.Right("00" & CStr(Now.TimeOfDay.Hours), 2) + Strings.Right("00" & CStr(Now.TimeOfDay.Minutes), 2) + Strings.Right("00" & CStr(Now.TimeOfDay.Seconds), 2)
         Rpt.SetDataSource(DS)
         Rpt.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
