@@ -186,9 +186,9 @@ Public Class FrmWilayahPrint
 
         If RBtn1.Checked = True Then
             Dim FrmRpt As New RptFrmWilayah1
-            ' The date part is zero-padded, but the time parts are not. For example, 9:05:07 is
-            ' written as "957".
-            report = "Printed by: " & strusr.ToUpper().Trim() & "\" & Now.Year & (Strings.Right("00" & Now.Month, 2)) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' The date and time parts are zero-padded. For example, 9:05:07 is written as
+            ' "090507".
+            report = "Printed by: " & strusr.ToUpper().Trim() & "\" & Now.Year & (Strings.Right("00" & Now.Month, 2)) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
             FrmRpt.SetDataSource(DsMaster1)
             FrmRpt.SetParameterValue("strprinted", report)
@@ -197,7 +197,7 @@ Public Class FrmWilayahPrint
         End If
         If RBtn2.Checked = True Then
             Dim FrmRpt As New RptFrmWilayah2
-            report = "Printed by: " & strusr.ToUpper().Trim() & "\" & Now.Year & (Strings.Right("00" & Now.Month, 2)) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            report = "Printed by: " & strusr.ToUpper().Trim() & "\" & Now.Year & (Strings.Right("00" & Now.Month, 2)) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
             FrmRpt.SetDataSource(DsMaster1)
             FrmRpt.SetParameterValue("strprinted", report)
