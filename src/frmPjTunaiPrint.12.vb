@@ -187,10 +187,9 @@ Partial Public Class FrmPjTunaiPrint
             Dim strPrinted As String
             Dim TglA, TglB As Date
             Dim InvA, InvB As String
-            ' This builds a stamp of the form user\yyyyMMdd\time. Month and day are padded to two
-            ' digits (month 3 becomes "03"). Hours, minutes and seconds are appended as plain
-            ' integers.
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' This builds a stamp of the form user\yyyyMMdd\time. Month, day, hours, minutes and
+            ' seconds are padded to two digits (month 3 becomes "03").
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             ' The string round trip drops the time of day, so the report parameters carry the same
             ' dates the query used.
             TglA = CDate(DTpTglA.Value.ToString("yyyy-MM-dd"))
@@ -365,7 +364,7 @@ Partial Public Class FrmPjTunaiPrint
             Dim strPrinted As String
             Dim TglA, TglB As Date
             Dim InvA, InvB As String
-            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            strPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             TglA = CDate(DTpTglA.Value.ToString("yyyy-MM-dd"))
             TglB = CDate(DTpTglB.Value.ToString("yyyy-MM-dd"))
             InvA = TBoxInvA.Text
