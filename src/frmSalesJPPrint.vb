@@ -259,9 +259,8 @@ Public Class FrmSalesJPPrint
         C.Close()
 
         cryRpt = New RptFrmSalesJPPrint
-        ' The date parts are padded to two digits, but hours, minutes and seconds are not, so
-        ' 9:05:07 prints as "957".
-        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        ' The date and time parts are padded to two digits, so 9:05:07 prints as "090507".
+        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         cryRpt.SetDataSource(ds)
         cryRpt.SetParameterValue("strcompany", strcompany)
@@ -561,7 +560,7 @@ Public Class FrmSalesJPPrint
         C.Close()
 
         cryRpt = New RptFrmSalesJPPrintSA1
-        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        strprinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         cryRpt.SetDataSource(ds)
         cryRpt.SetParameterValue("strprinted", strprinted)
