@@ -327,28 +327,35 @@ Partial Public Class FrmProduk
                 e.Cancel = True
             Else
                 ' Only rows with column 4 equal to 0 are deleted in the database. Any other value
-                ' cancels the removal, so those rows stay in the grid.
-                If GridHJual.ActiveRow.Cells(4).Value = 0 Then
+                ' in a selected row cancels the removal, so the rows stay in the grid.
+                Dim allLoaded As Boolean = True
+                For Each dr As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                    If dr.Cells(4).Value <> 0 Then allLoaded = False
+                Next
+                If allLoaded Then
                     Dim mysqlconn As New MySqlConnection
                     Dim cg As Integer
-                    cg = GridHJual.ActiveRow.Cells(6).Value
                     mysqlconn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
                     Try
                         mysqlconn.Open()
 
-                        ' The price line is found by branch, the product in the active row of
-                        ' GrdProduk, and column 6 of the price row sent as text. The database row
-                        ' is removed before the grid drops its own row.
+                        ' Each price line is found by branch, the product in the active row of
+                        ' GrdProduk, and column 6 of the price row sent as text. The database rows
+                        ' are removed before the grid drops its own rows.
                         mySQL = "DELETE FROM master_product_price WHERE `branch`=@branch AND `product`=@product AND `line`=@line"
 
-                        myCommand = New MySqlCommand(mySQL, mysqlconn)
-                        myCommand.Parameters.AddWithValue("@branch", strgbra)
-                        myCommand.Parameters.AddWithValue("@product", GrdProduk.ActiveRow.Cells(1).Text)
-                        myCommand.Parameters.AddWithValue("@line", CStr(cg))
-                        myCommand.ExecuteNonQuery()
+                        For Each dr As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                            cg = dr.Cells(6).Value
+                            myCommand = New MySqlCommand(mySQL, mysqlconn)
+                            myCommand.Parameters.AddWithValue("@branch", strgbra)
+                            myCommand.Parameters.AddWithValue("@product", GrdProduk.ActiveRow.Cells(1).Text)
+                            myCommand.Parameters.AddWithValue("@line", CStr(cg))
+                            myCommand.ExecuteNonQuery()
+                        Next
 
                     Catch ex As Exception
                         MessageBox.Show("Error Code " & ex.Message)
+                        e.Cancel = True
                     End Try
                     mysqlconn.Close()
                 Else
