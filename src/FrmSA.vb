@@ -901,7 +901,8 @@ Public Class FrmSA
             ' Only rows loaded from the database (new=0) have a trdsafa line to delete, and the
             ' hidden line number in cell 11 is the key. Rows added on this screen just leave the
             ' grid.
-            If GrdSA.ActiveRow.Cells(9).Value = 0 Then
+            For Each dr As UltraWinGrid.UltraGridRow In e.Rows
+            If dr.Cells(9).Value = 0 Then
                 If objTra.F_Period(DTPTgl.Value) <> "O" Then
                     MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
                     Exit Sub
@@ -909,7 +910,7 @@ Public Class FrmSA
                 Dim CnHps As New MySql.Data.MySqlClient.MySqlConnection
                 Dim trno, ln As Integer
                 trno = Integer.Parse(TBoxNo.Text)
-                ln = GrdSA.ActiveRow.Cells(11).Value
+                ln = dr.Cells(11).Value
                 CnHps = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
                 Try
                     CnHps.Open()
@@ -921,23 +922,26 @@ Public Class FrmSA
                     myCommand.ExecuteNonQuery()
                     ' For serialized products, the serial rows stored for this product, batch and
                     ' location are deleted along with the line.
-                    If GrdSA.ActiveRow.Cells(8).Value = 1 Then
+                    If dr.Cells(8).Value = 1 Then
                         mySQL = "DELETE FROM `trdserfa` WHERE `branch`=@branch AND `form_code`=@formcode AND `trno`=@trno AND `product`=@product AND `colli`=@colli AND `location`=@location"
                         myCommand = New MySql.Data.MySqlClient.MySqlCommand(mySQL, CnHps)
                         myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
                         myCommand.Parameters.AddWithValue("@formcode", strformcode)
                         myCommand.Parameters.AddWithValue("@trno", CStr(trno))
-                        myCommand.Parameters.AddWithValue("@product", GrdSA.ActiveRow.Cells(1).Text.Trim)
-                        myCommand.Parameters.AddWithValue("@colli", GrdSA.ActiveRow.Cells(2).Text.Trim)
-                        myCommand.Parameters.AddWithValue("@location", GrdSA.ActiveRow.Cells(4).Text.Trim)
+                        myCommand.Parameters.AddWithValue("@product", dr.Cells(1).Text.Trim)
+                        myCommand.Parameters.AddWithValue("@colli", dr.Cells(2).Text.Trim)
+                        myCommand.Parameters.AddWithValue("@location", dr.Cells(4).Text.Trim)
                         myCommand.ExecuteNonQuery()
                     End If
 
                 Catch ex As Exception
                     MessageBox.Show("Error Code " & ex.Message)
+                    e.Cancel = True
                 End Try
                 CnHps.Close()
+                If e.Cancel Then Exit For
             End If
+            Next
             ' The header total counts only rows that have a product code.
             Dim myRow As UltraWinGrid.UltraGridRow
             Dim decqty2 As Decimal
