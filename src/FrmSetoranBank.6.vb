@@ -69,7 +69,8 @@ Partial Public Class FrmSetoranBank
         End If
         ' Only rows whose cell 4 is 0 are deleted from the database; other rows are removed from
         ' the grid alone.
-        If GrdSetor.ActiveRow.Cells(4).Value = 0 Then
+        For Each dr As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+        If dr.Cells(4).Value = 0 Then
             If E1.F_Period(DTPTgl.Value) <> "O" Then
                 MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
                 Exit Sub
@@ -78,10 +79,10 @@ Partial Public Class FrmSetoranBank
             ' Integer.Parse throws on a non-numeric TBoxNo before the Try, so nothing is deleted
             ' in that case.
             tbrno = Integer.Parse(TBoxNo.Text)
-            tblAlih = CInt(GrdSetor.ActiveRow.Cells(6).Value)
+            tblAlih = CInt(dr.Cells(6).Value)
             ' The header total drops this row's cell 7 amount before the UPDATE, so @setoran
             ' stores the total without this line; a total of 500 with cell 7 at 120 stores 380.
-            CEdtSetor.Value -= GrdSetor.ActiveRow.Cells(7).Value
+            CEdtSetor.Value -= dr.Cells(7).Value
             CurConn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
             Try
                 CurConn.Open()
@@ -100,12 +101,16 @@ Partial Public Class FrmSetoranBank
                 myCommand.ExecuteNonQuery()
             Catch ex As Exception
                 MessageBox.Show("Error Code " & ex.Message)
+                CEdtSetor.Value += dr.Cells(7).Value
+                e.Cancel = True
             Finally
 
             End Try
             CurConn.Close()
+            If e.Cancel Then Exit For
 
         End If
+        Next
 
 
     End Sub
