@@ -815,20 +815,22 @@ Public Class FrmWilayah
                 e.Cancel = True
                 Exit Sub
             Else
-                ' Cell 5 is the hidden `line` column. Only the active row's line is sent to the
-                ' database. A failed delete is only reported, and the grid row is still removed
-                ' because e.Cancel stays False.
-                intstatus = GrdReps.ActiveRow.Cells(5).Value
+                ' Cell 5 is the hidden `line` column. Each selected row's line is sent to the
+                ' database. A failed delete is reported and the rows stay in the grid.
                 mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
                 Try
                     mycn.Open()
                     mySQL = "DELETE FROM master_wilayah_cluster WHERE `branch`=@branch AND `line`=@line"
-                    myCommand = New MySqlCommand(mySQL, mycn)
-                    myCommand.Parameters.AddWithValue("@branch", strgbra)
-                    myCommand.Parameters.AddWithValue("@line", intstatus)
-                    myCommand.ExecuteNonQuery()
+                    For Each dr As UltraGridRow In e.Rows
+                        intstatus = dr.Cells(5).Value
+                        myCommand = New MySqlCommand(mySQL, mycn)
+                        myCommand.Parameters.AddWithValue("@branch", strgbra)
+                        myCommand.Parameters.AddWithValue("@line", intstatus)
+                        myCommand.ExecuteNonQuery()
+                    Next
                 Catch ex As Exception
                     MessageBox.Show("Error Code " + ex.Message)
+                    e.Cancel = True
                 End Try
                 mycn.Close()
             End If
