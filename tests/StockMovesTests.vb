@@ -117,6 +117,25 @@ Public Class StockMovesTests
         SaveEditDelete(frm, "trhsafa", Sub() TypeIn(frm.GrdSA, 0, 5, "120"), Function() Stock("P001"), 100D, 120D, 0D)
     End Sub
 
+    ''' <summary>Both lines of a saved opening balance (P001 100, P002 50, not serialized), selected
+    ''' together and deleted with the Delete key, leave trdsafa and the stock.</summary>
+    <Test>
+    Public Sub OpeningBalanceLinesDeletedTogetherLeaveTheStock()
+        Exec("UPDATE master_product SET seri='0' WHERE product IN ('P001', 'P002')")
+        Dim frm As FrmSA = OpenScreen(Of FrmSA)("srnsa")
+        PressKey(frm.TBoxNo, Keys.Enter)
+        AddLine(frm.DTsa, "P001", 100D, "Lokasi", "L01", "Harga", 700D)
+        AddLine(frm.DTsa, "P002", 50D, "Lokasi", "L01", "Harga", 700D)
+        ClickDone(frm, "save", "telah disimpan")
+        frm.TBoxNo.Text = Exec("SELECT MAX(trno) FROM trhsafa WHERE branch='01'").ToString
+        Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
+        Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GrdSA), DataGridView)
+        dgv.Rows(0).Selected = True : dgv.Rows(1).Selected = True
+        Assert.IsEmpty(AnsweringYes(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New KeyEventArgs(Keys.Delete)})))
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdsafa WHERE branch='01'"))
+        Assert.AreEqual({0D, 0D}, {Stock("P001"), Stock("P002")})
+    End Sub
+
     ''' <summary>Cetak of an opening balance hands the report its line with the product's name and
     ''' code.</summary>
     <Test>
