@@ -1048,9 +1048,9 @@ Public Class FrmAkjPrint
 
             Dim MyRptP As New RptFrmAkj
             ' The footer reads "Printed by: USER\", then the year with two-digit month and day,
-            ' then "\" and the time. Hour, minute and second are not padded, so 9:05:07 prints as
-            ' 957.
-            STrrpt = "Printed by: " + strusr.ToUpper.Trim + "\" & Now.Year & Strings.Right("00" + Now.Month.ToString, 2) & Strings.Right("00" + Now.Day.ToString, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            ' then "\" and the time. Hour, minute and second are padded, so 9:05:07 prints as
+            ' 090507.
+            STrrpt = "Printed by: " + strusr.ToUpper.Trim + "\" & Now.Year & Strings.Right("00" + Now.Month.ToString, 2) & Strings.Right("00" + Now.Day.ToString, 2) & "\" & Strings.Right("00" + Now.TimeOfDay.Hours.ToString, 2) & Strings.Right("00" + Now.TimeOfDay.Minutes.ToString, 2) & Strings.Right("00" + Now.TimeOfDay.Seconds.ToString, 2)
             MyRptP.SetDataSource(DsPA1)
             MyRptP.SetParameterValue("strprinted", STrrpt)
             CRptV.Visible = True
@@ -1251,7 +1251,7 @@ Public Class FrmAkjPrint
             MyConA.Close()
 
             Dim MyRptP As New RptRekapKaryawan
-            STrrpt = "Printed by: " + strusr.ToUpper.Trim + "\" & Now.Year & Strings.Right("00" + Now.Month.ToString, 2) & Strings.Right("00" + Now.Day.ToString, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+            STrrpt = "Printed by: " + strusr.ToUpper.Trim + "\" & Now.Year & Strings.Right("00" + Now.Month.ToString, 2) & Strings.Right("00" + Now.Day.ToString, 2) & "\" & Strings.Right("00" + Now.TimeOfDay.Hours.ToString, 2) & Strings.Right("00" + Now.TimeOfDay.Minutes.ToString, 2) & Strings.Right("00" + Now.TimeOfDay.Seconds.ToString, 2)
 
             MyRptP.SetDataSource(DsPA1)
 
