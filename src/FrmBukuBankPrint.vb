@@ -220,10 +220,10 @@ Public Class FrmBukuBankPrint
         conRET.Close()
 
         Mcrpt = New RptFrmBukuBank
-        ' Hours, minutes and seconds are not zero-padded, so 09:05:07 is written as 957.
+        ' Hours, minutes and seconds are zero-padded, so 09:05:07 is written as 090507.
         Strpath = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & _
-                 Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & _
-                 Now.TimeOfDay.Seconds
+                 Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & _
+                 Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         Mcrpt.SetDataSource(ds)
         Mcrpt.SetParameterValue("strprinted", Strpath)
