@@ -79,7 +79,7 @@ Public Class FrmKTM
             Exit Sub
         End If
 
-        ' The stored row is deleted at once, apart from Save. The key is the active row's code
+        ' The stored rows are deleted at once, apart from Save. The key is each deleted row's code
         ' (column 1) for the current branch and date.
         Dim mycon As New MySqlConnection
 
@@ -89,14 +89,17 @@ Public Class FrmKTM
             mycon.Open()
 
             mySQL = "DELETE FROM `trhktmfa` WHERE `branch`=@branch and `trdate`=@trdate and `cd_sales`=@cd_sales"
-            myCommand = New MySqlCommand(mySQL, mycon)
-            myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
-            myCommand.Parameters.AddWithValue("@trdate", Me.DTPTgl.Value.ToString("yyyyMMdd"))
-            myCommand.Parameters.AddWithValue("@cd_sales", GrdPostMart.ActiveRow.Cells(1).Value.ToString.Trim)
-            myCommand.ExecuteNonQuery()
+            For Each dr As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                myCommand = New MySqlCommand(mySQL, mycon)
+                myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
+                myCommand.Parameters.AddWithValue("@trdate", Me.DTPTgl.Value.ToString("yyyyMMdd"))
+                myCommand.Parameters.AddWithValue("@cd_sales", dr.Cells(1).Value.ToString.Trim)
+                myCommand.ExecuteNonQuery()
+            Next
 
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)
+            e.Cancel = True
         End Try
 
         mycon.Close()
