@@ -364,7 +364,7 @@ Partial Public Class FrmKeluar
             End If
         End If
 
-        ' The prompt and both deletes use only the active row, whatever rows the grid passes in e.
+        ' The prompt names the active row. Both deletes act on every row the grid passes in e.
         Boodelete = MessageBox.Show("Hapus baris " & GridKeluar.ActiveRow.Cells(0).Value & ", Lanjut ?", "Hapus Baris?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If DialogResult.No = Boodelete Then
             e.Cancel = True
@@ -372,14 +372,15 @@ Partial Public Class FrmKeluar
         End If
         ' The database delete runs only when column 8 is 0. A row seeded by the Tab handler has 1
         ' there, so it is only removed from the grid.
-        If GridKeluar.ActiveRow.Cells(8).Value = 0 Then
+        For Each dr As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+        If dr.Cells(8).Value = 0 Then
             If MyTra.F_Period(DTPTgl.Value) = "O" Then
                 Dim Drno, Drli As Integer
                 Dim DelConn As New MySqlConnection
                 ' TBoxNo must hold an integer. Integer.Parse sits outside the Try, so an empty or
                 ' non-numeric number throws out of this handler.
                 Drno = Integer.Parse(TBoxNo.Text)
-                Drli = CInt(GridKeluar.ActiveRow.Cells(10).Value)
+                Drli = CInt(dr.Cells(10).Value)
                 DelConn = F_con(Strsvr, strusr, strpass, StrdbMain)
                 Try
                     DelConn.Open()
@@ -392,28 +393,30 @@ Partial Public Class FrmKeluar
                     ' When column 6 is 1, matching trdserfa rows are also removed, keyed on the
                     ' trimmed product, colli and location from columns 12 to 14. The two deletes
                     ' share no transaction, so if this one fails the trdsinfa delete stays done.
-                    If GridKeluar.ActiveRow.Cells(6).Value = 1 Then
+                    If dr.Cells(6).Value = 1 Then
                         mySQL = "DELETE FROM `trdserfa` WHERE `branch`=@branch AND `form_code`=@formcode AND `trno`=@trno AND `product`=@product AND `colli`=@colli AND location=@location"
                         myCommand = New MySqlCommand(mySQL, DelConn)
                         myCommand.Parameters.AddWithValue("@branch", strgbra)
                         myCommand.Parameters.AddWithValue("@formcode", strformcode)
                         myCommand.Parameters.AddWithValue("@trno", CStr(Drno))
-                        myCommand.Parameters.AddWithValue("@product", GridKeluar.ActiveRow.Cells(12).Text.Trim)
-                        myCommand.Parameters.AddWithValue("@colli", GridKeluar.ActiveRow.Cells(13).Text.Trim)
-                        myCommand.Parameters.AddWithValue("@location", GridKeluar.ActiveRow.Cells(14).Text.Trim)
+                        myCommand.Parameters.AddWithValue("@product", dr.Cells(12).Text.Trim)
+                        myCommand.Parameters.AddWithValue("@colli", dr.Cells(13).Text.Trim)
+                        myCommand.Parameters.AddWithValue("@location", dr.Cells(14).Text.Trim)
                         myCommand.ExecuteNonQuery()
                     End If
                 Catch MYSQLERR As Exception
-                    ' The error is only shown. e.Cancel stays False, so the row still leaves the
-                    ' grid.
+                    ' The rows stay in the grid when a delete fails.
                     MessageBox.Show("Error Code " & MYSQLERR.Message)
+                    e.Cancel = True
                 End Try
                 DelConn.Close()
+                If e.Cancel Then Exit For
             Else
                 MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
                 Exit Sub
             End If
         End If
+        Next
     End Sub
 
 #End Region
