@@ -32,7 +32,8 @@ Partial Public Class FrmMasuk
         End If
         ' Column 11 = 0 means the line is stored, so only then are database rows removed. The date
         ' in DTPTgl must fall in a period F_Period reports as "O".
-        If (GridMasuk.ActiveRow.Cells(11).Value = 0) Then
+        For Each dr As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+        If (dr.Cells(11).Value = 0) Then
             If Not Ntrans.F_Period(DTPTgl.Value) = "O" Then
                 MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
                 Exit Sub
@@ -43,7 +44,7 @@ Partial Public Class FrmMasuk
 
             ' Parsed before the Try, so a non-numeric TBoxNo raises out of this handler.
             mTrNo = Integer.Parse(TBoxNo.Text)
-            ln = GridMasuk.ActiveRow.Cells(13).Value
+            ln = dr.Cells(13).Value
             dbscon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
             Try
                 dbscon.Open()
@@ -54,23 +55,26 @@ Partial Public Class FrmMasuk
                 myCommand.Parameters.AddWithValue("@trno", CStr(mTrNo))
                 myCommand.Parameters.AddWithValue("@line", CStr(ln))
                 rw = myCommand.ExecuteNonQuery()
-                If GridMasuk.ActiveRow.Cells(9).Value = 1 Then
+                If dr.Cells(9).Value = 1 Then
                     mySQL = "DELETE FROM `trdserfa` WHERE `branch`=@branch AND `form_code`=@formcode AND `trno`=@trno AND `product`=@product AND `colli`=@colli"
                     myCommand = New MySqlCommand(mySQL, dbscon)
                     myCommand.Parameters.AddWithValue("@branch", If(strgbra, ""))
                     myCommand.Parameters.AddWithValue("@formcode", If(strformcode, ""))
                     myCommand.Parameters.AddWithValue("@trno", CStr(mTrNo))
-                    myCommand.Parameters.AddWithValue("@product", GridMasuk.ActiveRow.Cells(9).Text.Trim)
-                    myCommand.Parameters.AddWithValue("@colli", GridMasuk.ActiveRow.Cells(16).Text.Trim)
+                    myCommand.Parameters.AddWithValue("@product", dr.Cells(9).Text.Trim)
+                    myCommand.Parameters.AddWithValue("@colli", dr.Cells(16).Text.Trim)
                     rw = myCommand.ExecuteNonQuery()
                 End If
             Catch ex As Exception
                 MessageBox.Show("Error Code " & ex.Message)
+                e.Cancel = True
             End Try
             ' Runs after the Catch too, so the connection is closed whether or not a delete
             ' failed.
             dbscon.Close()
+            If e.Cancel Then Exit For
         End If
+        Next
 
     End Sub
 
