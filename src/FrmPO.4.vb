@@ -279,7 +279,8 @@ Partial Public Class FrmPO
 
         ' Column 8 is 1 for lines added on this form and 0 for saved ones; only saved lines are
         ' removed from the database.
-        If Me.GrdPO.ActiveRow.Cells(8).Value = 0 Then
+        For Each dr As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+        If dr.Cells(8).Value = 0 Then
             ' Saved lines may be deleted only while the period of the order date is open ("O").
             If EMK1.F_Period(Me.DTPTgl.Value) <> "O" Then
                 MessageBox.Show("Periode tgl " & Me.DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
@@ -289,7 +290,7 @@ Partial Public Class FrmPO
             Dim nourut, nomor As Integer
             Dim myConn As New MySqlConnection
             nomor = Integer.Parse(Me.MTBoxNo.Text)
-            nourut = Me.GrdPO.ActiveRow.Cells(11).Value
+            nourut = dr.Cells(11).Value
             myConn = NorneMex1.F_con(NorneMexMod.Strsvr, strusr, strpass, StrdbMain)
             Try
                 myConn.Open()
@@ -303,11 +304,14 @@ Partial Public Class FrmPO
                 myCommand.ExecuteNonQuery()
             Catch ex As Exception
                 MessageBox.Show("Error Code " + ex.Message)
+                e.Cancel = True
             End Try
 
             myConn.Close()
+            If e.Cancel Then Exit For
 
         End If
+        Next
 
     End Sub
 
