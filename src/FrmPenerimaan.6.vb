@@ -36,7 +36,8 @@ Partial Public Class FrmPenerimaan
         End If
         ' Cells(5) = 0 marks a line that is already saved. Only saved lines touch the database; a
         ' new line just leaves the grid.
-        If GrdAR.ActiveRow.Cells(5).Value = 0 Then
+        For Each drow As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+        If drow.Cells(5).Value = 0 Then
             Dim strprd As String = NorneMex.F_Period(DTPTgl.Value)
             ' The database is changed only when the period status is "O".
             If strprd <> "O" Then
@@ -47,7 +48,7 @@ Partial Public Class FrmPenerimaan
             Dim mycon As New MySqlConnection
             Dim intreks As Integer
             Dim NUm As Integer = Integer.Parse(TBoxNo.Text)
-            intreks = GrdAR.ActiveRow.Cells(7).Value
+            intreks = drow.Cells(7).Value
             mycon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
             Try
                 mycon.Open()
@@ -65,16 +66,16 @@ Partial Public Class FrmPenerimaan
                 ' The editor totals are lowered before the header UPDATE, which then writes them
                 ' back as the stored figures. For example, cash 500 and paid 800, less a 200 cash
                 ' line, store cash 300 and penerimaan 600.
-                If GrdAR.ActiveRow.Cells(4).Value > 0 Then
-                    CEdtTunai.Value = CEdtTunai.Value - GrdAR.ActiveRow.Cells(4).Value
-                    CEdtBayar.Value = CEdtBayar.Value - GrdAR.ActiveRow.Cells(4).Value
+                If drow.Cells(4).Value > 0 Then
+                    CEdtTunai.Value = CEdtTunai.Value - drow.Cells(4).Value
+                    CEdtBayar.Value = CEdtBayar.Value - drow.Cells(4).Value
                     ' Only the changed columns join the SET list. When neither cash nor e-banking
                     ' is above zero, the header is not updated.
                     mySQL = ",`cash`=@cash"
                 End If
-                If GrdAR.ActiveRow.Cells(16).Value > 0 Then
-                    CEdtEBanking.Value = CEdtEBanking.Value - GrdAR.ActiveRow.Cells(16).Value
-                    CEdtBayar.Value = CEdtBayar.Value - GrdAR.ActiveRow.Cells(16).Value
+                If drow.Cells(16).Value > 0 Then
+                    CEdtEBanking.Value = CEdtEBanking.Value - drow.Cells(16).Value
+                    CEdtBayar.Value = CEdtBayar.Value - drow.Cells(16).Value
                     mySQL = mySQL & ",`ebank`=@ebank"
                 End If
                 If mySQL.Trim <> "" Then
@@ -94,10 +95,13 @@ Partial Public Class FrmPenerimaan
 
             Catch ex As Exception
                 MessageBox.Show("Error Code " & ex.Message)
+                e.Cancel = True
 
             End Try
             mycon.Close()
+            If e.Cancel Then Exit For
         End If
+        Next
 
 
     End Sub
