@@ -143,16 +143,19 @@ Public Class FrmPostMart
             mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
             Try
                 mycn.Open()
-                ' Removes only this salesperson's entry for the branch and date, before the row
-                ' leaves the grid.
+                ' Removes only these salespeople's entries for the branch and date, before the rows
+                ' leave the grid.
                 mySQL = "DELETE FROM `trhposmfa` WHERE `branch`=@branch and `trdate`=@trdate and `cd_sales`=@cd_sales"
-                myCommand = New MySqlCommand(mySQL, mycn)
-                myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
-                myCommand.Parameters.AddWithValue("@trdate", DTPTgl.Value.ToString("yyyyMMdd"))
-                myCommand.Parameters.AddWithValue("@cd_sales", GrdPostMart.ActiveRow.Cells(1).Value.ToString.Trim)
-                myCommand.ExecuteNonQuery()
+                For Each dr As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                    myCommand = New MySqlCommand(mySQL, mycn)
+                    myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
+                    myCommand.Parameters.AddWithValue("@trdate", DTPTgl.Value.ToString("yyyyMMdd"))
+                    myCommand.Parameters.AddWithValue("@cd_sales", dr.Cells(1).Value.ToString.Trim)
+                    myCommand.ExecuteNonQuery()
+                Next
             Catch myerror As Exception
                 MessageBox.Show("Error Code " & myerror.Message)
+                e.Cancel = True
             End Try
             mycn.Close()
         End If
