@@ -177,7 +177,8 @@ Public Class FrmProductPricePlan
                 ' Only rows loaded from the database (new = 0) are deleted there, matched by plan,
                 ' line and branch. A row added in the grid exists only in DtPHarga and just leaves
                 ' the grid.
-                If GrdPHarga.ActiveRow.Cells(3).Value = 0 Then
+                For Each dr As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                If dr.Cells(3).Value = 0 Then
                     Dim mycn As New MySqlConnection
                     mycn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
                     Try
@@ -185,15 +186,18 @@ Public Class FrmProductPricePlan
                         mySQL = "DELETE FROM master_product_price_plan_detail WHERE `cd_plan`=@cd_plan and `line`=@line and branch=@branch"
                         myCommand = New MySqlCommand(mySQL, mycn)
                         myCommand.Parameters.AddWithValue("@cd_plan", IntOldKode)
-                        myCommand.Parameters.AddWithValue("@line", GrdPHarga.ActiveRow.Cells(5).Text.Trim)
+                        myCommand.Parameters.AddWithValue("@line", dr.Cells(5).Text.Trim)
                         myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
                         myCommand.ExecuteNonQuery()
                         TBarM.Tools.Item(1).SharedProps.Enabled = False
                     Catch myerror As Exception
                         MessageBox.Show("Error Code " & myerror.Message)
+                        e.Cancel = True
                     End Try
                     mycn.Close()
+                    If e.Cancel Then Exit For
                 End If
+                Next
             End If
         End If
     End Sub
