@@ -148,6 +148,32 @@ Public Class InvoiceOwedTests
         Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdarfa WHERE branch='01' AND inv_no IN (940141, 940142)"))
     End Sub
 
+    <Test>
+    Public Sub ReceiptLinesSelectedTogetherAndDeletedLeaveTheDatabase()
+        Exec("INSERT INTO trhinvfa (branch, trno, trdate, type_cust, cd_cust, type_sales, cd_sales, no_faktur, tagihan, pay_credit) VALUES ('01', 940141, @p0, '3', 'T14C', '4', 'T14S', 'T14F', 4000, 4000)", Now.Date)
+        Exec("INSERT INTO trdinvfa (branch, trno, product, location, qty, price) VALUES ('01', 940141, 'T14A', 'T14L', 4, 1000)")
+        Exec("INSERT INTO trharsafa (branch, trno, trdate, cd_sales, tagihan) VALUES ('01', 940142, @p0, 'T14S', 750000)", Now.Date)
+        Dim frm As FrmPenerimaan = OpenScreen(Of FrmPenerimaan)("terima")
+        Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+        Assert.IsEmpty(Messages(Sub() frm.CboSales.Text = "T14 Sales"))
+        StringAssert.Contains("telah disimpan", String.Join(vbLf, ClickTool(frm, "save")))
+        Dim trno As Object = Exec("SELECT trno FROM trharfa WHERE branch='01' AND cd_sales='T14S'")
+        Try
+            frm.TBoxNo.Text = trno.ToString
+            Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+            Assert.AreEqual(2, frm.DTAR.Rows.Count)
+            Dim shown As DataGridView = CType(GetType(UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GrdAR), DataGridView)
+            shown.Rows(0).Selected = True : shown.Rows(1).Selected = True
+            Dim texts As List(Of String) = AnsweringYes(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(shown, {New KeyEventArgs(Keys.Delete)}))
+            Assert.IsEmpty(texts, String.Join(vbLf, texts))
+            Assert.AreEqual(0, frm.DTAR.Rows.Count)
+            Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdarfa WHERE branch='01' AND trno=@p0", trno))
+            Assert.AreEqual(0D, Header("trharfa", "penerimaan", trno))
+        Finally
+            Exec("DELETE FROM trdarfa WHERE branch='01' AND trno=@p0", trno)
+        End Try
+    End Sub
+
     ''' <summary>Enters a payment of the amount on the PO of that form code (its constant is the PO type
     ''' the user picks) and number, and saves it.</summary>
     Private Shared Sub Pay(ByVal frm As FrmPembayaran, ByVal strcode As String, ByVal strpo As String, ByVal decamt As Decimal)
