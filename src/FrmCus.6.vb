@@ -135,39 +135,49 @@ loop1:
             e.Cancel = True
             Exit Sub
         End If
-        ' Only rows already stored (cell 4 = 0) issue a DELETE. A row with 1 in cell 4 exists only
-        ' in DtSev, so letting the grid remove it is enough.
-        If Me.GrdCusS.ActiveRow.Cells(4).Value = 0 Then ' baris data lama di database
+        ' Only rows already stored (cell 4 = 0) issue a DELETE, one for each such row in e.Rows. A
+        ' row with 1 in cell 4 exists only in DtSev, so letting the grid remove it is enough.
+        Dim delRow As UltraGridRow
+        Dim booLama As Boolean = False
+        For Each delRow In e.Rows
+            If delRow.Cells(4).Value = 0 Then booLama = True
+        Next
+        If booLama Then ' baris data lama di database
             Dim mycn As New MySqlConnection
             mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
             Dim strjns As String
             Try
                 mycn.Open()
-                Dim idx As Integer
-                strjns = Me.GrdCusS.ActiveRow.Cells(1).Text.Trim
-                For idx = 0 To DtSJenis.Rows.Count - 1
-                    If strjns.Trim = DtSJenis.Rows(idx).Item(0).ToString.Trim Then
-                        strjns = DtSJenis.Rows(idx).Item(1)
-                        Exit For
+                For Each delRow In e.Rows
+                    If delRow.Cells(4).Value = 0 Then
+                        Dim idx As Integer
+                        strjns = delRow.Cells(1).Text.Trim
+                        For idx = 0 To DtSJenis.Rows.Count - 1
+                            If strjns.Trim = DtSJenis.Rows(idx).Item(0).ToString.Trim Then
+                                strjns = DtSJenis.Rows(idx).Item(1)
+                                Exit For
+                            End If
+                        Next
+                        ' The key is read from cells 6 and 7, not from the editable msisdn columns 2 and
+                        ' 3, together with the branch and the customer code in TBoxKode.
+                        mySQL = "DELETE FROM master_customer_sev " & _
+                                "WHERE `msisdn1`=@msisdn1 " & _
+                                "and `msisdn2`=@msisdn2 and branch=@branch" & _
+                                                                        " and cd_cust=@cd_cust"
+                        myCommand = New MySqlCommand(mySQL, mycn)
+                        myCommand.Parameters.AddWithValue("@msisdn1", delRow.Cells(6).Text.Trim)
+                        myCommand.Parameters.AddWithValue("@msisdn2", delRow.Cells(7).Text.Trim)
+                        myCommand.Parameters.AddWithValue("@branch", strgbra)
+                        myCommand.Parameters.AddWithValue("@cd_cust", Me.TBoxKode.Text)
+                        myCommand.ExecuteNonQuery()
                     End If
                 Next
-                ' The key is read from cells 6 and 7, not from the editable msisdn columns 2 and
-                ' 3, together with the branch and the customer code in TBoxKode.
-                mySQL = "DELETE FROM master_customer_sev " & _
-                        "WHERE `msisdn1`=@msisdn1 " & _
-                        "and `msisdn2`=@msisdn2 and branch=@branch" & _
-                                                                " and cd_cust=@cd_cust"
-                myCommand = New MySqlCommand(mySQL, mycn)
-                myCommand.Parameters.AddWithValue("@msisdn1", Me.GrdCusS.ActiveRow.Cells(6).Text.Trim)
-                myCommand.Parameters.AddWithValue("@msisdn2", Me.GrdCusS.ActiveRow.Cells(7).Text.Trim)
-                myCommand.Parameters.AddWithValue("@branch", strgbra)
-                myCommand.Parameters.AddWithValue("@cd_cust", Me.TBoxKode.Text)
-                myCommand.ExecuteNonQuery()
 
                 MessageBox.Show("Data Pelanggan " & Me.TBoxNama.Text & " telah disimpan")
                 Me.TBarM.Tools(1).SharedProps.Enabled = False
             Catch myerror As Exception
                 MessageBox.Show("Error Code " & myerror.Message)
+                e.Cancel = True
             End Try
             mycn.Close()
         End If
