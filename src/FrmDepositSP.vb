@@ -578,25 +578,36 @@ Public Class FrmDepositSP
         End If
         Dim MsgResult As DialogResult = MessageBox.Show("Hapus baris " & GrdDeposit.ActiveRow.Cells(0).Value & ", Lanjut ?", "Hapus Baris?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
+        ' Each stored row (cell 3 = 0) among the rows in e.Rows is deleted by its line.
+        Dim delRow As Infragistics.Win.UltraWinGrid.UltraGridRow
+        Dim booStored As Boolean = False
+        For Each delRow In e.Rows
+            If delRow.Cells(3).Value = 0 Then booStored = True
+        Next
         If Windows.Forms.DialogResult.No = MsgResult Then
             e.Cancel = True
-        ElseIf GrdDeposit.ActiveRow.Cells(3).Value = 0 Then
+        ElseIf booStored Then
             Dim bln As Integer
             Dim bkj As Integer
             Dim mycnd As New MySqlConnection
             bkj = Integer.Parse(MTBoxNo.Text)
-            bln = GrdDeposit.ActiveRow.Cells(5).Value
             mycnd = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
             Try
                 mycnd.Open()
-                mySQL = "DELETE FROM trddpstfa WHERE `branch`=@branch AND `trno`=@trno AND `line`=@line"
-                myCommand = New MySqlCommand(mySQL, mycnd)
-                myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
-                myCommand.Parameters.AddWithValue("@trno", CStr(bkj))
-                myCommand.Parameters.AddWithValue("@line", bln)
-                myCommand.ExecuteNonQuery()
+                For Each delRow In e.Rows
+                    If delRow.Cells(3).Value = 0 Then
+                        bln = delRow.Cells(5).Value
+                        mySQL = "DELETE FROM trddpstfa WHERE `branch`=@branch AND `trno`=@trno AND `line`=@line"
+                        myCommand = New MySqlCommand(mySQL, mycnd)
+                        myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
+                        myCommand.Parameters.AddWithValue("@trno", CStr(bkj))
+                        myCommand.Parameters.AddWithValue("@line", bln)
+                        myCommand.ExecuteNonQuery()
+                    End If
+                Next
             Catch ex As Exception
                 MessageBox.Show("Error Code " & ex.Message)
+                e.Cancel = True
             End Try
             mycnd.Close()
         End If
