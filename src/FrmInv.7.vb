@@ -14,11 +14,13 @@ Partial Public Class FrmInv
     ''' <summary>
     ''' Runs before the grid removes a row. It checks permission and the period, deletes the line
     ''' from trdinvfa, trims any overpayment, writes only the changed header fields to trhinvfa and
-    ''' releases the line's serial numbers. All of this reads ActiveRow, not e.Rows.
+    ''' releases the line's serial numbers, for every row in e.Rows.
     ''' </summary>
     Private Sub GridInv_BeforeRowsDeleted(sender As Object, e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles GridInv.BeforeRowsDeleted
         Dim rowdsp As DataRow
         Dim Bcancel As Boolean
+        Dim delRow As UltraGridRow
+        Dim BooNew As Boolean = False
         ' The grid's own prompt is turned off because the Yes/No question below replaces it.
         e.DisplayPromptMsg = False 'Nonadtive Confirmation MessageBox
 
@@ -45,10 +47,13 @@ Partial Public Class FrmInv
             End If
 
             Dim dialogueResult As DialogResult = MessageBox.Show("Hapus baris " & GridInv.ActiveRow.Cells(0).Value & ", Lanjut ?", "Hapus Baris?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            For Each delRow In e.Rows
+                If delRow.Cells(13).Value <> 0 Then BooNew = True
+            Next
             If dialogueResult = Windows.Forms.DialogResult.No Then
                 e.Cancel = True
                 Exit Sub
-            ElseIf GridInv.ActiveRow.Cells(13).Value = 0 Then
+            ElseIf Not BooNew Then
             Else
                 e.Cancel = True
                 Exit Sub
@@ -91,20 +96,30 @@ Partial Public Class FrmInv
         Dim mycon As New MySqlConnection
         ' TBoxNo must hold an integer, or Integer.Parse throws before anything is deleted.
         Dim Wln As Integer = Integer.Parse(TBoxNo.Text)
-        Dim Wkode As Integer = GridInv.ActiveRow.Cells(17).Value
+        Dim Wkode As Integer
         Dim discash As Decimal
         Dim Bcancel1, Bcancel2 As Boolean
 
         mycon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         mycon.Open()
 
-        mySQL = "DELETE FROM trdinvfa WHERE `branch`='" & strgbra & "' AND `trno`='" & Wln & "' AND `line`='" & Wkode & "'"
-        myCommand = New MySqlCommand(mySQL, mycon)
-        myCommand.ExecuteNonQuery()
+        For Each delRow In e.Rows
+            Wkode = delRow.Cells(17).Value
+            mySQL = "DELETE FROM trdinvfa WHERE `branch`='" & strgbra & "' AND `trno`='" & Wln & "' AND `line`='" & Wkode & "'"
+            myCommand = New MySqlCommand(mySQL, mycon)
+            myCommand.ExecuteNonQuery()
+        Next
 
         ' Totals are recalculated after the line is removed, so the payment check compares against
         ' the new grand total.
         phitung1("")
+        ' phitung1 leaves only the active row's net out of the total; this puts it back and leaves
+        ' out the net of every row in e.Rows instead.
+        Dim DecDel As Decimal = -GridInv.ActiveRow.Cells(9).Value
+        For Each delRow In e.Rows
+            If delRow.Cells(10).Value <> "" Then DecDel += delRow.Cells(9).Value
+        Next
+        If DecDel <> 0 Then CEdtTotal.Value -= DecDel
 
         ' A positive result is overpayment. It is taken off cash, then e-bank, then cheque, then
         ' credit. For example, cash 20, e-bank 50 and total 40 give 30: cash becomes 0 and e-bank
@@ -363,66 +378,68 @@ Partial Public Class FrmInv
             myCommand.ExecuteNonQuery()
         End If
 
-        ' Serial rows are handled only when column 15 of the active row is 1.
-        If GridInv.ActiveRow.Cells(15).Text = 1 Then
-            If strformcode = "INV" And (StrTipe = "006" Or StrTipe = "007" Or StrTipe = "008" Or StrTipe = "009" Or StrTipe = "010" Or StrTipe = "011" Or StrTipe = "013") Then
-                Dim SQLSN As New RichTextBox
-                Dim mreadSN As MySqlDataReader
-                Dim SQLSN1 As New RichTextBox
+        ' Serial rows are handled only for the rows in e.Rows whose column 15 is 1.
+        For Each delRow In e.Rows
+            If delRow.Cells(15).Text = 1 Then
+                If strformcode = "INV" And (StrTipe = "006" Or StrTipe = "007" Or StrTipe = "008" Or StrTipe = "009" Or StrTipe = "010" Or StrTipe = "011" Or StrTipe = "013") Then
+                    Dim SQLSN As New RichTextBox
+                    Dim mreadSN As MySqlDataReader
+                    Dim SQLSN1 As New RichTextBox
 
-                ' The serials must be read before the DELETE further down removes these rows. The
-                ' RichTextBox only accumulates the OR list.
-                mySQL = "SELECT sn FROM `trdserfa` WHERE `branch`='" & strgbra & "' AND `form_code`='" & strformcode & "' AND `trno`=" & Wln & " AND `product`=@product AND `colli`=@colli AND location=@location"
-                myCommand = New MySqlCommand(mySQL, mycon)
-                myCommand.Parameters.AddWithValue("@product", GridInv.ActiveRow.Cells(10).Text.Trim)
-                myCommand.Parameters.AddWithValue("@colli", GridInv.ActiveRow.Cells(2).Text.Trim)
-                myCommand.Parameters.AddWithValue("@location", GridInv.ActiveRow.Cells(3).Text.Trim)
-                mreadSN = myCommand.ExecuteReader
-                SQLSN.Text = "" : Dim xval As String
+                    ' The serials must be read before the DELETE further down removes these rows. The
+                    ' RichTextBox only accumulates the OR list.
+                    mySQL = "SELECT sn FROM `trdserfa` WHERE `branch`='" & strgbra & "' AND `form_code`='" & strformcode & "' AND `trno`=" & Wln & " AND `product`=@product AND `colli`=@colli AND location=@location"
+                    myCommand = New MySqlCommand(mySQL, mycon)
+                    myCommand.Parameters.AddWithValue("@product", delRow.Cells(10).Text.Trim)
+                    myCommand.Parameters.AddWithValue("@colli", delRow.Cells(2).Text.Trim)
+                    myCommand.Parameters.AddWithValue("@location", delRow.Cells(3).Text.Trim)
+                    mreadSN = myCommand.ExecuteReader
+                    SQLSN.Text = "" : Dim xval As String
 
-                While mreadSN.Read
-                    ' A null serial becomes '' and still adds a condition.
-                    xval = IIf(IsDBNull(mreadSN.Item("sn")), "", mreadSN.Item("sn"))
-                    If SQLSN.Text = "" Then
-                        SQLSN.AppendText("`sn`='" & MySqlHelper.EscapeString(xval) & "'")
-                    Else
-                        SQLSN.AppendText(" OR `sn`='" & MySqlHelper.EscapeString(xval) & "'")
+                    While mreadSN.Read
+                        ' A null serial becomes '' and still adds a condition.
+                        xval = IIf(IsDBNull(mreadSN.Item("sn")), "", mreadSN.Item("sn"))
+                        If SQLSN.Text = "" Then
+                            SQLSN.AppendText("`sn`='" & MySqlHelper.EscapeString(xval) & "'")
+                        Else
+                            SQLSN.AppendText(" OR `sn`='" & MySqlHelper.EscapeString(xval) & "'")
+                        End If
+                    End While
+
+                    ' The reader is closed first because a MySQL connection allows only one open
+                    ' reader at a time.
+                    mreadSN.Close()
+
+                    If SQLSN.Text <> "" Then
+                        SQLSN1.AppendText("UPDATE `trdserfa` SET flag='N' WHERE `branch`='" & strgbra & "'")
+                        Select Case StrTipe.Trim
+                            Case "006"
+                                SQLSN1.AppendText(" AND `form_code`='INP' and type<>'002' ")
+                            ' This is a string range. It matches 007–011 only because every type code
+                            ' is three zero-padded digits.
+                            Case "007" To "011", "013"
+                                SQLSN1.AppendText(" AND `form_code`='WKB'")
+                            Case Else
+                                SQLSN1.AppendText(" AND `form_code`='INV'")
+                        End Select
+
+                        SQLSN1.AppendText(" AND `trno`=@trno AND (" & SQLSN.Text.Trim & ")")
+                        myCommand = New MySqlCommand(SQLSN1.Text, mycon)
+                        ' The source document is identified by the reference number in TboxRef, not by
+                        ' this invoice number.
+                        myCommand.Parameters.AddWithValue("@trno", TboxRef.Text)
+                        myCommand.ExecuteNonQuery()
                     End If
-                End While
-
-                ' The reader is closed first because a MySQL connection allows only one open
-                ' reader at a time.
-                mreadSN.Close()
-
-                If SQLSN.Text <> "" Then
-                    SQLSN1.AppendText("UPDATE `trdserfa` SET flag='N' WHERE `branch`='" & strgbra & "'")
-                    Select Case StrTipe.Trim
-                        Case "006"
-                            SQLSN1.AppendText(" AND `form_code`='INP' and type<>'002' ")
-                        ' This is a string range. It matches 007–011 only because every type code
-                        ' is three zero-padded digits.
-                        Case "007" To "011", "013"
-                            SQLSN1.AppendText(" AND `form_code`='WKB'")
-                        Case Else
-                            SQLSN1.AppendText(" AND `form_code`='INV'")
-                    End Select
-
-                    SQLSN1.AppendText(" AND `trno`=@trno AND (" & SQLSN.Text.Trim & ")")
-                    myCommand = New MySqlCommand(SQLSN1.Text, mycon)
-                    ' The source document is identified by the reference number in TboxRef, not by
-                    ' this invoice number.
-                    myCommand.Parameters.AddWithValue("@trno", TboxRef.Text)
-                    myCommand.ExecuteNonQuery()
                 End If
-            End If
 
-            mySQL = "DELETE FROM `trdserfa` WHERE `branch`='" & strgbra & "' AND `form_code`='" & strformcode & "' AND `trno`=" & Wln & " AND `product`=@product AND `colli`=@colli AND location=@location"
-            myCommand = New MySqlCommand(mySQL, mycon)
-            myCommand.Parameters.AddWithValue("@product", GridInv.ActiveRow.Cells(10).Text.Trim)
-            myCommand.Parameters.AddWithValue("@colli", GridInv.ActiveRow.Cells(2).Text.Trim)
-            myCommand.Parameters.AddWithValue("@location", GridInv.ActiveRow.Cells(3).Text.Trim)
-            myCommand.ExecuteNonQuery()
-        End If
+                mySQL = "DELETE FROM `trdserfa` WHERE `branch`='" & strgbra & "' AND `form_code`='" & strformcode & "' AND `trno`=" & Wln & " AND `product`=@product AND `colli`=@colli AND location=@location"
+                myCommand = New MySqlCommand(mySQL, mycon)
+                myCommand.Parameters.AddWithValue("@product", delRow.Cells(10).Text.Trim)
+                myCommand.Parameters.AddWithValue("@colli", delRow.Cells(2).Text.Trim)
+                myCommand.Parameters.AddWithValue("@location", delRow.Cells(3).Text.Trim)
+                myCommand.ExecuteNonQuery()
+            End If
+        Next
 
         ' Disabling tool 1 marks that no unsaved change is pending, since the deletion is already
         ' written.
