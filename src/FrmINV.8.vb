@@ -10,13 +10,20 @@ Partial Public Class FrmInv
         ' Suppresses the grid's own prompt, because the confirmation below replaces it.
         e.DisplayPromptMsg = False
         ' Rows are silently blocked without delete permission, when the stored dst is "006", or
-        ' when the row status is SUKSES.
+        ' when the status of a row in e.Rows is SUKSES.
+        Dim delRow As UltraGridRow
+        Dim BooSukses, BooPending, BooStored, BooDeleted As Boolean
+        For Each delRow In e.Rows
+            If delRow.Cells(22).Text.Trim = "SUKSES" Then BooSukses = True
+            If delRow.Cells(22).Text.Trim = "PENDING" Then BooPending = True
+            If delRow.Cells(13).Value = 0 Then BooStored = True
+        Next
         If intDelete = 0 Or OldStrdst = "006" _
-        Or GridInvS.ActiveRow.Cells(22).Text.Trim = "SUKSES" Then
+        Or BooSukses Then
             e.Cancel = True : Exit Sub
         End If
         ' PENDING rows need confirmation that the listed procedure was done. Answering No cancels.
-        If GridInvS.ActiveRow.Cells(22).Text.Trim = "PENDING" Then
+        If BooPending Then
             If MessageBox.Show("SOP berikut sudah dijalankan? (tolong ditanyakan,jika belum masuk baru boleh dihapus) : " + vbCrLf +
                                "1. Cek Saldo TLD/SD (berkurang atau tidak)" + vbCrLf +
                                "2. Cek ke 155 " + vbCrLf +
@@ -49,7 +56,7 @@ Partial Public Class FrmInv
         Else
             ' Only rows with column 13 at 0 get a database delete. Any other row is removed from
             ' the grid with no database call.
-            If GridInvS.ActiveRow.Cells(13).Value = 0 Then
+            If BooStored Then
                 ' Any period status other than "O" stops here, before the database delete.
                 If DcTrb.F_Period(DTpTgl.Value) <> "O" Then
                     MessageBox.Show("Periode tgl " + DTpTgl.Value + " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
@@ -94,17 +101,29 @@ Partial Public Class FrmInv
                 cnx = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
                 Try
 
-                    IntLine = CInt(GridInvS.ActiveRow.Cells(15).Value)
                     cnx.Open()
-                    mySQL = "DELETE FROM trdinvfb WHERE `branch`=@branch AND `trno`=@trno AND `line`=@line"
-                    myCommand = New MySqlCommand(mySQL, cnx)
-                    myCommand.Parameters.AddWithValue("@branch", strgbra)
-                    myCommand.Parameters.AddWithValue("@trno", IntTrno)
-                    myCommand.Parameters.AddWithValue("@line", IntLine)
-                    myCommand.ExecuteNonQuery()
+                    For Each delRow In e.Rows
+                        If delRow.Cells(13).Value = 0 Then
+                            IntLine = CInt(delRow.Cells(15).Value)
+                            mySQL = "DELETE FROM trdinvfb WHERE `branch`=@branch AND `trno`=@trno AND `line`=@line"
+                            myCommand = New MySqlCommand(mySQL, cnx)
+                            myCommand.Parameters.AddWithValue("@branch", strgbra)
+                            myCommand.Parameters.AddWithValue("@trno", IntTrno)
+                            myCommand.Parameters.AddWithValue("@line", IntLine)
+                            myCommand.ExecuteNonQuery()
+                        End If
+                    Next
+                    BooDeleted = True
                     ' This must run before the overpayment step, which reads CEdtGTotal after the
                     ' deleted line is gone.
                     phitung2("")     'update nilai bayar cash,cek,ebank, update tdisc dulu hitung ulang 
+                    ' phitung2 leaves only the active row's net out of the total; this puts it back
+                    ' and leaves out the net of every row in e.Rows instead.
+                    Dim DecDel As Decimal = -GridInvS.ActiveRow.Cells(10).Value
+                    For Each delRow In e.Rows
+                        If delRow.Cells(1).Value <> "" And delRow.Cells(2).Value <> "" And delRow.Cells(3).Value <> "" Then DecDel += delRow.Cells(10).Value
+                    Next
+                    If DecDel <> 0 Then OldDecGtotalSEV -= DecDel : CEdtTotal.Value -= DecDel
 
                     ' Overpayment is the sum of the four payments minus the recalculated grand
                     ' total. Example: cash 20, ebank 50, total 40 gives 30; cash drops to 0,
@@ -358,8 +377,10 @@ Partial Public Class FrmInv
                     TBarM.Tools(1).SharedProps.Enabled = False
                 Catch er As Exception
                     ' The delete and the header update run as separate commands with no
-                    ' transaction. An update error is only shown, and the line stays deleted.
+                    ' transaction. A failed delete keeps the rows in the grid; an update error is
+                    ' only shown, and the lines stay deleted.
                     MessageBox.Show("Error Code " & er.Message)
+                    If Not BooDeleted Then e.Cancel = True
                 End Try
                 cnx.Close()
             End If
