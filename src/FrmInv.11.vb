@@ -19,16 +19,22 @@ Partial Public Class FrmInv
 
         e.DisplayPromptMsg = False
         ' Deletion is refused without delete rights, when OldStrdst is "006", or when the line
-        ' status in cell 26 is "SUKSES". An active row must exist, because every operand is
-        ' evaluated.
-        If intDelete = 0 Or OldStrdst = "006" Or GridInvSU.ActiveRow.Cells(26).Text = "SUKSES" Then
+        ' status in cell 26 of a row in e.Rows is "SUKSES".
+        Dim delRow As UltraGridRow
+        Dim BooSukses, BooPending, BooStored, BooDeleted As Boolean
+        For Each delRow In e.Rows
+            If delRow.Cells(26).Text = "SUKSES" Then BooSukses = True
+            If delRow.Cells(26).Text = "PENDING" Then BooPending = True
+            If delRow.Cells(14).Value = 0 Then BooStored = True
+        Next
+        If intDelete = 0 Or OldStrdst = "006" Or BooSukses Then
             e.Cancel = True
             Exit Sub
         End If
 
         ' A "PENDING" line may be deleted only after the user confirms the listed checks;
         ' answering No keeps the row.
-        If GridInvSU.ActiveRow.Cells(26).Text = "PENDING" Then
+        If BooPending Then
             If MessageBox.Show("SOP berikut sudah dijalankan? (tolong ditanyakan,jika belum masuk baru boleh dihapus) : " & vbCrLf &
                           "1. Cek Saldo TLD/SD (berkurang atau tidak)" & vbCrLf &
                           "2. Cek ke 202 " & vbCrLf &
@@ -67,10 +73,10 @@ Partial Public Class FrmInv
             e.Cancel = True
         Else
 
-            ' Only a line with cell 14 = 0 goes through the database delete and header update. New
+            ' Only lines with cell 14 = 0 go through the database delete and header update. New
             ' rows are created with 1 in cell 14 (see MouseClick), so they are just dropped from
             ' the grid.
-            If GridInvSU.ActiveRow.Cells(14).Value = 0 Then
+            If BooStored Then
 
                 ' Only an open period ("O") allows the stored line to be removed.
                 If ClsTra.F_Period(DTpTgl.Value) = "O" _
@@ -127,21 +133,32 @@ Partial Public Class FrmInv
                 intTrNo = Integer.Parse(TBoxNo.Text)
                 iConA = F_con(Strsvr, strusr, strpass, StrdbMain)
                 Try
-                    ' Cell 16 holds the stored line number. With branch and trno it identifies the
-                    ' row in trdinvfc.
-                    IntLine = GridInvSU.ActiveRow.Cells(16).Value
-
                     iConA.Open()
-                    mySQL = "DELETE FROM trdinvfc WHERE `branch`=@branch" & _
-                      " AND `trno`=@trno AND `line`=@line"
-                    myCommand = New MySqlCommand(mySQL, iConA)
-                    myCommand.Parameters.AddWithValue("@branch", strgbra)
-                    myCommand.Parameters.AddWithValue("@trno", intTrNo)
-                    myCommand.Parameters.AddWithValue("@line", IntLine)
-                    myCommand.ExecuteNonQuery()
+                    For Each delRow In e.Rows
+                        If delRow.Cells(14).Value = 0 Then
+                            ' Cell 16 holds the stored line number. With branch and trno it
+                            ' identifies the row in trdinvfc.
+                            IntLine = delRow.Cells(16).Value
+                            mySQL = "DELETE FROM trdinvfc WHERE `branch`=@branch" & _
+                              " AND `trno`=@trno AND `line`=@line"
+                            myCommand = New MySqlCommand(mySQL, iConA)
+                            myCommand.Parameters.AddWithValue("@branch", strgbra)
+                            myCommand.Parameters.AddWithValue("@trno", intTrNo)
+                            myCommand.Parameters.AddWithValue("@line", IntLine)
+                            myCommand.ExecuteNonQuery()
+                        End If
+                    Next
+                    BooDeleted = True
                     ' Totals are recalculated first so the overpayment below is measured against
                     ' the refreshed CEdtGTotal.
                     phitung3("")
+                    ' phitung3 leaves only the active row's net out of the total; this puts it back
+                    ' and leaves out the net of every row in e.Rows instead.
+                    Dim DecDel As Decimal = -GridInvSU.ActiveRow.Cells(10).Value
+                    For Each delRow In e.Rows
+                        If delRow.Cells(11).Value <> "" Then DecDel += delRow.Cells(10).Value
+                    Next
+                    If DecDel <> 0 Then OldDecGtotalSEV -= DecDel : CEdtTotal.Value -= DecDel
                     ' Overpayment is the payments total minus CEdtGTotal. It is taken back in a
                     ' fixed order: cash, then e-banking, then cheque, then credit. For example,
                     ' with cash 20, e-bank 50 and a total of 40, the excess of 30 sets cash to 0
@@ -431,6 +448,8 @@ Partial Public Class FrmInv
                     TBarM.Tools(1).SharedProps.Enabled = False
                 Catch ex As Exception
                     MessageBox.Show("Error Code " & ex.Message)
+                    ' A failed delete keeps the rows in the grid.
+                    If Not BooDeleted Then e.Cancel = True
                 End Try
 
                 iConA.Close()
