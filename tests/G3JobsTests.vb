@@ -102,6 +102,43 @@ Public Class G3JobsTests
     End Sub
 
     <Test>
+    Public Sub DeletingTwoSelectedGoodsLinesOfASavedInvoiceDeletesBothAndGivesTheirStockBack()
+        SalesData()
+        ' A product without serial numbers, as the product screen saves it.
+        Exec("UPDATE `master_product` SET `seri`='0' WHERE `product`='T3P'")
+        Dim frm As FrmInv = NewInvoice("T3-0004")
+        frm.DTINV.Rows.Add(frm.DTINV.NewRow)
+        Dim row As DataRow = frm.DTINV.Rows(1)
+        row("Produk") = "T3 Produk" : row("produk1") = "T3P" : row("Colli") = "" : row("Lokasi") = "T3L"
+        row("Harga") = 1000D : row("Quantity") = 2D : row("Netto") = 2000D : row("harga_asli") = 1000D : row("new") = 1S
+        frm.CEdtTotal.Value = 5000D
+        frm.CEdtCredit.Value = 5000D
+        frm.CEdtCash.Value = 0D
+        Assert.AreEqual(1, ClickTool(frm, "save").Count)
+        Assert.AreEqual(5D, Exec("SELECT `qty` FROM `master_stock_detail` WHERE `branch`='01' AND `product`='T3P'"))
+        Dim trno As Object = Exec("SELECT `trno` FROM `trhinvfa` WHERE `branch`='01' AND `cd_cust`='T3C'")
+        Dim texts As List(Of String) = Nothing
+        frm = CType(OpenScreens("inv", texts).Single, FrmInv)
+        frm.TBoxNo.Text = trno.ToString
+        texts = Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter))
+        Assert.AreEqual(2, frm.DTINV.Rows.Count, String.Join(vbLf, texts))
+        ' The user selects both lines by their row selectors and presses Delete.
+        Dim dgv As DataGridView = CType(GetType(UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GridInv), DataGridView)
+        dgv.CurrentCell = dgv.Rows(1).Cells(1)
+        dgv.ClearSelection()
+        dgv.Rows(0).Selected = True
+        dgv.Rows(1).Selected = True
+        texts = AnsweringYes(Sub()
+                                 GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New KeyEventArgs(Keys.Delete)})
+                                 Application.DoEvents()
+                             End Sub)
+        Assert.AreEqual(0, frm.GridInv.Rows.Count, String.Join(vbLf, texts))
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `trdinvfa` WHERE `branch`='01' AND `trno`=@p0", trno))
+        Assert.AreEqual(10D, Exec("SELECT `qty` FROM `master_stock_detail` WHERE `branch`='01' AND `product`='T3P'"))
+        Assert.AreEqual(0D, Exec("SELECT `tagihan` FROM `trhinvfa` WHERE `branch`='01' AND `trno`=@p0", trno))
+    End Sub
+
+    <Test>
     Public Sub InvoicePrintPreviewHandsItsHeaderAndGoodsLinesToTheReport()
         SalesData()
         Dim frm As FrmInv = NewInvoice("T3-0004")
