@@ -141,8 +141,8 @@ Public Class FrmAbensi
 
     ''' <summary>
     ''' Runs sp_gen_absensi with the current user, group, branch, the picked date and strnik. An
-    ''' empty strnik is passed as is. Any failure is swallowed, so the caller's reload is the only
-    ''' visible result.
+    ''' empty strnik is passed as is. Any failure is shown in a message box before the caller
+    ''' reloads.
     ''' </summary>
     Sub PGenAtt(ByVal strnik As String)
         Dim mycomm As New MySqlCommand
@@ -168,7 +168,7 @@ Public Class FrmAbensi
 
             mycomm.ExecuteNonQuery()
         Catch ex As Exception
-
+            MessageBox.Show("Error Code " & ex.Message)
         End Try
 
         mycon.Close()
@@ -251,7 +251,7 @@ Public Class FrmAbensi
                 ' Overwritten on every row, so only the last row's dst decides the lock for the
                 ' whole grid.
                 OldStrdst = IIf(IsDBNull(myReader.Item("dst")) = True, "", myReader.Item("dst"))
-                intlibur = IIf(IsDBNull(myReader.GetInt16("hr_libur")) = True, 0, myReader.GetInt16("hr_libur"))
+                intlibur = IIf(IsDBNull(myReader.Item("hr_libur")) = True, 0, myReader.Item("hr_libur"))
 
                 ' lnr is local and starts at 0, so numbering restarts at 1 on every load.
                 lnr = lnr + 1
@@ -343,21 +343,25 @@ Public Class FrmAbensi
         End If
         Dim mycn As New MySqlConnection
         Dim strtgl As String = DTPTgl.Value.ToString("yyyyMMdd")
-        ' The record is taken from the active row and deleted in the database at once, before any
-        ' Save. The padding added in PTampil is trimmed off.
-        Dim strnik As String = (Me.GrdAbsen.ActiveRow.Cells.Item(1).Value).ToString.Trim
+        ' Each deleted row's record is deleted in the database at once, before any Save. The
+        ' padding added in PTampil is trimmed off.
+        Dim strnik As String
 
         mycn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbPersonalia)
         Try
             mycn.Open()
+            For Each delRow As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+            strnik = (delRow.Cells.Item(1).Value).ToString.Trim
             mySQL = "DELETE FROM `absensi` WHERE `branch`=?branch and `trdate`=?trdate and `nik`=?nik"
             myCommand = New MySqlCommand(mySQL, mycn)
             myCommand.Parameters.AddWithValue("?branch", NorneMexMod.strgbra)
             myCommand.Parameters.AddWithValue("?trdate", strtgl)
             myCommand.Parameters.AddWithValue("?nik", strnik)
             myCommand.ExecuteNonQuery()
+            Next
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)
+            e.Cancel = True
         End Try
 
         mycn.Close()
@@ -453,7 +457,7 @@ Public Class FrmAbensi
                     ' From out1 the cursor jumps to column 13, Keterangan.
                     Me.GrdAbsen.ActiveRow.Cells(13).Activate()
                     SendKeys.Send("{F2}")
-                ElseIf strcol1 = "remarks" Then
+                ElseIf strcol1 = "keterangan" Then
                     Dim k As Integer
                     k = Me.GrdAbsen.ActiveCell.Column.Index
                     If Me.GrdAbsen.ActiveRow.Index < Me.GrdAbsen.Rows.Count - 1 Then

@@ -111,17 +111,21 @@ Partial Public Class FrmBackupkeHO
                                 Select Case Myrd.GetFieldType(x2).Name.ToString.ToLower.Trim
 
                                     Case "string"
-                                        strfld = IIf(IsDBNull(Myrd.Item(x2)) = True, "null", Myrd.Item(x2).ToString.Trim)
-                                        If strfld.Trim = "null" Then
+                                        If IsDBNull(Myrd.Item(x2)) = True Then
+                                            strfld = "null"
                                             GoTo Lanjut1
                                         End If
+                                        strfld = Myrd.Item(x2).ToString
                                         strfld = strfld.Replace("\", "\\")
-                                        strfld = strfld.Replace("'", " ")
+                                        strfld = strfld.Replace("'", "''")
                                         strfld = "'" + strfld + "'"
 
                                     Case "datetime"
                                         drpicker1.Value = CDate(Myrd.Item(x2))
                                         strfld = "'" + CStr(drpicker1.Value.Year) + "-" + CStr(drpicker1.Value.Month) + "-" + CStr(drpicker1.Value.Day) + " " + CStr(drpicker1.Value.Hour) + ":" + CStr(drpicker1.Value.Minute) + ":" + CStr(drpicker1.Value.Second) + "'"
+
+                                    Case "decimal", "double", "single"
+                                        strfld = IIf(IsDBNull(Myrd.Item(x2)) = True, "null", Convert.ToString(Myrd.Item(x2), System.Globalization.CultureInfo.InvariantCulture))
 
                                     Case Else
                                         strfld = IIf(IsDBNull(Myrd.Item(x2)) = True, "null", Myrd.Item(x2))
@@ -156,7 +160,8 @@ Lanjut1:
                     End If
 
                 Catch ex As Exception
-
+                    If Myrd IsNot Nothing AndAlso Not Myrd.IsClosed Then Myrd.Close()
+                    MessageBox.Show("Error code " + nmtbl.Trim + " : " + ex.Message)
                 End Try
 
                 Application.DoEvents()
@@ -169,6 +174,7 @@ Lanjut1:
         Conect.Close()
         IO1.Close()
 
+        Dim zipOk As Boolean = False
         Try
             Dim Proses1 As New Process
             Dim ProsesInfo1 As New ProcessStartInfo
@@ -177,6 +183,8 @@ Lanjut1:
             Proses1.StartInfo = ProsesInfo1
             Proses1.Start()
             Proses1.WaitForExit()
+            If Proses1.ExitCode <> 0 Then Throw New Exception("7za exit code " + CStr(Proses1.ExitCode) + " : " + strfileuser)
+            zipOk = True
 
             If System.IO.File.Exists(strfileuser) = True Then
                 Try
@@ -190,11 +198,11 @@ Lanjut1:
         End Try
         Application.DoEvents()
 
-        If RBtn1.Checked = True Then
+        If zipOk And RBtn1.Checked = True Then
             MessageBox.Show("Backup Berhasil " + strnmzip)
         End If
 
-        If RBtn2.Checked = True Then
+        If zipOk And RBtn2.Checked = True Then
             PKirimFtp(strnmzip, strnmzipdel)
             MessageBox.Show("Backup Berhasil & sukses ditransfer ke HO (kecuali diatas ada muncul error)" + strnmzip)
         End If
@@ -308,7 +316,7 @@ Lanjut1:
                     RTBox.Text = ""
 
                 Else
-                    RTBox.Text += strnlFL
+                    RTBox.Text += strnlFL + vbLf
                 End If
 
             Loop
@@ -451,7 +459,7 @@ Lanjut1:
                     RTBox.Text = ""
 
                 Else
-                    RTBox.Text += strnlFL
+                    RTBox.Text += strnlFL + vbLf
                 End If
 
             Loop

@@ -220,20 +220,24 @@ Public Class FrmBukuBankPrint
         conRET.Close()
 
         Mcrpt = New RptFrmBukuBank
-        ' Hours, minutes and seconds are not zero-padded, so 09:05:07 is written as 957.
+        ' Hours, minutes and seconds are zero-padded, so 09:05:07 is written as 090507.
         Strpath = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Strings.Right("00" & Now.Month, 2) & _
-                 Strings.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & _
-                 Now.TimeOfDay.Seconds
+                 Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & _
+                 Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
 
         Mcrpt.SetDataSource(ds)
         Mcrpt.SetParameterValue("strprinted", Strpath)
-        Mcrpt.SetParameterValue("StrBank", CboRekening.ActiveRow.Cells(1).Text)
+        Mcrpt.SetParameterValue("StrBank", If(CboRekening.ActiveRow Is Nothing, "", CboRekening.ActiveRow.Cells(1).Text))
         Mcrpt.SetParameterValue("StrRek", CboRekening.Text)
         Mcrpt.SetParameterValue("StrPeriod", DTPTgl1.Value.ToString("dd-MM-yyyy") & " s/d " & DTPTgl2.Value.ToString("dd-MM-yyyy"))
         ' The opening balance goes in as a separate parameter, since no ledger row carries it.
         Mcrpt.SetParameterValue("DecSaldoAwal", intsaldoawal)
         Me.CRptV.Visible = True
+        Dim OldRpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(Me.CRptV.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
         Me.CRptV.ReportSource = Mcrpt
+        If OldRpt IsNot Nothing Then
+            OldRpt.Dispose()
+        End If
 
         ' Only a value of 1 shows the print button; any other value hides it.
         If intfprint = 1 Then

@@ -54,7 +54,7 @@ Partial Public Class FrmClosing
         Try
             MyCon.Open()
             Dim SQL1 As String
-            SQL1 = "select `name` from `proc` where db=@db"
+            SQL1 = "select `name` from `proc` where db=@db and `type`='PROCEDURE'"
 
             MyCmd = New MySqlCommand(SQL1, MyCon)
             MyCmd.Parameters.AddWithValue("@db", StrdbMain.ToLower)
@@ -339,13 +339,13 @@ Partial Public Class FrmClosing
                                 Case "String"
                                     ' A database NULL becomes the text null and skips quoting.
                                     strdta = IIf(IsDBNull(MyRd.Item(i)) = True, "null", MyRd.Item(i))
-                                    If strdta.Trim = "null" Then
+                                    If IsDBNull(MyRd.Item(i)) = True Then
                                         GoTo StartDefault
                                     End If
-                                    ' Single quotes are replaced by a space, so the stored text
-                                    ' differs from the source.
+                                    ' Single quotes are doubled, so the stored text stays as in the
+                                    ' source.
                                     If strdta.Contains("'") Then
-                                        strdta = strdta.Replace("'", " ")
+                                        strdta = strdta.Replace("'", "''")
                                     End If
                                     ' Backslash must be doubled first. Otherwise the backslashes
                                     ' of \0, \r and \n added afterwards would be doubled too.
@@ -361,6 +361,9 @@ Partial Public Class FrmClosing
                                     ' padding.
                                     strdta = "'" & Dti.Value.Year & "-" & Dti.Value.Month & "-" & Dti.Value.Day & " " & Dti.Value.Hour & ":" & Dti.Value.Minute & ":" & Dti.Value.Second & "'"
 
+                                Case "Decimal", "Double", "Single"
+                                    strdta = "" & IIf(IsDBNull(MyRd.Item(i)) = True, "null", Convert.ToString(MyRd.Item(i), System.Globalization.CultureInfo.InvariantCulture))
+                                    GoTo StartDefault
                                 Case Else
                                     ' Other types are written unquoted in their default text form.
                                     strdta = "" & IIf(IsDBNull(MyRd.Item(i)) = True, "null", MyRd.Item(i))
@@ -407,7 +410,7 @@ StartDefault:
 
 
         Catch ex As Exception
-
+            MessageBox.Show("Error Code : " & ex.Message)
         End Try
         MyCon.Close()
         sw.Close()
@@ -488,7 +491,7 @@ StartDefault:
             Loop
             MyRd.Close()
         Catch ex As Exception
-
+            MessageBox.Show("Error Code : " & ex.Message)
         End Try
         MyCon.Close()
         sw.Close()
@@ -533,7 +536,7 @@ StartDefault:
                 ' A new database name closes and reopens the connection. If reopening fails, the
                 ' rest of the file is not run.
                 If Microsoft.VisualBasic.Strings.Left(line.Trim, 4).ToUpper = "USE " Then
-                    sdbnow = line.Trim.Replace("USE", "").Trim.Replace(";", "").Trim.Replace("`", "")
+                    sdbnow = Microsoft.VisualBasic.Mid(line.Trim, 5).Trim.Replace(";", "").Trim.Replace("`", "")
                     If sdbnow <> slastdb Then
                         slastdb = sdbnow
                         Try

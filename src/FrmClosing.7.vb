@@ -126,14 +126,15 @@ Partial Public Class FrmClosing
             For Each dr As DataRow In dtTabel.Rows
                 nmtbl = dr(0)
                 blnCRLF = True
-                ' An error in one table is ignored and the next table is still exported. Any
+                ' An error in one table is shown and the next table is still exported. Any
                 ' DELETE already written for that table stays in the script.
+                Dim rdsql As MySqlDataReader = Nothing
                 Try
                     Dim StrSql As String = "SELECT * FROM `" & nmtbl.Trim & "`"
                     Dim sqlcmd = New MySqlCommand(StrSql, ConMysql)
                     ' The timeout is in seconds, so large tables are not cut off while being read.
                     sqlcmd.CommandTimeout = 100000
-                    Dim rdsql As MySqlDataReader = sqlcmd.ExecuteReader()
+                    rdsql = sqlcmd.ExecuteReader()
                     kolom = 0
                     hitungGoresan = 0
                     isiValues = ""
@@ -196,12 +197,13 @@ Partial Public Class FrmClosing
                                 Select Case rdsql.GetFieldType(xx).Name
                                     Case "String"
                                         nextIsiS = IIf(IsDBNull(rdsql(xx)), "null", rdsql(xx))
-                                        If nextIsiS.Trim = "null" Then
+                                        If IsDBNull(rdsql(xx)) Then
                                         Else
+                                            nextIsiS = nextIsiS.Replace("\", "\\")
                                             If nextIsiS.Contains("'") Then
-                                                ' Single quotes become spaces so each text value
+                                                ' Single quotes are doubled so each text value
                                                 ' stays inside one quoted literal.
-                                                nextIsiS = nextIsiS.Replace("'", " ")
+                                                nextIsiS = nextIsiS.Replace("'", "''")
                                             End If
                                             nextIsiS = "'" & nextIsiS & "'"
                                         End If
@@ -213,6 +215,8 @@ Partial Public Class FrmClosing
                                         dtp.Value = rdsql(xx)
                                         ' The date parts are not zero-padded.
                                         nextIsiS = "'" & dtp.Value.Year & "-" & dtp.Value.Month & "-" & dtp.Value.Day & " " & dtp.Value.Hour & ":" & dtp.Value.Minute & ":" & dtp.Value.Second & "'"
+                                    Case "Decimal", "Double", "Single"
+                                        nextIsiS = IIf(IsDBNull(rdsql(xx)), "null", Convert.ToString(rdsql(xx), System.Globalization.CultureInfo.InvariantCulture))
                                     Case Else
                                         ' Other types are written unquoted, using their default
                                         ' string form.
@@ -252,6 +256,8 @@ Partial Public Class FrmClosing
 
                     End If
                 Catch x As Exception
+                    If rdsql IsNot Nothing AndAlso Not rdsql.IsClosed Then rdsql.Close()
+                    MessageBox.Show("Error code " & nmtbl & " : " & x.Message)
                 End Try
 
                 Application.DoEvents()
@@ -274,6 +280,7 @@ Partial Public Class FrmClosing
             ' Waiting here keeps the script file from being deleted before 7-Zip has finished
             ' reading it.
             myProcess.WaitForExit()
+            If myProcess.ExitCode <> 0 Then Throw New Exception("7za exit code " & myProcess.ExitCode & " : " & StrSave)
 
             If File.Exists(StrSave) Then
                 Try

@@ -112,7 +112,7 @@ Public Class FrmPblnDepositVch
         vbra = strgbra : rbra = strgbra : acperk = strgbra
 
         If CboBra.Visible = True And CboBra.Text = "" Then
-            ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong") : CboBra.Focus() : Exit Sub
+            ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong") : CboBra.Focus() : Cursor = Cursors.Default : Exit Sub
         End If
 
         If CboBra.Visible = True Then
@@ -297,7 +297,7 @@ Public Class FrmPblnDepositVch
 
         CNB.Close()
         RptBPB.SetDataSource(DSLapPembelian1)
-        Dim strPrint As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Now.TimeOfDay.Hours & Now.TimeOfDay.Minutes & Now.TimeOfDay.Seconds
+        Dim strPrint As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         RptBPB.SetParameterValue("strprinted", strPrint)
         CRptV.Visible = True
         CRptV.ReportSource = RptBPB
