@@ -123,15 +123,8 @@ Public Class G3JobsTests
         texts = Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter))
         Assert.AreEqual(2, frm.DTINV.Rows.Count, String.Join(vbLf, texts))
         ' The user selects both lines by their row selectors and presses Delete.
-        Dim dgv As DataGridView = CType(GetType(UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GridInv), DataGridView)
-        dgv.CurrentCell = dgv.Rows(1).Cells(1)
-        dgv.ClearSelection()
-        dgv.Rows(0).Selected = True
-        dgv.Rows(1).Selected = True
-        texts = AnsweringYes(Sub()
-                                 GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New KeyEventArgs(Keys.Delete)})
-                                 Application.DoEvents()
-                             End Sub)
+        Shown(frm.GridInv).CurrentCell = Shown(frm.GridInv).Rows(1).Cells(1)
+        texts = DeleteRows(frm.GridInv, 0, 1)
         Assert.AreEqual(0, frm.GridInv.Rows.Count, String.Join(vbLf, texts))
         Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `trdinvfa` WHERE `branch`='01' AND `trno`=@p0", trno))
         Assert.AreEqual(10D, Exec("SELECT `qty` FROM `master_stock_detail` WHERE `branch`='01' AND `product`='T3P'"))
@@ -277,16 +270,11 @@ Public Class G3JobsTests
             Dim texts As List(Of String) = Nothing
             Dim frm As FrmBOperasional = CType(OpenScreens("penjualan531", texts).Single, FrmBOperasional)
             Assert.IsEmpty(texts)
-            Dim dgv As DataGridView = CType(GetType(UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GridHJual), DataGridView)
             Dim rows As UltraGridRow() = frm.GridHJual.Rows.Cast(Of UltraGridRow).Where(Function(r) {"T3:11", "T3:21"}.Contains(r.Cells(0).Text)).ToArray
             Assert.AreEqual(2, rows.Length)
             frm.GridHJual.ActiveRow = rows(0)
-            dgv.EndEdit()
-            dgv.ClearSelection()
-            For Each r As UltraGridRow In rows
-                dgv.Rows(r.Index).Selected = True
-            Next
-            texts = AnsweringYes(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New KeyEventArgs(Keys.Delete)}))
+            Shown(frm.GridHJual).EndEdit()
+            texts = DeleteRows(frm.GridHJual, rows.Select(Function(r) r.Index).ToArray)
             Assert.IsFalse(texts.Any(Function(m) m.Contains("Error")), String.Join("|", texts))
             Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `mu_operational` WHERE `jam1` IN ('T3:11','T3:21')"))
         Finally

@@ -128,12 +128,10 @@ Public Class G4JobsTests
         Try
             Dim frm As FrmBukuBank = OpenScreen(Of FrmBukuBank)("bukubank")
             Assert.IsEmpty(Messages(Sub() frm.CboRekening.Text = "T4REK1"))
-            Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GrdBuku), DataGridView)
+            Dim dgv As DataGridView = Shown(frm.GrdBuku)
             Assert.AreEqual(3, dgv.Rows.Count)
             dgv.CurrentCell = dgv.Rows(1).Cells(1)
-            dgv.Rows(1).Selected = True
-            dgv.Rows(2).Selected = True
-            Assert.IsEmpty(AnsweringYes(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New KeyEventArgs(Keys.Delete)})))
+            Assert.IsEmpty(DeleteRows(frm.GrdBuku, 1, 2))
             Assert.AreEqual(1L, Exec("SELECT COUNT(*) FROM trdbbkfa WHERE norek='T4REK1'"))
             Assert.AreEqual(1L, Exec("SELECT COUNT(*) FROM trhbbkfa h JOIN trdbbkfa d ON d.branch=h.branch AND d.trdate=h.trdate AND d.norek=h.norek WHERE h.norek='T4REK1' AND h.debet=d.debet AND h.credit=d.credit"))
         Finally
@@ -457,6 +455,19 @@ Public Class G4JobsTests
             Exec("DELETE FROM sdb_sms WHERE trno BETWEEN 940001 AND 940002")
         End Try
     End Sub
+    ''' <summary>The rows of today's receivables report for the salesperson typed in, which shows no
+    ''' message.</summary>
+    Private Function ReceivablesRows(ByVal strsales As String) As DataRowCollection
+        Dim frm As FrmAR = OpenScreen(Of FrmAR)("LapPiutangAR")
+        frm.DTPTgl1.Value = Now.Date
+        frm.DTPTgl2.Value = Now.Date
+        Assert.IsEmpty(Messages(Sub()
+                                    frm.CBoSales.Text = strsales
+                                    frm.BtnPreview.PerformClick()
+                                End Sub))
+        Return ReportData(frm.CRptV).Tables("DtAR").Rows
+    End Function
+
     <Test>
     Public Sub ReceivablesReportShowsTheInvoiceAndItsCashReceipt()
         Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
@@ -464,14 +475,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO trharfa (branch, trno, trdate, cd_sales, cash, penerimaan) VALUES ('01', 940002, @p0, 'T4SL', 200000, 200000)", Now.Date)
         Exec("INSERT INTO trdarfa (branch, trno, cash, pembayaran, inv_cons, inv_no, type_cust, cd_cust) VALUES ('01', 940002, 200000, 200000, 'INV', 940001, '3', 'T4C1')")
         Try
-            Dim frm As FrmAR = OpenScreen(Of FrmAR)("LapPiutangAR")
-            frm.DTPTgl1.Value = Now.Date
-            frm.DTPTgl2.Value = Now.Date
-            Assert.IsEmpty(Messages(Sub()
-                                        frm.CBoSales.Text = "T4 Sales"
-                                        frm.BtnPreview.PerformClick()
-                                    End Sub))
-            Dim rows As DataRowCollection = ReportData(frm.CRptV).Tables("DtAR").Rows
+            Dim rows As DataRowCollection = ReceivablesRows("T4 Sales")
             Assert.AreEqual(1, rows.Count)
             Assert.AreEqual({"T4 Sales", "T4F1", "INV.940001"}, {rows(0)("sales"), rows(0)("nofaktur"), rows(0)("no_inv")})
             Assert.AreEqual({500000D, 200000D, 0D}, {rows(0)("rpjual"), rows(0)("rpkas"), rows(0)("rpbank")})
@@ -489,14 +493,7 @@ Public Class G4JobsTests
         Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
         Exec("INSERT INTO trhinvfa (branch, trno, trdate, type_cust, cd_cust, type_sales, cd_sales, no_faktur, tagihan) VALUES ('01', 940001, @p0, '3', 'T4C1', '4', 'T4SL', 'T4F1', 500000)", Now.Date)
         Try
-            Dim frm As FrmAR = OpenScreen(Of FrmAR)("LapPiutangAR")
-            frm.DTPTgl1.Value = Now.Date
-            frm.DTPTgl2.Value = Now.Date
-            Assert.IsEmpty(Messages(Sub()
-                                        frm.CBoSales.Text = "T4 Nobody"
-                                        frm.BtnPreview.PerformClick()
-                                    End Sub))
-            Dim rows As DataRow() = ReportData(frm.CRptV).Tables("DtAR").Rows.Cast(Of DataRow).Where(Function(r) r("no_inv").Equals("INV.940001")).ToArray
+            Dim rows As DataRow() = ReceivablesRows("T4 Nobody").Cast(Of DataRow).Where(Function(r) r("no_inv").Equals("INV.940001")).ToArray
             Assert.AreEqual({"T4 Sales"}, rows.Select(Function(r) r("sales")).ToArray)
         Finally
             Exec("DELETE FROM trhinvfa WHERE trno=940001")

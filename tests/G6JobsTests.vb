@@ -571,13 +571,10 @@ Public Class G6JobsTests
             Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNik, Keys.Enter)))
             frm.TabCtrl.ActiveTab = frm.TabCtrl.Tabs(1)
             frm.TabCtr1.ActiveTab = frm.TabCtr1.Tabs(0)
-            Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GrdFormal), DataGridView)
+            Dim dgv As DataGridView = Shown(frm.GrdFormal)
             Assert.AreEqual(2, dgv.Rows.Count)
-            ' The user selects both rows and presses Delete, then answers Yes.
             dgv.CurrentCell = dgv.Rows(0).Cells(1)
-            dgv.Rows(0).Selected = True
-            dgv.Rows(1).Selected = True
-            Assert.IsEmpty(AnsweringYes(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New KeyEventArgs(Keys.Delete)})))
+            Assert.IsEmpty(DeleteRows(frm.GrdFormal, 0, 1))
             Assert.AreEqual(0, frm.GrdFormal.Rows.Count)
             Assert.AreEqual(0L, ExecIn(StrdbPersonalia, "select count(*) from apk_pformal where branch=@p0 and nik='96004'", strgbra))
             frm.Close()

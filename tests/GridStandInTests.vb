@@ -8,11 +8,6 @@ Imports Infragistics.Win.UltraWinGrid
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class GridStandInTests
 
-    ''' <summary>The DataGridView in which the stand-in grid shows its rows.</summary>
-    Private Shared Function Shown(ByVal ugrid As UltraGridBase) As DataGridView
-        Return CType(GetType(UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ugrid), DataGridView)
-    End Function
-
     ''' <summary>Key messages pass the control's preprocessing (Tab, Enter), as in the program's message loop, which Application.DoEvents skips.</summary>
     Private Class KeyPreprocessing
         Implements IMessageFilter

@@ -122,14 +122,21 @@ Public Class InvoiceOwedTests
         Assert.AreEqual({4900D, 2900D}, rows.Select(Function(r) CDec(r(12))).ToArray)
     End Sub
 
-    <Test>
-    Public Sub ReceiptLowersWhatItsInvoiceAndOpeningArOweAndItsDeletePutsItBack()
+    ''' <summary>A new receipt with T14 Sales picked, who owes invoice 940141 (4,000) and opening AR
+    ''' 940142 (750,000).</summary>
+    Private Function NewReceipt() As FrmPenerimaan
         Exec("INSERT INTO trhinvfa (branch, trno, trdate, type_cust, cd_cust, type_sales, cd_sales, no_faktur, tagihan, pay_credit) VALUES ('01', 940141, @p0, '3', 'T14C', '4', 'T14S', 'T14F', 4000, 4000)", Now.Date)
         Exec("INSERT INTO trdinvfa (branch, trno, product, location, qty, price) VALUES ('01', 940141, 'T14A', 'T14L', 4, 1000)")
         Exec("INSERT INTO trharsafa (branch, trno, trdate, cd_sales, tagihan) VALUES ('01', 940142, @p0, 'T14S', 750000)", Now.Date)
         Dim frm As FrmPenerimaan = OpenScreen(Of FrmPenerimaan)("terima")
         Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
         Assert.IsEmpty(Messages(Sub() frm.CboSales.Text = "T14 Sales"))
+        Return frm
+    End Function
+
+    <Test>
+    Public Sub ReceiptLowersWhatItsInvoiceAndOpeningArOweAndItsDeletePutsItBack()
+        Dim frm As FrmPenerimaan = NewReceipt()
         Assert.AreEqual(2, frm.DTAR.Rows.Count)
         Dim texts As List(Of String) = ClickTool(frm, "save")
         StringAssert.Contains("telah disimpan", String.Join(vbLf, texts))
@@ -150,21 +157,14 @@ Public Class InvoiceOwedTests
 
     <Test>
     Public Sub ReceiptLinesSelectedTogetherAndDeletedLeaveTheDatabase()
-        Exec("INSERT INTO trhinvfa (branch, trno, trdate, type_cust, cd_cust, type_sales, cd_sales, no_faktur, tagihan, pay_credit) VALUES ('01', 940141, @p0, '3', 'T14C', '4', 'T14S', 'T14F', 4000, 4000)", Now.Date)
-        Exec("INSERT INTO trdinvfa (branch, trno, product, location, qty, price) VALUES ('01', 940141, 'T14A', 'T14L', 4, 1000)")
-        Exec("INSERT INTO trharsafa (branch, trno, trdate, cd_sales, tagihan) VALUES ('01', 940142, @p0, 'T14S', 750000)", Now.Date)
-        Dim frm As FrmPenerimaan = OpenScreen(Of FrmPenerimaan)("terima")
-        Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
-        Assert.IsEmpty(Messages(Sub() frm.CboSales.Text = "T14 Sales"))
+        Dim frm As FrmPenerimaan = NewReceipt()
         StringAssert.Contains("telah disimpan", String.Join(vbLf, ClickTool(frm, "save")))
         Dim trno As Object = Exec("SELECT trno FROM trharfa WHERE branch='01' AND cd_sales='T14S'")
         Try
             frm.TBoxNo.Text = trno.ToString
             Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
             Assert.AreEqual(2, frm.DTAR.Rows.Count)
-            Dim shown As DataGridView = CType(GetType(UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GrdAR), DataGridView)
-            shown.Rows(0).Selected = True : shown.Rows(1).Selected = True
-            Dim texts As List(Of String) = AnsweringYes(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(shown, {New KeyEventArgs(Keys.Delete)}))
+            Dim texts As List(Of String) = DeleteRows(frm.GrdAR, 0, 1)
             Assert.IsEmpty(texts, String.Join(vbLf, texts))
             Assert.AreEqual(0, frm.DTAR.Rows.Count)
             Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdarfa WHERE branch='01' AND trno=@p0", trno))

@@ -258,6 +258,19 @@ Public Class ReportsSettingsTests
                         End Sub)
     End Function
 
+    ''' <summary>Set GAGAL fails the branch's pending order and gives its total back to the
+    ''' salesperson's deposit limit; ReTOPUP queues it again and takes the total back.</summary>
+    Private Sub FailsAndTopsUpAgain(ByVal frm As FrmApiSdTrx, ByVal strbra As String, ByVal inttrno As Integer)
+        Dim msgs As List(Of String) = OrderAction(frm, frm.SetTransaksiGAGALToolStripMenuItem1)
+        Assert.IsFalse(msgs.Any(Function(m) m.Contains("Error")), String.Join("|", msgs))
+        Assert.AreEqual("G", Exec("select status from sdb_sms where branch=@p0 and trno=@p1", strbra, inttrno))
+        Assert.AreEqual(130000D, Exec("select deposit_limit from api_sales_ar_limit where branch=@p0 and code='T15S'", strbra))
+        msgs = OrderAction(frm, frm.SetReTopupToolStripMenuItem1)
+        Assert.IsFalse(msgs.Any(Function(m) m.Contains("Error")), String.Join("|", msgs))
+        Assert.AreEqual("P", Exec("select status from sdb_sms where branch=@p0 and trno=@p1", strbra, inttrno))
+        Assert.AreEqual(100000D, Exec("select deposit_limit from api_sales_ar_limit where branch=@p0 and code='T15S'", strbra))
+    End Sub
+
     <Test>
     Public Sub TransaksiListFailsAPendingOrderAndTopsItUpAgain()
         Exec("insert into api_sales_ar_limit (`branch`,`code`,`deposit_limit`) values ('01','T15S',100000)")
@@ -265,15 +278,7 @@ Public Class ReportsSettingsTests
         Dim frm As FrmApiSdTrx = OpenScreen(Of FrmApiSdTrx)("apisd2")
         Try
             frm.DtpTrx.Value = Today.AddDays(-1)
-            Dim msgs As List(Of String) = OrderAction(frm, frm.SetTransaksiGAGALToolStripMenuItem1)
-            Assert.IsFalse(msgs.Any(Function(m) m.Contains("Error")), String.Join("|", msgs))
-            ' The failed order's total goes back into the salesperson's deposit.
-            Assert.AreEqual("G", Exec("select status from sdb_sms where branch='01' and trno=95161"))
-            Assert.AreEqual(130000D, Exec("select deposit_limit from api_sales_ar_limit where branch='01' and code='T15S'"))
-            msgs = OrderAction(frm, frm.SetReTopupToolStripMenuItem1)
-            Assert.IsFalse(msgs.Any(Function(m) m.Contains("Error")), String.Join("|", msgs))
-            Assert.AreEqual("P", Exec("select status from sdb_sms where branch='01' and trno=95161"))
-            Assert.AreEqual(100000D, Exec("select deposit_limit from api_sales_ar_limit where branch='01' and code='T15S'"))
+            FailsAndTopsUpAgain(frm, "01", 95161)
         Finally
             frm.Close()
             Exec("delete from sdb_sms where branch='01' and trno=95161")
@@ -291,14 +296,7 @@ Public Class ReportsSettingsTests
         Try
             frm.DtpTrx.Value = Today.AddDays(-1)
             frm.CboBra.Text = "T15 Cabang"
-            Dim msgs As List(Of String) = OrderAction(frm, frm.SetTransaksiGAGALToolStripMenuItem1)
-            Assert.IsFalse(msgs.Any(Function(m) m.Contains("Error")), String.Join("|", msgs))
-            Assert.AreEqual("G", Exec("select status from sdb_sms where branch='T15B' and trno=95162"))
-            Assert.AreEqual(130000D, Exec("select deposit_limit from api_sales_ar_limit where branch='T15B' and code='T15S'"))
-            msgs = OrderAction(frm, frm.SetReTopupToolStripMenuItem1)
-            Assert.IsFalse(msgs.Any(Function(m) m.Contains("Error")), String.Join("|", msgs))
-            Assert.AreEqual("P", Exec("select status from sdb_sms where branch='T15B' and trno=95162"))
-            Assert.AreEqual(100000D, Exec("select deposit_limit from api_sales_ar_limit where branch='T15B' and code='T15S'"))
+            FailsAndTopsUpAgain(frm, "T15B", 95162)
         Finally
             frm.Close()
             Exec("delete from sdb_sms where branch='T15B' and trno=95162")

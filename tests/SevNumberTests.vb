@@ -161,6 +161,15 @@ Public Class SevNumberTests
         Assert.AreEqual(triggersBefore, Triggers())
     End Sub
 
+    ''' <summary>Ticks SD 0812001 on msev's "Gabung" tab and merges it into 0812002.</summary>
+    Private Sub MergeIntoSecondSd()
+        Dim frm As FrmSEV = OpenScreen(Of FrmSEV)("msev")
+        frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("5")
+        frm.ChkLBoxSDE.SetItemChecked(frm.ChkLBoxSDE.Items.Cast(Of String).ToList.FindIndex(Function(s) s.EndsWith("0812001")), True)
+        frm.CBoxkeSDe.Text = frm.CBoxkeSDe.Items.Cast(Of String).Single(Function(s) s.EndsWith("0812002"))
+        Assert.AreEqual({": Proses Penggabungan Berhasil"}, AnsweringYes(Sub() frm.BtnGabung.PerformClick()))
+    End Sub
+
     ''' <summary>"Gabung" of SD 0812001 into 0812002: its RS number and the customer under it stand
     ''' under 0812002 as well, the old ones marked with a leading 1, as are the goods out to the RS
     ''' number (WKS 002) and the goods in to an RS (jenis_sev 3) on the SD.</summary>
@@ -171,11 +180,7 @@ Public Class SevNumberTests
         Exec("INSERT INTO trhsinfa (branch, trno, trdate, jenis_sin, type, fr_msisdn, to_msisdn) VALUES ('01', 1, CURDATE(), '2', '002', '0812001', '0815031')")
         Exec("INSERT INTO trhsrnfa (branch, trno, trdate, jenis_srn, jenis_sev, msisdn) VALUES ('01', 1, CURDATE(), '2', '3', '0812001')")
 
-        Dim frm As FrmSEV = OpenScreen(Of FrmSEV)("msev")
-        frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("5")
-        frm.ChkLBoxSDE.SetItemChecked(frm.ChkLBoxSDE.Items.Cast(Of String).ToList.FindIndex(Function(s) s.EndsWith("0812001")), True)
-        frm.CBoxkeSDe.Text = frm.CBoxkeSDe.Items.Cast(Of String).Single(Function(s) s.EndsWith("0812002"))
-        Assert.AreEqual({": Proses Penggabungan Berhasil"}, AnsweringYes(Sub() frm.BtnGabung.PerformClick()))
+        MergeIntoSecondSd()
 
         Assert.AreEqual({"0812001|10815031", "0812002|0815031"}, Exec("SELECT GROUP_CONCAT(msisdn_sd, '|', msisdn ORDER BY msisdn_sd) FROM master_sev_rs WHERE name='T31 RS'").ToString.Split(","c))
         Assert.AreEqual({"0812001|10815031", "0812002|0815031"}, Exec("SELECT GROUP_CONCAT(msisdn1, '|', msisdn2 ORDER BY msisdn1) FROM master_customer_sev WHERE cd_cust='T31C'").ToString.Split(","c))
@@ -191,11 +196,7 @@ Public Class SevNumberTests
         Exec("INSERT INTO trdinvfb (branch, trno, topup_type, from_MSISDN, to_MSISDN, Qty, bayar) VALUES ('01', 1, '5', '0815031', '0816031', 10000, 10000)")
         Exec("INSERT INTO trhsrnefb (branch, trno, trdate, `to`, to_MSISDN, Qty) VALUES ('01', 1, CURDATE(), '3', '0815031', 5000)")
 
-        Dim frm As FrmSEV = OpenScreen(Of FrmSEV)("msev")
-        frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("5")
-        frm.ChkLBoxSDE.SetItemChecked(frm.ChkLBoxSDE.Items.Cast(Of String).ToList.FindIndex(Function(s) s.EndsWith("0812001")), True)
-        frm.CBoxkeSDe.Text = frm.CBoxkeSDe.Items.Cast(Of String).Single(Function(s) s.EndsWith("0812002"))
-        Assert.AreEqual({": Proses Penggabungan Berhasil"}, AnsweringYes(Sub() frm.BtnGabung.PerformClick()))
+        MergeIntoSecondSd()
 
         Assert.AreEqual("10815031", Exec("SELECT from_msisdn FROM trdinvfb WHERE branch='01' AND trno=1"))
         Assert.AreEqual("10815031", Exec("SELECT to_msisdn FROM trhsrnefb WHERE branch='01' AND trno=1"))

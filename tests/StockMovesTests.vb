@@ -129,9 +129,7 @@ Public Class StockMovesTests
         ClickDone(frm, "save", "telah disimpan")
         frm.TBoxNo.Text = Exec("SELECT MAX(trno) FROM trhsafa WHERE branch='01'").ToString
         Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
-        Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.GrdSA), DataGridView)
-        dgv.Rows(0).Selected = True : dgv.Rows(1).Selected = True
-        Assert.IsEmpty(AnsweringYes(Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New KeyEventArgs(Keys.Delete)})))
+        Assert.IsEmpty(DeleteRows(frm.GrdSA, 0, 1))
         Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdsafa WHERE branch='01'"))
         Assert.AreEqual({0D, 0D}, {Stock("P001"), Stock("P002")})
     End Sub

@@ -155,9 +155,28 @@ Public Module TestDb
         GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(key)})
     End Sub
 
+    ''' <summary>The DataGridView in which the stand-in grid shows its rows.</summary>
+    Public Function Shown(ByVal ugrid As Infragistics.Win.UltraWinGrid.UltraGridBase) As DataGridView
+        Return CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ugrid), DataGridView)
+    End Function
+
+    ''' <summary>The user selects the grid's rows by their row selectors and presses Delete, answering
+    ''' Yes; returns the texts of the other boxes, as AnsweringYes does.</summary>
+    Public Function DeleteRows(ByVal ugrid As Infragistics.Win.UltraWinGrid.UltraGridBase, ParamArray introws() As Integer) As List(Of String)
+        Dim dgv As DataGridView = Shown(ugrid)
+        dgv.ClearSelection()
+        For Each introw As Integer In introws
+            dgv.Rows(introw).Selected = True
+        Next
+        Return AnsweringYes(Sub()
+                                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New KeyEventArgs(Keys.Delete)})
+                                Application.DoEvents()
+                            End Sub)
+    End Function
+
     ''' <summary>Types text into a cell of the grid's editor, as a user does.</summary>
     Public Sub TypeIn(ByVal ugrid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal introw As Integer, ByVal intcol As Integer, ByVal strtext As String)
-        Dim dgv As DataGridView = CType(GetType(Infragistics.Win.UltraWinGrid.UltraGridBase).GetField("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ugrid), DataGridView)
+        Dim dgv As DataGridView = Shown(ugrid)
         dgv.CurrentCell = dgv.Rows(introw).Cells(intcol)
         dgv.BeginEdit(True)
         dgv.EditingControl.Text = strtext
