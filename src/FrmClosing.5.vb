@@ -256,11 +256,11 @@ Partial Public Class FrmClosing
                         End If
                         cmd = New MySqlCommand(StrSQL, mycon)
                         ' The value is in seconds and allows large tables to be copied in one
-                        ' statement. A table that fails is skipped without a message.
+                        ' statement. A table that fails is reported and then skipped.
                         cmd.CommandTimeout = 10000
                         cmd.ExecuteNonQuery()
                     Catch ex As Exception
-
+                        MessageBox.Show("ERROR CODE " & tables & " : " & ex.Message)
                     End Try
                 Next
             Catch ex As Exception
@@ -341,12 +341,16 @@ Partial Public Class FrmClosing
             Try
                 mycon.Open()
                 For I = 0 To DtTable.Rows.Count - 1
-                    ' Procedures have no per-item Try. One failure leaves this block, which skips
-                    ' the remaining procedures and all triggers.
-                    If DtTable.Rows(I)(1) <> "" Then
-                        cmd = New MySqlCommand(DtTable.Rows(I)(1), mycon)
-                        cmd.ExecuteNonQuery()
-                    End If
+                    ' Each procedure is tried on its own, so one failure is reported and does not
+                    ' stop the remaining procedures or the triggers.
+                    Try
+                        If DtTable.Rows(I)(1) <> "" Then
+                            cmd = New MySqlCommand(DtTable.Rows(I)(1), mycon)
+                            cmd.ExecuteNonQuery()
+                        End If
+                    Catch ex As Exception
+                        MessageBox.Show("ERROR CODE " & DtTable.Rows(I)(0).ToString & " : " & ex.Message)
+                    End Try
                 Next
                 ' Each trigger is tried on its own, so one failure does not stop the others.
                 For I = 0 To DtTriggers.Rows.Count - 1
