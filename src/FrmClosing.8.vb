@@ -80,6 +80,7 @@ Partial Public Class FrmClosing
                     End Select
                 End If
             Loop
+            objrd.Close()
         Catch ex As Exception
             ' A read error only shows a message, and the export goes on with the tables parsed so
             ' far.
@@ -102,10 +103,10 @@ Partial Public Class FrmClosing
 
         mycon = o_key.F_con(Strsvr, strusr, strpass, StrdbMain)
 
+        Dim objwrt As StreamWriter = Nothing
         Try
             mycon.Open()
 
-            Dim objwrt As StreamWriter
             objwrt = New StreamWriter(strpath6)
 
             For Each dr In dt.Rows
@@ -230,6 +231,7 @@ Partial Public Class FrmClosing
             End If
 
         Catch ex As Exception
+            If objwrt IsNot Nothing Then objwrt.Close()
             MessageBox.Show("Error Code : " + ex.Message)
         End Try
 
