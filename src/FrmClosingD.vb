@@ -99,12 +99,14 @@ Public Class FrmClosingD
 
                 End Try
             Loop
+            dr.Close()
 
             ChkLBox.ClearSelected()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
+        cn.Close()
         Me.Cursor = Cursors.Default
 
     End Sub
