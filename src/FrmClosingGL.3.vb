@@ -416,7 +416,7 @@ Partial Public Class FrmClosingGL
                 End While
                 dr.Close()
             Catch ex As Exception
-
+                MessageBox.Show("Error Code " & ex.Message)
             End Try
 
             conn.Close()
