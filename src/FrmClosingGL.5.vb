@@ -334,6 +334,9 @@ Partial Public Class FrmClosingGL
 
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)
+            CrCon.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         CrCon.Close()
 
@@ -361,6 +364,7 @@ Partial Public Class FrmClosingGL
                 drr(19) = jumnoreff
             Else
                 jumnoreff = 1
+                rugi = 0
                 noreff4 = drr(20).ToString.Trim
                 Select Case drr(16).ToString.Trim
                     Case "D"
@@ -387,6 +391,7 @@ Partial Public Class FrmClosingGL
         Next
 
         Dim drr1 As DataRow
+        noreff2 = ""
 
         ' Only the first row of each run of equal account values in this order is kept. The rest
         ' are marked deleted, and the Select calls below skip deleted rows.
@@ -462,21 +467,23 @@ Partial Public Class FrmClosingGL
 
             ' With no non-zero balances the existing next-period rows are left untouched.
             If saldoRows.Count > 0 Then
+                Dim trans As MySqlTransaction = Nothing
                 Try
                     CrCon.Open()
+                    trans = CrCon.BeginTransaction()
                     ' This logged DELETE is prepended so the log reads in execution order.
                     strsql = "DELETE FROM `saldo_rekening` WHERE branch='" & strgbra & "' and year(period)=" & years & " and month(period)=" & months & "; commit;"
                     RTBoxSql.Text = strsql & vbNewLine & RTBoxSql.Text
                     ' Existing next-period balances for the branch are removed first. Running the
                     ' closing again then replaces them instead of duplicating them.
-                    cmd = New MySqlCommand("DELETE FROM `saldo_rekening` WHERE branch=@branch and year(period)=@year and month(period)=@month", CrCon)
+                    cmd = New MySqlCommand("DELETE FROM `saldo_rekening` WHERE branch=@branch and year(period)=@year and month(period)=@month", CrCon, trans)
                     cmd.Parameters.AddWithValue("@branch", strgbra)
                     cmd.Parameters.AddWithValue("@year", years)
                     cmd.Parameters.AddWithValue("@month", months)
                     cmd.CommandTimeout = 1000
                     cmd.ExecuteNonQuery()
                     For Each saldo As Object() In saldoRows
-                        cmd = New MySqlCommand("INSERT INTO `saldo_rekening` (`user_edit`,grpe,branch,period,norek,debet,kredit) values(@user,@grp,@branch,@period,@norek,@debet,@kredit)", CrCon)
+                        cmd = New MySqlCommand("INSERT INTO `saldo_rekening` (`user_edit`,grpe,branch,period,norek,debet,kredit) values(@user,@grp,@branch,@period,@norek,@debet,@kredit)", CrCon, trans)
                         cmd.Parameters.AddWithValue("@user", strusr)
                         cmd.Parameters.AddWithValue("@grp", strgrp)
                         cmd.Parameters.AddWithValue("@branch", strgbra)
@@ -487,7 +494,15 @@ Partial Public Class FrmClosingGL
                         cmd.CommandTimeout = 1000
                         cmd.ExecuteNonQuery()
                     Next
+                    trans.Commit()
                 Catch ex As Exception
+                    If trans IsNot Nothing Then
+                        Try
+                            trans.Rollback()
+                        Catch
+                        End Try
+                    End If
+                    MessageBox.Show("Error Code " & ex.Message)
                 End Try
 
                 CrCon.Close()
