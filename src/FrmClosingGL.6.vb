@@ -32,6 +32,9 @@ Partial Public Class FrmClosingGL
             DaperiodeGL.Parameters.AddWithValue("@month", CboPeriode1.ActiveRow.Cells(2).Value)
             DaperiodeGL.ExecuteNonQuery()
         Catch ex As Exception
+            DbconGL.Close()
+            MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
         DbconGL.Close()
         MessageBox.Show("Periode " & CboPeriode1.Text & " telah di Re-Opened")
@@ -106,6 +109,7 @@ Partial Public Class FrmClosingGL
             Loop
             DrperiodeGL.Close()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
         DbconGL.Close()
     End Sub
