@@ -437,6 +437,9 @@ Partial Public Class FrmClosingGL
             rd_.Close()
         Catch myerror As Exception
             MessageBox.Show("Error Code " & myerror.Message)
+            cnd_.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         ' The connection is closed here and reopened only if there is something to write.
@@ -446,7 +449,7 @@ Partial Public Class FrmClosingGL
         RTBoxSql.Text = ""
 
         Dim L_Rugilaba As Decimal
-        ' Only a positive result is written below. Zero or a negative result adds no row.
+        ' A profit is written below as credit and a loss as debit. Zero adds no row.
         L_Rugilaba = OLDRugilaba()
 
         strperiode = CboPeriode.ActiveRow.Cells(1).Value
@@ -470,23 +473,25 @@ Partial Public Class FrmClosingGL
 
         '---------------------------LR thn berjalan----------------------------------------------------
 
-        If L_Rugilaba > 0 Then 'laba pasti masuk kredit
+        If L_Rugilaba <> 0 Then 'laba pasti masuk kredit
             ' When the new period is January the amount goes to the account in Strlrthnditahan,
-            ' otherwise to the one in Strlrthnberjalan. It is always posted as credit with debit
-            ' 0.
+            ' otherwise to the one in Strlrthnberjalan. A profit is posted as credit and a loss
+            ' as debit.
             If stremon = 1 Then
                 ' Every INSERT shares one command and one parameter list. The idxRow suffix gives
                 ' each statement its own names, such as @norek0 and @kredit0, then @norek1 and so
                 ' on. idxRow must grow after every queued statement.
-                strSql = "INSERT INTO `saldo_rekening` (`user_edit`,grpe,branch,period,norek,debet,kredit) values(@user,@grp,@branch,@period,@norek" & idxRow & ",0,@kredit" & idxRow & ") ;"
+                strSql = "INSERT INTO `saldo_rekening` (`user_edit`,grpe,branch,period,norek,debet,kredit) values(@user,@grp,@branch,@period,@norek" & idxRow & ",@debet" & idxRow & ",@kredit" & idxRow & ") ;"
                 cmd_.Parameters.AddWithValue("@norek" & idxRow, Strlrthnditahan)
-                cmd_.Parameters.AddWithValue("@kredit" & idxRow, L_Rugilaba)
+                cmd_.Parameters.AddWithValue("@debet" & idxRow, IIf(L_Rugilaba < 0, -L_Rugilaba, 0D))
+                cmd_.Parameters.AddWithValue("@kredit" & idxRow, IIf(L_Rugilaba > 0, L_Rugilaba, 0D))
                 idxRow += 1
                 RTBoxSql.AppendText(strSql & vbNewLine) 'isi dgn daftar query
             Else
-                strSql = "INSERT INTO `saldo_rekening` (`user_edit`,grpe,branch,period,norek,debet,kredit) values(@user,@grp,@branch,@period,@norek" & idxRow & ",0,@kredit" & idxRow & ") ;"
+                strSql = "INSERT INTO `saldo_rekening` (`user_edit`,grpe,branch,period,norek,debet,kredit) values(@user,@grp,@branch,@period,@norek" & idxRow & ",@debet" & idxRow & ",@kredit" & idxRow & ") ;"
                 cmd_.Parameters.AddWithValue("@norek" & idxRow, Strlrthnberjalan)
-                cmd_.Parameters.AddWithValue("@kredit" & idxRow, L_Rugilaba)
+                cmd_.Parameters.AddWithValue("@debet" & idxRow, IIf(L_Rugilaba < 0, -L_Rugilaba, 0D))
+                cmd_.Parameters.AddWithValue("@kredit" & idxRow, IIf(L_Rugilaba > 0, L_Rugilaba, 0D))
                 idxRow += 1
                 RTBoxSql.AppendText(strSql & vbNewLine) 'isi dgn daftar query
             End If
