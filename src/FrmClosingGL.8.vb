@@ -141,12 +141,12 @@ Partial Public Class FrmClosingGL
             SQLq = "select c.`code`,LEFT(b.`norek`,6) AS `norek`,sum(b.`jumlah`) as `nilai`,a.`jenis_jurnal`,c.`name` as namagrp,b1.`jenis_sal`,b1.`name` as namrek" & _
                 " from `trhjbfa` a,`trdjbfa` b left join `master_rek_sub` b1 on (left(b.`norek`,6)=concat(b1.`kd_tbl_rek`,b1.`kd_rek`,b1.`code`)),`master_tabel_rek` c,`master_rek` d where a.`branch`=b.`branch` and a.`trno`=b.`trno`" & _
                 " and left(b.`norek`,1)=d.`kd_tbl_rek` and mid(b.`norek`,2,2)=d.`code` "
-            ' Grouped by the same six-character prefix and jenis_sal as the general journal, so
-            ' its rows merge with rows already in the table.
+            ' Grouped by the same six-character prefix and jenis_sal as the general journal, and
+            ' also by jenis_jurnal, so its rows merge with rows already in the table.
             SQLq = SQLq + " and a.`branch`=@branch and year(a.`trdate`)=@tahun" & _
                 " AND month(a.`trdate`)=@bulan and c.`jenis_rek`='R'" & _
                 " and left(b.`norek`,1)=c.`code`" & _
-                " group by LEFT(b.`norek`,6),b1.`jenis_sal` order by LEFT(b.`norek`,6),b1.`jenis_sal` "
+                " group by LEFT(b.`norek`,6),b1.`jenis_sal`,a.`jenis_jurnal` order by LEFT(b.`norek`,6),b1.`jenis_sal` "
             Rcom = New MySqlCommand(SQLq, Rcon)
             Rcom.Parameters.AddWithValue("@branch", strgbra)
             Rcom.Parameters.AddWithValue("@tahun", CboPeriode.ActiveRow.Cells(1).Value)
@@ -220,7 +220,7 @@ Partial Public Class FrmClosingGL
             SQLq = SQLq + " and a.`branch`=@branch and year(a.`trdate`)=@tahun" & _
                 " AND month(a.`trdate`)=@bulan and b.`jenis_rek`='R'" & _
                 " and left(a.`norek`,1)=b.`code`" & _
-                " group by LEFT(a.`norek`,6),b1.`jenis_sal` order by LEFT(a.`norek`,6),b1.`jenis_sal`"
+                " group by LEFT(a.`norek`,6),b1.`jenis_sal`,a.`jenis_jurnal` order by LEFT(a.`norek`,6),b1.`jenis_sal`"
             Rcom = New MySqlCommand(SQLq, Rcon)
             Rcom.Parameters.AddWithValue("@branch", strgbra)
             Rcom.Parameters.AddWithValue("@tahun", CboPeriode.ActiveRow.Cells(1).Value)
