@@ -100,6 +100,7 @@ Public Class FrmCompany
         ' Blocks saving only when the group has none of the create, edit or delete rights.
         If intCreate = 0 And intEdit = 0 And intDelete = 0 Then
             MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
+            Cursor = Cursors.Default
             Exit Sub
         End If
         If TBoxkode.Text.Trim = "" Then ErrProv.SetError(TBoxkode, "Kode tidak boleh kosong") : myflag = True
@@ -269,9 +270,11 @@ Public Class FrmCompany
             End If
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MyConn.Close()
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
-        ' Runs whether or not the Try failed. Pclear then empties the form even after an error, so
-        ' unsaved input is lost.
+        ' Runs only when the Try succeeded. After an error the form keeps the typed input.
         MyConn.Close()
         Cursor = Cursors.Default
         Pclear()
@@ -323,7 +326,7 @@ Public Class FrmCompany
                     ' No existing code matched. The form switches to a new record but keeps the
                     ' typed code, and the snapshot is reset so every field counts as changed.
                     If myFlag = False Then
-                        TBarM.Tools(1).SharedProps.Enabled = True : TBarM.Tools(2).SharedProps.Enabled = False
+                        TBarM.Tools(1).SharedProps.Enabled = (intCreate = 1) : TBarM.Tools(2).SharedProps.Enabled = False
                         ErrProv.Clear()
                         Boobaru = True
                         TBoxNama.Text = ""
