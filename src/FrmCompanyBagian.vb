@@ -67,6 +67,7 @@ Public Class FrmCompanyBagian
         Me.TBarM.Tools(1).SharedProps.Enabled = False
         Me.TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         OldStrkode = ""
@@ -75,6 +76,7 @@ Public Class FrmCompanyBagian
     End Sub
 
     Private Sub BtnUNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUNew.Click
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         OldStrkode = ""
@@ -226,6 +228,9 @@ Public Class FrmCompanyBagian
             End If
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         mycn.Close()
