@@ -62,6 +62,7 @@ Public Class FrmCompanyBank
         ErrProv.Clear()
 
 
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         TBoxRem.Text = ""
@@ -75,9 +76,10 @@ Public Class FrmCompanyBank
     End Sub
 
     ''' <summary>
-    ''' Starts a new entry. Unlike Pclear, this sets boobaru to True and enables Save.
+    ''' Starts a new entry. Like Pclear, this sets boobaru to True; unlike Pclear, it also enables Save.
     ''' </summary>
     Private Sub BtnUNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUNew.Click
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         TBoxRem.Text = ""
@@ -86,7 +88,6 @@ Public Class FrmCompanyBank
         OldStrnama = ""
         OldStrrem = ""
         OldStrNoRek = ""
-        boobaru = True
         TBarM.Tools.Item(1).SharedProps.Enabled = True
         TBarM.Tools.Item(2).SharedProps.Enabled = False
         ErrProv.Clear()
@@ -273,8 +274,8 @@ Public Class FrmCompanyBank
         mycn1.Close()
 
         Cursor = Cursors.Default
-        ' The form is cleared after every attempt, including a failed one. Pclear leaves boobaru
-        ' as it was; only BtnUNew, Load and row activation set it.
+        ' The form is cleared after every attempt, including a failed one. Pclear sets boobaru
+        ' to True, so the cleared form starts a new entry.
         Pclear()
     End Sub
     Private Sub GrdBank_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdBank.AfterRowActivate
