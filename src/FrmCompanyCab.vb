@@ -446,9 +446,9 @@ Public Class FrmCompanyCab
             ' Shown whenever no exception was raised, including when no statement ran.
             If strstat = "D" Then MessageBox.Show(TBoxNama.Text & " telah dihapus ") Else MessageBox.Show(TBoxNama.Text & " telah disimpan")
             ' Only type-1 rows feed DtBra, so the parent list is reloaded only when the saved or
-            ' deleted record is a branch office. RBtn1 still shows that record's type here because
+            ' deleted record is or was a branch office. RBtn1 still shows that record's type here because
             ' Pclear runs afterwards.
-            If RBtn1.Checked = True Then
+            If RBtn1.Checked = True Or (Not Boobaru And OldStrJenis = "1") Then
                 Dim NameDB, NameCode As String
                 DtBra.Rows.Clear()
                 stritem2 = "select name, code from master_branch where `jenis`='1' order by name"
@@ -618,9 +618,9 @@ Public Class FrmCompanyCab
                     Next
 
                     ' An unknown code starts a new record. Every field except the code is cleared,
-                    ' and Save is enabled.
+                    ' and Save is enabled given create rights.
                     If Not CariKode Then
-                        TBarM.Tools(1).SharedProps.Enabled = True
+                        TBarM.Tools(1).SharedProps.Enabled = (intCreate = 1)
                         TBarM.Tools(2).SharedProps.Enabled = False
                         ErrProv.Clear()
                         Boobaru = True
@@ -976,9 +976,9 @@ Public Class FrmCompanyCab
                 ' The type is kept as read. A value outside 1 to 4 leaves the radio buttons
                 ' unchanged.
                 OldStrJenis = IIf(IsDBNull(myread1("jenis")) = True, "", myread1("jenis"))
-                ' OldStrBra is set before CboBra.Text is assigned below. Any ValueChanged raised
-                ' by that assignment therefore compares against the loaded parent and does not
-                ' enable Save.
+                ' OldStrBra is set before CboBra.Text is assigned below, so ValueChanged compares
+                ' against the loaded parent. Clearing the combo may still enable Save, which is
+                ' turned off again after the lookup.
                 OldStrBra = IIf(IsDBNull(myread1("branch1")) = True, "", myread1("branch1"))
                 TBoxNorekGL.Text = IIf(IsDBNull(myread1("rek_piutang_dagang")) = True, "", myread1("rek_piutang_dagang"))
                 TBoxNorekGL1.Text = IIf(IsDBNull(myread1("rek_hutang_dagang")) = True, "", myread1("rek_hutang_dagang"))
@@ -1023,6 +1023,7 @@ Public Class FrmCompanyCab
                         Exit For
                     End If
                 Next
+                TBarM.Tools(1).SharedProps.Enabled = False
 
                 ' Delete becomes available only after a record is loaded, and only with delete
                 ' rights.
@@ -1054,7 +1055,7 @@ Public Class FrmCompanyCab
             Case Keys.Enter
                 TBoxkode.Focus()
             Case Else
-                If "1" <> OldStrJenis Then
+                If "2" <> OldStrJenis Then
                     If (intCreate = 1 And Boobaru) Or (intEdit = 1 And Not Boobaru) Then TBarM.Tools(1).SharedProps.Enabled = True
                 End If
         End Select
@@ -1065,7 +1066,7 @@ Public Class FrmCompanyCab
             Case Keys.Enter
                 TBoxkode.Focus()
             Case Else
-                If "1" <> OldStrJenis Then
+                If "3" <> OldStrJenis Then
                     If (intCreate = 1 And Boobaru) Or (intEdit = 1 And Not Boobaru) Then TBarM.Tools(1).SharedProps.Enabled = True
                 End If
         End Select
@@ -1076,7 +1077,7 @@ Public Class FrmCompanyCab
             Case Keys.Enter
                 TBoxkode.Focus()
             Case Else
-                If "1" <> OldStrJenis Then
+                If "4" <> OldStrJenis Then
                     If (intCreate = 1 And Boobaru) Or (intEdit = 1 And Not Boobaru) Then TBarM.Tools(1).SharedProps.Enabled = True
                 End If
         End Select
