@@ -67,6 +67,7 @@ Public Class FrmCompanyJabatan
         TBarM.Tools(1).SharedProps.Enabled = False
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         OldStrkode = ""
@@ -76,6 +77,7 @@ Public Class FrmCompanyJabatan
     End Sub
 
     Private Sub BtnUNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUNew.Click
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         OldStrkode = ""
