@@ -73,6 +73,7 @@ Public Class FrmCompanyLokasi
         TBarM.Tools(1).SharedProps.Enabled = False
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
+        boobaru = True
         OldStrkode = ""
         TBoxKode.Text = ""
         TBoxNama.Text = ""
@@ -286,7 +287,7 @@ Public Class FrmCompanyLokasi
         OldStrnama = TBoxNama.Text
         OldStrrem = TBoxRem.Text
 
-        ' From here on a save is an UPDATE and delete is allowed, until BtnUNew sets boobaru back.
+        ' From here on a save is an UPDATE and delete is allowed, until BtnUNew or Pclear sets boobaru back.
         boobaru = False
 
         ErrProv.Clear()
