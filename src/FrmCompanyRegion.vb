@@ -80,6 +80,9 @@ Public Class FrmCompanyRegion
         TBarM.Tools.Item(1).SharedProps.Enabled = False
         TBarM.Tools.Item(2).SharedProps.Enabled = False
         ErrProv.Clear()
+        ' boobaru is set before the code box is cleared so that TBoxKode_TextChanged accepts
+        ' the empty code.
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         CboRegion.Text = ""
@@ -298,12 +301,12 @@ Public Class FrmCompanyRegion
             MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
             Exit Sub
         End If
-        If CboRegion.Text.Trim = "" Then
+        If CboRegion.Text.Trim = "" Or CboRegion.ActiveRow Is Nothing Then
             ErrProv.SetError(CboRegion, "Region tidak boleh kosong")
             Boleh = True
         End If
         'utk save tanpa delete
-        If Boleh = True Or boobaru = True And strstat = "D" Then
+        If Boleh = True Then
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
@@ -456,7 +459,7 @@ Public Class FrmCompanyRegion
     End Sub
 
     Private Sub CboRegion_ValueChanged(sender As Object, e As System.EventArgs) Handles CboRegion.ValueChanged
-        If CboRegion.Text.Trim <> "" Then
+        If CboRegion.Text.Trim <> "" AndAlso CboRegion.ActiveRow IsNot Nothing Then
             ' Branch checks are reloaded for the chosen region only for users with create or edit
             ' rights.
             If (intCreate = 1 Or intEdit = 1) And CDbl(TabCtrl.ActiveTab.Key) = 1 Then Call Ptampil1(Strings.Left(CboRegion.ActiveRow.Cells(1).Text, 20).Trim)
