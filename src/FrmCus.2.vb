@@ -235,10 +235,12 @@ Partial Public Class FrmCus
             Case 1 'Save
                 Select Case TabCtrl.ActiveTab.Key
                     Case 6
-                        ' Needs an active row in GrdCus. Cell 1 of that row is passed both to save
-                        ' and to reload the unit tab.
-                        PSavedUnit(GrdCus.ActiveRow.Cells(1).Text)
-                        ptampilUnit(GrdCus.ActiveRow.Cells(1).Text)
+                        ' Runs only with an active row in GrdCus. Cell 1 of that row is passed both
+                        ' to save and to reload the unit tab.
+                        If GrdCus.ActiveRow IsNot Nothing Then
+                            PSavedUnit(GrdCus.ActiveRow.Cells(1).Text)
+                            ptampilUnit(GrdCus.ActiveRow.Cells(1).Text)
+                        End If
                     Case 0, 1, 2
                         PSaved("")
                         Ptampil()
@@ -374,8 +376,10 @@ Partial Public Class FrmCus
 
         Select Case TabCtrl.ActiveTab.Key
             Case 4
-                ' This branch has no row count check, so it needs an active row in GrdCus.
-                PtampilHishP(GrdCus.ActiveRow.Cells(1).Text)
+                ' This branch runs only with an active row in GrdCus.
+                If GrdCus.ActiveRow IsNot Nothing Then
+                    PtampilHishP(GrdCus.ActiveRow.Cells(1).Text)
+                End If
             Case 6
                 If GrdCus.Rows.Count > 0 Then
                     ptampilUnit(GrdCus.ActiveRow.Cells(1).Text)
