@@ -145,6 +145,7 @@ Partial Public Class FrmCus
                     ErrProv.SetError(TBoxKode, " Kode Pelanggan ini sudah ada Invoice, tidak bisa dihapus")
 
                     ConnDB.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
 
@@ -477,7 +478,7 @@ Partial Public Class FrmCus
                     ' With no changed columns no UPDATE runs, but the service-number rows below
                     ' are still processed.
                     If strfield.Trim <> "" Then
-                        strfield = strfield & ",`user_update`=@usr,`user_update`=@grp"
+                        strfield = strfield & ",`user_update`=@usr,`grpu`=@grp"
                         strfield = "UPDATE master_customer SET " & strfield & " WHERE `code`=@code and branch=@branch"
                     End If
                 End If
@@ -581,7 +582,11 @@ Partial Public Class FrmCus
                                     str2 = str2 & ",`msisdn2`=@ms2"
                                 End If
                             End If
-                            str2 = str2 & ",`user_update`=@usr,`grpu`=@grp"
+                            If str2.Trim = "" Then
+                                str2 = "`user_update`=@usr,`grpu`=@grp"
+                            Else
+                                str2 = str2 & ",`user_update`=@usr,`grpu`=@grp"
+                            End If
                             ' The row is found by its loaded numbers, so it can still be matched
                             ' after both numbers have been edited.
                             str2 = "UPDATE master_customer_sev SET " & str2 & " WHERE `msisdn1`=@oldms1 and `msisdn2`=@oldms2 and branch=@branch and cd_cust=@code"
