@@ -122,7 +122,7 @@ Partial Public Class FrmCus
     Private Sub GrdCus_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GrdCus.KeyUp
         ' Commits the typed target before it is read.
         GrdCus.UpdateData()
-        If e.KeyCode = Keys.Enter And GrdCus.ActiveCell.Column.ToString.ToLower = "target" And IsNumeric(GrdCus.ActiveCell.Value) Then
+        If e.KeyCode = Keys.Enter AndAlso GrdCus.ActiveCell IsNot Nothing AndAlso GrdCus.ActiveCell.Column.ToString.ToLower = "target" AndAlso IsNumeric(GrdCus.ActiveCell.Value) Then
             Dim mycon As New MySqlConnection
             Dim mycomd As New MySqlCommand
             mycon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
@@ -135,7 +135,9 @@ Partial Public Class FrmCus
                 mycomd.Parameters.AddWithValue("@code", GrdCus.ActiveRow.Cells(1).Text)
                 mycomd.ExecuteNonQuery()
             Catch ex As Exception
-
+                mycon.Close()
+                MessageBox.Show("Error code: " & ex.Message.ToString)
+                Exit Sub
             End Try
             mycon.Close()
             ' After saving, moves to cell 10 of the next row and sends F2 to edit it, so targets
