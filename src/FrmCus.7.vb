@@ -91,8 +91,8 @@ Partial Public Class FrmCus
             mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
             CBoxTampil.Items.Clear()
             Try
-                ' Any error while loading leaves the list empty with no message. The connection is
-                ' still closed below.
+                ' Any error while loading leaves the list empty and shows a message. The connection
+                ' is still closed below.
                 mycn.Open()
                 mySQL = "select `msisdn`,`name` from master_sev_sd where `branch`=@branch and `jenis`='1' order by name"
                 myCommand = New MySql.Data.MySqlClient.MySqlCommand(mySQL, mycn)
@@ -110,6 +110,7 @@ Partial Public Class FrmCus
                 End While
                 myReader.Close()
             Catch myex As Exception
+                MessageBox.Show("Error Code " & myex.Message)
             End Try
             mycn.Close()
         End If
@@ -190,8 +191,8 @@ Partial Public Class FrmCus
                         myCOn.Open()
                         ' The written status is the opposite of the cell's Value: 1 writes 0,
                         ' anything else writes 1. Only a literal 0 or 1 is concatenated into the
-                        ' SQL. Errors are swallowed, so the grid keeps the new tick even if the
-                        ' update did not run.
+                        ' SQL. Errors are shown and the cell edit is cancelled, so the grid does
+                        ' not keep a tick that was not stored.
                         mySQL = "UPDATE `master_customer` SET `status`=" & If(e.Cell.Value = 1, 0, 1) & " WHERE `branch`=@branch and `code`=@code"
                         myCmd = New MySql.Data.MySqlClient.MySqlCommand(mySQL, myCOn)
                         myCmd.Parameters.AddWithValue("@branch", strgbra)
@@ -200,6 +201,8 @@ Partial Public Class FrmCus
                         myCmd.Parameters.AddWithValue("@code", Me.GrdCus.ActiveRow.Cells(1).Text)
                         myCmd.ExecuteNonQuery()
                     Catch mErr As Exception
+                        MessageBox.Show("Error Code " & mErr.Message)
+                        e.Cell.CancelUpdate()
                     End Try
                     myCOn.Close()
             End Select
