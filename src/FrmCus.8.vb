@@ -41,14 +41,14 @@ Partial Public Class FrmCus
                 xrs = ""
                 xsd = ""
                 Do While reader.Read()
-                    xrs = IIf(IsDBNull(reader.Item("rs")) = True, "", reader.Item("rs")).trim
-                    xproduct = IIf(IsDBNull(reader.Item("nama")) = True, "", reader.Item("nama")).trim
-                    xpemilik = IIf(IsDBNull(reader.Item("pemilik")) = True, "", reader.Item("pemilik")).trim
-                    xsd = IIf(IsDBNull(reader.Item("sd")) = True, "", reader.Item("sd")).trim
-                    xsales = IIf(IsDBNull(reader.Item("sales")) = True, "", reader.Item("sales")).trim
-                    xwilayah = IIf(IsDBNull(reader.Item("wilayah")) = True, "", reader.Item("wilayah")).trim
+                    xrs = IIf(IsDBNull(reader.Item("rs")) = True, "", reader.Item("rs")).ToString.Trim
+                    xproduct = IIf(IsDBNull(reader.Item("nama")) = True, "", reader.Item("nama")).ToString.Trim
+                    xpemilik = IIf(IsDBNull(reader.Item("pemilik")) = True, "", reader.Item("pemilik")).ToString.Trim
+                    xsd = IIf(IsDBNull(reader.Item("sd")) = True, "", reader.Item("sd")).ToString.Trim
+                    xsales = IIf(IsDBNull(reader.Item("sales")) = True, "", reader.Item("sales")).ToString.Trim
+                    xwilayah = IIf(IsDBNull(reader.Item("wilayah")) = True, "", reader.Item("wilayah")).ToString.Trim
 
-                    xhp = IIf(IsDBNull(reader.Item("hp_pemilik")) = True, "", reader.Item("hp_pemilik")).trim
+                    xhp = IIf(IsDBNull(reader.Item("hp_pemilik")) = True, "", reader.Item("hp_pemilik")).ToString.Trim
                     ' Phones are normalized to local form. Empty values and values already
                     ' starting with "0" stay as they are. A leading "62" becomes "0" (for example
                     ' "628123" becomes "08123"), and anything else gets "0" in front ("8123"
@@ -168,6 +168,8 @@ Partial Public Class FrmCus
                                 comMysql.Parameters.AddWithValue("@msisdn2", MyRowx.Item(7))
                                 comMysql.ExecuteNonQuery()
                             Catch ex As Exception
+                                MyRowx.Item(8) = ""
+                                MessageBox.Show("Error Code " & ex.Message)
                             End Try
                         End If
                     End If
@@ -175,7 +177,7 @@ Partial Public Class FrmCus
 
 
             Catch ex As Exception
-
+                MessageBox.Show("Error Code " & ex.Message)
             End Try
             comMdb.Close()
 
@@ -297,6 +299,7 @@ Partial Public Class FrmCus
 
                 Dim xRSP, xn10, xsaldo As String
                 Dim xrs As String = ""
+                Dim xnum As Decimal
 
                 i = 0
                 Do While reader.Read()
@@ -321,7 +324,7 @@ Partial Public Class FrmCus
 
                         ' One sheet row can produce up to three rows, one for each positive Nom5,
                         ' Nom10 and Saldo value, labelled "5", "10" and "SALDO" in column 3.
-                        If IsNumeric(xRSP) AndAlso Integer.Parse(xRSP.Trim) > 0 Then
+                        If IsNumeric(xRSP) AndAlso Decimal.TryParse(xRSP.Trim, System.Globalization.NumberStyles.Any, Nothing, xnum) AndAlso xnum > 0 Then
                             i = i + 1
                             myrow = Me.DtUnitI.NewRow
                             myrow.Item(0) = i
@@ -330,29 +333,29 @@ Partial Public Class FrmCus
                             myrow.Item(1) = ""
                             myrow.Item(2) = xrs.Trim
                             myrow.Item(3) = "5"
-                            myrow.Item(4) = Integer.Parse(xRSP.Trim)
+                            myrow.Item(4) = xnum
                             Me.DtUnitI.Rows.Add(myrow)
                         End If
 
-                        If IsNumeric(xn10) AndAlso Integer.Parse(xn10.Trim) > 0 Then
+                        If IsNumeric(xn10) AndAlso Decimal.TryParse(xn10.Trim, System.Globalization.NumberStyles.Any, Nothing, xnum) AndAlso xnum > 0 Then
                             i = i + 1
                             myrow = Me.DtUnitI.NewRow
                             myrow.Item(0) = i
                             myrow.Item(1) = ""
                             myrow.Item(2) = xrs.Trim
                             myrow.Item(3) = "10"
-                            myrow.Item(4) = Integer.Parse(xn10.Trim)
+                            myrow.Item(4) = xnum
                             Me.DtUnitI.Rows.Add(myrow)
                         End If
 
-                        If IsNumeric(xsaldo) AndAlso Integer.Parse(xsaldo.Trim) > 0 Then
+                        If IsNumeric(xsaldo) AndAlso Decimal.TryParse(xsaldo.Trim, System.Globalization.NumberStyles.Any, Nothing, xnum) AndAlso xnum > 0 Then
                             i = i + 1
                             myrow = Me.DtUnitI.NewRow
                             myrow.Item(0) = i
                             myrow.Item(1) = ""
                             myrow.Item(2) = xrs.Trim
                             myrow.Item(3) = "SALDO"
-                            myrow.Item(4) = Integer.Parse(xsaldo.Trim)
+                            myrow.Item(4) = xnum
                             Me.DtUnitI.Rows.Add(myrow)
                         End If
 
