@@ -17,24 +17,27 @@ Partial Public Class FrmCus
         Dim Tampung As New RichTextBox
         Dim Batchcount As Integer = 0
         Dim Params As New List(Of MySqlParameter)
+        Dim Trans As MySqlTransaction = Nothing
+        Dim Saved As Boolean = False
 
         Conn3 = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
 
         Try
             Conn3.Open()
+            Trans = Conn3.BeginTransaction()
 
             Try
                 ' Every stored limit is removed before the inserts, so the table ends up holding
                 ' only the rows below. An empty grid leaves it empty.
-                Cmd3 = New MySqlCommand("delete from master_customer_max_unit", Conn3)
+                Cmd3 = New MySqlCommand("delete from master_customer_max_unit", Conn3, Trans)
                 Cmd3.ExecuteNonQuery()
             Catch ex As Exception
-
+                Throw
             End Try
 
             For Each datarow In DtUnitI.Rows
                 ' Column 2 must be filled for the row to be saved, yet its value is never written.
-                If datarow(1).ToString.Trim <> "" And datarow(2).ToString.Trim <> "" And datarow(3).ToString.Trim <> "" And datarow(4) > 0 Then
+                If datarow(1).ToString.Trim <> "" AndAlso datarow(2).ToString.Trim <> "" AndAlso datarow(3).ToString.Trim <> "" AndAlso Not IsDBNull(datarow(4)) AndAlso datarow(4) > 0 Then
                     Batchcount = Batchcount + 1
                     Strsql = " INSERT INTO master_customer_max_unit(`user_edit`,`grpe`,`branch`,`cd_cust`,`product`,`qty`)"
                     ' Each row gets its own numbered placeholders, such as @cust3, so the
@@ -47,11 +50,11 @@ Partial Public Class FrmCus
                 ' A full batch carries 500 statements with 6 parameters each, 3000 in all.
                 If Batchcount = 500 Then
                     Try
-                        Cmd3 = New MySqlCommand(Tampung.Text, Conn3)
+                        Cmd3 = New MySqlCommand(Tampung.Text, Conn3, Trans)
                         Cmd3.Parameters.AddRange(Params.ToArray())
                         Cmd3.ExecuteNonQuery()
                     Catch ex As Exception
-
+                        Throw
                     End Try
                     Batchcount = 0
                     Tampung.Text = ""
@@ -61,20 +64,31 @@ Partial Public Class FrmCus
             ' This sends the last partial batch, for example the final 200 of 1200 rows.
             If Tampung.Text <> "" Then
                 Try
-                    Cmd3 = New MySqlCommand(Tampung.Text, Conn3)
+                    Cmd3 = New MySqlCommand(Tampung.Text, Conn3, Trans)
                     Cmd3.Parameters.AddRange(Params.ToArray())
                     Cmd3.ExecuteNonQuery()
                 Catch ex As Exception
-
+                    Throw
                 End Try
             End If
+            Trans.Commit()
+            Saved = True
 
         Catch ex As Exception
-
+            If Trans IsNot Nothing Then
+                Try
+                    Trans.Rollback()
+                Catch
+                End Try
+            End If
+            MessageBox.Show("Error Code " & ex.Message)
         End Try
         Conn3.Close()
+        Tampung.Dispose()
         Cursor = Cursors.Default
-        MessageBox.Show("Data telah disimpan")
+        If Saved Then
+            MessageBox.Show("Data telah disimpan")
+        End If
     End Sub
 
 End Class
