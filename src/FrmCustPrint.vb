@@ -27,7 +27,7 @@ Public Class FrmCustPrint
         Else
             Me.Size = New System.Drawing.Size(ParentMain.Width, 504)
         End If
-        ' Any database error in the Try below is swallowed, which can leave the SD list empty or
+        ' Any database error in the Try below is reported, but can still leave the SD list empty or
         ' partly filled. The SD list is loaded here because SDe is the option checked by default.
         mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         CBoxTampil.Items.Clear()
@@ -62,6 +62,7 @@ Public Class FrmCustPrint
             End While
             MyRead.Close()
         Catch ex As Exception
+            MessageBox.Show("Error code " & ex.Message)
         End Try
         mycn.Close()
 
@@ -120,6 +121,7 @@ Public Class FrmCustPrint
                 MyRead.Close()
 
             Catch ex As Exception
+                MessageBox.Show("Error code " & ex.Message)
             End Try
             mycn.Close()
         End If
@@ -156,6 +158,7 @@ Public Class FrmCustPrint
                 End While
                 MyRead.Close()
             Catch ex As Exception
+                MessageBox.Show("Error code " & ex.Message)
             End Try
             mycn.Close()
         End If
@@ -188,6 +191,7 @@ Public Class FrmCustPrint
                 End While
                 MyRead.Close()
             Catch ex As Exception
+                MessageBox.Show("Error code " & ex.Message)
             End Try
             mycn.Close()
         End If
@@ -765,6 +769,7 @@ Public Class FrmCustPrint
 
 
         Catch ex1 As Exception
+            MessageBox.Show("Error code " & ex1.Message)
         End Try
         mycn.Close()
 
