@@ -129,11 +129,12 @@ Public Class FrmDepositSPPrint
         Me.Cursor = Cursors.WaitCursor
         Dim Cmd As String = ""
         Dim MySQLCmdp As MySqlCommand
-        Dim MySQLReader As MySqlDataReader
+        Dim MySQLReader As MySqlDataReader = Nothing
         Mysqlconn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         Dim DS As New DSPOS
         Dim rptDs As RptFrmDepositSP
         Dim ddr As DataRow
+        Try
         Mysqlconn.Open()
         ' If either box is empty, the other box is ignored and every deposit of the branch is
         ' listed. The @trno parameters are then bound but not used by the query.
@@ -190,5 +191,10 @@ Public Class FrmDepositSPPrint
             CRptV.ShowExportButton = False
         End If
         Me.Cursor = Cursors.Default
+        Finally
+            If MySQLReader IsNot Nothing Then MySQLReader.Close()
+            Mysqlconn.Close()
+            Me.Cursor = Cursors.Default
+        End Try
     End Sub
 End Class
