@@ -23,8 +23,12 @@ Partial Public Class FrmDistribusi
 
             ' Only the day of Dtp1 goes into the name, while Dtp2 gives day, month and year, so a
             ' range spanning months names only the end month.
-            GrdExcelExp.Export(GrdCLuster, "d:\" & strgTitle & "_" & CBoxLaporan.Text.Trim & "_" & strgCabang & "_" & Dtp1.Value.ToString("dd-") & Dtp2.Value.ToString("dd MMM yyyy") & ".xls")
-            MessageBox.Show("Data telah diexport ke d:\" & strgTitle & "_" & CBoxLaporan.Text.Trim & "_" & strgCabang & "_" & Dtp1.Value.ToString("dd-") & Dtp2.Value.ToString("dd MMM yyyy") & ".xls")
+            Try
+                GrdExcelExp.Export(GrdCLuster, "d:\" & strgTitle & "_" & CBoxLaporan.Text.Trim & "_" & strgCabang & "_" & Dtp1.Value.ToString("dd-") & Dtp2.Value.ToString("dd MMM yyyy") & ".xls")
+                MessageBox.Show("Data telah diexport ke d:\" & strgTitle & "_" & CBoxLaporan.Text.Trim & "_" & strgCabang & "_" & Dtp1.Value.ToString("dd-") & Dtp2.Value.ToString("dd MMM yyyy") & ".xls")
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
         End If
     End Sub
 
