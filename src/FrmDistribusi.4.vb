@@ -70,6 +70,7 @@ Partial Public Class FrmDistribusi
         Dim prd_sch As String
         Dim sn_prev As String
         Dim pLen, K As Integer
+        Dim sn_tail As Decimal
         Dim sn_1 As Integer
 
         Try
@@ -119,7 +120,7 @@ Partial Public Class FrmDistribusi
                 trnoss = IIf(IsDBNull(DtReadM.Item("trno")) = True, 0, DtReadM.Item("trno"))
                 prdcd = IIf(IsDBNull(DtReadM.Item("product")) = True, "", DtReadM.Item("product"))
                 custr = IIf(IsDBNull(DtReadM.Item("name")) = True, "", DtReadM.Item("name"))
-                pjmlh = IIf(IsDBNull(DtReadM.Item("qty")) = True, "", DtReadM.Item("qty"))
+                pjmlh = IIf(IsDBNull(DtReadM.Item("qty")) = True, 0, DtReadM.Item("qty"))
                 dstgl = DtReadM.Item("trdate")
                 MyAr = IIf(IsDBNull(DtReadM.Item("sales_area")) = True, "", DtReadM.Item("sales_area"))
                 MySc = IIf(IsDBNull(DtReadM.Item("area")) = True, "", DtReadM.Item("area"))
@@ -252,14 +253,14 @@ Partial Public Class FrmDistribusi
                                     prd_sch = ""
                             End Select
                             ' These are the group rules for extending the current run.
-                            If dstgl = dsss.Tables("MyTable").Rows(sloop).Item(1) And mySpon = dsss.Tables("MyTable").Rows(sloop).Item(11) And prdcd = prd_sch And custr = dsss.Tables("MyTable").Rows(sloop).Item(3) And MyCl = dsss.Tables("MyTable").Rows(j).Item(6) Then
+                            If dstgl = dsss.Tables("MyTable").Rows(sloop).Item(1) And mySpon = dsss.Tables("MyTable").Rows(sloop).Item(11) And prdcd = prd_sch And custr = dsss.Tables("MyTable").Rows(sloop).Item(3) And MyCl = dsss.Tables("MyTable").Rows(sloop).Item(6) Then
                                 If sn_1 = 0 Then
                                     If prdcd = prd_sch And mySpon = dsss.Tables("MyTable").Rows(sloop).Item(11) And custr = dsss.Tables("MyTable").Rows(sloop).Item(3) And sedot_sch = 0 Then
                                         k2 = 1
                                         sedot_sch += 1
                                         sn_prev = dsss.Tables("MyTable").Rows(sloop).Item(12)
                                         sn_1 = 0
-                                    ElseIf ((Decimal.Parse(Mid(dsss.Tables("MyTable").Rows(sloop).Item(12), pLen - K + 1, K + 1))) - (Decimal.Parse(Mid(sn_prev, pLen - K + 1, K)))) = 1 And mySpon = dsss.Tables("MyTable").Rows(sloop).Item(11) And custr = dsss.Tables("MyTable").Rows(sloop).Item(3) And MyCl = dsss.Tables("MyTable").Rows(j).Item(6) Then
+                                    ElseIf Decimal.TryParse(Mid(dsss.Tables("MyTable").Rows(sloop).Item(12), pLen - K + 1), sn_tail) AndAlso (sn_tail - (Decimal.Parse(Mid(sn_prev, pLen - K + 1)))) = 1 And mySpon = dsss.Tables("MyTable").Rows(sloop).Item(11) And custr = dsss.Tables("MyTable").Rows(sloop).Item(3) And MyCl = dsss.Tables("MyTable").Rows(j).Item(6) Then
                                         bedas = False
                                         If MySpo.Length = dsss.Tables("MyTable").Rows(sloop).Item(12).ToString.Length Then
                                             For p = 1 To dsss.Tables("MyTable").Rows(sloop).Item(12).ToString.Length
