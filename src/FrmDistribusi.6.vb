@@ -20,10 +20,12 @@ Partial Public Class FrmDistribusi
         Me.Cursor = Cursors.WaitCursor
         Dim strbranch As String = strgbra
 
-        ' Returns before any query. The wait cursor stays set and BtnExport stays hidden.
+        ' Returns before any query, restoring the cursor and BtnExport first.
         If CboBra.Visible = True And CboBra.Text = "" Then
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
+            Me.Cursor = Cursors.Default
+            BtnExport.Visible = True
             Exit Sub
         End If
 
@@ -42,6 +44,7 @@ Partial Public Class FrmDistribusi
 
         ' Cleared first so that running the report again does not add rows to earlier results.
         DSIsat1.Tables("Dtdistribusi").Rows.Clear()
+        Try
         MyConn.Open()
         strreg = ""
         mySQL = "select `kd_region` from `master_region_detail`  where `kd_branch`=@branch "
@@ -129,7 +132,7 @@ Partial Public Class FrmDistribusi
                 Dim BlnAda As Boolean = False
                 ' tgls holds the date as yyyyMMdd, so rows from the same day match whatever the
                 ' time part. A match only adds qty to column 11.
-                For Each dr As DataRow In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & trdate.ToString("yyyyMMdd") & " and type='" & prdx & "' and po='" & SNx.Trim & "' and nama='" & custx.Trim & "' and cluster='" & clusterx.Trim & "' and subcluster='" & subclusterx.Trim & "'", "tgls,type,po,nama,cluster,subcluster")
+                For Each dr As DataRow In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & trdate.ToString("yyyyMMdd") & " and type='" & prdx & "' and po='" & SNx.Trim.Replace("'", "''") & "' and nama='" & custx.Trim.Replace("'", "''") & "' and cluster='" & clusterx.Trim.Replace("'", "''") & "' and subcluster='" & subclusterx.Trim.Replace("'", "''") & "'", "tgls,type,po,nama,cluster,subcluster")
                     dr(11) = dr(11) + qtyx
                     BlnAda = True
                     Exit For
@@ -219,14 +222,14 @@ Partial Public Class FrmDistribusi
                             Case Else
                                 prdy = ""
                         End Select
-                        If (trdate = MyData.Tables("MyTable").Rows(a).Item(1)) And (SNx.Trim = MyData.Tables("MyTable").Rows(a).Item(11).ToString.Trim) And prdx = prdy And (custx.Trim = MyData.Tables("MyTable").Rows(a).Item(3).ToString.Trim) And (clusterx = MyData.Tables("MyTable").Rows(jkl).Item(6).ToString.Trim) Then
+                        If (trdate = MyData.Tables("MyTable").Rows(a).Item(1)) And (SNx.Trim = MyData.Tables("MyTable").Rows(a).Item(11).ToString.Trim) And prdx = prdy And (custx.Trim = MyData.Tables("MyTable").Rows(a).Item(3).ToString.Trim) And (clusterx = MyData.Tables("MyTable").Rows(a).Item(6).ToString.Trim) And (subclusterx.Trim = MyData.Tables("MyTable").Rows(a).Item(7).ToString.Trim) Then
                             If maju = 0 Then
                                 If (prdx = prdy And SNx = MyData.Tables("MyTable").Rows(a).Item(11)) And (custx.Trim = MyData.Tables("MyTable").Rows(a).Item(3).ToString.Trim) And cacah = 0 Then
                                     ContinueBreak = 1
                                     cacah = cacah + 1
                                     receivedx = MyData.Tables("MyTable").Rows(a).Item(12).ToString.Trim
                                     maju = 0
-                                ElseIf (Decimal.Parse(Mid(MyData.Tables("MyTable").Rows(a).Item(12).ToString.Trim, len1 - no + 1, no)) - Decimal.Parse(Mid(receivedx, len1 - no + 1, no)) = 1) And (SNx = MyData.Tables("MyTable").Rows(a).Item(11)) And (custx.Trim = MyData.Tables("MyTable").Rows(a).Item(3).ToString.Trim) And (clusterx = MyData.Tables("MyTable").Rows(jkl).Item(6).ToString.Trim) Then
+                                ElseIf IsNextSerial(MyData.Tables("MyTable").Rows(a).Item(12).ToString.Trim, receivedx, len1 - no + 1, no) And (SNx = MyData.Tables("MyTable").Rows(a).Item(11)) And (custx.Trim = MyData.Tables("MyTable").Rows(a).Item(3).ToString.Trim) And (clusterx = MyData.Tables("MyTable").Rows(jkl).Item(6).ToString.Trim) Then
                                     BlnBeda = False
                                     If cPo.Length = MyData.Tables("MyTable").Rows(a).Item(12).ToString.Trim.Length Then
                                         For ijk As Integer = 1 To MyData.Tables("MyTable").Rows(a).Item(12).ToString.Trim.Length
@@ -317,7 +320,7 @@ Partial Public Class FrmDistribusi
                     ' Ranges fill, in order, the merged rows of this group whose iccid1 is still
                     ' empty. Column 9 gets the range start, and column 10 gets the end, or "-" for
                     ' a single serial.
-                    For Each Dcs As DataRow In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & trdate.ToString("yyyyMMdd") & " and type='" & prdx & "' and po='" & SNx.Trim & "' and nama='" & custx.Trim & "' and cluster='" & clusterx.Trim & "' and iccid1=''", "tgls,type,po,nama,cluster")
+                    For Each Dcs As DataRow In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & trdate.ToString("yyyyMMdd") & " and type='" & prdx & "' and po='" & SNx.Trim.Replace("'", "''") & "' and nama='" & custx.Trim.Replace("'", "''") & "' and cluster='" & clusterx.Trim.Replace("'", "''") & "' and subcluster='" & subclusterx.Trim.Replace("'", "''") & "' and iccid1=''", "tgls,type,po,nama,cluster")
                         dm = dm + 1
                         If dm <= DetSP3.Length Then
 
@@ -368,7 +371,9 @@ Partial Public Class FrmDistribusi
 
         MyData.Dispose()
         MyAdapter.Dispose()
+        Finally
         MyConn.Close()
+        End Try
 
         ' The grid and the report share the same dataset, so both show the same rows.
         GrdCLuster.DataSource = DSIsat1.Tables("Dtdistribusi")
@@ -386,9 +391,15 @@ Partial Public Class FrmDistribusi
         End If
 
         Me.Cursor = Cursors.Default
-        ' Shown again only when the method completes, so after an early exit or an exception it
-        ' stays hidden.
+        ' Shown again when the method completes or exits early. After an exception it stays
+        ' hidden.
         BtnExport.Visible = True
     End Sub
+
+    Private Shared Function IsNextSerial(ByVal current As String, ByVal previous As String, ByVal start As Integer, ByVal count As Integer) As Boolean
+        Dim curVal, prevVal As Decimal
+        If Not Decimal.TryParse(Mid(current, start, count), curVal) OrElse Not Decimal.TryParse(Mid(previous, start, count), prevVal) Then Return False
+        Return curVal - prevVal = 1
+    End Function
 
 End Class
