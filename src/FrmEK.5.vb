@@ -167,7 +167,7 @@ Partial Public Class FrmEK
                     ' the search further down.
                     dRow.Cells(2).Value = Microsoft.VisualBasic.Right(Space(10) & dRow.Cells(2).Value.ToString.Trim, 10)
                     Dim myrow As DataRow
-                    Dim Strrumus As String
+                    Dim Strrumus As String = ""
                     If dRow.Cells(6).Value <> "" Then
                         For Each myrow In DtDep.Rows
                             If myrow.Item(1).ToString.Trim = dRow.Cells(6).Value Then
@@ -179,7 +179,7 @@ Partial Public Class FrmEK
                     If dRow.Cells(8).Value <> "" Then
                         For Each myrow In DtBagian.Rows
                             If myrow.Item(1).ToString.Trim = dRow.Cells(8).Value Then
-                                Strrumus = " / " & myrow.Item(0)
+                                Strrumus &= " / " & myrow.Item(0)
                                 Exit For
                             End If
                         Next
@@ -187,10 +187,13 @@ Partial Public Class FrmEK
                     If dRow.Cells(7).Value <> "" Then
                         For Each myrow In DtJab.Rows
                             If myrow.Item(1).ToString.Trim = dRow.Cells(7).Value Then
-                                Strrumus = " / " & myrow.Item(0)
+                                Strrumus &= " / " & myrow.Item(0)
                                 Exit For
                             End If
                         Next
+                    End If
+                    If Strrumus <> "" Then
+                        dRow.Cells(6).Value = Strrumus
                     End If
                     mrow = mrow + 1
                     If mrow Mod 2 = 1 Then
