@@ -1,4 +1,5 @@
 Imports System.Data.OleDb
+Imports System.Globalization
 Imports MySql.Data.MySqlClient
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win
@@ -72,13 +73,14 @@ Partial Public Class FrmEK
         Try
             mycn.Open()
             mySQL = ""
-            ' The delete is keyed on branch and nik only. It removes every evaluation row of that
-            ' employee in this branch, whatever its evaluation date.
+            ' The delete is keyed on branch, nik and the evaluation date the row had when loaded
+            ' (OldDtEvl), so only the selected evaluation row is removed.
             If strstat = "D" Then
-                mySQL = "DELETE FROM trhsekfa WHERE `branch`=@branch AND `nik`=@nik"
+                mySQL = "DELETE FROM trhsekfa WHERE `branch`=@branch AND `nik`=@nik AND `dt_evaluasi`=@dtevl"
                 myCommand = New MySqlCommand(mySQL, mycn)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 myCommand.Parameters.AddWithValue("@nik", StrNik)
+                myCommand.Parameters.AddWithValue("@dtevl", OldDtEvl.ToString("yyyyMMdd"))
                 myCommand.ExecuteNonQuery()
             Else
                 mySQL = ""
@@ -113,35 +115,35 @@ Partial Public Class FrmEK
                     mySQL = mySQL & "'" & TBoxKR1.Value & "','" & TBoxKR2.Value & "','" & _
                            TBoxKR3.Value & "','" & TBoxKR4.Value & "','" & _
                            TBoxKR5.Value & "',"
-                    mySQL = mySQL & "'" & TBoxKN1.Value & "','" & TBoxKN2.Value & "','" & _
-                           TBoxKN3.Value & "','" & TBoxKN4.Value & "','" & _
-                           TBoxKN5.Value & "','" & TBoxKT6.Value & "'"
+                    mySQL = mySQL & "'" & Convert.ToString(TBoxKN1.Value, CultureInfo.InvariantCulture) & "','" & Convert.ToString(TBoxKN2.Value, CultureInfo.InvariantCulture) & "','" & _
+                           Convert.ToString(TBoxKN3.Value, CultureInfo.InvariantCulture) & "','" & Convert.ToString(TBoxKN4.Value, CultureInfo.InvariantCulture) & "','" & _
+                           Convert.ToString(TBoxKN5.Value, CultureInfo.InvariantCulture) & "','" & Convert.ToString(TBoxKT6.Value, CultureInfo.InvariantCulture) & "'"
 
                     ' The attendance block is three day/week/month counts, then their three remark
                     ' parameters, then the block total.
                     mySQL = mySQL & ",'" & TBoxKSN1.Value & "','" & TBoxKSN2.Value & "','" & _
                           TBoxKSN3.Value & "',@ksn11," & _
                           "@ksn21,@ksn31,'" & _
-                          TBoxKSN4.Value & "'"
+                          Convert.ToString(TBoxKSN5.Value, CultureInfo.InvariantCulture) & "'"
 
                     mySQL = mySQL & ",'" & TBoxT1.Value & "','" & TBoxT2.Value & "','" & _
                         TBoxT3.Value & "','" & TBoxT4.Value & "','" & _
                         TBoxT5.Value & "',@t11," & _
                         "@t21,@t31," & _
-                        "@t41,@t51,'" & TBoxT6.Value & "'"
+                        "@t41,@t51,'" & Convert.ToString(TBoxT7.Value, CultureInfo.InvariantCulture) & "'"
 
                     mySQL = mySQL & ",'" & TBoxI1.Value & "','" & TBoxI2.Value & "','" & _
                         TBoxI3.Value & "','" & TBoxI4.Value & "'," & _
                         "@i11,@i21," & _
-                        "@i31,@i41,'" & TBoxI6.Value & "'"
+                        "@i31,@i41,'" & Convert.ToString(TBoxI6.Value, CultureInfo.InvariantCulture) & "'"
 
                     mySQL = mySQL & ",'" & TBoxPS1.Value & "','" & TBoxPS2.Value & "','" & _
                         TBoxPS3.Value & "',@ps11," & _
-                        "@ps21,@ps31,'" & TBoxPS5.Value & "'"
+                        "@ps21,@ps31,'" & Convert.ToString(TBoxPS5.Value, CultureInfo.InvariantCulture) & "'"
 
 
                     mySQL = mySQL & ",'" & TBoxPN1.Value & "','" & TBoxPN2.Value & "'," & _
-                       "@pn11,@pn21,'" & TBoxPN3.Value & "'"
+                       "@pn11,@pn21,'" & Convert.ToString(TBoxPN4.Value, CultureInfo.InvariantCulture) & "'"
 
                     ' StrAlasan lands in `R_Posisi`, and the discussion date from DTPR5 goes last
                     ' into `R_dtdiskusi`.
@@ -196,7 +198,7 @@ Partial Public Class FrmEK
                         If mySQL.Trim = "" Then mySQL = "`KS_Target5`='" & TBoxKT5.Value & "'" Else mySQL = mySQL & ",`KS_Target5`='" & TBoxKT5.Value & "'"
                     End If
                     If TBoxKT6.Value <> OldDecKSTot Then
-                        If mySQL.Trim = "" Then mySQL = "`KS_NilTot`='" & TBoxKT6.Value & "'" Else mySQL = mySQL & ",`KS_NilTot`='" & TBoxKT6.Value & "'"
+                        If mySQL.Trim = "" Then mySQL = "`KS_NilTot`='" & Convert.ToString(TBoxKT6.Value, CultureInfo.InvariantCulture) & "'" Else mySQL = mySQL & ",`KS_NilTot`='" & Convert.ToString(TBoxKT6.Value, CultureInfo.InvariantCulture) & "'"
                     End If
 
                     If TBoxKR1.Value <> CInt(OldIntKSR1) Then
@@ -216,19 +218,19 @@ Partial Public Class FrmEK
                     End If
 
                     If TBoxKN1.Value <> OldDecKSN1 Then
-                        If mySQL.Trim = "" Then mySQL = "`KS_Nil1`='" & TBoxKN1.Value & "'" Else mySQL = mySQL & ",`KS_Nil1`='" & TBoxKN1.Value & "'"
+                        If mySQL.Trim = "" Then mySQL = "`KS_Nil1`='" & Convert.ToString(TBoxKN1.Value, CultureInfo.InvariantCulture) & "'" Else mySQL = mySQL & ",`KS_Nil1`='" & Convert.ToString(TBoxKN1.Value, CultureInfo.InvariantCulture) & "'"
                     End If
                     If TBoxKN2.Value <> OldDecKSN2 Then
-                        If mySQL.Trim = "" Then mySQL = "`KS_Nil2`='" & TBoxKN2.Value & "'" Else mySQL = mySQL & ",`KS_Nil2`='" & TBoxKN2.Value & "'"
+                        If mySQL.Trim = "" Then mySQL = "`KS_Nil2`='" & Convert.ToString(TBoxKN2.Value, CultureInfo.InvariantCulture) & "'" Else mySQL = mySQL & ",`KS_Nil2`='" & Convert.ToString(TBoxKN2.Value, CultureInfo.InvariantCulture) & "'"
                     End If
                     If TBoxKN3.Value <> OldDecKSN3 Then
-                        If mySQL.Trim = "" Then mySQL = "`KS_Nil3`='" & TBoxKN3.Value & "'" Else mySQL = mySQL & ",`KS_Nil3`='" & TBoxKN3.Value & "'"
+                        If mySQL.Trim = "" Then mySQL = "`KS_Nil3`='" & Convert.ToString(TBoxKN3.Value, CultureInfo.InvariantCulture) & "'" Else mySQL = mySQL & ",`KS_Nil3`='" & Convert.ToString(TBoxKN3.Value, CultureInfo.InvariantCulture) & "'"
                     End If
                     If TBoxKN4.Value <> OldDecKSN4 Then
-                        If mySQL.Trim = "" Then mySQL = "`KS_Nil4`='" & TBoxKN4.Value & "'" Else mySQL = mySQL & ",`KS_Nil4`='" & TBoxKN4.Value & "'"
+                        If mySQL.Trim = "" Then mySQL = "`KS_Nil4`='" & Convert.ToString(TBoxKN4.Value, CultureInfo.InvariantCulture) & "'" Else mySQL = mySQL & ",`KS_Nil4`='" & Convert.ToString(TBoxKN4.Value, CultureInfo.InvariantCulture) & "'"
                     End If
                     If TBoxKN5.Value <> OldDecKSN5 Then
-                        If mySQL.Trim = "" Then mySQL = "`KS_Nil5`='" & TBoxKN5.Value & "'" Else mySQL = mySQL & ",`KS_Nil5`='" & TBoxKN5.Value & "'"
+                        If mySQL.Trim = "" Then mySQL = "`KS_Nil5`='" & Convert.ToString(TBoxKN5.Value, CultureInfo.InvariantCulture) & "'" Else mySQL = mySQL & ",`KS_Nil5`='" & Convert.ToString(TBoxKN5.Value, CultureInfo.InvariantCulture) & "'"
                     End If
 
                     If TBoxKSN1.Value <> CInt(OldIntKN1) Then
@@ -255,7 +257,7 @@ Partial Public Class FrmEK
                         If mySQL.Trim = "" Then mySQL = "`KN_Blnk`=@ksn31" Else mySQL = mySQL & ",`KN_Blnk`=@ksn31"
                     End If
                     If TBoxKSN5.Value <> OldDecKNTot Then
-                        If mySQL.Trim = "" Then mySQL = "`KN_NilTot`='" & TBoxKSN5.Value & "'" Else mySQL = mySQL & ",`KN_NilTot`='" & TBoxKSN5.Value & "'"
+                        If mySQL.Trim = "" Then mySQL = "`KN_NilTot`='" & Convert.ToString(TBoxKSN5.Value, CultureInfo.InvariantCulture) & "'" Else mySQL = mySQL & ",`KN_NilTot`='" & Convert.ToString(TBoxKSN5.Value, CultureInfo.InvariantCulture) & "'"
                     End If
 
                     If TBoxT1.Value <> CInt(OldIntT1) Then
@@ -274,7 +276,7 @@ Partial Public Class FrmEK
                         If mySQL.Trim = "" Then mySQL = "`T_5`='" & TBoxT5.Value & "'" Else mySQL = mySQL & ",`T_5`='" & TBoxT5.Value & "'"
                     End If
                     If TBoxT7.Value <> OldDecTTot Then
-                        If mySQL.Trim = "" Then mySQL = "`T_NilTot`='" & TBoxT7.Value & "'" Else mySQL = mySQL & ",`T_NilTot`='" & TBoxT7.Value & "'"
+                        If mySQL.Trim = "" Then mySQL = "`T_NilTot`='" & Convert.ToString(TBoxT7.Value, CultureInfo.InvariantCulture) & "'" Else mySQL = mySQL & ",`T_NilTot`='" & Convert.ToString(TBoxT7.Value, CultureInfo.InvariantCulture) & "'"
                     End If
 
                     If TBoxT11.Text <> OldStrT1 Then
@@ -306,7 +308,7 @@ Partial Public Class FrmEK
                         If mySQL.Trim = "" Then mySQL = "`I_4`='" & TBoxI4.Value & "'" Else mySQL = mySQL & ",`I_4`='" & TBoxI4.Value & "'"
                     End If
                     If TBoxI6.Value <> OldDecITot Then
-                        If mySQL.Trim = "" Then mySQL = "`I_NilTot`='" & TBoxI6.Value & "'" Else mySQL = mySQL & ",`I_NilTot`='" & TBoxI6.Value & "'"
+                        If mySQL.Trim = "" Then mySQL = "`I_NilTot`='" & Convert.ToString(TBoxI6.Value, CultureInfo.InvariantCulture) & "'" Else mySQL = mySQL & ",`I_NilTot`='" & Convert.ToString(TBoxI6.Value, CultureInfo.InvariantCulture) & "'"
                     End If
 
                     If TBoxI11.Text <> OldStrI1 Then
@@ -332,7 +334,7 @@ Partial Public Class FrmEK
                         If mySQL.Trim = "" Then mySQL = "`PS_3`='" & TBoxPS3.Value & "'" Else mySQL = mySQL & ",`PS_3`='" & TBoxPS3.Value & "'"
                     End If
                     If TBoxPS5.Value <> OldDecPSTot Then
-                        If mySQL.Trim = "" Then mySQL = "`PS_NilTot`='" & TBoxPS5.Value & "'" Else mySQL = mySQL & ",`PS_NilTot`='" & TBoxPS5.Value & "'"
+                        If mySQL.Trim = "" Then mySQL = "`PS_NilTot`='" & Convert.ToString(TBoxPS5.Value, CultureInfo.InvariantCulture) & "'" Else mySQL = mySQL & ",`PS_NilTot`='" & Convert.ToString(TBoxPS5.Value, CultureInfo.InvariantCulture) & "'"
                     End If
 
                     If TBoxPS11.Text <> OldStrPS1 Then
@@ -352,7 +354,7 @@ Partial Public Class FrmEK
                         If mySQL.Trim = "" Then mySQL = "`PN_2`='" & TBoxPN2.Value & "'" Else mySQL = mySQL & ",`PN_2`='" & TBoxPN2.Value & "'"
                     End If
                     If TBoxPN4.Value <> CInt(OldIntPN3) Then
-                        If mySQL.Trim = "" Then mySQL = "`PN_NilTot`='" & TBoxPN4.Value & "'" Else mySQL = mySQL & ",`PN_NilTot`='" & TBoxPN4.Value & "'"
+                        If mySQL.Trim = "" Then mySQL = "`PN_NilTot`='" & Convert.ToString(TBoxPN4.Value, CultureInfo.InvariantCulture) & "'" Else mySQL = mySQL & ",`PN_NilTot`='" & Convert.ToString(TBoxPN4.Value, CultureInfo.InvariantCulture) & "'"
                     End If
 
                     If TBoxPN11.Text <> OldStrPN1 Then
@@ -443,13 +445,14 @@ Partial Public Class FrmEK
             ' Any failure, from opening the connection through running the statement, ends here
             ' with only the message shown. No success message appears in that case.
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            ErrInput = True
         End Try
         ' Runs after both success and a caught error, so the connection is closed either way.
         mycn.Close()
         Me.Cursor = Cursors.Default
-        ' Clears the form on every path that got past validation, including after an error, so
-        ' entered values are not kept for a retry.
-        PClear()
+        ' Clears the form only when the save got past validation without an error, so entered
+        ' values are kept for a retry.
+        If Not ErrInput Then PClear()
     End Sub
 
 #End Region
