@@ -6,7 +6,7 @@ Public Class FrmEi
     Dim NorneMex1 As New NorneMex
     Dim EMCorpuser1 As New NorneMexUser
     ''' <summary>
-    ''' False until PClear or a NIK lookup sets it. True makes Save insert, and False makes it
+    ''' Set by Load, PClear or a NIK lookup. True makes Save insert, and False makes it
     ''' update.
     ''' </summary>
     Dim boobaru As Boolean
@@ -92,6 +92,7 @@ Public Class FrmEi
         OldStr11 = ""
         OldStr12 = ""
         OldStrAtasan = ""
+        boobaru = True
     End Sub
 
     Private Sub TbarM_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles TBarM.ToolClick
@@ -200,7 +201,8 @@ Public Class FrmEi
                 ' of the loop replaces it with the stored dst.
                 OldStrdst = "006"
                 ' A null exit date falls back to the current date and time.
-                OldDtTgl = IIf(IsDBNull(dr.GetDateTime("dt_keluar")), Now, dr.GetDateTime("dt_keluar"))
+                OldDtTgl = IIf(IsDBNull(dr.Item("dt_keluar")), Now, dr.Item("dt_keluar"))
+                OldStrNik = strnik
                 OldStrAlasan = IIf(IsDBNull(dr.Item("remarks")), "", dr.Item("remarks"))
                 OldStrJenis = IIf(IsDBNull(dr.Item("type")), "", dr.Item("type"))
                 OldStrAtasan = IIf(IsDBNull(dr.Item("atasan")), "", dr.Item("atasan"))
@@ -443,8 +445,9 @@ Public Class FrmEi
             strtipe = "2"
         End If
         Try
-            ' mycn is the connection object last built by F_con in FTampil1 or FTampilnik. This
-            ' method opens it but does not create it.
+            ' mycn is built by F_con here, the same way FTampil1 and FTampilnik build it, and
+            ' then opened.
+            mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
             mycn.Open()
             mySQL = ""
             If strstat = "D" Then
@@ -621,7 +624,7 @@ Public Class FrmEi
                     ' changed.
                     If Not mySQL.Trim = "" Then
                         mySQL = "`user_update`=@usr,`grpu`=@grp," & mySQL
-                        mySQL = "UPDATE `trhseifa` SET " & mySQL & " WHERE `branch`=@branch AND `nik`=@nik"
+                        mySQL = "UPDATE `trhseifa` SET " & mySQL & " WHERE `branch`=@branch AND `nik`=@oldnik"
                     End If
 
                 End If
@@ -638,6 +641,7 @@ Public Class FrmEi
                     myCommand.Parameters.AddWithValue("@type", strtipe)
                     myCommand.Parameters.AddWithValue("@dtkeluar", strdtkeluar)
                     myCommand.Parameters.AddWithValue("@nik", strnik)
+                    myCommand.Parameters.AddWithValue("@oldnik", OldStrNik)
                     myCommand.Parameters.AddWithValue("@remarks", TBoxKet.Text)
                     myCommand.Parameters.AddWithValue("@atasan", TBoxAtasan.Text)
                     myCommand.Parameters.AddWithValue("@q1", TBox1.Text)
