@@ -86,6 +86,7 @@ Public Class FrmEiPrint
             cdrow = DtBra.NewRow
             cdrow(0) = "All Branch"
             cdrow(1) = "SMU"
+            DtBra.Rows.Add(cdrow)
             sSql = "select name, code from master_branch_all order by name"
             cmd = New MySqlCommand(sSql, MysqlConn)
             dr = cmd.ExecuteReader
