@@ -75,7 +75,7 @@ Public Class FrmGLBank
     End Sub
 
     ''' <summary>
-    ''' boobaru is left as it was. Only BtnUNew and row activation set it.
+    ''' boobaru is set to True, so the next save inserts a new row.
     ''' </summary>
     Sub Pclear()
         TBarM.Tools(1).SharedProps.Enabled = False
@@ -88,6 +88,7 @@ Public Class FrmGLBank
         OldStrnama = ""
         OldStrrem = ""
         OldStrNoRek = ""
+        boobaru = True
         TBoxNama.Focus()
     End Sub
 
