@@ -79,6 +79,7 @@ Public Class FrmGLCab
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
 
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         CboCab.Text = ""
@@ -91,6 +92,7 @@ Public Class FrmGLCab
     End Sub
 
     Private Sub BtnUNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUNew.Click
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         CboCab.Text = ""
@@ -269,8 +271,9 @@ Public Class FrmGLCab
         Dim dr As DataRow
         Dim dsFilteredRows() As DataRow
         ' The grid's cab column holds the branch code, and this looks up its name. If nothing
-        ' matches, CboCab keeps its previous text. Setting CboCab.Text raises CboCab_TextChanged,
+        ' matches, CboCab is left empty. Setting CboCab.Text raises CboCab_TextChanged,
         ' which may enable Save before boobaru is set below.
+        CboCab.Text = ""
         dsFilteredRows = DtCab.Select("kode='" & GrdLokasi.ActiveRow.Cells(3).Text.Trim.Replace("'", "''") & "'", "nama")
         Dim i As Integer = 0
         While i < dsFilteredRows.Length
