@@ -59,12 +59,13 @@ Public Class FrmGLDep
     End Sub
 
     ''' <summary>
-    ''' boobaru is left as it is. Only Load and BtnUNew set it True.
+    ''' boobaru is set to True, so the next save inserts a new row.
     ''' </summary>
     Sub Pclear()
         TBarM.Tools(1).SharedProps.Enabled = False
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         OldStrkode = ""
@@ -74,11 +75,11 @@ Public Class FrmGLDep
 
 
     Private Sub BtnUNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUNew.Click
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         OldStrkode = ""
         OldStrnama = ""
-        boobaru = True
         TBarM.Tools(1).SharedProps.Enabled = True
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
