@@ -466,6 +466,7 @@ Partial Public Class FrmGLNeraca
                 Loop
                 Rd.Close()
             Catch ex As Exception
+                MessageBox.Show("Error Code " + ex.Message)
             End Try
             Conn.Close()
         End If
