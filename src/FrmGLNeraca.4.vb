@@ -253,10 +253,10 @@ Partial Public Class FrmGLNeraca
                     ' amounts untouched but still counts as found.
                     Select Case tmpjenis_bln
                         Case "1"
-                            dr.Item(8) = IIf(IsDBNull(dataReader.Item("nilai")) = True, 0, dataReader.Item("nilai"))
+                            dr.Item(8) += IIf(IsDBNull(dataReader.Item("nilai")) = True, 0, dataReader.Item("nilai"))
 
                         Case "2"
-                            dr.Item(9) = IIf(IsDBNull(dataReader.Item("nilai")) = True, 0, dataReader.Item("nilai"))
+                            dr.Item(9) += IIf(IsDBNull(dataReader.Item("nilai")) = True, 0, dataReader.Item("nilai"))
                     End Select
 
                     blnfound = True
@@ -544,6 +544,7 @@ Partial Public Class FrmGLNeraca
                 End While
                 dataReader.Close()
             Catch ex As Exception
+                MessageBox.Show("Error Code " & ex.Message)
             End Try
             connection.Close()
         End If
