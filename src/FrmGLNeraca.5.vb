@@ -388,12 +388,12 @@ Partial Public Class FrmGLNeraca
                     "where  left(a.`norek`,1)=c.`kd_tbl_rek` and mid(a.`norek`,2,2)=c.`code`  "
                 ' From account balances, only the current-year and retained-earnings accounts are
                 ' taken.
-                stquery = stquery & " and a.`branch`=@branch and year(a.`period`)=@tahun AND month(a.`period`)=" & xbln & " and b.`jenis_rek`='R' and left(a.`norek`,1)=b.`code` and (a.`norek`=@rekau or a.`norek`=@rekdt) group by LEFT(a.`norek`,6),b1.`jenis_sal` " & _
+                stquery = stquery & " and a.`branch`=@branch and year(a.`period`)=@tahun AND month(a.`period`)=" & xprd & " and b.`jenis_rek`='R' and left(a.`norek`,1)=b.`code` and (a.`norek`=@rekau or a.`norek`=@rekdt) group by LEFT(a.`norek`,6),b1.`jenis_sal` " & _
                     "order by LEFT(a.`norek`,6),b1.`jenis_sal`"
             Else
                 stquery = "select b.`code`,LEFT(a.`norek`,6) AS `norek`,sum(a.`debet`) as debet,sum(a.`kredit`) as `kredit`,b.`name` as namagrp,b1.`jenis_sal`,b1.`name` as namrek,b.`jenis_sal` as `jenis_sal_tbl` from `saldo_rekening` a left join `master_rek_sub` b1 on (left(a.`norek`,6)=concat(b1.`kd_tbl_rek`,b1.`kd_rek`,b1.`code`)),`master_tabel_rek` b,`master_rek` c " & _
                     "where  left(a.`norek`,1)=c.`kd_tbl_rek` and mid(a.`norek`,2,2)=c.`code`  "
-                stquery = stquery & " and a.`branch`=@branch and year(a.`period`)=@tahun AND month(a.`period`)=" & xbln & " and mid(a.`norek`,7,2)=@brax and b.`jenis_rek`='R' and left(a.`norek`,1)=b.`code` and (a.`norek`=@rekau or a.`norek`=@rekdt) group by LEFT(a.`norek`,6),b1.`jenis_sal` " & _
+                stquery = stquery & " and a.`branch`=@branch and year(a.`period`)=@tahun AND month(a.`period`)=" & xprd & " and mid(a.`norek`,7,2)=@brax and b.`jenis_rek`='R' and left(a.`norek`,1)=b.`code` and (a.`norek`=@rekau or a.`norek`=@rekdt) group by LEFT(a.`norek`,6),b1.`jenis_sal` " & _
                     "order by LEFT(a.`norek`,6),b1.`jenis_sal`"
             End If
             mysql_cmd = New MySqlCommand(stquery, mysql_conn)
@@ -450,9 +450,12 @@ Partial Public Class FrmGLNeraca
             mysql_rd.Close()
         Catch myerror As Exception
             MessageBox.Show("Error Code " & myerror.Message)
+            mysql_conn.Close()
+            Exit Function
         End Try
-        ' This runs after the Try, so the connection is closed whether or not a query failed, as
-        ' long as the Close itself does not throw.
+        ' When a query fails, the connection is closed in the Catch and 0 is returned, so no
+        ' profit from partial data is added; otherwise it is closed here, as long as the Close
+        ' itself does not throw.
         mysql_conn.Close()
 
 
