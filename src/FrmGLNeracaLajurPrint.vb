@@ -155,7 +155,11 @@ Public Class FrmGLNeracaLajurPrint
         Squery = ""
         CnTra1 = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbGL)
         Dim tamp As String
-        Dim periodebln As Integer = Integer.Parse(Microsoft.VisualBasic.Right(CboPeriod.Text, 2))
+        Dim periodebln As Integer
+        If (CboPeriod.Text.Length <> 4 AndAlso CboPeriod.Text.Length <> 6) OrElse Not Integer.TryParse(Microsoft.VisualBasic.Right(CboPeriod.Text, 2), periodebln) Then
+            MessageBox.Show("Periode tidak valid")
+            Exit Sub
+        End If
         If kdproy = "" Then
             Select Case CboPeriod.Text.Length
                 Case 4  ' tahunan
@@ -225,6 +229,7 @@ Public Class FrmGLNeracaLajurPrint
         'Saldo Transaksi jurnal Kas BK BM + JVTB
 
         Dim DsNrcL As New DSGL
+        Try
         CnTra1.Open()
         cmdTra1 = New MySqlCommand(Squery, CnTra1)
         cmdTra1.Parameters.AddWithValue("@tahun", Microsoft.VisualBasic.Left(CboPeriod.Text, 4))
@@ -361,19 +366,19 @@ Public Class FrmGLNeracaLajurPrint
                 If Fksetup = "N" Then
                     Select Case Xrtyp
                         Case "1"
-                            row.Item(5) = Jumlah
+                            row.Item(5) += Jumlah
                         Case "2"
-                            row.Item(4) = Jumlah
+                            row.Item(4) += Jumlah
                     End Select
                 End If
                 If Fksetup = "R" Then
                     Select Case Xrtyp
                         Case "1"
-                            row.Item(5) = Jumlah
-                            row.Item(7) = Jumlah
+                            row.Item(5) += Jumlah
+                            row.Item(7) += Jumlah
                         Case "2"
-                            row.Item(4) = Jumlah
-                            row.Item(6) = Jumlah
+                            row.Item(4) += Jumlah
+                            row.Item(6) += Jumlah
                     End Select
                 End If
                 TestNeraca = True
@@ -488,19 +493,19 @@ Public Class FrmGLNeracaLajurPrint
                 If Fksetup = "N" Then
                     Select Case Xrtyp
                         Case "1"
-                            row.Item(4) = Jumlah
+                            row.Item(4) += Jumlah
                         Case "2"
-                            row.Item(5) = Jumlah
+                            row.Item(5) += Jumlah
                     End Select
                 End If
                 If Fksetup = "R" Then
                     Select Case Xrtyp
                         Case "1"
-                            row.Item(4) = Jumlah
-                            row.Item(6) = Jumlah
+                            row.Item(4) += Jumlah
+                            row.Item(6) += Jumlah
                         Case "2"
-                            row.Item(5) = Jumlah
-                            row.Item(7) = Jumlah
+                            row.Item(5) += Jumlah
+                            row.Item(7) += Jumlah
                     End Select
                 End If
                 TestNeraca = True
@@ -637,7 +642,10 @@ Public Class FrmGLNeracaLajurPrint
         rdrTra1.Close()
 
 
-        CnTra1.Close()
+        Finally
+            If rdrTra1 IsNot Nothing AndAlso Not rdrTra1.IsClosed Then rdrTra1.Close()
+            CnTra1.Close()
+        End Try
 
         Dim RptV1 As New RptGLNeracaLajurPrint
         Dim strPrt As String = "Printed by: " & NorneMexMod.strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
