@@ -206,6 +206,8 @@ Public Class FrmGLNeracaPerbandinganPrint
                         ' & binds more loosely than -, so the month is parsed and decremented
                         ' before the concatenation. YYYY05 becomes YYYY & "0" & 4, that is YYYY04.
                         strperiode = Strings.Left(Me.CboPeriod.Text.Trim, 4) & "0" & Integer.Parse(Strings.Right(Me.CboPeriod.Text.Trim, 2)) - 1
+                    Else
+                        strperiode = (Integer.Parse(Strings.Left(Me.CboPeriod.Text.Trim, 4)) - 1) & "12"
                     End If
                 End If
         End Select
@@ -295,7 +297,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                     ' account name, not by the full account number. Accounts with the same name in
                     ' one group, such as the same account in different projects, therefore add
                     ' into one line. Only the first match is updated.
-                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                         dRow = rrow
                         dRow(3) += vnilai
                         blnvalue = True
@@ -313,7 +315,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                     totdebet += vnilai
                 Else
                     If vjnsal = "K" Then
-                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                             dRow = rrow
                             dRow(3) += vnilai
                             blnvalue = True
@@ -374,7 +376,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 vnilai = IIf(IsDBNull(myReader("nilai")), 0, myReader("nilai"))
 
                 If vjnsal = "D" Then
-                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                         dRow = rrow
                         Select Case vjnjur
                             Case "1"
@@ -397,7 +399,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                     totdebet += vnilai
                 Else
                     If vjnsal = "K" Then
-                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                             dRow = rrow
                             Select Case vjnjur
                                 Case "1"
@@ -463,7 +465,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 vnilai = IIf(IsDBNull(myReader("nilai")), 0, myReader("nilai"))
 
                 If vjnsal = "D" Then
-                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                         dRow = rrow
                         Select Case vjnjur
                             Case "1"
@@ -486,7 +488,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                     totdebet += vnilai
                 Else
                     If vjnsal = "K" Then
-                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                             dRow = rrow
                             Select Case vjnjur
                                 Case "1"
@@ -549,7 +551,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 vnilai = IIf(IsDBNull(myReader("nilai")), 0, myReader("nilai"))
 
                 If vjnsal = "D" Then
-                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                         dRow = rrow
                         dRow(3) += vnilai
                         blnvalue = True
@@ -567,7 +569,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                     totdebet = totdebet + vnilai
                 Else
                     If vjnsal = "K" Then
-                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                             dRow = rrow
                             dRow(3) += vnilai
                             blnvalue = True
@@ -590,9 +592,10 @@ Public Class FrmGLNeracaPerbandinganPrint
             myReader.Close()
 
             ' From here on the comparison column is filled. bacameter now holds the last two
-            ' characters of strperiode. In month mode the comparison queries keep @thn and sum
-            ' months 1 through this number, so for YYYY05 they cover months 1 to 4 of the same
-            ' year. In year mode they use @thnlalu instead and bacameter is not read.
+            ' characters of strperiode. In month mode the comparison queries bind @thn to the year
+            ' of strperiode and sum months 1 through this number, so for YYYY05 they cover months
+            ' 1 to 4 of the same year. In year mode they use @thnlalu instead and bacameter is not
+            ' read.
             bacameter = Integer.Parse(Strings.Right(strperiode, 2))
 
             If wc2 = "" Then
@@ -617,7 +620,7 @@ Public Class FrmGLNeracaPerbandinganPrint
 
             myCommand = New MySqlCommand(strSQL, conn)
             myCommand.CommandTimeout = 10000
-            myCommand.Parameters.AddWithValue("@thn", Strings.Left(Me.CboPeriod.Text, 4))
+            myCommand.Parameters.AddWithValue("@thn", Strings.Left(strperiode, 4))
             myCommand.Parameters.AddWithValue("@thnlalu", strperiode)
             myCommand.Parameters.AddWithValue("@cab", wc2)
             myReader = myCommand.ExecuteReader
@@ -635,7 +638,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 vnilai = IIf(IsDBNull(myReader("nilai")), 0, myReader("nilai"))
 
                 If vjnsal = "D" Then
-                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                         dRow = rrow
                         dRow(7) += vnilai
                         blnvalue = True
@@ -653,7 +656,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                     totdebetpre += vnilai
                 Else
                     If vjnsal = "K" Then
-                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                             dRow = rrow
                             dRow(7) += vnilai
                             blnvalue = True
@@ -697,7 +700,7 @@ Public Class FrmGLNeracaPerbandinganPrint
 
             myCommand = New MySqlCommand(strSQL, conn)
             myCommand.CommandTimeout = 10000
-            myCommand.Parameters.AddWithValue("@thn", Strings.Left(Me.CboPeriod.Text, 4))
+            myCommand.Parameters.AddWithValue("@thn", Strings.Left(strperiode, 4))
             myCommand.Parameters.AddWithValue("@thnlalu", strperiode)
             myCommand.Parameters.AddWithValue("@cab", wc2)
             myReader = myCommand.ExecuteReader
@@ -711,7 +714,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 vnilai = IIf(IsDBNull(myReader("nilai")), 0, myReader("nilai"))
 
                 If vjnsal = "D" Then
-                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                         dRow = rrow
                         Select Case vjnjur
                             Case "1"
@@ -734,7 +737,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                     totdebetpre += vnilai
                 Else
                     If vjnsal = "K" Then
-                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                             dRow = rrow
                             Select Case vjnjur
                                 Case "1"
@@ -783,7 +786,7 @@ Public Class FrmGLNeracaPerbandinganPrint
 
             myCommand = New MySqlCommand(strSQL, conn)
             myCommand.CommandTimeout = 10000
-            myCommand.Parameters.AddWithValue("@thn", Strings.Left(Me.CboPeriod.Text, 4))
+            myCommand.Parameters.AddWithValue("@thn", Strings.Left(strperiode, 4))
             myCommand.Parameters.AddWithValue("@thnlalu", strperiode)
             myCommand.Parameters.AddWithValue("@cab", wc2)
             myReader = myCommand.ExecuteReader
@@ -797,7 +800,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 vnilai = IIf(IsDBNull(myReader("nilai")), 0, myReader("nilai"))
 
                 If vjnsal = "D" Then
-                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                         dRow = rrow
                         Select Case vjnjur
                             Case "1"
@@ -820,7 +823,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                     totdebetpre += vnilai
                 Else
                     If vjnsal = "K" Then
-                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                             dRow = rrow
                             Select Case vjnjur
                                 Case "1"
@@ -868,7 +871,7 @@ Public Class FrmGLNeracaPerbandinganPrint
 
             myCommand = New MySqlCommand(strSQL, conn)
             myCommand.CommandTimeout = 10000
-            myCommand.Parameters.AddWithValue("@thn", Strings.Left(Me.CboPeriod.Text, 4))
+            myCommand.Parameters.AddWithValue("@thn", Strings.Left(strperiode, 4))
             myCommand.Parameters.AddWithValue("@thnlalu", strperiode)
             myCommand.Parameters.AddWithValue("@cab", wc2)
             myReader = myCommand.ExecuteReader
@@ -881,7 +884,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 vnilai = IIf(IsDBNull(myReader("nilai")), 0, myReader("nilai"))
 
                 If vjnsal = "D" Then
-                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                    For Each rrow As DataRow In rv.Tables("dtneraca1").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                         dRow = rrow
                         dRow(7) += vnilai
                         blnvalue = True
@@ -899,7 +902,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                     totdebetpre = totdebetpre + vnilai
                 Else
                     If vjnsal = "K" Then
-                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek & "'", "kd_grp,rekening")
+                        For Each rrow As DataRow In rv.Tables("dtneraca2").Select("kd_grp='" & Strings.Left(vrek, 2) & "' and rekening='" & vnamrek.Replace("'", "''") & "'", "kd_grp,rekening")
                             dRow = rrow
                             dRow(7) += vnilai
                             blnvalue = True
@@ -946,9 +949,9 @@ Public Class FrmGLNeracaPerbandinganPrint
                         bacameter = Integer.Parse(Strings.Right(Me.CboPeriod.Text.Trim, 2))
                         ' Bulan01 holds twelve names, each padded to 9 characters, so month m
                         ' starts at (m-1)*9+1. Month 3 gives start 19 and "Maret    ". Column 9
-                        ' uses m-2 for the month before, so month 5 gives start 28 and "April
-                        ' ".
-                        rrow(9) = Mid(Bulan01, (bacameter - 2) * 9 + 1, 9) & " " & Strings.Left(Me.CboPeriod.Text, 4)
+                        ' uses the month and year of strperiode, so month 5 gives start 28 and
+                        ' "April    ".
+                        rrow(9) = Mid(Bulan01, (Integer.Parse(Strings.Right(strperiode, 2)) - 1) * 9 + 1, 9) & " " & Strings.Left(strperiode, 4)
                         rrow(10) = Mid(Bulan01, (bacameter - 1) * 9 + 1, 9) & " " & Strings.Left(Me.CboPeriod.Text, 4)
                 End Select
             Next
@@ -971,8 +974,8 @@ Public Class FrmGLNeracaPerbandinganPrint
                     ruglabaval = Rugilaba(wc2, Me.CboPeriod.Text, "")
                     ruglabapre = Rugilaba(wc2, Integer.Parse(Me.CboPeriod.Text) - 1, "")
                 Case 6
-                    ruglabaval = Rugilaba(wc2, Strings.Left(Me.CboPeriod.Text, 4), Strings.Right(Me.CboPeriod.Text, 2))
-                    ruglabapre = Rugilaba(wc2, Strings.Left(Me.CboPeriod.Text, 4), Integer.Parse(Strings.Right(Me.CboPeriod.Text, 2)) - 1)
+                    ruglabaval = Rugilaba(wc2, Me.CboPeriod.Text, Strings.Right(Me.CboPeriod.Text, 2))
+                    ruglabapre = Rugilaba(wc2, strperiode, Strings.Right(strperiode, 2))
             End Select
 
             ' The profit row is added before the sign loop below, so its current value is negated
@@ -994,8 +997,8 @@ Public Class FrmGLNeracaPerbandinganPrint
                 dRow(7) = ruglabapre
                 rv.Tables("dtneraca2").Rows.Add(dRow)
 
-                totkredit = ruglabaval
-                totkreditpre = ruglabapre
+                totkredit += ruglabaval
+                totkreditpre += ruglabapre
 
             End If
 
@@ -1031,7 +1034,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                         rrow(10) = Integer.Parse(Me.CboPeriod.Text.Trim)
                     Case 6
                         bacameter = Integer.Parse(Strings.Right(Me.CboPeriod.Text.Trim, 2))
-                        rrow(9) = Mid(Bulan01, (bacameter - 2) * 9 + 1, 9) & " " & Strings.Left(Me.CboPeriod.Text, 4)
+                        rrow(9) = Mid(Bulan01, (Integer.Parse(Strings.Right(strperiode, 2)) - 1) * 9 + 1, 9) & " " & Strings.Left(strperiode, 4)
                         rrow(10) = Mid(Bulan01, (bacameter - 1) * 9 + 1, 9) & " " & Strings.Left(Me.CboPeriod.Text, 4)
                 End Select
             Next
@@ -1125,7 +1128,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             myCommand.CommandTimeout = 10000
             ' @bln and @cab are bound on every query, including those whose text does not use
             ' them.
-            myCommand.Parameters.AddWithValue("@thn", strthn)
+            myCommand.Parameters.AddWithValue("@thn", Strings.Left(strthn, 4))
             myCommand.Parameters.AddWithValue("@bln", strbln)
             myCommand.Parameters.AddWithValue("@cab", strbrax)
             Dim myReader As MySqlDataReader = myCommand.ExecuteReader
@@ -1182,7 +1185,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 Select Case strthn.Length
                     Case 4
                         strSQL = "select LEFT(b.`norek`,4) AS `norek`,sum(b.`jumlah`) as `nilai`,a.`jenis_jurnal`,c.`name` as namagrp,c.`jenis_sal`,d.`name` as namrek from `trhjbfa` a,`trdjbfa` b,`master_tabel_rek` c,`master_rek` d where a.`branch`=b.`branch` and a.`trno`=b.`trno` and MID(b.`norek`,3,2)=d.`code` and left(b.`norek`,2)=d.`kd_tbl_rek` "
-                        strSQL = strSQL & " and year(a.`trdate`)=@thn and c.`jenis_rek`='R' and left(b.`norek`,2)=c.`code`  group by b.`norek`,a.`jenis_jurnal` order by b.`norek`,a.`jenis_jurnal`"
+                        strSQL = strSQL & " and year(a.`trdate`)=@thn and c.`jenis_rek`='R' and left(b.`norek`,2)=c.`code`  group by LEFT(b.`norek`,4),a.`jenis_jurnal` order by LEFT(b.`norek`,4),a.`jenis_jurnal`"
                     Case 6
                         strSQL = "select LEFT(b.`norek`,4) AS `norek`,sum(b.`jumlah`) as `nilai`,a.`jenis_jurnal`,c.`name` as namagrp,c.`jenis_sal`,d.`name` as namrek from `trhjbfa` a,`trdjbfa` b,`master_tabel_rek` c,`master_rek` d where a.`branch`=b.`branch` and a.`trno`=b.`trno` and MID(b.`norek`,3,2)=d.`code` and left(b.`norek`,2)=d.`kd_tbl_rek` "
                         strSQL = strSQL & " and year(a.`trdate`)=@thn AND month(a.`trdate`) BETWEEN '1' AND @bln and c.`jenis_rek`='R' and left(b.`norek`,2)=c.`code` group by LEFT(b.`norek`,4),a.`jenis_jurnal` order by LEFT(b.`norek`,4),a.`jenis_jurnal` "
@@ -1191,7 +1194,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 Select Case strthn.Length
                     Case 4
                         strSQL = "select LEFT(b.`norek`,4) AS `norek`,sum(b.`jumlah`) as `nilai`,a.`jenis_jurnal`,c.`name` as namagrp,c.`jenis_sal`,d.`name` as namrek from `trhjbfa` a,`trdjbfa` b,`master_tabel_rek` c,`master_rek` d where a.`branch`=b.`branch` and a.`trno`=b.`trno` and MID(b.`norek`,3,2)=d.`code` and left(b.`norek`,2)=d.`kd_tbl_rek` "
-                        strSQL = strSQL & " and year(a.`trdate`)=@thn and mid(b.`norek`,5,3)=@cab and c.`jenis_rek`='R' and left(b.`norek`,2)=c.`code` group by b.`norek`,a.`jenis_jurnal` order by b.`norek`,a.`jenis_jurnal` "
+                        strSQL = strSQL & " and year(a.`trdate`)=@thn and mid(b.`norek`,5,3)=@cab and c.`jenis_rek`='R' and left(b.`norek`,2)=c.`code` group by LEFT(b.`norek`,4),a.`jenis_jurnal` order by LEFT(b.`norek`,4),a.`jenis_jurnal` "
                     Case 6
                         strSQL = "select LEFT(b.`norek`,4) AS `norek`,sum(b.`jumlah`) as `nilai`,a.`jenis_jurnal`,c.`name` as namagrp,c.`jenis_sal`,d.`name` as namrek from `trhjbfa` a,`trdjbfa` b,`master_tabel_rek` c,`master_rek` d where a.`branch`=b.`branch` and a.`trno`=b.`trno` and MID(b.`norek`,3,2)=d.`code` and left(b.`norek`,2)=d.`kd_tbl_rek` "
                         strSQL = strSQL & " and year(a.`trdate`)=@thn AND month(a.`trdate`) BETWEEN '1' AND @bln and mid(b.`norek`,5,3)=@cab and c.`jenis_rek`='R' and left(b.`norek`,2)=c.`code` group by LEFT(b.`norek`,4),a.`jenis_jurnal` order by LEFT(b.`norek`,4),a.`jenis_jurnal` "
@@ -1200,7 +1203,7 @@ Public Class FrmGLNeracaPerbandinganPrint
 
             myCommand = New MySqlCommand(strSQL, conn)
             myCommand.CommandTimeout = 10000
-            myCommand.Parameters.AddWithValue("@thn", strthn)
+            myCommand.Parameters.AddWithValue("@thn", Strings.Left(strthn, 4))
             myCommand.Parameters.AddWithValue("@bln", strbln)
             myCommand.Parameters.AddWithValue("@cab", strbrax)
             myReader = myCommand.ExecuteReader
@@ -1213,6 +1216,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 vjnjur = IIf(IsDBNull(myReader("jenis_jurnal")), "", myReader("jenis_jurnal"))
                 vnilai = IIf(IsDBNull(myReader("nilai")), 0, myReader("nilai"))
 
+                vjenis = 0
                 Select Case Strings.Left(vrek, 2)
                     Case "60" To "70"
                         vjenis = 1
@@ -1280,7 +1284,7 @@ Public Class FrmGLNeracaPerbandinganPrint
 
             myCommand = New MySqlCommand(strSQL, conn)
             myCommand.CommandTimeout = 10000
-            myCommand.Parameters.AddWithValue("@thn", strthn)
+            myCommand.Parameters.AddWithValue("@thn", Strings.Left(strthn, 4))
             myCommand.Parameters.AddWithValue("@bln", strbln)
             myCommand.Parameters.AddWithValue("@cab", strbrax)
             myReader = myCommand.ExecuteReader
@@ -1294,6 +1298,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 vjnjur = IIf(IsDBNull(myReader("jenis_jurnal")), "", myReader("jenis_jurnal"))
                 vnilai = IIf(IsDBNull(myReader("nilai")), 0, myReader("nilai"))
 
+                vjenis = 0
                 Select Case Strings.Left(vrek, 2)
                     Case "60" To "70"
                         vjenis = 1
@@ -1356,7 +1361,7 @@ Public Class FrmGLNeracaPerbandinganPrint
 
             myCommand = New MySqlCommand(strSQL, conn)
             myCommand.CommandTimeout = 10000
-            myCommand.Parameters.AddWithValue("@thn", strthn)
+            myCommand.Parameters.AddWithValue("@thn", Strings.Left(strthn, 4))
             myCommand.Parameters.AddWithValue("@bln", strbln)
             myCommand.Parameters.AddWithValue("@cab", strbrax)
             myReader = myCommand.ExecuteReader
@@ -1369,6 +1374,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 vjnsal = IIf(IsDBNull(myReader("jenis_sal")), "", myReader("jenis_sal"))
                 vnilai = IIf(IsDBNull(myReader("nilai")), 0, myReader("nilai"))
 
+                vjenis = 0
                 Select Case Strings.Left(vrek, 2)
                     Case "60" To "70"
                         vjenis = 1
