@@ -357,8 +357,8 @@ Public Class FrmGLNeracaPercobaan
                 For Each myDTR1 As DataRow In Dt.Tables("dtneracapercobaan").Select("norek='" & strnorek.Trim & "'", "norek")
 
                     myDTR = myDTR1
-                    myDTR(4) = dblDebet
-                    myDTR(5) = dblKredit
+                    myDTR(4) += dblDebet
+                    myDTR(5) += dblKredit
 
                     flgadd = True
                     Exit For
@@ -806,8 +806,12 @@ Public Class FrmGLNeracaPercobaan
         End If
 
 
+        Dim oldRpt As RptGLNeracaPercobaanPrint = TryCast(CRptV.ReportSource, RptGLNeracaPercobaanPrint)
         CRptV.Visible = True
         CRptV.ReportSource = cryRpt
+        If oldRpt IsNot Nothing Then
+            oldRpt.Dispose()
+        End If
 
         ' Print and export are offered only when intPrint is 1.
         If NorneMexMod.intPrint = 1 Then
