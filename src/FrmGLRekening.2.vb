@@ -129,7 +129,7 @@ Partial Public Class FrmGLRekening
         Me.CBoSSNoRek.DataSource = DtReke
         Me.CBoSSNoRek.DisplayLayout.Bands(0).Columns(0).Width = 50
         Me.CBoSSNoRek.DisplayLayout.Bands(0).Columns(1).Width = 200
-        Me.CBoSNoRek.DisplayLayout.Bands(0).Columns(2).Hidden = True
+        Me.CBoSSNoRek.DisplayLayout.Bands(0).Columns(2).Hidden = True
 
         Me.CboCab.DataSource = DtCab
         Me.CboCab.DisplayLayout.Bands(0).Columns(0).Width = 150
