@@ -371,11 +371,14 @@ Partial Public Class FrmGLRekening
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " + myerror.Message.ToString)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         mycn.Close()
         Me.Cursor = Cursors.Default
-        ' The form is cleared after every attempt, including one that ended in an error message.
+        ' The form is cleared only after an attempt that did not end in an error message.
         Call Pclear()
 
     End Sub
