@@ -37,7 +37,7 @@ Partial Public Class FrmGLRekening
             Else
                 If boobaru = True Then
                     strx1 = "INSERT INTO `master_setup`(`rumus_rlkotor`,`rumus_rlusaha`,`rumus_rlpbersih`) values(@rlkotor,@rlusaha,@rlbersih)"
-                ElseIf strx1.Trim <> "" Then
+                Else
                     strx1 = "UPDATE `master_setup` set `rumus_rlkotor`=@rlkotor,`rumus_rlusaha`=@rlusaha,`rumus_rlpbersih`=@rlbersih"
                 End If
                 If strx1.Trim <> "" Then
@@ -164,6 +164,8 @@ Partial Public Class FrmGLRekening
         ' The old code is stored before TBoxTKode is filled. When the fill raises TextChanged, the
         ' text already equals OldTStrkode and is not reverted.
         OldTStrkode = GrdTblRek.ActiveRow.Cells(1).Text
+        OldTJT = GrdTblRek.ActiveRow.Cells(3).Text
+        OldTJS = GrdTblRek.ActiveRow.Cells(4).Text
         TBoxTNama.Text = GrdTblRek.ActiveRow.Cells(2).Text
         CBoxTJenis1.Text = GrdTblRek.ActiveRow.Cells(3).Text
         CBoxTJenis2.Text = GrdTblRek.ActiveRow.Cells(4).Text
@@ -210,6 +212,7 @@ Partial Public Class FrmGLRekening
         CBoSNoRek.Text = GrdSRek.ActiveRow.Cells(1).Text
         TBoxSNo.Text = GrdSRek.ActiveRow.Cells(2).Text
         TBoxSNama.Text = GrdSRek.ActiveRow.Cells(3).Text
+        OldRJS = GrdSRek.ActiveRow.Cells(5).Text
         CBoxRJenis.Text = GrdSRek.ActiveRow.Cells(5).Text
         OldRJS = CBoxRJenis.Text
         OldSStrnama = TBoxSNama.Text
@@ -401,7 +404,7 @@ Partial Public Class FrmGLRekening
     End Sub
 
     Private Sub TBoxRNo_TextChanged(sender As Object, e As EventArgs) Handles TBoxRNo.TextChanged
-        If boobaru = False And TBoxRNo.Text <> OldRStrkode Then
+        If boobaru = False And TBoxRNo.Text <> OldRStrNo Then
             ErrProv.SetError(TBoxTKode, "No. Rekening tidak boleh diganti")
             TBoxRNo.Text = OldRStrNo
             TBoxRNo.Focus()
@@ -452,7 +455,7 @@ Partial Public Class FrmGLRekening
                         End If
                     Else
                         ErrProv.SetError(TBoxTKode, "No. Rekening tidak boleh diganti")
-                        CBoSNoRek.Text = OldSStrSNo
+                        CBoSNoRek.Text = OldSStrNo
                         CBoSNoRek.Focus()
                         Exit Sub
                     End If
@@ -462,7 +465,7 @@ Partial Public Class FrmGLRekening
     End Sub
 
     Private Sub CBoSNoRek_ValueChanged(sender As Object, e As EventArgs) Handles CBoSNoRek.ValueChanged
-        If CBoSNoRek.Text <> OldRStrNo Then
+        If CBoSNoRek.Text <> OldSStrNo Then
             Dim Rows() As DataRow
             Dim Row As DataRow
             Dim I As Integer
