@@ -24,7 +24,7 @@ Partial Public Class FrmGLRekening
 
     Private Sub CBoxRJenis_SelectedValueChanged(sender As Object, e As EventArgs) Handles CBoxRJenis.SelectedValueChanged
         Try
-            If CBoxTJenis2.Text <> OldRJS Then
+            If CBoxRJenis.Text <> OldRJS Then
                 If boobaru = True Then
                     If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                 Else
@@ -45,8 +45,8 @@ Partial Public Class FrmGLRekening
                         If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                     Else
                         ErrProv.SetError(Me.TBoxTKode, "No. Rekening tidak boleh diganti")
-                        CBoSNoRek.Text = OldSStrSNo
-                        CBoSNoRek.Focus()
+                        CBoSSNoRek.Text = OldSSStrNo
+                        CBoSSNoRek.Focus()
                     End If
                 End If
         End Select
