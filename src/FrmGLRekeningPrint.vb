@@ -140,9 +140,13 @@ Public Class FrmGLRekeningPrint
             End While
             myReader.Close()
         Catch ex As Exception
-            ' The error is only shown; the report below is still bound to whatever rows were
-            ' loaded.
+            ' The error is shown and the viewer is cleared, so no report is bound to whatever
+            ' rows were loaded.
             MessageBox.Show("Error code " & ex.Message)
+            mycn.Close()
+            CRptV.ReportSource = Nothing
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         mycn.Close()
