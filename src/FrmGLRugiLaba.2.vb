@@ -163,6 +163,7 @@ Partial Public Class FrmGLRugiLaba
             End While
             MysqlDataReadersetup.Close()
         Catch myerror1 As Exception
+            MessageBox.Show("Error Code " & myerror1.Message)
         End Try
         SqlConnectionSetup.Close()
 
