@@ -644,9 +644,11 @@ Partial Public Class FrmGLRugiLaba
 
         Catch ex As Exception
             MessageBox.Show("Error Code " + ex.Message)
+            conn.Close()
+            Exit Sub
         End Try
 
-        ' Closing here runs after both the normal path and the error path.
+        ' Closing here runs after the normal path; the error path closes and leaves in the Catch.
         conn.Close()
 
         ' With no rows, totals are skipped and the report is shown empty with its headers.
