@@ -483,8 +483,11 @@ Partial Public Class FrmGLRugiLaba
             rd.Close()
         Catch myerror As Exception
             MessageBox.Show("Error Code " & myerror.Message)
+            cn.Close()
+            Exit Sub
         End Try
-        ' The connection is closed after the Try, so it is also closed after a caught error.
+        ' The connection is closed after the Try. After a caught error it is closed in the Catch,
+        ' and no report is shown.
         cn.Close()
         ' With no rows, no balances or totals are computed, and the report is shown with an empty
         ' dataset.
