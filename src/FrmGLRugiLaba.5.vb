@@ -673,14 +673,15 @@ Partial Public Class FrmGLRugiLaba
             End While
             rd.Close()
         Catch ex As Exception
-            ' After an error the message is shown, and the report is still built from whatever
-            ' rows were collected so far.
+            ' After an error the message is shown, the connection is closed and no report is
+            ' built from the partial rows.
             MessageBox.Show("Error Code " + ex.Message)
-
+            con.Close()
+            Exit Sub
         End Try
 
-        ' The connection is closed outside the Try, so it runs after success and after a caught
-        ' error.
+        ' The connection is closed outside the Try after success; a caught error closes it in
+        ' the Catch.
         con.Close()
         Dim StrD As String
         Dim ln As Integer
