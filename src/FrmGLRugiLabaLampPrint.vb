@@ -207,6 +207,7 @@ Public Class FrmGLRugiLabaLampPrint
         ' The last two characters of the period are taken as the month. For 202403 this gives 3.
         ' For a yearly period such as 2024 it gives 24, but only the length-6 branches use vbln.
         Dim vbln As Integer = Integer.Parse(Microsoft.VisualBasic.Right(CboPeriod.Text, 2))
+        If CboPeriod.Text.Length = 6 AndAlso vbln < 1 Then MessageBox.Show("Periode tidak valid") : Exit Sub
         Dim vYear As Integer
         Dim vMonth As Integer
         Dim Ssql As String
@@ -258,8 +259,7 @@ Public Class FrmGLRugiLabaLampPrint
                     vLapHead = "LAMPIRAN RUGI LABA BULANAN"
                     ' arMonth holds twelve names, each padded to 9 characters, so month n starts
                     ' at n*9-8. For example, month 3 starts at 19 and gives "Maret" plus trailing
-                    ' spaces. A month of 0 gives a start of -8, which Mid rejects with an
-                    ' exception.
+                    ' spaces. A month of 0 is refused above.
                     vLapHead1 = "Bulan : " & Mid(arMonth, ((vbln * 9) - 8), 9) & " " & Microsoft.VisualBasic.Left(CboPeriod.Text, 4)
                     If RBtn1.Checked = True Then
                         sqlstring = "select Left(b.`norek`,4) as `norek`,sum(b.`debet`-b.`kredit`) as `nilai`,c.`jenis_sal`,d.`name` as namrek " & _
@@ -532,60 +532,7 @@ Public Class FrmGLRugiLabaLampPrint
                         End Select
                         SDtneraca.Tables("dtneraca1").Rows.Add(Dr)
                     End If
-                    For Each row As DataRow In SDtneraca.Tables("dtneraca1").Select("kd_grp='" & vKodeGrp.Trim & "' and norek='" & vNoRek.Trim & "'", "kd_grp,norek")
-                        Select Case vJnsJornal
-                            Case "1"
-                                If vJnsSaldo = "D" Then row(3) -= vNilai
-                                If vJnsSaldo = "K" Then row(3) = vNilai
-                            Case "2"
-                                If vJnsSaldo = "D" Then row(3) = vNilai
-                                If vJnsSaldo = "K" Then row(3) -= vNilai
-                        End Select
-                        blnAda = True
-                        Exit For
-                    Next
-                    If Not blnAda Then
-                        Dim Dr As DataRow = SDtneraca.Tables("dtneraca1").NewRow
-                        Dr(0) = vKodeGrp
-                        Dr(6) = vNoRek
-                        Dr(2) = vNamRek
-                        Select Case vJnsJornal
-                            Case "1"
-                                If vJnsSaldo = "D" Then Dr(3) -= vNilai
-                                If vJnsSaldo = "K" Then Dr(3) = vNilai
-                            Case "2"
-                                If vJnsSaldo = "D" Then Dr(3) = vNilai
-                                If vJnsSaldo = "K" Then Dr(3) -= vNilai
-                        End Select
-                        SDtneraca.Tables("dtneraca1").Rows.Add(Dr)
-                    End If
                 Else
-                    For Each row As DataRow In SDtneraca.Tables("dtneraca1").Select("norek='" & vNoRek.Trim & "'", "norek")
-                        Select Case vJnsJornal
-                            Case "1"
-                                If vJnsSaldo = "D" Then row(3) -= vNilai
-                                If vJnsSaldo = "K" Then row(3) = vNilai
-                            Case "2"
-                                If vJnsSaldo = "D" Then row(3) = vNilai
-                                If vJnsSaldo = "K" Then row(3) -= vNilai
-                        End Select
-                        blnAda = True
-                        Exit For
-                    Next
-                    If Not blnAda Then
-                        Dim Dr As DataRow = SDtneraca.Tables("dtneraca1").NewRow
-                        Dr(6) = vNoRek
-                        Dr(2) = vNamRek
-                        Select Case vJnsJornal
-                            Case "1"
-                                If vJnsSaldo = "D" Then Dr(3) -= vNilai
-                                If vJnsSaldo = "K" Then Dr(3) = vNilai
-                            Case "2"
-                                If vJnsSaldo = "D" Then Dr(3) = vNilai
-                                If vJnsSaldo = "K" Then Dr(3) -= vNilai
-                        End Select
-                        SDtneraca.Tables("dtneraca1").Rows.Add(Dr)
-                    End If
                     For Each row As DataRow In SDtneraca.Tables("dtneraca1").Select("norek='" & vNoRek.Trim & "'", "norek")
                         Select Case vJnsJornal
                             Case "1"
