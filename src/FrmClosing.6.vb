@@ -364,6 +364,9 @@ Partial Public Class FrmClosing
                                 Case "Decimal", "Double", "Single"
                                     strdta = "" & IIf(IsDBNull(MyRd.Item(i)) = True, "null", Convert.ToString(MyRd.Item(i), System.Globalization.CultureInfo.InvariantCulture))
                                     GoTo StartDefault
+                                Case "TimeSpan"
+                                    strdta = "" & IIf(IsDBNull(MyRd.Item(i)) = True, "null", "'" & MyRd.Item(i).ToString & "'")
+                                    GoTo StartDefault
                                 Case Else
                                     ' Other types are written unquoted in their default text form.
                                     strdta = "" & IIf(IsDBNull(MyRd.Item(i)) = True, "null", MyRd.Item(i))
