@@ -51,6 +51,7 @@ Public Class ClosingTests
         Exec("DELETE FROM master_product WHERE product='T24P'")
         Exec("DELETE FROM master_sev_tld WHERE msisdn='T24TLD'")
         Exec("DELETE FROM master_sev_sd WHERE msisdn='T24SD'")
+        Exec("DELETE FROM api_isatgw_summary WHERE notrx='T42'")
         ExecIn(StrdbPersonalia, "DELETE FROM master_periode_salary WHERE branch='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month)
         For Each strtable As String In {"master_tabel_rek", "master_rek", "master_rek_sub", "master_rek_sub2"}
             ExecIn(StrdbGL, "DELETE FROM " & strtable & " WHERE name LIKE 'T17%'")
@@ -165,6 +166,13 @@ Public Class ClosingTests
         Dim texts As List(Of String) = CloseThisMonth()
         Assert.That(texts, Has.None.Contains("error").IgnoreCase, String.Join(vbLf, texts))
         Assert.AreEqual("15.00/15.00", Exec("SELECT CONCAT(qty,'/',bbq) FROM master_stock_detail WHERE product='T24P'"))
+    End Sub
+
+    <Test>
+    Public Sub MonthClosingArchiveKeepsARowWithATime()
+        Exec("INSERT INTO api_isatgw_summary (branch,notrx,tgl,`time`,denom) VALUES ('01','T42',@p0,'10:30:00',5.5)", ThisMonth.AddDays(3))
+        CloseThisMonth()
+        Assert.AreEqual("10:30:00/5.50", ExecIn(Archive, "SELECT CONCAT(`time`,'/',denom) FROM api_isatgw_summary WHERE notrx='T42'"))
     End Sub
 
     <Test>
