@@ -533,7 +533,7 @@ StartDefault:
                 line = strm.ReadLine
                 ' Inside a procedure definition, commit lines do not send the buffer. Only a line
                 ' starting with END; does.
-                If Microsoft.VisualBasic.Strings.Left(line.Trim, 16).ToUpper = "CREATE PROCEDURE" Then
+                If RegularExpressions.Regex.IsMatch(line.Trim, "^CREATE\s+(DEFINER\s*=\s*\S+\s+)?PROCEDURE\b", RegularExpressions.RegexOptions.IgnoreCase) Then
                     fcontinue = True
                 End If
                 ' A new database name closes and reopens the connection. If reopening fails, the
