@@ -508,7 +508,8 @@ StartDefault:
 
     ''' <summary>
     ''' Replays a script file. Lines are gathered in RTBoxSql and sent as one command whenever a
-    ''' line starts with commit, or with END;. A failing statement is ignored and replay continues.
+    ''' line starts with commit, or with END;. A failing statement is ignored and replay continues; a
+    ''' connection or file that fails is shown.
     ''' </summary>
     Public Function PUpdate_koreksi(ByVal strflname As String) As Boolean
         Me.Cursor = Cursors.WaitCursor
@@ -547,6 +548,7 @@ StartDefault:
                             MyCon.ConnectionString = "server=" & Strsvr & ";user id=" & strusr & ";pwd=" & strpass & ";database=" & sdbnow & ";Allow User Variables=true"
                             MyCon.Open()
                         Catch ex As Exception
+                            MessageBox.Show("Error Code : " & ex.Message)
                             Exit Do
                         End Try
                     End If
@@ -585,7 +587,7 @@ StartDefault:
             strm.Close()
 
         Catch ex As Exception
-
+            MessageBox.Show("Error Code : " & ex.Message)
             Exit Try
         End Try
 
