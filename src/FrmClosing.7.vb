@@ -77,6 +77,7 @@ Partial Public Class FrmClosing
                 End If
                 Application.DoEvents()
             End While
+            FileReader.Close()
         Catch ex As Exception
             MessageBox.Show("Error Code : " & ex.Message)
         End Try
@@ -337,6 +338,7 @@ Partial Public Class FrmClosing
                 End If
 
             End While
+            FileReader.Close()
         Catch ex As Exception
             MessageBox.Show("Error Code : " & ex.Message)
         End Try
