@@ -292,6 +292,9 @@ Partial Public Class FrmClosing
             End If
         Catch ex As Exception
             MessageBox.Show("Error code " & ex.Message)
+            ' The archive is not named for transfer; the script stays in the program's folder.
+            Me.Cursor = Cursors.Default
+            Return True
         End Try
 
         ' Archive names from repeated calls are kept as one comma-separated list.
