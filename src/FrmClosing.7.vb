@@ -356,7 +356,7 @@ Partial Public Class FrmClosing
                 Dim sqlcmd = New MySqlCommand(RTBoxSql.Text, ConMysql)
                 sqlcmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                MessageBox.Show("Error Code : " & ex.Message)
             End Try
             ConMysql.Close()
         End If
