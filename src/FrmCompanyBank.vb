@@ -270,12 +270,15 @@ Public Class FrmCompanyBank
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn1.Close()
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycn1.Close()
 
         Cursor = Cursors.Default
-        ' The form is cleared after every attempt, including a failed one. Pclear sets boobaru
-        ' to True, so the cleared form starts a new entry.
+        ' Reached only after a successful attempt; a failed one keeps the input. Pclear sets
+        ' boobaru to True, so the cleared form starts a new entry.
         Pclear()
     End Sub
     Private Sub GrdBank_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdBank.AfterRowActivate
