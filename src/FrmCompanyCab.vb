@@ -470,13 +470,16 @@ Public Class FrmCompanyCab
 
         Catch ex As Exception
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            dbcon.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         dbcon.Close()
 
         Me.Cursor = Cursors.Default
 
-        ' Runs after every attempt that reached the database, including a failed one. The form
-        ' always returns to a blank new record with Save and Delete disabled.
+        ' Runs only after a successful attempt; a failed one keeps the input. The form returns
+        ' to a blank new record with Save and Delete disabled.
         Call Pclear()
 
     End Sub
