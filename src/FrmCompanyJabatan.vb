@@ -242,12 +242,15 @@ Public Class FrmCompanyJabatan
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Cursor = Cursors.Default
+            Exit Sub
 
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
 
-        ' Every save or delete ends by blanking the inputs and disabling Save and Delete.
+        ' Every successful save or delete ends by blanking the inputs and disabling Save and Delete.
         Call Pclear()
     End Sub
 
