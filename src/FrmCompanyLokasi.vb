@@ -261,13 +261,16 @@ Public Class FrmCompanyLokasi
             End If
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            conn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         conn.Close()
 
         Me.Cursor = Cursors.Default
-        ' Clears the fields and disables save and delete again after every attempt, successful or
-        ' not.
+        ' Clears the fields and disables save and delete again after a successful attempt; a
+        ' failed one keeps the input.
         Pclear()
     End Sub
     Private Sub Grdlokasi_AfterRowActivate(sender As Object, e As System.EventArgs) Handles GrdLokasi.AfterRowActivate
