@@ -285,6 +285,9 @@ Public Class FrmCompanyRegion
             End If
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         mycn.Close()
@@ -372,6 +375,9 @@ Public Class FrmCompanyRegion
             End If
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         mycn.Close()
