@@ -287,6 +287,9 @@ Public Class FrmGLBank
 
         Catch ex As Exception
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         mycn.Close()
