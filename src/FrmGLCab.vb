@@ -254,11 +254,13 @@ Public Class FrmGLCab
             End If
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         mycn.Close()
         Me.Cursor = Cursors.Default
-        ' This runs after a failure too, so the entered values are cleared either way.
         Pclear()
     End Sub
 
