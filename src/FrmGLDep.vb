@@ -241,6 +241,9 @@ Public Class FrmGLDep
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         mycn.Close()
