@@ -763,4 +763,186 @@ Public Class G1JobsTests
             Exec("delete from master_sales where code='T1JS'")
         End Try
     End Sub
+
+    <Test>
+    Public Sub BankSavesANewAccountAfterAnEditedOne()
+        Dim frm As FrmCompanyBank = OpenScreen(Of FrmCompanyBank)("bank")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxNama, "T1 Bank")
+            Typed(frm.TBoxNorek, "T1-001")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdBank.ActiveRow = Row(frm.GrdBank, 2, "T1 Bank")
+            Typed(frm.TBoxNorek, "T1-002")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            ' The cleared form starts a new account, and New after picking a row shows no code.
+            Typed(frm.TBoxNama, "T1 Bank 2")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Bank:T1-002|T1 Bank 2:", Exec("select group_concat(concat(name,':',norek) order by name separator '|') from master_bank where name like 'T1 Bank%'"))
+            frm.GrdBank.ActiveRow = Row(frm.GrdBank, 2, "T1 Bank")
+            frm.BtnUNew.PerformClick()
+            Assert.AreEqual("", frm.TBoxKode.Text)
+        Finally
+            frm.Close()
+            Exec("delete from master_bank where name like 'T1 Bank%'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub LokasiSavesANewLocationAfterAnEditedOne()
+        Dim frm As FrmCompanyLokasi = OpenScreen(Of FrmCompanyLokasi)("lokasi")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1L")
+            Typed(frm.TBoxNama, "T1 Gudang")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdLokasi.ActiveRow = Row(frm.GrdLokasi, 1, "T1L")
+            Typed(frm.TBoxNama, "T1 Gudang Satu")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Typed(frm.TBoxKode, "T1M")
+            Typed(frm.TBoxNama, "T1 Gudang Dua")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Gudang Satu|T1 Gudang Dua", Exec("select group_concat(name order by code separator '|') from master_location where code in ('T1L','T1M')"))
+        Finally
+            frm.Close()
+            Exec("delete from master_location where code in ('T1L','T1M')")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub BagianSavesANewSectionAfterAnEditedOne()
+        Dim frm As FrmCompanyBagian = OpenScreen(Of FrmCompanyBagian)("bagian")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1B")
+            Typed(frm.TBoxNama, "T1 Bagian")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdBagian.ActiveRow = Row(frm.GrdBagian, 1, "T1B")
+            Typed(frm.TBoxNama, "T1 Bagian Satu")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Typed(frm.TBoxKode, "T1C")
+            Typed(frm.TBoxNama, "T1 Bagian Dua")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Bagian Satu|T1 Bagian Dua", Exec("select group_concat(name order by code separator '|') from master_bagian where code in ('T1B','T1C')"))
+            frm.GrdBagian.ActiveRow = Row(frm.GrdBagian, 1, "T1C")
+            frm.BtnUNew.PerformClick()
+            Assert.AreEqual("", frm.TBoxKode.Text)
+        Finally
+            frm.Close()
+            Exec("delete from master_bagian where code in ('T1B','T1C')")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub JabatanSavesANewPositionAfterAnEditedOne()
+        Dim frm As FrmCompanyJabatan = OpenScreen(Of FrmCompanyJabatan)("jabatan")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1J")
+            Typed(frm.TBoxNama, "T1 Jabatan")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdJabatan.ActiveRow = Row(frm.GrdJabatan, 1, "T1J")
+            Typed(frm.TBoxNama, "T1 Jabatan Satu")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Typed(frm.TBoxKode, "T1K")
+            Typed(frm.TBoxNama, "T1 Jabatan Dua")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Jabatan Satu|T1 Jabatan Dua", ExecIn(StrdbPersonalia, "select group_concat(name order by code separator '|') from master_jabatan where code in ('T1J','T1K')"))
+            frm.GrdJabatan.ActiveRow = Row(frm.GrdJabatan, 1, "T1K")
+            frm.BtnUNew.PerformClick()
+            Assert.AreEqual("", frm.TBoxKode.Text)
+        Finally
+            frm.Close()
+            ExecIn(StrdbPersonalia, "delete from master_jabatan where code in ('T1J','T1K')")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub CompanyKeepsWhatWasTypedWhenTheSaveFails()
+        Dim frm As FrmCompany = OpenScreen(Of FrmCompany)("perusahaanid")
+        Try
+            ' The code is taken already, so the insert fails.
+            Typed(frm.TBoxkode, "01")
+            Typed(frm.TBoxNama, "T1 Company")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.IsTrue(texts.Single.Contains("Error code"), String.Join("|", texts))
+            Assert.AreEqual("01|T1 Company", frm.TBoxkode.Text & "|" & frm.TBoxNama.Text)
+            Assert.AreEqual("PT NorneMex", Exec("select name from master_company where code='01'"))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub CabangTurnsABranchIntoADepotThatIsNoLongerAParent()
+        Dim frm As FrmCompanyCab = OpenScreen(Of FrmCompanyCab)("cabang")
+        Try
+            Typed(frm.TBoxkode, "T1K")
+            Typed(frm.TBoxNama, "T1 Cabang")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Typed(frm.TBoxkode, "T1K")
+            PressKey(frm.TBoxkode, Keys.Enter)
+            frm.RBtn2.Checked = True
+            PressKey(frm.RBtn2, Keys.Space)
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("2|01", Exec("select concat(jenis,'|',branch1) from master_branch where code='T1K'"))
+            Assert.IsFalse(frm.DtBra.Select().Any(Function(r) r(1).ToString = "T1K"), "a depot is offered as a parent")
+            ' Loading the depot with its parent changes nothing, so there is nothing to save.
+            Typed(frm.TBoxkode, "T1K")
+            PressKey(frm.TBoxkode, Keys.Enter)
+            Assert.AreEqual("Pusat", frm.CboBra.Text)
+            Assert.IsFalse(ToolItem(frm, "save").Enabled)
+        Finally
+            frm.Close()
+            Exec("delete from master_branch where code='T1K'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub RegionSavesANewRegionAfterAnEditedOne()
+        Dim frm As FrmCompanyRegion = OpenScreen(Of FrmCompanyRegion)("region")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1R")
+            Typed(frm.TBoxNama, "T1 Region")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdRegion.ActiveRow = Row(frm.GrdRegion, 1, "T1R")
+            Typed(frm.TBoxNama, "T1 Region Satu")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Typed(frm.TBoxKode, "T1S")
+            Typed(frm.TBoxNama, "T1 Region Dua")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Region Satu|T1 Region Dua", Exec("select group_concat(name order by code separator '|') from master_region where code in ('T1R','T1S')"))
+        Finally
+            frm.Close()
+            Exec("delete from master_region where code in ('T1R','T1S')")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub RegionDeletesTheBranchesOfARegionChosenInTheCombo()
+        Dim frm As FrmCompanyRegion = OpenScreen(Of FrmCompanyRegion)("region")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1R")
+            Typed(frm.TBoxNama, "T1 Region")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("1")
+            ' A region typed that matches none is refused.
+            Dim texts As List(Of String) = Messages(Sub() frm.CboRegion.Text = "T1 tidak ada")
+            Assert.IsEmpty(texts)
+            frm.CboRegion.ActiveRow = frm.CboRegion.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1R")
+            Dim i As Integer = Enumerable.Range(0, frm.ChkLBoxBra.Items.Count).First(Function(n) Strings.Left(frm.ChkLBoxBra.Items(n).ToString, 20).Trim = strgbra)
+            frm.ChkLBoxBra.SetItemChecked(i, True)
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.CboRegion.ActiveRow = frm.CboRegion.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1R")
+            texts = ClickTool(frm, "delete")
+            Assert.IsTrue(texts.Single.Contains("telah dihapus"), String.Join("|", texts))
+            Assert.AreEqual(0L, Exec("select count(*) from master_region_detail where kd_region='T1R'"))
+        Finally
+            frm.Close()
+            Exec("delete from master_region where code='T1R'")
+            Exec("delete from master_region_detail where kd_region='T1R'")
+        End Try
+    End Sub
 End Class
