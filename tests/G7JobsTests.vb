@@ -231,6 +231,43 @@ Public Class G7JobsTests
     End Sub
 
     <Test>
+    Public Sub ProjectsBanksAndDepartmentsSaveANewRowAfterAnEditedOne()
+        ExecIn(StrdbGL, "INSERT INTO master_proyek (code,name,cab) VALUES ('T7P','T7 proyek','01'),('T7Q','T7 tanpa cabang','')")
+        ExecIn(StrdbGL, "INSERT INTO master_bank (bank,norek) VALUES ('T7 Bank','123')")
+        ExecIn(StrdbGL, "INSERT INTO master_department (code,name) VALUES ('T7D','T7 Gudang')")
+        Dim texts As List(Of String) = Nothing
+        Dim cab As FrmGLCab = CType(OpenScreens("MasterGL1", texts).Single, FrmGLCab)
+        cab.GrdLokasi.ActiveRow = cab.GrdLokasi.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T7P")
+        ' A project with no branch, picked after one with a branch, keeps no branch when renamed.
+        cab.GrdLokasi.ActiveRow = cab.GrdLokasi.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T7Q")
+        cab.TBoxNama.Text = "T7 tanpa cabang lagi"
+        PressKey(cab.TBoxNama, Keys.A)
+        Assert.That(ClickTool(cab, cab.TBarM, 1), Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        cab.TBoxKode.Text = "T7R"
+        cab.TBoxNama.Text = "T7 proyek baru"
+        PressKey(cab.TBoxNama, Keys.A)
+        Assert.That(ClickTool(cab, cab.TBarM, 1), Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Assert.AreEqual("T7P:01|T7Q:|T7R:", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(CONCAT(code,':',cab) ORDER BY code SEPARATOR '|') FROM master_proyek WHERE code LIKE 'T7%'"))
+        Dim bank As FrmGLBank = CType(OpenScreens("MasterGL3", texts).Single, FrmGLBank)
+        bank.GrdBank.ActiveRow = bank.GrdBank.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T7 Bank")
+        ClickTool(bank, bank.TBarM, 0)
+        bank.TBoxNama.Text = "T7 Bank Baru"
+        PressKey(bank.TBoxNama, Keys.A)
+        Assert.That(ClickTool(bank, bank.TBarM, 1), Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Assert.AreEqual(2L, ExecIn(StrdbGL, "SELECT COUNT(*) FROM master_bank WHERE bank LIKE 'T7 Bank%'"))
+        Dim dep As FrmGLDep = CType(OpenScreens("MasterGL4", texts).Single, FrmGLDep)
+        dep.GrdJabatan.ActiveRow = dep.GrdJabatan.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T7D")
+        dep.TBoxNama.Text = "T7 Gudang Satu"
+        PressKey(dep.TBoxNama, Keys.A)
+        Assert.That(ClickTool(dep, dep.TBarM, 1), Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        dep.TBoxKode.Text = "T7E"
+        dep.TBoxNama.Text = "T7 Gudang Dua"
+        PressKey(dep.TBoxNama, Keys.A)
+        Assert.That(ClickTool(dep, dep.TBarM, 1), Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Assert.AreEqual("T7 Gudang Satu|T7 Gudang Dua", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(name ORDER BY code SEPARATOR '|') FROM master_department WHERE code LIKE 'T7%'"))
+    End Sub
+
+    <Test>
     Public Sub BankJournalSavesItsLinesAndTotal()
         SetPeriod("O")
         Dim texts As List(Of String) = Nothing
