@@ -23,6 +23,7 @@ Partial Public Class FrmDistribusi
         Dim bjan_local As Decimal, NOP As Integer
         Dim spend_local As String
         Dim snend_local As String
+        Dim sntail_local As Decimal
         Dim lpanjangsnst_local As Integer
         Dim inisn() As String
         Dim dtpos() As String
@@ -48,6 +49,7 @@ Partial Public Class FrmDistribusi
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
             Me.Cursor = Cursors.Default
+            BtnExport.Visible = True
             Exit Sub
         ElseIf CboBra.Visible = True Then
             Dim br As DataRow
@@ -88,9 +90,8 @@ Partial Public Class FrmDistribusi
             ' so the whole of both days is included.
             sql1 = sql1 & " and b.product=d.product and d.category='2' and left(b.product,2)='SP' and a.branch=@branch and (c.`trdate` BETWEEN '" & Dtp1.Value.ToString("yyyy-MM-dd") & "' and '" & Dtp2.Value.ToString("yyyy-MM-dd") & "') order by c.`trdate`"
 
-            cmd.CommandTimeout = 10000
-
             cmd = New MySqlCommand(sql1, Conn)
+            cmd.CommandTimeout = 10000
             cmd.Parameters.AddWithValue("@branch", vbra.Trim)
 
             DR = cmd.ExecuteReader
@@ -226,7 +227,7 @@ Partial Public Class FrmDistribusi
                                         snstart_local = snstart_local + 1
                                         snend_local = DS_JS.Tables("MyTable").Rows(bjan_local).Item(4)
                                         pjan_local = 0
-                                    ElseIf (Decimal.Parse(Mid(DS_JS.Tables("MyTable").Rows(bjan_local).Item(4), (pstart_local - j_local + 1), (j_local + 1))) - Decimal.Parse(Mid(snend_local, (pstart_local - j_local + 1), j_local))) = 1 And kodepo_local = DS_JS.Tables("MyTable").Rows(bjan_local).Item(2) Then
+                                    ElseIf Decimal.TryParse(Mid(DS_JS.Tables("MyTable").Rows(bjan_local).Item(4), (pstart_local - j_local + 1)), sntail_local) AndAlso (sntail_local - Decimal.Parse(Mid(snend_local, (pstart_local - j_local + 1)))) = 1 And kodepo_local = DS_JS.Tables("MyTable").Rows(bjan_local).Item(2) Then
                                         bol_local = False
                                         If pos.Length = DS_JS.Tables("MyTable").Rows(bjan_local).Item(4).ToString.Length Then
                                             For q As Integer = 1 To DS_JS.Tables("MyTable").Rows(bjan_local).Item(4).ToString.Length
@@ -277,7 +278,7 @@ Partial Public Class FrmDistribusi
                                     Exit For
                                 End If
                             Else
-                                i = bjan_local
+                                i = bjan_local - 1
                                 Exit For
                             End If
 
