@@ -20,6 +20,7 @@ Partial Public Class FrmDistribusi
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
             Me.Cursor = Cursors.Default
+            BtnExport.Visible = True
             Exit Sub
         End If
         If CboBra.Visible = True Then
@@ -50,6 +51,7 @@ Partial Public Class FrmDistribusi
         Dim hasil As Integer
         Dim intLen As Integer
         Dim cntChar As Integer
+        Dim snTail As Decimal
 
         Try
             MyCon.Open()
@@ -88,8 +90,8 @@ Partial Public Class FrmDistribusi
             StrSQL = StrSQL & " from trhinvfa a,trdinvfa b,master_customer c,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
             StrSQL = StrSQL & " where a.branch=b.branch and a.trno=b.trno and (a.`type`='002' OR a.`type`='006') and a.branch=c.branch and a.cd_cust=c.code and b.product=d.product and d.category='2' and left(b.product,2)='SP' "
             StrSQL = StrSQL & " and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and (a.`trdate` BETWEEN @tgl1 and @tgl2) group by a.trdate,a.trno,b.product,b.line order by a.`trdate`,a.trno,b.product,b.line"
-            cmd.CommandTimeout = 10000
             cmd = New MySql.Data.MySqlClient.MySqlCommand(StrSQL, MyCon)
+            cmd.CommandTimeout = 10000
             cmd.Parameters.AddWithValue("@branch", StrBra.Trim)
             cmd.Parameters.AddWithValue("@tgl1", Dtp1.Value.ToString("yyyy-MM-dd"))
             cmd.Parameters.AddWithValue("@tgl2", Dtp2.Value.ToString("yyyy-MM-dd"))
@@ -226,10 +228,9 @@ Partial Public Class FrmDistribusi
                                     type = ""
                             End Select
 
-                            ' The scan key is date, PO, type, outlet name, and the cluster of the
-                            ' starting row. Subcluster is not part of this key, although it is
-                            ' part of the quantity grouping above.
-                            If tgl1 = dsItm.Tables("MyTable").Rows(Index).Item(1) And pono = dsItm.Tables("MyTable").Rows(Index).Item(11) And type1 = type And nama = dsItm.Tables("MyTable").Rows(Index).Item(3) And cluster = dsItm.Tables("MyTable").Rows(pos).Item(6) Then
+                            ' The scan key is date, PO, type, outlet name, cluster and subcluster,
+                            ' as in the quantity grouping above.
+                            If tgl1 = dsItm.Tables("MyTable").Rows(Index).Item(1) And pono = dsItm.Tables("MyTable").Rows(Index).Item(11) And type1 = type And nama = dsItm.Tables("MyTable").Rows(Index).Item(3) And cluster = dsItm.Tables("MyTable").Rows(Index).Item(6) And subcluster = dsItm.Tables("MyTable").Rows(Index).Item(7) Then
                                 If IntCount = 0 Then
                                     ' The first row of a group (R1 = 0) opens a run with its own
                                     ' serial.
@@ -244,7 +245,7 @@ Partial Public Class FrmDistribusi
                                         ' The suffix position comes from the serial that started
                                         ' the run. For example, ABC12345 then ABC12346 gives 12346
                                         ' - 12345 = 1, so the run grows.
-                                        If CDec(Mid(dsItm.Tables("MyTable").Rows(Index).Item(12), hasil - intLen + 1, intLen + 1)) - CDec(Mid(snOLD, hasil - intLen + 1, intLen)) = 1 And pono = dsItm.Tables("MyTable").Rows(Index).Item(11) And nama = dsItm.Tables("MyTable").Rows(Index).Item(3) And cluster = dsItm.Tables("MyTable").Rows(pos).Item(6) Then
+                                        If Decimal.TryParse(Mid(dsItm.Tables("MyTable").Rows(Index).Item(12), hasil - intLen + 1), snTail) AndAlso snTail - CDec(Mid(snOLD, hasil - intLen + 1)) = 1 And pono = dsItm.Tables("MyTable").Rows(Index).Item(11) And nama = dsItm.Tables("MyTable").Rows(Index).Item(3) And cluster = dsItm.Tables("MyTable").Rows(pos).Item(6) Then
                                             NewData = False
                                             If sn.Length = dsItm.Tables("MyTable").Rows(Index).Item(12).ToString.Length Then
                                                 For cntChar = 1 To dsItm.Tables("MyTable").Rows(Index).Item(12).ToString.Length
@@ -335,10 +336,10 @@ Partial Public Class FrmDistribusi
                         Dim values() As String
                         Dim i As Integer = 0
 
-                        ' Runs are handed out in order to rows of the same date, type, PO, name
-                        ' and cluster that have no start serial yet. The start goes to column 9,
+                        ' Runs are handed out in order to rows of the same date, type, PO, name,
+                        ' cluster and subcluster that have no start serial yet. The start goes to column 9,
                         ' and the end goes to column 10, or "-" for a single serial.
-                        For Each rowLoop In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & tgl1.ToString("yyyyMMdd") & " and type='" & type1 & "' and po='" & pono.Replace("'", "''") & "' and nama='" & nama.Replace("'", "''") & "' and cluster='" & cluster.Replace("'", "''") & "' and iccid1=''", "tgls,type,po,nama,cluster")
+                        For Each rowLoop In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & tgl1.ToString("yyyyMMdd") & " and type='" & type1 & "' and po='" & pono.Replace("'", "''") & "' and nama='" & nama.Replace("'", "''") & "' and cluster='" & cluster.Replace("'", "''") & "' and subcluster='" & subcluster.Replace("'", "''") & "' and iccid1=''", "tgls,type,po,nama,cluster")
                             i = i + 1
                             If i <= period.Length Then
                                 [optional] = period(i - 1)
