@@ -31,6 +31,7 @@ Partial Public Class FrmDistribusi
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
             Me.Cursor = Cursors.Default
+            BtnExport.Visible = True
             Exit Sub
         End If
 
@@ -69,6 +70,7 @@ Partial Public Class FrmDistribusi
         Dim loop2 As Decimal
         Dim sama As Integer
         Dim strawal As String()
+        Dim sntail As Decimal
 
         Dim strakhir As String()
         Dim brw2 As DataRow
@@ -90,8 +92,8 @@ Partial Public Class FrmDistribusi
             strtmp = "select a.trno,c.`trdate`,TRIM(c.po_no) AS po_no,sum(b.qty) as qty from trhsrnfa a,trdsrnfa b,trhpofa c,master_product d "
             strtmp = strtmp & " where a.branch=b.branch and a.trno=b.trno and a.type='001' and a.jenis_srn='1' and a.branch=c.branch and a.ref_no=c.trno and c.cd_sup='00001' "
             strtmp = strtmp & " and b.product=d.product and d.category='1' and a.branch=@branch and (c.`trdate` BETWEEN @date1 and @date2) group by c.`trdate`,c.`po_no` order by c.`trdate`,c.`po_no`"
-            Cmd.CommandTimeout = 10000
             Cmd = New MySqlCommand(strtmp, cnn)
+            Cmd.CommandTimeout = 10000
             Cmd.Parameters.AddWithValue("@branch", StrNameBra.Trim)
             Cmd.Parameters.AddWithValue("@date1", Dtp1.Value.ToString("yyyyMMdd"))
             Cmd.Parameters.AddWithValue("@date2", Dtp2.Value.ToString("yyyyMMdd"))
@@ -176,7 +178,7 @@ Partial Public Class FrmDistribusi
                                         bag = bag + 1
                                         strtmp1 = ds.Tables("MyTable").Rows(loop2).Item(3)
                                         sama = 0
-                                    ElseIf Decimal.Parse(Mid(ds.Tables("MyTable").Rows(loop2).Item(3), N1 - pj + 1, pj)) - Decimal.Parse(Mid(strtmp1, N1 - pj + 1, pj)) = 1 And PO = ds.Tables("MyTable").Rows(loop2).Item(2) Then
+                                    ElseIf Decimal.TryParse(Mid(ds.Tables("MyTable").Rows(loop2).Item(3), N1 - pj + 1), sntail) AndAlso sntail - Decimal.Parse(Mid(strtmp1, N1 - pj + 1)) = 1 And PO = ds.Tables("MyTable").Rows(loop2).Item(2) Then
                                         'BAGIAN CEK !!!
                                         chk3 = False
                                         If SN.Length = Len(ds.Tables("MyTable").Rows((loop2))(3)) Then
@@ -229,7 +231,7 @@ Partial Public Class FrmDistribusi
                                     Exit For
                                 End If
                             Else
-                                loop1 = loop2
+                                loop1 = loop2 - 1
                                 Exit For
                             End If
                             ' On the last row the outer index is moved to the end so the outer
