@@ -26,6 +26,7 @@ Partial Public Class FrmDistribusi
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
             Cursor = Cursors.Default
+            BtnExport.Visible = True
             Exit Sub
         End If
         ' Translates the name shown in the combo (column 0 of DtBra) to the branch code (column
@@ -108,8 +109,8 @@ Partial Public Class FrmDistribusi
             StrFilter = StrFilter & " where a.branch=b.branch and a.trno=b.trno and a.`type`='001' and a.branch=c.branch and a.cd_cust=c.code and b.product=d.product and d.category='1' "
             StrFilter = StrFilter & " and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and (a.`trdate` BETWEEN @tgl1 and @tgl2) group by a.trdate,a.trno,b.product,b.line order by a.`trdate`,a.trno,b.product,b.line"
 
-            cmd.CommandTimeout = 10000
             cmd = New MySql.Data.MySqlClient.MySqlCommand(StrFilter, Mycon)
+            cmd.CommandTimeout = 10000
             cmd.Parameters.AddWithValue("@branch", Strbranch.Trim)
             cmd.Parameters.AddWithValue("@tgl1", Dtp1.Value.ToString("yyyy-MM-dd"))
             cmd.Parameters.AddWithValue("@tgl2", Dtp2.Value.ToString("yyyy-MM-dd"))
@@ -177,6 +178,7 @@ Partial Public Class FrmDistribusi
             If ds.Tables("MyTable").Rows.Count > 0 Then
                 Dim isd As String
                 Dim jumr, inl, maxval, stre As Integer
+                Dim sntail As Decimal
                 nabar = ""
                 For inloop As Integer = 0 To ds.Tables("MyTable").Rows.Count - 1
                     jumr = 0
@@ -218,7 +220,7 @@ Partial Public Class FrmDistribusi
                                         minval = ds.Tables("MyTable").Rows(i2).Item(12)
                                         jumr = 0
 
-                                    ElseIf (Decimal.Parse(Mid(ds.Tables("MyTable").Rows(i2).Item(12), maxval - stre + 1, stre + 1)) - Decimal.Parse(Mid(minval, maxval - stre + 1, stre))) = 1 And strpo = ds.Tables("MyTable").Rows(i2).Item(11) And strsauntuk = ds.Tables("MyTable").Rows(i2).Item(3) And strcluster = ds.Tables("MyTable").Rows(i2).Item(6) Then
+                                    ElseIf Decimal.TryParse(Mid(ds.Tables("MyTable").Rows(i2).Item(12), maxval - stre + 1), sntail) AndAlso (sntail - Decimal.Parse(Mid(minval, maxval - stre + 1))) = 1 And strpo = ds.Tables("MyTable").Rows(i2).Item(11) And strsauntuk = ds.Tables("MyTable").Rows(i2).Item(3) And strcluster = ds.Tables("MyTable").Rows(i2).Item(6) Then
                                         bnew = False
                                         If isisn.Length = ds.Tables("MyTable").Rows(i2).Item(12).ToString.Length Then
                                             For ir As Integer = 1 To ds.Tables("MyTable").Rows(i2).Item(12).ToString.Length
