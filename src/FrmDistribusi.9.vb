@@ -35,6 +35,7 @@ Partial Public Class FrmDistribusi
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
             Me.Cursor = Cursors.Default
+            BtnExport.Visible = True
             Exit Sub
         End If
         ' Maps the selected branch name to its code. If no name matches, the default branch code
@@ -58,6 +59,7 @@ Partial Public Class FrmDistribusi
         Dim strcat, nmcust, mvrcls, sls, nmbrg, nmreg, mvrprd, nowilayah, nmarea, wrnttyp, nmoperator, wly, ply, cls, scls As String
         Dim MyDRCc, myDRCG, myDRICCID As DataRow
         Dim kerang, true_Len, true_vlu, batas_len As Integer
+        Dim sntail As Decimal
         Dim cmbrg As String
         Dim acc As Integer
         Dim abb, acc2, awalrange As Decimal
@@ -102,8 +104,8 @@ Partial Public Class FrmDistribusi
             strQuery = strQuery + "from trhinvfa a,trdinvfa b,master_customer c,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
             strQuery = strQuery + " where a.branch=b.branch and a.trno=b.trno and (a.`type`='002' OR a.`type`='006') and a.branch=c.branch and a.cd_cust=c.code and b.product=d.product and d.category='1' "
             strQuery = strQuery + " and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch" + " and (a.`trdate` BETWEEN @tgl1 and @tgl2) group by a.trdate,a.trno,b.product,b.line order by a.`trdate`,a.trno,b.product,b.line"
-            oComm.CommandTimeout = 10000
             oComm = New MySqlCommand(strQuery, ocon)
+            oComm.CommandTimeout = 10000
             oComm.Parameters.AddWithValue("@branch", strbranch.Trim)
             oComm.Parameters.AddWithValue("@tgl1", Dtp1.Value.ToString("yyyy-MM-dd"))
             oComm.Parameters.AddWithValue("@tgl2", Dtp2.Value.ToString("yyyy-MM-dd"))
@@ -195,14 +197,14 @@ Partial Public Class FrmDistribusi
                         awalrange = 0
                         batas_len = 0
                         For acc2 = acc To myds.Tables("MyTable").Rows.Count - 1
-                            If tgl = myds.Tables("MyTable").Rows(acc2).Item(1) And strcat.Trim = myds.Tables("MyTable").Rows(acc2).Item(11) And nmcust = myds.Tables("MyTable").Rows(acc2).Item(3) And mvrcls = myds.Tables("MyTable").Rows(acc2).Item(6) Then
+                            If tgl = myds.Tables("MyTable").Rows(acc2).Item(1) And strcat.Trim = myds.Tables("MyTable").Rows(acc2).Item(11) And nmcust = myds.Tables("MyTable").Rows(acc2).Item(3) And mvrcls = myds.Tables("MyTable").Rows(acc2).Item(6) And cls = myds.Tables("MyTable").Rows(acc2).Item(7) Then
                                 If kerang = 0 Then
                                     If strcat = myds.Tables("MyTable").Rows(acc2).Item(11) And nmcust = myds.Tables("MyTable").Rows(acc2).Item(3) And awalrange = 0 Then
                                         batas_len = 1
                                         awalrange = awalrange + 1
                                         v_sn = (myds.Tables("MyTable").Rows(acc2).Item(12))
                                         kerang = 0
-                                    ElseIf (((Decimal.Parse(Mid(myds.Tables("MyTable").Rows(acc2).Item(12), true_vlu - true_Len + 1, true_Len + 1)) - Decimal.Parse(Mid(v_sn, true_vlu - true_Len + 1, true_Len))) = 1) And (strcat = myds.Tables("MyTable").Rows(acc2).Item(11)) And nmcust = myds.Tables("MyTable").Rows(acc2).Item(3)) And (mvrcls = myds.Tables("MyTable").Rows(acc2).Item(6)) Then
+                                    ElseIf (Decimal.TryParse(Mid(myds.Tables("MyTable").Rows(acc2).Item(12), true_vlu - true_Len + 1), sntail) AndAlso ((sntail - Decimal.Parse(Mid(v_sn, true_vlu - true_Len + 1))) = 1) And (strcat = myds.Tables("MyTable").Rows(acc2).Item(11)) And nmcust = myds.Tables("MyTable").Rows(acc2).Item(3)) And (mvrcls = myds.Tables("MyTable").Rows(acc2).Item(6)) Then
                                         bolada = False
                                         If po.Length = myds.Tables("MyTable").Rows(acc2).Item(12).ToString.Length Then
                                             For ccc = 1 To myds.Tables("MyTable").Rows(acc2).Item(12).ToString.Length
@@ -298,7 +300,7 @@ Partial Public Class FrmDistribusi
                         inval = 0
                         ' Only rows whose iccid1 is still empty are filled, in filter order, one
                         ' range per row. Earlier ranges for the same group are therefore kept.
-                        For Each MyDRCC In DSIsat1.Tables("Dtdistribusi").Select("tgls='" & tgl.ToString("yyyyMMdd") & "' and po='" & strcat.Replace("'", "''") & "' and nama='" & nmcust.Replace("'", "''") & "' and cluster='" & mvrcls.Replace("'", "''") & "' and iccid1=''", "tgls,po,nama,cluster")
+                        For Each MyDRCC In DSIsat1.Tables("Dtdistribusi").Select("tgls='" & tgl.ToString("yyyyMMdd") & "' and po='" & strcat.Replace("'", "''") & "' and nama='" & nmcust.Replace("'", "''") & "' and cluster='" & mvrcls.Replace("'", "''") & "' and subcluster='" & cls.Replace("'", "''") & "' and iccid1=''", "tgls,po,nama,cluster")
                             inval = inval + 1
                             If inval <= s.Length Then
                                 ' Splitting on "-" yields the start and end serials. A single
