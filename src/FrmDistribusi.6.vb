@@ -314,7 +314,7 @@ Partial Public Class FrmDistribusi
                 ' A null serial in the group's first row leaves cPo empty, so no ranges are
                 ' written for it.
                 If cPo <> "" Then
-                    Dim DetSP3 = ngarep.Split(","c)
+                    Dim DetSP3 = ngarep.Split(New String() {", "}, StringSplitOptions.None)
                     Dim dm As Integer = 0
 
                     ' Ranges fill, in order, the merged rows of this group whose iccid1 is still
