@@ -799,6 +799,7 @@ Public Class FrmEkPrint
                 For Each myrow As Infragistics.Win.UltraWinGrid.UltraGridRow In FrmBrw.DtGrid.Rows
                     ' Right-aligned to ten characters like the NIK box.
                     myrow.Cells(2).Value = Microsoft.VisualBasic.Right(Space(10) + (myrow.Cells(2).Value).ToString.Trim, 10)
+                    Str_rtn1 = ""
                     If myrow.Cells(6).Value <> "" Then
                         For Each row As DataRow In DtDep.Rows
                             If row.Item(1).ToString.Trim = myrow.Cells(6).Value Then
@@ -810,7 +811,7 @@ Public Class FrmEkPrint
                     If myrow.Cells(8).Value <> "" Then
                         For Each row As DataRow In DtBagian.Rows
                             If row.Item(1).ToString.Trim = myrow.Cells(8).Value Then
-                                Str_rtn1 = " / " & row.Item(0)
+                                Str_rtn1 &= " / " & row.Item(0)
                                 Exit For
                             End If
 
@@ -819,11 +820,14 @@ Public Class FrmEkPrint
                     If myrow.Cells(7).Value <> "" Then
                         For Each row As DataRow In DtJab.Rows
                             If row.Item(1).ToString.Trim = myrow.Cells(7).Value Then
-                                Str_rtn1 = " / " & row.Item(0)
+                                Str_rtn1 &= " / " & row.Item(0)
                                 Exit For
                             End If
 
                         Next
+                    End If
+                    If Str_rtn1 <> "" Then
+                        myrow.Cells(6).Value = Str_rtn1
                     End If
                     M_Iline = M_Iline + 1
                     If M_Iline Mod 2 = 1 Then
