@@ -247,4 +247,35 @@ Public Class G5JobsTests
             Exec("delete from master_sales where branch='01' and code='T5S'")
         End Try
     End Sub
+
+    ''' <summary>Isat to Distributor, voucher: the serials received for each day and PO are packed
+    ''' into runs, and a serial that breaks a run, or starts the next PO, begins a run of its own.</summary>
+    <Test>
+    Public Sub IsatDistributionReportPacksTheReceivedSerialsIntoRunsPerPurchaseOrder()
+        Exec("insert into master_product (`product`,`desc`,`category`) values ('T6VF','T6 Voucher','1')")
+        Exec("insert into trhpofa (`branch`,`trno`,`trdate`,`po_no`,`cd_sup`) values ('01',96101,@p0,'T6PA','00001'),('01',96102,@p0,'T6PB','00001')", Today)
+        Exec("insert into trhsrnfa (`branch`,`trno`,`trdate`,`jenis_srn`,`type`,`ref_no`) values ('01',96101,@p0,'1','001','96101'),('01',96102,@p0,'1','001','96102')", Today)
+        Exec("insert into trdsrnfa (`branch`,`trno`,`product`,`qty`) values ('01',96101,'T6VF',4),('01',96102,'T6VF',2)")
+        ' T620X has no number where the others have one, so it ends the run like a gap.
+        Exec("insert into trdserfa (`branch`,`form_code`,`trno`,`product`,`sn`) values ('01','WPB','96101','T6VF','T6100'),('01','WPB','96101','T6VF','T6101'),('01','WPB','96101','T6VF','T6105'),('01','WPB','96102','T6VF','T6200'),('01','WPB','96102','T6VF','T6201'),('01','WPB','96102','T6VF','T620X')")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("lapisat1", "DtDistribusi", msgs, Sub(frm)
+                                                                                Dim frmd As FrmDistribusi = CType(frm, FrmDistribusi)
+                                                                                frmd.CBoxLaporan.Text = "Isat to Distributor"
+                                                                                frmd.RBtn2.Checked = True
+                                                                                frmd.Dtp1.Value = Today
+                                                                                frmd.Dtp2.Value = Today
+                                                                            End Sub)
+            Assert.IsEmpty(msgs)
+            Dim runs As String() = dt.Rows.Cast(Of DataRow).Where(Function(r) r("iccid1").ToString <> "").Select(Function(r) r("po").ToString & " " & r("iccid1").ToString & " " & r("iccid2").ToString & " " & r("jlh").ToString).ToArray
+            CollectionAssert.AreEquivalent({"T6PA T6100 T6101 4", "T6PA T6105 - 0", "T6PB T6200 T6201 2"}, runs)
+        Finally
+            Exec("delete from trdserfa where branch='01' and trno in ('96101','96102')")
+            Exec("delete from trdsrnfa where branch='01' and trno in (96101,96102)")
+            Exec("delete from trhsrnfa where branch='01' and trno in (96101,96102)")
+            Exec("delete from trhpofa where branch='01' and trno in (96101,96102)")
+            Exec("delete from master_product where product='T6VF'")
+        End Try
+    End Sub
 End Class
