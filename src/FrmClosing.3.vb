@@ -130,9 +130,16 @@ Partial Public Class FrmClosing
                     End If
                 End If
             Catch ex As Exception
+                Throw
             End Try
 
         Catch ex As Exception
+            MessageBox.Show("Closing Gagal,Error code " + ex.Message)
+            MyConn3.Close()
+            CboPeriode.ActiveRow.Cells(5).Value = "O"
+            BtnOk.Enabled = True
+            BtnExit.Enabled = True
+            Exit Sub
         End Try
         MyConn3.Close()
         Application.DoEvents()
@@ -140,10 +147,16 @@ Partial Public Class FrmClosing
         strfilebackup = ""
         Label3.Text = "Tansfer Data Ke HO sebelum Closing ...On Progress"
         Label3.Refresh()
-        ' The call is repeated until it returns True, with no limit on attempts, so closing never
+        ' The call is repeated until it returns True or the user cancels, so closing never
         ' continues before the pre-closing transfer has succeeded. The tag is "BEFORE-" & year &
         ' "-" & month with the month unpadded, so it ends in "-3" for month 3.
         While PTransferData_all("BEFORE-" & CboPeriode.ActiveRow.Cells(1).Value & "-" & CboPeriode.ActiveRow.Cells(2).Value) = False
+            If MessageBox.Show("Transfer Data Ke HO gagal, ulangi?", "Closing", MessageBoxButtons.RetryCancel) = Windows.Forms.DialogResult.Cancel Then
+                CboPeriode.ActiveRow.Cells(5).Value = "O"
+                BtnOk.Enabled = True
+                BtnExit.Enabled = True
+                Exit Sub
+            End If
         End While
         Application.DoEvents()
         Label3.Text = "Hitung Penjualan Canvasser sebelum Closing ...On Progress"
@@ -158,6 +171,12 @@ Partial Public Class FrmClosing
         ' The same retry rule applies here: the backup starts only after Hapus_Backup reports
         ' True.
         While Hapus_Backup() = False
+            If MessageBox.Show("Initial Data Backup gagal, ulangi?", "Closing", MessageBoxButtons.RetryCancel) = Windows.Forms.DialogResult.Cancel Then
+                CboPeriode.ActiveRow.Cells(5).Value = "O"
+                BtnOk.Enabled = True
+                BtnExit.Enabled = True
+                Exit Sub
+            End If
         End While
         Application.DoEvents()
         PgrBar.Visible = True
@@ -472,7 +491,7 @@ Partial Public Class FrmClosing
                             cmd2 = New MySqlCommand(STR1, MyConn3)
                             cmd2.Parameters.AddWithValue("@branch", BtrNo)
                             cmd2.Parameters.AddWithValue("@akhir", fchr_akhir)
-                            xxcmd.CommandTimeout = 1000
+                            cmd2.CommandTimeout = 1000
                             cmd2.ExecuteNonQuery()
 
                             STR1 = "DELETE FROM `trhsrnefa` WHERE `branch`=@branch and `eop`=1; "
@@ -481,7 +500,7 @@ Partial Public Class FrmClosing
                             STR1 = STR1 & " DELETE FROM `trhsafa` WHERE `branch`=@branch and `eop`=1; "
                             cmd2 = New MySqlCommand(STR1, MyConn3)
                             cmd2.Parameters.AddWithValue("@branch", BtrNo)
-                            xxcmd.CommandTimeout = 1000
+                            cmd2.CommandTimeout = 1000
                             cmd2.ExecuteNonQuery()
 
                         Catch ex As Exception
@@ -567,7 +586,7 @@ Partial Public Class FrmClosing
                                 STR1 = STR1 & " DELETE FROM `trhsinfa` WHERE `branch`=@branch and `eop`=1; "
                                 cmd2 = New MySqlCommand(STR1, MyConn3)
                                 cmd2.Parameters.AddWithValue("@branch", BtrNo)
-                                xxcmd.CommandTimeout = 1000
+                                cmd2.CommandTimeout = 1000
                                 cmd2.ExecuteNonQuery()
 
                             Catch ex As Exception
@@ -744,7 +763,7 @@ Partial Public Class FrmClosing
                             STR1 = " UPDATE `trhinvfa` SET `eop`=1 WHERE `branch`=@branch and `trdate`<=@akhir; "
                             STR1 = STR1 & " UPDATE `trharfa` SET `eop`=1 WHERE `branch`=@branch and `trdate`<=@akhir; "
                             xxcmd = New MySqlCommand(STR1, MyConn3)
-                            xxcmd.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
+                            xxcmd.Parameters.AddWithValue("@branch", BtrNo)
                             xxcmd.Parameters.AddWithValue("@akhir", fchr_akhir)
                             xxcmd.CommandTimeout = 1000000
                             xxcmd.ExecuteNonQuery()
@@ -754,13 +773,13 @@ Partial Public Class FrmClosing
                             STR1 = STR1 & " DELETE FROM `trdinvfc` WHERE `branch`=@branch and `eop`=1; "
                             STR1 = STR1 & " DELETE FROM `trdarfa` WHERE `branch`=@branch and `eop`=1; "
                             xxcmd = New MySqlCommand(STR1, MyConn3)
-                            xxcmd.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
+                            xxcmd.Parameters.AddWithValue("@branch", BtrNo)
                             xxcmd.CommandTimeout = 1000000
                             xxcmd.ExecuteNonQuery()
                             Application.DoEvents()
                             STR1 = STR1 & " DELETE FROM `trdserfa` WHERE `branch`=@branch and `eop`=1; "
                             xxcmd = New MySqlCommand(STR1, MyConn3)
-                            xxcmd.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
+                            xxcmd.Parameters.AddWithValue("@branch", BtrNo)
                             xxcmd.CommandTimeout = 1000000
                             xxcmd.ExecuteNonQuery()
                             Application.DoEvents()
@@ -869,7 +888,7 @@ Partial Public Class FrmClosing
                     Next
                     If Q4 <> "" Then
                         Try
-                            Q4 = Q4 + " DELETE FROM `trhpofa` WHERE `eop`=1"
+                            Q4 = Q4 + " DELETE FROM `trhpofa` WHERE `branch`=@branch and `eop`=1"
                             xxcmd = New MySqlCommand(Q4, MyConn3)
                             xxcmd.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
                             xxcmd.ExecuteNonQuery()
@@ -885,7 +904,7 @@ Partial Public Class FrmClosing
 
                 Try
                     STR1 = "UPDATE `trhposfa` SET `eop`=1 WHERE (`tagihan`-`pembayaran`)=0 and (`qty`-`qty_del`)=0 and `branch`=@branch and `trdate`<=@akhir; "
-                    STR1 = STR1 & " DELETE FROM `trhposfa` WHERE `eop`=1; "
+                    STR1 = STR1 & " DELETE FROM `trhposfa` WHERE `branch`=@branch and `eop`=1; "
                     cmd2 = New MySqlCommand(STR1, MyConn3)
                     cmd2.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
                     cmd2.Parameters.AddWithValue("@akhir", fchr_akhir)
@@ -909,7 +928,7 @@ Partial Public Class FrmClosing
                     cmd2 = New MySqlCommand(STR1, MyConn3)
                     cmd2.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
                     cmd2.Parameters.AddWithValue("@akhir", fchr_akhir)
-                    xxcmd.CommandTimeout = 100000
+                    cmd2.CommandTimeout = 100000
                     cmd2.ExecuteNonQuery()
 
                     STR1 = "DELETE FROM `trhsrnefa` WHERE `branch`=@branch and `eop`=1; "
@@ -918,7 +937,7 @@ Partial Public Class FrmClosing
                     STR1 = STR1 & " DELETE FROM `trhsafa` WHERE `branch`=@branch and `eop`=1; "
                     cmd2 = New MySqlCommand(STR1, MyConn3)
                     cmd2.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
-                    xxcmd.CommandTimeout = 100000
+                    cmd2.CommandTimeout = 100000
                     cmd2.ExecuteNonQuery()
 
 
@@ -992,7 +1011,7 @@ Partial Public Class FrmClosing
                         STR1 = STR1 & " DELETE FROM `trhsinfa` WHERE `branch`=@branch and `eop`=1; "
                         cmd2 = New MySqlCommand(STR1, MyConn3)
                         cmd2.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
-                        xxcmd.CommandTimeout = 100000
+                        cmd2.CommandTimeout = 100000
                         cmd2.ExecuteNonQuery()
                     Catch ex As Exception
                     End Try
