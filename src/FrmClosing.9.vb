@@ -1503,7 +1503,6 @@ Partial Public Class FrmClosing
                 ' 9/10.
                 If strtype_to = "1" And strcd_to = strcab And (strtype = "001" Or strtype = "002" Or strtype = "003") Then
                     For Each dtx As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Select("product='" & to_msisdn & ";" & auritem & "'", "product")
-                        B_add = True
                         If strtype = "001" Then
                             dtx(21) += qty
                             dtx(22) += (qty * hrg_beli) / 1.1
@@ -1761,7 +1760,7 @@ Partial Public Class FrmClosing
                     cmda.CommandTimeout = 1000
                     cmda.ExecuteNonQuery()
                 Catch ex As Exception
-
+                    Throw
                 End Try
                 RtbInsSQL.Text = ""
                 ' Negative stored quantities are clamped to zero after the closing write. A
