@@ -186,6 +186,25 @@ Public Class ClosingTests
     End Sub
 
     <Test>
+    Public Sub MonthClosingOfAllBranchesClosesEachBranchsSales()
+        ' A second main branch, as FrmCompanyCab saves one, with a receipt of this month.
+        Exec("INSERT INTO master_branch (branch,code,name) VALUES ('02','02','T42 Cabang')")
+        Exec("INSERT INTO trharfa (branch,trno,trdate,penerimaan) VALUES ('02',97024,@p0,100)", ThisMonth.AddDays(7))
+        Exec("INSERT INTO trdarfa (branch,trno,pembayaran,inv_no) VALUES ('02',97024,100,97024)")
+        Dim NorneMex1 As New NorneMex.NorneMex
+        Dim strall As String = NorneMex1.F_setting01("server", "allbranch", "", False)
+        NorneMex1.F_setting01("server", "allbranch", "1", True)
+        Try
+            CloseThisMonth()
+            Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdarfa WHERE branch='02' AND trno=97024"))
+        Finally
+            NorneMex1.F_setting01("server", "allbranch", strall, True)
+            Exec("DELETE FROM trharfa WHERE branch='02' AND trno=97024")
+            Exec("DELETE FROM master_branch WHERE branch='02'")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub LedgerClosingOpensTheNextMonth()
         Dim texts As List(Of String) = Nothing
         Dim frm As FrmClosingGL = CType(OpenScreens("GL4", texts).Single, FrmClosingGL)
