@@ -1392,7 +1392,6 @@ Partial Public Class FrmMasuk
                 ' 9/10.
                 If cns_type_to = "1" And cns_cd_to = strcab And (cns_trtype = "001" Or cns_trtype = "002" Or cns_trtype = "003") Then
                     For Each rowx In DSLapInventory1.Tables("DtPersediaanGlobal").Select("product='" & cns_to_msisdn & ";" & cns_product & "'", "product")
-                        ctrecord = True
                         If cns_trtype = "001" Then
                             rowx(21) += cns_qty
                             rowx(22) += ((cns_qty * cns_price_modal) / 1.1)
@@ -1406,8 +1405,7 @@ Partial Public Class FrmMasuk
                     Next
 
                 End If
-                ' ctrecord is true if either the sending or the receiving row was found. A new
-                ' sending row is created only when neither exists.
+                ' ctrecord is true if the sending row was found; otherwise a new sending row is created.
                 If ctrecord = False Then
                     rowx = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow
                     rowx(18) = 0
