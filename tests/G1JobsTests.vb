@@ -717,6 +717,72 @@ Public Class G1JobsTests
             Exec("delete from master_customer where code='T1C'")
         End Try
     End Sub
+
+    <Test>
+    Public Sub PelangganNewOnTheHistoryTabAndSaveOnTheUnitTabWithNoCustomerListed()
+        MainWindow()
+        Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
+        Try
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("4")
+            Assert.IsEmpty(ClickTool(frm, "new"))
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("0")
+            frm.BtnUNew.PerformClick()
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("6")
+            Assert.IsEmpty(ClickTool(frm, "save"))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub PelangganEditStampsItsUserAndGroupAndSavesAServiceNumberTypedBack()
+        MainWindow()
+        Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
+        Exec("insert into master_wilayah(branch,code,name) values(@p0,'T1WL','T1 Wilayah')", strgbra)
+        Exec("insert into master_customer(branch,code,name,sales,wilayah,category) values(@p0,'T1C','T1 Pelanggan','T1SL','T1WL',3)", strgbra)
+        Exec("insert into master_customer_sev(branch,cd_cust,jenis,msisdn1,msisdn2) values(@p0,'T1C','2','0812001','0813001')", strgbra)
+        Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
+        Try
+            frm.RbtnT1.Checked = True
+            frm.BtnRefresh.PerformClick()
+            frm.GrdCus.ActiveRow = Row(frm.GrdCus, 1, "T1C")
+            Typed(frm.TBoxNama, "T1 Pelanggan Baru")
+            TypeIn(frm.GrdCusS, 0, 3, "0813009")
+            TypeIn(frm.GrdCusS, 0, 3, "0813001")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Pelanggan Baru|" & TestUser & "|" & strgrp, Exec("select concat(name,'|',user_update,'|',grpu) from master_customer where branch=@p0 and code='T1C'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_customer_sev where cd_cust='T1C'")
+            Exec("delete from master_customer_history where cust='T1C'")
+            Exec("delete from master_customer where code='T1C'")
+            Exec("delete from master_sales where code='T1SL'")
+            Exec("delete from master_wilayah where code='T1WL'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub PelangganImportedMaxUnitsThatFailToSaveLeaveTheStoredOnes()
+        MainWindow()
+        Exec("insert into master_customer(branch,code,name) values(@p0,'T1C','T1 Pelanggan')", strgbra)
+        Exec("insert into master_customer_max_unit(branch,cd_cust,product,qty) values(@p0,'T1C','5',3)", strgbra)
+        Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
+        Try
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("6")
+            ' The sheet lists the same outlet twice, as its import reads it.
+            frm.DtUnitI.Rows.Add(1, "T1C", "0811001", "5", 4D)
+            frm.DtUnitI.Rows.Add(2, "T1C", "0811001", "5", 6D)
+            frm.BtnSave.Visible = True
+            Dim texts As List(Of String) = Messages(Sub() frm.BtnSave.PerformClick())
+            Assert.IsFalse(texts.Any(Function(t) t.Contains("telah disimpan")), String.Join("|", texts))
+            Assert.AreEqual(3D, Exec("select qty from master_customer_max_unit where branch=@p0 and cd_cust='T1C' and product='5'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_customer_max_unit where cd_cust='T1C'")
+            Exec("delete from master_customer where code='T1C'")
+        End Try
+    End Sub
     <Test>
     Public Sub TeamSavesTheSalesmenCheckedAsItsMembers()
         MainWindow()
