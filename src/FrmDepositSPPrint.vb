@@ -173,7 +173,7 @@ Public Class FrmDepositSPPrint
         Mysqlconn.Close()
         rptDs = New RptFrmDepositSP
         '==============hitungan tanggal=======================================================================
-        Dim astrinpdate As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & (Now.TimeOfDay).Hours & (Now.TimeOfDay).Minutes & (Now.TimeOfDay).Seconds
+        Dim astrinpdate As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & (Now.TimeOfDay).Hours, 2) & Microsoft.VisualBasic.Right("00" & (Now.TimeOfDay).Minutes, 2) & Microsoft.VisualBasic.Right("00" & (Now.TimeOfDay).Seconds, 2)
         '=====================================================================================================
         rptDs.SetDataSource(DS)
         ' The stamp reads user\yyyyMMdd\time. Month and day are padded to two digits, but hours,
