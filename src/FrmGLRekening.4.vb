@@ -103,16 +103,18 @@ Partial Public Class FrmGLRekening
             End If
 
         Catch myerror As Exception
-            ' Any failure, including a missing active row or a failed connection, is only
-            ' reported; the connection is still closed and the form cleared below.
+            ' Any failure, including a missing active row or a failed connection, is reported
+            ' and the entered values are kept, so the user can correct them and retry.
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            My_Connection.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         My_Connection.Close()
 
         Me.Cursor = Cursors.Default
 
-        ' The form is cleared whatever the outcome, so after an error the entered values are lost.
         Pclear()
 
     End Sub
@@ -233,6 +235,9 @@ Partial Public Class FrmGLRekening
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            My_Connection.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         My_Connection.Close()
@@ -373,6 +378,9 @@ Partial Public Class FrmGLRekening
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            My_Connection.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         My_Connection.Close()
