@@ -268,6 +268,19 @@ Public Class ClosingTests
     End Sub
 
     <Test>
+    Public Sub ProfitFormulasSettingSavesAChange()
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLRekening = CType(OpenScreens("MasterGL2", texts).Single, FrmGLRekening)
+        frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("4")
+        For Each strformula As String In {"4-5", "4-5-6"}
+            frm.TBoxLRKotor.Text = strformula
+            texts = ClickTool(frm, frm.TBarM.Tools(1).Key)
+            Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Next
+        Assert.AreEqual("4-5-6", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(rumus_rlkotor) FROM master_setup"))
+    End Sub
+
+    <Test>
     Public Sub PosSalesImportMakesJournalsOfTheirOwnWithAnAccountOnEveryLine()
         Dim dtsale As Date = ThisMonth.AddDays(2)
         Exec("INSERT INTO master_sales (branch,code,name,status,level) VALUES ('01','T17S','T17 Sales',1,'1')")
