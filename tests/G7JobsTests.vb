@@ -87,6 +87,29 @@ Public Class G7JobsTests
         Assert.AreEqual("T7 Aktiva|N|D", ExecIn(StrdbGL, "SELECT CONCAT_WS('|',name,jenis_rek,jenis_sal) FROM master_tabel_rek WHERE code='T7'"))
     End Sub
 
+    ''' <summary>A group or an account whose code is taken is refused and stays on the screen to be corrected.</summary>
+    <Test>
+    Public Sub ChartOfAccountsKeepsAnEntryItFailsToSave()
+        ExecIn(StrdbGL, "INSERT INTO master_tabel_rek (code,name,jenis_rek,jenis_sal) VALUES ('T7','T7 Aktiva','N','D')")
+        ExecIn(StrdbGL, "INSERT INTO master_rek (kd_tbl_rek,code,name) VALUES ('T7','97','T7 Kas')")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLRekening = CType(OpenScreens("MasterGL2", texts).Single, FrmGLRekening)
+        frm.BtnTNew.PerformClick()
+        frm.TBoxTKode.Text = "T7"
+        frm.TBoxTNama.Text = "T7 Harta"
+        texts = ClickTool(frm, frm.TBarM, 1)
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Duplicate"))
+        Assert.AreEqual("T7|T7 Harta", frm.TBoxTKode.Text & "|" & frm.TBoxTNama.Text)
+        frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("1")
+        frm.BtnRNew.PerformClick()
+        frm.CBoRKode.ActiveRow = frm.CBoRKode.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text = "T7")
+        frm.TBoxRNo.Text = "97"
+        frm.TBoxRNama.Text = "T7 Kas Besar"
+        texts = ClickTool(frm, frm.TBarM, 1)
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Duplicate"))
+        Assert.AreEqual("T7|97|T7 Kas Besar", frm.CBoRKode.Text & "|" & frm.TBoxRNo.Text & "|" & frm.TBoxRNama.Text)
+    End Sub
+
     <Test>
     Public Sub JournalVoucherSavesBalancedLines()
         SetPeriod("O")
