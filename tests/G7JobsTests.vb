@@ -110,6 +110,26 @@ Public Class G7JobsTests
         Assert.AreEqual("T7|97|T7 Kas Besar", frm.CBoRKode.Text & "|" & frm.TBoxRNo.Text & "|" & frm.TBoxRNama.Text)
     End Sub
 
+    ''' <summary>A group or a sub-account picked after one of another type shows with save off until an edit.</summary>
+    <Test>
+    Public Sub ChartOfAccountsShowsAPickedEntryWithSaveOff()
+        SeedLedger()
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLRekening = CType(OpenScreens("MasterGL2", texts).Single, FrmGLRekening)
+        ClickTool(frm, frm.TBarM, 0)
+        For Each introw As Integer In {0, 1}
+            frm.GrdTblRek.ActiveRow = frm.GrdTblRek.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(2).Text = {"T7 Aktiva", "T7 Modal"}(introw))
+        Next
+        Assert.AreEqual("Kredit", frm.CBoxTJenis2.Text)
+        Assert.IsFalse(frm.TBarM.Tools(1).SharedProps.Enabled, "group")
+        frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("2")
+        For Each introw As Integer In {0, 1}
+            frm.GrdSRek.ActiveRow = frm.GrdSRek.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(3).Text = {"T7 Kas Kecil", "T7 Laba Berjalan"}(introw))
+        Next
+        Assert.AreEqual("Kredit", frm.CBoxRJenis.Text)
+        Assert.IsFalse(frm.TBarM.Tools(1).SharedProps.Enabled, "sub-account")
+    End Sub
+
     <Test>
     Public Sub JournalVoucherSavesBalancedLines()
         SetPeriod("O")
