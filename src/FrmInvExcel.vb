@@ -215,8 +215,12 @@ Public Class FrmInvExcel
         If GridHdr.Rows.Count() > 0 Then
             ' The file goes to drive D and is named after the branch code plus the current time as
             ' -yyyyMMdd-HHmm.
-            GrdExcelExp.Export(GridHdr, "d:\" & (strgbra).Trim & Now.ToString("-yyyyMMdd-HHmm") & ".xls")
-            MessageBox.Show("Data telah diexport ke d:\" & (strgbra).Trim & Now.ToString("-yyyyMMdd-HHmm") & ".xls")
+            Try
+                GrdExcelExp.Export(GridHdr, "d:\" & (strgbra).Trim & Now.ToString("-yyyyMMdd-HHmm") & ".xls")
+                MessageBox.Show("Data telah diexport ke d:\" & (strgbra).Trim & Now.ToString("-yyyyMMdd-HHmm") & ".xls")
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
         End If
     End Sub
 
