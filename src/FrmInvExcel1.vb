@@ -435,8 +435,12 @@ Public Class FrmInvExcel1
         If GridHdr.Rows.Count > 0 Then
             ' The file goes to the root of D: named after the branch and the current minute, so
             ' two exports in the same minute overwrite each other.
-            GrdExcelExp.Export(GridHdr, "d:\" & NorneMexMod.strgbra.Trim & Now.ToString("-yyyyMMdd-HHmm") & ".xls")
-            MessageBox.Show("Data telah diexport ke d:\" & NorneMexMod.strgbra.Trim & Now.ToString("-yyyyMMdd-HHmm") & ".xls")
+            Try
+                GrdExcelExp.Export(GridHdr, "d:\" & NorneMexMod.strgbra.Trim & Now.ToString("-yyyyMMdd-HHmm") & ".xls")
+                MessageBox.Show("Data telah diexport ke d:\" & NorneMexMod.strgbra.Trim & Now.ToString("-yyyyMMdd-HHmm") & ".xls")
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
         End If
     End Sub
 
