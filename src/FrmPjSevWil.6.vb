@@ -20,8 +20,12 @@ Partial Public Class FrmPjSevWil
 
             ' "yyyyMMM" gives the year plus a culture-dependent month abbreviation, e.g.
             ' "2024Mar".
-            GrdExcelExp.Export(GrdCLuster, "d:\" & VnmBra & DtpTgl.Value.ToString("yyyyMMM") & "_Cluster.xls")
-            Windows.Forms.MessageBox.Show("Data telah diexport ke d:\" & VnmBra & DtpTgl.Value.ToString("yyyyMMM") & "_Cluster.xls")
+            Try
+                GrdExcelExp.Export(GrdCLuster, "d:\" & VnmBra & DtpTgl.Value.ToString("yyyyMMM") & "_Cluster.xls")
+                Windows.Forms.MessageBox.Show("Data telah diexport ke d:\" & VnmBra & DtpTgl.Value.ToString("yyyyMMM") & "_Cluster.xls")
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
         End If
     End Sub
 
