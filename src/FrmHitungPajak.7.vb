@@ -248,8 +248,12 @@ Partial Public Class FrmHitungPajak
             Dim namaFile As String
             ' One fixed file per branch, overwritten by each export.
             namaFile = "C:\PPH21Tahun_" & strgbra & ".xls"
-            ExcellEx.Export(GridPph1, namaFile)
-            MessageBox.Show("Data telah di Export ke Excell ( " & namaFile & " )")
+            Try
+                ExcellEx.Export(GridPph1, namaFile)
+                MessageBox.Show("Data telah di Export ke Excell ( " & namaFile & " )")
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
         End If
     End Sub
 
