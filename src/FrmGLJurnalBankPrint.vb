@@ -145,6 +145,7 @@ Public Class FrmGLJurnalBankPrint
                     ErrProv.SetError(TBoxBankNo1, "No. Jurnal Bank tidak ketemu")
                     TBoxBankNo1.Text = "" : TBoxBankNo1.Focus() : Exit Sub
                 Else
+                    ErrProv.SetError(TBoxBankNo1, "")
                     TBoxBankNo2.Text = TBoxBankNo1.Text
                 End If
             End If
@@ -168,6 +169,8 @@ Public Class FrmGLJurnalBankPrint
                 If FTampil1(TBoxBankNo2.Text) = False Then
                     ErrProv.SetError(TBoxBankNo2, "No. Jurnal Bank tidak ketemu")
                     TBoxBankNo2.Text = "" : TBoxBankNo2.Focus() : Exit Sub
+                Else
+                    ErrProv.SetError(TBoxBankNo2, "")
                 End If
             End If
             BtnPreview.Focus()
@@ -188,9 +191,15 @@ Public Class FrmGLJurnalBankPrint
         Dim cn1 As New MySqlConnection
         Dim int_bk1 As Integer = 0, int_bk2 As Integer = 0
 
-        ' Empty boxes stay 0, and the text is converted implicitly to Integer.
-        If TBoxBankNo1.Text.Trim <> "" Then int_bk1 = TBoxBankNo1.Text.Trim
-        If TBoxBankNo2.Text.Trim <> "" Then int_bk2 = TBoxBankNo2.Text.Trim
+        ' Empty boxes stay 0, and text that is not a whole number is rejected.
+        If TBoxBankNo1.Text.Trim <> "" AndAlso Not Integer.TryParse(TBoxBankNo1.Text.Trim, int_bk1) Then
+            ErrProv.SetError(TBoxBankNo1, "No. Jurnal salah input")
+            TBoxBankNo1.Focus() : Exit Sub
+        End If
+        If TBoxBankNo2.Text.Trim <> "" AndAlso Not Integer.TryParse(TBoxBankNo2.Text.Trim, int_bk2) Then
+            ErrProv.SetError(TBoxBankNo2, "No. Jurnal salah input")
+            TBoxBankNo2.Focus() : Exit Sub
+        End If
 
         ' A filled first box with an empty second box gives 0 < first, which is rejected here.
         ' Fill both boxes, or leave both empty.
@@ -198,6 +207,7 @@ Public Class FrmGLJurnalBankPrint
             ErrProv.SetError(TBoxBankNo1, "No. Jurnal salah input")
             TBoxBankNo1.Focus() : Exit Sub
         End If
+        ErrProv.Clear()
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -211,7 +221,7 @@ Public Class FrmGLJurnalBankPrint
             If TBoxBankNo1.Text.Trim = "" And TBoxBankNo2.Text.Trim = "" Then
                 strSQL = "select distinct a.`trno`,a.`norek`,a1.name,a.`kd_dep`,a.`jumlah`,a.`noref`,a.`Remarks`,a.`line`, "
                 strSQL += "b.trdate,b.jenis_jurnal,b.no_bukti,b.remarks as ket1,b.nocek,b.nocek_siapa,b.total "
-                strSQL += "from `trdjbfa` a left join `master_rek_sub2` a1 on (a.`norek`=a1.`account`) ,`trhjbfa` b where a.`trno`=b.trno "
+                strSQL += "from `trdjbfa` a left join `master_rek_sub2` a1 on (a.`norek`=a1.`account`) ,`trhjbfa` b where a.`trno`=b.trno and a.branch=b.branch "
                 ' RBtnJns1 starts checked and both buttons share one group, so exactly one
                 ' jenis_jurnal filter is appended.
                 If RBtnJns1.Checked = True Then
@@ -224,7 +234,7 @@ Public Class FrmGLJurnalBankPrint
             Else
                 strSQL = "select distinct a.`trno`,a.`norek`,a1.name,a.`kd_dep`,a.`jumlah`,a.`noref`,a.`Remarks`,a.`line`, "
                 strSQL += "b.trdate,b.jenis_jurnal,b.no_bukti,b.remarks as ket1,b.nocek,b.nocek_siapa,b.total "
-                strSQL += "from `trdjbfa` a left join `master_rek_sub2` a1 on (a.`norek`=a1.`account`),`trhjbfa` b where a.`trno`=b.trno "
+                strSQL += "from `trdjbfa` a left join `master_rek_sub2` a1 on (a.`norek`=a1.`account`),`trhjbfa` b where a.`trno`=b.trno and a.branch=b.branch "
                 If RBtnJns1.Checked = True Then
                     strSQL += "and b.jenis_jurnal=1 "
                 End If
