@@ -327,6 +327,27 @@ Public Class G7JobsTests
     End Sub
 
     <Test>
+    Public Sub BankJournalPrintShowsTheBranchsVoucherOnceAndRefusesANumberWithASpace()
+        ExecIn(StrdbGL, "INSERT INTO trhjbfa (branch,trno,trdate,jenis_jurnal,norek,Remarks,total) VALUES ('01','97002',@p0,'1','197700010001','T7 bank',50),('97','97002',@p0,'1','197700010001','T7 other branch',70)", Now.Date)
+        ExecIn(StrdbGL, "INSERT INTO trdjbfa (branch,trno,norek,jumlah,Remarks) VALUES ('01','97002','497700010001',50,'T7 jasa')")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLJurnalBank = CType(OpenScreens("GL3", texts).Single, FrmGLJurnalBank)
+        ClickTool(frm, frm.TBarM, 3)
+        Dim prn As FrmGLJurnalBankPrint = MainWindow().MdiChildren.OfType(Of FrmGLJurnalBankPrint).Single
+        prn.TBoxBankNo1.Text = "97002"
+        Messages(Sub() PressKey(prn.TBoxBankNo1, Keys.Enter))
+        texts = Messages(Sub() prn.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts)
+        Dim rows As DataRowCollection = ReportData(prn.CRptV).Tables("dtjurbank").Rows
+        Assert.AreEqual(1, rows.Count, "the other branch's voucher of that number is not joined")
+        Assert.AreEqual("T7 bank|Masuk", rows(0)(9) & "|" & rows(0)(7))
+        prn.TBoxBankNo2.Text = "97 002"
+        texts = Messages(Sub() prn.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts)
+        Assert.AreEqual("No. Jurnal salah input", prn.ErrProv.GetError(prn.TBoxBankNo2))
+    End Sub
+
+    <Test>
     Public Sub JournalBookListsTheVoucherAndBankJournalLines()
         SeedLedger()
         ExecIn(StrdbGL, "INSERT INTO trhjbfa (branch,trno,trdate,jenis_jurnal,norek,Remarks,total) VALUES ('01','97002',@p0,'2','197700010001','T7 bank',50)", Now.Date)
