@@ -154,6 +154,7 @@ Public Class FrmGLJurnalVchPrint
                     TBoxvNo1.Focus()
                     Exit Sub
                 Else
+                    ErrProv.SetError(TBoxvNo1, "")
                     TBoxvNo2.Text = TBoxvNo1.Text
                 End If
             End If
@@ -179,6 +180,8 @@ Public Class FrmGLJurnalVchPrint
                     TBoxvNo2.Text = ""
                     TBoxvNo2.Focus()
                     Exit Sub
+                Else
+                    ErrProv.SetError(TBoxvNo2, "")
                 End If
             End If
             BtnPreview.Focus()
@@ -210,11 +213,15 @@ Public Class FrmGLJurnalVchPrint
         Dim vouccode As String
         Dim myrpt As RptFrmGlJurnalVoucher
 
-        If TBoxvNo1.Text.Trim <> "" Then
-            irno1 = CInt(TBoxvNo1.Text.Trim)
+        If TBoxvNo1.Text.Trim <> "" AndAlso Not Integer.TryParse(TBoxvNo1.Text.Trim, irno1) Then
+            ErrProv.SetError(TBoxvNo1, "No. Jurnal salah input")
+            TBoxvNo1.Focus()
+            Exit Sub
         End If
-        If TBoxvNo2.Text.Trim <> "" Then
-            irno2 = CInt(TBoxvNo2.Text.Trim)
+        If TBoxvNo2.Text.Trim <> "" AndAlso Not Integer.TryParse(TBoxvNo2.Text.Trim, irno2) Then
+            ErrProv.SetError(TBoxvNo2, "No. Jurnal salah input")
+            TBoxvNo2.Focus()
+            Exit Sub
         End If
 
         If irno2 < irno1 Then
@@ -222,6 +229,7 @@ Public Class FrmGLJurnalVchPrint
             TBoxvNo1.Focus()
             Exit Sub
         End If
+        ErrProv.Clear()
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -236,7 +244,7 @@ Public Class FrmGLJurnalVchPrint
                 mySQL = "select a.trno,a.norek,a.kd_dep,a1.name,a.debet,a.kredit,a.noref,a.remarks,"
                 mySQL = mySQL & "b.trdate, b.jenis_jurnal, b.no_bukti, b.kd_jurnal, b.remarks as ket1, b.debet as ttldebet, b.kredit as ttlkredit "
                 mySQL = mySQL & "from `trdjvfa` a left join `master_rek_sub2` a1 on (a.`norek`=a1.`account`), trhjvfa b "
-                mySQL = mySQL & "where a.trno=b.trno "
+                mySQL = mySQL & "where a.trno=b.trno and a.branch=b.branch "
                 If RBtnJns1.Checked Then
                     mySQL = mySQL & "and b.jenis_jurnal=1 "
                 End If
@@ -252,7 +260,7 @@ Public Class FrmGLJurnalVchPrint
                 mySQL = "select a.trno,a.norek,a.kd_dep,a1.name,a.debet,a.kredit,a.noref,a.remarks,"
                 mySQL = mySQL & "b.trdate, b.jenis_jurnal, b.no_bukti, b.kd_jurnal, b.remarks as ket1, b.debet as ttldebet, b.kredit as ttlkredit "
                 mySQL = mySQL & "from `trdjvfa` a left join `master_rek_sub2` a1 on (a.`norek`=a1.`account`), trhjvfa b "
-                mySQL = mySQL & "where a.trno=b.trno "
+                mySQL = mySQL & "where a.trno=b.trno and a.branch=b.branch "
                 If RBtnJns1.Checked Then
                     mySQL = mySQL & "and b.jenis_jurnal=1 "
                 End If
@@ -368,11 +376,15 @@ Public Class FrmGLJurnalVchPrint
         Dim no_bukti, kd_jurnal, ket1 As String
         Dim branch As String
         Dim drow, drow1 As DataRow
-        If TBoxvNo1.Text.Trim <> "" Then
-            irno1 = CInt(TBoxvNo1.Text.Trim)
+        If TBoxvNo1.Text.Trim <> "" AndAlso Not Integer.TryParse(TBoxvNo1.Text.Trim, irno1) Then
+            ErrProv.SetError(TBoxvNo1, "No. Jurnal salah input")
+            TBoxvNo1.Focus()
+            Exit Sub
         End If
-        If TBoxvNo2.Text.Trim <> "" Then
-            irno2 = CInt(TBoxvNo2.Text.Trim)
+        If TBoxvNo2.Text.Trim <> "" AndAlso Not Integer.TryParse(TBoxvNo2.Text.Trim, irno2) Then
+            ErrProv.SetError(TBoxvNo2, "No. Jurnal salah input")
+            TBoxvNo2.Focus()
+            Exit Sub
         End If
 
         If irno2 < irno1 Then
@@ -380,6 +392,7 @@ Public Class FrmGLJurnalVchPrint
             TBoxvNo1.Focus()
             Exit Sub
         End If
+        ErrProv.Clear()
 
 
         Me.Cursor = Cursors.WaitCursor
@@ -395,14 +408,14 @@ Public Class FrmGLJurnalVchPrint
                 mySQL = "select a.trno,a.norek,a.kd_dep,a.debet,a.kredit,a.noref,a.remarks,"
                 mySQL = mySQL & "b.trdate, b.jenis_jurnal, b.no_bukti, b.kd_jurnal, b.remarks as ket1, b.debet as ttldebet, b.kredit as ttlkredit "
                 mySQL = mySQL & "from `trdjvfa` a, trhjvfa b "
-                mySQL = mySQL & "where a.trno=b.trno "
+                mySQL = mySQL & "where a.trno=b.trno and a.branch=b.branch "
                 mySQL = mySQL & "and b.jenis_jurnal=2 and a.branch = @branch"
             Else
 
                 mySQL = "select a.trno,a.norek,a.kd_dep,a.debet,a.kredit,a.noref,a.remarks,"
                 mySQL = mySQL & "b.trdate, b.jenis_jurnal, b.no_bukti, b.kd_jurnal, b.remarks as ket1, b.debet as ttldebet, b.kredit as ttlkredit "
                 mySQL = mySQL & "from `trdjvfa` a, trhjvfa b "
-                mySQL = mySQL & "where a.trno=b.trno "
+                mySQL = mySQL & "where a.trno=b.trno and a.branch=b.branch "
                 mySQL = mySQL & "and b.jenis_jurnal=2 and a.branch = @branch and (a.`trno` between @trno1 and @trno2)"
             End If
 
