@@ -327,6 +327,26 @@ Public Class G7JobsTests
     End Sub
 
     <Test>
+    Public Sub JournalVoucherPrintShowsTheBranchsVoucherOnceAndRefusesANumberWithASpace()
+        SeedLedger()
+        ExecIn(StrdbGL, "INSERT INTO trhjvfa (branch,trno,trdate,jenis_jurnal,Remarks,debet,kredit) VALUES ('97','97001',@p0,'1','T7 other branch',70,70)", Now.Date)
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLJurnalVch = CType(OpenScreens("GL2", texts).Single, FrmGLJurnalVch)
+        ClickTool(frm, frm.TBarM, 3)
+        Dim prn As FrmGLJurnalVchPrint = MainWindow().MdiChildren.OfType(Of FrmGLJurnalVchPrint).Single
+        prn.TBoxvNo1.Text = "97001"
+        Messages(Sub() PressKey(prn.TBoxvNo1, Keys.Enter))
+        texts = Messages(Sub() prn.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts)
+        Dim rows As DataRow() = ReportData(prn.CRptV).Tables("dtjurvouc").Select()
+        Assert.AreEqual({"T7 jurnal", "T7 jurnal"}, rows.Select(Function(r) r(11)).ToArray, "the voucher's two lines, not joined to the other branch's voucher of that number")
+        prn.TBoxvNo2.Text = "97 001"
+        texts = Messages(Sub() prn.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts)
+        Assert.AreEqual("No. Jurnal salah input", prn.ErrProv.GetError(prn.TBoxvNo2))
+    End Sub
+
+    <Test>
     Public Sub BankJournalPrintShowsTheBranchsVoucherOnceAndRefusesANumberWithASpace()
         ExecIn(StrdbGL, "INSERT INTO trhjbfa (branch,trno,trdate,jenis_jurnal,norek,Remarks,total) VALUES ('01','97002',@p0,'1','197700010001','T7 bank',50),('97','97002',@p0,'1','197700010001','T7 other branch',70)", Now.Date)
         ExecIn(StrdbGL, "INSERT INTO trdjbfa (branch,trno,norek,jumlah,Remarks) VALUES ('01','97002','497700010001',50,'T7 jasa')")
