@@ -341,9 +341,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                     Case 4
                         ' The second pass reads trhjbfa detail lines grouped by account and
                         ' jenis_jurnal. For an account already in the table, type 1 subtracts from
-                        ' the value collected so far and type 2 replaces it. This pass must
-                        ' therefore run after the trhjvfa pass, and its position relative to the
-                        ' later passes decides the result.
+                        ' the value collected so far and type 2 adds to it.
                         strSQL = "select b.`norek`,sum(b.`jumlah`) as `nilai`,a.`jenis_jurnal`,c.`name` as namagrp,c.`jenis_sal`,d.`name` as namrek from `trhjbfa` a,`trdjbfa` b,`master_tabel_rek` c,`master_rek` d where a.`branch`=b.`branch` and a.`trno`=b.`trno` and MID(b.`norek`,3,2)=d.`code` and left(b.`norek`,2)=d.`kd_tbl_rek` "
                         strSQL = strSQL & " and year(a.`trdate`)=@thn and c.`jenis_rek`='N' and left(b.`norek`,2)=c.`code`  group by b.`norek`,a.`jenis_jurnal` order by b.`norek`,a.`jenis_jurnal`"
                     Case 6
@@ -382,7 +380,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                             Case "1"
                                 dRow(3) -= vnilai
                             Case "2"
-                                dRow(3) = vnilai
+                                dRow(3) += vnilai
                         End Select
                         blnvalue = True
                         Exit For
@@ -405,7 +403,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                                 Case "1"
                                     dRow(3) -= vnilai
                                 Case "2"
-                                    dRow(3) = vnilai
+                                    dRow(3) += vnilai
                             End Select
                             blnvalue = True
                             Exit For
@@ -430,9 +428,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 Select Case Me.CboPeriod.Text.Length
                     Case 4
                         ' The third pass reads totals from the trhjbfa headers with the roles
-                        ' reversed: type 1 replaces the collected value and type 2 subtracts.
-                        ' Because some cases replace instead of adding, reordering the passes
-                        ' changes the figures.
+                        ' reversed: type 1 adds to the collected value and type 2 subtracts.
                         strSQL = "select a.`norek`,sum(a.`total`) as `nilai`,a.`jenis_jurnal`,b.`name` as namagrp,b.`jenis_sal`,c.`name` as namrek from `trhjbfa` a,`master_tabel_rek` b,`master_rek` c where MID(a.`norek`,3,2)=c.`code` and left(a.`norek`,2)=c.`kd_tbl_rek` "
                         strSQL = strSQL & " and year(a.`trdate`)=@thn and b.`jenis_rek`='N' and left(a.`norek`,2)=b.`code`  group by a.`norek`,a.`jenis_jurnal` order by a.`norek`,a.`jenis_jurnal`"
                     Case 6
@@ -469,7 +465,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                         dRow = rrow
                         Select Case vjnjur
                             Case "1"
-                                dRow(3) = vnilai
+                                dRow(3) += vnilai
                             Case "2"
                                 dRow(3) -= vnilai
                         End Select
@@ -492,7 +488,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                             dRow = rrow
                             Select Case vjnjur
                                 Case "1"
-                                    dRow(3) = vnilai
+                                    dRow(3) += vnilai
                                 Case "2"
                                     dRow(3) -= vnilai
                             End Select
@@ -720,7 +716,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                             Case "1"
                                 dRow(7) -= vnilai
                             Case "2"
-                                dRow(7) = vnilai
+                                dRow(7) += vnilai
                         End Select
                         blnvalue = True
                         Exit For
@@ -743,7 +739,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                                 Case "1"
                                     dRow(7) -= vnilai
                                 Case "2"
-                                    dRow(7) = vnilai
+                                    dRow(7) += vnilai
                             End Select
                             blnvalue = True
                             Exit For
@@ -804,7 +800,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                         dRow = rrow
                         Select Case vjnjur
                             Case "1"
-                                dRow(7) = vnilai
+                                dRow(7) += vnilai
                             Case "2"
                                 dRow(7) -= vnilai
                         End Select
@@ -827,7 +823,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                             dRow = rrow
                             Select Case vjnjur
                                 Case "1"
-                                    dRow(7) = vnilai
+                                    dRow(7) += vnilai
                                 Case "2"
                                     dRow(7) -= vnilai
                             End Select
@@ -1229,14 +1225,14 @@ Public Class FrmGLNeracaPerbandinganPrint
                 End Select
 
                 ' This follows the same pattern as the report passes: detail lines subtract for
-                ' type 1 and replace for type 2. The header pass below does the reverse.
+                ' type 1 and add for type 2. The header pass below does the reverse.
                 For Each rrow As DataRow In rv.Tables("dtrugilaba").Select("jenis=" & vjenis & " and kd_grp='" & Strings.Left(vrek, 2) & "' and norek='" & vrek & "'", "jenis,kd_grp,norek")
                     dRow = rrow
                     Select Case vjnjur
                         Case "1"
                             dRow(7) -= vnilai / 1.1
                         Case "2"
-                            dRow(7) = vnilai / 1.1
+                            dRow(7) += vnilai / 1.1
                     End Select
 
                     blnvalue = True
@@ -1312,7 +1308,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                     dRow = rrow
                     Select Case vjnjur
                         Case "1"
-                            dRow(7) = vnilai / 1.1
+                            dRow(7) += vnilai / 1.1
                         Case "2"
                             dRow(7) -= vnilai / 1.1
                     End Select
@@ -1386,9 +1382,9 @@ Public Class FrmGLNeracaPerbandinganPrint
 
                 For Each rrow As DataRow In rv.Tables("dtrugilaba").Select("jenis=" & vjenis & " and kd_grp='" & Strings.Left(vrek, 2) & "' and norek='" & vrek & "'", "jenis,kd_grp,norek")
                     dRow = rrow
-                    ' For an existing key, the trhsafa value replaces what the earlier passes
-                    ' collected, so moving this pass changes the result.
-                    dRow(7) = vnilai / 1.1
+                    ' For an existing key, the trhsafa value adds to what the earlier passes
+                    ' collected.
+                    dRow(7) += vnilai / 1.1
 
                     blnvalue = True
                     Exit For
