@@ -202,9 +202,13 @@ Public Class FrmGLNeracaPercobaan
 
         Cn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbGL)
         ' The last two chars of the period are parsed before the year/month branch, so a 4-char
-        ' year such as "2019" also parses (to 19) and the value goes unused. Text not ending in
-        ' two digits throws here, outside the Try.
-        Dim myMontCount As Integer = Integer.Parse(Microsoft.VisualBasic.Right(CboPeriod.Text, 2))
+        ' year such as "2019" also parses (to 19) and the value goes unused. A period that is
+        ' neither 4 nor 6 chars long, or does not end in two digits, is refused.
+        Dim myMontCount As Integer
+        If (CboPeriod.Text.Length <> 4 AndAlso CboPeriod.Text.Length <> 6) OrElse Not Integer.TryParse(Microsoft.VisualBasic.Right(CboPeriod.Text, 2), myMontCount) Then
+            MessageBox.Show("Periode tidak valid")
+            Exit Sub
+        End If
         If stproyekcode = "" Then
             ' Length 4 means a year entry and length 6 means a yyyymm entry, matching the two
             ' forms Load puts in CboPeriod.
