@@ -178,6 +178,10 @@ Public Class FrmGLNeracaPerbandinganPrint
             MessageBox.Show("Periode tidak boleh kosong")
             Exit Sub
         End If
+        If (CboPeriod.Text.Length <> 4 AndAlso CboPeriod.Text.Length <> 6) OrElse Not Integer.TryParse(CboPeriod.Text, bacameter) Then
+            MessageBox.Show("Periode tidak valid")
+            Exit Sub
+        End If
 
         ' The project is identified by its name text. The first DtProyek row whose trimmed name
         ' equals the combo text supplies the code in wc2. If nothing matches, wc2 stays empty and
@@ -214,8 +218,7 @@ Public Class FrmGLNeracaPerbandinganPrint
 
         conn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbGL)
         ' Reads the last two characters of the period, which is the month number in month mode.
-        ' The combo only lists YYYY and YYYYMM entries, so this parse succeeds for any listed
-        ' item.
+        ' The period was checked above to be a whole number, so this parse succeeds.
         bacameter = Integer.Parse(Strings.Right(Me.CboPeriod.Text, 2))
 
         ' An empty wc2 selects the queries without the mid(norek,5,3)=@cab filter. @cab is still
