@@ -415,6 +415,19 @@ Public Class G7JobsTests
     End Sub
 
     <Test>
+    Public Sub MonthClosingCarriesTheOnlyAccountsBalance()
+        SetPeriod("O")
+        SeedLedger()
+        ExecIn(StrdbGL, "DELETE FROM trdjvfa WHERE norek LIKE '_977%'")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmClosingGL = CType(OpenScreens("GL4", texts).Single, FrmClosingGL)
+        frm.CboPeriode.ActiveRow = frm.CboPeriode.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Value = Now.Year AndAlso r.Cells(2).Value = Now.Month)
+        texts = AnsweringYes(Sub() frm.BtnOk.PerformClick())
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Closing Selesai"))
+        Assert.AreEqual("197700010001 1000.00/0.00", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(norek,' ',debet,'/',kredit ORDER BY norek SEPARATOR ';') FROM saldo_rekening WHERE period=@p0", New Date(Now.Year, Now.Month, 1).AddMonths(1)), "a month with one account's opening balance carries it")
+    End Sub
+
+    <Test>
     Public Sub InterBranchSalesCheckSetsTheOrderingBranchsPurchaseOrderBesideTheSale()
         Exec("INSERT INTO master_branch (branch,code,name) VALUES ('97','97','T7 Cabang')")
         Exec("INSERT INTO trhinvfa (branch,trno,trdate,type,type_cust,cd_cust,ref_no) VALUES ('01','97001',@p0,'005','1','97','97005')", Now.Date)
