@@ -544,7 +544,7 @@ Public Class FrmGLBukuBesarPrint
         ' Rows are walked in the report's sort order, so each account's rows sit together with its
         ' opening row first. strkry holds the account code of the previous row. A new code starts
         ' a fresh balance from that row alone. A repeated code adds to the running balance. Only D
-        ' and K move the balance; any other jenis_sal leaves grssaldofin as it was. Example for a
+        ' and K move the balance; any other jenis_sal adds nothing. Example for a
         ' D account: an opening debet of 1000 followed by a kredit of 300 gives balances of 1000
         ' then 700.
         For Each objRow1 As DataRow In DsBuBe.Tables("DtJurTrx").Select("", "cab,subrek,tgl,tglwkt,trno1,trno")
@@ -565,6 +565,7 @@ Public Class FrmGLBukuBesarPrint
                 objRow1.Item(13) = grssaldofin
             Else
                 strstalbaw = objRow1.Item(20).ToString.Trim
+                grssaldofin = 0
                 Select Case objRow1.Item(16).ToString.Trim
                     Case "D"
                         grssaldofin = (objRow1.Item(8) - objRow1.Item(9))
