@@ -314,6 +314,7 @@ Public Class FrmAP
         cetak.SetParameterValue("strprinted", strprinted)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot cetak AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = cetak
         ' Print and export are offered only when intPrint is 1.
         If intPrint = 1 Then
