@@ -97,6 +97,7 @@ Partial Public Class FrmAR
             rptdoc.SetDataSource(DSKas1)
             rptdoc.SetParameterValue("strprinted", strprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptdoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptdoc
             ' Print and export are shown only when intPrint is 1; any other value hides both.
             If intPrint = 1 Then
@@ -114,6 +115,7 @@ Partial Public Class FrmAR
             rptdoc.SetDataSource(DSKas1)
             rptdoc.SetParameterValue("strprinted", strprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptdoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptdoc
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -180,6 +182,7 @@ Partial Public Class FrmAR
             rptdoc.SetDataSource(DSKas1)
             rptdoc.SetParameterValue("strprinted", strprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptdoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptdoc
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -272,6 +275,7 @@ Partial Public Class FrmAR
             rptdoc.SetDataSource(DSKas1)
             rptdoc.SetParameterValue("strprinted", strprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptdoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptdoc
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
