@@ -488,6 +488,7 @@ Partial Public Class FrmAR
             rptSales.SetDataSource(DSKas1)
             rptSales.SetParameterValue("strprinted", strPrintd)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptSales AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptSales
             ' Printing and export are offered only when intPrint is 1.
             If intPrint = 1 Then
@@ -532,6 +533,7 @@ Partial Public Class FrmAR
             rptCab.SetDataSource(DSKas1)
             rptCab.SetParameterValue("strprinted", strPrintd)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptCab AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptCab
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -594,6 +596,7 @@ Partial Public Class FrmAR
             rptMutasi.SetDataSource(DSKas1)
             rptMutasi.SetParameterValue("strprinted", strPrintd)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptMutasi AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptMutasi
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
