@@ -559,6 +559,7 @@ Public Class FrmARHpLrk
         Rptbon.SetDataSource(DSKas1)
         Rptbon.SetParameterValue("strprinted", strprint)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot Rptbon AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = Rptbon
         ' The print and export buttons appear only when intPrint is 1.
         If intPrint = 1 Then
