@@ -358,6 +358,7 @@ Public Class FrmAbsensiPrint
             crpt.SetDataSource(DsPersonalia1)
             crpt.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot crpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = crpt
             ' The print button is shown only when intfprint is exactly 1. Any other value gives a
             ' preview without printing.
@@ -384,6 +385,7 @@ Public Class FrmAbsensiPrint
             crpt.SetDataSource(DsPersonalia1)
             crpt.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot crpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = crpt
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
