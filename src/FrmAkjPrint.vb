@@ -1054,6 +1054,7 @@ Public Class FrmAkjPrint
             MyRptP.SetDataSource(DsPA1)
             MyRptP.SetParameterValue("strprinted", STrrpt)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot MyRptP AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = MyRptP
             ' Only an intfprint of 1 shows the viewer's print button; any other value, including
             ' the default 0, leaves the report as preview only.
@@ -1258,6 +1259,7 @@ Public Class FrmAkjPrint
             MyRptP.SetParameterValue("strprinted", STrrpt)
             CRptV.Visible = True
 
+            If CRptV.ReportSource IsNot MyRptP AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = MyRptP
             Me.Cursor = Cursors.Default
             If intfprint = 1 Then
