@@ -363,6 +363,7 @@ Public Class FrmApiSDDepositPrint
         tampil.SetParameterValue("strcab", CboBra.Text)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot tampil AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = tampil
         ' Print and export buttons appear only when intPrint is 1.
         If intPrint = 1 Then
@@ -442,6 +443,7 @@ Public Class FrmApiSDDepositPrint
         tampil.SetParameterValue("strcab", CboBra.Text)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot tampil AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = tampil
         If intPrint = 1 Then
             CRptV.ShowPrintButton = True
