@@ -249,6 +249,7 @@ Public Class FrmApiSDRekap
         ' may be empty.
         Crp.SetParameterValue("strcab", CboBra.Text)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot Crp AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = Crp
 
         'modul untuk setting apakah seorang user boleh export data dan print dari system
