@@ -275,6 +275,7 @@ Public Class FrmCanvasser
         rptdocument.SetDataSource(DSIsat1)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptdocument AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptdocument
         ' Print and export are offered only when the user's print right is 1.
         If NorneMexMod.intPrint = 1 Then
