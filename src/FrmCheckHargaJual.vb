@@ -845,6 +845,7 @@ Public Class FrmCheckHargaJual
 
         Me.CRptV.Visible = True
 
+        If Me.CRptV.ReportSource IsNot gRepX AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = gRepX
         ' Tabs(1) is the "Result" tab, which holds the report viewer.
         Me.TabCtrl.Tabs(1).Selected = True
