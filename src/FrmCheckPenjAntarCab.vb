@@ -279,6 +279,7 @@ Public Class FrmCheckPenjAntarCab
         Rpt.SetDataSource(DSMaster)
         Rpt.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot Rpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = Rpt
         Me.Cursor = Cursors.Default
     End Sub
