@@ -729,6 +729,7 @@ Public Class FrmCheckSEV
         CR.SetParameterValue("tgl", DTPTgl.Value)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot CR AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = CR
         ' Shows the Result tab holding the report.
         TabCtrl.Tabs(1).Selected = True
@@ -862,6 +863,7 @@ Public Class FrmCheckSEV
         CR.SetParameterValue("tgl", DTPTgl.Value)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot CR AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = CR
         TabCtrl.Tabs(1).Selected = True
         Cursor = Cursors.Default
