@@ -599,6 +599,7 @@ Public Class FrmCustPrint
             rptCode.SetDataSource(DSMaster1)
             rptCode.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptCode AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptCode
         Else
             Dim rptCode As New RptFrmCust
@@ -620,6 +621,7 @@ Public Class FrmCustPrint
             rptCode.SetParameterValue("strprinted", strprinted)
             rptCode.SetParameterValue("strjdl", strtitle)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptCode AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptCode
         End If
         Me.Cursor = Cursors.Default
@@ -784,6 +786,7 @@ Public Class FrmCustPrint
         ' Nothing if no branch matched.
         rptCode.SetParameterValue("strcabang", strbranm)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptCode AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptCode
         ' The caller leaves by Exit Sub before its own cursor reset, so the cursor must be
         ' restored here.
