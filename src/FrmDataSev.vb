@@ -232,6 +232,7 @@ Public Class FrmDataSev
         cridata = New RptRSSev
         cridata.SetDataSource(DSIsat1)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot cridata AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = cridata
         ' Print and export are shown only when intPrint is 1.
         If NorneMexMod.intPrint = 1 Then
