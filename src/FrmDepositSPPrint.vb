@@ -180,6 +180,7 @@ Public Class FrmDepositSPPrint
         ' minutes and seconds are not, so 09:05:07 becomes "957".
         rptDs.SetParameterValue("strprinted", astrinpdate)
         CRptV.Visible = True
+        If Me.CRptV.ReportSource IsNot rptDs AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = rptDs
         ' Only a value of exactly 1 shows the print and export buttons. The caller must set
         ' intfprint before Preview is used.
