@@ -386,6 +386,7 @@ Partial Public Class FrmDistribusi
         RptFrmDistribusiSP1 = New RptFrmDistribusiSP1
         RptFrmDistribusiSP1.SetDataSource(DSIsat1)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot RptFrmDistribusiSP1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RptFrmDistribusiSP1
 
         ' Print and export on the viewer are offered only when intPrint is 1.
