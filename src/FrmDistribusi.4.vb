@@ -422,6 +422,7 @@ Partial Public Class FrmDistribusi
         RptDist = New RptFrmDistribusiSP2
         RptDist.SetDataSource(DSIsat1)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot RptDist AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RptDist
         ' Print and export are offered only when intPrint is 1.
         If intPrint = 1 Then
