@@ -408,6 +408,7 @@ Partial Public Class FrmDistribusi
         oRpt = New RptFrmDistribusiSP3
         oRpt.SetDataSource(DSIsat1)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot oRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = oRpt
         ' Print and export buttons appear on the viewer only when intPrint is 1.
         If intPrint = 1 Then
