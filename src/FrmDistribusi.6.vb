@@ -380,6 +380,7 @@ Partial Public Class FrmDistribusi
         Dim Rptx As New RptFrmDistribusiSP3
         Rptx.SetDataSource(DSIsat1)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot Rptx AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = Rptx
         ' Print and export in the viewer are available only when intPrint is 1.
         If intPrint = 1 Then
