@@ -337,6 +337,7 @@ Partial Public Class FrmDistribusi
         CRpt = New RptFrmDistribusiVF1
         CRpt.SetDataSource(Me.DSIsat1)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot CRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = CRpt
         ' Print and export in the viewer are offered only when intPrint is 1.
         If intPrint = 1 Then
