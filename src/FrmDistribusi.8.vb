@@ -381,6 +381,7 @@ Partial Public Class FrmDistribusi
         ReportVF2 = New RptFrmDistribusiVF2
         ReportVF2.SetDataSource(DSIsat1)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot ReportVF2 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = ReportVF2
         ' Print and export are offered only when intPrint is 1.
         If intPrint = 1 Then
