@@ -381,6 +381,7 @@ Partial Public Class FrmDistribusi
         modRpt = New RptFrmDistribusiVF3
         modRpt.SetDataSource(DSIsat1)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot modRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = modRpt
 
         ' Print and export buttons appear in the viewer only when intPrint is 1.
