@@ -364,6 +364,7 @@ Public Class FrmEiPrint
             CrReport.SetDataSource(CrDs)
             CrReport.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot CrReport AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = CrReport
             ' The print button appears only when intfprint is 1. Any other value gives a preview
             ' only.
@@ -478,6 +479,7 @@ Public Class FrmEiPrint
             CrReport.SetDataSource(CrDs)
             CrReport.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot CrReport AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = CrReport
             If intfprint = 1 Then CRptV.ShowPrintButton = True Else CRptV.ShowPrintButton = False
         End If
