@@ -589,6 +589,7 @@ Public Class FrmEkPrint
             repsales.SetParameterValue("strprinted", strprnt)
             ' The viewer is made visible only in a branch that assigns a report.
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot repsales AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = repsales
             ' Only intfprint = 1 shows the viewer's print button. Any other value, including the
             ' default 0, hides it.
@@ -605,6 +606,7 @@ Public Class FrmEkPrint
             rptnonsales.SetDataSource(dataset1)
             rptnonsales.SetParameterValue("strprinted", strprnt)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptnonsales AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptnonsales
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
