@@ -609,6 +609,7 @@ Public Class FrmGLBukuBesarPrint
 
         'Assign the report object to the report viewer control on this form
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot objReport AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = objReport
         ' Only intPrint = 1 shows the print and export buttons. Every other value hides both.
         If NorneMexMod.intPrint = 1 Then
