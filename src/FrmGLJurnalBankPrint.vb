@@ -317,6 +317,7 @@ Public Class FrmGLJurnalBankPrint
         clReport.SetParameterValue("strprinted", strSQLprint)
 
         Me.CRptV.Visible = True
+        If Me.CRptV.ReportSource IsNot clReport AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = clReport
         ' Only intfprint = 1, set by the caller, allows printing and export. Any other value gives
         ' a view-only preview.
