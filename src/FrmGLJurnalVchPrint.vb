@@ -346,6 +346,7 @@ Public Class FrmGLJurnalVchPrint
 
         myrpt.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot myrpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = myrpt
 
         If intfprint = 1 Then
@@ -504,6 +505,7 @@ Public Class FrmGLJurnalVchPrint
 
         myrpt.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot myrpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = myrpt
 
         If intfprint = 1 Then
