@@ -479,6 +479,7 @@ Partial Public Class FrmGLNeraca
         rptdoc.SetDataSource(ds)
         rptdoc.SetParameterValue("strperiod", Strperiode)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptdoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptdoc
         ' Print and export are both shown only when intPrint is 1. Any other value hides both.
         If intPrint = 1 Then
