@@ -563,6 +563,7 @@ Partial Public Class FrmGLNeraca
         ReportNot.SetParameterValue("strperiod", p_period)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot ReportNot AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = ReportNot
         ' Print and export are offered only when intPrint is 1; any other value hides both.
         If intPrint = 1 Then
