@@ -662,6 +662,7 @@ Public Class FrmGLNeracaLajurPrint
             RptV1.SetParameterValue("strjns", "2")
         End If
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot RptV1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RptV1
         If NorneMexMod.intPrint = 1 Then
             CRptV.ShowPrintButton = True
