@@ -1052,6 +1052,7 @@ Public Class FrmGLNeracaPerbandinganPrint
         rptrender.SetParameterValue("strjdl1", strJudul1)
         rptrender.SetParameterValue("strcab", strCab)
         Me.CRptV.Visible = True
+        If Me.CRptV.ReportSource IsNot rptrender AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = rptrender
 
         ' Print and export are offered only when intPrint is 1; any other value hides both.
