@@ -144,6 +144,7 @@ Public Class FrmGLRekeningPrint
             ' rows were loaded.
             MessageBox.Show("Error code " & ex.Message)
             mycn.Close()
+            If CRptV.ReportSource IsNot Nothing AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = Nothing
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -158,6 +159,7 @@ Public Class FrmGLRekeningPrint
             fr.SetDataSource(DSMaster1)
             fr.SetParameterValue("strprinted", sprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot fr AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = fr
         End If
         If RBtn2.Checked = True Then
@@ -165,6 +167,7 @@ Public Class FrmGLRekeningPrint
             fr.SetDataSource(DSMaster1)
             fr.SetParameterValue("strprinted", sprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot fr AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = fr
         End If
         If RBtn3.Checked = True Then
@@ -172,6 +175,7 @@ Public Class FrmGLRekeningPrint
             fr.SetDataSource(DSMaster1)
             fr.SetParameterValue("strprinted", sprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot fr AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = fr
         End If
         If RBtn4.Checked = True Then
@@ -179,6 +183,7 @@ Public Class FrmGLRekeningPrint
             fr.SetDataSource(DSMaster1)
             fr.SetParameterValue("strprinted", sprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot fr AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = fr
         End If
         If Rbtn5.Checked = True Then
@@ -186,6 +191,7 @@ Public Class FrmGLRekeningPrint
             fr.SetDataSource(DSMaster1)
             fr.SetParameterValue("strprinted", sprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot fr AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = fr
         End If
 
