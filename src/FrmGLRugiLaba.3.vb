@@ -760,6 +760,7 @@ Partial Public Class FrmGLRugiLaba
         ' filter.
         vform.SetParameterValue("strjcom1", FrmMain.TSCBoxBra.Text)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot vform AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = vform
         ' Print and export are offered only when intPrint is 1. Any other value hides both
         ' buttons.
