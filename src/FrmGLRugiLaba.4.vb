@@ -599,6 +599,7 @@ Partial Public Class FrmGLRugiLaba
         reportDocument.SetParameterValue("strjcom", strcnm)
         reportDocument.SetParameterValue("strjcom1", FrmMain.TSCBoxBra.Text)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot reportDocument AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = reportDocument
         ' The print and export buttons are shown only when intPrint is 1.
         If intPrint = 1 Then
