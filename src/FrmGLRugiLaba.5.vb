@@ -810,6 +810,7 @@ Partial Public Class FrmGLRugiLaba
         oRpt.SetParameterValue("strjcom1", FrmMain.TSCBoxBra.Text)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot oRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = oRpt
         ' Print and export are offered only when intPrint is 1; otherwise the report can only be
         ' viewed.
