@@ -902,6 +902,7 @@ Public Class FrmGLRugiLabaLampPrint
             rpt.SetParameterValue("strjdl2", vLapHead2)
 
             Me.CRptV.Visible = True
+            If Me.CRptV.ReportSource IsNot rpt AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
             Me.CRptV.ReportSource = rpt
             ' Print and export are shown only when intPrint is 1; any other value hides both
             ' buttons.
@@ -931,6 +932,7 @@ Public Class FrmGLRugiLabaLampPrint
             End If
 
             Me.CRptV.Visible = True
+            If Me.CRptV.ReportSource IsNot rpt AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
             Me.CRptV.ReportSource = rpt
             If NorneMexMod.intPrint = 1 Then
                 Me.CRptV.ShowPrintButton = True
