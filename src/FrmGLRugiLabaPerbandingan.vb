@@ -1189,6 +1189,7 @@ Public Class FrmGLRugiLabaPerbandingan
 
         CRptV.Visible = True
 
+        If CRptV.ReportSource IsNot rptDoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptDoc
         ' Print and export buttons are shown only when intPrint is 1.
         If intPrint = 1 Then
