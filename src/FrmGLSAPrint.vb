@@ -246,6 +246,7 @@ Public Class FrmGLSAPrint
         crptform.SetDataSource(DSGl1)
         crptform.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot crptform AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = crptform
         ' Only the value 1 shows the print and export buttons; any other value hides them.
         If intfprint = 1 Then
