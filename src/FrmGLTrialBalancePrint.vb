@@ -725,6 +725,7 @@ Public Class FrmGLTrialBalancePrint
         RptTrialBalance.SetParameterValue("strprinted", strprinted)
         RptTrialBalance.SetParameterValue("strcab", strnamkls)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot RptTrialBalance AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RptTrialBalance
         ' Print and export appear only when intPrint is 1. Every other value hides both.
         If intPrint = 1 Then
@@ -1171,6 +1172,7 @@ Public Class FrmGLTrialBalancePrint
         RptTrialBalance.SetParameterValue("strprinted", strprinted)
         RptTrialBalance.SetParameterValue("strcab", strnamkls)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot RptTrialBalance AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RptTrialBalance
         If intPrint = 1 Then
             CRptV.ShowPrintButton = True
