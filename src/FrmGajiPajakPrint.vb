@@ -290,6 +290,7 @@ Public Class FrmGajiPajakPrint
         rptdoc.SetDataSource(DSPayroll1)
         rptdoc.SetParameterValue("strprinted", strprint)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptdoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptdoc
         ' The print button appears only when intfprint is 1.
         If intfprint = 1 Then
