@@ -134,6 +134,7 @@ Partial Public Class FrmGajiPrint
                 RptFrmp.SetParameterValue("strjdl", strjdl)
                 RptFrmp.SetParameterValue("strjenis", "")
                 CRptV.Visible = True
+                If CRptV.ReportSource IsNot RptFrmp AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                 CRptV.ReportSource = RptFrmp
                 If intfprint = 1 Then
                     CRptV.ShowPrintButton = True
@@ -172,6 +173,7 @@ Partial Public Class FrmGajiPrint
                 RptFrmp1.SetParameterValue("strprinted", strprinted)
                 RptFrmp1.SetParameterValue("strperiode", monthfromthn)
                 CRptV.Visible = True
+                If CRptV.ReportSource IsNot RptFrmp1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                 CRptV.ReportSource = RptFrmp1
                 If intfprint = 1 Then
                     CRptV.ShowPrintButton = True
@@ -194,6 +196,7 @@ Partial Public Class FrmGajiPrint
             ' "1" and "2" pick the detail and composition layouts of the same RptFrmGajiD report.
             RptFrmDetailp.SetParameterValue("jenislap", "1")
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptFrmDetailp AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptFrmDetailp
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -214,6 +217,7 @@ Partial Public Class FrmGajiPrint
             RptFrmDetailp.SetParameterValue("strjdl", "DAFTAR KOMPOSISI GAJI KARYAWAN")
             RptFrmDetailp.SetParameterValue("jenislap", "2")
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptFrmDetailp AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptFrmDetailp
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -237,6 +241,7 @@ Partial Public Class FrmGajiPrint
             ' The THR report reuses the summary layout and is told apart only by strjenis.
             RptFrmp.SetParameterValue("strjenis", "THR")
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptFrmp AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptFrmp
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -258,6 +263,7 @@ Partial Public Class FrmGajiPrint
             ' The tax report's period is the year box text, passed unchanged.
             RptFrmpjk.SetParameterValue("strperiode", TBoxTahun.Text)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptFrmpjk AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptFrmpjk
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -297,6 +303,7 @@ Partial Public Class FrmGajiPrint
                 RptFrmpjk2.SetParameterValue("strperiod", FromYear)
             End If
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptFrmpjk2 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptFrmpjk2
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
