@@ -294,6 +294,7 @@ Public Class FrmHitInsentifPrint
         reporInsentifDet.SetDataSource(DsMaster2)
         reporInsentifDet.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot reporInsentifDet AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = reporInsentifDet
 
         ' Only intPrint = 1 shows the print and export buttons. Any other value hides both.
@@ -420,6 +421,7 @@ Public Class FrmHitInsentifPrint
         reporInsentifDet.SetParameterValue("strperiod", DTPTgl1.Value.ToString("MMM yyyy"))
         reporInsentifDet.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot reporInsentifDet AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = reporInsentifDet
 
         If intPrint = 1 Then
