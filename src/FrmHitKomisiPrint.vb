@@ -257,6 +257,7 @@ Public Class FrmHitKomisiPrint
         Dim CRpt1 As New RptFrmHitKomisi
         CRpt1.SetDataSource(DSPenjualan1)
         Me.CRptV.Visible = True
+        If Me.CRptV.ReportSource IsNot CRpt1 AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = CRpt1
         ' Set on every preview so the print button always follows intfprint.
         If intfprint = 1 Then
