@@ -266,6 +266,7 @@ Public Class FrmHitungPajakPrint
         RptHitungPajak.SetParameterValue("strprinted", strprinted)
 
         Me.CRptV.Visible = True
+        If Me.CRptV.ReportSource IsNot RptHitungPajak AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = RptHitungPajak
 
         ' The print button appears only when intfprint is exactly 1. Any other value gives a
