@@ -140,6 +140,7 @@ Public Class FrmInvAllPrint
             Next
             rptpj.SetDataSource(DSPenjualan1)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptpj AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptpj
             ' Print and export buttons appear only when the caller sets intfprint to 1; otherwise
             ' the report can only be viewed.
@@ -157,6 +158,7 @@ Public Class FrmInvAllPrint
             rptpj.PrintOptions.PaperSize = PaperSize.PaperLegal
             rptpj.SetDataSource(DSPenjualan1)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptpj AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptpj
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -172,6 +174,7 @@ Public Class FrmInvAllPrint
             rptpj.PrintOptions.PaperSize = PaperSize.PaperLetter
             rptpj.SetDataSource(DSPenjualan1)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptpj AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptpj
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -188,6 +191,7 @@ Public Class FrmInvAllPrint
             rptpj.PrintOptions.PaperSize = PaperSize.PaperLetter
             rptpj.SetDataSource(DSPenjualan1)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptpj AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptpj
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
