@@ -279,6 +279,7 @@ Partial Public Class FrmInvPersediaanPrint
             myReport.SetDataSource(DSLapInventory1)
             myReport.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot myReport AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = myReport
             ' Print and export are offered only when intPrint is 1. Any other value hides both
             ' buttons.
@@ -309,6 +310,7 @@ Partial Public Class FrmInvPersediaanPrint
             myReport.SetDataSource(DSLapInventory1)
             myReport.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot myReport AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = myReport
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -464,6 +466,7 @@ Partial Public Class FrmInvPersediaanPrint
             myReport.SetDataSource(DSLapInventory1)
             myReport.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot myReport AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = myReport
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -514,6 +517,7 @@ Partial Public Class FrmInvPersediaanPrint
             myReport.SetDataSource(DSLapInventory1)
             myReport.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot myReport AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = myReport
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -774,6 +778,7 @@ Partial Public Class FrmInvPersediaanPrint
             myReport.SetDataSource(DSLapInventory1)
             myReport.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot myReport AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = myReport
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
