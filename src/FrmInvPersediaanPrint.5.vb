@@ -247,6 +247,7 @@ Partial Public Class FrmInvPersediaanPrint
         rptV.SetParameterValue("strprinted", Strprinted)
         rptV.SetParameterValue("strregion", CBoRegion.Text)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptV AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptV
         ' Only intPrint = 1 shows the print and export buttons. Any other value hides both.
         If intPrint = 1 Then
