@@ -225,6 +225,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
         RptInvPersediaanSev1.SetDataSource(DSLapInventory1)
         RptInvPersediaanSev1.SetParameterValue("strprinted", Strusrp)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot RptInvPersediaanSev1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RptInvPersediaanSev1
         ' Print and export buttons are shown only when intPrint is 1.
         If intPrint = 1 Then
