@@ -902,6 +902,7 @@ Public Class FrmInvPrint
 
         rpt.SetDataSource(DS_Penjualan)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rpt
         ' Only a value of 1 shows the print and export buttons. Any other value, including the
         ' default 0, hides both.
