@@ -592,6 +592,7 @@ Public Class FrmJualHarianPrint
             RptX.SetDataSource(DtPrint)
             RptX.SetParameterValue("strprinted", strPerintah)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptX AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptX
             ' Print and export are offered only when intfprint is 1.
             If intfprint = 1 Then
@@ -610,6 +611,7 @@ Public Class FrmJualHarianPrint
             RptX.SetDataSource(DtPrint)
             RptX.SetParameterValue("strprinted", strPerintah)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptX AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptX
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -627,6 +629,7 @@ Public Class FrmJualHarianPrint
             RptX.SetDataSource(DtPrint)
             RptX.SetParameterValue("strprinted", strPerintah)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptX AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptX
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
