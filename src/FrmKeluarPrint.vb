@@ -863,6 +863,7 @@ Public Class FrmKeluarPrint
         report.SetDataSource(dset)
         report.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot report AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = report
 
         ' The print button appears only when intfprint is 1. Any other value allows viewing only.
