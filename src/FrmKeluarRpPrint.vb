@@ -449,6 +449,7 @@ Public Class FrmKeluarRpPrint
         MyReportToPrint.SetDataSource(myDSRClock)
         MyReportToPrint.SetParameterValue("strprinted", stQuery)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot MyReportToPrint AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = MyReportToPrint
         ' Print and export are offered only when intfprint is 1. The preview is shown either way.
         If intfprint = 1 Then
