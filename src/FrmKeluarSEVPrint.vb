@@ -499,6 +499,7 @@ Public Class FrmKeluarSEVPrint
         rptH.SetDataSource(ds)
         rptH.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptH AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptH
         ' Print and export are shown only when intfprint is exactly 1. Any other value leaves the
         ' preview view-only.
