@@ -407,6 +407,7 @@ Public Class FrmKomisiSEVPrint
         Frmc1.SetDataSource(rptdt)
         Frmc1.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot Frmc1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = Frmc1
         ' Only intfprint = 1 shows the print and export buttons. Any other value, including the
         ' default 0, allows preview only.
