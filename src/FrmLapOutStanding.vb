@@ -180,6 +180,7 @@ Public Class FrmLapOutStanding
         _Preview.SetParameterValue("strprinted", MyPrinted)
         _Preview.SetParameterValue("strperiod", cPeriod)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot _Preview AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = _Preview
 
         ' Print and export are shown only when intPrint is 1, and any other value hides both.
