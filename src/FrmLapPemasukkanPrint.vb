@@ -237,6 +237,7 @@ Public Class FrmLapPemasukkanPrint
         ' that case the report binds whatever rows were added before the error.
         CRptV.Visible = True
 
+        If CRptV.ReportSource IsNot rptdoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptdoc
 
         ' Only intPrint = 1 shows the print and export buttons. Any other value hides both.
