@@ -228,6 +228,7 @@ Public Class FrmLapPengeluaranPrint
 
         CRptV.Visible = True
 
+        If CRptV.ReportSource IsNot RptFrmWIB AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RptFrmWIB
         ' Print and export are offered only when intPrint is exactly 1. Any other value hides both
         ' buttons.
