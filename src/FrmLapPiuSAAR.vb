@@ -270,6 +270,7 @@ Public Class FrmLapPiuSAAR
         rptD.SetDataSource(Ds1)
         rptD.SetParameterValue("strprinted", prnby)
         Me.CRptV.Visible = True
+        If Me.CRptV.ReportSource IsNot rptD AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = rptD
 
         ' Print and export are shown only when intPrint is 1.
