@@ -209,6 +209,7 @@ Lanjut:
         RPTPiutangSetBank.SetDataSource(nr)
         RPTPiutangSetBank.SetParameterValue("strprinted", xPrinted)
         Me.CRptV.Visible = True
+        If Me.CRptV.ReportSource IsNot RPTPiutangSetBank AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = RPTPiutangSetBank
 
         ' Only intPrint = 1 shows the print and export buttons; any other value hides both.
