@@ -366,6 +366,7 @@ Public Class FrmLapRekapTunaiHarian
         rptass.SetDataSource(DSKas1)
         rptass.SetParameterValue("strprinted", strpath)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptass AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptass
         ' Print and export are enabled only when intPrint is exactly 1.
         If intPrint = 1 Then
