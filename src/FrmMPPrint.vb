@@ -524,6 +524,7 @@ Public Class FrmMPPrint
         myRPT.SetDataSource(DsP)
         myRPT.SetParameterValue("strprinted", strprintby)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot myRPT AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = myRPT
         ' intfprint is a public field; only the value 1 shows the viewer's print button.
         If intfprint = 1 Then
