@@ -894,6 +894,7 @@ yudo:
         custreport.SetDataSource(DsSumTheBrgWHMsk)
         custreport.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot custreport AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = custreport
         ' Only intfprint = 1 enables printing and export. Any other value hides both buttons.
         If intfprint = 1 Then
