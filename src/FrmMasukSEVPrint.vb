@@ -584,6 +584,7 @@ Exitsub:
         F1.SetDataSource(DsTrans)
         F1.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot F1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = F1
 
         ' Only the value 1 shows the print and export buttons; any other value hides them.
