@@ -83,6 +83,7 @@ Partial Public Class FrmPJEvaluasiPrint
             RptPjEvaluasiPrint1.SetParameterValue("dechdr", DecHdr1)
 
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptPjEvaluasiPrint1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptPjEvaluasiPrint1
             ' Printing and export are offered only when intPrint is 1. Any other value hides both
             ' buttons.
@@ -148,6 +149,7 @@ Partial Public Class FrmPJEvaluasiPrint
 
                 RptPjEvaluasiPrint1.SetParameterValue("strperiod", DTPTgl1.Value.ToString("dd-MMM-yyyy") & " s/d " & DTPTgl2.Value.ToString("dd-MMM-yyyy"))
                 CRptV.Visible = True
+                If CRptV.ReportSource IsNot RptPjEvaluasiPrint1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                 CRptV.ReportSource = RptPjEvaluasiPrint1
                 If intPrint = 1 Then
                     CRptV.ShowPrintButton = True
@@ -249,6 +251,7 @@ Partial Public Class FrmPJEvaluasiPrint
 
                 RptPjEvaluasiPrint1.SetParameterValue("strperiod", DTPTgl1.Value.ToString("dd-MMM-yyyy") & " s/d " & DTPTgl2.Value.ToString("dd-MMM-yyyy"))
                 CRptV.Visible = True
+                If CRptV.ReportSource IsNot RptPjEvaluasiPrint1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                 CRptV.ReportSource = RptPjEvaluasiPrint1
                 If intPrint = 1 Then
                     CRptV.ShowPrintButton = True
@@ -281,6 +284,7 @@ Partial Public Class FrmPJEvaluasiPrint
                 RptPjEvaluasiPrint1.SetParameterValue("strjudul", "Pelanggan Non Aktif (Penjualan Elektrik)")
             End If
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptPjEvaluasiPrint1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptPjEvaluasiPrint1
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
