@@ -406,6 +406,7 @@ Public Class FrmPJSlsGPPrint
             rptHTL.SetParameterValue("strjdl3", strwhere)
 
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptHTL AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptHTL
             ' Print and export buttons appear only when intPrint is 1.
             If intPrint = 1 Then
@@ -427,6 +428,7 @@ Public Class FrmPJSlsGPPrint
             rptHTL.SetParameterValue("strjdl2", strtitle2)
             rptHTL.SetParameterValue("strjdl3", strwhere)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptHTL AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptHTL
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
