@@ -227,12 +227,14 @@ Partial Public Class FrmPJSumPrint
             R_List.SetDataSource(DSLapPenjualan1)
             R_List.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot R_List AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = R_List
         Else
             Dim R_List As New RPTPjSumarN
             R_List.SetDataSource(DSLapPenjualan1)
             R_List.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot R_List AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = R_List
         End If
 
@@ -288,6 +290,7 @@ Partial Public Class FrmPJSumPrint
                 R_List.SetDataSource(DSLapPenjualan1)
                 R_List.SetParameterValue("strprinted", strprinted)
                 CRptV.Visible = True
+                If CRptV.ReportSource IsNot R_List AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                 CRptV.ReportSource = R_List
 
                 Dim rdoc As New System.Drawing.Printing.PrintDocument
@@ -312,6 +315,7 @@ Partial Public Class FrmPJSumPrint
                 R_List.SetDataSource(DSLapPenjualan1)
                 R_List.SetParameterValue("strprinted", strprinted)
                 CRptV.Visible = True
+                If CRptV.ReportSource IsNot R_List AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                 CRptV.ReportSource = R_List
                 Dim rdoc As New System.Drawing.Printing.PrintDocument
                 If Printing.PrinterSettings.InstalledPrinters.Cast(Of String).Contains("Microsoft XPS Document Writer") Then rdoc.PrinterSettings.PrinterName = "Microsoft XPS Document Writer"
@@ -343,6 +347,7 @@ Partial Public Class FrmPJSumPrint
             R_List.SetDataSource(DSLapPenjualan1)
             R_List.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot R_List AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = R_List
         End If
 
