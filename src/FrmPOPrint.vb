@@ -404,6 +404,7 @@ Public Class FrmPOPrint
         report.SetParameterValue("strprinted", strprint)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot report AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = report
 
         ' Print and export appear only when the caller set intfprint to 1. Any other value,
