@@ -298,6 +298,7 @@ Public Class FrmPOSPrint
         rptd.SetDataSource(dsp)
         rptd.SetParameterValue("strprinted", StrPrint)
         Me.CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptd AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptd
         ' Only intfprint = 1 enables printing and export. Any other value hides both buttons.
         If Me.intfprint = 1 Then
