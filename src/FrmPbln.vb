@@ -272,6 +272,7 @@ Public Class FrmPbln
         JCode = strnmcodepbl
         ReportPembelian.SetParameterValue("Jcode", JCode)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot ReportPembelian AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = ReportPembelian
         ' Print and export buttons appear only when intPrint is 1.
         If intPrint = 1 Then
