@@ -687,6 +687,7 @@ Public Class FrmPblnDepositSP
         rpt.SetDataSource(ds)
         rpt.SetParameterValue("strprinted", strPrint)
         Me.CRptV.Visible = True
+        If Me.CRptV.ReportSource IsNot rpt AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = rpt
         ' The print and export buttons are shown only when intPrint is 1.
         If intPrint = 1 Then
