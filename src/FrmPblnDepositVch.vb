@@ -300,6 +300,7 @@ Public Class FrmPblnDepositVch
         Dim strPrint As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
         RptBPB.SetParameterValue("strprinted", strPrint)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot RptBPB AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RptBPB
         If intPrint = 1 Then
             CRptV.ShowPrintButton = True
