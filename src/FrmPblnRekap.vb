@@ -540,6 +540,7 @@ Public Class FrmPblnRekap
             RepObj.SetParameterValue("strprinted", strprint)
 
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RepObj AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RepObj
 
             ' Print and export buttons appear only when intPrint is 1. Otherwise the report can
@@ -564,6 +565,7 @@ Public Class FrmPblnRekap
             RepObj.SetParameterValue("strprinted", strprint)
 
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RepObj AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RepObj
 
             If intPrint = 1 Then
