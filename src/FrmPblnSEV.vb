@@ -638,6 +638,7 @@ Public Class FrmPblnSEV
         StrRpt.SetParameterValue("JCode", StrKd)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot StrRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = StrRpt
         ' Print and export are available only when intPrint is 1. Otherwise the report can only be
         ' viewed.
@@ -947,6 +948,7 @@ Public Class FrmPblnSEV
         StrRpt.SetParameterValue("Jcode", strfjkode)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot StrRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = StrRpt
         If intPrint = 1 Then
             CRptV.ShowPrintButton = True
