@@ -251,6 +251,7 @@ Public Class FrmPembayaranPrint
         rptCreditNote1.SetParameterValue("strprinted", strPrinted)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptCreditNote1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptCreditNote1
         ' Only the value 1 shows the print button. Any other value gives a preview only.
         If intfprint = 1 Then
