@@ -458,6 +458,7 @@ Public Class FrmPenerimaanPrint
             rpt1.SetDataSource(dsr)
             rpt1.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rpt1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rpt1
             ' Printing from the viewer is offered only when intfprint is 1. Any other value hides
             ' the print button.
@@ -473,6 +474,7 @@ Public Class FrmPenerimaanPrint
             rpt2.SetDataSource(dsr)
             rpt2.SetParameterValue("strprinted", strprinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rpt2 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rpt2
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
