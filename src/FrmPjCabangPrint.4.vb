@@ -267,6 +267,7 @@ Partial Public Class FrmPjCabangPrint
             JCode = strnmcode
             Rpt.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot Rpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = Rpt
             ' intPrint 1 turns on both print and export in the viewer.
             If intPrint = 1 Then
@@ -631,6 +632,7 @@ Partial Public Class FrmPjCabangPrint
             JCode = strnmcode
             RptDt.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptDt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptDt
             ' In DETAIL the export button stays visible in both cases. Only printing depends on
             ' intPrint.
