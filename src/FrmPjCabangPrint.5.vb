@@ -256,6 +256,7 @@ lanj:
             tagih.SetParameterValue("Jcode", JCode)
 
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot tagih AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = tagih
             ' Export is shown to every user. Only intPrint 1 also shows the print button.
             If intPrint = 1 Then
@@ -613,6 +614,7 @@ lanj:
             tagih.SetParameterValue("Jcode", JCode)
 
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot tagih AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = tagih
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
