@@ -276,6 +276,7 @@ Partial Public Class FrmPjCabangPrint
             JCode = strnmcode
             Rptdt.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot Rptdt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = Rptdt
             ' intPrint 1 enables printing. Any other value leaves only export, which is shown in
             ' both cases.
@@ -706,6 +707,7 @@ Partial Public Class FrmPjCabangPrint
 
             CRptV.Visible = True
 
+            If CRptV.ReportSource IsNot Rptdt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = Rptdt
             Rptdt.SetParameterValue("Jcode", JCode)
             ' Same print rights as the summary: export always, print only when intPrint is 1.
