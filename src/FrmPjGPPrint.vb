@@ -989,6 +989,7 @@ Public Class FrmPjGPPrint
 
         CRptV.Visible = True
 
+        If CRptV.ReportSource IsNot GP AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = GP
         ' The print and export buttons appear only when intPrint is 1.
         If intPrint = 1 Then
