@@ -403,6 +403,7 @@ Partial Public Class FrmPjKgtPrint
             rptppgkg.SetParameterValue("judulMPB", stropMpb)
             rptppgkg.SetParameterValue("judulMNB", stropMnb)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptppgkg AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptppgkg
             ' Only intPrint = 1 shows print and export. Any other value leaves a view-only
             ' preview.
@@ -724,6 +725,7 @@ Partial Public Class FrmPjKgtPrint
             rptppdtkg.SetParameterValue("judulmpb", stropMpb)
             rptppdtkg.SetParameterValue("judulmnb", stropMnb)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptppdtkg AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptppdtkg
             ' Same permission rule as the global view.
             If intPrint = 1 Then
