@@ -366,6 +366,7 @@ Partial Public Class FrmPjKgtPrint
             Rpt.SetParameterValue("judulMPB", judulMPB)
             Rpt.SetParameterValue("judulMNB", judulMNB)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot Rpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = Rpt
             ' Only intPrint = 1 shows the print and export buttons; any other value hides both.
             If intPrint = 1 Then
@@ -724,6 +725,7 @@ Partial Public Class FrmPjKgtPrint
             Rptdtl.SetParameterValue("judulmpb", judulMPB)
             Rptdtl.SetParameterValue("judulmnb", judulMNB)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot Rptdtl AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = Rptdtl
             ' This uses the same rule as the GLOBAL view: print and export appear only when
             ' intPrint is 1.
