@@ -648,6 +648,7 @@ Partial Public Class FrmPjKgtPrint
             cryRpt.SetParameterValue("judulMPB", strJdlMPB)
             cryRpt.SetParameterValue("judulMNB", strJdlMNB)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot cryRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = cryRpt
             ' The print and export buttons appear only when intPrint is 1. Any other value leaves
             ' the report view-only.
@@ -1110,6 +1111,7 @@ Partial Public Class FrmPjKgtPrint
             cryRpt.SetParameterValue("judulmpb", strJdlMPB)
             cryRpt.SetParameterValue("judulmnb", strJdlMNB)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot cryRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = cryRpt
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
