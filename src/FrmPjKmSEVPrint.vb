@@ -455,6 +455,7 @@ Public Class FrmPjKmSEVPrint
         CReport.SetParameterValue("Jcode", JCode)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot CReport AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = CReport
         ' Print and export appear only when intPrint is 1.
         If NorneMexMod.intPrint = 1 Then
