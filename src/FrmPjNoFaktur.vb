@@ -334,6 +334,7 @@ Public Class FrmPjNoFaktur
         crpt.SetParameterValue("strperiod", Me.DTpTglA.Value.ToString("dd-MMM-yyyy") & " s/d " & Me.DTpTglB.Value.ToString("dd-MMM-yyyy"))
 
         Me.CRptV.Visible = True
+        If Me.CRptV.ReportSource IsNot crpt AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = crpt
 
     End Sub
