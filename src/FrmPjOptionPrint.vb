@@ -587,6 +587,7 @@ Public Class FrmPjOptionPrint
         JCode = strnmcode
         Rpta.SetParameterValue("Jcode", JCode)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot Rpta AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = Rpta
         ' Print and export are offered only when intPrint is 1. Any other value hides both buttons
         ' in the viewer.
@@ -781,6 +782,7 @@ Public Class FrmPjOptionPrint
         Rpta.SetParameterValue("InvB", _NoInvB)
         Rpta.SetParameterValue("Jcode", JCode)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot Rpta AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = Rpta
         If intPrint = 1 Then
             CRptV.ShowPrintButton = True
@@ -954,6 +956,7 @@ Public Class FrmPjOptionPrint
             Rpta.SetParameterValue("judulGA", nmGA)
             Rpta.SetParameterValue("judulPA", nmPA)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot Rpta AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = Rpta
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -1106,6 +1109,7 @@ Public Class FrmPjOptionPrint
             Rpta.SetParameterValue("judulPA", nmPA)
 
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot Rpta AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = Rpta
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -1251,6 +1255,7 @@ Public Class FrmPjOptionPrint
         Rpta.SetParameterValue("InvB", _NoInvB)
         Rpta.SetParameterValue("Jcode", JCode)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot Rpta AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = Rpta
         If intPrint = 1 Then
             CRptV.ShowPrintButton = True
@@ -1390,6 +1395,7 @@ Public Class FrmPjOptionPrint
         Rpta.SetParameterValue("tglmulai", tgl_A)
         Rpta.SetParameterValue("tglAkhir", tgl_B)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot Rpta AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = Rpta
         If intPrint = 1 Then
             CRptV.ShowPrintButton = True
