@@ -521,6 +521,7 @@ Public Class FrmPjRekapPrint
             CrRekap.SetDataSource(DSLapPenjualan1)
             CrRekap.SetParameterValue("strprinted", strprinter)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot CrRekap AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = CrRekap
             ' Print and export buttons are shown only when intPrint is 1.
             If intPrint = 1 Then
@@ -537,6 +538,7 @@ Public Class FrmPjRekapPrint
             CrRekap.SetDataSource(DSLapPenjualan1)
             CrRekap.SetParameterValue("strprinted", strprinter)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot CrRekap AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = CrRekap
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
