@@ -189,6 +189,7 @@ Partial Public Class FrmPjSEVPrint
         rptLapAKS1.SetParameterValue("InvA", InvStart)
         rptLapAKS1.SetParameterValue("InvB", InvEnd)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptLapAKS1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptLapAKS1
 
         ' Only a value of exactly 1 shows the print and export buttons. Any other value hides
