@@ -320,6 +320,7 @@ Partial Public Class FrmPjSEVPrint
         JCode = strnmcode
         RptPjSevNALCb.SetParameterValue("Jcode", JCode)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot RptPjSevNALCb AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RptPjSevNALCb
         ' Print and export buttons appear only when intPrint is 1.
         If intPrint = 1 Then
