@@ -343,6 +343,7 @@ Partial Public Class FrmPjSEVPrint
         rptdoc.SetParameterValue("Jcode", JCode)
         '----------------------------------------------
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptdoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptdoc
         ' Only intPrint = 1 allows printing and exporting. Any other value leaves the report
         ' view-only.
