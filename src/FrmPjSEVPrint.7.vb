@@ -339,6 +339,7 @@ Partial Public Class FrmPjSEVPrint
             StrPrinted = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
             RptPSR.SetDataSource(DSPjual)
             RptPSR.SetParameterValue("strprinted", StrPrinted)
+            If CRptV.ReportSource IsNot RptPSR AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptPSR
             ' intPrint decides whether the viewer offers print and export.
             If intPrint = 1 Then
