@@ -384,6 +384,7 @@ Partial Public Class FrmPjSEVPrint
         RPT.SetDataSource(DS)
         RPT.SetParameterValue("strprinted", strprint)
 
+        If CRptV.ReportSource IsNot RPT AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RPT
 
 
