@@ -104,6 +104,7 @@ Public Class FrmPjSales
         printFak.SetDataSource(DSLapPenjualan1)
         printFak.SetParameterValue("strprinted", logprint)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot printFak AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = printFak
         ' Only intPrint = 1 shows the print and export buttons. Any other value hides both.
         If NorneMexMod.intPrint = 1 Then
