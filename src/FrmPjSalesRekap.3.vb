@@ -59,6 +59,7 @@ Partial Public Class FrmPjSalesRekap
                     Rptku.SetDataSource(DSLapPenjualan1)
                     Rptku.SetParameterValue("strprinted", StrPrint)
                     CRptV.Visible = True
+                    If CRptV.ReportSource IsNot Rptku AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                     CRptV.ReportSource = Rptku
 
                 Case "axis"
@@ -67,6 +68,7 @@ Partial Public Class FrmPjSalesRekap
                     Rptku_Axis.SetDataSource(DSLapPenjualan1)
                     Rptku_Axis.SetParameterValue("strprinted", StrPrint_Axis)
                     CRptV.Visible = True
+                    If CRptV.ReportSource IsNot Rptku_Axis AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                     CRptV.ReportSource = Rptku_Axis
             End Select
 
@@ -95,6 +97,7 @@ Partial Public Class FrmPjSalesRekap
                     Rptku1.SetDataSource(DSLapPenjualan1)
                     Rptku1.SetParameterValue("strprinted", StrPrint1)
                     CRptV.Visible = True
+                    If CRptV.ReportSource IsNot Rptku1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                     CRptV.ReportSource = Rptku1
 
                 Case "axis"
@@ -103,6 +106,7 @@ Partial Public Class FrmPjSalesRekap
                     Rptku1_Axis.SetDataSource(DSLapPenjualan1)
                     Rptku1_Axis.SetParameterValue("strprinted", StrPrint1_Axis)
                     CRptV.Visible = True
+                    If CRptV.ReportSource IsNot Rptku1_Axis AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                     CRptV.ReportSource = Rptku1_Axis
 
             End Select
