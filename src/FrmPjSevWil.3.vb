@@ -401,6 +401,7 @@ Partial Public Class FrmPjSevWil
         CRptV.Visible = True
 
 
+        If CRptV.ReportSource IsNot CrL AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = CrL
         ' Print and export buttons in the viewer are offered only when intPrint is 1.
         If intPrint = 1 Then
