@@ -293,6 +293,7 @@ Partial Public Class FrmPjSevWil
         ' The period text uses the month name of the current culture.
         ReportDocument.SetParameterValue("strperiod", DtpTgl.Value.ToString("MMMM yyyy"))
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot ReportDocument AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = ReportDocument
         ' intPrint = 1 enables the viewer's print and export buttons; any other value hides both.
         If intPrint = 1 Then
