@@ -299,6 +299,7 @@ lanjuti:
         ' The period label uses the current culture's full month name and four-digit year.
         CRpt.SetParameterValue("strperiod", DtpTgl.Value.ToString("MMMM yyyy"))
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot CRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = CRpt
 
         ' Print and export are offered only when intPrint is 1. Otherwise the report can only be
