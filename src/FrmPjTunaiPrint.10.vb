@@ -237,6 +237,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             MyRpt.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot MyRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = MyRpt
 
             Me.Cursor = Cursors.Default
@@ -440,6 +441,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             MyRpt2.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot MyRpt2 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = MyRpt2
 
             Me.Cursor = Cursors.Default
