@@ -259,6 +259,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             rptV.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptV AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptV
             Me.Cursor = Cursors.Default
 
@@ -470,6 +471,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             rptV.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptV AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptV
             Me.Cursor = Cursors.Default
         Else
