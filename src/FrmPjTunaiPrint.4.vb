@@ -210,6 +210,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             rptsrvHpp.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptsrvHpp AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptsrvHpp
             ' Print and export buttons appear only when intPrint is 1. Every other value hides
             ' both, and the report can then only be viewed.
@@ -417,6 +418,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             rptsrvHpp.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptsrvHpp AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptsrvHpp
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
