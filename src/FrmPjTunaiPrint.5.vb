@@ -225,6 +225,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             LPPenjualan.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot LPPenjualan AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = LPPenjualan
             ' Only intPrint = 1 shows print and export; any other value hides both.
             If intPrint = 1 Then
@@ -437,6 +438,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             LPPenjualanDtl.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot LPPenjualanDtl AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = LPPenjualanDtl
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
