@@ -215,6 +215,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             rptdoc.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptdoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptdoc
             ' Print and export are shown only when intPrint is exactly 1; any other value hides
             ' both buttons.
@@ -426,6 +427,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             rptdoc.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptdoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptdoc
             ' Same permission rule as GLOBAL: only intPrint = 1 shows print and export.
             If intPrint = 1 Then
