@@ -225,6 +225,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             R_Report.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot R_Report AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = R_Report
             ' Only intPrint = 1 shows the print and export buttons; any other value hides both.
             If intPrint = 1 Then
@@ -434,6 +435,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             R_Report.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot R_Report AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = R_Report
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
