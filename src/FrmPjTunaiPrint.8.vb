@@ -234,6 +234,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             cRpt.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot cRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = cRpt
             ' Only intPrint = 1 shows both the print and export buttons. Any other value hides
             ' both but still shows the report on screen.
@@ -444,6 +445,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             cRpt.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot cRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = cRpt
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
