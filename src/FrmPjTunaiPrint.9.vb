@@ -226,6 +226,7 @@ Partial Public Class FrmPjTunaiPrint
             lpr.SetParameterValue("Jcode", JCode)
 
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot lpr AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = lpr
             ' An intPrint of 1 shows both the print and export buttons. Any other value hides
             ' both, but the report is still displayed.
@@ -438,6 +439,7 @@ Partial Public Class FrmPjTunaiPrint
             lpr.SetParameterValue("Jcode", JCode)
 
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot lpr AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = lpr
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
