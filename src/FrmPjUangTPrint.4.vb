@@ -409,6 +409,7 @@ Partial Public Class FrmPjUangTPrint
             DSRpt.SetParameterValue("Jcode", JCode)
 
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot DSRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = DSRpt
 
             ' Print and export are offered only when intPrint is 1. Any other value leaves the
@@ -712,6 +713,7 @@ Partial Public Class FrmPjUangTPrint
             DSRpt2.SetParameterValue("Jcode", JCode)
 
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot DSRpt2 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = DSRpt2
 
             ' Print and export are offered only when intPrint is 1.
