@@ -210,6 +210,7 @@ Partial Public Class FrmPjUangTPrint
             JCode = strnmcode
             rptV.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptV AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptV
             ' Only intPrint = 1 allows printing and export. Any other value leaves the report
             ' view-only.
@@ -346,6 +347,7 @@ Partial Public Class FrmPjUangTPrint
             JCode = strnmcode
             rptV.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptV AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptV
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
