@@ -352,6 +352,7 @@ Partial Public Class FrmPjUangTPrint
             JCode = strnmcode
             CryRpt.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot CryRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = CryRpt
             ' Only intPrint = 1 shows the print and export buttons; any other value hides both
             ' while the report stays viewable.
@@ -603,6 +604,7 @@ Partial Public Class FrmPjUangTPrint
             JCode = strnmcode
             CryRpt.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot CryRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = CryRpt
             If intPrint = 1 Then
                 CRptV.ShowPrintButton = True
