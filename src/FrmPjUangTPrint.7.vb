@@ -317,6 +317,7 @@ Partial Public Class FrmPjUangTPrint
         JCode = strnmcode
         RPT.SetParameterValue("Jcode", JCode)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot RPT AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RPT
 
         Me.Cursor = Cursors.Default
