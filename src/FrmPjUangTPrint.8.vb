@@ -144,6 +144,7 @@ Partial Public Class FrmPjUangTPrint
         RptSum1.SetParameterValue("Jcode", JCode)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot RptSum1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RptSum1
         Me.Cursor = Cursors.Default
 
@@ -278,6 +279,7 @@ Partial Public Class FrmPjUangTPrint
         RptSum1.SetParameterValue("Jcode", JCode)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot RptSum1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RptSum1
         Me.Cursor = Cursors.Default
 
