@@ -172,6 +172,7 @@ Partial Public Class FrmPjUangTPrint
         CR.SetParameterValue("Jcode", JCode)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot CR AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = CR
         Me.Cursor = Cursors.Default
     End Sub
