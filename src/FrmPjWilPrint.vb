@@ -739,6 +739,7 @@ Public Class FrmPjWilPrint
         CRpt.SetDataSource(DsetPrint)
         CRpt.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot CRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = CRpt
         ' Print and export are offered only when intPrint is 1. Any other value leaves the report
         ' view-only.
@@ -1030,6 +1031,7 @@ Public Class FrmPjWilPrint
         CRpt.SetDataSource(DsetPrint)
         CRpt.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot CRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = CRpt
         If NorneMexMod.intPrint = 1 Then
             CRptV.ShowPrintButton = True
@@ -1634,6 +1636,7 @@ Public Class FrmPjWilPrint
         CRpt.SetDataSource(DsetPrint)
         CRpt.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot CRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = CRpt
         If NorneMexMod.intPrint = 1 Then
             CRptV.ShowPrintButton = True
