@@ -415,6 +415,7 @@ Public Class FrmSAPrint
 
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptCrip AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptCrip
         ' Print and export are shown only when the caller sets intfprint to 1. Any other value
         ' gives view only.
