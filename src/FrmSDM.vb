@@ -246,6 +246,7 @@ Public Class FrmSDM
         oReport.SetDataSource(DSIsat1)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot oReport AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = oReport
 
         ' Only intPrint = 1 shows printing and export. Any other value hides both buttons.
