@@ -502,6 +502,7 @@ Public Class FrmSMPrint
         rptdocument.SetDataSource(DSPersonalia)
         rptdocument.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptdocument AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptdocument
         ' Only intfprint = 1 shows the print button; any other value hides it.
         If intfprint = 1 Then
