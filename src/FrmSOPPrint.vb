@@ -289,6 +289,7 @@ Public Class FrmSOPPrint
         MyReport1.SetDataSource(Dx)
         MyReport1.SetParameterValue("strprinted", aastr)
         Me.CRptV.Visible = True
+        If Me.CRptV.ReportSource IsNot MyReport1 AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = MyReport1
         Me.Cursor = Cursors.Default
     End Sub
