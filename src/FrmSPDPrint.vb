@@ -400,6 +400,7 @@ Public Class FrmSPDPrint
         ' "strprinted" must match the name of a parameter in RptFrmSPD.
         rptDepos.SetParameterValue("strprinted", CType(str, String))
         CRptV.Visible = True
+        If Me.CRptV.ReportSource IsNot rptDepos AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = rptDepos
 
         ' The print button is shown only when intfprint is exactly 1; any other value allows
