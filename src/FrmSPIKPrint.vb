@@ -383,6 +383,7 @@ Public Class FrmSPIKPrint
         rptda.SetDataSource(Ds)
         rptda.SetParameterValue("strprinted", fprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptda AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptda
         ' The print button is shown only when the caller sets intfprint to 1. Any other value
         ' gives a preview without it.
