@@ -423,6 +423,7 @@ Public Class FrmSPPPrint
             rpt.SetDataSource(ds)
             rpt.SetParameterValue("strprinted", strprint)
             Me.CRptV.Visible = True
+            If Me.CRptV.ReportSource IsNot rpt AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
             Me.CRptV.ReportSource = rpt
             ' The print button is shown only when intfprint is 1. Otherwise the report can only be
             ' previewed.
@@ -442,6 +443,7 @@ Public Class FrmSPPPrint
             rpt.SetDataSource(ds)
             rpt.SetParameterValue("strprinted", strprint)
             Me.CRptV.Visible = True
+            If Me.CRptV.ReportSource IsNot rpt AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
             Me.CRptV.ReportSource = rpt
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
