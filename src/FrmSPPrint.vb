@@ -433,6 +433,7 @@ Public Class FrmSPPrint
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptS AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptS
             ' The print button appears only when the public intfprint is 1. Any other value allows
             ' preview only.
@@ -447,6 +448,7 @@ Public Class FrmSPPrint
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptS AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptS
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -459,6 +461,7 @@ Public Class FrmSPPrint
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptS AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptS
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -471,6 +474,7 @@ Public Class FrmSPPrint
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptS AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptS
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -483,6 +487,7 @@ Public Class FrmSPPrint
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptS AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptS
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -498,6 +503,7 @@ Public Class FrmSPPrint
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptS AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptS
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -510,6 +516,7 @@ Public Class FrmSPPrint
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptS AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptS
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -522,6 +529,7 @@ Public Class FrmSPPrint
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptS AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptS
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -534,6 +542,7 @@ Public Class FrmSPPrint
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptS AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptS
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
@@ -546,6 +555,7 @@ Public Class FrmSPPrint
             RptS.SetDataSource(DsP)
             RptS.SetParameterValue("strprinted", strPrinted)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot RptS AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = RptS
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
