@@ -273,6 +273,7 @@ Public Class FrmSaArPrint
         myRpt.SetDataSource(myDs)
         myRpt.SetParameterValue("strprinted", strPrinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot myRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = myRpt
         ' Only the value 1 shows the print button; any other value hides it. This is reapplied on
         ' every preview.
