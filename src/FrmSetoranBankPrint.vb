@@ -334,6 +334,7 @@ Public Class FrmSetoranBankPrint
         rptMain.SetDataSource(dsQ1)
         rptMain.SetParameterValue("strprinted", strtmp)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptMain AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptMain
         ' The print button is shown only when intfprint is 1. Any other value gives a view-only
         ' preview.
