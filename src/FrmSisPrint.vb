@@ -289,6 +289,7 @@ Public Class FrmSisPrint
             frmAbsensiPrint.SetParameterValue("strperiod", DTPTgl1.Value.ToString("dd-MMM-yyyy") & " s/d " & DTPTgl2.Value.ToString("dd-MMM-yyyy"))
             frmAbsensiPrint.SetParameterValue("strprinted", str)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot frmAbsensiPrint AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = frmAbsensiPrint
             ' Only the value 1 shows the print button. Any other value leaves the report
             ' preview-only.
@@ -306,6 +307,7 @@ Public Class FrmSisPrint
             frmAbsensiPrint1.SetParameterValue("strperiod", DTPTgl1.Value.ToString("dd-MMM-yyyy") & " s/d " & DTPTgl2.Value.ToString("dd-MMM-yyyy"))
             frmAbsensiPrint1.SetParameterValue("strprinted", str)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot frmAbsensiPrint1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = frmAbsensiPrint1
             If intfprint = 1 Then
                 CRptV.ShowPrintButton = True
