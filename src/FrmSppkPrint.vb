@@ -323,6 +323,7 @@ Public Class FrmSppkPrint
         Rpt.SetDataSource(DS)
         Rpt.SetParameterValue("strprinted", strprinted)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot Rpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = Rpt
         ' Only a value of 1 shows the print button. Any other value, including the default 0,
         ' hides it.
