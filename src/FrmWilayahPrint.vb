@@ -193,6 +193,7 @@ Public Class FrmWilayahPrint
             FrmRpt.SetDataSource(DsMaster1)
             FrmRpt.SetParameterValue("strprinted", report)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot FrmRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = FrmRpt
         End If
         If RBtn2.Checked = True Then
@@ -202,6 +203,7 @@ Public Class FrmWilayahPrint
             FrmRpt.SetDataSource(DsMaster1)
             FrmRpt.SetParameterValue("strprinted", report)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot FrmRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = FrmRpt
         End If
 
