@@ -222,6 +222,7 @@ Partial Public Class FrmpJsalesRekap1
                     RPTPjRekapSales.SetDataSource(DSLapPenjualan1)
                     RPTPjRekapSales.SetParameterValue("strprinted", strprinted)
                     Me.CRptV.Visible = True
+                    If CRptV.ReportSource IsNot RPTPjRekapSales AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                     CRptV.ReportSource = RPTPjRekapSales
                 Case "axis"
                     Dim RPTPjRekapSales_Axis As New RPTPjRekapSales_Axis
@@ -230,6 +231,7 @@ Partial Public Class FrmpJsalesRekap1
                     RPTPjRekapSales_Axis.SetDataSource(DSLapPenjualan1)
                     RPTPjRekapSales_Axis.SetParameterValue("strprinted", strprinted)
                     Me.CRptV.Visible = True
+                    If CRptV.ReportSource IsNot RPTPjRekapSales_Axis AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                     CRptV.ReportSource = RPTPjRekapSales_Axis
             End Select
         Else
@@ -242,6 +244,7 @@ Partial Public Class FrmpJsalesRekap1
                     RPTPjRekapSales.SetDataSource(DSLapPenjualan1)
                     RPTPjRekapSales.SetParameterValue("strprinted", strprinted)
                     Me.CRptV.Visible = True
+                    If CRptV.ReportSource IsNot RPTPjRekapSales AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                     CRptV.ReportSource = RPTPjRekapSales
                 Case "axis"
                     Dim RPTPjRekapSales_Axis As New RPTPjRekapSales_Axis1
@@ -250,6 +253,7 @@ Partial Public Class FrmpJsalesRekap1
                     RPTPjRekapSales_Axis.SetDataSource(DSLapPenjualan1)
                     RPTPjRekapSales_Axis.SetParameterValue("strprinted", strprinted)
                     Me.CRptV.Visible = True
+                    If CRptV.ReportSource IsNot RPTPjRekapSales_Axis AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
                     CRptV.ReportSource = RPTPjRekapSales_Axis
             End Select
 
