@@ -382,6 +382,7 @@ Public Class FrmGLTrxJurnalPrint
         CRFillTRX.SetParameterValue("strprinted", strprinted)
         CRFillTRX.SetParameterValue("strcab", strnmcab)
         Me.CRptV.Visible = True
+        If CRptV.ReportSource IsNot CRFillTRX AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = CRFillTRX
         ' Print and export buttons are shown only when intPrint is 1, and this is checked again on
         ' every preview.
