@@ -211,6 +211,7 @@ Partial Public Class FrmPjTunaiPrint
             ' The viewer is made visible and given the source only after the data and all
             ' parameters are set.
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptdoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptdoc
             Cursor = Cursors.Default
 
@@ -380,6 +381,7 @@ Partial Public Class FrmPjTunaiPrint
             JCode = strnmcode
             rptdoc.SetParameterValue("Jcode", JCode)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot rptdoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = rptdoc
             Cursor = Cursors.Default
         Else
