@@ -267,6 +267,7 @@ Public Class FrmSalesJPPrint
         cryRpt.SetParameterValue("strprinted", strprinted)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot cryRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = cryRpt
     End Sub
 
@@ -568,6 +569,7 @@ Public Class FrmSalesJPPrint
         cryRpt.SetParameterValue("dtdate", DtpTgl.Value)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot cryRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = cryRpt
     End Sub
 
