@@ -144,6 +144,7 @@ Public Class FrmSekolah
         TBarM.Tools(1).SharedProps.Enabled = False
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
+        boobaru = True
 
         ' Clears both tabs' input, not just the active one.
         TBoxKode.Text = ""
@@ -168,14 +169,14 @@ Public Class FrmSekolah
     End Sub
 
     Private Sub BtnUNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnUNew.Click
+        ' Puts the form into insert mode. Save is enabled here even before a name is typed.
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
 
         OldStrkode = ""
         OldStrnama = ""
 
-        ' Puts the form into insert mode. Save is enabled here even before a name is typed.
-        boobaru = True
         TBarM.Tools(1).SharedProps.Enabled = True
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
@@ -184,13 +185,13 @@ Public Class FrmSekolah
     End Sub
 
     Private Sub BtnUNew1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnUNew1.Click
+        boobaru = True
         TBoxKode1.Text = ""
         TBoxNama1.Text = ""
 
         OldStrkode1 = ""
         OldStrnama1 = ""
 
-        boobaru = True
         TBarM.Tools(1).SharedProps.Enabled = True
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
@@ -428,8 +429,11 @@ Public Class FrmSekolah
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString())
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
-        ' Cleanup runs on success and on failure, so input is cleared even when the write failed.
+        ' Reached only after a successful write; a failed one keeps the input.
         mycn.Close()
         Me.Cursor = Cursors.Default
         Pclear()
@@ -519,6 +523,9 @@ Public Class FrmSekolah
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString())
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
