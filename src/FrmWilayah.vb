@@ -84,6 +84,7 @@ Public Class FrmWilayah
         TBarM.Tools(1).SharedProps.Enabled = False
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         TBoxRem.Text = ""
@@ -113,6 +114,7 @@ Public Class FrmWilayah
     End Sub
 
     Private Sub BtnUNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUNew.Click
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         TBoxRem.Text = ""
@@ -123,7 +125,6 @@ Public Class FrmWilayah
         OldStrrem = ""
         OldStrkode1 = ""
         OldStrSCluster = ""
-        boobaru = True
         TBarM.Tools(1).SharedProps.Enabled = True
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
@@ -428,11 +429,14 @@ Public Class FrmWilayah
             End If
         Catch ex As Exception
             MessageBox.Show("Error code: " + ex.Message.ToString())
+            mycn.Close()
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycn.Close()
         Cursor = Cursors.Default
-        ' Pclear resets the old values and disables save and delete. The next edit must start from
-        ' a fresh row activation or from new mode.
+        ' Reached only after a successful write; a failed one keeps the input. Pclear resets the old
+        ' values, disables save and delete and puts the form back into new mode.
         Pclear()
     End Sub
     Private Sub Grdwilayah_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdWilayah.AfterRowActivate
