@@ -183,6 +183,7 @@ Public Class FrmSupplier
     End Sub
 
     Private Sub BtnUNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUNew.Click
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         TBoxalamat.Text = ""
@@ -214,7 +215,6 @@ Public Class FrmSupplier
 
         ' The code box is locked because PSaved generates the code for a new supplier.
         TBoxKode.Enabled = False
-        boobaru = True
         TBarM.Tools(1).SharedProps.Enabled = True '' save
         TBarM.Tools(2).SharedProps.Enabled = False '' delete
 
@@ -525,9 +525,12 @@ Public Class FrmSupplier
             MessageBox.Show(TBoxNama.Text & " telah disimpan")
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycomm.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
-' Reached after success, after a delete, and after a caught exception. In every case the
+' Reached after success and after a delete; a caught exception keeps the input. The
 ' connection is closed and the form is reset to a blank new supplier.
 kluar:
         mycomm.Close()
