@@ -279,6 +279,7 @@ Partial Public Class FrmProduk
     End Sub
 
     Private Sub BtnPNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPNew.Click
+        Me.boobaru = True
         Me.TBoxkode.Text = ""
         Me.TBoxNama.Text = ""
         Me.CBoxKat.Text = ""
@@ -309,7 +310,6 @@ Partial Public Class FrmProduk
         Me.OldStrJenis = ""
         Me.OldStrTipe = ""
         Me.OldStrSeri = "0"
-        Me.boobaru = True
 
         ' Unlike Pclear, each New button enables Save, so a new record can be stored straight
         ' away. Delete stays off.
