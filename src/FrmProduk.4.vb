@@ -189,9 +189,11 @@ Partial Public Class FrmProduk
             End If
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycon.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
-        ' This runs after a caught error too. Pclear then clears the form even when the save
-        ' failed.
+        ' Reached only after a successful save; a failed one keeps the input.
         mycon.Close()
         Me.Cursor = Cursors.Default
         Pclear()
@@ -321,6 +323,9 @@ Partial Public Class FrmProduk
             End If
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycon.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycon.Close()
         Me.Cursor = Cursors.Default
