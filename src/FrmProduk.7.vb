@@ -380,9 +380,10 @@ Partial Public Class FrmProduk
             MessageBox.Show("Harga Modal Telah di ganti")
         Catch ex As Exception
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            myConnection.Close()
+            Exit Sub
         End Try
         myConnection.Close()
-        ' Runs even after a failed save.
         Pclear()
     End Sub
 
