@@ -157,6 +157,9 @@ Partial Public Class FrmSales
     ''' TBoxTSevI keep their values, unlike in Pclear. TBoxPass is cleared here but not in Pclear.
     ''' </summary>
     Private Sub BtnSNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSNew.Click
+        ' boobaru is set in all three reset paths: Pclear, the staff New button and the level New
+        ' button.
+        boobaru = True
         TBoxkode.Text = ""
         TBoxNama.Text = ""
         TBoxalamat.Text = ""
@@ -191,10 +194,6 @@ Partial Public Class FrmSales
         OldStrPrestasi = ""
         OldStrnorekGL = ""
         OldDecAutoDep = 0
-
-        ' boobaru is set in all three reset paths: Pclear, the staff New button and the level New
-        ' button.
-        boobaru = True
 
         ' Tool 1 is enabled and tool 2 disabled, the opposite of Pclear's state for tool 1.
         TBarM.Tools(1).SharedProps.Enabled = True
