@@ -335,9 +335,11 @@ Partial Public Class FrmSales
 
             End If
         Catch ex As Exception
-            ' Any failure, including a failed Open, only shows the message. Execution then falls
-            ' through to Close and Pclear, so the form is cleared even after an error.
+            ' Any failure, including a failed Open, shows the message and keeps the input.
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            MyConn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         MyConn.Close()
@@ -427,8 +429,11 @@ Partial Public Class FrmSales
 
             End If
         Catch ex As Exception
-            ' As in PSaved, the form is cleared after a failure too.
+            ' As in PSaved, a failure keeps the input.
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            MyConn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         MyConn.Close()
