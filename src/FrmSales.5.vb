@@ -194,10 +194,12 @@ Partial Public Class FrmSales
             MessageBox.Show(TBoxLNama.Text & " telah disimpan")
         Catch myerror As Exception
             MessageBox.Show("Error code: " + myerror.Message.ToString)
+            SqlCon.Close()
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
         SqlCon.Close()
         Cursor = Cursors.Default
-        ' Runs whether the save succeeded or failed.
         Pclear()
     End Sub
 #End Region
