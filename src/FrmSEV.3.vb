@@ -194,6 +194,7 @@ Partial Public Class FrmSEV
     ''' record new, and allows save but not delete.
     ''' </summary>
     Private Sub BtnTNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTNew.Click
+        boobaru = True
         TBoxTKode.Text = ""
         DTPTBerdiri.Value = Now
         TBoxTNama.Text = ""
@@ -230,13 +231,13 @@ Partial Public Class FrmSEV
         OldStrTEmail = ""
         TBoxTModal.Enabled = False
         BtnPSimpanTLD.Visible = False
-        boobaru = True
         TBarM.Tools(1).SharedProps.Enabled = True
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
         TBoxTKode.Focus()
     End Sub
     Private Sub BtnSNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSNew.Click
+        boobaru = True
         CBoxSTLD.Text = ""
         TBoxSKode.Text = ""
         DTPSBerdiri.Value = Now
@@ -277,7 +278,6 @@ Partial Public Class FrmSEV
         OldStrSEmail = ""
         TBoxSModal.Enabled = False
         BtnPSimpanSD.Visible = False
-        boobaru = True
 
         TBarM.Tools(1).SharedProps.Enabled = True
         TBarM.Tools(2).SharedProps.Enabled = False
@@ -285,6 +285,7 @@ Partial Public Class FrmSEV
         CBoxSTLD.Focus()
     End Sub
     Private Sub BtnRNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRNew.Click
+        boobaru = True
         CBoxRSD.Text = ""
         TBoxRKode.Text = ""
         DTPRBerdiri.Value = Now
@@ -324,7 +325,6 @@ Partial Public Class FrmSEV
         OldStrREmail = ""
         TBoxRModal.Enabled = False
         BtnPSimpanRS.Visible = False
-        boobaru = True
 
         TBarM.Tools(1).SharedProps.Enabled = True
         TBarM.Tools(2).SharedProps.Enabled = False
@@ -529,14 +529,15 @@ Partial Public Class FrmSEV
                 MessageBox.Show(TBoxTNama.Text & " telah disimpan")
             End If
         Catch myerror As Exception
-            ' The exception is caught here, so the connection close and the form reset below still
-            ' run after a failure.
             MessageBox.Show("Error code: " + myerror.Message.ToString)
+            CmdDB.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         CmdDB.Close()
         Me.Cursor = Cursors.Default
-        ' Runs after every attempt, failed or not. It returns the form to new-record state with
-        ' save and delete disabled, so the entries are cleared either way.
+        ' Runs after a successful attempt; a failed one keeps the input. It returns the form to
+        ' new-record state with save and delete disabled.
         Call Pclear()
     End Sub
 
