@@ -252,9 +252,10 @@ Partial Public Class FrmSEV
             ' Any failure, including open, SQL or a missing grid row, ends up here. Only
             ' ex.Message is shown.
             MessageBox.Show("Error code: " & ex.Message.ToString())
+            MyConn2.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
-        ' Close and Pclear run after both success and failure. The form is therefore cleared even
-        ' when the save did not happen.
         MyConn2.Close()
         Me.Cursor = Cursors.Default
         Pclear()
@@ -485,10 +486,12 @@ Partial Public Class FrmSEV
 
         Catch ex As Exception
             MessageBox.Show("Error code: " & ex.Message.ToString())
+            MyConn2.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         MyConn2.Close()
         Me.Cursor = Cursors.Default
-        ' Runs after an exception as well, clearing the form regardless of outcome.
         Pclear()
     End Sub
 End Class
