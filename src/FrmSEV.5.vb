@@ -103,6 +103,9 @@ Partial Public Class FrmSEV
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MyConn2.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         MyConn2.Close()
