@@ -566,8 +566,9 @@ Partial Public Class FrmSEV
             MessageBox.Show("Harga Modal Telah di ganti")
         Catch ex As Exception
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            tampconn.Close()
+            Exit Sub
         End Try
-        ' Close, Pclear and Ptampil run after a success and after a caught failure alike.
         tampconn.Close()
         Pclear()
         Ptampil()
@@ -594,8 +595,9 @@ Partial Public Class FrmSEV
             MessageBox.Show("Saldo Awal Pulsa Telah di ganti")
         Catch ex As Exception
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            tampconn.Close()
+            Exit Sub
         End Try
-        ' This runs whether the update succeeded or its exception was caught and shown.
         tampconn.Close()
         Pclear()
         Ptampil()
