@@ -23,9 +23,9 @@ Partial Public Class FrmSEV
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Exit Sub
         End Try
-        ' The close is outside the Try, so it also runs after a failed update. Pclear and Ptampil
-        ' always follow, reloading the form whether or not the save worked.
         mycn.Close()
         Pclear()
         Ptampil()
@@ -58,6 +58,8 @@ Partial Public Class FrmSEV
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Exit Sub
         End Try
         mycn.Close()
         Pclear()
@@ -83,6 +85,8 @@ Partial Public Class FrmSEV
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Exit Sub
         End Try
         mycn.Close()
         Pclear()
@@ -106,6 +110,8 @@ Partial Public Class FrmSEV
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Exit Sub
         End Try
         mycn.Close()
         Pclear()
@@ -136,6 +142,8 @@ Partial Public Class FrmSEV
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Exit Sub
         End Try
         mycn.Close()
         Pclear()
@@ -159,6 +167,8 @@ Partial Public Class FrmSEV
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Exit Sub
         End Try
         mycn.Close()
         Pclear()
@@ -182,6 +192,8 @@ Partial Public Class FrmSEV
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Exit Sub
         End Try
         mycn.Close()
         Pclear()
