@@ -477,11 +477,12 @@ Partial Public Class FrmGroup
 
         Catch ex As Exception
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
-        ' This also runs after a caught error, so a failed save still clears the form and calls
-        ' P_Group.
         Pclear()
         P_Group()
 
