@@ -21,8 +21,8 @@ Partial Public Class FrmGroup
         End If
 
         myCommand = New MySqlCommand(mySQL, mycn)
-        ' A new connection is opened for every save. It is closed after the Try block, whether the
-        ' save succeeded or failed.
+        ' A new connection is opened for every save. It is closed whether the save succeeded or
+        ' failed.
         mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         mySQL = ""
         Try
@@ -93,10 +93,12 @@ Partial Public Class FrmGroup
             ' The statements run one by one without a transaction, so rows written before a
             ' failure stay written.
             MessageBox.Show("Error code: " & MyEx.Message.ToString())
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
-        ' Pclear runs on the error path as well.
         Pclear()
     End Sub
     ''' <summary>
@@ -196,6 +198,9 @@ Partial Public Class FrmGroup
             End If
         Catch MyEx As Exception
             MessageBox.Show("Error code: " & MyEx.Message.ToString())
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -293,6 +298,9 @@ Partial Public Class FrmGroup
             End If
         Catch MyEx As Exception
             MessageBox.Show("Error code: " & MyEx.Message.ToString())
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
