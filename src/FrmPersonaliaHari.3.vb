@@ -119,9 +119,10 @@ Partial Public Class FrmPersonaliaHari
             End If
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycon.Close()
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
-        ' Close sits outside the Try so the connection is released after both success and failure.
-        ' Pclear then resets the editors either way.
         mycon.Close()
         Cursor = Cursors.Default
         Pclear()
@@ -196,6 +197,9 @@ Partial Public Class FrmPersonaliaHari
             End If
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycon.Close()
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycon.Close()
         Cursor = Cursors.Default
