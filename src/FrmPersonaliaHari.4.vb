@@ -229,6 +229,9 @@ Partial Public Class FrmPersonaliaHari
             End If
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycon.Close()
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycon.Close()
         Cursor = Cursors.Default
