@@ -247,8 +247,11 @@ Partial Public Class FrmSalesJP
 
         Catch ex As Exception
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            con.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
-        ' The connection is closed and the form is cleared whether the write succeeded or failed.
+        ' Reached only after a successful write; a failed one keeps the input.
         con.Close()
         Me.Cursor = Cursors.Default
         Call Pclear()
