@@ -440,6 +440,9 @@ Public Class FrmSalesTeam
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn2.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycn2.Close()
         Me.Cursor = Cursors.Default
@@ -542,6 +545,9 @@ Public Class FrmSalesTeam
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
