@@ -169,11 +169,14 @@ Public Class FrmTransaksi
             End If
         Catch ex As Exception
             MessageBox.Show("Error code: " + ex.Message.ToString)
+            mycn1.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycn1.Close()
         Me.Cursor = Cursors.Default
-        ' The grid is reloaded first and Pclear runs last, so the boxes, OldStrkode and the save
-        ' and delete buttons end up cleared.
+        ' Reached only after a successful write. The grid is reloaded first and Pclear runs last,
+        ' so the boxes, OldStrkode and the save and delete buttons end up cleared.
         Call Ptampil()
         Call Pclear()
     End Sub
