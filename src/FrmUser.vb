@@ -253,6 +253,9 @@ Public Class FrmUser
             End If
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
