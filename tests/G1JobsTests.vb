@@ -105,6 +105,30 @@ Public Class G1JobsTests
             ExecIn(StrdbPersonalia, "delete from master_jurusan where code='T1M'")
         End Try
     End Sub
+
+    <Test>
+    Public Sub SekolahSavesANewSchoolAfterAnEditedOne()
+        Dim frm As FrmSekolah = OpenScreen(Of FrmSekolah)("sekolah")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1S")
+            Typed(frm.TBoxNama, "T1 Sekolah")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdSekolah.ActiveRow = Row(frm.GrdSekolah, 1, "T1S")
+            Typed(frm.TBoxNama, "T1 Sekolah Satu")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Typed(frm.TBoxKode, "T1T")
+            Typed(frm.TBoxNama, "T1 Sekolah Dua")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Sekolah Satu|T1 Sekolah Dua", ExecIn(StrdbPersonalia, "select group_concat(name order by code separator '|') from master_sekolah where code in ('T1S','T1T')"))
+            frm.GrdSekolah.ActiveRow = Row(frm.GrdSekolah, 1, "T1T")
+            frm.BtnUNew.PerformClick()
+            Assert.AreEqual("", frm.TBoxKode.Text)
+        Finally
+            frm.Close()
+            ExecIn(StrdbPersonalia, "delete from master_sekolah where code in ('T1S','T1T')")
+        End Try
+    End Sub
     <Test>
     Public Sub UserSavesANewUserWhoCanThenLogInAndDeletesHim()
         Dim frm As FrmUser = OpenScreen(Of FrmUser)("userid")
@@ -455,6 +479,28 @@ Public Class G1JobsTests
         Finally
             frm.Close()
             Exec("delete from master_wilayah where code='T1W'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub WilayahSavesANewAreaAfterAnEditedOne()
+        Dim frm As FrmWilayah = OpenScreen(Of FrmWilayah)("wilayah")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1W")
+            Typed(frm.TBoxNama, "T1 Wilayah")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdWilayah.ActiveRow = Row(frm.GrdWilayah, 1, "T1W")
+            Typed(frm.TBoxNama, "T1 Wilayah Satu")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            ClickTool(frm, "new")
+            Typed(frm.TBoxKode, "T1X")
+            Typed(frm.TBoxNama, "T1 Wilayah Dua")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Wilayah Satu|T1 Wilayah Dua", Exec("select group_concat(name order by code separator '|') from master_wilayah where branch=@p0 and code in ('T1W','T1X')", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_wilayah where code in ('T1W','T1X')")
         End Try
     End Sub
 
