@@ -122,7 +122,7 @@ Partial Public Class FrmDistribusi
                     ' Only the first matching row is updated. The grouping key is the date as
                     ' yyyyMMdd, the product line and the PO. Column 13 stores the same yyyyMMdd
                     ' text so this filter can find the row again.
-                    For Each DRO In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & dpo_local.ToString("yyyyMMdd") & " and type='" & pid_local & "' and po='" & kodepo_local & "'", "tgls,type,po")
+                    For Each DRO In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & dpo_local.ToString("yyyyMMdd") & " and type='" & pid_local & "' and po='" & kodepo_local.Replace("'", "''") & "'", "tgls,type,po")
                         DRO(11) += qty_po
                         bolada = True
                         Exit For
@@ -318,7 +318,7 @@ Partial Public Class FrmDistribusi
                         NOP = 0
                         ' Puts the ranges in order into this date/type/PO's rows that have no
                         ' iccid1 yet. The first range goes to the first such row.
-                        For Each dtpos_ In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & dpo_local.ToString("yyyyMMdd") & " and type='" & pid_local & "' and po='" & kodepo_local & "' and iccid1=''", "tgls,type,po")
+                        For Each dtpos_ In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & dpo_local.ToString("yyyyMMdd") & " and type='" & pid_local & "' and po='" & kodepo_local.Replace("'", "''") & "' and iccid1=''", "tgls,type,po")
                             NOP = NOP + 1
                             If NOP <= inisn.Length Then
                                 dtpos = inisn(NOP - 1).Split("-")
