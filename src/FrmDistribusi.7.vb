@@ -105,7 +105,7 @@ Partial Public Class FrmDistribusi
                 issameday = False
                 ' A day and PO already in the table only adds to the quantity of that row, so each
                 ' day and PO keeps one quantity row.
-                For Each row As DataRow In Me.DSIsat1.Tables("Dtdistribusi").Select("tgls=" & tgl.ToString("yyyyMMdd") & " and po='" & PO & "'", "tgls,po")
+                For Each row As DataRow In Me.DSIsat1.Tables("Dtdistribusi").Select("tgls=" & tgl.ToString("yyyyMMdd") & " and po='" & PO.Replace("'", "''") & "'", "tgls,po")
                     row.Item(11) += QTY
                     issameday = True
                     Exit For
@@ -263,7 +263,7 @@ Partial Public Class FrmDistribusi
                         idx = 0
                         ' Only rows of this day and PO with an empty iccid1 are filled, so each
                         ' range found goes into the next unused row and earlier ranges are kept.
-                        For Each row As DataRow In Me.DSIsat1.Tables("Dtdistribusi").Select("tgls=" & tgl.ToString("yyyyMMdd") & " and po='" & PO & "' and iccid1=''", "tgls,po")
+                        For Each row As DataRow In Me.DSIsat1.Tables("Dtdistribusi").Select("tgls=" & tgl.ToString("yyyyMMdd") & " and po='" & PO.Replace("'", "''") & "' and iccid1=''", "tgls,po")
                             idx += 1
                             If idx <= strawal.Length Then
                                 ' An entry is "start-end" for a range or a single serial. Anything
