@@ -92,7 +92,7 @@ Partial Public Class FrmCus
         ' is used, and its second column holds the plan number.
         nLDT = 0
         If CboHarga.Text <> "" Then
-            For Each Row In Dtprice.Select("nama='" & CboHarga.Text.Trim & "'", "nama")
+            For Each Row In Dtprice.Select("nama='" & CboHarga.Text.Trim.Replace("'", "''") & "'", "nama")
                 nLDT = Row(1)
                 Exit For
             Next
