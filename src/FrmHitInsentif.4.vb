@@ -54,7 +54,7 @@ Partial Public Class FrmHitInsentif
 
                 strstrind = ""
                 Cariexist = False
-                For Each nD_NEW In DtSales.Select("sales='" & strsales & "'", "sales")
+                For Each nD_NEW In DtSales.Select("sales='" & strsales.Replace("'", "''") & "'", "sales")
                     Cariexist = True
                 Next
 
@@ -80,7 +80,7 @@ Partial Public Class FrmHitInsentif
                 End If
 
                 Cariexist = False
-                For Each nRow As DataRow In DtJual.Select("sales='" & strsales & "' and produk='" & strproduk & "'", "sales,produk")
+                For Each nRow As DataRow In DtJual.Select("sales='" & strsales.Replace("'", "''") & "' and produk='" & strproduk & "'", "sales,produk")
                     nRow.Item(3) = nRow.Item(3) + intjual
                     ' Column 4 is unit value times accumulated quantity. A value of 5 with sales
                     ' of 3 and then 2 gives 5*5 = 25.
@@ -135,7 +135,7 @@ Partial Public Class FrmHitInsentif
                 End If
 
                 Cariexist = False
-                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales & "'", "sales")
+                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales.Replace("'", "''") & "'", "sales")
                     nRow.Item(1) = nRow.Item(1) + inttotal
                     Cariexist = True
                     Exit For
@@ -181,7 +181,7 @@ Partial Public Class FrmHitInsentif
                 strcustomer = IIf(IsDBNull(RdReport.Item("Operator_Id")) = True, "", RdReport.Item("Operator_Id"))
 
                 Cariexist = False
-                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales & "'", "sales")
+                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales.Replace("'", "''") & "'", "sales")
                     If strcustomer <> "" Then
                         nRow.Item(4) = nRow.Item(4) + inttotal
                     End If
@@ -205,7 +205,7 @@ Partial Public Class FrmHitInsentif
                 strcustomer = IIf(IsDBNull(RdReport.Item("Operator_Id")) = True, "", RdReport.Item("Operator_Id"))
 
                 Cariexist = False
-                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales & "'", "sales")
+                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales.Replace("'", "''") & "'", "sales")
                     nRow.Item(2) = nRow.Item(2) + inttotal
                     Cariexist = True
                     Exit For
@@ -244,7 +244,7 @@ Partial Public Class FrmHitInsentif
                 strcustomer = IIf(IsDBNull(RdReport.Item("Operator_Id")) = True, "", RdReport.Item("Operator_Id"))
 
                 Cariexist = False
-                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales & "'", "sales")
+                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales.Replace("'", "''") & "'", "sales")
                     If strcustomer <> "" Then
                         nRow.Item(6) = nRow.Item(6) + inttotal
                     End If
@@ -279,7 +279,7 @@ Partial Public Class FrmHitInsentif
                 ' billed total reaches DecRsAktifTOMin. The amount itself is not kept. The sum is
                 ' held in an Integer, so it is rounded before the comparison.
                 If inttotal >= DecRsAktifTOMin Then
-                    For Each nRow As DataRow In DtPoint.Select("sales='" & strsales & "'", "sales")
+                    For Each nRow As DataRow In DtPoint.Select("sales='" & strsales.Replace("'", "''") & "'", "sales")
                         nRow.Item(3) = nRow.Item(3) + 1
                         Cariexist = True
                         Exit For
@@ -306,7 +306,7 @@ Partial Public Class FrmHitInsentif
                 inttotal = IIf(IsDBNull(RdReport.Item("total")) = True, 0, RdReport.Item("total"))
 
                 If inttotal >= DecRsAktifAOMin Then
-                    For Each nRow As DataRow In DtPoint.Select("sales='" & strsales & "'", "sales")
+                    For Each nRow As DataRow In DtPoint.Select("sales='" & strsales.Replace("'", "''") & "'", "sales")
                         nRow.Item(5) = nRow.Item(5) + 1
                         Cariexist = True
                         Exit For
@@ -330,7 +330,7 @@ Partial Public Class FrmHitInsentif
             Do While RdReport.Read
                 strsales = IIf(IsDBNull(RdReport.Item("sales")) = True, "", RdReport.Item("sales"))
 
-                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales & "'", "sales")
+                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales.Replace("'", "''") & "'", "sales")
                     nRow.Item(10) = nRow.Item(10) + 1
                     Exit For
                 Next
@@ -351,7 +351,7 @@ Partial Public Class FrmHitInsentif
             Do While RdReport.Read
                 strsales = IIf(IsDBNull(RdReport.Item("sales")) = True, "", RdReport.Item("sales"))
 
-                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales & "'", "sales")
+                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales.Replace("'", "''") & "'", "sales")
                     nRow.Item(11) = nRow.Item(11) + 1
                     Exit For
                 Next
@@ -374,7 +374,7 @@ Partial Public Class FrmHitInsentif
                 ' Negative totals are skipped. Zero or positive totals of nilai are added to
                 ' column 7 as an amount, not a count.
                 If inttotal >= 0 Then
-                    For Each nRow As DataRow In DtPoint.Select("sales='" & strsales & "'", "sales")
+                    For Each nRow As DataRow In DtPoint.Select("sales='" & strsales.Replace("'", "''") & "'", "sales")
                         nRow.Item(7) = nRow.Item(7) + inttotal
                         Cariexist = True
                         Exit For
@@ -400,7 +400,7 @@ Partial Public Class FrmHitInsentif
                 inttotal = IIf(IsDBNull(RdReport.Item("total")) = True, 0, RdReport.Item("total"))
 
                 If inttotal >= 0 Then
-                    For Each nRow As DataRow In DtPoint.Select("sales='" & strsales & "'", "sales")
+                    For Each nRow As DataRow In DtPoint.Select("sales='" & strsales.Replace("'", "''") & "'", "sales")
                         nRow.Item(8) = nRow.Item(8) + 1
                         Cariexist = True
                         Exit For
@@ -423,7 +423,7 @@ Partial Public Class FrmHitInsentif
             Do While RdReport.Read
                 strsales = IIf(IsDBNull(RdReport.Item("name")) = True, "", RdReport.Item("name"))
 
-                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales & "'", "sales")
+                For Each nRow As DataRow In DtPoint.Select("sales='" & strsales.Replace("'", "''") & "'", "sales")
                     nRow.Item(9) = nRow.Item(9) + 1
                     Cariexist = True
                     Exit For
@@ -456,7 +456,7 @@ Partial Public Class FrmHitInsentif
         ' Only salespeople with a DtSales row, that is with at least one sale line from the first
         ' query, are scored. DtPoint rows without one are ignored.
         For Each nRow_temp As DataRow In DtSales.Rows
-            For Each nRow As DataRow In DtPoint.Select("sales='" & nRow_temp(0) & "'", "sales")
+            For Each nRow As DataRow In DtPoint.Select("sales='" & nRow_temp(0).ToString.Replace("'", "''") & "'", "sales")
                 ' Each point is a ratio times its weight. With 140 active customers and 14 lift
                 ' customers, column 3 becomes 14/140*Dec1, so 2 when Dec1 is 20.
                 If nRow.Item(1) > 0 Then
@@ -516,7 +516,7 @@ Partial Public Class FrmHitInsentif
                 Cariexist = False
                 ' DtHit keeps the raw counts per salesperson, not points. An existing row is added
                 ' to, otherwise a new one is built below.
-                For Each nD_NEW In DtHit.Select("sales='" & nRow_temp(0) & "'", "sales")
+                For Each nD_NEW In DtHit.Select("sales='" & nRow_temp(0).ToString.Replace("'", "''") & "'", "sales")
                     nD_NEW.Item(0) = nD_NEW.Item(0) + nRow.Item(3)
                     nD_NEW.Item(1) = nD_NEW.Item(1) + nRow.Item(4)
 
