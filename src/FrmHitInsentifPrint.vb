@@ -266,7 +266,7 @@ Public Class FrmHitInsentifPrint
                     ' Rows with the same period, salesperson and product label are merged. Only
                     ' jual (19) and total (21) are added up; the other columns keep the first
                     ' row's values.
-                    For Each r2 In DsMaster2.Tables("dtinsentif").Select("periode=" & r1(1) & " and sales='" & r1(3).ToString.Trim & "' and nom='" & r1(18).ToString.Trim & "'", "periode,sales,nom")
+                    For Each r2 In DsMaster2.Tables("dtinsentif").Select("periode=" & r1(1) & " and sales='" & r1(3).ToString.Trim.Replace("'", "''") & "' and nom='" & r1(18).ToString.Trim & "'", "periode,sales,nom")
                         intandx = True
                         r2(19) = r2(19) + r1(19)
                         r2(21) = r2(21) + r1(21)
@@ -352,7 +352,7 @@ Public Class FrmHitInsentifPrint
                 intandx = False
                 ' The summary keeps one row per salesperson. Later weeks for the same salesperson
                 ' fill the matching columns of that existing row.
-                For Each r1 In DsMaster2.Tables("dtinsentif1").Select("sales='" & strperiodex & "'", "sales")
+                For Each r1 In DsMaster2.Tables("dtinsentif1").Select("sales='" & strperiodex.Replace("'", "''") & "'", "sales")
                     ' The last two characters of the week key choose which pair of columns (week
                     ' key, summed amount) receives the amount. Weeks outside 01 to 05 add nothing,
                     ' though a new salesperson row is still created.
