@@ -108,7 +108,7 @@ Partial Public Class FrmPJEvaluasiPrint
                 ' Finds the row already holding this resolved key; Exit For means at most one
                 ' row is updated. _Trsi records whether one was found. If not, a new row gets
                 ' ref, key, date and name in columns 0 to 3 plus this amount.
-                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales & "'", "sales")
+                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales.Replace("'", "''") & "'", "sales")
 
                     ' _kategori is text compared with numbers. Category 1 feeds dep_vch_real,
                     ' 2 feeds dep_sp_real, 3 feeds dep_sev_real. Any other category adds
@@ -193,7 +193,7 @@ Partial Public Class FrmPJEvaluasiPrint
                         Next
                 End Select
                 _Trsi = False
-                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales & "'", "sales")
+                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales.Replace("'", "''") & "'", "sales")
                     Try
                         kRow!dep_sev_real += _nilai
                         _Trsi = True
@@ -260,7 +260,7 @@ Partial Public Class FrmPJEvaluasiPrint
                         Next
                 End Select
                 _Trsi = False
-                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales & "'", "sales")
+                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales.Replace("'", "''") & "'", "sales")
                     Try
                         kRow!dep_sev_real += _nilai
                         _Trsi = True
@@ -320,7 +320,7 @@ Partial Public Class FrmPJEvaluasiPrint
                 ' Count blocks never create rows. A count lands only if an amount block
                 ' already made a row with the same resolved key, so these blocks must stay
                 ' after the amount blocks. Only the first matching row is incremented.
-                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales & "'", "sales")
+                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales.Replace("'", "''") & "'", "sales")
                     Try
                         kRow!Dep_spN_real += 1
                         _Trsi = True
@@ -368,7 +368,7 @@ Partial Public Class FrmPJEvaluasiPrint
                         Next
                 End Select
 
-                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales & "'", "sales")
+                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales.Replace("'", "''") & "'", "sales")
                     Try
                         kRow!Dep_vchN_real += 1
                         _Trsi = True
@@ -414,7 +414,7 @@ Partial Public Class FrmPJEvaluasiPrint
                         Next
                 End Select
 
-                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales.Trim & "'", "sales")
+                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales.Trim.Replace("'", "''") & "'", "sales")
                     Try
                         kRow!Dep_sevN_real += 1
                         _Trsi = True
@@ -462,7 +462,7 @@ Partial Public Class FrmPJEvaluasiPrint
                         Next
                 End Select
 
-                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales & "'", "sales")
+                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales.Replace("'", "''") & "'", "sales")
                     Try
                         kRow!Dep_sevN_real += 1
                         _Trsi = True
@@ -491,7 +491,7 @@ Partial Public Class FrmPJEvaluasiPrint
             ' nik, so the attendance step cannot find it.
             For Each DxRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Rows
                 '*************mulai ambil target
-                For Each DRow As DataRow In DtSales.Select("Nama='" & DxRow.Item(1).ToString.Trim & "'", "Nama")
+                For Each DRow As DataRow In DtSales.Select("Nama='" & DxRow.Item(1).ToString.Trim.Replace("'", "''") & "'", "Nama")
 
                     DxRow!Dep_sev_target = DRow.Item(4)
                     DxRow!Dep_sev_point_bobot = DRow.Item(5)
@@ -619,7 +619,7 @@ Partial Public Class FrmPJEvaluasiPrint
                         Next
                 End Select
                 _Trsi = False
-                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales & "'", "sales")
+                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales.Replace("'", "''") & "'", "sales")
                     Try
                         ' The second database's trdinvfb payment totals go to dep_mul_real,
                         ' kept apart from the main database's dep_sev_real.
@@ -677,7 +677,7 @@ Partial Public Class FrmPJEvaluasiPrint
                         Next
                 End Select
 
-                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales.Trim & "'", "sales")
+                For Each kRow As DataRow In DSLapPenjualan1.Tables("DtEvaluasi").Select("sales='" & _sales.Trim.Replace("'", "''") & "'", "sales")
                     Try
                         kRow!Dep_mulN_real += 1
                         _Trsi = True
