@@ -87,7 +87,7 @@ Partial Public Class FrmpJsalesRekap1
         ' is added below. An exception inside the Try is swallowed and leaves stBayar False for
         ' that row.
         stBayar = False
-        For Each dr3 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales & "'", "sales")
+        For Each dr3 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales.Replace("'", "''") & "'", "sales")
           Try
             ' The product-to-column map depends on StrProgramProduk and must match the map in the
             ' new-row branch below. A code listed in only one of them would be counted only when
@@ -358,7 +358,7 @@ Partial Public Class FrmpJsalesRekap1
         End Select
         stBayar = False
         ' No Exit For here, so every row with this key takes the amount, unlike the product pass.
-        For Each dr3 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales & "'", "sales")
+        For Each dr3 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales.Replace("'", "''") & "'", "sales")
           Try
             dr3.Item("sev_deposit") += ttlharga
             stBayar = True
@@ -425,7 +425,7 @@ Partial Public Class FrmpJsalesRekap1
             Next
         End Select
         stBayar = False
-        For Each dr3 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales & "'", "sales")
+        For Each dr3 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales.Replace("'", "''") & "'", "sales")
           Try
             dr3.Item("sev_deposit1") += ttlharga
             stBayar = True
@@ -487,7 +487,7 @@ Partial Public Class FrmpJsalesRekap1
             Next
         End Select
         ' Exit For means only the first row with this key is counted.
-        For Each dr3 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales & "'", "sales")
+        For Each dr3 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales.Replace("'", "''") & "'", "sales")
           Try
             dr3.Item("tot_faktur_sp") += 1
             stBayar = True
@@ -530,7 +530,7 @@ Partial Public Class FrmpJsalesRekap1
             Next
         End Select
 
-        For Each dr6 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales & "'", "sales")
+        For Each dr6 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales.Replace("'", "''") & "'", "sales")
           Try
             dr6.Item("tot_faktur_vch") += 1
             stBayar = True
@@ -572,7 +572,7 @@ Partial Public Class FrmpJsalesRekap1
             Next
         End Select
 
-        For Each dr6 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales & "'", "sales")
+        For Each dr6 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales.Replace("'", "''") & "'", "sales")
           Try
             dr6.Item("tot_faktur") += 1
             stBayar = True
@@ -616,7 +616,7 @@ Partial Public Class FrmpJsalesRekap1
             Next
         End Select
 
-        For Each dr9 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales & "'", "sales")
+        For Each dr9 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales.Replace("'", "''") & "'", "sales")
           Try
             dr9.Item("tot_faktur_sev_d1") += 1
             stBayar = True
@@ -658,7 +658,7 @@ Partial Public Class FrmpJsalesRekap1
             Next
         End Select
 
-        For Each dr12 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales & "'", "sales")
+        For Each dr12 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales.Replace("'", "''") & "'", "sales")
           Try
             dr12.Item("tot_faktur_sev_oo") += 1
             stBayar = True
@@ -700,7 +700,7 @@ Partial Public Class FrmpJsalesRekap1
             Next
         End Select
 
-        For Each dr15 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales & "'", "sales")
+        For Each dr15 In DSLapPenjualan1.Tables("DTRekapSales").Select("sales='" & sales.Replace("'", "''") & "'", "sales")
           Try
             dr15.Item("tot_faktur1") += 1
             stBayar = True
