@@ -132,7 +132,7 @@ Partial Public Class FrmPjSevWil
                 wilayah_kd = IIf(IsDBNull(MyReader("wilayah")), "", MyReader("wilayah"))
                 ' Values are trimmed before matching. Exit For adds the outlet to only the first
                 ' matching row, so a duplicated key is not counted twice.
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim & "' and sales_area='" & sales_area.Trim & "' and cluster='" & cluster.Trim & "' and subcluster='" & subcluster.Trim & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     ' Adding to the column needs it to start at a number; a DBNull start would
                     ' throw on the first increment. The same holds for every counter and sum
                     ' column below.
@@ -155,7 +155,7 @@ Partial Public Class FrmPjSevWil
                 cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                 subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 wilayah_kd = IIf(IsDBNull(MyReader("wilayah")), "", MyReader("wilayah"))
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim & "' and sales_area='" & sales_area.Trim & "' and cluster='" & cluster.Trim & "' and subcluster='" & subcluster.Trim & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     R.Item(20) += 1
                     Exit For
                 Next
@@ -192,7 +192,7 @@ Partial Public Class FrmPjSevWil
                     totaltrs = totaltrs - jumdisch
                 End If
 
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim & "' and sales_area='" & sales_area.Trim & "' and cluster='" & cluster.Trim & "' and subcluster='" & subcluster.Trim & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     ' Cases are tried in order and the first matching range wins, so the week
                     ' ranges must not overlap.
                     Select Case tgltrs.Day
@@ -235,7 +235,7 @@ Partial Public Class FrmPjSevWil
                 cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                 subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim & "' and sales_area='" & sales_area.Trim & "' and cluster='" & cluster.Trim & "' and subcluster='" & subcluster.Trim & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     R.Item(9) += 1
                     Exit For
                 Next
@@ -257,7 +257,7 @@ Partial Public Class FrmPjSevWil
                 cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                 subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim & "' and sales_area='" & sales_area.Trim & "' and cluster='" & cluster.Trim & "' and subcluster='" & subcluster.Trim & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     R.Item(11) += 1
                     Exit For
                 Next
@@ -279,7 +279,7 @@ Partial Public Class FrmPjSevWil
                 cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                 subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim & "' and sales_area='" & sales_area.Trim & "' and cluster='" & cluster.Trim & "' and subcluster='" & subcluster.Trim & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     R.Item(13) += 1
                     Exit For
                 Next
@@ -301,7 +301,7 @@ Partial Public Class FrmPjSevWil
                 cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                 subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim & "' and sales_area='" & sales_area.Trim & "' and cluster='" & cluster.Trim & "' and subcluster='" & subcluster.Trim & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     R.Item(15) += 1
                     Exit For
                 Next
@@ -326,7 +326,7 @@ Partial Public Class FrmPjSevWil
                     cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                     subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                     wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                    For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim & "' and sales_area='" & sales_area.Trim & "' and cluster='" & cluster.Trim & "' and subcluster='" & subcluster.Trim & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                    For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                         R.Item(17) += 1
                         Exit For
                     Next
@@ -351,7 +351,7 @@ Partial Public Class FrmPjSevWil
                     cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                     subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                     wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                    For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim & "' and sales_area='" & sales_area.Trim & "' and cluster='" & cluster.Trim & "' and subcluster='" & subcluster.Trim & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                    For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                         R.Item(19) += 1
                         Exit For
                     Next
@@ -372,7 +372,7 @@ Partial Public Class FrmPjSevWil
                     cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                     subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                     wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                    For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim & "' and sales_area='" & sales_area.Trim & "' and cluster='" & cluster.Trim & "' and subcluster='" & subcluster.Trim & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                    For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                         R.Item(19) += 1
                         Exit For
                     Next
