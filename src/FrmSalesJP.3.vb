@@ -173,7 +173,7 @@ Partial Public Class FrmSalesJP
             Dim empRows() As DataRow
             ' The typed text is matched on the Sales column, and column 1 of the first match is
             ' used as the code. No match or a blank code leaves the screen unchanged.
-            empRows = DtSls.Select("Sales='" & CboSales.Text.Trim & "'", "Sales")
+            empRows = DtSls.Select("Sales='" & CboSales.Text.Trim.Replace("'", "''") & "'", "Sales")
             For Each empRow In empRows
                 strsales = empRow(1)
                 Exit For
