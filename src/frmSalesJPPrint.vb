@@ -133,7 +133,7 @@ Public Class FrmSalesJPPrint
         ' DtSales has the name in column 0 and the code in column 1, because the combo shows
         ' names. The code is found by name. With duplicate names the first match is used. With no
         ' match strsales stays empty, and the report covers every salesperson of the branch.
-        Dim ColArrayX() As DataRow = DtSales.Select("Sales='" & CboSales.Text.Trim & "'", "Sales")
+        Dim ColArrayX() As DataRow = DtSales.Select("Sales='" & CboSales.Text.Trim.Replace("'", "''") & "'", "Sales")
         Dim nIndexRowBarang As Integer
         For nIndexRowBarang = 0 To ColArrayX.Length - 1
             dr1 = ColArrayX(nIndexRowBarang)
@@ -285,7 +285,7 @@ Public Class FrmSalesJPPrint
 
         ' Same name-to-code lookup as in PJP. An empty or unknown name selects every salesperson
         ' of the branch.
-        Dim ColArrayX() As DataRow = DtSales.Select("Sales='" & CboSales.Text.Trim & "'", "Sales")
+        Dim ColArrayX() As DataRow = DtSales.Select("Sales='" & CboSales.Text.Trim.Replace("'", "''") & "'", "Sales")
         Dim nIndexRowBarang As Integer
         For nIndexRowBarang = 0 To ColArrayX.Length - 1
             dr1 = ColArrayX(nIndexRowBarang)
