@@ -232,7 +232,7 @@ Partial Public Class FrmPjSEVPrint
                     Dim arrClaim2() As DataRow
                     ' Only the first matching row is used. It accumulates qty and disca, and its
                     ' price and other fields stay as they were when it was first added.
-                    arrClaim2 = DS.Tables("DtSevUnit").Select("noinv='" + trno.Trim + "' AND nofaktur='" + nosc2.Trim + "' AND group='" + fromto.Trim + "' AND produk='" + product + "'", "group,nofaktur,noinv,produk")
+                    arrClaim2 = DS.Tables("DtSevUnit").Select("noinv='" + trno.Trim + "' AND nofaktur='" + nosc2.Trim + "' AND group='" + fromto.Trim.Replace("'", "''") + "' AND produk='" + product + "'", "group,nofaktur,noinv,produk")
                     For Each DRow In arrClaim2
                         Posting = True
                         DRow.Item(10) += qty
