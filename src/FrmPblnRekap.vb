@@ -714,7 +714,7 @@ Public Class FrmPblnRekap
                     ' number; the product group is not part of it. Every row of the same receipt
                     ' is searched, including a "(2)" overflow row, so a product kept in the second
                     ' row is still found.
-                    For Each myrow2 As DataRow In DSLapPembelian1.Tables("DtRekapBeli").Select("nopo='" & rownopo.Trim & "' and nosj='" & rownosj.Trim & "' and nosrn='" & Forms1.Trim & "'", "nopo,nosj,nosrn")
+                    For Each myrow2 As DataRow In DSLapPembelian1.Tables("DtRekapBeli").Select("nopo='" & rownopo.Trim.Replace("'", "''") & "' and nosj='" & rownosj.Trim & "' and nosrn='" & Forms1.Trim & "'", "nopo,nosj,nosrn")
                         ' Each row lays out products in slots of three cells from index 9 on:
                         ' product code, quantity, net value. This scan finds the cell that holds
                         ' this product's code and adds to the two cells after it. A receipt line
@@ -857,7 +857,7 @@ Public Class FrmPblnRekap
                 Blnx = False
                 ' Here the group is part of the key, so each airtime receipt gets one SEV row.
                 ' Later lines of the same receipt add to that row instead of opening a new one.
-                For Each myrow2 As DataRow In DSLapPembelian1.Tables("DtRekapBeli").Select("group='" & GroupP & "' and nopo='" & rownopo.Trim & "' and " & _
+                For Each myrow2 As DataRow In DSLapPembelian1.Tables("DtRekapBeli").Select("group='" & GroupP & "' and nopo='" & rownopo.Trim.Replace("'", "''") & "' and " & _
                                                           "nosj='" & rownosj.Trim & "' and nosrn='" & Forms1.Trim & "'", "group,nopo,nosj,nosrn")
                     Blnx = True
                     myrow2(12) += netPOSKPB
@@ -969,7 +969,7 @@ Public Class FrmPblnRekap
                 End If
 
                 If Not (Blnx) Then
-                    For Each myrow2 As DataRow In DSLapPembelian1.Tables("DtRekapBeli").Select("nopo='" & rownopo.Trim & "' and " & _
+                    For Each myrow2 As DataRow In DSLapPembelian1.Tables("DtRekapBeli").Select("nopo='" & rownopo.Trim.Replace("'", "''") & "' and " & _
                                                                                                "nosj='" & rownosj.Trim & "' and nosrn='" & Forms1.Trim & "'", "nopo,nosj,nosrn")
                         For i As Integer = 8 To DSLapPembelian1.Tables("DtRekapBeli").Columns.Count - 1
                             If myrow2(i).ToString.Trim = rowproduct Then
