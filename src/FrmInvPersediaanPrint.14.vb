@@ -190,7 +190,7 @@ Partial Public Class FrmInvPersediaanPrint
                                 ' lookup only matches rows whose trno holds the same dotted
                                 ' ref_cons.ref_no form, and it compares product against the
                                 ' description stored in column 7.
-                                For Each rowspk In DSLapInventory1.Tables("DtPersediaanDetail").Select("trno='" & noreff & "' and product='" & desc & "' and colli='" & colli & "'", "trno,product,colli")
+                                For Each rowspk In DSLapInventory1.Tables("DtPersediaanDetail").Select("trno='" & noreff & "' and product='" & desc.Replace("'", "''") & "' and colli='" & colli & "'", "trno,product,colli")
                                     ' Adding the returned qty offsets the earlier negative
                                     ' outflow. For example, an invoice row holding -10 in column 9
                                     ' becomes -6 after a return of 4. Types 002, 009, 010 and 011
