@@ -316,6 +316,32 @@ Public Class G1JobsTests
     End Sub
 
     <Test>
+    Public Sub PelangganSavesACustomerOnAPricePlanWhoseNameHasAnApostrophe()
+        MainWindow()
+        Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
+        Exec("insert into master_wilayah(branch,code,name) values(@p0,'T1WL','T1 Wilayah')", strgbra)
+        Exec("insert into master_product_price_plan(branch,code,name) values(@p0,96,'T1 O''Brien Plan')", strgbra)
+        Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxNama, "T1 Pelanggan")
+            frm.CBoxSales.SelectedIndex = frm.CBoxSales.FindString("T1SL")
+            frm.CBoxKat.SelectedIndex = frm.CBoxKat.FindString("Pelanggan")
+            frm.CBoxWil.SelectedIndex = frm.CBoxWil.FindString("T1WL")
+            frm.CboHarga.Text = "T1 O'Brien Plan"
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("96", Exec("select price_plan from master_customer where branch=@p0 and name='T1 Pelanggan'", strgbra).ToString)
+        Finally
+            frm.Close()
+            Exec("delete from master_customer where name='T1 Pelanggan'")
+            Exec("delete from master_product_price_plan where code=96 and name='T1 O''Brien Plan'")
+            Exec("delete from master_sales where code='T1SL'")
+            Exec("delete from master_wilayah where code='T1WL'")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub PelangganMakesTwoNewCustomersOneAfterTheOtherThenEditsOneAndDeletesOne()
         MainWindow()
         Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
