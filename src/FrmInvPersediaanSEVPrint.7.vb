@@ -450,11 +450,11 @@ Partial Public Class FrmInvPersediaanSEVPrint
 
             sSql = "select a.`trno`,a.`trdate`,a.`type`,a.`disc` as `disc`,b.`from_MSISDN`,b.`to_MSISDN`,b.`Qty`,b.`Bayar`,c.`name` from trhinvfa a,trdinvfb b,`master_sev_sd` c where  a.`branch`=b.`branch` AND a.`trno`=b.`trno` and a.`branch`=c.`branch` and b.`to_MSISDN`=c.`MSISDN` AND b.`topup_type`='6' AND a.`branch`=@branch AND b.`from_msisdn`=@msisdn AND (a.`trdate` BETWEEN '" & Tgl1 & "' AND '" & Tgl3 & "') order by a.`trno`"
 
-            Sqlcmd.CommandTimeout = 10000000
             ' D1 takes sale details with topup_type '6' sent from this MSISDN, joined on the
             ' recipient to master_sev_sd in the same branch. A recipient with no master row there
             ' drops out of the inner join.
             Sqlcmd = New MySqlCommand(sSql, Sqlconx)
+            Sqlcmd.CommandTimeout = 10000000
             Sqlcmd.Parameters.AddWithValue("@branch", strbranch)
             Sqlcmd.Parameters.AddWithValue("@msisdn", strmsisdnx)
             Sqlrd = Sqlcmd.ExecuteReader
@@ -1010,10 +1010,10 @@ Partial Public Class FrmInvPersediaanSEVPrint
             DtSev1.Rows.Clear()
             sSql = "select a.`trno`,a.`trdate`,a.`type`,a.`disc` as `disc`,b.`from_MSISDN`,b.`to_MSISDN`,b.`Qty`,b.`Bayar`,c.`name` from trhinvfa a,trdinvfb b,`master_sev_rs` c where  a.`branch`=b.`branch` and a.`branch`=c.`branch` AND a.`trno`=b.`trno` and b.`to_MSISDN`=c.`MSISDN` AND b.`topup_type`='4' AND c.`jenis`='1' AND a.`branch`=@branch AND b.`from_msisdn`=@msisdn AND (a.`trdate` BETWEEN '" & Tgl1 & "' AND '" & Tgl3 & "') order by a.`trno`"
 
-            Sqlcmd.CommandTimeout = 1000000
             ' D5 takes sale details with topup_type '4' to master_sev_rs recipients whose jenis is
             ' '1'.
             Sqlcmd = New MySqlCommand(sSql, Sqlconx)
+            Sqlcmd.CommandTimeout = 1000000
             Sqlcmd.Parameters.AddWithValue("@branch", strbranch)
             Sqlcmd.Parameters.AddWithValue("@msisdn", strmsisdnx)
             Sqlrd = Sqlcmd.ExecuteReader
@@ -1118,10 +1118,10 @@ Partial Public Class FrmInvPersediaanSEVPrint
 
             sSql = "select a.`trno`,a.`trdate`,a.`from_MSISDN`,a.`to_MSISDN`,b.`name`,a.`Qty`,b.`hrg_modal` from `trhsinefa` a,`master_sev_rs` b where a.`branch`=b.`branch` and a.`to_MSISDN`=b.`MSISDN` and a.`jenis`='2' AND b.`jenis`='1' and a.`branch`=@branch AND a.`from_msisdn`=@msisdn AND (a.`trdate` BETWEEN '" & Tgl1 & "' AND '" & Tgl3 & "') order by a.`trno`"
 
-            Sqlcmd.CommandTimeout = 100000
             ' D6 takes trhsinefa rows with jenis '2' to master_sev_rs recipients whose jenis is
             ' '1'.
             Sqlcmd = New MySqlCommand(sSql, Sqlconx)
+            Sqlcmd.CommandTimeout = 100000
             Sqlcmd.Parameters.AddWithValue("@branch", strbranch)
             Sqlcmd.Parameters.AddWithValue("@msisdn", strmsisdnx)
             Sqlrd = Sqlcmd.ExecuteReader
@@ -1229,11 +1229,11 @@ Partial Public Class FrmInvPersediaanSEVPrint
             DtSev1.Rows.Clear()
             sSql = "select a.`trno`,a.`trdate`,a.`type`,a.`type_cust`,a.`cd_cust`,a.`disc` as `disc`,b.`from_MSISDN`,b.`to_MSISDN`,b.`Qty`,b.`Bayar` from trhinvfa a,trdinvfb b where  a.`branch`=b.`branch` AND a.`trno`=b.`trno` AND b.`topup_type`='3' AND a.`branch`=@branch AND b.`from_msisdn`=@msisdn AND (a.`trdate` BETWEEN '" & Tgl1 & "' AND '" & Tgl3 & "') order by a.`trno`"
 
-            Sqlcmd.CommandTimeout = 100000
             ' D7 takes sale details with topup_type '3' from this MSISDN. There is no master join,
             ' so every such detail counts, and the name comes from cd_cust through the lookup
             ' below.
             Sqlcmd = New MySqlCommand(sSql, Sqlconx)
+            Sqlcmd.CommandTimeout = 100000
             Sqlcmd.Parameters.AddWithValue("@branch", strbranch)
             Sqlcmd.Parameters.AddWithValue("@msisdn", strmsisdnx)
             Sqlrd = Sqlcmd.ExecuteReader
