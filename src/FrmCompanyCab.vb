@@ -185,6 +185,7 @@ Public Class FrmCompanyCab
         ' otherwise governed by which toolbar buttons were enabled.
         If intCreate = 0 And intEdit = 0 And intDelete = 0 Then
             MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
