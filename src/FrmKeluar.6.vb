@@ -34,6 +34,7 @@ Partial Public Class FrmKeluar
         ' Any one of create, edit or delete rights is enough to pass here.
         If intCreate = 0 And intEdit = 0 And intDelete = 0 Then
             MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         ' With neither radio checked the header value defaults to "1". The column choices below
