@@ -29,6 +29,7 @@ Partial Public Class FrmMasuk
         ' asks for.
         If intCreate = 0 And intEdit = 0 And intDelete = 0 Then
             MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
