@@ -502,16 +502,15 @@ Public Class FrmGLRugiLabaLampPrint
                 If RBtn3.Checked Then
                     vKodeGrp = IIf(IsDBNull(sqlDR("rek")) = True, "", sqlDR("rek")) & " - " & IIf(IsDBNull(sqlDR("nmr")) = True, "", sqlDR("nmr"))
                     For Each row As DataRow In SDtneraca.Tables("dtneraca1").Select("kd_grp='" & vKodeGrp.Trim & "' and norek='" & vNoRek.Trim & "'", "kd_grp,norek")
-                        ' Journal type 1 lowers a D account by the amount and sets a K account to
-                        ' it; type 2 sets a D account and lowers a K account. Setting replaces
-                        ' whatever earlier passes left in the amount. Any other journal type
-                        ' leaves the amount unchanged.
+                        ' Journal type 1 lowers a D account by the amount and raises a K account
+                        ' by it; type 2 raises a D account and lowers a K account. Any other
+                        ' journal type leaves the amount unchanged.
                         Select Case vJnsJornal
                             Case "1"
                                 If vJnsSaldo = "D" Then row(3) -= vNilai
-                                If vJnsSaldo = "K" Then row(3) = vNilai
+                                If vJnsSaldo = "K" Then row(3) += vNilai
                             Case "2"
-                                If vJnsSaldo = "D" Then row(3) = vNilai
+                                If vJnsSaldo = "D" Then row(3) += vNilai
                                 If vJnsSaldo = "K" Then row(3) -= vNilai
                         End Select
                         blnAda = True
@@ -537,9 +536,9 @@ Public Class FrmGLRugiLabaLampPrint
                         Select Case vJnsJornal
                             Case "1"
                                 If vJnsSaldo = "D" Then row(3) -= vNilai
-                                If vJnsSaldo = "K" Then row(3) = vNilai
+                                If vJnsSaldo = "K" Then row(3) += vNilai
                             Case "2"
-                                If vJnsSaldo = "D" Then row(3) = vNilai
+                                If vJnsSaldo = "D" Then row(3) += vNilai
                                 If vJnsSaldo = "K" Then row(3) -= vNilai
                         End Select
                         blnAda = True
@@ -669,12 +668,12 @@ Public Class FrmGLRugiLabaLampPrint
                 If RBtn3.Checked Then
                     vKodeGrp = IIf(IsDBNull(sqlDR("rek")) = True, "", sqlDR("rek")) & " - " & IIf(IsDBNull(sqlDR("nmr")) = True, "", sqlDR("nmr"))
                     ' Signs here run opposite to the detail-line pass: for type 1 a D account
-                    ' takes the total and a K account is lowered; for type 2 a D account is
-                    ' lowered.
+                    ' is raised by the total and a K account is lowered; for type 2 a D account
+                    ' is lowered.
                     For Each row As DataRow In SDtneraca.Tables("dtneraca1").Select("kd_grp='" & vKodeGrp.Trim & "' and norek='" & vNoRek.Trim & "'", "kd_grp,norek")
                         Select Case vJnsJornal
                             Case "1"
-                                If vJnsSaldo = "D" Then row(3) = vNilai
+                                If vJnsSaldo = "D" Then row(3) += vNilai
                                 If vJnsSaldo = "K" Then row(3) -= vNilai
                             Case "2"
                                 If vJnsSaldo = "D" Then row(3) -= vNilai
@@ -702,7 +701,7 @@ Public Class FrmGLRugiLabaLampPrint
                     For Each row As DataRow In SDtneraca.Tables("dtneraca1").Select("norek='" & vNoRek.Trim & "'", "norek")
                         Select Case vJnsJornal
                             Case "1"
-                                If vJnsSaldo = "D" Then row(3) = vNilai
+                                If vJnsSaldo = "D" Then row(3) += vNilai
                                 If vJnsSaldo = "K" Then row(3) -= vNilai
                             Case "2"
                                 If vJnsSaldo = "D" Then row(3) -= vNilai
@@ -872,7 +871,7 @@ Public Class FrmGLRugiLabaLampPrint
             ' accumulated figure. A negative value is made positive by stripping the minus sign
             ' from its text and parsing it back; any other value is negated. For example, -1500.00
             ' becomes 1500.00, 2000.00 becomes -2000.00, and zero stays zero. This must run after
-            ' all four passes, because each pass adds to or replaces the same amounts.
+            ' all four passes, because each pass adds to or subtracts from the same amounts.
             For Each row As DataRow In SDtneraca.Tables("dtneraca1").Rows
                 If row(3) < 0 Then
                     row(3) = Decimal.Parse(row(3).ToString.Replace("-", ""))
