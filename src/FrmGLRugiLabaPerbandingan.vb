@@ -229,6 +229,7 @@ Public Class FrmGLRugiLabaPerbandingan
         ' In month mode this is the picked month, 1 to 12. In year mode it is the last two digits
         ' of the year, and only the monthly branches use it.
         intperiode = Integer.Parse(Microsoft.VisualBasic.Right(Me.CboPeriod.Text, 2))
+        If CboPeriod.Text.Length = 6 AndAlso intperiode < 1 Then Windows.Forms.MessageBox.Show("Periode tidak valid") : Exit Sub
 
         If NamaproyekN = "" Then
             Select Case CboPeriod.Text.Length
@@ -341,7 +342,7 @@ Public Class FrmGLRugiLabaPerbandingan
 
                 ' This finds a row already holding this class, two-digit group and four-character
                 ' account. Each account then keeps one row that every later pass adds to or
-                ' replaces.
+                ' subtracts from.
                 filterrowD = dsRep.Tables("dtrugilaba").Select("jenis=" & varjenis & " and kd_grp='" & Microsoft.VisualBasic.Left(norek_rugilaba, 2) & "' and norek='" & norek_rugilaba & "'", "jenis,kd_grp,norek")
 
                 For baris = 0 To filterrowD.Length - 1
@@ -455,10 +456,9 @@ Public Class FrmGLRugiLabaPerbandingan
                         Case "1"
                             kolomrowD(7) -= ((nilai) / 1.1)
                         Case "2"
-                            ' Type 2 entries replace the value built so far for the account, and
-                            ' type 1 entries subtract from it. Moving this pass before or after
-                            ' another one changes the result.
-                            kolomrowD(7) = ((nilai) / 1.1)
+                            ' Type 2 entries add to the value built so far for the account, and
+                            ' type 1 entries subtract from it.
+                            kolomrowD(7) += ((nilai) / 1.1)
                     End Select
 
                     Exit For
@@ -558,9 +558,9 @@ Public Class FrmGLRugiLabaPerbandingan
                     Select Case strdr
                         Case "1"
                             ' The header pass treats the two journal types the other way round
-                            ' from the detail pass: type 1 replaces the value and type 2
+                            ' from the detail pass: type 1 adds to the value and type 2
                             ' subtracts. Keep both passes in step if the type codes change.
-                            kolomrowD(7) = ((nilai) / 1.1)
+                            kolomrowD(7) += ((nilai) / 1.1)
                         Case "2"
                             kolomrowD(7) -= ((nilai) / 1.1)
                     End Select
@@ -659,10 +659,9 @@ Public Class FrmGLRugiLabaPerbandingan
 
                 For baris = 0 To filterrowD.Length - 1
                     kolomrowD = filterrowD(baris)
-                    ' This replaces whatever the three earlier passes put in column 7 for this
-                    ' account. The order of the passes therefore decides the final current-period
-                    ' figure.
-                    kolomrowD(7) = ((nilai) / 1.1)
+                    ' This adds to whatever the three earlier passes put in column 7 for this
+                    ' account.
+                    kolomrowD(7) += ((nilai) / 1.1)
 
                     Exit For
                 Next
@@ -867,7 +866,7 @@ Public Class FrmGLRugiLabaPerbandingan
                         Case "1"
                             kolomrowD(10) -= ((nilai) / 1.1)
                         Case "2"
-                            kolomrowD(10) = ((nilai) / 1.1)
+                            kolomrowD(10) += ((nilai) / 1.1)
                     End Select
 
                     Exit For
@@ -967,7 +966,7 @@ Public Class FrmGLRugiLabaPerbandingan
 
                     Select Case strdr
                         Case "1"
-                            kolomrowD(10) = ((nilai) / 1.1)
+                            kolomrowD(10) += ((nilai) / 1.1)
                         Case "2"
                             kolomrowD(10) -= ((nilai) / 1.1)
                     End Select
@@ -1064,7 +1063,7 @@ Public Class FrmGLRugiLabaPerbandingan
 
                 For baris = 0 To filterrowD.Length - 1
                     kolomrowD = filterrowD(baris)
-                    kolomrowD(10) = ((nilai) / 1.1)
+                    kolomrowD(10) += ((nilai) / 1.1)
 
                     Exit For
                 Next
@@ -1153,10 +1152,10 @@ Public Class FrmGLRugiLabaPerbandingan
                         Case 6
                             bulanlalu = Integer.Parse(Microsoft.VisualBasic.Right(CboPeriod.Text.Trim, 2))
 
-                            ' In month mode column 12 holds the label of the month before and
+                            ' In month mode column 12 holds the label of the earlier period and
                             ' column 11 the label of the picked month. Example: "202403" gives
                             ' "Febuari" and "Maret", each followed by 2024.
-                            kolomrowD(12) = Mid(str4periode, ((bulanlalu - 2) * 9) + 1, 9) & " " & Microsoft.VisualBasic.Left(CboPeriod.Text, 4)
+                            kolomrowD(12) = Mid(str4periode, ((Integer.Parse(Microsoft.VisualBasic.Right(hrnperiode, 2)) - 1) * 9) + 1, 9) & " " & Microsoft.VisualBasic.Left(CboPeriod.Text, 4)
                             kolomrowD(11) = Mid(str4periode, ((bulanlalu - 1) * 9) + 1, 9) & " " & Microsoft.VisualBasic.Left(CboPeriod.Text, 4)
                         Case Else
                     End Select
