@@ -156,7 +156,7 @@ Public Class FrmGLNeracaLajurPrint
         CnTra1 = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbGL)
         Dim tamp As String
         Dim periodebln As Integer
-        If (CboPeriod.Text.Length <> 4 AndAlso CboPeriod.Text.Length <> 6) OrElse Not Integer.TryParse(Microsoft.VisualBasic.Right(CboPeriod.Text, 2), periodebln) Then
+        If (CboPeriod.Text.Length <> 4 AndAlso CboPeriod.Text.Length <> 6) OrElse Not Integer.TryParse(Microsoft.VisualBasic.Right(CboPeriod.Text, 2), periodebln) OrElse (CboPeriod.Text.Length = 6 AndAlso periodebln < 1) Then
             MessageBox.Show("Periode tidak valid")
             Exit Sub
         End If
