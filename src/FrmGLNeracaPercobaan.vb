@@ -203,9 +203,9 @@ Public Class FrmGLNeracaPercobaan
         Cn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbGL)
         ' The last two chars of the period are parsed before the year/month branch, so a 4-char
         ' year such as "2019" also parses (to 19) and the value goes unused. A period that is
-        ' neither 4 nor 6 chars long, or does not end in two digits, is refused.
+        ' neither 4 nor 6 chars long, does not end in two digits or has month 00, is refused.
         Dim myMontCount As Integer
-        If (CboPeriod.Text.Length <> 4 AndAlso CboPeriod.Text.Length <> 6) OrElse Not Integer.TryParse(Microsoft.VisualBasic.Right(CboPeriod.Text, 2), myMontCount) Then
+        If (CboPeriod.Text.Length <> 4 AndAlso CboPeriod.Text.Length <> 6) OrElse Not Integer.TryParse(Microsoft.VisualBasic.Right(CboPeriod.Text, 2), myMontCount) OrElse (CboPeriod.Text.Length = 6 AndAlso myMontCount < 1) Then
             MessageBox.Show("Periode tidak valid")
             Exit Sub
         End If
