@@ -220,6 +220,7 @@ Public Class FrmGLNeracaPerbandinganPrint
         ' Reads the last two characters of the period, which is the month number in month mode.
         ' The period was checked above to be a whole number, so this parse succeeds.
         bacameter = Integer.Parse(Strings.Right(Me.CboPeriod.Text, 2))
+        If Me.CboPeriod.Text.Length = 6 AndAlso bacameter < 1 Then MessageBox.Show("Periode tidak valid") : Exit Sub
 
         ' An empty wc2 selects the queries without the mid(norek,5,3)=@cab filter. @cab is still
         ' bound below but those queries never reference it.
