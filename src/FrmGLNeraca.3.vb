@@ -396,9 +396,11 @@ Partial Public Class FrmGLNeraca
             End If
         Catch ex As Exception
             MessageBox.Show("Error Code " + ex.Message)
+            Conn.Close()
+            Exit Sub
         End Try
         ' The connection is closed here and reopened below only when there is a profit or loss to
-        ' add.
+        ' add. After an error it is closed in the Catch and no report is built.
         Conn.Close()
 
         ' This step must run after the balance loop above. The profit or loss is added straight
