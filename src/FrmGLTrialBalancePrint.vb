@@ -681,12 +681,12 @@ Public Class FrmGLTrialBalancePrint
             MySqlDtr.Close()
 
         Catch myerror As Exception
-            ' Any failure stops loading at that point. The report below is still built from the
-            ' rows gathered so far, so a partial report can appear after this message.
+            ' Any failure stops loading at that point, and no report is built from the rows
+            ' gathered so far. Closing also ends any reader that the error left open.
             MessageBox.Show("Error Code " & myerror.Message)
-
+            MySqlConn.Close()
+            Exit Sub
         End Try
-        ' This runs on both paths, and closing also ends any reader that an error left open.
         MySqlConn.Close()
 
         strrek = ""
