@@ -531,9 +531,11 @@ Public Class FrmGLBukuBesarPrint
 
         Catch myerror As Exception
             MessageBox.Show("Error Code " & myerror.Message)
+            MyConn2.Close()
+            Exit Sub
         End Try
 
-        ' The Catch does not return, so after an error the report is still built from the rows
+        ' After an error the Catch closes and returns, so no report is built from the rows
         ' gathered so far.
         MyConn2.Close()
 
