@@ -368,8 +368,10 @@ Public Class FrmGLTrxJurnalPrint
             myDataReader.Close()
 
         Catch ex As Exception
-            ' After an error the report is still built from the rows read before it.
+            ' After an error no report is built from the rows read before it.
             MessageBox.Show("Error Code " & ex.Message)
+            MyCon.Close()
+            Exit Sub
         End Try
         MyCon.Close()
 
