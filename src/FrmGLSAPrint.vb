@@ -200,7 +200,7 @@ Public Class FrmGLSAPrint
                 myreader2 = myCommand2.ExecuteReader
 
                 ' Cleared before reading so a repeated preview does not keep the previous rows.
-                ' This also happens when the query then fails, which leaves the report empty.
+                ' When reading then fails, no report is built from the rows left.
                 DSGl1.Tables("dtsaldo").Rows.Clear()
 
                 Do While myreader2.Read
@@ -238,6 +238,11 @@ Public Class FrmGLSAPrint
             End With
         Catch ex As Exception
             MessageBox.Show("Error code " & ex.Message)
+            mycn2.Close()
+            If CRptV.ReportSource IsNot Nothing AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
+            CRptV.ReportSource = Nothing
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycn2.Close()
         crptform = New RptFrmGLSAPrint
