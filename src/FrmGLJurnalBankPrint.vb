@@ -303,6 +303,11 @@ Public Class FrmGLJurnalBankPrint
             myRead.Close()
         Catch myerror As Exception
             MessageBox.Show("Error code " & myerror.Message)
+            cn1.Close()
+            If CRptV.ReportSource IsNot Nothing AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
+            CRptV.ReportSource = Nothing
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         cn1.Close()
