@@ -336,6 +336,11 @@ Public Class FrmGLJurnalVchPrint
             mydr.Close()
         Catch ex As Exception
             MessageBox.Show("Error code " & ex.Message)
+            mycn.Close()
+            If CRptV.ReportSource IsNot Nothing AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
+            CRptV.ReportSource = Nothing
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         mycn.Close()
@@ -494,6 +499,11 @@ Public Class FrmGLJurnalVchPrint
             mydr.Close()
         Catch ex As Exception
             MessageBox.Show("Error code " & ex.Message)
+            mycn.Close()
+            If CRptV.ReportSource IsNot Nothing AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
+            CRptV.ReportSource = Nothing
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         mycn.Close()
