@@ -404,6 +404,8 @@ Public Class FrmBackupRestore
                                 Else
                                     stringfromdb = QuoteText(stringfromdb)
                                 End If
+                            ElseIf strtanggal = "TimeSpan" Then
+                                stringfromdb = CStr(IIf(IsDBNull(myReader(i)), "null", "'" & myReader(i).ToString & "'"))
                             ElseIf strtanggal = "DateTime" Then
                                 DateTimePicker1.Value = myReader(i)
                                 stringfromdb = "'" & DateTimePicker1.Value.Year & "-" & DateTimePicker1.Value.Month & "-" & DateTimePicker1.Value.Day & " " & DateTimePicker1.Value.Hour & ":" & DateTimePicker1.Value.Minute & ":" & DateTimePicker1.Value.Second & "'"
@@ -1393,6 +1395,8 @@ Public Class FrmBackupRestore
                                 Else
                                     stringfromdb = QuoteText(stringfromdb)
                                 End If
+                            ElseIf strtanggal = "TimeSpan" Then
+                                stringfromdb = CStr(IIf(IsDBNull(myReader(iCol)), "null", "'" & myReader(iCol).ToString & "'"))
                             ElseIf strtanggal = "DateTime" Then
                                 DateTimePicker1.Value = myReader(iCol)
                                 stringfromdb = "'" & DateTimePicker1.Value.Year & "-" & DateTimePicker1.Value.Month & "-" & DateTimePicker1.Value.Day & " " & DateTimePicker1.Value.Hour & ":" & DateTimePicker1.Value.Minute & ":" & DateTimePicker1.Value.Second & "'"
