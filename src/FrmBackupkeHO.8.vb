@@ -49,7 +49,7 @@ Partial Public Class FrmBackupkeHO
                 wk = Sr.ReadLine()
                 ' Marks a procedure body so that a COMMIT inside it does not split the procedure
                 ' into separate commands.
-                If Microsoft.VisualBasic.Left(wk.Trim(), 16).ToUpper = "CREATE PROCEDURE" Then wpernah = True
+                If System.Text.RegularExpressions.Regex.IsMatch(wk.Trim(), "^CREATE\s+(DEFINER\s*=\s*\S+\s+)?PROCEDURE\b", System.Text.RegularExpressions.RegexOptions.IgnoreCase) Then wpernah = True
                 If Microsoft.VisualBasic.Left(wk, 4).ToUpper = "USE " Then
                     wnmdb = Microsoft.VisualBasic.Mid(wk, 5).Trim
                 End If
