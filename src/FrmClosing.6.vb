@@ -364,6 +364,9 @@ Partial Public Class FrmClosing
                                 Case "Decimal", "Double", "Single"
                                     strdta = "" & IIf(IsDBNull(MyRd.Item(i)) = True, "null", Convert.ToString(MyRd.Item(i), System.Globalization.CultureInfo.InvariantCulture))
                                     GoTo StartDefault
+                                Case "TimeSpan"
+                                    strdta = "" & IIf(IsDBNull(MyRd.Item(i)) = True, "null", "'" & MyRd.Item(i).ToString & "'")
+                                    GoTo StartDefault
                                 Case Else
                                     ' Other types are written unquoted in their default text form.
                                     strdta = "" & IIf(IsDBNull(MyRd.Item(i)) = True, "null", MyRd.Item(i))
@@ -505,7 +508,8 @@ StartDefault:
 
     ''' <summary>
     ''' Replays a script file. Lines are gathered in RTBoxSql and sent as one command whenever a
-    ''' line starts with commit, or with END;. A failing statement is ignored and replay continues.
+    ''' line starts with commit, or with END;. A failing statement is ignored and replay continues; a
+    ''' connection or file that fails is shown.
     ''' </summary>
     Public Function PUpdate_koreksi(ByVal strflname As String) As Boolean
         Me.Cursor = Cursors.WaitCursor
@@ -530,7 +534,7 @@ StartDefault:
                 line = strm.ReadLine
                 ' Inside a procedure definition, commit lines do not send the buffer. Only a line
                 ' starting with END; does.
-                If Microsoft.VisualBasic.Strings.Left(line.Trim, 16).ToUpper = "CREATE PROCEDURE" Then
+                If RegularExpressions.Regex.IsMatch(line.Trim, "^CREATE\s+(DEFINER\s*=\s*\S+\s+)?PROCEDURE\b", RegularExpressions.RegexOptions.IgnoreCase) Then
                     fcontinue = True
                 End If
                 ' A new database name closes and reopens the connection. If reopening fails, the
@@ -544,6 +548,7 @@ StartDefault:
                             MyCon.ConnectionString = "server=" & Strsvr & ";user id=" & strusr & ";pwd=" & strpass & ";database=" & sdbnow & ";Allow User Variables=true"
                             MyCon.Open()
                         Catch ex As Exception
+                            MessageBox.Show("Error Code : " & ex.Message)
                             Exit Do
                         End Try
                     End If
@@ -582,7 +587,7 @@ StartDefault:
             strm.Close()
 
         Catch ex As Exception
-
+            MessageBox.Show("Error Code : " & ex.Message)
             Exit Try
         End Try
 

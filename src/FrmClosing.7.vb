@@ -77,6 +77,7 @@ Partial Public Class FrmClosing
                 End If
                 Application.DoEvents()
             End While
+            FileReader.Close()
         Catch ex As Exception
             MessageBox.Show("Error Code : " & ex.Message)
         End Try
@@ -291,6 +292,9 @@ Partial Public Class FrmClosing
             End If
         Catch ex As Exception
             MessageBox.Show("Error code " & ex.Message)
+            ' The archive is not named for transfer; the script stays in the program's folder.
+            Me.Cursor = Cursors.Default
+            Return True
         End Try
 
         ' Archive names from repeated calls are kept as one comma-separated list.
@@ -337,6 +341,7 @@ Partial Public Class FrmClosing
                 End If
 
             End While
+            FileReader.Close()
         Catch ex As Exception
             MessageBox.Show("Error Code : " & ex.Message)
         End Try
@@ -351,7 +356,7 @@ Partial Public Class FrmClosing
                 Dim sqlcmd = New MySqlCommand(RTBoxSql.Text, ConMysql)
                 sqlcmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                MessageBox.Show("Error Code : " & ex.Message)
             End Try
             ConMysql.Close()
         End If

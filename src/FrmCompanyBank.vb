@@ -62,6 +62,7 @@ Public Class FrmCompanyBank
         ErrProv.Clear()
 
 
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         TBoxRem.Text = ""
@@ -75,9 +76,10 @@ Public Class FrmCompanyBank
     End Sub
 
     ''' <summary>
-    ''' Starts a new entry. Unlike Pclear, this sets boobaru to True and enables Save.
+    ''' Starts a new entry. Like Pclear, this sets boobaru to True; unlike Pclear, it also enables Save.
     ''' </summary>
     Private Sub BtnUNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUNew.Click
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         TBoxRem.Text = ""
@@ -86,7 +88,6 @@ Public Class FrmCompanyBank
         OldStrnama = ""
         OldStrrem = ""
         OldStrNoRek = ""
-        boobaru = True
         TBarM.Tools.Item(1).SharedProps.Enabled = True
         TBarM.Tools.Item(2).SharedProps.Enabled = False
         ErrProv.Clear()
@@ -269,12 +270,15 @@ Public Class FrmCompanyBank
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn1.Close()
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
         mycn1.Close()
 
         Cursor = Cursors.Default
-        ' The form is cleared after every attempt, including a failed one. Pclear leaves boobaru
-        ' as it was; only BtnUNew, Load and row activation set it.
+        ' Reached only after a successful attempt; a failed one keeps the input. Pclear sets
+        ' boobaru to True, so the cleared form starts a new entry.
         Pclear()
     End Sub
     Private Sub GrdBank_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdBank.AfterRowActivate

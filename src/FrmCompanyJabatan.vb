@@ -67,6 +67,7 @@ Public Class FrmCompanyJabatan
         TBarM.Tools(1).SharedProps.Enabled = False
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         OldStrkode = ""
@@ -76,6 +77,7 @@ Public Class FrmCompanyJabatan
     End Sub
 
     Private Sub BtnUNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUNew.Click
+        boobaru = True
         TBoxKode.Text = ""
         TBoxNama.Text = ""
         OldStrkode = ""
@@ -240,12 +242,15 @@ Public Class FrmCompanyJabatan
 
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            mycn.Close()
+            Cursor = Cursors.Default
+            Exit Sub
 
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
 
-        ' Every save or delete ends by blanking the inputs and disabling Save and Delete.
+        ' Every successful save or delete ends by blanking the inputs and disabling Save and Delete.
         Call Pclear()
     End Sub
 

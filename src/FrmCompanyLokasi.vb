@@ -73,6 +73,7 @@ Public Class FrmCompanyLokasi
         TBarM.Tools(1).SharedProps.Enabled = False
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
+        boobaru = True
         OldStrkode = ""
         TBoxKode.Text = ""
         TBoxNama.Text = ""
@@ -260,13 +261,16 @@ Public Class FrmCompanyLokasi
             End If
         Catch myerror As Exception
             MessageBox.Show("Error code: " & myerror.Message.ToString)
+            conn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         conn.Close()
 
         Me.Cursor = Cursors.Default
-        ' Clears the fields and disables save and delete again after every attempt, successful or
-        ' not.
+        ' Clears the fields and disables save and delete again after a successful attempt; a
+        ' failed one keeps the input.
         Pclear()
     End Sub
     Private Sub Grdlokasi_AfterRowActivate(sender As Object, e As System.EventArgs) Handles GrdLokasi.AfterRowActivate
@@ -286,7 +290,7 @@ Public Class FrmCompanyLokasi
         OldStrnama = TBoxNama.Text
         OldStrrem = TBoxRem.Text
 
-        ' From here on a save is an UPDATE and delete is allowed, until BtnUNew sets boobaru back.
+        ' From here on a save is an UPDATE and delete is allowed, until BtnUNew or Pclear sets boobaru back.
         boobaru = False
 
         ErrProv.Clear()

@@ -129,11 +129,12 @@ Public Class FrmDepositSPPrint
         Me.Cursor = Cursors.WaitCursor
         Dim Cmd As String = ""
         Dim MySQLCmdp As MySqlCommand
-        Dim MySQLReader As MySqlDataReader
+        Dim MySQLReader As MySqlDataReader = Nothing
         Mysqlconn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         Dim DS As New DSPOS
         Dim rptDs As RptFrmDepositSP
         Dim ddr As DataRow
+        Try
         Mysqlconn.Open()
         ' If either box is empty, the other box is ignored and every deposit of the branch is
         ' listed. The @trno parameters are then bound but not used by the query.
@@ -172,13 +173,14 @@ Public Class FrmDepositSPPrint
         Mysqlconn.Close()
         rptDs = New RptFrmDepositSP
         '==============hitungan tanggal=======================================================================
-        Dim astrinpdate As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & (Now.TimeOfDay).Hours & (Now.TimeOfDay).Minutes & (Now.TimeOfDay).Seconds
+        Dim astrinpdate As String = "Printed by: " & strusr.ToUpper.Trim & "\" & Now.Year & Microsoft.VisualBasic.Right("00" & Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & (Now.TimeOfDay).Hours, 2) & Microsoft.VisualBasic.Right("00" & (Now.TimeOfDay).Minutes, 2) & Microsoft.VisualBasic.Right("00" & (Now.TimeOfDay).Seconds, 2)
         '=====================================================================================================
         rptDs.SetDataSource(DS)
         ' The stamp reads user\yyyyMMdd\time. Month and day are padded to two digits, but hours,
         ' minutes and seconds are not, so 09:05:07 becomes "957".
         rptDs.SetParameterValue("strprinted", astrinpdate)
         CRptV.Visible = True
+        If Me.CRptV.ReportSource IsNot rptDs AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = rptDs
         ' Only a value of exactly 1 shows the print and export buttons. The caller must set
         ' intfprint before Preview is used.
@@ -190,5 +192,10 @@ Public Class FrmDepositSPPrint
             CRptV.ShowExportButton = False
         End If
         Me.Cursor = Cursors.Default
+        Finally
+            If MySQLReader IsNot Nothing Then MySQLReader.Close()
+            Mysqlconn.Close()
+            Me.Cursor = Cursors.Default
+        End Try
     End Sub
 End Class

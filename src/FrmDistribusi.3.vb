@@ -23,6 +23,7 @@ Partial Public Class FrmDistribusi
         Dim bjan_local As Decimal, NOP As Integer
         Dim spend_local As String
         Dim snend_local As String
+        Dim sntail_local As Decimal
         Dim lpanjangsnst_local As Integer
         Dim inisn() As String
         Dim dtpos() As String
@@ -48,6 +49,7 @@ Partial Public Class FrmDistribusi
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
             Me.Cursor = Cursors.Default
+            BtnExport.Visible = True
             Exit Sub
         ElseIf CboBra.Visible = True Then
             Dim br As DataRow
@@ -88,9 +90,8 @@ Partial Public Class FrmDistribusi
             ' so the whole of both days is included.
             sql1 = sql1 & " and b.product=d.product and d.category='2' and left(b.product,2)='SP' and a.branch=@branch and (c.`trdate` BETWEEN '" & Dtp1.Value.ToString("yyyy-MM-dd") & "' and '" & Dtp2.Value.ToString("yyyy-MM-dd") & "') order by c.`trdate`"
 
-            cmd.CommandTimeout = 10000
-
             cmd = New MySqlCommand(sql1, Conn)
+            cmd.CommandTimeout = 10000
             cmd.Parameters.AddWithValue("@branch", vbra.Trim)
 
             DR = cmd.ExecuteReader
@@ -121,7 +122,7 @@ Partial Public Class FrmDistribusi
                     ' Only the first matching row is updated. The grouping key is the date as
                     ' yyyyMMdd, the product line and the PO. Column 13 stores the same yyyyMMdd
                     ' text so this filter can find the row again.
-                    For Each DRO In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & dpo_local.ToString("yyyyMMdd") & " and type='" & pid_local & "' and po='" & kodepo_local & "'", "tgls,type,po")
+                    For Each DRO In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & dpo_local.ToString("yyyyMMdd") & " and type='" & pid_local & "' and po='" & kodepo_local.Replace("'", "''") & "'", "tgls,type,po")
                         DRO(11) += qty_po
                         bolada = True
                         Exit For
@@ -226,7 +227,7 @@ Partial Public Class FrmDistribusi
                                         snstart_local = snstart_local + 1
                                         snend_local = DS_JS.Tables("MyTable").Rows(bjan_local).Item(4)
                                         pjan_local = 0
-                                    ElseIf (Decimal.Parse(Mid(DS_JS.Tables("MyTable").Rows(bjan_local).Item(4), (pstart_local - j_local + 1), (j_local + 1))) - Decimal.Parse(Mid(snend_local, (pstart_local - j_local + 1), j_local))) = 1 And kodepo_local = DS_JS.Tables("MyTable").Rows(bjan_local).Item(2) Then
+                                    ElseIf Decimal.TryParse(Mid(DS_JS.Tables("MyTable").Rows(bjan_local).Item(4), (pstart_local - j_local + 1)), sntail_local) AndAlso (sntail_local - Decimal.Parse(Mid(snend_local, (pstart_local - j_local + 1)))) = 1 And kodepo_local = DS_JS.Tables("MyTable").Rows(bjan_local).Item(2) Then
                                         bol_local = False
                                         If pos.Length = DS_JS.Tables("MyTable").Rows(bjan_local).Item(4).ToString.Length Then
                                             For q As Integer = 1 To DS_JS.Tables("MyTable").Rows(bjan_local).Item(4).ToString.Length
@@ -277,7 +278,7 @@ Partial Public Class FrmDistribusi
                                     Exit For
                                 End If
                             Else
-                                i = bjan_local
+                                i = bjan_local - 1
                                 Exit For
                             End If
 
@@ -317,7 +318,7 @@ Partial Public Class FrmDistribusi
                         NOP = 0
                         ' Puts the ranges in order into this date/type/PO's rows that have no
                         ' iccid1 yet. The first range goes to the first such row.
-                        For Each dtpos_ In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & dpo_local.ToString("yyyyMMdd") & " and type='" & pid_local & "' and po='" & kodepo_local & "' and iccid1=''", "tgls,type,po")
+                        For Each dtpos_ In DSIsat1.Tables("Dtdistribusi").Select("tgls=" & dpo_local.ToString("yyyyMMdd") & " and type='" & pid_local & "' and po='" & kodepo_local.Replace("'", "''") & "' and iccid1=''", "tgls,type,po")
                             NOP = NOP + 1
                             If NOP <= inisn.Length Then
                                 dtpos = inisn(NOP - 1).Split("-")
@@ -385,6 +386,7 @@ Partial Public Class FrmDistribusi
         RptFrmDistribusiSP1 = New RptFrmDistribusiSP1
         RptFrmDistribusiSP1.SetDataSource(DSIsat1)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot RptFrmDistribusiSP1 AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RptFrmDistribusiSP1
 
         ' Print and export on the viewer are offered only when intPrint is 1.

@@ -31,6 +31,7 @@ Partial Public Class FrmDistribusi
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
             Me.Cursor = Cursors.Default
+            BtnExport.Visible = True
             Exit Sub
         End If
 
@@ -69,6 +70,7 @@ Partial Public Class FrmDistribusi
         Dim loop2 As Decimal
         Dim sama As Integer
         Dim strawal As String()
+        Dim sntail As Decimal
 
         Dim strakhir As String()
         Dim brw2 As DataRow
@@ -90,8 +92,8 @@ Partial Public Class FrmDistribusi
             strtmp = "select a.trno,c.`trdate`,TRIM(c.po_no) AS po_no,sum(b.qty) as qty from trhsrnfa a,trdsrnfa b,trhpofa c,master_product d "
             strtmp = strtmp & " where a.branch=b.branch and a.trno=b.trno and a.type='001' and a.jenis_srn='1' and a.branch=c.branch and a.ref_no=c.trno and c.cd_sup='00001' "
             strtmp = strtmp & " and b.product=d.product and d.category='1' and a.branch=@branch and (c.`trdate` BETWEEN @date1 and @date2) group by c.`trdate`,c.`po_no` order by c.`trdate`,c.`po_no`"
-            Cmd.CommandTimeout = 10000
             Cmd = New MySqlCommand(strtmp, cnn)
+            Cmd.CommandTimeout = 10000
             Cmd.Parameters.AddWithValue("@branch", StrNameBra.Trim)
             Cmd.Parameters.AddWithValue("@date1", Dtp1.Value.ToString("yyyyMMdd"))
             Cmd.Parameters.AddWithValue("@date2", Dtp2.Value.ToString("yyyyMMdd"))
@@ -103,7 +105,7 @@ Partial Public Class FrmDistribusi
                 issameday = False
                 ' A day and PO already in the table only adds to the quantity of that row, so each
                 ' day and PO keeps one quantity row.
-                For Each row As DataRow In Me.DSIsat1.Tables("Dtdistribusi").Select("tgls=" & tgl.ToString("yyyyMMdd") & " and po='" & PO & "'", "tgls,po")
+                For Each row As DataRow In Me.DSIsat1.Tables("Dtdistribusi").Select("tgls=" & tgl.ToString("yyyyMMdd") & " and po='" & PO.Replace("'", "''") & "'", "tgls,po")
                     row.Item(11) += QTY
                     issameday = True
                     Exit For
@@ -176,7 +178,7 @@ Partial Public Class FrmDistribusi
                                         bag = bag + 1
                                         strtmp1 = ds.Tables("MyTable").Rows(loop2).Item(3)
                                         sama = 0
-                                    ElseIf Decimal.Parse(Mid(ds.Tables("MyTable").Rows(loop2).Item(3), N1 - pj + 1, pj)) - Decimal.Parse(Mid(strtmp1, N1 - pj + 1, pj)) = 1 And PO = ds.Tables("MyTable").Rows(loop2).Item(2) Then
+                                    ElseIf Decimal.TryParse(Mid(ds.Tables("MyTable").Rows(loop2).Item(3), N1 - pj + 1), sntail) AndAlso sntail - Decimal.Parse(Mid(strtmp1, N1 - pj + 1)) = 1 And PO = ds.Tables("MyTable").Rows(loop2).Item(2) Then
                                         'BAGIAN CEK !!!
                                         chk3 = False
                                         If SN.Length = Len(ds.Tables("MyTable").Rows((loop2))(3)) Then
@@ -229,7 +231,7 @@ Partial Public Class FrmDistribusi
                                     Exit For
                                 End If
                             Else
-                                loop1 = loop2
+                                loop1 = loop2 - 1
                                 Exit For
                             End If
                             ' On the last row the outer index is moved to the end so the outer
@@ -261,7 +263,7 @@ Partial Public Class FrmDistribusi
                         idx = 0
                         ' Only rows of this day and PO with an empty iccid1 are filled, so each
                         ' range found goes into the next unused row and earlier ranges are kept.
-                        For Each row As DataRow In Me.DSIsat1.Tables("Dtdistribusi").Select("tgls=" & tgl.ToString("yyyyMMdd") & " and po='" & PO & "' and iccid1=''", "tgls,po")
+                        For Each row As DataRow In Me.DSIsat1.Tables("Dtdistribusi").Select("tgls=" & tgl.ToString("yyyyMMdd") & " and po='" & PO.Replace("'", "''") & "' and iccid1=''", "tgls,po")
                             idx += 1
                             If idx <= strawal.Length Then
                                 ' An entry is "start-end" for a range or a single serial. Anything
@@ -335,6 +337,7 @@ Partial Public Class FrmDistribusi
         CRpt = New RptFrmDistribusiVF1
         CRpt.SetDataSource(Me.DSIsat1)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot CRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = CRpt
         ' Print and export in the viewer are offered only when intPrint is 1.
         If intPrint = 1 Then

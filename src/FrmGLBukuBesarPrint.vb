@@ -531,9 +531,11 @@ Public Class FrmGLBukuBesarPrint
 
         Catch myerror As Exception
             MessageBox.Show("Error Code " & myerror.Message)
+            MyConn2.Close()
+            Exit Sub
         End Try
 
-        ' The Catch does not return, so after an error the report is still built from the rows
+        ' After an error the Catch closes and returns, so no report is built from the rows
         ' gathered so far.
         MyConn2.Close()
 
@@ -544,7 +546,7 @@ Public Class FrmGLBukuBesarPrint
         ' Rows are walked in the report's sort order, so each account's rows sit together with its
         ' opening row first. strkry holds the account code of the previous row. A new code starts
         ' a fresh balance from that row alone. A repeated code adds to the running balance. Only D
-        ' and K move the balance; any other jenis_sal leaves grssaldofin as it was. Example for a
+        ' and K move the balance; any other jenis_sal adds nothing. Example for a
         ' D account: an opening debet of 1000 followed by a kredit of 300 gives balances of 1000
         ' then 700.
         For Each objRow1 As DataRow In DsBuBe.Tables("DtJurTrx").Select("", "cab,subrek,tgl,tglwkt,trno1,trno")
@@ -565,6 +567,7 @@ Public Class FrmGLBukuBesarPrint
                 objRow1.Item(13) = grssaldofin
             Else
                 strstalbaw = objRow1.Item(20).ToString.Trim
+                grssaldofin = 0
                 Select Case objRow1.Item(16).ToString.Trim
                     Case "D"
                         grssaldofin = (objRow1.Item(8) - objRow1.Item(9))
@@ -608,6 +611,7 @@ Public Class FrmGLBukuBesarPrint
 
         'Assign the report object to the report viewer control on this form
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot objReport AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = objReport
         ' Only intPrint = 1 shows the print and export buttons. Every other value hides both.
         If NorneMexMod.intPrint = 1 Then

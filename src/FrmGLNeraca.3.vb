@@ -396,9 +396,11 @@ Partial Public Class FrmGLNeraca
             End If
         Catch ex As Exception
             MessageBox.Show("Error Code " + ex.Message)
+            Conn.Close()
+            Exit Sub
         End Try
         ' The connection is closed here and reopened below only when there is a profit or loss to
-        ' add.
+        ' add. After an error it is closed in the Catch and no report is built.
         Conn.Close()
 
         ' This step must run after the balance loop above. The profit or loss is added straight
@@ -466,6 +468,7 @@ Partial Public Class FrmGLNeraca
                 Loop
                 Rd.Close()
             Catch ex As Exception
+                MessageBox.Show("Error Code " + ex.Message)
             End Try
             Conn.Close()
         End If
@@ -478,6 +481,7 @@ Partial Public Class FrmGLNeraca
         rptdoc.SetDataSource(ds)
         rptdoc.SetParameterValue("strperiod", Strperiode)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot rptdoc AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = rptdoc
         ' Print and export are both shown only when intPrint is 1. Any other value hides both.
         If intPrint = 1 Then

@@ -140,9 +140,14 @@ Public Class FrmGLRekeningPrint
             End While
             myReader.Close()
         Catch ex As Exception
-            ' The error is only shown; the report below is still bound to whatever rows were
-            ' loaded.
+            ' The error is shown and the viewer is cleared, so no report is bound to whatever
+            ' rows were loaded.
             MessageBox.Show("Error code " & ex.Message)
+            mycn.Close()
+            If CRptV.ReportSource IsNot Nothing AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
+            CRptV.ReportSource = Nothing
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         mycn.Close()
@@ -154,6 +159,7 @@ Public Class FrmGLRekeningPrint
             fr.SetDataSource(DSMaster1)
             fr.SetParameterValue("strprinted", sprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot fr AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = fr
         End If
         If RBtn2.Checked = True Then
@@ -161,6 +167,7 @@ Public Class FrmGLRekeningPrint
             fr.SetDataSource(DSMaster1)
             fr.SetParameterValue("strprinted", sprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot fr AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = fr
         End If
         If RBtn3.Checked = True Then
@@ -168,6 +175,7 @@ Public Class FrmGLRekeningPrint
             fr.SetDataSource(DSMaster1)
             fr.SetParameterValue("strprinted", sprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot fr AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = fr
         End If
         If RBtn4.Checked = True Then
@@ -175,6 +183,7 @@ Public Class FrmGLRekeningPrint
             fr.SetDataSource(DSMaster1)
             fr.SetParameterValue("strprinted", sprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot fr AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = fr
         End If
         If Rbtn5.Checked = True Then
@@ -182,6 +191,7 @@ Public Class FrmGLRekeningPrint
             fr.SetDataSource(DSMaster1)
             fr.SetParameterValue("strprinted", sprint)
             CRptV.Visible = True
+            If CRptV.ReportSource IsNot fr AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
             CRptV.ReportSource = fr
         End If
 

@@ -644,9 +644,11 @@ Partial Public Class FrmGLRugiLaba
 
         Catch ex As Exception
             MessageBox.Show("Error Code " + ex.Message)
+            conn.Close()
+            Exit Sub
         End Try
 
-        ' Closing here runs after both the normal path and the error path.
+        ' Closing here runs after the normal path; the error path closes and leaves in the Catch.
         conn.Close()
 
         ' With no rows, totals are skipped and the report is shown empty with its headers.
@@ -758,6 +760,7 @@ Partial Public Class FrmGLRugiLaba
         ' filter.
         vform.SetParameterValue("strjcom1", FrmMain.TSCBoxBra.Text)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot vform AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = vform
         ' Print and export are offered only when intPrint is 1. Any other value hides both
         ' buttons.

@@ -483,8 +483,11 @@ Partial Public Class FrmGLRugiLaba
             rd.Close()
         Catch myerror As Exception
             MessageBox.Show("Error Code " & myerror.Message)
+            cn.Close()
+            Exit Sub
         End Try
-        ' The connection is closed after the Try, so it is also closed after a caught error.
+        ' The connection is closed after the Try. After a caught error it is closed in the Catch,
+        ' and no report is shown.
         cn.Close()
         ' With no rows, no balances or totals are computed, and the report is shown with an empty
         ' dataset.
@@ -596,6 +599,7 @@ Partial Public Class FrmGLRugiLaba
         reportDocument.SetParameterValue("strjcom", strcnm)
         reportDocument.SetParameterValue("strjcom1", FrmMain.TSCBoxBra.Text)
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot reportDocument AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = reportDocument
         ' The print and export buttons are shown only when intPrint is 1.
         If intPrint = 1 Then

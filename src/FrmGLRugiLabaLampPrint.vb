@@ -207,6 +207,7 @@ Public Class FrmGLRugiLabaLampPrint
         ' The last two characters of the period are taken as the month. For 202403 this gives 3.
         ' For a yearly period such as 2024 it gives 24, but only the length-6 branches use vbln.
         Dim vbln As Integer = Integer.Parse(Microsoft.VisualBasic.Right(CboPeriod.Text, 2))
+        If CboPeriod.Text.Length = 6 AndAlso vbln < 1 Then MessageBox.Show("Periode tidak valid") : Exit Sub
         Dim vYear As Integer
         Dim vMonth As Integer
         Dim Ssql As String
@@ -258,8 +259,7 @@ Public Class FrmGLRugiLabaLampPrint
                     vLapHead = "LAMPIRAN RUGI LABA BULANAN"
                     ' arMonth holds twelve names, each padded to 9 characters, so month n starts
                     ' at n*9-8. For example, month 3 starts at 19 and gives "Maret" plus trailing
-                    ' spaces. A month of 0 gives a start of -8, which Mid rejects with an
-                    ' exception.
+                    ' spaces. A month of 0 is refused above.
                     vLapHead1 = "Bulan : " & Mid(arMonth, ((vbln * 9) - 8), 9) & " " & Microsoft.VisualBasic.Left(CboPeriod.Text, 4)
                     If RBtn1.Checked = True Then
                         sqlstring = "select Left(b.`norek`,4) as `norek`,sum(b.`debet`-b.`kredit`) as `nilai`,c.`jenis_sal`,d.`name` as namrek " & _
@@ -502,43 +502,15 @@ Public Class FrmGLRugiLabaLampPrint
                 If RBtn3.Checked Then
                     vKodeGrp = IIf(IsDBNull(sqlDR("rek")) = True, "", sqlDR("rek")) & " - " & IIf(IsDBNull(sqlDR("nmr")) = True, "", sqlDR("nmr"))
                     For Each row As DataRow In SDtneraca.Tables("dtneraca1").Select("kd_grp='" & vKodeGrp.Trim & "' and norek='" & vNoRek.Trim & "'", "kd_grp,norek")
-                        ' Journal type 1 lowers a D account by the amount and sets a K account to
-                        ' it; type 2 sets a D account and lowers a K account. Setting replaces
-                        ' whatever earlier passes left in the amount. Any other journal type
-                        ' leaves the amount unchanged.
+                        ' Journal type 1 lowers a D account by the amount and raises a K account
+                        ' by it; type 2 raises a D account and lowers a K account. Any other
+                        ' journal type leaves the amount unchanged.
                         Select Case vJnsJornal
                             Case "1"
                                 If vJnsSaldo = "D" Then row(3) -= vNilai
-                                If vJnsSaldo = "K" Then row(3) = vNilai
+                                If vJnsSaldo = "K" Then row(3) += vNilai
                             Case "2"
-                                If vJnsSaldo = "D" Then row(3) = vNilai
-                                If vJnsSaldo = "K" Then row(3) -= vNilai
-                        End Select
-                        blnAda = True
-                        Exit For
-                    Next
-                    If Not blnAda Then
-                        Dim Dr As DataRow = SDtneraca.Tables("dtneraca1").NewRow
-                        Dr(0) = vKodeGrp
-                        Dr(6) = vNoRek
-                        Dr(2) = vNamRek
-                        Select Case vJnsJornal
-                            Case "1"
-                                If vJnsSaldo = "D" Then Dr(3) -= vNilai
-                                If vJnsSaldo = "K" Then Dr(3) = vNilai
-                            Case "2"
-                                If vJnsSaldo = "D" Then Dr(3) = vNilai
-                                If vJnsSaldo = "K" Then Dr(3) -= vNilai
-                        End Select
-                        SDtneraca.Tables("dtneraca1").Rows.Add(Dr)
-                    End If
-                    For Each row As DataRow In SDtneraca.Tables("dtneraca1").Select("kd_grp='" & vKodeGrp.Trim & "' and norek='" & vNoRek.Trim & "'", "kd_grp,norek")
-                        Select Case vJnsJornal
-                            Case "1"
-                                If vJnsSaldo = "D" Then row(3) -= vNilai
-                                If vJnsSaldo = "K" Then row(3) = vNilai
-                            Case "2"
-                                If vJnsSaldo = "D" Then row(3) = vNilai
+                                If vJnsSaldo = "D" Then row(3) += vNilai
                                 If vJnsSaldo = "K" Then row(3) -= vNilai
                         End Select
                         blnAda = True
@@ -564,35 +536,9 @@ Public Class FrmGLRugiLabaLampPrint
                         Select Case vJnsJornal
                             Case "1"
                                 If vJnsSaldo = "D" Then row(3) -= vNilai
-                                If vJnsSaldo = "K" Then row(3) = vNilai
+                                If vJnsSaldo = "K" Then row(3) += vNilai
                             Case "2"
-                                If vJnsSaldo = "D" Then row(3) = vNilai
-                                If vJnsSaldo = "K" Then row(3) -= vNilai
-                        End Select
-                        blnAda = True
-                        Exit For
-                    Next
-                    If Not blnAda Then
-                        Dim Dr As DataRow = SDtneraca.Tables("dtneraca1").NewRow
-                        Dr(6) = vNoRek
-                        Dr(2) = vNamRek
-                        Select Case vJnsJornal
-                            Case "1"
-                                If vJnsSaldo = "D" Then Dr(3) -= vNilai
-                                If vJnsSaldo = "K" Then Dr(3) = vNilai
-                            Case "2"
-                                If vJnsSaldo = "D" Then Dr(3) = vNilai
-                                If vJnsSaldo = "K" Then Dr(3) -= vNilai
-                        End Select
-                        SDtneraca.Tables("dtneraca1").Rows.Add(Dr)
-                    End If
-                    For Each row As DataRow In SDtneraca.Tables("dtneraca1").Select("norek='" & vNoRek.Trim & "'", "norek")
-                        Select Case vJnsJornal
-                            Case "1"
-                                If vJnsSaldo = "D" Then row(3) -= vNilai
-                                If vJnsSaldo = "K" Then row(3) = vNilai
-                            Case "2"
-                                If vJnsSaldo = "D" Then row(3) = vNilai
+                                If vJnsSaldo = "D" Then row(3) += vNilai
                                 If vJnsSaldo = "K" Then row(3) -= vNilai
                         End Select
                         blnAda = True
@@ -722,12 +668,12 @@ Public Class FrmGLRugiLabaLampPrint
                 If RBtn3.Checked Then
                     vKodeGrp = IIf(IsDBNull(sqlDR("rek")) = True, "", sqlDR("rek")) & " - " & IIf(IsDBNull(sqlDR("nmr")) = True, "", sqlDR("nmr"))
                     ' Signs here run opposite to the detail-line pass: for type 1 a D account
-                    ' takes the total and a K account is lowered; for type 2 a D account is
-                    ' lowered.
+                    ' is raised by the total and a K account is lowered; for type 2 a D account
+                    ' is lowered.
                     For Each row As DataRow In SDtneraca.Tables("dtneraca1").Select("kd_grp='" & vKodeGrp.Trim & "' and norek='" & vNoRek.Trim & "'", "kd_grp,norek")
                         Select Case vJnsJornal
                             Case "1"
-                                If vJnsSaldo = "D" Then row(3) = vNilai
+                                If vJnsSaldo = "D" Then row(3) += vNilai
                                 If vJnsSaldo = "K" Then row(3) -= vNilai
                             Case "2"
                                 If vJnsSaldo = "D" Then row(3) -= vNilai
@@ -755,7 +701,7 @@ Public Class FrmGLRugiLabaLampPrint
                     For Each row As DataRow In SDtneraca.Tables("dtneraca1").Select("norek='" & vNoRek.Trim & "'", "norek")
                         Select Case vJnsJornal
                             Case "1"
-                                If vJnsSaldo = "D" Then row(3) = vNilai
+                                If vJnsSaldo = "D" Then row(3) += vNilai
                                 If vJnsSaldo = "K" Then row(3) -= vNilai
                             Case "2"
                                 If vJnsSaldo = "D" Then row(3) -= vNilai
@@ -925,7 +871,7 @@ Public Class FrmGLRugiLabaLampPrint
             ' accumulated figure. A negative value is made positive by stripping the minus sign
             ' from its text and parsing it back; any other value is negated. For example, -1500.00
             ' becomes 1500.00, 2000.00 becomes -2000.00, and zero stays zero. This must run after
-            ' all four passes, because each pass adds to or replaces the same amounts.
+            ' all four passes, because each pass adds to or subtracts from the same amounts.
             For Each row As DataRow In SDtneraca.Tables("dtneraca1").Rows
                 If row(3) < 0 Then
                     row(3) = Decimal.Parse(row(3).ToString.Replace("-", ""))
@@ -955,6 +901,7 @@ Public Class FrmGLRugiLabaLampPrint
             rpt.SetParameterValue("strjdl2", vLapHead2)
 
             Me.CRptV.Visible = True
+            If Me.CRptV.ReportSource IsNot rpt AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
             Me.CRptV.ReportSource = rpt
             ' Print and export are shown only when intPrint is 1; any other value hides both
             ' buttons.
@@ -984,6 +931,7 @@ Public Class FrmGLRugiLabaLampPrint
             End If
 
             Me.CRptV.Visible = True
+            If Me.CRptV.ReportSource IsNot rpt AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
             Me.CRptV.ReportSource = rpt
             If NorneMexMod.intPrint = 1 Then
                 Me.CRptV.ShowPrintButton = True

@@ -232,7 +232,7 @@ Partial Public Class FrmPjSEVPrint
                     Dim arrClaim2() As DataRow
                     ' Only the first matching row is used. It accumulates qty and disca, and its
                     ' price and other fields stay as they were when it was first added.
-                    arrClaim2 = DS.Tables("DtSevUnit").Select("noinv='" + trno.Trim + "' AND nofaktur='" + nosc2.Trim + "' AND group='" + fromto.Trim + "' AND produk='" + product + "'", "group,nofaktur,noinv,produk")
+                    arrClaim2 = DS.Tables("DtSevUnit").Select("noinv='" + trno.Trim + "' AND nofaktur='" + nosc2.Trim + "' AND group='" + fromto.Trim.Replace("'", "''") + "' AND produk='" + product + "'", "group,nofaktur,noinv,produk")
                     For Each DRow In arrClaim2
                         Posting = True
                         DRow.Item(10) += qty
@@ -384,6 +384,7 @@ Partial Public Class FrmPjSEVPrint
         RPT.SetDataSource(DS)
         RPT.SetParameterValue("strprinted", strprint)
 
+        If CRptV.ReportSource IsNot RPT AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = RPT
 
 

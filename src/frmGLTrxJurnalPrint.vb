@@ -368,8 +368,10 @@ Public Class FrmGLTrxJurnalPrint
             myDataReader.Close()
 
         Catch ex As Exception
-            ' After an error the report is still built from the rows read before it.
+            ' After an error no report is built from the rows read before it.
             MessageBox.Show("Error Code " & ex.Message)
+            MyCon.Close()
+            Exit Sub
         End Try
         MyCon.Close()
 
@@ -382,6 +384,7 @@ Public Class FrmGLTrxJurnalPrint
         CRFillTRX.SetParameterValue("strprinted", strprinted)
         CRFillTRX.SetParameterValue("strcab", strnmcab)
         Me.CRptV.Visible = True
+        If CRptV.ReportSource IsNot CRFillTRX AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = CRFillTRX
         ' Print and export buttons are shown only when intPrint is 1, and this is checked again on
         ' every preview.

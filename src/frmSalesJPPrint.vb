@@ -133,7 +133,7 @@ Public Class FrmSalesJPPrint
         ' DtSales has the name in column 0 and the code in column 1, because the combo shows
         ' names. The code is found by name. With duplicate names the first match is used. With no
         ' match strsales stays empty, and the report covers every salesperson of the branch.
-        Dim ColArrayX() As DataRow = DtSales.Select("Sales='" & CboSales.Text.Trim & "'", "Sales")
+        Dim ColArrayX() As DataRow = DtSales.Select("Sales='" & CboSales.Text.Trim.Replace("'", "''") & "'", "Sales")
         Dim nIndexRowBarang As Integer
         For nIndexRowBarang = 0 To ColArrayX.Length - 1
             dr1 = ColArrayX(nIndexRowBarang)
@@ -267,6 +267,7 @@ Public Class FrmSalesJPPrint
         cryRpt.SetParameterValue("strprinted", strprinted)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot cryRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = cryRpt
     End Sub
 
@@ -284,7 +285,7 @@ Public Class FrmSalesJPPrint
 
         ' Same name-to-code lookup as in PJP. An empty or unknown name selects every salesperson
         ' of the branch.
-        Dim ColArrayX() As DataRow = DtSales.Select("Sales='" & CboSales.Text.Trim & "'", "Sales")
+        Dim ColArrayX() As DataRow = DtSales.Select("Sales='" & CboSales.Text.Trim.Replace("'", "''") & "'", "Sales")
         Dim nIndexRowBarang As Integer
         For nIndexRowBarang = 0 To ColArrayX.Length - 1
             dr1 = ColArrayX(nIndexRowBarang)
@@ -568,6 +569,7 @@ Public Class FrmSalesJPPrint
         cryRpt.SetParameterValue("dtdate", DtpTgl.Value)
 
         CRptV.Visible = True
+        If CRptV.ReportSource IsNot cryRpt AndAlso TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
         CRptV.ReportSource = cryRpt
     End Sub
 

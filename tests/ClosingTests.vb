@@ -51,6 +51,7 @@ Public Class ClosingTests
         Exec("DELETE FROM master_product WHERE product='T24P'")
         Exec("DELETE FROM master_sev_tld WHERE msisdn='T24TLD'")
         Exec("DELETE FROM master_sev_sd WHERE msisdn='T24SD'")
+        Exec("DELETE FROM api_isatgw_summary WHERE notrx='T42'")
         ExecIn(StrdbPersonalia, "DELETE FROM master_periode_salary WHERE branch='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month)
         For Each strtable As String In {"master_tabel_rek", "master_rek", "master_rek_sub", "master_rek_sub2"}
             ExecIn(StrdbGL, "DELETE FROM " & strtable & " WHERE name LIKE 'T17%'")
@@ -168,6 +169,13 @@ Public Class ClosingTests
     End Sub
 
     <Test>
+    Public Sub MonthClosingArchiveKeepsARowWithATime()
+        Exec("INSERT INTO api_isatgw_summary (branch,notrx,tgl,`time`,denom) VALUES ('01','T42',@p0,'10:30:00',5.5)", ThisMonth.AddDays(3))
+        CloseThisMonth()
+        Assert.AreEqual("10:30:00/5.50", ExecIn(Archive, "SELECT CONCAT(`time`,'/',denom) FROM api_isatgw_summary WHERE notrx='T42'"))
+    End Sub
+
+    <Test>
     Public Sub MonthClosingKeepsAnOrderWithAnOpenLine()
         ' Paid in full; its first line still waits for 5, its last one is received.
         Exec("INSERT INTO trhpofa (branch,trno,trdate) VALUES ('01',97024,@p0)", ThisMonth.AddDays(2))
@@ -175,6 +183,25 @@ Public Class ClosingTests
         Exec("INSERT INTO trdpofa (branch,trno,product,qty,qty_del) VALUES ('01',97024,'T24Q',2,2)")
         CloseThisMonth()
         Assert.AreEqual(1L, Exec("SELECT COUNT(*) FROM trhpofa WHERE branch='01' AND trno=97024"))
+    End Sub
+
+    <Test>
+    Public Sub MonthClosingOfAllBranchesClosesEachBranchsSales()
+        ' A second main branch, as FrmCompanyCab saves one, with a receipt of this month.
+        Exec("INSERT INTO master_branch (branch,code,name) VALUES ('02','02','T42 Cabang')")
+        Exec("INSERT INTO trharfa (branch,trno,trdate,penerimaan) VALUES ('02',97024,@p0,100)", ThisMonth.AddDays(7))
+        Exec("INSERT INTO trdarfa (branch,trno,pembayaran,inv_no) VALUES ('02',97024,100,97024)")
+        Dim NorneMex1 As New NorneMex.NorneMex
+        Dim strall As String = NorneMex1.F_setting01("server", "allbranch", "", False)
+        NorneMex1.F_setting01("server", "allbranch", "1", True)
+        Try
+            CloseThisMonth()
+            Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdarfa WHERE branch='02' AND trno=97024"))
+        Finally
+            NorneMex1.F_setting01("server", "allbranch", strall, True)
+            Exec("DELETE FROM trharfa WHERE branch='02' AND trno=97024")
+            Exec("DELETE FROM master_branch WHERE branch='02'")
+        End Try
     End Sub
 
     <Test>
@@ -238,6 +265,19 @@ Public Class ClosingTests
         texts = ClickTool(frm, frm.TBarM.Tools(1).Key)
         Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
         Assert.AreEqual("197700010001|497700010001|597700010001", ExecIn(StrdbGL, "SELECT CONCAT_WS('|',rek_persediaan,rek_penjualan,rek_hpp) FROM product_rekening WHERE branch='01' AND product='T17P'"))
+    End Sub
+
+    <Test>
+    Public Sub ProfitFormulasSettingSavesAChange()
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLRekening = CType(OpenScreens("MasterGL2", texts).Single, FrmGLRekening)
+        frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("4")
+        For Each strformula As String In {"4-5", "4-5-6"}
+            frm.TBoxLRKotor.Text = strformula
+            texts = ClickTool(frm, frm.TBarM.Tools(1).Key)
+            Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Next
+        Assert.AreEqual("4-5-6", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(rumus_rlkotor) FROM master_setup"))
     End Sub
 
     <Test>

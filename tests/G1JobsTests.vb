@@ -105,6 +105,30 @@ Public Class G1JobsTests
             ExecIn(StrdbPersonalia, "delete from master_jurusan where code='T1M'")
         End Try
     End Sub
+
+    <Test>
+    Public Sub SekolahSavesANewSchoolAfterAnEditedOne()
+        Dim frm As FrmSekolah = OpenScreen(Of FrmSekolah)("sekolah")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1S")
+            Typed(frm.TBoxNama, "T1 Sekolah")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdSekolah.ActiveRow = Row(frm.GrdSekolah, 1, "T1S")
+            Typed(frm.TBoxNama, "T1 Sekolah Satu")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Typed(frm.TBoxKode, "T1T")
+            Typed(frm.TBoxNama, "T1 Sekolah Dua")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Sekolah Satu|T1 Sekolah Dua", ExecIn(StrdbPersonalia, "select group_concat(name order by code separator '|') from master_sekolah where code in ('T1S','T1T')"))
+            frm.GrdSekolah.ActiveRow = Row(frm.GrdSekolah, 1, "T1T")
+            frm.BtnUNew.PerformClick()
+            Assert.AreEqual("", frm.TBoxKode.Text)
+        Finally
+            frm.Close()
+            ExecIn(StrdbPersonalia, "delete from master_sekolah where code in ('T1S','T1T')")
+        End Try
+    End Sub
     <Test>
     Public Sub UserSavesANewUserWhoCanThenLogInAndDeletesHim()
         Dim frm As FrmUser = OpenScreen(Of FrmUser)("userid")
@@ -292,6 +316,32 @@ Public Class G1JobsTests
     End Sub
 
     <Test>
+    Public Sub PelangganSavesACustomerOnAPricePlanWhoseNameHasAnApostrophe()
+        MainWindow()
+        Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
+        Exec("insert into master_wilayah(branch,code,name) values(@p0,'T1WL','T1 Wilayah')", strgbra)
+        Exec("insert into master_product_price_plan(branch,code,name) values(@p0,96,'T1 O''Brien Plan')", strgbra)
+        Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxNama, "T1 Pelanggan")
+            frm.CBoxSales.SelectedIndex = frm.CBoxSales.FindString("T1SL")
+            frm.CBoxKat.SelectedIndex = frm.CBoxKat.FindString("Pelanggan")
+            frm.CBoxWil.SelectedIndex = frm.CBoxWil.FindString("T1WL")
+            frm.CboHarga.Text = "T1 O'Brien Plan"
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("96", Exec("select price_plan from master_customer where branch=@p0 and name='T1 Pelanggan'", strgbra).ToString)
+        Finally
+            frm.Close()
+            Exec("delete from master_customer where name='T1 Pelanggan'")
+            Exec("delete from master_product_price_plan where code=96 and name='T1 O''Brien Plan'")
+            Exec("delete from master_sales where code='T1SL'")
+            Exec("delete from master_wilayah where code='T1WL'")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub PelangganMakesTwoNewCustomersOneAfterTheOtherThenEditsOneAndDeletesOne()
         MainWindow()
         Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
@@ -455,6 +505,28 @@ Public Class G1JobsTests
         Finally
             frm.Close()
             Exec("delete from master_wilayah where code='T1W'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub WilayahSavesANewAreaAfterAnEditedOne()
+        Dim frm As FrmWilayah = OpenScreen(Of FrmWilayah)("wilayah")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1W")
+            Typed(frm.TBoxNama, "T1 Wilayah")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdWilayah.ActiveRow = Row(frm.GrdWilayah, 1, "T1W")
+            Typed(frm.TBoxNama, "T1 Wilayah Satu")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            ClickTool(frm, "new")
+            Typed(frm.TBoxKode, "T1X")
+            Typed(frm.TBoxNama, "T1 Wilayah Dua")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Wilayah Satu|T1 Wilayah Dua", Exec("select group_concat(name order by code separator '|') from master_wilayah where branch=@p0 and code in ('T1W','T1X')", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_wilayah where code in ('T1W','T1X')")
         End Try
     End Sub
 
@@ -717,6 +789,72 @@ Public Class G1JobsTests
             Exec("delete from master_customer where code='T1C'")
         End Try
     End Sub
+
+    <Test>
+    Public Sub PelangganNewOnTheHistoryTabAndSaveOnTheUnitTabWithNoCustomerListed()
+        MainWindow()
+        Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
+        Try
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("4")
+            Assert.IsEmpty(ClickTool(frm, "new"))
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("0")
+            frm.BtnUNew.PerformClick()
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("6")
+            Assert.IsEmpty(ClickTool(frm, "save"))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub PelangganEditStampsItsUserAndGroupAndSavesAServiceNumberTypedBack()
+        MainWindow()
+        Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
+        Exec("insert into master_wilayah(branch,code,name) values(@p0,'T1WL','T1 Wilayah')", strgbra)
+        Exec("insert into master_customer(branch,code,name,sales,wilayah,category) values(@p0,'T1C','T1 Pelanggan','T1SL','T1WL',3)", strgbra)
+        Exec("insert into master_customer_sev(branch,cd_cust,jenis,msisdn1,msisdn2) values(@p0,'T1C','2','0812001','0813001')", strgbra)
+        Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
+        Try
+            frm.RbtnT1.Checked = True
+            frm.BtnRefresh.PerformClick()
+            frm.GrdCus.ActiveRow = Row(frm.GrdCus, 1, "T1C")
+            Typed(frm.TBoxNama, "T1 Pelanggan Baru")
+            TypeIn(frm.GrdCusS, 0, 3, "0813009")
+            TypeIn(frm.GrdCusS, 0, 3, "0813001")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Pelanggan Baru|" & TestUser & "|" & strgrp, Exec("select concat(name,'|',user_update,'|',grpu) from master_customer where branch=@p0 and code='T1C'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_customer_sev where cd_cust='T1C'")
+            Exec("delete from master_customer_history where cust='T1C'")
+            Exec("delete from master_customer where code='T1C'")
+            Exec("delete from master_sales where code='T1SL'")
+            Exec("delete from master_wilayah where code='T1WL'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub PelangganImportedMaxUnitsThatFailToSaveLeaveTheStoredOnes()
+        MainWindow()
+        Exec("insert into master_customer(branch,code,name) values(@p0,'T1C','T1 Pelanggan')", strgbra)
+        Exec("insert into master_customer_max_unit(branch,cd_cust,product,qty) values(@p0,'T1C','5',3)", strgbra)
+        Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
+        Try
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("6")
+            ' The sheet lists the same outlet twice, as its import reads it.
+            frm.DtUnitI.Rows.Add(1, "T1C", "0811001", "5", 4D)
+            frm.DtUnitI.Rows.Add(2, "T1C", "0811001", "5", 6D)
+            frm.BtnSave.Visible = True
+            Dim texts As List(Of String) = Messages(Sub() frm.BtnSave.PerformClick())
+            Assert.IsFalse(texts.Any(Function(t) t.Contains("telah disimpan")), String.Join("|", texts))
+            Assert.AreEqual(3D, Exec("select qty from master_customer_max_unit where branch=@p0 and cd_cust='T1C' and product='5'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_customer_max_unit where cd_cust='T1C'")
+            Exec("delete from master_customer where code='T1C'")
+        End Try
+    End Sub
     <Test>
     Public Sub TeamSavesTheSalesmenCheckedAsItsMembers()
         MainWindow()
@@ -761,6 +899,188 @@ Public Class G1JobsTests
             frm.Close()
             Exec("delete from master_customer where code='T1JC'")
             Exec("delete from master_sales where code='T1JS'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub BankSavesANewAccountAfterAnEditedOne()
+        Dim frm As FrmCompanyBank = OpenScreen(Of FrmCompanyBank)("bank")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxNama, "T1 Bank")
+            Typed(frm.TBoxNorek, "T1-001")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdBank.ActiveRow = Row(frm.GrdBank, 2, "T1 Bank")
+            Typed(frm.TBoxNorek, "T1-002")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            ' The cleared form starts a new account, and New after picking a row shows no code.
+            Typed(frm.TBoxNama, "T1 Bank 2")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Bank:T1-002|T1 Bank 2:", Exec("select group_concat(concat(name,':',norek) order by name separator '|') from master_bank where name like 'T1 Bank%'"))
+            frm.GrdBank.ActiveRow = Row(frm.GrdBank, 2, "T1 Bank")
+            frm.BtnUNew.PerformClick()
+            Assert.AreEqual("", frm.TBoxKode.Text)
+        Finally
+            frm.Close()
+            Exec("delete from master_bank where name like 'T1 Bank%'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub LokasiSavesANewLocationAfterAnEditedOne()
+        Dim frm As FrmCompanyLokasi = OpenScreen(Of FrmCompanyLokasi)("lokasi")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1L")
+            Typed(frm.TBoxNama, "T1 Gudang")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdLokasi.ActiveRow = Row(frm.GrdLokasi, 1, "T1L")
+            Typed(frm.TBoxNama, "T1 Gudang Satu")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Typed(frm.TBoxKode, "T1M")
+            Typed(frm.TBoxNama, "T1 Gudang Dua")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Gudang Satu|T1 Gudang Dua", Exec("select group_concat(name order by code separator '|') from master_location where code in ('T1L','T1M')"))
+        Finally
+            frm.Close()
+            Exec("delete from master_location where code in ('T1L','T1M')")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub BagianSavesANewSectionAfterAnEditedOne()
+        Dim frm As FrmCompanyBagian = OpenScreen(Of FrmCompanyBagian)("bagian")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1B")
+            Typed(frm.TBoxNama, "T1 Bagian")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdBagian.ActiveRow = Row(frm.GrdBagian, 1, "T1B")
+            Typed(frm.TBoxNama, "T1 Bagian Satu")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Typed(frm.TBoxKode, "T1C")
+            Typed(frm.TBoxNama, "T1 Bagian Dua")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Bagian Satu|T1 Bagian Dua", Exec("select group_concat(name order by code separator '|') from master_bagian where code in ('T1B','T1C')"))
+            frm.GrdBagian.ActiveRow = Row(frm.GrdBagian, 1, "T1C")
+            frm.BtnUNew.PerformClick()
+            Assert.AreEqual("", frm.TBoxKode.Text)
+        Finally
+            frm.Close()
+            Exec("delete from master_bagian where code in ('T1B','T1C')")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub JabatanSavesANewPositionAfterAnEditedOne()
+        Dim frm As FrmCompanyJabatan = OpenScreen(Of FrmCompanyJabatan)("jabatan")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1J")
+            Typed(frm.TBoxNama, "T1 Jabatan")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdJabatan.ActiveRow = Row(frm.GrdJabatan, 1, "T1J")
+            Typed(frm.TBoxNama, "T1 Jabatan Satu")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Typed(frm.TBoxKode, "T1K")
+            Typed(frm.TBoxNama, "T1 Jabatan Dua")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Jabatan Satu|T1 Jabatan Dua", ExecIn(StrdbPersonalia, "select group_concat(name order by code separator '|') from master_jabatan where code in ('T1J','T1K')"))
+            frm.GrdJabatan.ActiveRow = Row(frm.GrdJabatan, 1, "T1K")
+            frm.BtnUNew.PerformClick()
+            Assert.AreEqual("", frm.TBoxKode.Text)
+        Finally
+            frm.Close()
+            ExecIn(StrdbPersonalia, "delete from master_jabatan where code in ('T1J','T1K')")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub CompanyKeepsWhatWasTypedWhenTheSaveFails()
+        Dim frm As FrmCompany = OpenScreen(Of FrmCompany)("perusahaanid")
+        Try
+            ' The code is taken already, so the insert fails.
+            Typed(frm.TBoxkode, "01")
+            Typed(frm.TBoxNama, "T1 Company")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.IsTrue(texts.Single.Contains("Error code"), String.Join("|", texts))
+            Assert.AreEqual("01|T1 Company", frm.TBoxkode.Text & "|" & frm.TBoxNama.Text)
+            Assert.AreEqual("PT NorneMex", Exec("select name from master_company where code='01'"))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub CabangTurnsABranchIntoADepotThatIsNoLongerAParent()
+        Dim frm As FrmCompanyCab = OpenScreen(Of FrmCompanyCab)("cabang")
+        Try
+            Typed(frm.TBoxkode, "T1K")
+            Typed(frm.TBoxNama, "T1 Cabang")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Typed(frm.TBoxkode, "T1K")
+            PressKey(frm.TBoxkode, Keys.Enter)
+            frm.RBtn2.Checked = True
+            PressKey(frm.RBtn2, Keys.Space)
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("2|01", Exec("select concat(jenis,'|',branch1) from master_branch where code='T1K'"))
+            Assert.IsFalse(frm.DtBra.Select().Any(Function(r) r(1).ToString = "T1K"), "a depot is offered as a parent")
+            ' Loading the depot with its parent changes nothing, so there is nothing to save.
+            Typed(frm.TBoxkode, "T1K")
+            PressKey(frm.TBoxkode, Keys.Enter)
+            Assert.AreEqual("Pusat", frm.CboBra.Text)
+            Assert.IsFalse(ToolItem(frm, "save").Enabled)
+        Finally
+            frm.Close()
+            Exec("delete from master_branch where code='T1K'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub RegionSavesANewRegionAfterAnEditedOne()
+        Dim frm As FrmCompanyRegion = OpenScreen(Of FrmCompanyRegion)("region")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1R")
+            Typed(frm.TBoxNama, "T1 Region")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdRegion.ActiveRow = Row(frm.GrdRegion, 1, "T1R")
+            Typed(frm.TBoxNama, "T1 Region Satu")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Typed(frm.TBoxKode, "T1S")
+            Typed(frm.TBoxNama, "T1 Region Dua")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual("T1 Region Satu|T1 Region Dua", Exec("select group_concat(name order by code separator '|') from master_region where code in ('T1R','T1S')"))
+        Finally
+            frm.Close()
+            Exec("delete from master_region where code in ('T1R','T1S')")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub RegionDeletesTheBranchesOfARegionChosenInTheCombo()
+        Dim frm As FrmCompanyRegion = OpenScreen(Of FrmCompanyRegion)("region")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1R")
+            Typed(frm.TBoxNama, "T1 Region")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("1")
+            ' A region typed that matches none is refused.
+            Dim texts As List(Of String) = Messages(Sub() frm.CboRegion.Text = "T1 tidak ada")
+            Assert.IsEmpty(texts)
+            frm.CboRegion.ActiveRow = frm.CboRegion.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1R")
+            Dim i As Integer = Enumerable.Range(0, frm.ChkLBoxBra.Items.Count).First(Function(n) Strings.Left(frm.ChkLBoxBra.Items(n).ToString, 20).Trim = strgbra)
+            frm.ChkLBoxBra.SetItemChecked(i, True)
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.CboRegion.ActiveRow = frm.CboRegion.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T1R")
+            texts = ClickTool(frm, "delete")
+            Assert.IsTrue(texts.Single.Contains("telah dihapus"), String.Join("|", texts))
+            Assert.AreEqual(0L, Exec("select count(*) from master_region_detail where kd_region='T1R'"))
+        Finally
+            frm.Close()
+            Exec("delete from master_region where code='T1R'")
+            Exec("delete from master_region_detail where kd_region='T1R'")
         End Try
     End Sub
 End Class

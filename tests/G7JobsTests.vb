@@ -87,6 +87,49 @@ Public Class G7JobsTests
         Assert.AreEqual("T7 Aktiva|N|D", ExecIn(StrdbGL, "SELECT CONCAT_WS('|',name,jenis_rek,jenis_sal) FROM master_tabel_rek WHERE code='T7'"))
     End Sub
 
+    ''' <summary>A group or an account whose code is taken is refused and stays on the screen to be corrected.</summary>
+    <Test>
+    Public Sub ChartOfAccountsKeepsAnEntryItFailsToSave()
+        ExecIn(StrdbGL, "INSERT INTO master_tabel_rek (code,name,jenis_rek,jenis_sal) VALUES ('T7','T7 Aktiva','N','D')")
+        ExecIn(StrdbGL, "INSERT INTO master_rek (kd_tbl_rek,code,name) VALUES ('T7','97','T7 Kas')")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLRekening = CType(OpenScreens("MasterGL2", texts).Single, FrmGLRekening)
+        frm.BtnTNew.PerformClick()
+        frm.TBoxTKode.Text = "T7"
+        frm.TBoxTNama.Text = "T7 Harta"
+        texts = ClickTool(frm, frm.TBarM, 1)
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Duplicate"))
+        Assert.AreEqual("T7|T7 Harta", frm.TBoxTKode.Text & "|" & frm.TBoxTNama.Text)
+        frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("1")
+        frm.BtnRNew.PerformClick()
+        frm.CBoRKode.ActiveRow = frm.CBoRKode.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text = "T7")
+        frm.TBoxRNo.Text = "97"
+        frm.TBoxRNama.Text = "T7 Kas Besar"
+        texts = ClickTool(frm, frm.TBarM, 1)
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Duplicate"))
+        Assert.AreEqual("T7|97|T7 Kas Besar", frm.CBoRKode.Text & "|" & frm.TBoxRNo.Text & "|" & frm.TBoxRNama.Text)
+    End Sub
+
+    ''' <summary>A group or a sub-account picked after one of another type shows with save off until an edit.</summary>
+    <Test>
+    Public Sub ChartOfAccountsShowsAPickedEntryWithSaveOff()
+        SeedLedger()
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLRekening = CType(OpenScreens("MasterGL2", texts).Single, FrmGLRekening)
+        ClickTool(frm, frm.TBarM, 0)
+        For Each introw As Integer In {0, 1}
+            frm.GrdTblRek.ActiveRow = frm.GrdTblRek.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(2).Text = {"T7 Aktiva", "T7 Modal"}(introw))
+        Next
+        Assert.AreEqual("Kredit", frm.CBoxTJenis2.Text)
+        Assert.IsFalse(frm.TBarM.Tools(1).SharedProps.Enabled, "group")
+        frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("2")
+        For Each introw As Integer In {0, 1}
+            frm.GrdSRek.ActiveRow = frm.GrdSRek.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(3).Text = {"T7 Kas Kecil", "T7 Laba Berjalan"}(introw))
+        Next
+        Assert.AreEqual("Kredit", frm.CBoxRJenis.Text)
+        Assert.IsFalse(frm.TBarM.Tools(1).SharedProps.Enabled, "sub-account")
+    End Sub
+
     <Test>
     Public Sub JournalVoucherSavesBalancedLines()
         SetPeriod("O")
@@ -231,6 +274,43 @@ Public Class G7JobsTests
     End Sub
 
     <Test>
+    Public Sub ProjectsBanksAndDepartmentsSaveANewRowAfterAnEditedOne()
+        ExecIn(StrdbGL, "INSERT INTO master_proyek (code,name,cab) VALUES ('T7P','T7 proyek','01'),('T7Q','T7 tanpa cabang','')")
+        ExecIn(StrdbGL, "INSERT INTO master_bank (bank,norek) VALUES ('T7 Bank','123')")
+        ExecIn(StrdbGL, "INSERT INTO master_department (code,name) VALUES ('T7D','T7 Gudang')")
+        Dim texts As List(Of String) = Nothing
+        Dim cab As FrmGLCab = CType(OpenScreens("MasterGL1", texts).Single, FrmGLCab)
+        cab.GrdLokasi.ActiveRow = cab.GrdLokasi.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T7P")
+        ' A project with no branch, picked after one with a branch, keeps no branch when renamed.
+        cab.GrdLokasi.ActiveRow = cab.GrdLokasi.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T7Q")
+        cab.TBoxNama.Text = "T7 tanpa cabang lagi"
+        PressKey(cab.TBoxNama, Keys.A)
+        Assert.That(ClickTool(cab, cab.TBarM, 1), Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        cab.TBoxKode.Text = "T7R"
+        cab.TBoxNama.Text = "T7 proyek baru"
+        PressKey(cab.TBoxNama, Keys.A)
+        Assert.That(ClickTool(cab, cab.TBarM, 1), Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Assert.AreEqual("T7P:01|T7Q:|T7R:", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(CONCAT(code,':',cab) ORDER BY code SEPARATOR '|') FROM master_proyek WHERE code LIKE 'T7%'"))
+        Dim bank As FrmGLBank = CType(OpenScreens("MasterGL3", texts).Single, FrmGLBank)
+        bank.GrdBank.ActiveRow = bank.GrdBank.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T7 Bank")
+        ClickTool(bank, bank.TBarM, 0)
+        bank.TBoxNama.Text = "T7 Bank Baru"
+        PressKey(bank.TBoxNama, Keys.A)
+        Assert.That(ClickTool(bank, bank.TBarM, 1), Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Assert.AreEqual(2L, ExecIn(StrdbGL, "SELECT COUNT(*) FROM master_bank WHERE bank LIKE 'T7 Bank%'"))
+        Dim dep As FrmGLDep = CType(OpenScreens("MasterGL4", texts).Single, FrmGLDep)
+        dep.GrdJabatan.ActiveRow = dep.GrdJabatan.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = "T7D")
+        dep.TBoxNama.Text = "T7 Gudang Satu"
+        PressKey(dep.TBoxNama, Keys.A)
+        Assert.That(ClickTool(dep, dep.TBarM, 1), Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        dep.TBoxKode.Text = "T7E"
+        dep.TBoxNama.Text = "T7 Gudang Dua"
+        PressKey(dep.TBoxNama, Keys.A)
+        Assert.That(ClickTool(dep, dep.TBarM, 1), Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
+        Assert.AreEqual("T7 Gudang Satu|T7 Gudang Dua", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(name ORDER BY code SEPARATOR '|') FROM master_department WHERE code LIKE 'T7%'"))
+    End Sub
+
+    <Test>
     Public Sub BankJournalSavesItsLinesAndTotal()
         SetPeriod("O")
         Dim texts As List(Of String) = Nothing
@@ -244,6 +324,47 @@ Public Class G7JobsTests
         Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("telah disimpan"))
         Assert.AreEqual("T7123|2|200.00", ExecIn(StrdbGL, "SELECT CONCAT_WS('|',norek,jenis_jurnal,total) FROM trhjbfa WHERE branch='01' AND Remarks='T7 bank'"))
         Assert.AreEqual("T74100:120.00,T74200:80.00", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(d.norek,':',d.jumlah ORDER BY d.norek) FROM trdjbfa d JOIN trhjbfa h ON d.branch=h.branch AND d.trno=h.trno WHERE h.Remarks='T7 bank'"))
+    End Sub
+
+    <Test>
+    Public Sub JournalVoucherPrintShowsTheBranchsVoucherOnceAndRefusesANumberWithASpace()
+        SeedLedger()
+        ExecIn(StrdbGL, "INSERT INTO trhjvfa (branch,trno,trdate,jenis_jurnal,Remarks,debet,kredit) VALUES ('97','97001',@p0,'1','T7 other branch',70,70)", Now.Date)
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLJurnalVch = CType(OpenScreens("GL2", texts).Single, FrmGLJurnalVch)
+        ClickTool(frm, frm.TBarM, 3)
+        Dim prn As FrmGLJurnalVchPrint = MainWindow().MdiChildren.OfType(Of FrmGLJurnalVchPrint).Single
+        prn.TBoxvNo1.Text = "97001"
+        Messages(Sub() PressKey(prn.TBoxvNo1, Keys.Enter))
+        texts = Messages(Sub() prn.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts)
+        Dim rows As DataRow() = ReportData(prn.CRptV).Tables("dtjurvouc").Select()
+        Assert.AreEqual({"T7 jurnal", "T7 jurnal"}, rows.Select(Function(r) r(11)).ToArray, "the voucher's two lines, not joined to the other branch's voucher of that number")
+        prn.TBoxvNo2.Text = "97 001"
+        texts = Messages(Sub() prn.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts)
+        Assert.AreEqual("No. Jurnal salah input", prn.ErrProv.GetError(prn.TBoxvNo2))
+    End Sub
+
+    <Test>
+    Public Sub BankJournalPrintShowsTheBranchsVoucherOnceAndRefusesANumberWithASpace()
+        ExecIn(StrdbGL, "INSERT INTO trhjbfa (branch,trno,trdate,jenis_jurnal,norek,Remarks,total) VALUES ('01','97002',@p0,'1','197700010001','T7 bank',50),('97','97002',@p0,'1','197700010001','T7 other branch',70)", Now.Date)
+        ExecIn(StrdbGL, "INSERT INTO trdjbfa (branch,trno,norek,jumlah,Remarks) VALUES ('01','97002','497700010001',50,'T7 jasa')")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLJurnalBank = CType(OpenScreens("GL3", texts).Single, FrmGLJurnalBank)
+        ClickTool(frm, frm.TBarM, 3)
+        Dim prn As FrmGLJurnalBankPrint = MainWindow().MdiChildren.OfType(Of FrmGLJurnalBankPrint).Single
+        prn.TBoxBankNo1.Text = "97002"
+        Messages(Sub() PressKey(prn.TBoxBankNo1, Keys.Enter))
+        texts = Messages(Sub() prn.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts)
+        Dim rows As DataRowCollection = ReportData(prn.CRptV).Tables("dtjurbank").Rows
+        Assert.AreEqual(1, rows.Count, "the other branch's voucher of that number is not joined")
+        Assert.AreEqual("T7 bank|Masuk", rows(0)(9) & "|" & rows(0)(7))
+        prn.TBoxBankNo2.Text = "97 002"
+        texts = Messages(Sub() prn.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts)
+        Assert.AreEqual("No. Jurnal salah input", prn.ErrProv.GetError(prn.TBoxBankNo2))
     End Sub
 
     <Test>
@@ -291,6 +412,19 @@ Public Class G7JobsTests
         Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Closing Selesai"))
         Assert.AreEqual("C", ExecIn(StrdbGL, "SELECT status FROM master_periode WHERE branch='01' AND `year`=@p0 AND `month`=@p1", Now.Year, Now.Month))
         Assert.AreEqual("197700010001 1300.00/0.00;397700010001 0.00/300.00", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(norek,' ',debet,'/',kredit ORDER BY norek SEPARATOR ';') FROM saldo_rekening WHERE period=@p0 AND norek IN ('197700010001','397700010001')", New Date(Now.Year, Now.Month, 1).AddMonths(1)), "the cash and the month's profit open the next month")
+    End Sub
+
+    <Test>
+    Public Sub MonthClosingCarriesTheOnlyAccountsBalance()
+        SetPeriod("O")
+        SeedLedger()
+        ExecIn(StrdbGL, "DELETE FROM trdjvfa WHERE norek LIKE '_977%'")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmClosingGL = CType(OpenScreens("GL4", texts).Single, FrmClosingGL)
+        frm.CboPeriode.ActiveRow = frm.CboPeriode.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Value = Now.Year AndAlso r.Cells(2).Value = Now.Month)
+        texts = AnsweringYes(Sub() frm.BtnOk.PerformClick())
+        Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Closing Selesai"))
+        Assert.AreEqual("197700010001 1000.00/0.00", ExecIn(StrdbGL, "SELECT GROUP_CONCAT(norek,' ',debet,'/',kredit ORDER BY norek SEPARATOR ';') FROM saldo_rekening WHERE period=@p0", New Date(Now.Year, Now.Month, 1).AddMonths(1)), "a month with one account's opening balance carries it")
     End Sub
 
     <Test>
