@@ -136,9 +136,7 @@ Partial Public Class FrmClosing
         Catch ex As Exception
             MessageBox.Show("Closing Gagal,Error code " + ex.Message)
             MyConn3.Close()
-            CboPeriode.ActiveRow.Cells(5).Value = "O"
-            BtnOk.Enabled = True
-            BtnExit.Enabled = True
+            PBatalClosing()
             Exit Sub
         End Try
         MyConn3.Close()
@@ -152,16 +150,14 @@ Partial Public Class FrmClosing
         ' "-" & month with the month unpadded, so it ends in "-3" for month 3.
         While PTransferData_all("BEFORE-" & CboPeriode.ActiveRow.Cells(1).Value & "-" & CboPeriode.ActiveRow.Cells(2).Value) = False
             If MessageBox.Show("Transfer Data Ke HO gagal, ulangi?", "Closing", MessageBoxButtons.RetryCancel) = Windows.Forms.DialogResult.Cancel Then
-                CboPeriode.ActiveRow.Cells(5).Value = "O"
-                BtnOk.Enabled = True
-                BtnExit.Enabled = True
+                PBatalClosing()
                 Exit Sub
             End If
         End While
         Application.DoEvents()
         Label3.Text = "Hitung Penjualan Canvasser sebelum Closing ...On Progress"
         Label3.Refresh()
-        ' The canvasser sales computation follows the same retry rule.
+        ' The canvasser sales computation is repeated until it returns True.
         While PHit_Canvasser(CboPeriode.ActiveRow.Cells(1).Value, CboPeriode.ActiveRow.Cells(2).Value) = False
         End While
         Application.DoEvents()
@@ -172,9 +168,7 @@ Partial Public Class FrmClosing
         ' True.
         While Hapus_Backup() = False
             If MessageBox.Show("Initial Data Backup gagal, ulangi?", "Closing", MessageBoxButtons.RetryCancel) = Windows.Forms.DialogResult.Cancel Then
-                CboPeriode.ActiveRow.Cells(5).Value = "O"
-                BtnOk.Enabled = True
-                BtnExit.Enabled = True
+                PBatalClosing()
                 Exit Sub
             End If
         End While
@@ -1301,5 +1295,15 @@ Partial Public Class FrmClosing
         BtnOk.Enabled = True
         BtnExit.Enabled = True
         Me.Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>
+    ''' Undoes the start of BtnOk_Click when the closing stops early: the period shows "O" again and
+    ''' both buttons are enabled.
+    ''' </summary>
+    Private Sub PBatalClosing()
+        CboPeriode.ActiveRow.Cells(5).Value = "O"
+        BtnOk.Enabled = True
+        BtnExit.Enabled = True
     End Sub
 End Class
