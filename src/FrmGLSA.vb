@@ -450,6 +450,27 @@ Public Class FrmGLSA
             If GrdTblRek.ActiveRow.Cells(5).Text.ToLower = "saldo anggaran bulanan" Then
                 RBtn2.Checked = True
             End If
+            OldStrdst = ""
+            mycn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbGL)
+            Try
+                mycn.Open()
+                myCommand = New MySqlCommand("select `dst` from `trhsafa` where `branch`=@branch" &
+                    " AND date_format(`period`,'%Y%m')=@period and `jenis_sa`=@jenis and `norek`=@norek", mycn)
+                myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
+                myCommand.Parameters.AddWithValue("@period", DtpTgl.Value.ToString("yyyyMM"))
+                myCommand.Parameters.AddWithValue("@jenis", If(RBtn2.Checked, "2", "1"))
+                myCommand.Parameters.AddWithValue("@norek", CBoRKode.Text.Replace("-", ""))
+                Dim objdst As Object = myCommand.ExecuteScalar()
+                OldStrdst = If(objdst Is Nothing OrElse IsDBNull(objdst), "", objdst.ToString)
+            Catch myerror As Exception
+                MessageBox.Show("Error code: " & myerror.Message.ToString)
+            Finally
+                mycn.Close()
+            End Try
+            ' Setting the account above already enabled Save, so a locked row turns it off again.
+            If OldStrdst = "006" Then
+                TBarM.Tools(1).SharedProps.Enabled = False
+            End If
             ' Clearing boobaru switches Save from INSERT to UPDATE. Type, account and period are
             ' locked below because they form the WHERE key of the update and delete, and changing
             ' them would target a different row.
