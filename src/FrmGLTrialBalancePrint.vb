@@ -294,7 +294,16 @@ Public Class FrmGLTrialBalancePrint
                 ' A fixed 14-digit yyyyMMddHHmmss string sorts in time order as text.
                 drjur(15) = tglEdit.ToString("yyyyMMddHHmmss")
 
-                rptdsGL.Tables("DtJurTrx").Rows.Add(drjur)
+                irw = 0
+                For Each n In rptdsGL.Tables("DtJurTrx").Select("subrek='" & drjur(2).ToString.Trim & "'", "subrek")
+                    n(13) = n(13) + drjur(13)
+                    n(17) = n(17) + drjur(17)
+                    irw = 1
+                    Exit For
+                Next
+                If irw = 0 Then
+                    rptdsGL.Tables("DtJurTrx").Rows.Add(drjur)
+                End If
             End While
 
             MySqlDtr.Close()
@@ -361,11 +370,11 @@ Public Class FrmGLTrialBalancePrint
 
                     DCBLS = drjur1(16).ToString.Trim
                     If DCBLS = "D" Then
-                        drjur1(13) = drjur1(13) + (balsl - Kredit)
-                        drjur1(17) = drjur1(17) + (balsl - Kredit)
+                        n(13) = n(13) + (balsl - Kredit)
+                        n(17) = n(17) + (balsl - Kredit)
                     ElseIf DCBLS = "K" Then
-                        drjur1(13) = drjur1(13) + (Kredit - balsl)
-                        drjur1(17) = drjur1(17) + (Kredit - balsl)
+                        n(13) = n(13) + (Kredit - balsl)
+                        n(17) = n(17) + (Kredit - balsl)
                     End If
                     irw = 1
                     Exit For
@@ -451,12 +460,14 @@ Public Class FrmGLTrialBalancePrint
 
 
                 ' Because the range starts on day 1 of the start month, entries earlier in that
-                ' month than the chosen start day are read too. Only those entries also feed
-                ' column 17. The yyyyMMdd strings compare correctly as text because both sides are
-                ' fixed-width digits.
+                ' month than the chosen start day are read too. Only those entries feed column 17,
+                ' and their debit and credit are cleared so they count once. The yyyyMMdd strings
+                ' compare correctly as text because both sides are fixed-width digits.
                 If Format(tglDr, "yyyyMMdd").ToString < Format(DTPTgl1.Value, "yyyyMMdd").ToString Then
 
                     drjur2(17) = drjur2(13)
+                    drjur2(8) = 0
+                    drjur2(9) = 0
 
                 End If
 
@@ -566,6 +577,8 @@ Public Class FrmGLTrialBalancePrint
 
                 If Format(tglDr, "yyyyMMdd").ToString < Format(DTPTgl1.Value, "yyyyMMdd").ToString Then
                     drjur3(17) = drjur3(13)
+                    drjur3(8) = 0
+                    drjur3(9) = 0
 
                 End If
 
@@ -660,6 +673,8 @@ Public Class FrmGLTrialBalancePrint
 
                 If Format(tglDr, "yyyyMMdd").ToString < Format(DTPTgl1.Value, "yyyyMMdd").ToString Then
                     drjur4(17) = drjur4(13)
+                    drjur4(8) = 0
+                    drjur4(9) = 0
 
                 End If
                 irw = 0
