@@ -9,7 +9,7 @@ Partial Public Class FrmGaji
     Private Sub GrdFormal_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles GrdFormal.InitializeRow
         ' Only odd-indexed rows get the beige shade, which gives alternating row colours.
         If e.Row.Index Mod 2 = 1 Then
-            e.Row.CellAppearance.BackColor2 = Color.Beige
+            e.Row.CellAppearance.BackColor = Color.Beige
             e.Row.CellAppearance.BackGradientStyle = 0
         End If
     End Sub
@@ -108,7 +108,7 @@ Partial Public Class FrmGaji
     End Sub
     'posisi pada gaji tambahan --------------------------------------------------------------------------------
     Private Sub TreeGjTbh_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TreeGjTbh.KeyUp
-        If TreeGjTbh.ActiveNode.Key <> Nothing Then
+        If TreeGjTbh.ActiveNode IsNot Nothing AndAlso TreeGjTbh.ActiveNode.Key <> Nothing Then
             If e.KeyCode = 46 Then
                 Dim stitle As String = "Konfirmasi Hapus"
                 Dim smsg As String = "Ingin menghapus data ini "
@@ -287,7 +287,7 @@ Partial Public Class FrmGaji
         End If
     End Sub
     Private Sub CBoHitGjKar_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBoHitGjKar.SelectedValueChanged
-        If CBoHitGjKar.Text <> "" And CBoHitGjPeriod.Text <> "" Then
+        If CBoHitGjKar.Text <> "" AndAlso CBoHitGjPeriod.Text <> "" AndAlso CBoHitGjPeriod.ActiveRow.Cells(5).Value <= Now.Date AndAlso CBoHitGjPeriod.ActiveRow.Cells(6).Text.Trim = "" Then
             BtnHitGjHitung.Enabled = True
         End If
     End Sub
@@ -425,9 +425,9 @@ Partial Public Class FrmGaji
                 mydr.Close()
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
-            ' Reached even when the update or reload failed, because the Catch above swallows the
+            ' Reached even when the update or reload failed, after the Catch above reports the
             ' error.
             mycn.Close()
 
