@@ -264,7 +264,7 @@ Partial Public Class FrmGaji
                             dgj1(5) = 1
                             dgj1(7) = dgj(3)
                             dgj1(6) = dgj(1)
-                            dgj1(8) = dgj(2)
+                            dgj1(8) = dgj(4)
                             dtgaji.Tables("DtSlip").Rows.Add(dgj1)
                         End If
                         ada = False
@@ -281,7 +281,7 @@ Partial Public Class FrmGaji
                             dgj1(5) = 2
                             dgj1(7) -= dgj(3)
                             dgj1(6) = dgj(1)
-                            dgj1(8) = dgj(2)
+                            dgj1(8) = dgj(4)
                             dtgaji.Tables("DtSlip").Rows.Add(dgj1)
                         End If
                     Next
@@ -298,8 +298,9 @@ Partial Public Class FrmGaji
                     "\" & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Now.TimeOfDay.Seconds, 2)
                 cr.SetDataSource(dtgaji)
                 cr.SetParameterValue("strprinted", strprt)
-                ' One copy, collated, page 1 to page 1 only.
-                cr.PrintToPrinter(1, True, 1, 1)
+                ' One copy, collated, all pages.
+                cr.PrintToPrinter(1, True, 0, 0)
+                cr.Dispose()
             Else
                 MessageBox.Show("Data tidak ada")
             End If
