@@ -381,7 +381,7 @@ Partial Public Class FrmGaji
             Do While myrdr.Read
                 StrCode = IIf(IsDBNull(myrdr("cd_kom")) = True, "", myrdr("cd_kom"))
                 StrFaktor = IIf(IsDBNull(myrdr("kom_faktor")) = True, "", myrdr("kom_faktor"))
-                intGjGjJlh = IIf(IsDBNull(myrdr.GetInt32("nilai")) = True, 0, myrdr.GetInt32("nilai"))
+                intGjGjJlh = If(IsDBNull(myrdr("nilai")) = True, 0, myrdr.GetInt32("nilai"))
                 dtgjgjtgl = myrdr.GetDateTime("dt_efective")
                 StrStatus = ""
                 ' Dates are shown as MM-dd-yyyy.
