@@ -68,10 +68,10 @@ Partial Public Class FrmGaji
 
                 vbplus_min = Microsoft.VisualBasic.IIf(IsDBNull(myReader("cd_kom")), "", myReader("cd_kom"))
                 vbkode = Microsoft.VisualBasic.IIf(IsDBNull(myReader("kom_faktor")), "", myReader("kom_faktor"))
-                vbtotal = Microsoft.VisualBasic.IIf(IsDBNull(myReader.GetInt32("total")), 0, myReader.GetInt32("total"))
-                vbharibayar = Microsoft.VisualBasic.IIf(IsDBNull(myReader.GetInt32("hari_bayar")), 0, myReader.GetInt32("hari_bayar"))
-                vbtahun = Microsoft.VisualBasic.IIf(IsDBNull(myReader.GetInt32("year")), 0, myReader.GetInt32("year"))
-                vbbulan = Microsoft.VisualBasic.IIf(IsDBNull(myReader.GetInt32("month")), 0, myReader.GetInt32("month"))
+                vbtotal = If(IsDBNull(myReader("total")), 0, myReader.GetInt32("total"))
+                vbharibayar = If(IsDBNull(myReader("hari_bayar")), 0, myReader.GetInt32("hari_bayar"))
+                vbtahun = If(IsDBNull(myReader("year")), 0, myReader.GetInt32("year"))
+                vbbulan = If(IsDBNull(myReader("month")), 0, myReader.GetInt32("month"))
                 vbket = Microsoft.VisualBasic.IIf(IsDBNull(myReader("keterangan")), "", myReader("keterangan"))
                 vbnamakom = ""
                 ' This is reset on every row. A NULL tgl_thr makes the Date cast throw, so the
@@ -243,7 +243,7 @@ Partial Public Class FrmGaji
             End While
             myReader.Close()
             '---------------------------tampilkan subtotal yang terakhir
-            If lcekisi And vkunciKODENO <> "" And vSubTotal_Aktual > 0 Then
+            If lcekisi And vkunciKODENO <> "" Then
                 For Each NodeIsi In TreeGjByr.Nodes
                     With NodeIsi
                         If vkunciKODENO = .Key Then
@@ -293,9 +293,9 @@ Partial Public Class FrmGaji
         End Try
         TreeGjHutang.Nodes.Clear()
         mycn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbPersonalia)
-        ' There is no ORDER BY, so rows arrive in server order. If years interleave, a folder
-        ' gets one TOTAL appended per run of its rows, and each covers only that run.
-        mySQL = "select distinct `tgl`,`jlh_bayar`,`dt_byr`,`no_tunda`,`tunda_tgl` from `trhsppfb` where `branch`=@branch and `nik`=@nik"
+        ' Rows are sorted by tgl, so each year's rows arrive together and its folder gets
+        ' one TOTAL covering the whole year.
+        mySQL = "select distinct `tgl`,`jlh_bayar`,`dt_byr`,`no_tunda`,`tunda_tgl` from `trhsppfb` where `branch`=@branch and `nik`=@nik ORDER BY `tgl`"
 
         Dim vbtgl As Date
         Dim vbtgl2 As Date
@@ -330,7 +330,7 @@ Partial Public Class FrmGaji
             vkunci = ""
             While myReader.Read()
 
-                vbjlhbyr = Microsoft.VisualBasic.IIf(IsDBNull(myReader.GetInt32("jlh_bayar")), 0, myReader.GetInt32("jlh_bayar"))
+                vbjlhbyr = If(IsDBNull(myReader("jlh_bayar")), 0, myReader.GetInt32("jlh_bayar"))
                 ' tgl has no NULL guard. A NULL here throws and ends the whole load through
                 ' the outer Catch.
                 vbtgl = myReader.GetDateTime("tgl")
