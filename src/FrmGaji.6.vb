@@ -36,10 +36,10 @@ Partial Public Class FrmGaji
             Me.myCommand.Parameters.AddWithValue("@nik", strnik)
             Objek = Me.myCommand.ExecuteReader
             While Objek.Read
-                intThn = IIf(IsDBNull(Objek.GetInt32("year")), 0, Objek.GetInt32("year"))
-                intBln = IIf(IsDBNull(Objek.GetInt32("month")), 0, Objek.GetInt32("month"))
+                intThn = IIf(IsDBNull(Objek.Item("year")), 0, Objek.Item("year"))
+                intBln = IIf(IsDBNull(Objek.Item("month")), 0, Objek.Item("month"))
                 StrCariKode = IIf(IsDBNull(Objek.Item("cd_kom")), "", Objek.Item("cd_kom"))
-                IntJmlh = IIf(IsDBNull(Objek.GetInt32("total")), 0, Objek.GetInt32("total"))
+                IntJmlh = IIf(IsDBNull(Objek.Item("total")), 0, Objek.Item("total"))
                 strketerangan = IIf(IsDBNull(Objek.Item("keterangan")), "", Objek.Item("keterangan"))
                 Try
                     ' A null or unreadable tgl_thr makes CDate throw. The catch then leaves the
@@ -132,16 +132,16 @@ Partial Public Class FrmGaji
             SqlCommand.Parameters.AddWithValue("@nik", strnik)
             Objek = SqlCommand.ExecuteReader
             While Objek.Read
-                intThn = IIf(IsDBNull(Objek.GetInt16("tahun")), 0, Objek.GetInt16("tahun"))
-                intBln = IIf(IsDBNull(Objek.GetInt16("bulan")), 0, Objek.GetInt16("bulan"))
-                intHadir = IIf(IsDBNull(Objek.GetInt16("jhadir")), 0, Objek.GetInt16("jhadir"))
-                intSakit = IIf(IsDBNull(Objek.GetInt16("jsakit")), 0, Objek.GetInt16("jsakit"))
-                intIjin = IIf(IsDBNull(Objek.GetInt16("jijin")), 0, Objek.GetInt16("jijin"))
-                intAlpa = IIf(IsDBNull(Objek.GetInt16("jalpa")), 0, Objek.GetInt16("jalpa"))
-                intLambat = IIf(IsDBNull(Objek.GetInt16("jlambat")), 0, Objek.GetInt16("jlambat"))
-                intdinas = IIf(IsDBNull(Objek.GetInt16("jdinas")), 0, Objek.GetInt16("jdinas"))
-                intCuti = IIf(IsDBNull(Objek.GetInt16("jcuti")), 0, Objek.GetInt16("jcuti"))
-                intCutiMelahirkan = IIf(IsDBNull(Objek.GetInt16("jcutim")), 0, Objek.GetInt16("jcutim"))
+                intThn = IIf(IsDBNull(Objek.Item("tahun")), 0, Objek.Item("tahun"))
+                intBln = IIf(IsDBNull(Objek.Item("bulan")), 0, Objek.Item("bulan"))
+                intHadir = IIf(IsDBNull(Objek.Item("jhadir")), 0, Objek.Item("jhadir"))
+                intSakit = IIf(IsDBNull(Objek.Item("jsakit")), 0, Objek.Item("jsakit"))
+                intIjin = IIf(IsDBNull(Objek.Item("jijin")), 0, Objek.Item("jijin"))
+                intAlpa = IIf(IsDBNull(Objek.Item("jalpa")), 0, Objek.Item("jalpa"))
+                intLambat = IIf(IsDBNull(Objek.Item("jlambat")), 0, Objek.Item("jlambat"))
+                intdinas = IIf(IsDBNull(Objek.Item("jdinas")), 0, Objek.Item("jdinas"))
+                intCuti = IIf(IsDBNull(Objek.Item("jcuti")), 0, Objek.Item("jcuti"))
+                intCutiMelahirkan = IIf(IsDBNull(Objek.Item("jcutim")), 0, Objek.Item("jcutim"))
                 ' Each month name takes 9 characters, so month n starts at (n - 1) * 9 + 1. For
                 ' example, month 3 starts at 19 and gives "Maret 2023". A month above 12 gives an
                 ' empty name.
@@ -416,10 +416,10 @@ Partial Public Class FrmGaji
             End If
             strNamaKom = ""
             If strstat = "D" Then
-                ' The message uses the component-name box, not the salary entry fields.
-                MessageBox.Show(Me.TBoxSetKompNama.Text.Trim & " telah dihapus ")
+                ' The message uses the component code of the salary entry.
+                MessageBox.Show(CBoGjGjKd.Text.Trim & " telah dihapus ")
             Else
-                MessageBox.Show(Me.TBoxSetKompNama.Text.Trim & " telah disimpan ")
+                MessageBox.Show(CBoGjGjKd.Text.Trim & " telah disimpan ")
             End If
         Catch ex As Exception
             MessageBox.Show("Error code: " & ex.Message.ToString)
