@@ -19,30 +19,40 @@ Partial Public Class FrmGaji
         Dim KBagian As String = ""
         Dim Tahun As String
         Dim Bln As String
-        ' Each lookup swallows its error, so a combo or grid with no active row leaves an empty
-        ' branch, nik or kom_faktor in the statement.
+        ' Each lookup that fails marks bolCls, and a new row is then not inserted with an empty
+        ' branch, nik or kom_faktor.
         Try
             Cabang = CType(CboBra.ActiveRow.Cells(1).Text, String)
         Catch ex As Exception
-
+            bolCls = True
         End Try
         Try
 
             KryID = CType(GrdFormal.ActiveRow.Cells(4).Value, String)
         Catch ex As Exception
-
+            bolCls = True
         End Try
         Try
             KBagian = CType(CBoGjTbhKd.ActiveRow.Cells(2).Value, String)
         Catch ex As Exception
-
+            bolCls = True
         End Try
+        If bolCls AndAlso boobaru AndAlso strstat <> "D" Then
+            MessageBox.Show("Error code: karyawan, cabang atau kode belum dipilih")
+            Me.Cursor = System.Windows.Forms.Cursors.Default
+            Call PClear()
+            Exit Sub
+        End If
         ' The period text must be yyyyMM, e.g. "202404" gives year "2024" and month "04".
         Tahun = Strings.Left(CBoGjTbhPeriod.Text, 4)
         Bln = Mid(CBoGjTbhPeriod.Text, 5, 2)
-        ' A non-numeric code throws here, outside the Try, so no message is shown and the fields
-        ' are not cleared.
-        Kode = Integer.Parse(CBoGjTbhKd.Text)
+        ' A non-numeric code stops the save here with a message, and the fields are cleared.
+        If Not Integer.TryParse(CBoGjTbhKd.Text, Kode) Then
+            MessageBox.Show("Error code: kode tidak valid")
+            Me.Cursor = System.Windows.Forms.Cursors.Default
+            Call PClear()
+            Exit Sub
+        End If
         mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
         Try
             mycn.Open()
