@@ -35,8 +35,7 @@ Partial Public Class FrmGaji
             End Try
         End If
 
-        ' If no period row is active, year and month stay 0 and the dates keep the Date default.
-        ' The procedure below still runs with them.
+        ' If no period row is active, a message is shown and the calculation does not start.
         Try
             ' The period key is the year followed by the two-digit month: month 3 becomes "003"
             ' and Right keeps "03".
@@ -47,6 +46,8 @@ Partial Public Class FrmGaji
             dtfrom = CBoHitGjPeriod.ActiveRow.Cells(3).Value
             dtto = CBoHitGjPeriod.ActiveRow.Cells(4).Value
         Catch ex As Exception
+            MessageBox.Show("Periode hitung gaji belum dipilih atau tidak valid, Error code " & ex.Message)
+            Exit Sub
         End Try
 
         Me.Cursor = Cursors.WaitCursor
@@ -186,7 +187,7 @@ Partial Public Class FrmGaji
                 mycommandm.Fill(dsdm, "Mytable")
 
                 mycn2 = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
-                ' Any failure in reading or inserting is swallowed without a message. The
+                ' Any failure in reading or inserting is shown in a message. The
                 ' connection is closed afterwards either way.
                 Try
                     mycn2.Open()
@@ -242,6 +243,7 @@ Partial Public Class FrmGaji
                         myCommand.ExecuteNonQuery()
                     End If
                 Catch ex As Exception
+                    MessageBox.Show("Error insert kpi mu, Error code " & ex.Message)
                 End Try
                 mycn2.Close()
             End If
