@@ -297,9 +297,9 @@ Partial Public Class FrmGaji
             ' The amount is read from the displayed text, characters 23-32.
             strJlh = Microsoft.VisualBasic.Strings.Mid(TreeGjGj.ActiveNode.Text, 23, 10)
 
-            ' Rebuilt as MM/dd/yyyy, e.g. "20240315" becomes "03/15/2024". CDate parses it with
-            ' the current culture, so it must accept month-first dates.
-            DTPGjGjTgl.Value = CDate(Microsoft.VisualBasic.Strings.Mid(strSTgl, 5, 2) + "/" + Microsoft.VisualBasic.Strings.Right(strSTgl, 2) + "/" + Microsoft.VisualBasic.Strings.Left(strSTgl, 4))
+            ' Parsed from the yyyyMMdd text with the invariant culture, e.g. "20240315" becomes
+            ' 15 March 2024, whatever the machine's date settings.
+            DTPGjGjTgl.Value = DateTime.ParseExact(strSTgl, "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
             TBoxGjGjJlh.Value = CDec(strJlh)
 
             CBoGjGjKd.Text = strKd.Trim
@@ -308,6 +308,8 @@ Partial Public Class FrmGaji
             ' Save disabled until something is edited.
             OldDtGjGjtgl = DTPGjGjTgl.Value
             OldIntGjGjJlh = TBoxGjGjJlh.Value
+            OldStrGjGjKd = CBoGjGjKd.Text.Trim
+            BtnGjGjSimpan.Enabled = False
 
             CBoGjGjKd.Focus()
         End If
@@ -372,6 +374,7 @@ Partial Public Class FrmGaji
                             myCommand.Parameters.AddWithValue("?year", Strthn)
                             myCommand.Parameters.AddWithValue("?month", StrBulan)
                             myCommand.ExecuteNonQuery()
+                            TreeGjByr.ActiveNode.Remove()
 
                             MessageBox.Show("Pembayaran telah dihapus ")
 
@@ -381,7 +384,6 @@ Partial Public Class FrmGaji
                         mycn.Close()
                     End If
 
-                    TreeGjByr.ActiveNode.Remove()
                 End If
 
             End If
@@ -412,7 +414,7 @@ Partial Public Class FrmGaji
     End Sub
 
     Private Sub RBtnSetKompFak1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBtnSetKompFak1.Click
-        If OldStrSetKomFak <> "1" Then
+        If OldStrSetKomFak <> "+" Then
             If boobaru Then
                 If intCreate = 1 Then
                     TBarM.Tools(1).SharedProps.Enabled = True
@@ -427,7 +429,7 @@ Partial Public Class FrmGaji
     End Sub
 
     Private Sub RBtnSetKompFak2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBtnSetKompFak2.Click
-        If OldStrSetKomFak <> "2" Then
+        If OldStrSetKomFak <> "-" Then
             If boobaru Then
                 If intCreate = 1 Then
                     TBarM.Tools(1).SharedProps.Enabled = True
@@ -442,7 +444,7 @@ Partial Public Class FrmGaji
     End Sub
 
     Private Sub RBtnSetKompSta1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBtnSetKompSta1.Click
-        If OldStrSETKomStat <> "1" Then
+        If OldStrSETKomStat <> "A" Then
             If boobaru Then
                 If intCreate = 1 Then
                     TBarM.Tools(1).SharedProps.Enabled = True
@@ -457,7 +459,7 @@ Partial Public Class FrmGaji
     End Sub
 
     Private Sub RBtnSetKompSta2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBtnSetKompSta2.Click
-        If OldStrSETKomStat <> "2" Then
+        If OldStrSETKomStat <> "N" Then
             If boobaru Then
                 If intCreate = 1 Then
                     TBarM.Tools(1).SharedProps.Enabled = True
@@ -471,8 +473,8 @@ Partial Public Class FrmGaji
 
     End Sub
     Private Sub CBoxSetKomp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBoxSetKomp.Click
-        ' Each of these three boxes yields "1", "2" or "3" when checked, or "" when unchecked.
-        Dim stha As String = IIf(CBoxSetKomp.Checked = True, "1", "")
+        ' Each of these three boxes yields its day tag "Harian ", "Harian1" or "Harian2" when checked, or "" when unchecked.
+        Dim stha As String = IIf(CBoxSetKomp.Checked = True, "Harian ", "")
         ' Checking one clears the other two, keeping them mutually exclusive. CBoxSetKomp3 and
         ' CBoxSetKomp4 are not touched.
         If CBoxSetKomp.Checked = True Then
@@ -495,7 +497,7 @@ Partial Public Class FrmGaji
     End Sub
 
     Private Sub CBoxSetKomp1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBoxSetKomp1.Click
-        Dim stha As String = IIf(CBoxSetKomp1.Checked = True, "2", "")
+        Dim stha As String = IIf(CBoxSetKomp1.Checked = True, "Harian1", "")
         If CBoxSetKomp1.Checked = True Then
             CBoxSetKomp.Checked = False
             CBoxSetKomp2.Checked = False
@@ -515,7 +517,7 @@ Partial Public Class FrmGaji
     End Sub
 
     Private Sub CBoxSetKomp2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBoxSetKomp2.Click
-        Dim stha As String = IIf(CBoxSetKomp2.Checked = True, "3", "")
+        Dim stha As String = IIf(CBoxSetKomp2.Checked = True, "Harian2", "")
         If CBoxSetKomp2.Checked = True Then
             CBoxSetKomp.Checked = False
             CBoxSetKomp1.Checked = False
