@@ -311,12 +311,13 @@ Public Class FrmGajiPajak
                 mycn.Open()
                 For Each delRow As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
                 nik = delRow.Cells(1).Value.ToString.Trim
-                mySQL = "DELETE FROM `krwn_sal_byr_pjk` WHERE `branch`=@branch and `year`=@year and `month`=@month and `nik`=@nik"
+                mySQL = "DELETE FROM `krwn_sal_byr_pjk` WHERE `branch`=@branch and `year`=@year and `month`=@month and `cd_kom`=@kom and `nik`=@nik"
                 myCommand = New MySqlCommand(mySQL, mycn)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 myCommand.Parameters.AddWithValue("@year", Strings.Left(CBoGjPeriod.Text, 4))
                 myCommand.Parameters.AddWithValue("@month", Strings.Right(CBoGjPeriod.Text, 2))
                 myCommand.Parameters.AddWithValue("@nik", nik)
+                myCommand.Parameters.AddWithValue("@kom", CBoGjKd.ActiveRow.Cells(1).Text.Trim)
                 myCommand.ExecuteNonQuery()
                 Next
             Catch ex As Exception
