@@ -257,7 +257,7 @@ Public Class FrmGajiPajakPrint
             Dtkomp.Rows.Clear()
             mySQL = "select nama, code from master_komponen_sal  where branch=@branch order by nama "
             myCommand = New MySqlCommand(mySQL, mycn)
-            myCommand.Parameters.AddWithValue("@branch", strgbra)
+            myCommand.Parameters.AddWithValue("@branch", strg)
             MyRead = myCommand.ExecuteReader()
             While MyRead.Read
                 drow = Dtkomp.NewRow
