@@ -62,7 +62,7 @@ Partial Public Class FrmGajiPrint
             Dtkomp.Rows.Clear()
             mySQL = "select nama, code from master_komponen_sal  where branch=@branch order by nama "
             myCommand = New MySqlCommand(mySQL, MyCnP)
-            myCommand.Parameters.AddWithValue("@branch", strgbra)
+            myCommand.Parameters.AddWithValue("@branch", mybranch)
             dr = myCommand.ExecuteReader
             While dr.Read
                 With Dtkomp
@@ -169,7 +169,7 @@ Partial Public Class FrmGajiPrint
                 ' Each month abbreviation sits in a 3-character slot, starting at (month-1)*3+1.
                 ' For example, month 3 starts at 7 and gives "Mar", producing "Periode : Jan 2024
                 ' s/d Mar 2024".
-                monthfromthn = "Periode : " & Mid("JanFebMarAprMeiJunJulAguSepOktNovDes", (frommonth - 1) * 3 + 1, 3) & " " & FromYear & " s/d " & Mid("JanFebMarAprMeiJunJulAguSepOktNovDes", (tomonth - 1) * 3 + 1, 3) & " " & ToYear
+                monthfromthn = "Periode : " & If(frommonth > 0, Mid("JanFebMarAprMeiJunJulAguSepOktNovDes", (frommonth - 1) * 3 + 1, 3), "") & " " & FromYear & " s/d " & If(tomonth > 0, Mid("JanFebMarAprMeiJunJulAguSepOktNovDes", (tomonth - 1) * 3 + 1, 3), "") & " " & ToYear
                 RptFrmp1.SetParameterValue("strprinted", strprinted)
                 RptFrmp1.SetParameterValue("strperiode", monthfromthn)
                 CRptV.Visible = True
@@ -290,7 +290,7 @@ Partial Public Class FrmGajiPrint
             Catch ex As Exception
 
             End Try
-            monthfromthn = Mid("JanFebMarAprMeiJunJulAguSepOktNovDes", (frommonth - 1) * 3 + 1, 3) & " " & FromYear
+            monthfromthn = If(frommonth > 0, Mid("JanFebMarAprMeiJunJulAguSepOktNovDes", (frommonth - 1) * 3 + 1, 3), "") & " " & FromYear
             Dim RptFrmpjk2 As New RptFrmGajiG2
             strprintedpjk2 = "Printed by: " & strusr.ToUpper.Trim & "\" & Year(Now) & Strings.Right("00" & Month(Now), 2) & Strings.Right("00" & Now.Day, 2) & "\" & Strings.Right("00" & Now.TimeOfDay.Hours, 2) & Strings.Right("00" & Now.TimeOfDay.Minutes, 2) & Strings.Right("00" & Now.TimeOfDay.Seconds, 2)
             RptFrmpjk2.SetDataSource(DSPayroll1)
