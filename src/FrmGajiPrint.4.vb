@@ -123,6 +123,7 @@ Partial Public Class FrmGajiPrint
                         DtRw(4) = DtRw(4) & ")"
                     End If
 
+                    DtRw(5) = 0
                     If MySimbol = "+" Then DtRw(5) += MyNilai
                     If MySimbol = "-" Then DtRw(5) -= MyNilai
                     DSPayroll1.Tables("dtgaji").Rows.Add(DtRw)
