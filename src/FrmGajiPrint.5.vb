@@ -211,7 +211,7 @@ Partial Public Class FrmGajiPrint
                 StrNama = IIf(IsDBNull(myReader.Item("namek")) = True, "", myReader.Item("namek"))
                 iGapok = IIf(IsDBNull(myReader.Item("total")) = True, 0, myReader.Item("total"))
                 Tinggi = IIf(IsDBNull(myReader.Item("cd_kom")) = True, "", myReader.Item("cd_kom"))
-                iOrder = IIf(IsDBNull(myReader.GetInt32("hari_bayar")) = True, 0, myReader.GetInt32("hari_bayar"))
+                iOrder = IIf(IsDBNull(myReader.Item("hari_bayar")) = True, 0, myReader.Item("hari_bayar"))
                 ' Builds text such as "(+/22)". The net-total pass below reads the sign from its
                 ' first two characters, so that layout must not change.
                 stOrder = "(" & IIf(IsDBNull(myReader.Item("kom_faktor")) = True, "", myReader.Item("kom_faktor")) & "/" & iOrder.ToString.Trim & ")"
