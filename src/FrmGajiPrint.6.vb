@@ -167,8 +167,8 @@ Partial Public Class FrmGajiPrint
                 bln = 0
                 periode = ""
                 resign = ""
-                ' A null join date fails the Date cast and leaves periode empty and the start
-                ' month at 0.
+                ' A null join date fails the Date cast and leaves periode empty, and the start
+                ' month is taken as 1.
                 Try
                     tgljoin = da("tgl_mskkrj")
                     periode = tgljoin.ToString("dd-MM-yy")
@@ -182,6 +182,7 @@ Partial Public Class FrmGajiPrint
                             year = 1
                     End Select
                 Catch myerror As Exception
+                    year = 1
                 End Try
                 Try
                     tglresign = da("tgl_klrkrj")
