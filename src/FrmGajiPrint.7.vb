@@ -66,7 +66,7 @@ Partial Public Class FrmGajiPrint
             "`krwn_sal_byr` a, `apk_pribadi` b where a.`branch`=b.`branch` and " & _
             "a.`nik`=b.`nik` and a.`cd_kom`=@kom and a.`branch`=@branch and " & _
             "a.`year`=" & tahun & " AND a.`month`=" & bulan & _
-            " group by b.`namek`,a.`cd_kom` order by b.`namek`,a.`cd_kom`"
+            " group by a.`nik`,b.`namek`,a.`cd_kom` order by b.`namek`,a.`cd_kom`"
 
             ' The yearly variant drops the month filter and sums every month of the year.
             If CBoxJamsostekYear.Checked Then
@@ -75,7 +75,7 @@ Partial Public Class FrmGajiPrint
               "`krwn_sal_byr` a, `apk_pribadi` b where a.`branch`=b.`branch` and " & _
               "a.`nik`=b.`nik` and a.`cd_kom`=@kom and a.`branch`=@branch and " & _
               "a.`year`=" & tahun & _
-              " group by b.`namek`,a.`cd_kom` order by b.`namek`,a.`cd_kom`"
+              " group by a.`nik`,b.`namek`,a.`cd_kom` order by b.`namek`,a.`cd_kom`"
             End If
 
             dacomm = New MySqlCommand(qr, dbcon)
