@@ -229,7 +229,7 @@ Partial Public Class FrmGroup
 
         ' Everything below reads GrdGroup.ActiveRow, so it depends on the grid having a current
         ' row.
-        If GrdGroup.Rows.Count > 1 Then
+        If GrdGroup.Rows.Count > 0 Then
             Dim s As String = Me.TabSCtl.ActiveTab.Key
             If s = "1" Then
                 TBarM.Tools(1).SharedProps.Enabled = False
