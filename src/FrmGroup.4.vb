@@ -9,8 +9,8 @@ Partial Public Class FrmGroup
     Private Sub TabSCtl_ActiveTabChanged(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinTabControl.ActiveTabChangedEventArgs) Handles TabSCtl.ActiveTabChanged
         Dim MyDataRow As DataRow
 
-        ' With one grid row or none, switching tabs leaves the tab contents as they were.
-        If GrdGroup.Rows.Count > 1 Then
+        ' With no grid rows, switching tabs leaves the tab contents as they were.
+        If GrdGroup.Rows.Count > 0 Then
             Dim tabName As String
             tabName = e.Tab.Key
 
