@@ -257,6 +257,8 @@ Partial Public Class FrmGroup
                                                 Else
                                                     If arow.Item(6) = 1 Then
                                                         arow.Item(2) = 2
+                                                    Else
+                                                        arow.Item(2) = 0
                                                     End If
                                                 End If
                                             End If
@@ -326,10 +328,11 @@ Partial Public Class FrmGroup
         End If
     End Sub
     Private Sub TreeCGroup_AfterSelect(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTree.SelectEventArgs) Handles TreeCGroup.AfterSelect
-        ' If the box was ticked, resetting it raises ChkBoxCDefault_CheckedChanged. That handler
-        ' writes 0 into column 3 of the active node's row and marks the row changed, and this
-        ' happens before column 3 is read below.
+        ' The box is reset with ChkBoxCDefault_CheckedChanged detached, so column 3 of the active
+        ' node's row keeps its value and the row is not marked changed before it is read below.
+        RemoveHandler ChkBoxCDefault.CheckedChanged, AddressOf ChkBoxCDefault_CheckedChanged
         ChkBoxCDefault.Checked = False
+        AddHandler ChkBoxCDefault.CheckedChanged, AddressOf ChkBoxCDefault_CheckedChanged
         If TreeCGroup.Nodes.Count > 0 Then
             LblCCabang.Text = TreeCGroup.ActiveNode.Text
             Dim ChkSave As Short = 0
