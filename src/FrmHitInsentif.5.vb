@@ -7,7 +7,7 @@ Partial Public Class FrmHitInsentif
     ''' <summary>
     ''' Saves the week's header and details when strstat is anything other than "D", which
     ''' deletes them instead. Each outcome is reported in a message box, and the form is cleared
-    ''' afterwards either way.
+    ''' afterwards only when it succeeded.
     ''' </summary>
     Private Sub PSaved(ByVal strstat As String)
         Dim strcrtdate As Date = DtpFr1.Value
@@ -21,6 +21,7 @@ Partial Public Class FrmHitInsentif
         Dim strSQL As String
         Dim LInsert As String
         Dim NPar As Integer
+        Dim Trans As MySqlTransaction = Nothing
         Cursor = Cursors.WaitCursor
         Hits = False
 
@@ -35,7 +36,7 @@ Partial Public Class FrmHitInsentif
                 strSQL = "DELETE FROM trhinsfa WHERE `branch`=@branch and `week`=@week;"
                 strSQL = strSQL & " DELETE FROM trdinsfa WHERE `branch`=@branch and `week`=@week;"
                 strSQL = strSQL & " DELETE FROM trdinsfb WHERE `branch`=@branch and `week`=@week;"
-                strSQL = strSQL & " DELETE FROM trdinsfC WHERE `branch`=@branch and `week`=@week;"
+                strSQL = strSQL & " DELETE FROM trdinsfc WHERE `branch`=@branch and `week`=@week;"
 
                 Cmd = New MySqlCommand(strSQL, Cons)
                 Cmd.Parameters.AddWithValue("@branch", strgbra)
@@ -53,7 +54,7 @@ Partial Public Class FrmHitInsentif
                 LInsert = ""
                 ' The header is always queued, so the save batch is never empty.
                 LInsert = "INSERT INTO trhinsfa(`user_edit`,`grpe`,`branch`,`week`,`trdate1`,`trdate2`,`total`) " & _
-                          "VALUES(@usr,@grp,@branch," & strno & ",'" & DtpFr1.Value.ToString("yyyyMMdd") & "','" & DtpFr2.Value.ToString("yyyyMMdd") & "'," & TboxTotal.Value & "); "
+                          "VALUES(@usr,@grp,@branch," & strno & ",'" & DtpFr1.Value.ToString("yyyyMMdd") & "','" & DtpFr2.Value.ToString("yyyyMMdd") & "'," & SqlNum(TboxTotal.Value) & "); "
 
                 '1# DETAIL INSENTIF
                 strSQL = ""
@@ -64,9 +65,9 @@ Partial Public Class FrmHitInsentif
                     If strSQL.Trim = "" Then
                         ' Row items are listed in target column order, not in index order.
                         ' Only the salesperson is bound as a parameter.
-                        strSQL = " values(@usr,@grp,@branch," & strno & ",@p" & NPar & "," & row.Item(11) & "," & row.Item(10) & "," & row.Item(1) & "," & row.Item(2) & "," & row.Item(3) & "," & row.Item(4) & "," & row.Item(5) & "," & row.Item(6) & "," & row.Item(7) & "," & row.Item(8) & "," & row.Item(12) & "," & row.Item(13) & "," & row.Item(9) & ")"
+                        strSQL = " values(@usr,@grp,@branch," & strno & ",@p" & NPar & "," & SqlNum(row.Item(11)) & "," & SqlNum(row.Item(10)) & "," & SqlNum(row.Item(1)) & "," & SqlNum(row.Item(2)) & "," & SqlNum(row.Item(3)) & "," & SqlNum(row.Item(4)) & "," & SqlNum(row.Item(5)) & "," & SqlNum(row.Item(6)) & "," & SqlNum(row.Item(7)) & "," & SqlNum(row.Item(8)) & "," & SqlNum(row.Item(12)) & "," & SqlNum(row.Item(13)) & "," & SqlNum(row.Item(9)) & ")"
                     Else
-                        strSQL = strSQL & vbCrLf & " ,(@usr,@grp,@branch," & strno & ",@p" & NPar & "," & row.Item(11) & "," & row.Item(10) & "," & row.Item(1) & "," & row.Item(2) & "," & row.Item(3) & "," & row.Item(4) & "," & row.Item(5) & "," & row.Item(6) & "," & row.Item(7) & "," & row.Item(8) & "," & row.Item(12) & "," & row.Item(13) & "," & row.Item(9) & ")"
+                        strSQL = strSQL & vbCrLf & " ,(@usr,@grp,@branch," & strno & ",@p" & NPar & "," & SqlNum(row.Item(11)) & "," & SqlNum(row.Item(10)) & "," & SqlNum(row.Item(1)) & "," & SqlNum(row.Item(2)) & "," & SqlNum(row.Item(3)) & "," & SqlNum(row.Item(4)) & "," & SqlNum(row.Item(5)) & "," & SqlNum(row.Item(6)) & "," & SqlNum(row.Item(7)) & "," & SqlNum(row.Item(8)) & "," & SqlNum(row.Item(12)) & "," & SqlNum(row.Item(13)) & "," & SqlNum(row.Item(9)) & ")"
                     End If
                     NPar += 1
                 Next
@@ -81,9 +82,9 @@ Partial Public Class FrmHitInsentif
                     Cmd.Parameters.AddWithValue("@p" & (NPar + 1), row.Item(1).ToString)
                     Cmd.Parameters.AddWithValue("@p" & (NPar + 2), row.Item(5).ToString)
                     If strSQL.Trim = "" Then
-                        strSQL = " values(@usr,@grp,@branch," & strno & ",@p" & NPar & ",@p" & (NPar + 1) & "," & row.Item(2) & "," & row.Item(3) & "," & row.Item(4) & ",@p" & (NPar + 2) & ")"
+                        strSQL = " values(@usr,@grp,@branch," & strno & ",@p" & NPar & ",@p" & (NPar + 1) & "," & SqlNum(row.Item(2)) & "," & SqlNum(row.Item(3)) & "," & SqlNum(row.Item(4)) & ",@p" & (NPar + 2) & ")"
                     Else
-                        strSQL = strSQL & vbCrLf & " ,(@usr,@grp,@branch," & strno & ",@p" & NPar & ",@p" & (NPar + 1) & "," & row.Item(2) & "," & row.Item(3) & "," & row.Item(4) & ",@p" & (NPar + 2) & ")"
+                        strSQL = strSQL & vbCrLf & " ,(@usr,@grp,@branch," & strno & ",@p" & NPar & ",@p" & (NPar + 1) & "," & SqlNum(row.Item(2)) & "," & SqlNum(row.Item(3)) & "," & SqlNum(row.Item(4)) & ",@p" & (NPar + 2) & ")"
                     End If
                     NPar += 3
                 Next
@@ -107,7 +108,11 @@ Partial Public Class FrmHitInsentif
                 If LInsert <> "" Then
                     ' The header and all detail inserts are sent in a single execution.
                     Cmd.CommandText = LInsert
+                    Trans = Cons.BeginTransaction()
+                    Cmd.Transaction = Trans
                     Cmd.ExecuteNonQuery()
+                    Trans.Commit()
+                    Trans = Nothing
                 End If
             End If
 
@@ -117,14 +122,27 @@ Partial Public Class FrmHitInsentif
                 MessageBox.Show(" Data telah disimpan")
             End If
         Catch ex As Exception
+            If Trans IsNot Nothing Then
+                Try
+                    Trans.Rollback()
+                Catch
+                End Try
+            End If
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            Cons.Close()
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
-        ' Runs after both success and failure because the catch does not rethrow.
         Cons.Close()
         Cursor = Cursors.Default
 
         PClear()
     End Sub
+
+    Private Function SqlNum(ByVal v As Object) As String
+        If v Is Nothing OrElse IsDBNull(v) Then Return "NULL"
+        Return Convert.ToString(v, System.Globalization.CultureInfo.InvariantCulture)
+    End Function
 #End Region
 
 End Class
