@@ -190,7 +190,7 @@ Partial Public Class FrmHitInsentif
 
             ' Both sides of each comparison are numbers only after the range end held as a string
             ' is converted, so the ranges must stay in "start,end" form with digits only.
-            If xDay < xWeek1(1) Then
+            If xDay <= xWeek1(1) Then
                 Return (1)
             ElseIf xDay <= xWeek2(1) Then
                 Return (2)
