@@ -236,7 +236,7 @@ Public Class FrmHitKomisi
         Try
             myCoonMain.Open()
             ' The three result tables are cleared for this branch and period in one
-            ' multi-statement command. Errors are ignored, and the grid is cleared either way.
+            ' multi-statement command. On an error the message is shown and the grid is kept.
             mystr = "Delete FROM `mu_hit_komisi` where branch=@branch and periode=@periode;"
             mystr = mystr & " Delete FROM `mu_hit_komisi_det` where branch=@branch and periode=@periode;"
             mystr = mystr & " Delete FROM `mu_hit_komisi_det1` where branch=@branch and periode=@periode; Commit;"
@@ -245,7 +245,9 @@ Public Class FrmHitKomisi
             myCommand.Parameters.AddWithValue("@periode", CboPeriod.Text)
             myCommand.ExecuteNonQuery()
         Catch ex As Exception
-
+            MessageBox.Show("Error Code " & ex.Message)
+            myCoonMain.Close()
+            Exit Sub
         End Try
         myCoonMain.Close()
         PClear()
@@ -905,7 +907,9 @@ Public Class FrmHitKomisi
                 myCommand.ExecuteNonQuery()
             End If
         Catch ex As Exception
-
+            MessageBox.Show("Error Code " & ex.Message)
+            myCoonMain.Close()
+            Exit Sub
         End Try
         myCoonMain.Close()
         TBarM.Tools(1).SharedProps.Enabled = False
