@@ -281,12 +281,24 @@ Public Class FrmHitKomisiPrint
 
 
         Try
-            ' If no branch row is active, the exception is ignored and the query runs with an
-            ' empty branch.
-            Strbranch = CboBra.ActiveRow.Cells.Item(1).Text
+            ' If no branch row is active, the branch is found by the name shown in the picker.
+            If CboBra.ActiveRow IsNot Nothing Then
+                Strbranch = CboBra.ActiveRow.Cells.Item(1).Text
+            Else
+                For Each dtr As DataRow In Me.DtBra.Rows
+                    If CboBra.Text.Trim = dtr.Item(0).ToString.Trim Then
+                        Strbranch = dtr.Item(1).ToString
+                        Exit For
+                    End If
+                Next
+            End If
         Catch ex As Exception
 
         End Try
+        If Strbranch = "" Then
+            MessageBox.Show("Data Cabang belum dipilih, klik panah untuk pilih kantor / Cabang")
+            Exit Sub
+        End If
         mycn = NorneMex.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
         Try
             mycn.Open()
