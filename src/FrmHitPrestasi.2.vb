@@ -84,6 +84,7 @@ Partial Public Class FrmHitPrestasi
         Catch myerror As Exception
             MessageBox.Show("Error Code " & myerror.Message)
         End Try
+        MySQLConn.Close()
 
         ' Targets come from the main database, while the periods above come from the personnel
         ' database.
@@ -109,6 +110,7 @@ Partial Public Class FrmHitPrestasi
         Catch myerror As Exception
             MessageBox.Show("Error Code " & myerror.Message)
         End Try
+        MySQLConn.Close()
         ' Binding happens after both loads, so the periods still appear if the target query
         ' failed.
         Me.CboPeriod.DataSource = DtPeriodeHitung
@@ -158,6 +160,7 @@ Partial Public Class FrmHitPrestasi
             myCommand.Parameters.AddWithValue("@periode", CboPeriod.Text)
             myCommand.ExecuteNonQuery()
         Catch myerror As Exception
+            MessageBox.Show("Error Code " & myerror.Message)
         End Try
         MySQLConn.Close()
         ' The form is reset after the delete attempt, whether or not it succeeded.
