@@ -212,9 +212,9 @@ Partial Public Class FrmHitPrestasi
 
             strs = "select a.`branch`,a.cd_sales,a1.name,a1.prestasi,sum(a.`tagihan_sev`) as tagihan,a1.nik from `trhinvfa` a left join master_sales a1 on (a1.`branch`=a.`branch` and a1.code=a.`cd_sales` and (a1.`level` BETWEEN 1 AND 4)) "
             strs = strs & " where a.type_sales='4' and a.`branch`=@branch and (a.trdate between " & strfull1 & " and " & dtf2.ToString("yyyyMMdd") & ") "
-            ' Unlike the first-period query, this one does not exclude invoices with tagihan_sev
-            ' of 0 or below, so those invoices lower the total.
-            strs = strs & " and  a.`type` in ('002','003','006','009','010','011') group by a.cd_sales order by a.cd_sales"
+            ' Like the first-period query, this one excludes invoices with tagihan_sev of 0 or
+            ' below.
+            strs = strs & " and  a.`type` in ('002','003','006','009','010','011') and a.`tagihan_sev`>0 group by a.cd_sales order by a.cd_sales"
 
             myCommand = New MySqlCommand(strs, conn)
             myCommand.CommandTimeout = 1000
@@ -571,8 +571,8 @@ Partial Public Class FrmHitPrestasi
                 Drow(1) = Drow(2) + Drow(3) + Drow(4) + Drow(5) + Drow(6) + Drow(7) + Drow(8) + Drow(9)
                 ' A total above 95 moves the salesperson up one tier, 75 to 95 keeps the current
                 ' tier, and anything lower moves them down one. Perunggu stays Perunggu. The 60 to
-                ' 74 band and the lower band give the same result. Platinum is not listed in the
-                ' top band, so column 11 is not written for it there.
+                ' 74 band and the lower band give the same result. Platinum keeps its current tier
+                ' in the top band.
                 Select Case Drow(1)
                     Case Is > 95
                         Select Case Drow(10).ToString.Trim.ToLower
@@ -582,6 +582,8 @@ Partial Public Class FrmHitPrestasi
                                 Drow(11) = "Emas"
                             Case "emas"
                                 Drow(11) = "Platinum"
+                            Case "platinum"
+                                Drow(11) = Drow(10)
                         End Select
                     Case 75 To 95
                         Drow(11) = Drow(10)
