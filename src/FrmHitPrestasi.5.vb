@@ -47,6 +47,10 @@ Partial Public Class FrmHitPrestasi
             Rd1.Close()
 
         Catch ex
+            Conn.Close()
+            Me.Cursor = Cursors.Default
+            MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
         Conn.Close()
         Dim scolom As String = ""
@@ -110,8 +114,8 @@ Partial Public Class FrmHitPrestasi
 
             row(1) = row(2) + row(3) + row(4) + row(5) + row(6) + row(7) + row(8) + row(9)
 
-            ' Above 95 only bronze, silver and gold are promoted. A platinum row keeps its column
-            ' 11 unchanged.
+            ' Above 95 only bronze, silver and gold are promoted. A platinum row keeps its current
+            ' tier in column 11.
             Select Case row(1)
                 Case Is > 95
                     Select Case row(10).ToString.Trim.ToLower
@@ -121,6 +125,8 @@ Partial Public Class FrmHitPrestasi
                             row(11) = "Emas"
                         Case "emas"
                             row(11) = "Platinum"
+                        Case "platinum"
+                            row(11) = row(10)
                     End Select
                 Case 75 To 95
                     row(11) = row(10)
