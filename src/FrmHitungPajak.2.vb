@@ -55,12 +55,12 @@ Partial Public Class FrmHitungPajak
 
                         Select Case strnikplus.Trim
                             Case "+"
-                                myrow(3) += IIf(IsDBNull(rdruqkry.GetInt32("total")), 0, rdruqkry.GetInt32("total"))
+                                myrow(3) += If(rdruqkry.IsDBNull(rdruqkry.GetOrdinal("total")), 0, rdruqkry.GetInt32("total"))
                             Case "-"
-                                myrow(3) -= IIf(IsDBNull(rdruqkry.GetInt32("total")), 0, rdruqkry.GetInt32("total"))
+                                myrow(3) -= If(rdruqkry.IsDBNull(rdruqkry.GetOrdinal("total")), 0, rdruqkry.GetInt32("total"))
                         End Select
 
-                        myrow(9) += myrow(3)
+                        myrow(9) = myrow(3)
 
                         izin = True
                     Next
@@ -77,9 +77,9 @@ Partial Public Class FrmHitungPajak
 
                     Select Case strnikplus.Trim
                         Case "+"
-                            myrow(3) = IIf(IsDBNull(rdruqkry.GetInt32("total")), 0, rdruqkry.GetInt32("total"))
+                            myrow(3) = If(rdruqkry.IsDBNull(rdruqkry.GetOrdinal("total")), 0, rdruqkry.GetInt32("total"))
                         Case "-"
-                            myrow(3) -= IIf(IsDBNull(rdruqkry.GetInt32("total")), 0, rdruqkry.GetInt32("total"))
+                            myrow(3) -= If(rdruqkry.IsDBNull(rdruqkry.GetOrdinal("total")), 0, rdruqkry.GetInt32("total"))
                     End Select
 
 
@@ -249,7 +249,7 @@ Partial Public Class FrmHitungPajak
                     myrow(7) = 0
                     myrow(8) = 0
 
-                    myrow(9) -= myrow(4)
+                    myrow(9) = myrow(4)
 
                     myrow(10) = IIf(IsDBNull(rdruqkry("pph")), "", rdruqkry("pph"))
                     myrow(11) = IIf(IsDBNull(rdruqkry("npwp")), "", rdruqkry("npwp"))
@@ -1024,7 +1024,7 @@ Partial Public Class FrmHitungPajak
             Next
 
         Catch ex As Exception
-
+            MessageBox.Show("Error Code " & ex.Message)
         End Try
 
     End Sub
