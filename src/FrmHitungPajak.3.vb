@@ -210,12 +210,14 @@ Partial Public Class FrmHitungPajak
             Next
             If strsql.Trim <> "" Then
                 mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
+                Dim trans As MySqlTransaction = Nothing
                 Try
                     mycn.Open()
+                    trans = mycn.BeginTransaction()
                     ' The branch's whole period is deleted first, so saving replaces it entirely,
                     ' including employees no longer in DtHasil.
-                    strsql = "DELETE FROM `krwn_pjk_byr` WHERE `branch`=@branch AND `year`=@year AND `month`=@month;" & vbNewLine & "COMMIT;" & vbNewLine & " INSERT INTO `krwn_pjk_byr`(`user_edit`,`grpe`,`branch`,`year`,`month`,`nik`,`st`,`1`,`2`,`3`,`4`,`5`,`6`,`7`,`8`,`9`,`10`,`11`,`12`,`13`,`jk`,`marital`,`jab`,`masa`) " & strsql & ";"
-                    myCommand = New MySqlCommand(strsql, mycn)
+                    strsql = "DELETE FROM `krwn_pjk_byr` WHERE `branch`=@branch AND `year`=@year AND `month`=@month;" & vbNewLine & " INSERT INTO `krwn_pjk_byr`(`user_edit`,`grpe`,`branch`,`year`,`month`,`nik`,`st`,`1`,`2`,`3`,`4`,`5`,`6`,`7`,`8`,`9`,`10`,`11`,`12`,`13`,`jk`,`marital`,`jab`,`masa`) " & strsql & ";"
+                    myCommand = New MySqlCommand(strsql, mycn, trans)
                     myCommand.Parameters.AddWithValue("@usr", strusr)
                     myCommand.Parameters.AddWithValue("@grp", strgrp)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -223,8 +225,15 @@ Partial Public Class FrmHitungPajak
                     myCommand.Parameters.AddWithValue("@month", Microsoft.VisualBasic.Right(CboPeriod.Text, 2))
                     myCommand.Parameters.AddRange(rowparams.ToArray)
                     myCommand.ExecuteNonQuery()
+                    trans.Commit()
                     MessageBox.Show("Data Telah disimpan")
                 Catch ex As Exception
+                    If trans IsNot Nothing Then
+                        Try
+                            trans.Rollback()
+                        Catch
+                        End Try
+                    End If
                     MessageBox.Show("Error Code : " & ex.Message)
                 End Try
                 mycn.Close()
