@@ -37,22 +37,24 @@ Partial Public Class FrmHitungPajak
             Next
             If mystrsql.Trim <> "" Then
                 mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
+                Dim myTrans As MySqlTransaction = Nothing
                 Try
                     mycn.Open()
-                    ' Replaces the branch's rows for the selected year. The COMMIT makes the
-                    ' deletion final before the INSERT runs, so a failing INSERT leaves no rows
-                    ' for that year.
+                    myTrans = mycn.BeginTransaction()
+                    ' Replaces the branch's rows for the selected year. The DELETE and INSERT run
+                    ' in one transaction, so a failing INSERT keeps the existing rows for that year.
                     mystrsql = "DELETE FROM `krwn_pjk_byr1` WHERE `branch`=@branch AND `year`=@year;" & vbCrLf _
-                    & "COMMIT;" & vbCrLf _
                     & " INSERT INTO `krwn_pjk_byr1`(`user_edit`,`grpe`,`branch`,`year`,`nik`,`st`,`1`,`2`,`3`,`4`,`5`,`6`,`7`,`8`,`9`,`10`,`11`,`12`,`jk`,`marital`,`jab`,`masa`,`lama`) " & vbCrLf _
                     & mystrsql & ";"
-                    myCommand = New MySqlCommand(mystrsql, mycn)
+                    myCommand = New MySqlCommand(mystrsql, mycn, myTrans)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
                     myCommand.Parameters.AddWithValue("@year", DtpPeriod.Value.Year)
                     myCommand.Parameters.AddRange(myParams.ToArray)
                     myCommand.ExecuteNonQuery()
+                    myTrans.Commit()
                     MessageBox.Show("Data Telah disimpan")
                 Catch myerror As Exception
+                    If myTrans IsNot Nothing AndAlso myTrans.Connection IsNot Nothing Then myTrans.Rollback()
                     MessageBox.Show("Error Code : " & myerror.Message)
                 End Try
                 ' This runs after the Catch, so the connection also closes when saving fails.
@@ -122,6 +124,7 @@ Partial Public Class FrmHitungPajak
             End While
             mrd.Close()
         Catch myerror As Exception
+            MessageBox.Show("Error Code : " & myerror.Message)
         End Try
         mycn.Close()
         Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow
