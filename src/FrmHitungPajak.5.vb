@@ -34,15 +34,15 @@ Partial Public Class FrmHitungPajak
                 myrow(0) = no
                 myrow(1) = IIf(IsDBNull(mydatar1.Item("nik")), "", mydatar1.Item("nik"))
                 myrow(2) = IIf(IsDBNull(mydatar1.Item("namek")), 0, mydatar1.Item("namek"))
-                myrow(3) = IIf(IsDBNull(mydatar1.GetInt32("1")), 0, mydatar1.GetInt32("1"))
-                myrow(4) = IIf(IsDBNull(mydatar1.GetInt32("2")), 0, mydatar1.GetInt32("2"))
-                myrow(5) = IIf(IsDBNull(mydatar1.GetInt32("3")), 0, mydatar1.GetInt32("3"))
-                myrow(6) = IIf(IsDBNull(mydatar1.GetInt32("4")), 0, mydatar1.GetInt32("4"))
+                myrow(3) = If(IsDBNull(mydatar1.Item("1")), 0, mydatar1.GetInt32("1"))
+                myrow(4) = If(IsDBNull(mydatar1.Item("2")), 0, mydatar1.GetInt32("2"))
+                myrow(5) = If(IsDBNull(mydatar1.Item("3")), 0, mydatar1.GetInt32("3"))
+                myrow(6) = If(IsDBNull(mydatar1.Item("4")), 0, mydatar1.GetInt32("4"))
 
-                myrow(7) = IIf(IsDBNull(mydatar1.GetInt32("6")), 0, mydatar1.GetInt32("6"))
-                myrow(8) = IIf(IsDBNull(mydatar1.GetInt32("7")), 0, mydatar1.GetInt32("7"))
+                myrow(7) = If(IsDBNull(mydatar1.Item("6")), 0, mydatar1.GetInt32("6"))
+                myrow(8) = If(IsDBNull(mydatar1.Item("7")), 0, mydatar1.GetInt32("7"))
                 ' Field 5 goes to column 12, and it must be set before column 9 sums it.
-                myrow(12) = IIf(IsDBNull(mydatar1.GetInt32("5")), 0, mydatar1.GetInt32("5"))
+                myrow(12) = If(IsDBNull(mydatar1.Item("5")), 0, mydatar1.GetInt32("5"))
 
                 ' Column 9 is fields 1 to 5, e.g. 1000 + 200 + 0 + 50 + 30 = 1280. Columns 3 to 6
                 ' and 12 must already be filled.
@@ -52,8 +52,8 @@ Partial Public Class FrmHitungPajak
                 ' Column 13 is fields 6 and 7 added, so both must be set first.
                 myrow(13) = myrow(7) + myrow(8)
 
-                myrow(15) = IIf(IsDBNull(mydatar1.GetInt32("8")), 0, mydatar1.GetInt32("8"))
-                myrow(16) = IIf(IsDBNull(mydatar1.GetInt32("9")), 0, mydatar1.GetInt32("9"))
+                myrow(15) = If(IsDBNull(mydatar1.Item("8")), 0, mydatar1.GetInt32("8"))
+                myrow(16) = If(IsDBNull(mydatar1.Item("9")), 0, mydatar1.GetInt32("9"))
                 myrow(17) = IIf(IsDBNull(mydatar1.Item("alamat")), "", mydatar1.Item("alamat"))
                 myrow(18) = IIf(IsDBNull(mydatar1.Item("jk")), "", mydatar1.Item("jk"))
                 myrow(19) = IIf(IsDBNull(mydatar1.Item("marital")), "", mydatar1.Item("marital"))
@@ -151,19 +151,19 @@ Partial Public Class FrmHitungPajak
                 myrow(1) = IIf(IsDBNull(myreader.Item("nik")), "", myreader.Item("nik"))
                 myrow(2) = IIf(IsDBNull(myreader.Item("namek")), 0, myreader.Item("namek"))
 
-                myrow(3) = IIf(IsDBNull(myreader.GetInt32("1")), 0, myreader.GetInt32("1"))
-                myrow(4) = IIf(IsDBNull(myreader.GetInt32("2")), 0, myreader.GetInt32("2"))
-                myrow(5) = IIf(IsDBNull(myreader.GetInt32("3")), 0, myreader.GetInt32("3"))
-                myrow(6) = IIf(IsDBNull(myreader.GetInt32("4")), 0, myreader.GetInt32("4"))
-                myrow(7) = IIf(IsDBNull(myreader.GetInt32("6")), 0, myreader.GetInt32("6"))
-                myrow(8) = IIf(IsDBNull(myreader.GetInt32("7")), 0, myreader.GetInt32("7"))
-                myrow(12) = IIf(IsDBNull(myreader.GetInt32("5")), 0, myreader.GetInt32("5"))
+                myrow(3) = If(IsDBNull(myreader.Item("1")), 0, myreader.GetInt32("1"))
+                myrow(4) = If(IsDBNull(myreader.Item("2")), 0, myreader.GetInt32("2"))
+                myrow(5) = If(IsDBNull(myreader.Item("3")), 0, myreader.GetInt32("3"))
+                myrow(6) = If(IsDBNull(myreader.Item("4")), 0, myreader.GetInt32("4"))
+                myrow(7) = If(IsDBNull(myreader.Item("6")), 0, myreader.GetInt32("6"))
+                myrow(8) = If(IsDBNull(myreader.Item("7")), 0, myreader.GetInt32("7"))
+                myrow(12) = If(IsDBNull(myreader.Item("5")), 0, myreader.GetInt32("5"))
                 myrow(9) = myrow(3) + myrow(4) + myrow(5) + myrow(6) + myrow(12)
                 myrow(10) = IIf(IsDBNull(myreader.Item("st")), "", myreader.Item("st"))
                 myrow(11) = IIf(IsDBNull(myreader.Item("npwp")), "", myreader.Item("npwp"))
                 myrow(13) = myrow(7) + myrow(8)
-                myrow(15) = IIf(IsDBNull(myreader.GetInt32("8")), 0, myreader.GetInt32("8"))
-                myrow(16) = IIf(IsDBNull(myreader.GetInt32("9")), 0, myreader.GetInt32("9"))
+                myrow(15) = If(IsDBNull(myreader.Item("8")), 0, myreader.GetInt32("8"))
+                myrow(16) = If(IsDBNull(myreader.Item("9")), 0, myreader.GetInt32("9"))
 
                 myrow(17) = IIf(IsDBNull(myreader.Item("alamat")), "", myreader.Item("alamat"))
                 myrow(18) = IIf(IsDBNull(myreader.Item("jk")), "", myreader.Item("jk"))
