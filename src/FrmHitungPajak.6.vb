@@ -31,8 +31,8 @@ Partial Public Class FrmHitungPajak
             newDrrowPeriode = ds.Tables("dtpph21").NewRow
             newDrrowPeriode(0) = strgbra
             newDrrowPeriode(1) = DtpPeriod.Value.Year
-            ' This needs a selected grid row. Without one, the error is shown and the slip below
-            ' still prints from an empty dataset.
+            ' This needs a selected grid row. Without one, the error is shown and nothing is
+            ' printed.
             newDrrowPeriode(2) = GridPph1.ActiveRow.Cells(10).Text.Trim
             newDrrowPeriode(3) = GridPph1.ActiveRow.Cells(11).Text.Replace("-", "").Replace(".", "")
             newDrrowPeriode(4) = GridPph1.ActiveRow.Cells(1).Text.Replace("-", "")
@@ -65,9 +65,11 @@ Partial Public Class FrmHitungPajak
             ds.Tables("dtpph21").Rows.Add(newDrrowPeriode)
         Catch ex As Exception
             MessageBox.Show("Error code " & ex.Message)
+            con.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
-        ' Closing after the Try means the connection is closed whether or not filling the row
-        ' failed.
+        ' Reached only when filling the row worked; the Catch closes the connection itself.
         con.Close()
         'TRY PRINT
         Dim cryRpt As New RptPpphFormA1
@@ -80,6 +82,8 @@ Partial Public Class FrmHitungPajak
         cryRpt.SetParameterValue("npwp", TBoxPnpwp.Text.Replace("-", "").Replace(".", ""))
         ' One collated copy, pages 1 through 1 only.
         cryRpt.PrintToPrinter(1, True, 1, 1)
+        cryRpt.Dispose()
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub BtnFormI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnFormI.Click
@@ -151,7 +155,7 @@ Partial Public Class FrmHitungPajak
                     rowx.Item(82) = TotPph
                     rowx.Item(83) = TotClm
                     rowx.Item(84) = iclm
-                    rowx.Item(86) = nRow
+                    rowx.Item(86) = ds.Tables("dtpphi").Rows.Count
                 Next
             Else
                 ' When nobody is taxed, one row holding only the year and totals is still added,
@@ -170,6 +174,9 @@ Partial Public Class FrmHitungPajak
 
         Catch ex As Exception
             MessageBox.Show("Error code " & ex.Message)
+            con.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         con.Close()
         'TRY PRINT
@@ -177,5 +184,7 @@ Partial Public Class FrmHitungPajak
         cryRpt.PrintOptions.PaperSize = CrystalDecisions.Shared.PaperSize.PaperLegal
         cryRpt.SetDataSource(ds)
         cryRpt.PrintToPrinter(1, True, 1, 1)
+        cryRpt.Dispose()
+        Me.Cursor = Cursors.Default
     End Sub
 End Class
