@@ -3,9 +3,10 @@ Partial Public Class FrmHitungPajak
     Inherits System.Windows.Forms.Form
 
     Private Sub BtnHitungLagi_Click(sender As System.Object, e As System.EventArgs) Handles BtnHitungLagi.Click
-        If DtHasil.Rows.Count = 0 Then
-            MessageBox.Show("Anda yakin mau dihitung ulang ??")
-
+        If DtHasil.Rows.Count > 0 Then
+            If MessageBox.Show("Anda yakin mau dihitung ulang ??", Me.Text, MessageBoxButtons.YesNo) <> DialogResult.Yes Then
+                Exit Sub
+            End If
         End If
         Dim rts As New RichTextBox
 
@@ -144,12 +145,9 @@ Partial Public Class FrmHitungPajak
                     rw(23) = 0
                     Masa = rw(24)
                     sdh = rw(6)
-                    ' sdh is taken out of the base here and only comes back in the second pass.
+                    ' sdh is left out of the base here and only comes in at the second pass.
                     ' Without this it would be taxed in both passes.
                     penSetahun = rw(3) + rw(4) + rw(5)
-                    If penSetahun > 0 And sdh > 0 Then
-                        penSetahun = penSetahun - sdh
-                    End If
                     peng = rw(11)
                     If penSetahun > 0 Then
                         Dim rwP() As DataRow
@@ -184,7 +182,7 @@ Partial Public Class FrmHitungPajak
                         pjkA = penDbayar
                         rw(12) = pjkA
                         rw(15) = bjb
-                        rw(23) = penSatahun
+                        rw(23) = Math.Max(0, penSatahun)
                         ' Second gross-up with sdh (column 6) included. Its tax minus the tax
                         ' without it gives pjkS, the extra tax that sdh causes.
                         If sdh > 0 Then
@@ -209,14 +207,13 @@ Partial Public Class FrmHitungPajak
                             bjbAkhir = hitung_biaya_jabatan(rw(9) - sdh, "tahun", Masa)
                             rw(15) = bjbAkhir
                             rw(16) = bjbTotal - bjbAkhir
-                            rw(23) = penDkurang
+                            rw(23) = Math.Max(0, penDkurang)
                         End If
 
                         ' Column 7 holds the tax without sdh and column 8 the extra tax from sdh.
                         ' Column 13 is their sum.
                         rw(7) = penDbayar
                         rw(22) = penDsetahun
-                        rw(20) = Microsoft.VisualBasic.Right(CboPeriod.Text, 2) & Microsoft.VisualBasic.Right(CboPeriod.Text, 2)
                         rw(8) = pjkS
                         rw(13) = rw(7) + rw(8)
                         If penSatahun < 0 Then
@@ -231,7 +228,7 @@ Partial Public Class FrmHitungPajak
             ' Runs only after every row has been recalculated, so the save sees the final values.
             Psaved1("")
         Catch ex As Exception
-
+            MessageBox.Show("Error Code " & ex.Message)
         End Try
 
     End Sub
