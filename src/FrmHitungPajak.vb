@@ -136,10 +136,11 @@ Partial Public Class FrmHitungPajak
         Dim Id As Integer = 0
         Dim Str As String
         Dim year As String
-        ' The PTKP and contribution tables are emptied first so a year change replaces their rows
-        ' instead of adding to them.
+        ' The PTKP, contribution and period tables are emptied first so a year change replaces
+        ' their rows instead of adding to them.
         DtPtkp.Rows.Clear()
         DtIuran.Rows.Clear()
+        DtPeriodeHitung.Rows.Clear()
 
         Try
             Dim MyDR As MySqlDataReader
@@ -163,10 +164,10 @@ Partial Public Class FrmHitungPajak
                 Id += 1
                 DrIuran = DtIuran.NewRow
                 DrIuran(0) = Id
-                DrIuran(1) = IIf(IsDBNull(MyDR.GetInt32("batas1")) = True, 0, MyDR.GetInt32("batas1"))
-                DrIuran(2) = IIf(IsDBNull(MyDR.GetInt32("batas2")) = True, 0, MyDR.GetInt32("batas2"))
-                DrIuran(3) = IIf(IsDBNull(MyDR.GetInt32("iuran_npwp")) = True, 0, MyDR.GetInt32("iuran_npwp"))
-                DrIuran(4) = IIf(IsDBNull(MyDR.GetInt32("iuran_non_npwp")) = True, 0, MyDR.GetInt32("iuran_non_npwp"))
+                DrIuran(1) = If(IsDBNull(MyDR.Item("batas1")) = True, 0, MyDR.GetInt32("batas1"))
+                DrIuran(2) = If(IsDBNull(MyDR.Item("batas2")) = True, 0, MyDR.GetInt32("batas2"))
+                DrIuran(3) = If(IsDBNull(MyDR.Item("iuran_npwp")) = True, 0, MyDR.GetInt32("iuran_npwp"))
+                DrIuran(4) = If(IsDBNull(MyDR.Item("iuran_non_npwp")) = True, 0, MyDR.GetInt32("iuran_non_npwp"))
                 DtIuran.Rows.Add(DrIuran)
             End While
             MyDR.Close()
@@ -188,12 +189,12 @@ Partial Public Class FrmHitungPajak
                 DrPtkp = DtPtkp.NewRow
                 DrPtkp(0) = Id
                 DrPtkp(1) = IIf(IsDBNull(MyDR.Item("status")) = True, "", MyDR.Item("status"))
-                DrPtkp(2) = IIf(IsDBNull(MyDR.GetInt32("sendiri")) = True, 0, MyDR.GetInt32("sendiri"))
-                DrPtkp(3) = IIf(IsDBNull(MyDR.GetInt32("istri")) = True, 0, MyDR.GetInt32("istri"))
-                DrPtkp(4) = IIf(IsDBNull(MyDR.GetInt32("tg1")) = True, 0, MyDR.GetInt32("tg1"))
-                DrPtkp(5) = IIf(IsDBNull(MyDR.GetInt32("tg2")) = True, 0, MyDR.GetInt32("tg2"))
-                DrPtkp(6) = IIf(IsDBNull(MyDR.GetInt32("tg3")) = True, 0, MyDR.GetInt32("tg3"))
-                DrPtkp(7) = IIf(IsDBNull(MyDR.GetInt32("total")) = True, 0, MyDR.GetInt32("total"))
+                DrPtkp(2) = If(IsDBNull(MyDR.Item("sendiri")) = True, 0, MyDR.GetInt32("sendiri"))
+                DrPtkp(3) = If(IsDBNull(MyDR.Item("istri")) = True, 0, MyDR.GetInt32("istri"))
+                DrPtkp(4) = If(IsDBNull(MyDR.Item("tg1")) = True, 0, MyDR.GetInt32("tg1"))
+                DrPtkp(5) = If(IsDBNull(MyDR.Item("tg2")) = True, 0, MyDR.GetInt32("tg2"))
+                DrPtkp(6) = If(IsDBNull(MyDR.Item("tg3")) = True, 0, MyDR.GetInt32("tg3"))
+                DrPtkp(7) = If(IsDBNull(MyDR.Item("total")) = True, 0, MyDR.GetInt32("total"))
                 DtPtkp.Rows.Add(DrPtkp)
             End While
             MyDR.Close()
