@@ -342,16 +342,16 @@ Public Class FrmHitungPajakPrint
                 dtroW.Item(3) = dtroW.Item(3).ToString.Replace(".", "").Replace("-", "")
                 dtroW.Item(4) = strnik
                 dtroW.Item(5) = IIf(IsDBNull(MyRead2.Item("namek")) = True, " ", MyRead2.Item("namek"))
-                dtroW.Item(6) = IIf(IsDBNull(MyRead2.GetInt32("1")) = True, 0, MyRead2.GetInt32("1"))
-                dtroW.Item(7) = IIf(IsDBNull(MyRead2.GetInt32("2")) = True, 0, MyRead2.GetInt32("2"))
-                dtroW.Item(8) = IIf(IsDBNull(MyRead2.GetInt32("3")) = True, 0, MyRead2.GetInt32("3"))
-                dtroW.Item(9) = IIf(IsDBNull(MyRead2.GetInt32("4")) = True, 0, MyRead2.GetInt32("4"))
-                dtroW.Item(10) = IIf(IsDBNull(MyRead2.GetInt32("5")) = True, 0, MyRead2.GetInt32("5"))
+                dtroW.Item(6) = If(IsDBNull(MyRead2.Item("1")), 0, MyRead2.GetInt32("1"))
+                dtroW.Item(7) = If(IsDBNull(MyRead2.Item("2")), 0, MyRead2.GetInt32("2"))
+                dtroW.Item(8) = If(IsDBNull(MyRead2.Item("3")), 0, MyRead2.GetInt32("3"))
+                dtroW.Item(9) = If(IsDBNull(MyRead2.Item("4")), 0, MyRead2.GetInt32("4"))
+                dtroW.Item(10) = If(IsDBNull(MyRead2.Item("5")), 0, MyRead2.GetInt32("5"))
                 ' Column 11 is the sum of fields 1 to 5. Nulls were already turned into 0 above,
                 ' so a missing field adds nothing.
                 dtroW.Item(11) = dtroW.Item(6) + dtroW.Item(7) + dtroW.Item(8) + dtroW.Item(9) + dtroW.Item(10)
-                dtroW.Item(12) = IIf(IsDBNull(MyRead2.GetInt32("6")) = True, 0, MyRead2.GetInt32("6"))
-                dtroW.Item(13) = IIf(IsDBNull(MyRead2.GetInt32("7")) = True, 0, MyRead2.GetInt32("7"))
+                dtroW.Item(12) = If(IsDBNull(MyRead2.Item("6")), 0, MyRead2.GetInt32("6"))
+                dtroW.Item(13) = If(IsDBNull(MyRead2.Item("7")), 0, MyRead2.GetInt32("7"))
                 ' Column 14 is the sum of fields 6 and 7. The report is ordered by fields 5+6
                 ' (totalpph), not by this sum.
                 dtroW.Item(14) = dtroW.Item(12) + dtroW.Item(13)
@@ -360,10 +360,10 @@ Public Class FrmHitungPajakPrint
                 dtroW.Item(17) = IIf(IsDBNull(MyRead2.Item("jk")) = True, " ", MyRead2.Item("jk"))
                 dtroW.Item(18) = IIf(IsDBNull(MyRead2.Item("marital")) = True, " ", MyRead2.Item("marital"))
                 dtroW.Item(19) = IIf(IsDBNull(MyRead2.Item("masa")) = True, " ", MyRead2.Item("masa"))
-                dtroW.Item(20) = IIf(IsDBNull(MyRead2.GetInt32("8")) = True, 0, MyRead2.GetInt32("8"))
-                dtroW.Item(21) = IIf(IsDBNull(MyRead2.GetInt32("9")) = True, 0, MyRead2.GetInt32("9"))
-                dtroW.Item(22) = IIf(IsDBNull(MyRead2.GetInt32("10")) = True, 0, MyRead2.GetInt32("10"))
-                dtroW.Item(23) = IIf(IsDBNull(MyRead2.GetInt32("11")) = True, 0, MyRead2.GetInt32("11"))
+                dtroW.Item(20) = If(IsDBNull(MyRead2.Item("8")), 0, MyRead2.GetInt32("8"))
+                dtroW.Item(21) = If(IsDBNull(MyRead2.Item("9")), 0, MyRead2.GetInt32("9"))
+                dtroW.Item(22) = If(IsDBNull(MyRead2.Item("10")), 0, MyRead2.GetInt32("10"))
+                dtroW.Item(23) = If(IsDBNull(MyRead2.Item("11")), 0, MyRead2.GetInt32("11"))
                 Me.DSPayroll1.Tables("Dtpph21").Rows.Add(dtroW)
             Loop
 
