@@ -255,24 +255,26 @@ Public Class FrmInsentif
                         strsql = strsql + vbCrLf + " ,(@branch," & PParam(cmd, drow(1)) & "," & PParam(cmd, drow(3)) & "," & PParam(cmd, drow(4)) & ")"
                     End If
                 Next
-                ' The DELETE only runs when at least one product has a non-zero value. If every
-                ' incentive is zero, the rows already stored for the branch are kept.
+                ' The DELETE always runs, so when every incentive is zero the stored rows for the
+                ' branch are removed. The INSERT only runs when at least one product has a value.
                 If strsql <> "" Then
-                    ' The COMMIT makes the DELETE permanent before the INSERT runs, so if the
-                    ' INSERT fails the branch is left with no rows in master_product_insentif.
-                    strsql = "DELETE FROM master_product_insentif WHERE `branch`=@branch; COMMIT; INSERT INTO master_product_insentif (`branch`,`product`,`sales_insentif`,`tl_insentif`) " & strsql & ";"
-                    cmd.CommandText = strsql
-                    cmd.ExecuteNonQuery()
+                    ' The DELETE and INSERT run in one transaction, so if the INSERT fails the
+                    ' rows already stored in master_product_insentif are kept.
+                    strsql = "START TRANSACTION; DELETE FROM master_product_insentif WHERE `branch`=@branch; INSERT INTO master_product_insentif (`branch`,`product`,`sales_insentif`,`tl_insentif`) " & strsql & "; COMMIT;"
+                Else
+                    strsql = "DELETE FROM master_product_insentif WHERE `branch`=@branch;"
                 End If
+                cmd.CommandText = strsql
+                cmd.ExecuteNonQuery()
 
                 strsql = ""
                 ' A fresh command per block restarts parameter numbering at @p1 and keeps earlier
                 ' parameters out of the next batch.
                 cmd = New MySqlCommand("", mycn)
                 cmd.Parameters.AddWithValue("@branch", strgbra)
-                ' A final-point range is saved only when both "dari" and "sd" are above 0, so a
-                ' range starting at 0 is dropped. The Line column is not written.
-                For Each drow In DtFinal.Select("dari>0 and sd>0")
+                ' A final-point range is saved only when "dari" is 0 or more and "sd" is above 0,
+                ' so a range starting at 0 is kept. The Line column is not written.
+                For Each drow In DtFinal.Select("dari>=0 and sd>0")
                     If strsql.Trim = "" Then
                         strsql = " values(@branch," & PParam(cmd, drow(0)) & "," & PParam(cmd, drow(1)) & "," & PParam(cmd, drow(2)) & ")"
                     Else
@@ -280,10 +282,12 @@ Public Class FrmInsentif
                     End If
                 Next
                 If strsql <> "" Then
-                    strsql = "DELETE FROM master_target_final WHERE `branch`=@branch; COMMIT; INSERT INTO master_target_final (`branch`,`point1`,`point2`,`fin_point`) " & strsql & ";"
-                    cmd.CommandText = strsql
-                    cmd.ExecuteNonQuery()
+                    strsql = "START TRANSACTION; DELETE FROM master_target_final WHERE `branch`=@branch; INSERT INTO master_target_final (`branch`,`point1`,`point2`,`fin_point`) " & strsql & "; COMMIT;"
+                Else
+                    strsql = "DELETE FROM master_target_final WHERE `branch`=@branch;"
                 End If
+                cmd.CommandText = strsql
+                cmd.ExecuteNonQuery()
 
                 strsql = ""
                 cmd = New MySqlCommand("", mycn)
@@ -468,7 +472,7 @@ Public Class FrmInsentif
                     icrow2 = Me.GridFinal.ActiveCell.Column.Index
                     If Me.GridFinal.ActiveRow.Index < Me.GridFinal.Rows.Count - 1 Then
                         Me.GridFinal.Rows(Me.GridFinal.ActiveRow.Index + 1).Activate()
-                        Me.GridFinal.ActiveRow.Cells(1).Activate()
+                        Me.GridFinal.ActiveRow.Cells(0).Activate()
                         System.Windows.Forms.SendKeys.Send("{F2}")
 
                     ElseIf Me.GridFinal.ActiveRow.Index = Me.GridFinal.Rows.Count - 1 Then
