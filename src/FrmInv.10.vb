@@ -23,7 +23,7 @@ Partial Public Class FrmInv
                         For Each item2 As DataRow In DTINV1.Rows
                             ' Skips products that already have a line with the same type, source
                             ' and destination, so closing the list again adds no duplicates.
-                            If item2(1) = f_type And item2(2) = f_from And item2(3) = f_to And rowProd(1) = item2(11) Then
+                            If item2(1) = f_type And item2(2) = f_from And item2(3) = f_to And rowProd(0) = item2(11) Then
                                 CekStok = True : Exit For
                             End If
                         Next
