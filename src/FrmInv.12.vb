@@ -130,7 +130,7 @@ Partial Public Class FrmInv
                                     ' With no approver name returned, the price cell is
                                     ' overwritten and a refusal message is shown.
                                     If strusrapprove.Trim = "" Then
-                                        GridInvSU.ActiveRow.Cells(5).Value = GridInvSU.ActiveRow.Cells(11).Value
+                                        GridInvSU.ActiveRow.Cells(5).Value = GridInvSU.ActiveRow.Cells(12).Value
                                         MessageBox.Show("Harga tidak dapat diganti")
                                     Else
                                         GridInvSU.ActiveRow.Cells(26).Value = strusrapprove
@@ -182,7 +182,7 @@ Partial Public Class FrmInv
                             Dim stipedtksev_cek_sn = GridInvSU.ActiveRow.Cells(3).Text
                             Dim nilaidis = GridInvSU.ActiveRow.Cells(20).Text
                             For Each Rw In DTINV1.Rows
-                                If Rw(1) = stipedtksev And Rw(2) = stipedtksev_cek And Rw(3) = stipedtksev_cek_sn And Rw(20) = "" Then
+                                If Rw(1) = stipedtksev And Rw(2) = stipedtksev_cek And Rw(3) = stipedtksev_cek_sn And Rw(20).ToString = "" Then
                                     Rw(20) = nilaidis
                                 End If
                             Next
@@ -202,7 +202,7 @@ Partial Public Class FrmInv
                             Dim nilaidis2 = GridInvSU.ActiveRow.Cells(22).Text
                             Dim nilaidis3 As Date
                             ' If cell 21 does not hold a date, nilaidis3 keeps the default Date
-                            ' value, and that value is what gets copied.
+                            ' value, and no date is copied.
                             Try
                                 nilaidis3 = GridInvSU.ActiveRow.Cells(21).Value
                             Catch ex As Exception
@@ -212,7 +212,7 @@ Partial Public Class FrmInv
                                     Rw(20) = nilaidis
                                     Rw(22) = nilaidis2
                                     Try
-                                        Rw(21) = nilaidis3
+                                        If nilaidis3 <> Date.MinValue Then Rw(21) = nilaidis3
                                     Catch ex As Exception
 
                                     End Try
