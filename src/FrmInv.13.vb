@@ -129,6 +129,8 @@ Partial Public Class FrmInv
                     End If
             End Select
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
 
         ' Net is amount minus discount. This runs for every key, including a blank one.
