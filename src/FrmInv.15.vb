@@ -24,8 +24,8 @@ Partial Public Class FrmInv
             End If
         Next
 
-        ' Any exception in this block skips the net update at the end, since the Catch is empty,
-        ' so cell 10 keeps its old value while the totals below still run.
+        ' Any exception in this block is shown and ends this update, so the totals below are not
+        ' computed from a row whose cell 10 still holds its old value.
         Try
             Select Case strbaris
                 Case "qty"
@@ -113,6 +113,8 @@ Partial Public Class FrmInv
             ' untuk menghitung total 
             GridInvSU.ActiveRow().Cells(10).Value = GridInvSU.ActiveRow().Cells(7).Value - GridInvSU.ActiveRow().Cells(9).Value
         Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
         ' GridInv adds its cell 9, not cell 10, and only for rows whose cell 10 is not empty.
