@@ -109,7 +109,8 @@ Partial Public Class FrmInv
 
                     If GridInv.ActiveRow.Cells(5).Value > dcTemp Then
                         If GridInv.ActiveRow.Cells(10).Value <> GridInv.ActiveRow.Cells(19).Value Or GridInv.ActiveRow.Cells(3).Value <> GridInv.ActiveRow.Cells(21).Value Then
-                            ' Restores cells 2, 3, 5 and 18 from cells 20, 21, 23 and 24.
+                            ' Restores cells 10, 2, 3, 5 and 18 from cells 19, 20, 21, 23 and 24.
+                            GridInv.ActiveRow.Cells(10).Value = GridInv.ActiveRow.Cells(19).Value
                             GridInv.ActiveRow.Cells(2).Value = GridInv.ActiveRow.Cells(20).Value
                             GridInv.ActiveRow.Cells(3).Value = GridInv.ActiveRow.Cells(21).Value
                             GridInv.ActiveRow.Cells(5).Value = GridInv.ActiveRow.Cells(23).Value
