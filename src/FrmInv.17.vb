@@ -135,7 +135,7 @@ Partial Public Class FrmInv
             If GridInvSU.ActiveRow.Cells(11).Text <> GridInvSU.ActiveRow.Cells(17).Text Then
                 qtyx = ObteNiaTra2.F_stok(GridInvSU.ActiveRow.Cells(2).Text, GridInvSU.ActiveRow.Cells(11).Text, "*sev*")
                 If GridInvSU.ActiveRow.Cells(6).Value > qtyx Then
-                    GridInvSU.ActiveRow.Cells(4).Value = GridInvSU.ActiveRow.Cells(17).Text
+                    GridInvSU.ActiveRow.Cells(11).Value = GridInvSU.ActiveRow.Cells(17).Text
                     GridInvSU.ActiveRow.Cells(6).Value = GridInvSU.ActiveRow.Cells(19).Value
                     MessageBox.Show(" Produk tidak dapat diganti, Stok Produk hanya tinggal " & qtyx)
                 End If
