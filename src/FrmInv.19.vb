@@ -131,9 +131,10 @@ Partial Public Class FrmInv
             ds.Close()
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)
+            dt.Rows.Clear()
         End Try
 
-        ' Runs after the Catch as well. If a query fails, the rows already loaded are still
+        ' Runs after the Catch as well. If a query fails, the table is emptied, so nothing is
         ' checked.
         con.Close()
         con.Dispose()
