@@ -131,8 +131,8 @@ Partial Public Class FrmInv
         DCol71.ColumnName = "Kode"
         DCol72.Caption = "Nama"
         DCol72.ColumnName = "Nama"
-        DCol72.Caption = "Nik"
-        DCol72.ColumnName = "Nik"
+        DCol73.Caption = "Nik"
+        DCol73.ColumnName = "Nik"
 
         DCol74.ColumnName = "Jenis"
         'Untuk mengisi Supplier
