@@ -69,14 +69,14 @@ Partial Public Class FrmInv
                 OldStrKet2 = IIf(IsDBNull(myReader.Item("remarks2")), "", myReader.Item("remarks2"))
                 OldStrNoFak = IIf(IsDBNull(myReader.Item("no_faktur")), "", myReader.Item("no_faktur"))
                 OldStrNoFak1 = IIf(IsDBNull(myReader.Item("kd_cbg")), "", myReader.Item("kd_cbg"))
-                OldDecDis = IIf(IsDBNull(myReader.GetDecimal("disc")), 0, myReader.GetDecimal("disc"))
-                OldDecDisA = IIf(IsDBNull(myReader.GetDecimal("disca")), 0, myReader.GetDecimal("disca"))
-                OldDecCash = IIf(IsDBNull(myReader.GetDecimal("pay_cash")), 0, myReader.GetDecimal("pay_cash"))
-                OldDecEbank = IIf(IsDBNull(myReader.GetDecimal("pay_ebank")), 0, myReader.GetDecimal("pay_ebank"))
-                OldDecCredit = IIf(IsDBNull(myReader.GetDecimal("pay_credit")), 0, myReader.GetDecimal("pay_credit"))
-                OldDecCek = IIf(IsDBNull(myReader.GetDecimal("pay_cek")), 0, myReader.GetDecimal("pay_cek"))
-                OldDecGtotalSEV = IIf(IsDBNull(myReader.GetDecimal("tagihan_sev")), 0, myReader.GetDecimal("tagihan_sev"))
-                gtotal = IIf(IsDBNull(myReader.GetDecimal("penerimaan")), 0, myReader.GetDecimal("penerimaan"))
+                OldDecDis = If(IsDBNull(myReader.Item("disc")), 0D, myReader.GetDecimal("disc"))
+                OldDecDisA = If(IsDBNull(myReader.Item("disca")), 0D, myReader.GetDecimal("disca"))
+                OldDecCash = If(IsDBNull(myReader.Item("pay_cash")), 0D, myReader.GetDecimal("pay_cash"))
+                OldDecEbank = If(IsDBNull(myReader.Item("pay_ebank")), 0D, myReader.GetDecimal("pay_ebank"))
+                OldDecCredit = If(IsDBNull(myReader.Item("pay_credit")), 0D, myReader.GetDecimal("pay_credit"))
+                OldDecCek = If(IsDBNull(myReader.Item("pay_cek")), 0D, myReader.GetDecimal("pay_cek"))
+                OldDecGtotalSEV = If(IsDBNull(myReader.Item("tagihan_sev")), 0D, myReader.GetDecimal("tagihan_sev"))
+                gtotal = If(IsDBNull(myReader.Item("penerimaan")), 0D, myReader.GetDecimal("penerimaan"))
 
 
                 DTpTgl.Value = OldDTPTgl
@@ -250,12 +250,12 @@ Partial Public Class FrmInv
                     StrLoc = IIf(IsDBNull(myReader.Item("location")), "", myReader.Item("location"))
                     ' Names do not follow content here: diskon holds the unit price, total holds
                     ' the disc column and pot holds the disca amount.
-                    qty = IIf(IsDBNull(myReader.GetDecimal("qty")), 0, myReader.GetDecimal("qty"))
-                    diskon = IIf(IsDBNull(myReader.GetDecimal("price")), 0, myReader.GetDecimal("price"))
-                    total = IIf(IsDBNull(myReader.GetDecimal("disc")), 0, myReader.GetDecimal("disc"))
-                    pot = IIf(IsDBNull(myReader.GetDecimal("disca")), 0, myReader.GetDecimal("disca"))
-                    bbx = IIf(IsDBNull(myReader.GetDecimal("original_price")), 0, myReader.GetDecimal("original_price"))
-                    aax = IIf(IsDBNull(myReader.GetDecimal("original_disc")), 0, myReader.GetDecimal("original_disc"))
+                    qty = If(IsDBNull(myReader.Item("qty")), 0D, myReader.GetDecimal("qty"))
+                    diskon = If(IsDBNull(myReader.Item("price")), 0D, myReader.GetDecimal("price"))
+                    total = If(IsDBNull(myReader.Item("disc")), 0D, myReader.GetDecimal("disc"))
+                    pot = If(IsDBNull(myReader.Item("disca")), 0D, myReader.GetDecimal("disca"))
+                    bbx = If(IsDBNull(myReader.Item("original_price")), 0D, myReader.GetDecimal("original_price"))
+                    aax = If(IsDBNull(myReader.Item("original_disc")), 0D, myReader.GetDecimal("original_disc"))
                     Ntotal = (qty * diskon) - pot
                     If OldStrTipe = "014" Then
                         If qty = 0 And diskon <> 0 Then
@@ -503,7 +503,7 @@ Partial Public Class FrmInv
                     Dec1 = IIf(IsDBNull(myReader.GetDecimal("disca")), 0, myReader.GetDecimal("disca"))
                     Dec2 = IIf(IsDBNull(myReader.GetDecimal("original_disc")), 0, myReader.GetDecimal("original_disc"))
                     bbx = IIf(IsDBNull(myReader.GetDecimal("original_price")), 0, myReader.GetDecimal("original_price"))
-                    Ntotal = (qty * diskon) - pot
+                    Ntotal = qty * diskon
                     If OldStrTipe = "014" Then
                         If qty = 0 And diskon <> 0 Then
                             Ntotal = diskon
