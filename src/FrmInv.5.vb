@@ -47,6 +47,7 @@ Partial Public Class FrmInv
                 frmbrowse1 = New FrmBrowse1
                 frmbrowse1.strtransaksi = "inv"
                 frmbrowse1.ShowDialog()
+                frmbrowse1.Dispose()
                 ' FrmBrowse1 builds its own list for the "inv" transaction. Only the mybrw1 it
                 ' leaves behind is read here.
                 If Not mybrw1 = "" Then
@@ -169,6 +170,7 @@ Partial Public Class FrmInv
                 If Not mybrw1 = "" Then
                     myvar2 = mybrw1
                 End If
+                frmbrowse.Dispose()
 
             Case "produk"
                 mybrwcol1 = "1"
@@ -240,6 +242,7 @@ Partial Public Class FrmInv
                     Next
                 End If
                 frmbrowse.ShowDialog()
+                frmbrowse.Dispose()
                 If Not mybrw1 = "" Then
                     myvar2 = mybrw1
                 End If
@@ -338,6 +341,7 @@ Partial Public Class FrmInv
                     Next
                 End If
                 frmbrowse.ShowDialog()
+                frmbrowse.Dispose()
                 If Not mybrw1 = "" Then
                     myvar2 = mybrw1
                 End If
@@ -415,6 +419,7 @@ Partial Public Class FrmInv
                     Next
                 End If
                 frmbrowse.ShowDialog()
+                frmbrowse.Dispose()
             ' Also view-only: the choice is not copied into myvar2.
             Case "stoksev"
                 Dim frmbrowse As FrmBrowse
@@ -488,6 +493,7 @@ Partial Public Class FrmInv
                     Next
                 End If
                 frmbrowse.ShowDialog()
+                frmbrowse.Dispose()
 
             Case "sop"
                 Dim column As Short
@@ -554,6 +560,7 @@ Partial Public Class FrmInv
                     Next
                 End If
                 frmbrowse.ShowDialog()
+                frmbrowse.Dispose()
                 If Not mybrw1 = "" Then
                     myvar2 = mybrw1
                 End If
@@ -674,6 +681,7 @@ Partial Public Class FrmInv
                     Next
                 End If
                 frmbrowse.ShowDialog()
+                frmbrowse.Dispose()
                 If Not mybrw1 = "" Then
                     myvar2 = mybrw1
                 End If
@@ -769,6 +777,7 @@ Partial Public Class FrmInv
                 End If
 
                 frmbrowse.ShowDialog()
+                frmbrowse.Dispose()
                 If Not mybrw1 = "" Then
                     myvar2 = mybrw1
                 End If
@@ -849,6 +858,7 @@ Partial Public Class FrmInv
                 End If
 
                 frmbrowse.ShowDialog()
+                frmbrowse.Dispose()
                 If Not mybrw1 = "" Then
                     myvar2 = mybrw1
 
@@ -859,6 +869,8 @@ Partial Public Class FrmInv
                             ' The adapter left the connection closed, so it is opened here for the
                             ' reader.
                             MyConn1.Open()
+                            myReader = Nothing
+                            Try
                             ' The list does not carry the product code or location, so the chosen
                             ' line is read again by branch, request number and line to get them.
                             ' mybrw4 supplies the line number.
@@ -881,8 +893,10 @@ Partial Public Class FrmInv
                                 GridInv.ActiveRow.Cells(18).Value = IIf(IsDBNull(myReader.GetDecimal("jumlah")), "", myReader.GetDecimal("jumlah"))
                                 GridInv.ActiveRow.Cells(25).Value = IIf(IsDBNull(myReader.Item("line")), "", myReader.Item("line"))
                             Loop
-                            myReader.Close()
-                            MyConn1.Close()
+                            Finally
+                                If myReader IsNot Nothing Then myReader.Close()
+                                MyConn1.Close()
+                            End Try
                         End If
                     End If
                 End If
@@ -975,12 +989,15 @@ Partial Public Class FrmInv
                 End If
 
                 frmbrowse.ShowDialog()
+                frmbrowse.Dispose()
                 If Not mybrw1 = "" Then
                     myvar2 = mybrw1
 
                     If IsNumeric(mybrwcol3) Then
                         If Integer.Parse(mybrwcol3) > 0 Then
                             MyConn1.Open()
+                            myReader = Nothing
+                            Try
                             ' This re-read is keyed by branch, issue number and line only, without
                             ' the type filter used for the list.
                             StrSql = "select distinct `product`,`colli`,`location`,`qty`-`qty2` as `jumlah`,`line` from `trdsinfa` where `branch`=@branch and `trno`=@trno and `line`=@line"
@@ -1001,8 +1018,10 @@ Partial Public Class FrmInv
                                 GridInv.ActiveRow.Cells(18).Value = IIf(IsDBNull(myReader.GetDecimal("jumlah")), "", myReader.GetDecimal("jumlah"))
                                 GridInv.ActiveRow.Cells(25).Value = IIf(IsDBNull(myReader.Item("line")), "", myReader.Item("line"))
                             Loop
-                            myReader.Close()
-                            MyConn1.Close()
+                            Finally
+                                If myReader IsNot Nothing Then myReader.Close()
+                                MyConn1.Close()
+                            End Try
                         End If
                     End If
                 End If
