@@ -6,7 +6,6 @@ Partial Public Class FrmInv
     Inherits Form
 
     Private Sub PSaved(ByVal strstat As String)
-        Me.Cursor = Cursors.WaitCursor
         Me.GridInv.UpdateData()
         Me.GridInvS.UpdateData()
         Me.GridInvSU.UpdateData()
@@ -77,7 +76,7 @@ Partial Public Class FrmInv
                 End If
             Next
             If CboCons.Text.Trim = "" Then
-                ErrProv.SetError(TboxRef, "Jenis Referensi tidak boleh kosong")
+                ErrProv.SetError(CboCons, "Jenis Referensi tidak boleh kosong")
                 Boocek = True
             End If
             If (TboxRef.Text.Trim = "" Or TboxRef.Text.Trim = "0") And StrTipe <> "001" And StrTipe <> "002" And StrTipe <> "003" And StrTipe <> "004" Then
@@ -273,6 +272,9 @@ Partial Public Class FrmInv
                 End While
                 MyRd.Close()
             Catch ex As Exception
+                MessageBox.Show("Error code: " & ex.Message.ToString)
+                MyCon.Close()
+                Exit Sub
             End Try
             MyCon.Close()
             If strjamMasuk = "" Then
@@ -284,6 +286,7 @@ Partial Public Class FrmInv
             End If
 
         End If
+        Me.Cursor = Cursors.WaitCursor
         MyCon = F_con(Strsvr, strusr, strpass, StrdbMain)
         Try
             MyCon.Open()
@@ -308,6 +311,7 @@ Partial Public Class FrmInv
                 If intSNo > 0 Then
                     ErrProv.SetError(TBoxNoFaktur, "No Faktur ini sudah di input, silahkan input yang lain")
                     MyCon.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             End If
@@ -315,6 +319,8 @@ Partial Public Class FrmInv
                 Trd = MyTra.F_Generate(strgbra, strformcode)
                 If Trd = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    MyCon.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
@@ -623,12 +629,12 @@ Partial Public Class FrmInv
                         mySQL = ""
                         If intRow = 1 Then
                             If strProd = "" Then
-                                strProd = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & Trd & "','" & strTopupType & "','" & strTypeDisc & "','" & StrFrm & "','" & StrTo & "','" & Strdate & "','" & StrHour & "'," & decDisc & "," & decQtyS & "," & decTotS & ",'" & strnoref & "'," & decDiscA & "," & decPriceS & ")"
+                                strProd = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & Trd & "','" & strTopupType & "','" & strTypeDisc & "','" & StrFrm & "','" & StrTo & "','" & strstgl & "','" & StrHour & "'," & decDisc & "," & decQtyS & "," & decTotS & ",'" & strnoref & "'," & decDiscA & "," & decPriceS & ")"
                             Else
-                                strProd = strProd & ",('" & strusr & "','" & strgrp & "','" & strgbra & "','" & Trd & "','" & strTopupType & "','" & strTypeDisc & "','" & StrFrm & "','" & StrTo & "','" & Strdate & "','" & StrHour & "'," & decDisc & "," & decQtyS & "," & decTotS & ",'" & strnoref & "'," & decDiscA & "," & decPriceS & ")"
+                                strProd = strProd & ",('" & strusr & "','" & strgrp & "','" & strgbra & "','" & Trd & "','" & strTopupType & "','" & strTypeDisc & "','" & StrFrm & "','" & StrTo & "','" & strstgl & "','" & StrHour & "'," & decDisc & "," & decQtyS & "," & decTotS & ",'" & strnoref & "'," & decDiscA & "," & decPriceS & ")"
                             End If
                         ElseIf intTopUp = 1 Then
-                            mySQL = "`user_update`='" & strusr & "',`grpu`='" & strgrp & "',`topup_type`='" & strTopupType & "',`disc_type`='" & strTypeDisc & "',`from_MSISDN`='" & StrFrm & "',`to_MSISDN`='" & StrTo & "',`disc`=" & DecDis & ",`disca`=" & DecDisA & ",`dt_topup`='" & Strdate & "',`hour_topup`='" & StrHour & "',`disc`=" & decDisc & ",`disca`=" & decQtyS & ",`Qty`=" & decTotS & ",`noref`='" & strnoref & "',`bayar`=" & decPriceS
+                            mySQL = "`user_update`='" & strusr & "',`grpu`='" & strgrp & "',`topup_type`='" & strTopupType & "',`disc_type`='" & strTypeDisc & "',`from_MSISDN`='" & StrFrm & "',`to_MSISDN`='" & StrTo & "',`disc`=" & DecDis & ",`disca`=" & DecDisA & ",`dt_topup`='" & strstgl & "',`hour_topup`='" & StrHour & "',`disc`=" & decDisc & ",`disca`=" & decQtyS & ",`Qty`=" & decTotS & ",`noref`='" & strnoref & "',`bayar`=" & decPriceS
                             mySQL = "UPDATE `trdinvfb` SET " & mySQL & " WHERE `branch`='" & strgbra & "' AND `trno`=" & Trd & " AND `line`=" & ShrTable & ";"
                             If strMessage = "" Then
                                 strMessage = mySQL
@@ -670,7 +676,7 @@ Partial Public Class FrmInv
                             Exit For
                         End If
                     Next
-                    strstgl = ""
+                    strstgl = Strdate
                     Try
                         If Not IsDBNull(row.Cells(21).Value) Then
                             dtTgl = row.Cells(21).Value
@@ -683,12 +689,12 @@ Partial Public Class FrmInv
                         mySQL = ""
                         If intRow = 1 Then
                             If strProd = "" Then
-                                strProd = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & Trd & "','" & strTopupType & "','" & StrFrm & "','" & StrTo & "','" & Strdate & "','" & StrHour & "','" & StrCNo & "'," & DecQty & "," & DecPrice & "," & DecDis & "," & DecDisA & "," & decTot & "," & DecP1 & ",'" & strTypeTopup & "','" & strnoref & "')"
+                                strProd = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & Trd & "','" & strTopupType & "','" & StrFrm & "','" & StrTo & "','" & strstgl & "','" & StrHour & "','" & StrCNo & "'," & DecQty & "," & DecPrice & "," & DecDis & "," & DecDisA & "," & decTot & "," & DecP1 & ",'" & strTypeTopup & "','" & strnoref & "')"
                             Else
-                                strProd = strProd & ",('" & strusr & "','" & strgrp & "','" & strgbra & "','" & Trd & "','" & strTopupType & "','" & StrFrm & "','" & StrTo & "','" & Strdate & "','" & StrHour & "','" & StrCNo & "'," & DecQty & "," & DecPrice & "," & DecDis & "," & DecDisA & "," & decTot & "," & DecP1 & ",'" & strTypeTopup & "','" & strnoref & "')"
+                                strProd = strProd & ",('" & strusr & "','" & strgrp & "','" & strgbra & "','" & Trd & "','" & strTopupType & "','" & StrFrm & "','" & StrTo & "','" & strstgl & "','" & StrHour & "','" & StrCNo & "'," & DecQty & "," & DecPrice & "," & DecDis & "," & DecDisA & "," & decTot & "," & DecP1 & ",'" & strTypeTopup & "','" & strnoref & "')"
                             End If
                         ElseIf intTopUp = 1 Then
-                            mySQL = "`user_update`='" & strusr & "',`grpu`='" & strgrp & "',`topup_type`='" & strTopupType & "',`from_MSISDN`='" & StrFrm & "',`to_MSISDN`='" & StrTo & "',`dt_topup`='" & Strdate & "',`hour_topup`='" & StrHour & "',`product`='" & StrCNo & "',`qty`=" & DecQty & ",`price`=" & DecPrice & ",`disc`=" & DecDis & ",`disca`=" & DecDisA & ",`noref`='" & strnoref & "'"
+                            mySQL = "`user_update`='" & strusr & "',`grpu`='" & strgrp & "',`topup_type`='" & strTopupType & "',`from_MSISDN`='" & StrFrm & "',`to_MSISDN`='" & StrTo & "',`dt_topup`='" & strstgl & "',`hour_topup`='" & StrHour & "',`product`='" & StrCNo & "',`qty`=" & DecQty & ",`price`=" & DecPrice & ",`disc`=" & DecDis & ",`disca`=" & DecDisA & ",`noref`='" & strnoref & "'"
                             mySQL = "UPDATE `trdinvfc` SET " & mySQL & " WHERE `branch`='" & strgbra & "' AND `trno`=" & Trd & " AND `line`=" & ShrTable & ";"
                             If strMessage = "" Then
                                 strMessage = mySQL
@@ -705,16 +711,20 @@ Partial Public Class FrmInv
                     strProd = strMessage & " " & strProd
                     RB.Text &= strProd & vbCrLf
                 End If
+                If Me.CBoxLunas.Checked = True Then
+                    Trd2 = MyTra.F_Generate(strgbra, "APN")
+                    If Trd2 = 0 Then
+                        MessageBox.Show("Master Running Number belum dikonfiguransi")
+                        MyCon.Close()
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
+                    End If
+                End If
                 If RB.Text.Trim <> "" Then
                     myCommand = New MySqlCommand(RB.Text, MyCon)
                     myCommand.ExecuteNonQuery()
                 End If
                 If Me.CBoxLunas.Checked = True Then
-                    Trd2 = MyTra.F_Generate(strgbra, "APN")
-                    If Trd2 = 0 Then
-                        MessageBox.Show("Master Running Number belum dikonfiguransi")
-                        Exit Sub
-                    End If
                     Dim strTglDue As String = DTpTgl.Value.ToString("yyyyMMdd")
                     If Me.NUDLama.Value > 0 Then
                         strTglDue = DTpTgl.Value.AddDays(Convert.ToDouble(Me.NUDLama.Value)).ToString("yyyyMMdd")
@@ -739,6 +749,9 @@ Partial Public Class FrmInv
             End If
         Catch ex As Exception
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            MyCon.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         MyCon.Close()
         Me.Cursor = Cursors.Default
