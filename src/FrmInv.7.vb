@@ -62,6 +62,7 @@ Partial Public Class FrmInv
             ' The database steps below run only when the period status is "O".
             If EMCRan.F_Period(DTpTgl.Value) <> "O" Then
                 MessageBox.Show("Periode tgl " & DTpTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+                e.Cancel = True
                 Exit Sub
             End If
 
@@ -102,6 +103,7 @@ Partial Public Class FrmInv
 
         mycon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         mycon.Open()
+        Try
 
         For Each delRow In e.Rows
             Wkode = delRow.Cells(17).Value
@@ -446,7 +448,9 @@ Partial Public Class FrmInv
         MessageBox.Show(TboxCons.Text.Trim & "." & Wln & " telah disimpan ")
         TBarM.Tools(1).SharedProps.Enabled = False
 
-        mycon.Close()
+        Finally
+            mycon.Close()
+        End Try
 
     End Sub
 
