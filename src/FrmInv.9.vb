@@ -303,6 +303,9 @@ Partial Public Class FrmInv
                         Case "jam"
                             GridInvS.ActiveRow.Cells(5).Activate()
                             SendKeys.Send("{F2}")
+                        Case "topup"
+                            GridInvS.ActiveRow.Cells(6).Activate()
+                            SendKeys.Send("{F2}")
                         Case "discp"
                             GridInvS.ActiveRow.Cells(7).Activate()
                             SendKeys.Send("{F2}")
