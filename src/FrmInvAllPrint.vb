@@ -305,6 +305,10 @@ Public Class FrmInvAllPrint
         Me.Cursor = Cursors.Default
     End Function
 
+    Private Function FNum(ByVal myval As Object) As String
+        Return Convert.ToDecimal(myval).ToString(System.Globalization.CultureInfo.InvariantCulture)
+    End Function
+
     Private Sub BtnGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGenerate.Click
         ' Both are 0 only when Load found no open period.
         If intbln = 0 And intthn = 0 Then
@@ -381,7 +385,7 @@ Public Class FrmInvAllPrint
 
         Dim intnotrk As Integer
         If IsNumeric(strnotrk) = True Then
-            intnotrk = Integer.Parse(strnotrk)
+            Integer.TryParse(strnotrk, System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.CurrentCulture, intnotrk)
         End If
 
         ' These values are used only if master_company has no row with code '01'.
@@ -564,11 +568,11 @@ Public Class FrmInvAllPrint
                     If ctr = 0 Then
                         ' The first row of a batch has no leading comma; later rows start with ","
                         ' to continue the same VALUES list.
-                        RTbox.AppendText("('" & strusr & "','" & strgrp & "','" & MySqlHelper.EscapeString(myDrow1(0).ToString) & "','" & myDrow1(1) & "'," & intnotrk & ",'" & strmcab & "','" & strottd & "','" & strname & "','" & straddr & "','" & MySqlHelper.EscapeString(myDrow1(7).ToString) & "','" & strnpwp & "'," & myDrow1(4) & "," & myDrow1(5) & "," & myDrow1(6) & "," & (myDrow1(4) + myDrow1(5) + myDrow1(6)) & ",'" & MySqlHelper.EscapeString(myDrow1(2).ToString) & "','" & MySqlHelper.EscapeString(myDrow1(3).ToString) & "')" & vbCrLf)
+                        RTbox.AppendText("('" & strusr & "','" & strgrp & "','" & MySqlHelper.EscapeString(myDrow1(0).ToString) & "','" & myDrow1(1) & "'," & intnotrk & ",'" & strmcab & "','" & strottd & "','" & strname & "','" & straddr & "','" & MySqlHelper.EscapeString(myDrow1(7).ToString) & "','" & strnpwp & "'," & FNum(myDrow1(4)) & "," & FNum(myDrow1(5)) & "," & FNum(myDrow1(6)) & "," & FNum(myDrow1(4) + myDrow1(5) + myDrow1(6)) & ",'" & MySqlHelper.EscapeString(myDrow1(2).ToString) & "','" & MySqlHelper.EscapeString(myDrow1(3).ToString) & "')" & vbCrLf)
                     Else
                         ' type_cust is written to pbkp_name and cd_cust to pbkp_addr; trno gets
                         ' the plain running number and noseri the full formatted serial.
-                        RTbox.AppendText(",('" & strusr & "','" & strgrp & "','" & MySqlHelper.EscapeString(myDrow1(0).ToString) & "','" & myDrow1(1) & "'," & intnotrk & ",'" & strmcab & "','" & strottd & "','" & strname & "','" & straddr & "','" & MySqlHelper.EscapeString(myDrow1(7).ToString) & "','" & strnpwp & "'," & myDrow1(4) & "," & myDrow1(5) & "," & myDrow1(6) & "," & (myDrow1(4) + myDrow1(5) + myDrow1(6)) & ",'" & MySqlHelper.EscapeString(myDrow1(2).ToString) & "','" & MySqlHelper.EscapeString(myDrow1(3).ToString) & "')" & vbCrLf)
+                        RTbox.AppendText(",('" & strusr & "','" & strgrp & "','" & MySqlHelper.EscapeString(myDrow1(0).ToString) & "','" & myDrow1(1) & "'," & intnotrk & ",'" & strmcab & "','" & strottd & "','" & strname & "','" & straddr & "','" & MySqlHelper.EscapeString(myDrow1(7).ToString) & "','" & strnpwp & "'," & FNum(myDrow1(4)) & "," & FNum(myDrow1(5)) & "," & FNum(myDrow1(6)) & "," & FNum(myDrow1(4) + myDrow1(5) + myDrow1(6)) & ",'" & MySqlHelper.EscapeString(myDrow1(2).ToString) & "','" & MySqlHelper.EscapeString(myDrow1(3).ToString) & "')" & vbCrLf)
                     End If
                     ctr = ctr + 1
                     ' Rows are sent in batches of 500 per INSERT statement; each batch runs on its
@@ -637,7 +641,7 @@ Public Class FrmInvAllPrint
             Else
                 mysqlsort = "select `noseri`,`tgl_ttd`,`ttd`,`pkp_name`,`pkp_addr`,`pkp_city`,`pkp_npwp`,`pbkp_name`,`pbkp_addr`,`pbkp_npwp`,`pay_sp`,`pay_fsk`,`pay_sev`,`pay_total` from `trhfakfa`  "
                 ' Both boxes go through Val, so a blank box counts as 0.
-                mysqlsort = mysqlsort & " where (`noseri` between @no1 and @no2) "
+                mysqlsort = mysqlsort & " where (`trno` between @no1 and @no2) "
                 If RBtn4.Checked = True Then
                     mysqlsort = mysqlsort & " AND ISNULL(`pbkp_npwp`)=TRUE order by `noseri`"
                 Else
