@@ -64,13 +64,15 @@ Public Class FrmInvBulk
                     cmd.Parameters.AddWithValue("@usr", strusr)
                     cmd.Parameters.AddWithValue("@grp", strgrp)
                     cmd.Parameters.AddWithValue("@bra", strgbra)
-                    cmd.Parameters.AddWithValue("@hp", TBoxHpBulk.Text)
+                    cmd.Parameters.AddWithValue("@hp", TBoxHpBulk.Text.Trim)
                     For Each prm As MySqlParameter In prms
                         cmd.Parameters.Add(prm)
                     Next
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    MyConn.Close()
+                    Exit Sub
                 End Try
                 MyConn.Close()
 
