@@ -24,7 +24,7 @@ Public Class FrmInvChkGT
             Dim dr As MySqlDataReader = cmd.ExecuteReader
             While dr.Read
                 noinv = IIf(IsDBNull(dr.Item("trno")), "", dr.Item("trno"))
-                jml = IIf(IsDBNull(dr.GetDecimal("tagihan")), 0, dr.GetDecimal("tagihan"))
+                jml = IIf(IsDBNull(dr.Item("tagihan")), 0, dr.Item("tagihan"))
                 R = DTINV.NewRow
                 R.Item(1) = noinv
                 R.Item(3) = jml
@@ -37,7 +37,7 @@ Public Class FrmInvChkGT
             dr = cmd.ExecuteReader
             While dr.Read
                 noinv = IIf(IsDBNull(dr.Item("trno")), "", dr.Item("trno"))
-                totinv = IIf(IsDBNull(dr.GetDecimal("total")), 0, dr.GetDecimal("total"))
+                totinv = IIf(IsDBNull(dr.Item("total")), 0, dr.Item("total"))
                 ' Quotes are doubled so a trno containing ' still parses in the filter.
                 Dim rowsCIF() As DataRow = DTINV.Select("noinv='" & noinv.Replace("'", "''") & "'", "noinv")
                 For Each Z In rowsCIF
@@ -55,7 +55,7 @@ Public Class FrmInvChkGT
             dr = cmd.ExecuteReader
             While dr.Read
                 noinv = IIf(IsDBNull(dr.Item("trno")), "", dr.Item("trno"))
-                totbayar = IIf(IsDBNull(dr.GetDecimal("total")), 0, dr.GetDecimal("total"))
+                totbayar = IIf(IsDBNull(dr.Item("total")), 0, dr.Item("total"))
                 Dim rowsCIF() As DataRow = DTINV.Select("noinv='" & noinv.Replace("'", "''") & "'", "noinv")
                 For Each Z In rowsCIF
                     Z.Item(5) = Z(5) + totbayar
