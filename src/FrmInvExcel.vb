@@ -369,6 +369,7 @@ Public Class FrmInvExcel
 
                     Dim JamAbs As String
                     strkdcust = ""
+                    i = 0
                     strsales = ""
                     strsd = ""
                     strket2 = ""
@@ -466,12 +467,12 @@ Public Class FrmInvExcel
                         ' A positive number in a price box overrides the price plan for that
                         ' denomination on every row. A blank box or 0 means the price comes from
                         ' F_priceplan.
-                        If IsNumeric(TBoxC2.Text) And TBoxC2.Text > 0 Then nom2 = Integer.Parse(TBoxC2.Text)
-                        If IsNumeric(TBoxC5.Text) And TBoxC5.Text > 0 Then nom5 = Integer.Parse(TBoxC5.Text)
-                        If IsNumeric(TBoxC10.Text) And TBoxC10.Text > 0 Then nom10 = Integer.Parse(TBoxC10.Text)
-                        If IsNumeric(TBoxC25.Text) And TBoxC25.Text > 0 Then nom25 = Integer.Parse(TBoxC25.Text)
-                        If IsNumeric(TBoxC50.Text) And TBoxC50.Text > 0 Then nom50 = Integer.Parse(TBoxC50.Text)
-                        If IsNumeric(TBoxC100.Text) And TBoxC100.Text > 0 Then nom100 = Integer.Parse(TBoxC100.Text)
+                        If IsNumeric(TBoxC2.Text) AndAlso TBoxC2.Text > 0 Then nom2 = Integer.Parse(TBoxC2.Text)
+                        If IsNumeric(TBoxC5.Text) AndAlso TBoxC5.Text > 0 Then nom5 = Integer.Parse(TBoxC5.Text)
+                        If IsNumeric(TBoxC10.Text) AndAlso TBoxC10.Text > 0 Then nom10 = Integer.Parse(TBoxC10.Text)
+                        If IsNumeric(TBoxC25.Text) AndAlso TBoxC25.Text > 0 Then nom25 = Integer.Parse(TBoxC25.Text)
+                        If IsNumeric(TBoxC50.Text) AndAlso TBoxC50.Text > 0 Then nom50 = Integer.Parse(TBoxC50.Text)
+                        If IsNumeric(TBoxC100.Text) AndAlso TBoxC100.Text > 0 Then nom100 = Integer.Parse(TBoxC100.Text)
 
                         harga2 = 0 : harga5 = 0 : harga10 = 0 : harga25 = 0 : harga50 = 0 : harga100 = 0
                         no = 0
@@ -487,7 +488,7 @@ Public Class FrmInvExcel
 
                         ' A price-plan result of 0 or less rejects the row. Each later
                         ' denomination is looked up only while isprimary is still True.
-                        If a(2) > 0 And nom2 = 0 Then
+                        If a(2) > 0 And isprimary And nom2 = 0 Then
                             harga2 = NorneMexTra1.F_priceplan(strkdcust, a(1).ToString.Trim, "2", a(2), "sev")
                             If harga2 <= 0 Then
 
@@ -577,11 +578,11 @@ Public Class FrmInvExcel
                                         ' go in one multi-row INSERT.
                                         strket2 = " VALUES(@usr,@grp,@bra," & strinvsd & ",'3'," & _
                                         "@sd,@rs,'2'," & a(2) & _
-                                        "," & harga2 & "," & harga2 & "," & totper & "," & totdisc & ")"
+                                        "," & harga2 & "," & harga2 & "," & totper.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & totdisc & ")"
                                     Else
                                         strket2 = strket2 & ",(@usr,@grp,@bra," & strinvsd & ",'3'," & _
                                         "@sd,@rs,'2'," & a(2) & _
-                                        "," & harga2 & "," & harga2 & "," & totper & "," & totdisc & ")"
+                                        "," & harga2 & "," & harga2 & "," & totper.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & totdisc & ")"
                                     End If
 
                                     ' no is an Integer, so each Decimal line amount is rounded to
@@ -614,11 +615,11 @@ Public Class FrmInvExcel
                                     If strket2.Trim = "" Then
                                         strket2 = " VALUES(@usr,@grp,@bra," & strinvsd & ",'3'," & _
                                         "@sd,@rs,'5'," & a(3) & _
-                                        "," & harga5 & "," & harga5 & "," & totper & "," & totdisc & ")"
+                                        "," & harga5 & "," & harga5 & "," & totper.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & totdisc & ")"
                                     Else
                                         strket2 = strket2 & ",(@usr,@grp,@bra," & strinvsd & ",'3'," & _
                                        "@sd,@rs,'5'," & a(3) & _
-                                       "," & harga5 & "," & harga5 & "," & totper & "," & totdisc & ")"
+                                       "," & harga5 & "," & harga5 & "," & totper.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & totdisc & ")"
                                     End If
 
                                     no = no + (a(3) * harga5 - totdisc)
@@ -646,11 +647,11 @@ Public Class FrmInvExcel
                                     If strket2.Trim = "" Then
                                         strket2 = " VALUES(@usr,@grp,@bra," & strinvsd & ",'3'," & _
                                         "@sd,@rs,'10'," & a(4) & _
-                                        "," & harga10 & "," & harga10 & "," & totper & "," & totdisc & ")"
+                                        "," & harga10 & "," & harga10 & "," & totper.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & totdisc & ")"
                                     Else
                                         strket2 = strket2 & ",(@usr,@grp,@bra," & strinvsd & ",'3'," & _
                                        "@sd,@rs,'10'," & a(4) & _
-                                       "," & harga10 & "," & harga10 & "," & totper & "," & totdisc & ")"
+                                       "," & harga10 & "," & harga10 & "," & totper.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & totdisc & ")"
                                     End If
 
                                     no = no + (a(4) * harga10 - totdisc)
@@ -679,11 +680,11 @@ Public Class FrmInvExcel
                                     If strket2.Trim = "" Then
                                         strket2 = " VALUES(@usr,@grp,@bra," & strinvsd & ",'3'," & _
                                         "@sd,@rs,'25'," & a(5) & _
-                                        "," & harga25 & "," & harga25 & "," & totper & "," & totdisc & ")"
+                                        "," & harga25 & "," & harga25 & "," & totper.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & totdisc & ")"
                                     Else
                                         strket2 = strket2 & ",(@usr,@grp,@bra," & strinvsd & ",'3'," & _
                                        "@sd,@rs,'25'," & a(5) & _
-                                       "," & harga25 & "," & harga25 & "," & totper & "," & totdisc & ")"
+                                       "," & harga25 & "," & harga25 & "," & totper.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & totdisc & ")"
                                     End If
 
                                     no = no + (a(5) * harga25 - totdisc)
@@ -712,11 +713,11 @@ Public Class FrmInvExcel
                                     If strket2.Trim = "" Then
                                         strket2 = " VALUES(@usr,@grp,@bra," & strinvsd & ",'3'," & _
                                         "@sd,@rs,'50'," & a(6) & _
-                                        "," & harga50 & "," & harga50 & "," & totper & "," & totdisc & ")"
+                                        "," & harga50 & "," & harga50 & "," & totper.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & totdisc & ")"
                                     Else
                                         strket2 = strket2 & ",(@usr,@grp,@bra," & strinvsd & ",'3'," & _
                                        "@sd,@rs,'50'," & a(6) & _
-                                       "," & harga50 & "," & harga50 & "," & totper & "," & totdisc & ")"
+                                       "," & harga50 & "," & harga50 & "," & totper.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & totdisc & ")"
                                     End If
 
                                     no = no + (a(6) * harga50 - totdisc)
@@ -744,11 +745,11 @@ Public Class FrmInvExcel
                                     If strket2.Trim = "" Then
                                         strket2 = " VALUES(@usr,@grp,@bra," & strinvsd & ",'3'," & _
                                         "@sd,@rs,'100'," & a(7) & _
-                                        "," & harga100 & "," & harga100 & "," & totper & "," & totdisc & ")"
+                                        "," & harga100 & "," & harga100 & "," & totper.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & totdisc & ")"
                                     Else
                                         strket2 = strket2 & ",(@usr,@grp,@bra," & strinvsd & ",'3'," & _
                                        "@sd,@rs,'100'," & a(7) & _
-                                       "," & harga100 & "," & harga100 & "," & totper & "," & totdisc & ")"
+                                       "," & harga100 & "," & harga100 & "," & totper.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & totdisc & ")"
                                     End If
 
                                     no = no + (a(7) * harga100 - totdisc)
