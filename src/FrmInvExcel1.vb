@@ -39,7 +39,7 @@ Public Class FrmInvExcel1
         Dim i As Integer
         Dim MyOLEDb As System.Data.OleDb.OleDbConnection
         Dim Mycmd As System.Data.OleDb.OleDbCommand
-        Dim ReaderExcel As System.Data.OleDb.OleDbDataReader
+        Dim ReaderExcel As System.Data.OleDb.OleDbDataReader = Nothing
         Dim nrow As DataRow
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -56,6 +56,7 @@ Public Class FrmInvExcel1
             ' run, and numbering restarts at 1.
             DTIndosat.Rows.Clear()
             Me.CEdtTotal.Value = 0 'sets the grand total for the Grid to 0
+            Try
             MyOLEDb.Open()
             Mysql = "SELECT RS,SALES,NOM,SALDO,JLH,HARGA,MODAL FROM [Sheet1$]"
             Mycmd = New System.Data.OleDb.OleDbCommand(Mysql, MyOLEDb)
@@ -351,8 +352,13 @@ Public Class FrmInvExcel1
                 Me.CEdtTotal.Value = Me.CEdtTotal.Value + cdr(13)
             Next
 
-            MyOLEDb.Close()
-            Me.Cursor = Cursors.Default
+            Catch ex As Exception
+                MessageBox.Show("Error Code " & ex.Message)
+            Finally
+                If ReaderExcel IsNot Nothing AndAlso Not ReaderExcel.IsClosed Then ReaderExcel.Close()
+                MyOLEDb.Close()
+                Me.Cursor = Cursors.Default
+            End Try
         End If
     End Sub
 
@@ -617,6 +623,7 @@ nAp:
                     ' From here ins_sav means that a customer was found for the msisdn.
                     ins_sav = False
                     Dim nom_inv As Integer
+                    Dim TrxMySql As MySqlTransaction = Nothing
 
                     Try
                         ConMySql.Open()
@@ -801,7 +808,9 @@ nAp:
                                 ' Header and detail go out as one batched command with shared
                                 ' parameters, so every ?name used by either statement must be
                                 ' added below.
+                                TrxMySql = ConMySql.BeginTransaction()
                                 Scom = New MySqlCommand(StrSqlD, ConMySql)
+                                Scom.Transaction = TrxMySql
                                 Scom.Parameters.AddWithValue("?to_msisdn", r(1).ToString.Trim)
                                 Scom.Parameters.AddWithValue("?cd_sales", r(2).ToString)
                                 Scom.Parameters.AddWithValue("?user_edit", strusr)
@@ -826,6 +835,8 @@ nAp:
                                 ' Only after the batch succeeds is the row marked, which also
                                 ' overwrites Total with the rounded nom_inv.
                                 Scom.ExecuteNonQuery()
+                                TrxMySql.Commit()
+                                TrxMySql = Nothing
                                 r(14) = iNoTR
                                 r(13) = nom_inv
                                 r(33) = "SUKSES"
@@ -833,6 +844,12 @@ nAp:
                         End If
                     Catch ex As Exception
                         ' A failed row keeps Inv 0 and is attempted again on the next press.
+                        If TrxMySql IsNot Nothing Then
+                            Try
+                                TrxMySql.Rollback()
+                            Catch
+                            End Try
+                        End If
                         MessageBox.Show("Error Code " & ex.Message)
                     End Try
                     ConMySql.Close()
