@@ -115,15 +115,15 @@ Partial Public Class FrmInv
                                         Case "001" To "005"
                                             GridInv.ActiveCell.Value = FBrw("lokasi", GridInv.ActiveCell.Text)
                                             If mybrw3.Trim <> "" Then
-                                                If GridInv.ActiveRow.Cells(4).Value = 0 Then
-                                                    If GridInv.ActiveRow.Cells(11).Value > 0 Then
-                                                        If GridInv.ActiveRow.Cells(11).Value >= CDec(mybrw3) Then
-                                                            GridInv.ActiveRow.Cells(4).Value = CDec(mybrw3)
+                                                If GridInv.ActiveRow.Cells(5).Value = 0 Then
+                                                    If GridInv.ActiveRow.Cells(18).Value > 0 Then
+                                                        If GridInv.ActiveRow.Cells(18).Value >= CDec(mybrw3) Then
+                                                            GridInv.ActiveRow.Cells(5).Value = CDec(mybrw3)
                                                         Else
-                                                            GridInv.ActiveRow.Cells(4).Value = GridInv.ActiveRow.Cells(11).Value
+                                                            GridInv.ActiveRow.Cells(5).Value = GridInv.ActiveRow.Cells(11).Value
                                                         End If
                                                     Else
-                                                        GridInv.ActiveRow.Cells(4).Value = CDec(mybrw3)
+                                                        GridInv.ActiveRow.Cells(5).Value = CDec(mybrw3)
                                                     End If
                                                 End If
                                             End If
