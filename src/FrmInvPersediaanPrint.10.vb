@@ -65,7 +65,7 @@ Partial Public Class FrmInvPersediaanPrint
             While dr.Read
                 prod = IIf(IsDBNull(dr.Item("product")), "", dr.Item("product"))
                 descc = IIf(IsDBNull(dr.Item("desc")), "", dr.Item("desc"))
-                qty = IIf(IsDBNull(dr.GetDecimal("bbq_mutasi")), 0, dr.GetDecimal("bbq_mutasi"))
+                qty = IIf(IsDBNull(dr.Item("bbq_mutasi")), 0, dr.Item("bbq_mutasi"))
 
                 ' The unit price comes from DtProduct column 2, taken from the first row whose
                 ' column 0 matches the product after trimming. With no match the price stays 0, so
@@ -111,7 +111,7 @@ Partial Public Class FrmInvPersediaanPrint
                 catg = IIf(IsDBNull(dr.Item("category")), "", dr.Item("category"))
                 refpo2 = IIf(IsDBNull(dr.Item("ref_cons")), "", dr.Item("ref_cons"))
                 descc = IIf(IsDBNull(dr.Item("desc")), "", dr.Item("desc"))
-                qty = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
+                qty = IIf(IsDBNull(dr.Item("qty")), 0, dr.Item("qty"))
 
                 Dim amountrp As Decimal = 0
                 For Each dr2 As DataRow In DtProduct.Rows
@@ -122,8 +122,8 @@ Partial Public Class FrmInvPersediaanPrint
                 Next
 
 
-                ' The comparison uses the picker's full value, time of day included.
-                If tgl < DTPTgl1.Value Then
+                ' The comparison uses the picker's date only, without the time of day.
+                If tgl < DTPTgl1.Value.Date Then
                     DecSaldoAwal += qty
                     DecSaldoAwalRp += (qty * amountrp) / 1.1
                 Else
@@ -241,7 +241,7 @@ Partial Public Class FrmInvPersediaanPrint
                 prod = IIf(IsDBNull(dr.Item("product")), "", dr.Item("product"))
                 catg = IIf(IsDBNull(dr.Item("category")), "", dr.Item("category"))
                 descc = IIf(IsDBNull(dr.Item("desc")), "", dr.Item("desc"))
-                qty = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
+                qty = IIf(IsDBNull(dr.Item("qty")), 0, dr.Item("qty"))
 
                 Dim amountrp As Decimal = 0
                 For Each dr2 As DataRow In DtProduct.Rows
@@ -251,9 +251,9 @@ Partial Public Class FrmInvPersediaanPrint
                     End If
                 Next
 
-                If tgl < DTPTgl1.Value Then
-                    DecSaldoAwal += qty
-                    DecSaldoAwalRp += (qty * amountrp) / 1.1
+                If tgl < DTPTgl1.Value.Date Then
+                    DecSaldoAwal -= qty
+                    DecSaldoAwalRp -= (qty * amountrp) / 1.1
                 Else
 
                     Dim statproduk As Boolean = False
