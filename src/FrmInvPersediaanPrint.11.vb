@@ -45,7 +45,7 @@ Partial Public Class FrmInvPersediaanPrint
                 TINV = IIf(IsDBNull(dr("type")), "", dr("type"))
                 KODE_Brg = IIf(IsDBNull(dr("product")), "", dr("product"))
                 NM_Brg = IIf(IsDBNull(dr("desc")), "", dr("desc"))
-                qty = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
+                qty = IIf(IsDBNull(dr("qty")), 0, dr("qty"))
                 hargamodal = 0
 
                 Try
@@ -54,7 +54,7 @@ Partial Public Class FrmInvPersediaanPrint
                     ' comparing strings matches date order. The loop keeps the last price dated on
                     ' or before trdate and stops at the first later one. If there is no earlier
                     ' price, or any error happens here, the cost stays 0.
-                    currentRows = DtProductPrc.Select("product='" & KODE_Brg & "'", "product,tgl")
+                    currentRows = DtProductPrc.Select("product='" & KODE_Brg.Replace("'", "''") & "'", "product,tgl")
                     Dim currentrow As DataRow
                     Dim chkdate As String
                     Dim i As Integer
@@ -88,10 +88,10 @@ Partial Public Class FrmInvPersediaanPrint
                             ' the movement, so each product keeps a single row.
                             If currentrow.Item(3).ToString.Trim = KODE_Brg.Trim Then
                                 Found = True
-                                ' This compares against the full DTPTgl1 value, including the time
-                                ' of day. A movement dated on the start day itself counts as
-                                ' outgoing only if its time is not earlier.
-                                If trdate < DTPTgl1.Value Then
+                                ' This compares against the DTPTgl1 date, ignoring the time of
+                                ' day. A movement dated on the start day itself counts as
+                                ' outgoing in the period.
+                                If trdate < DTPTgl1.Value.Date Then
                                     currentrow(5) -= qty
                                     ' The value is quantity times cost divided by 1.1. For
                                     ' example, 10 units at 11,000 give 100,000.
@@ -117,7 +117,7 @@ Partial Public Class FrmInvPersediaanPrint
                             NewRow(18) = 0
                             NewRow(3) = KODE_Brg
                             NewRow(4) = NM_Brg
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 NewRow(5) -= qty
                                 NewRow(6) -= qty * hargamodal / 1.1
                             Else
@@ -139,11 +139,11 @@ Partial Public Class FrmInvPersediaanPrint
                 trdate = dr.GetDateTime("trdate")
                 KODE_Brg = IIf(IsDBNull(dr("product")), "", dr("product"))
                 NM_Brg = IIf(IsDBNull(dr("desc")), "", dr("desc"))
-                qty = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
-                persenPot = IIf(IsDBNull(dr.GetDecimal("disc")), 0, dr.GetDecimal("disc"))
-                Diskon = IIf(IsDBNull(dr.GetDecimal("disca")), 0, dr.GetDecimal("disca"))
-                Hrgperkunit = IIf(IsDBNull(dr.GetDecimal("price")), 0, dr.GetDecimal("price"))
-                harga = IIf(IsDBNull(dr.GetDecimal("harga_modal")), 0, dr.GetDecimal("harga_modal"))
+                qty = IIf(IsDBNull(dr("qty")), 0, dr("qty"))
+                persenPot = IIf(IsDBNull(dr("disc")), 0, dr("disc"))
+                Diskon = IIf(IsDBNull(dr("disca")), 0, dr("disca"))
+                Hrgperkunit = IIf(IsDBNull(dr("price")), 0, dr("price"))
+                harga = IIf(IsDBNull(dr("harga_modal")), 0, dr("harga_modal"))
                 hargamodal = 0
 
                 ' A cost stored on the invoice line wins. Only a zero or negative one falls back
@@ -152,7 +152,7 @@ Partial Public Class FrmInvPersediaanPrint
                     'Get Harga Modal
                     Try
                         Dim currentRows() As DataRow
-                        currentRows = DtProductPrc.Select("product='" & KODE_Brg & "'", "product,tgl")
+                        currentRows = DtProductPrc.Select("product='" & KODE_Brg.Replace("'", "''") & "'", "product,tgl")
                         Dim currentrow As DataRow
                         Dim chkdate As String
                         Dim i As Integer
@@ -184,7 +184,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each currentrow As DataRow In CType(DSLapInventory1.Tables("DtPersediaanGlobal").Rows, DataRowCollection)
                     If currentrow.Item(3).ToString.Trim = KODE_Brg.ToString.Trim Then
                         Found = True
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             currentrow(5) -= qty
                             currentrow(6) -= DPP
                         Else
@@ -207,7 +207,7 @@ Partial Public Class FrmInvPersediaanPrint
                     NewRow(18) = 0
                     NewRow(3) = KODE_Brg
                     NewRow(4) = NM_Brg
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         NewRow(5) -= qty
                         NewRow(6) -= DPP
                     Else
