@@ -101,7 +101,7 @@ Partial Public Class FrmInvPersediaanPrint
 
                                 ' Transactions before DTPTgl1 fall in the gap between the period
                                 ' date and the range start, so they reduce the opening columns.
-                                If CDate(tgltrans) < DTPTgl1.Value Then
+                                If CDate(tgltrans) < DTPTgl1.Value.Date Then
                                     dr(5) -= qty
                                     ' For example, qty 2 at hrg 110 gives 2 * 110 / 1.1 = 200.
                                     dr(6) -= qty * hrg / 1.1
@@ -136,7 +136,7 @@ Partial Public Class FrmInvPersediaanPrint
                             drinsert(18) = 0
                             drinsert(3) = prdcd
                             drinsert(4) = nmprd
-                            If CDate(tgltrans) < DTPTgl1.Value Then
+                            If CDate(tgltrans) < DTPTgl1.Value.Date Then
                                 drinsert(5) -= qty
                                 drinsert(6) -= qty * hrg / 1.1
                             Else
@@ -163,7 +163,7 @@ Partial Public Class FrmInvPersediaanPrint
                         For Each dr As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                             If dr(3).ToString.Trim = prdcd.Trim Then
                                 found = True
-                                If CDate(tgltrans) < DTPTgl1.Value Then
+                                If CDate(tgltrans) < DTPTgl1.Value.Date Then
                                     dr(5) -= qty
                                     dr(6) -= qty * hrg / 1.1
                                 Else
@@ -184,7 +184,7 @@ Partial Public Class FrmInvPersediaanPrint
                             drinsert(3) = prdcd
                             drinsert(4) = nmprd
 
-                            If CDate(tgltrans) < DTPTgl1.Value Then
+                            If CDate(tgltrans) < DTPTgl1.Value.Date Then
                                 drinsert(5) -= qty
                                 drinsert(6) -= qty * hrg / 1.1
                             Else
@@ -261,7 +261,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each dr As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If dr(3).ToString.Trim = prdcd.ToString.Trim Then
                         found = True
-                        If CDate(tgltrans) < DTPTgl1.Value Then
+                        If CDate(tgltrans) < DTPTgl1.Value.Date Then
                             ' Invoice types 007 to 011 and 013 dated before DTPTgl1 leave the
                             ' opening unchanged. This string range relies on three-digit,
                             ' zero-padded type codes.
@@ -309,9 +309,14 @@ Partial Public Class FrmInvPersediaanPrint
                     drinsert(3) = prdcd
                     drinsert(4) = nmprd
 
-                    If CDate(tgltrans) < DTPTgl1.Value Then
-                        drinsert(5) -= qty
-                        drinsert(6) -= harga_nrml
+                    If CDate(tgltrans) < DTPTgl1.Value.Date Then
+                        Select Case jenis
+                            Case "007" To "011", "013"
+
+                            Case Else
+                                drinsert(5) -= qty
+                                drinsert(6) -= harga_nrml
+                        End Select
                     Else
                         If jenis = "005" Then
                             drinsert(23) += qty
@@ -321,6 +326,11 @@ Partial Public Class FrmInvPersediaanPrint
                             drinsert(12) += harga_nrml
                         End If
 
+                        Select Case jenis
+                            Case "007" To "011", "013"
+                                drinsert(13) -= qty
+                                drinsert(14) -= harga_nrml
+                        End Select
 
                     End If
 
