@@ -60,10 +60,10 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each rw As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If rw(3).ToString.Trim = product.Trim Then
                         flag = True
-                        ' Dates are compared with the full picker value, time of day included.
+                        ' Dates are compared by calendar day only, time of day ignored.
                         ' Earlier rows lower the opening value; later ones add to an outgoing
                         ' column. Quantities stay unchanged.
-                        If datetrans < DTPTgl1.Value Then
+                        If datetrans.Date < DTPTgl1.Value.Date Then
                             rw(5) -= 0 'qty 
                             rw(6) -= rp 'nilai
                         Else
