@@ -50,12 +50,12 @@ Partial Public Class FrmInvPersediaanPrint
                 Dim StrDesc As String = IIf(IsDBNull(reader.Item("desc")) = True, "", reader.Item("desc"))
                 Dim StrNotaMutasi As String = IIf(IsDBNull(reader.Item("type")) = True, "", reader.Item("type"))
 
-                DecQty = IIf(IsDBNull(reader.GetDecimal("qty")) = True, 0, reader.GetDecimal("qty"))
-                DecDisc = IIf(IsDBNull(reader.GetDecimal("disc")) = True, 0, reader.GetDecimal("disc"))
-                DecDisca = IIf(IsDBNull(reader.GetDecimal("disca")) = True, 0, reader.GetDecimal("disca"))
-                DecPrice = IIf(IsDBNull(reader.GetDecimal("price")) = True, 0, reader.GetDecimal("price"))
+                DecQty = If(IsDBNull(reader.Item("qty")) = True, 0, reader.GetDecimal("qty"))
+                DecDisc = If(IsDBNull(reader.Item("disc")) = True, 0, reader.GetDecimal("disc"))
+                DecDisca = If(IsDBNull(reader.Item("disca")) = True, 0, reader.GetDecimal("disca"))
+                DecPrice = If(IsDBNull(reader.Item("price")) = True, 0, reader.GetDecimal("price"))
 
-                DecHargaModal = IIf(IsDBNull(reader.GetDecimal("harga_modal")) = True, 0, reader.GetDecimal("harga_modal"))
+                DecHargaModal = If(IsDBNull(reader.Item("harga_modal")) = True, 0, reader.GetDecimal("harga_modal"))
 
                 'Cari harga modal
 
@@ -86,7 +86,7 @@ Partial Public Class FrmInvPersediaanPrint
                         ' Lines dated before DTPTgl1 lower the opening quantity and amount (5/6).
                         ' Later lines count as outgoing: type "005" goes to 13/14, any other type
                         ' to 11/12.
-                        If DateGetTgl < DTPTgl1.Value Then
+                        If DateGetTgl.Date < DTPTgl1.Value.Date Then
                             row(5) -= DecQty
                             row(6) -= DecModalPricePPN
                         Else
@@ -117,7 +117,7 @@ Partial Public Class FrmInvPersediaanPrint
                     Dr.Item(18) = 0
                     Dr.Item(3) = strbarang
                     Dr.Item(4) = StrDesc
-                    If DateGetTgl < DTPTgl1.Value Then
+                    If DateGetTgl.Date < DTPTgl1.Value.Date Then
                         Dr.Item(5) -= DecQty
                         Dr.Item(6) -= DecModalPricePPN
                     Else
@@ -226,7 +226,7 @@ Partial Public Class FrmInvPersediaanPrint
                 Dim Flag As Boolean = False
                 ' Lines before DTPTgl1 go into the form-level opening totals instead of a day row.
                 ' These totals are never reset here, so they keep adding up across calls.
-                If DateGetTgl < DTPTgl1.Value Then
+                If DateGetTgl.Date < DTPTgl1.Value.Date Then
                     DecSaldoAwal -= DecQty
                     DecSaldoAwalRp -= DecModalPricePPN
                 Else
