@@ -87,7 +87,7 @@ Partial Public Class FrmInvPersediaanPrint
 
                                 ' Rows dated before DTPTgl1 lower the opening balance (cols 5/6).
                                 ' Later rows are counted as issues (cols 13/14).
-                                If trdate < DTPTgl1.Value Then
+                                If trdate < DTPTgl1.Value.Date Then
                                     custom1(5 + 0) -= qty
                                     custom1(5 + 1) -= (qty * hargaOmzet)
                                 Else
@@ -115,7 +115,7 @@ Partial Public Class FrmInvPersediaanPrint
                             dt3(3) = product
                             dt3(4) = desc
 
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 dt3(5 + 0) -= qty
                                 dt3(5 + 1) -= (qty * hargaOmzet)
                             Else
@@ -152,7 +152,7 @@ Partial Public Class FrmInvPersediaanPrint
                 product = IIf(IsDBNull(dr("product")), "", dr("product"))
                 desc = IIf(IsDBNull(dr("desc")), "", dr("desc"))
                 qty = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
-                qtyk = IIf(IsDBNull(dr.GetDecimal("disc")), 0, dr.GetDecimal("disc"))
+                qtyk = IIf(IsDBNull(dr("disc")), 0, dr("disc"))
                 disca = IIf(IsDBNull(dr.GetDecimal("disca")), 0, dr.GetDecimal("disca"))
                 hargap = IIf(IsDBNull(dr.GetDecimal("price")), 0, dr.GetDecimal("price"))
 
@@ -168,7 +168,7 @@ Partial Public Class FrmInvPersediaanPrint
                         flag1 = True
                         ' Sales before DTPTgl1 lower the opening balance. Later sales go to the
                         ' sales columns 11/12.
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             custom1(5 + 0) -= qty
                             custom1(5 + 1) -= total
                         Else
@@ -190,7 +190,7 @@ Partial Public Class FrmInvPersediaanPrint
                     dt3(5 + 7 + 3 + 3) = 0
                     dt3(3) = product
                     dt3(4) = desc
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         dt3(5 + 0) -= qty
                         dt3(5 + 1) -= total
                     Else
