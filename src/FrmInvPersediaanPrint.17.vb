@@ -62,11 +62,13 @@ Partial Public Class FrmInvPersediaanPrint
 
         ' intz is Short, so a section with more than 32,767 outlets throws OverflowException.
         Dim intz As Short
+        Dim blhdr As Boolean
 
         Try
 
             cn.Open()
             intz = 0
+            blhdr = False
             strcari1 = "SELECT `msisdn`,`name`,`bbq`,`bbq_rp`,`hrg_modal`,`saldo` FROM `master_sev_tld` where `branch`=@branch order by `name`"
 
             Dim sqlcmd1 As New MySqlCommand(strcari1, cn)
@@ -89,9 +91,9 @@ Partial Public Class FrmInvPersediaanPrint
                 ' so such an outlet's amounts are added to the spacer row.
                 strmsisdn = IIf(IsDBNull(sdr1("msisdn")), "", sdr1("msisdn"))
                 strnm = IIf(IsDBNull(sdr1("name")), "", sdr1("name"))
-                mtgbelitoko = IIf(IsDBNull(sdr1.GetDecimal("bbq")), 0, sdr1.GetDecimal("bbq"))
-                mtghargabelitoko = IIf(IsDBNull(sdr1.GetDecimal("bbq_rp")), 0, sdr1.GetDecimal("bbq_rp"))
-                mtgnetto = IIf(IsDBNull(sdr1.GetDecimal("hrg_modal")), 0, sdr1.GetDecimal("hrg_modal"))
+                mtgbelitoko = IIf(IsDBNull(sdr1("bbq")), 0, sdr1("bbq"))
+                mtghargabelitoko = IIf(IsDBNull(sdr1("bbq_rp")), 0, sdr1("bbq_rp"))
+                mtgnetto = IIf(IsDBNull(sdr1("hrg_modal")), 0, sdr1("hrg_modal"))
                 mtgqty = mtgbelitoko
 
                 bfound = False
@@ -135,9 +137,10 @@ Partial Public Class FrmInvPersediaanPrint
                     End If
                 Next
                 If bfound = False Then
-                    ' The header is added only when the first outlet read in a section is new.
+                    ' The header is added before the first new outlet of a section.
                     ' intz counts every outlet read, whether it matched an existing row or not.
-                    If intz = 1 Then
+                    If blhdr = False Then
+                        blhdr = True
                         drtot1 = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow
                         drtot1(0) = strcompany
                         drtot1(1) = strperiod
@@ -217,13 +220,14 @@ Partial Public Class FrmInvPersediaanPrint
             sqlcmd1.Parameters.AddWithValue("@branch", strbranch)
             sdr1 = sqlcmd1.ExecuteReader()
             intz = 0
+            blhdr = False
             While sdr1.Read
                 intz += 1
                 strmsisdn = IIf(IsDBNull(sdr1("msisdn")), "", sdr1("msisdn"))
                 strnm = IIf(IsDBNull(sdr1("name")), "", sdr1("name"))
-                mtgbelitoko = IIf(IsDBNull(sdr1.GetDecimal("bbq")), 0, sdr1.GetDecimal("bbq"))
-                mtghargabelitoko = IIf(IsDBNull(sdr1.GetDecimal("bbq_rp")), 0, sdr1.GetDecimal("bbq_rp"))
-                mtgnetto = IIf(IsDBNull(sdr1.GetDecimal("hrg_modal")), 0, sdr1.GetDecimal("hrg_modal"))
+                mtgbelitoko = IIf(IsDBNull(sdr1("bbq")), 0, sdr1("bbq"))
+                mtghargabelitoko = IIf(IsDBNull(sdr1("bbq_rp")), 0, sdr1("bbq_rp"))
+                mtgnetto = IIf(IsDBNull(sdr1("hrg_modal")), 0, sdr1("hrg_modal"))
                 mtgqty = mtgbelitoko
 
                 bfound = False
@@ -256,7 +260,8 @@ Partial Public Class FrmInvPersediaanPrint
                     End If
                 Next
                 If bfound = False Then
-                    If intz = 1 Then
+                    If blhdr = False Then
+                        blhdr = True
                         drtot1 = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow
                         drtot1(0) = strcompany
                         drtot1(1) = strperiod
@@ -328,13 +333,14 @@ Partial Public Class FrmInvPersediaanPrint
             sqlcmd1.Parameters.AddWithValue("@branch", strbranch)
             sdr1 = sqlcmd1.ExecuteReader()
             intz = 0
+            blhdr = False
             While sdr1.Read
                 intz += 1
                 strmsisdn = IIf(IsDBNull(sdr1("msisdn")), "", sdr1("msisdn"))
                 strnm = IIf(IsDBNull(sdr1("name")), "", sdr1("name"))
-                mtgbelitoko = IIf(IsDBNull(sdr1.GetDecimal("bbq")), 0, sdr1.GetDecimal("bbq"))
-                mtghargabelitoko = IIf(IsDBNull(sdr1.GetDecimal("bbq_rp")), 0, sdr1.GetDecimal("bbq_rp"))
-                mtgnetto = IIf(IsDBNull(sdr1.GetDecimal("hrg_modal")), 0, sdr1.GetDecimal("hrg_modal"))
+                mtgbelitoko = IIf(IsDBNull(sdr1("bbq")), 0, sdr1("bbq"))
+                mtghargabelitoko = IIf(IsDBNull(sdr1("bbq_rp")), 0, sdr1("bbq_rp"))
+                mtgnetto = IIf(IsDBNull(sdr1("hrg_modal")), 0, sdr1("hrg_modal"))
                 mtgqty = mtgbelitoko
 
                 bfound = False
@@ -367,7 +373,8 @@ Partial Public Class FrmInvPersediaanPrint
                     End If
                 Next
                 If bfound = False Then
-                    If intz = 1 Then
+                    If blhdr = False Then
+                        blhdr = True
                         drtot1 = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow
                         drtot1(0) = strcompany
                         drtot1(1) = strperiod
@@ -444,8 +451,8 @@ Partial Public Class FrmInvPersediaanPrint
                 strmsisdn = IIf(IsDBNull(sdr1("msisdn")), "", sdr1("msisdn"))
                 strprod = IIf(IsDBNull(sdr1("product")), "", sdr1("product"))
                 strnm = IIf(IsDBNull(sdr1("desc")), "", sdr1("desc"))
-                dbqty = IIf(IsDBNull(sdr1.GetDecimal("bbq")), 0, sdr1.GetDecimal("bbq"))
-                dbhrg = IIf(IsDBNull(sdr1.GetDecimal("bbq_rp")), 0, sdr1.GetDecimal("bbq_rp"))
+                dbqty = IIf(IsDBNull(sdr1("bbq")), 0, sdr1("bbq"))
+                dbhrg = IIf(IsDBNull(sdr1("bbq_rp")), 0, sdr1("bbq_rp"))
                 mtgnetto = 0
                 ' Product rows use the key msisdn & product. This matches the item rows added per
                 ' outlet when DtSetItemsev holds that product.
@@ -514,7 +521,7 @@ Partial Public Class FrmInvPersediaanPrint
 
                         ' Anything dated before DTPTgl1 is moved into the opening columns. Only
                         ' movements from DTPTgl1 onward show as inflow.
-                        If dttrans < DTPTgl1.Value Then
+                        If dttrans < DTPTgl1.Value.Date Then
                             drtot1(5) += mtgqty
                             drtot1(6) += (mtgqty * mtgnetto)
                         Else
@@ -567,7 +574,7 @@ Partial Public Class FrmInvPersediaanPrint
                         ' 10,000. A zero quantity changes nothing.
                         Select Case mtgqty
                             Case Is > 0
-                                If dttrans < DTPTgl1.Value Then
+                                If dttrans < DTPTgl1.Value.Date Then
                                     drtot1(5) += mtgqty
                                     drtot1(6) += (mtgqty * mtgnetto)
 
@@ -577,7 +584,7 @@ Partial Public Class FrmInvPersediaanPrint
 
                                 End If
                             Case Is < 0
-                                If dttrans < DTPTgl1.Value Then
+                                If dttrans < DTPTgl1.Value.Date Then
                                     drtot1(5) += mtgqty
                                     drtot1(6) += (mtgqty * mtgnetto)
                                 Else
@@ -588,7 +595,7 @@ Partial Public Class FrmInvPersediaanPrint
                         End Select
                         Select Case dbbiaya
                             Case Is > 0
-                                If dttrans < DTPTgl1.Value Then
+                                If dttrans < DTPTgl1.Value.Date Then
                                     drtot1(6) -= dbbiaya
                                 Else
                                     drtot1(14) += dbbiaya
@@ -745,7 +752,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each drtot1 In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If drtot1(3).ToString.Trim = strmynew Then
                         blprc = True
-                        If dttrans < DTPTgl1.Value Then
+                        If dttrans < DTPTgl1.Value.Date Then
                             drtot1(5) += mtgqty
                             ' Receipt values are taken out of 10% tax, the same as opening stock
                             ' valued at cost.
@@ -777,7 +784,7 @@ Partial Public Class FrmInvPersediaanPrint
                     drtot1(18) = 0
                     drtot1(3) = strmynew
                     drtot1(4) = strms
-                    If dttrans < DTPTgl1.Value Then
+                    If dttrans < DTPTgl1.Value.Date Then
                         drtot1(5) += mtgqty
                         drtot1(6) += (mtgqty * mtgnetto) / 1.1
                     Else
