@@ -60,9 +60,9 @@ Partial Public Class FrmInvPersediaanPrint
                 inti = inti + 1
                 strid = IIf(IsDBNull(DR.Item("msisdn")), "", DR.Item("msisdn"))
                 strname = IIf(IsDBNull(DR.Item("name")), "", DR.Item("name"))
-                decqty = IIf(IsDBNull(DR.GetDecimal("bbq")), 0, DR.GetDecimal("bbq"))
-                decprice = IIf(IsDBNull(DR.GetDecimal("bbq_rp")), 0, DR.GetDecimal("bbq_rp"))
-                decTotal = IIf(IsDBNull(DR.GetDecimal("hrg_modal")), 0, DR.GetDecimal("hrg_modal"))
+                decqty = If(IsDBNull(DR.Item("bbq")), 0, DR.GetDecimal("bbq"))
+                decprice = If(IsDBNull(DR.Item("bbq_rp")), 0, DR.GetDecimal("bbq_rp"))
+                decTotal = If(IsDBNull(DR.Item("hrg_modal")), 0, DR.GetDecimal("hrg_modal"))
                 decall = decqty
                 Dim bl As Boolean = False
                 ' DtSev caches id, name and hrg_modal for every outlet across the three blocks,
@@ -187,9 +187,9 @@ Partial Public Class FrmInvPersediaanPrint
                 inti = inti + 1
                 strid = IIf(IsDBNull(DR.Item("msisdn")), "", DR.Item("msisdn"))
                 strname = IIf(IsDBNull(DR.Item("name")), "", DR.Item("name"))
-                decqty = IIf(IsDBNull(DR.GetDecimal("bbq")), 0, DR.GetDecimal("bbq"))
-                decprice = IIf(IsDBNull(DR.GetDecimal("bbq_rp")), 0, DR.GetDecimal("bbq_rp"))
-                decTotal = IIf(IsDBNull(DR.GetDecimal("hrg_modal")), 0, DR.GetDecimal("hrg_modal"))
+                decqty = If(IsDBNull(DR.Item("bbq")), 0, DR.GetDecimal("bbq"))
+                decprice = If(IsDBNull(DR.Item("bbq_rp")), 0, DR.GetDecimal("bbq_rp"))
+                decTotal = If(IsDBNull(DR.Item("hrg_modal")), 0, DR.GetDecimal("hrg_modal"))
                 decall = decqty
                 Dim bl As Boolean = False
                 For Each DRsev As DataRow In DtSev.Rows
@@ -294,9 +294,9 @@ Partial Public Class FrmInvPersediaanPrint
                 inti = inti + 1
                 strid = IIf(IsDBNull(DR.Item("msisdn")), "", DR.Item("msisdn"))
                 strname = IIf(IsDBNull(DR.Item("name")), "", DR.Item("name"))
-                decqty = IIf(IsDBNull(DR.GetDecimal("bbq")), 0, DR.GetDecimal("bbq"))
-                decprice = IIf(IsDBNull(DR.GetDecimal("bbq_rp")), 0, DR.GetDecimal("bbq_rp"))
-                decTotal = IIf(IsDBNull(DR.GetDecimal("hrg_modal")), 0, DR.GetDecimal("hrg_modal"))
+                decqty = If(IsDBNull(DR.Item("bbq")), 0, DR.GetDecimal("bbq"))
+                decprice = If(IsDBNull(DR.Item("bbq_rp")), 0, DR.GetDecimal("bbq_rp"))
+                decTotal = If(IsDBNull(DR.Item("hrg_modal")), 0, DR.GetDecimal("hrg_modal"))
                 decall = decqty
                 Dim bl As Boolean = False
                 For Each DRsev As DataRow In DtSev.Rows
@@ -405,8 +405,8 @@ Partial Public Class FrmInvPersediaanPrint
                 ' CommandText again.
                 strMySQL = IIf(IsDBNull(DR.Item("product")), "", DR.Item("product"))
                 strname = IIf(IsDBNull(DR.Item("desc")), "", DR.Item("desc"))
-                decqty = IIf(IsDBNull(DR.GetDecimal("bbq")), 0, DR.GetDecimal("bbq"))
-                decprice = IIf(IsDBNull(DR.GetDecimal("bbq_rp")), 0, DR.GetDecimal("bbq_rp"))
+                decqty = If(IsDBNull(DR.Item("bbq")), 0, DR.GetDecimal("bbq"))
+                decprice = If(IsDBNull(DR.Item("bbq_rp")), 0, DR.GetDecimal("bbq_rp"))
                 decTotal = 0
                 ' Key = msisdn + product, e.g. "X1" + "P9" → "X1P9", matching the child rows built
                 ' as id & DRSet(0).
@@ -450,8 +450,8 @@ Partial Public Class FrmInvPersediaanPrint
                 strMySQL = IIf(IsDBNull(DR.Item("type")), "", DR.Item("type"))
                 strtgl1 = IIf(IsDBNull(DR.Item("category")), "", DR.Item("category"))
                 strid = IIf(IsDBNull(DR.Item("to_msisdn")), "", DR.Item("to_msisdn"))
-                decall = IIf(IsDBNull(DR.GetDecimal("qty")), 0, DR.GetDecimal("qty"))
-                decTotal = IIf(IsDBNull(DR.GetDecimal("modal")), 0, DR.GetDecimal("modal"))
+                decall = If(IsDBNull(DR.Item("qty")), 0, DR.GetDecimal("qty"))
+                decTotal = If(IsDBNull(DR.Item("modal")), 0, DR.GetDecimal("modal"))
                 ' The year is compared as four-digit text. For movements before 2013 the cost is
                 ' replaced by the outlet's cached hrg_modal, and the row's modal is kept when the
                 ' outlet is not in DtSev.
@@ -469,7 +469,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each strDr As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If strDr(3).ToString.Trim = strid.Trim Then
                         bl = True
-                        If dt < DTPTgl1.Value Then
+                        If dt < DTPTgl1.Value.Date Then
                             strDr(5) += decall
                             ' The value here is qty × modal with no /1.1, e.g. 10 × 5000 = 50000.
                             strDr(6) += decall * decTotal
@@ -506,8 +506,8 @@ Partial Public Class FrmInvPersediaanPrint
                 dt = DR.GetDateTime("trdate")
                 strid = IIf(IsDBNull(DR.Item("to_msisdn")), "", DR.Item("to_msisdn"))
                 decTotal = 0
-                decall = IIf(IsDBNull(DR.GetDecimal("qty")), 0, DR.GetDecimal("qty"))
-                decTotal = IIf(IsDBNull(DR.GetDecimal("modal")), 0, DR.GetDecimal("modal"))
+                decall = If(IsDBNull(DR.Item("qty")), 0, DR.GetDecimal("qty"))
+                decTotal = If(IsDBNull(DR.Item("modal")), 0, DR.GetDecimal("modal"))
                 Dim decTotalQty, decTotalRp As Decimal
                 decTotalQty = 0 : decTotalRp = 0
                 decTotalQty = decall * decTotal
@@ -518,7 +518,7 @@ Partial Public Class FrmInvPersediaanPrint
                         ' A zero Qty matches neither case and changes nothing.
                         Select Case decall
                             Case Is > 0
-                                If dt < DTPTgl1.Value Then
+                                If dt < DTPTgl1.Value.Date Then
                                     strDr(5) += decall
                                     strDr(6) += decall * decTotal
                                 Else
@@ -526,7 +526,7 @@ Partial Public Class FrmInvPersediaanPrint
                                     strDr(10) += decall * decTotal
                                 End If
                             Case Is < 0
-                                If dt < DTPTgl1.Value Then
+                                If dt < DTPTgl1.Value.Date Then
                                     strDr(5) += decall
                                     strDr(6) += decall * decTotal
                                 Else
@@ -538,7 +538,7 @@ Partial Public Class FrmInvPersediaanPrint
                         End Select
                         Select Case decTotalRp
                             Case Is > 0
-                                If dt < DTPTgl1.Value Then
+                                If dt < DTPTgl1.Value.Date Then
                                     strDr(6) -= decTotalRp
                                 Else
                                     strDr(14) += decTotalRp
@@ -560,7 +560,7 @@ Partial Public Class FrmInvPersediaanPrint
                 strid = IIf(IsDBNull(DR.Item("trno")), "", DR.Item("trno"))
                 strMySQL = IIf(IsDBNull(DR.Item("ppn_type")), "", DR.Item("ppn_type"))
                 strname = IIf(IsDBNull(DR.Item("product")), "", DR.Item("product"))
-                decall = IIf(IsDBNull(DR.GetDecimal("total")), 0, DR.GetDecimal("total"))
+                decall = If(IsDBNull(DR.Item("total")), 0, DR.GetDecimal("total"))
                 ' Types 1 and 3 are scaled by 1.1, and type 2 is kept as is. Receipts later divide
                 ' by 1.1, so 855 becomes 940.5 here and returns to 855 as cost, while a type 2
                 ' price ends up at price / 1.1.
@@ -599,7 +599,7 @@ Partial Public Class FrmInvPersediaanPrint
                 strid = IIf(IsDBNull(DR.Item("trno")), "", DR.Item("trno"))
                 strMySQL = IIf(IsDBNull(DR.Item("ppn_type")), "", DR.Item("ppn_type"))
                 strname = IIf(IsDBNull(DR.Item("product")), "", DR.Item("product"))
-                decall = IIf(IsDBNull(DR.GetDecimal("total")), 0, DR.GetDecimal("total"))
+                decall = If(IsDBNull(DR.Item("total")), 0, DR.GetDecimal("total"))
                 Select Case strMySQL
                     Case "1"    ' Non PPN 
                         decall = Convert.ToDouble(decall) * (1.1)
@@ -637,7 +637,7 @@ Partial Public Class FrmInvPersediaanPrint
                 strMySQL = IIf(IsDBNull(DR.Item("type")), "", DR.Item("type"))
                 strname = IIf(IsDBNull(DR.Item("product")), "", DR.Item("product"))
                 strdesc = IIf(IsDBNull(DR.Item("desc")), "", DR.Item("desc"))
-                decall = IIf(IsDBNull(DR.GetDecimal("qty")), 0, DR.GetDecimal("qty"))
+                decall = If(IsDBNull(DR.Item("qty")), 0, DR.GetDecimal("qty"))
                 ' The key is built before strtgl1 is reused for the date string in the price walk.
                 strkey = strtgl1 + strname
 
@@ -677,7 +677,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each strDr As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If strDr(3).ToString.Trim = strkey Then
                         bl = True
-                        If dt < DTPTgl1.Value Then
+                        If dt < DTPTgl1.Value.Date Then
                             strDr(5) += decall
                             ' Receipts are valued at qty × price / 1.1, e.g. 3 × 940.5 / 1.1 =
                             ' 2565.
@@ -714,7 +714,7 @@ Partial Public Class FrmInvPersediaanPrint
                     NewsrcRow(18) = 0
                     NewsrcRow(3) = strkey
                     NewsrcRow(4) = strdesc
-                    If dt < DTPTgl1.Value Then
+                    If dt < DTPTgl1.Value.Date Then
                         NewsrcRow(5) += decall
                         NewsrcRow(6) += Convert.ToDouble(decall * decTotal) / 1.1
                     Else
