@@ -57,7 +57,7 @@ Partial Public Class FrmInvPersediaanPrint
                     If DRLbh(3).ToString.Trim = From_MSISDN.Trim Then
                         ada = True
                         'cabang kirim'
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DRLbh(5) -= Qty1
                             DRLbh(6) -= (Qty1 * modal)
                         Else
@@ -78,7 +78,7 @@ Partial Public Class FrmInvPersediaanPrint
                     For Each DRLbh As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                         If DRLbh(3).ToString.Trim = To_MSISDN.Trim Then
                             ada = True
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 DRLbh(5) += Qty1
                                 DRLbh(6) += (Qty1 * modal)
                             Else
@@ -109,7 +109,7 @@ Partial Public Class FrmInvPersediaanPrint
                 Dim From_MSISDN As String
                 Dim trdate As Date
                 trdate = rd.GetDateTime("trdate")
-                Disc = IIf(IsDBNull(rd.GetDecimal("disc")) = True, 0, rd.GetDecimal("disc"))
+                Disc = If(IsDBNull(rd("disc")), 0, rd.GetDecimal("disc"))
                 From_MSISDN = IIf(IsDBNull(rd("from_MSISDN")) = True, "", rd("from_MSISDN"))
                 Qty1 = IIf(IsDBNull(rd.GetDecimal("qty")) = True, 0, rd.GetDecimal("qty"))
                 Qty2 = IIf(IsDBNull(rd.GetDecimal("bayar")) = True, 0, rd.GetDecimal("bayar"))
@@ -123,7 +123,7 @@ Partial Public Class FrmInvPersediaanPrint
                     If DRLbh(3).ToString.Trim = From_MSISDN.ToString.Trim Then
                         ada = True
 
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DRLbh(5) -= Qty1
                             DRLbh(6) -= Qtyval
 
@@ -196,7 +196,7 @@ Partial Public Class FrmInvPersediaanPrint
                     If DRLbh(3).ToString.Trim = ket Then
                         ada = True
                         'cabang kirim'
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DRLbh(5) -= Qty1
                             ' Voucher and return values are qty times price divided by 1.1. For
                             ' example, 10 x 11,000 / 1.1 = 100,000. Credit sales and transfers use
@@ -218,7 +218,7 @@ Partial Public Class FrmInvPersediaanPrint
                         If DRLbh(3).ToString.Trim = To_MSISDN & ProductCD Then
                             ada = True
 
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 DRLbh(5) += Qty1
                                 DRLbh(6) += (Qty1 * HrgModal) / 1.1
 
@@ -243,7 +243,7 @@ Partial Public Class FrmInvPersediaanPrint
                     DRbaru(18) = 0
                     DRbaru(3) = ket
                     DRbaru(4) = Desc
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         DRbaru(5) -= Qty1
                         DRbaru(6) -= (Qty1 * HrgModal) / 1.1
                     Else
@@ -275,11 +275,11 @@ Partial Public Class FrmInvPersediaanPrint
                 productcd = IIf(IsDBNull(rd("product")) = True, "", rd("product"))
                 Desc = IIf(IsDBNull(rd("desc")) = True, "", rd("desc"))
                 From_MSISDN = IIf(IsDBNull(rd("from_MSISDN")) = True, "", rd("from_MSISDN"))
-                Qty1 = IIf(IsDBNull(rd.GetDecimal("qty")) = True, 0, rd.GetDecimal("qty"))
-                Disc = IIf(IsDBNull(rd.GetDecimal("disc")) = True, 0, rd.GetDecimal("disc"))
-                QtyRcv = IIf(IsDBNull(rd.GetDecimal("disca")) = True, 0, rd.GetDecimal("disca"))
-                QtyBook = IIf(IsDBNull(rd.GetDecimal("price")) = True, 0, rd.GetDecimal("price"))
-                modal = IIf(IsDBNull(rd.GetDecimal("harga_modal")) = True, 0, rd.GetDecimal("harga_modal"))
+                Qty1 = If(IsDBNull(rd("qty")), 0, rd.GetDecimal("qty"))
+                Disc = If(IsDBNull(rd("disc")), 0, rd.GetDecimal("disc"))
+                QtyRcv = If(IsDBNull(rd("disca")), 0, rd.GetDecimal("disca"))
+                QtyBook = If(IsDBNull(rd("price")), 0, rd.GetDecimal("price"))
+                modal = If(IsDBNull(rd("harga_modal")), 0, rd.GetDecimal("harga_modal"))
 
                 ket = From_MSISDN & productcd
 
@@ -316,7 +316,7 @@ Partial Public Class FrmInvPersediaanPrint
                     If DRLbh(3).ToString.Trim = ket Then
                         ada = True
 
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DRLbh(5) -= Qty1
                             DRLbh(6) -= Qtyval
 
@@ -340,7 +340,7 @@ Partial Public Class FrmInvPersediaanPrint
                     DRbaru(18) = 0
                     DRbaru(3) = ket
                     DRbaru(4) = Desc
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         DRbaru(5) -= Qty1
                         DRbaru(6) -= Qtyval
                     Else
