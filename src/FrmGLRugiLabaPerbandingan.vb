@@ -144,11 +144,11 @@ Public Class FrmGLRugiLabaPerbandingan
     End Sub
 
     ''' <summary>
-    ''' Any key released in the period box, including while the user is typing, moves focus to the
-    ''' project box. The project box then passes focus to Preview the same way.
+    ''' Enter in the period box moves focus to the project box. The project box passes focus to
+    ''' Preview when any key is released.
     ''' </summary>
     Private Sub CboPeriod_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CboPeriod.KeyUp
-        CboBra.Focus()
+        If e.KeyCode = Keys.Enter Then CboBra.Focus()
     End Sub
 
     Private Sub CboBra_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CboBra.KeyUp
@@ -190,10 +190,12 @@ Public Class FrmGLRugiLabaPerbandingan
             Windows.Forms.MessageBox.Show("Periode tidak boleh kosong")
             Exit Sub
         End If
+        CboPeriod.Text = CboPeriod.Text.Trim
+        If (CboPeriod.Text.Length <> 4 AndAlso CboPeriod.Text.Length <> 6) OrElse Not CboPeriod.Text.All(AddressOf Char.IsDigit) Then Windows.Forms.MessageBox.Show("Periode tidak valid") : Exit Sub
 
         ' The project name typed or picked is mapped to its code through DtProyek. If no name
-        ' matches, the code stays empty, so the unfiltered queries run while the header still
-        ' shows the typed text.
+        ' matches, the code stays empty, so the unfiltered queries run and the header names no
+        ' project.
         If CboBra.Text.Trim <> "" Then
             For baris = 0 To DtProyek.Rows.Count - 1
                 If CboBra.Text.Trim = DtProyek.Rows(baris)(0).ToString.Trim Then
@@ -201,13 +203,14 @@ Public Class FrmGLRugiLabaPerbandingan
                     Exit For
                 End If
             Next
-            nProyek = "Proyek/Cabang : " & NamaproyekN & " - " & CboBra.Text
+            If NamaproyekN <> "" Then nProyek = "Proyek/Cabang : " & NamaproyekN & " - " & CboBra.Text
         End If
 
         hrnperiode = CboPeriod.Text.Trim
 
         ' The earlier period is derived from the length of the picked text. "2024" gives "2023".
-        ' "202403" gives "202402". For month 01 the value stays as picked.
+        ' "202403" gives "202402". For month 01 it is December of the year before, so "202401"
+        ' gives "202312".
         Select Case CboPeriod.Text.Length
             Case 4
                 hrnperiode = (Integer.Parse(CboPeriod.Text.Trim) - 1).ToString
@@ -217,6 +220,8 @@ Public Class FrmGLRugiLabaPerbandingan
                 If IsNumeric(Microsoft.VisualBasic.Right(CboPeriod.Text.Trim, 2)) = True Then
                     If Integer.Parse(Microsoft.VisualBasic.Right(CboPeriod.Text.Trim, 2)) > 1 Then
                         hrnperiode = Microsoft.VisualBasic.Left(CboPeriod.Text.Trim, 4) & "0" & (Integer.Parse(Microsoft.VisualBasic.Right(CboPeriod.Text.Trim, 2)) - 1).ToString
+                    Else
+                        hrnperiode = (Integer.Parse(Microsoft.VisualBasic.Left(CboPeriod.Text.Trim, 4)) - 1).ToString & "12"
                     End If
                 End If
             Case Else
@@ -434,8 +439,7 @@ Public Class FrmGLRugiLabaPerbandingan
 
                 nilai = IIf(IsDBNull(myReader("nilai")) = True, 0, myReader("nilai"))
 
-                ' varjenis is not reset in this loop, so an account outside the three ranges keeps
-                ' the class of the row read before it. The first and fifth passes do reset it.
+                varjenis = 0
                 norekbuy2 = Microsoft.VisualBasic.Left(norek_rugilaba, 2)
                 If norekbuy2 >= "60" AndAlso norekbuy2 <= "70" Then
                     varjenis = 1
@@ -541,6 +545,7 @@ Public Class FrmGLRugiLabaPerbandingan
 
                 nilai = IIf(IsDBNull(myReader("nilai")) = True, 0, myReader("nilai"))
 
+                varjenis = 0
                 norekbuy2 = Microsoft.VisualBasic.Left(norek_rugilaba, 2)
                 If norekbuy2 >= "60" AndAlso norekbuy2 <= "70" Then
                     varjenis = 1
@@ -646,6 +651,7 @@ Public Class FrmGLRugiLabaPerbandingan
 
                 nilai = IIf(IsDBNull(myReader("nilai")) = True, 0, myReader("nilai"))
 
+                varjenis = 0
                 norekbuy2 = Microsoft.VisualBasic.Left(norek_rugilaba, 2)
                 If norekbuy2 >= "60" AndAlso norekbuy2 <= "70" Then
                     varjenis = 1
@@ -685,8 +691,9 @@ Public Class FrmGLRugiLabaPerbandingan
 
             myReader.Close()
 
-            ' Only the last two characters of hrnperiode are used for the earlier monthly range.
-            ' In year mode this reads the tail of the year and the result is not used.
+            ' The last two characters of hrnperiode give the earlier monthly range and its first
+            ' four the year bound to @tahun. In year mode this reads the tail of the year and the
+            ' result is not used.
             hrnintperiode = Integer.Parse(Microsoft.VisualBasic.Right(hrnperiode, 2))
 
             If NamaproyekN = "" Then
@@ -703,9 +710,9 @@ Public Class FrmGLRugiLabaPerbandingan
                         mySQL = "select LEFT(b.`norek`,4) AS `norek`,sum(b.`debet`-b.`kredit`) as `nilai`,c.`name` as namagrp,c.`jenis_sal`,d.`name` as namrek" & _
                             " from `trhjvfa` a,`trdjvfa` b,`master_tabel_rek` c,`master_rek` d" & _
                             " where a.`branch`=b.`branch` and a.`trno`=b.`trno` and MID(b.`norek`,3,2)=d.`code` and left(b.`norek`,2)=d.`kd_tbl_rek` "
-                        ' The earlier monthly column uses the same year and months 1 up to the
-                        ' month before the pick. Example: "202403" compares months 1 to 3 against
-                        ' months 1 to 2 of 2024.
+                        ' The earlier monthly column uses the year of hrnperiode and months 1 up to
+                        ' the month before the pick. Example: "202403" compares months 1 to 3
+                        ' against months 1 to 2 of 2024, and "202401" against all of 2023.
                         mySQL = mySQL & " and year(a.`trdate`)=@tahun" & _
                         " AND month(a.`trdate`) BETWEEN '1' AND '" & hrnintperiode & "' and c.`jenis_rek`='R' and left(b.`norek`,2)=c.`code` " & _
                         "group by LEFT(b.`norek`,4) order by LEFT(b.`norek`,4) "
@@ -734,7 +741,7 @@ Public Class FrmGLRugiLabaPerbandingan
             myCommand = New MySqlCommand(mySQL, mySQLConnection)
             myCommand.CommandTimeout = 10000
             myCommand.Parameters.AddWithValue("@periode", Me.CboPeriod.Text)
-            myCommand.Parameters.AddWithValue("@tahun", Microsoft.VisualBasic.Left(CboPeriod.Text, 4))
+            myCommand.Parameters.AddWithValue("@tahun", Microsoft.VisualBasic.Left(hrnperiode, 4))
             myCommand.Parameters.AddWithValue("@tahunlalu", hrnperiode)
             myCommand.Parameters.AddWithValue("@proyek", NamaproyekN)
             myReader = myCommand.ExecuteReader
@@ -831,7 +838,7 @@ Public Class FrmGLRugiLabaPerbandingan
             myCommand = New MySqlCommand(mySQL, mySQLConnection)
             myCommand.CommandTimeout = 10000
             myCommand.Parameters.AddWithValue("@periode", Me.CboPeriod.Text)
-            myCommand.Parameters.AddWithValue("@tahun", Microsoft.VisualBasic.Left(CboPeriod.Text, 4))
+            myCommand.Parameters.AddWithValue("@tahun", Microsoft.VisualBasic.Left(hrnperiode, 4))
             myCommand.Parameters.AddWithValue("@tahunlalu", hrnperiode)
             myCommand.Parameters.AddWithValue("@proyek", NamaproyekN)
             myReader = myCommand.ExecuteReader
@@ -848,6 +855,7 @@ Public Class FrmGLRugiLabaPerbandingan
 
                 nilai = IIf(IsDBNull(myReader("nilai")) = True, 0, myReader("nilai"))
 
+                varjenis = 0
                 norekbuy2 = Microsoft.VisualBasic.Left(norek_rugilaba, 2)
                 If norekbuy2 >= "60" AndAlso norekbuy2 <= "70" Then
                     varjenis = 1
@@ -933,7 +941,7 @@ Public Class FrmGLRugiLabaPerbandingan
             myCommand = New MySqlCommand(mySQL, mySQLConnection)
             myCommand.CommandTimeout = 10000
             myCommand.Parameters.AddWithValue("@periode", Me.CboPeriod.Text)
-            myCommand.Parameters.AddWithValue("@tahun", Microsoft.VisualBasic.Left(CboPeriod.Text, 4))
+            myCommand.Parameters.AddWithValue("@tahun", Microsoft.VisualBasic.Left(hrnperiode, 4))
             myCommand.Parameters.AddWithValue("@tahunlalu", hrnperiode)
             myCommand.Parameters.AddWithValue("@proyek", NamaproyekN)
             myReader = myCommand.ExecuteReader
@@ -950,6 +958,7 @@ Public Class FrmGLRugiLabaPerbandingan
 
                 nilai = IIf(IsDBNull(myReader("nilai")) = True, 0, myReader("nilai"))
 
+                varjenis = 0
                 norekbuy2 = Microsoft.VisualBasic.Left(norek_rugilaba, 2)
                 If norekbuy2 >= "60" AndAlso norekbuy2 <= "70" Then
                     varjenis = 1
@@ -1035,7 +1044,7 @@ Public Class FrmGLRugiLabaPerbandingan
             myCommand = New MySqlCommand(mySQL, mySQLConnection)
             myCommand.CommandTimeout = 10000
             myCommand.Parameters.AddWithValue("@periode", Me.CboPeriod.Text)
-            myCommand.Parameters.AddWithValue("@tahun", Microsoft.VisualBasic.Left(CboPeriod.Text, 4))
+            myCommand.Parameters.AddWithValue("@tahun", Microsoft.VisualBasic.Left(hrnperiode, 4))
             myCommand.Parameters.AddWithValue("@tahunlalu", hrnperiode)
             myCommand.Parameters.AddWithValue("@proyek", NamaproyekN)
             myReader = myCommand.ExecuteReader
@@ -1050,6 +1059,7 @@ Public Class FrmGLRugiLabaPerbandingan
 
                 nilai = IIf(IsDBNull(myReader("nilai")) = True, 0, myReader("nilai"))
 
+                varjenis = 0
                 norekbuy2 = Microsoft.VisualBasic.Left(norek_rugilaba, 2)
                 If norekbuy2 >= "60" AndAlso norekbuy2 <= "70" Then
                     varjenis = 1
@@ -1098,17 +1108,18 @@ Public Class FrmGLRugiLabaPerbandingan
                 Dim bulanlalu As Integer
                 For Each kolomrowD In dsRep.Tables("dtrugilaba").Rows
 
-                    ' Every current-period value in column 7 changes sign here: -500 becomes 500
-                    ' and 300 becomes -300. Column 10 keeps the sign it was built with. Any total
-                    ' or label that reads column 7 must come after this step.
+                    ' Every value in column 7 and column 10 changes sign here: -500 becomes 500
+                    ' and 300 becomes -300, so both periods share one sign convention. Any total
+                    ' or label that reads column 7 or 10 must come after this step.
                     If kolomrowD(7) < 0 Then
                         kolomrowD(7) = Decimal.Parse(kolomrowD(7).ToString.Replace("-", ""))
                     Else
                         kolomrowD(7) = -kolomrowD(7)
                     End If
+                    kolomrowD(10) = -kolomrowD(10)
 
                     ' The three section sums take the sign-flipped column 7 for the current period
-                    ' and the unflipped column 10 for the earlier one. Rows of class 0 add to none
+                    ' and the sign-flipped column 10 for the earlier one. Rows of class 0 add to none
                     ' of them.
                     Select Case kolomrowD(0)
                         Case 1
@@ -1137,8 +1148,8 @@ Public Class FrmGLRugiLabaPerbandingan
                             kolomrowD(10) = totbulan1_1 - totbulan2_1
                             kolomrowD(1) = "LABA/(RUGI) USAHA"
                         Case 3
-                            kolomrowD(2) = totbulan3
-                            kolomrowD(10) = totbulan3_1
+                            kolomrowD(2) = totbulan1 - totbulan2 + totbulan3
+                            kolomrowD(10) = totbulan1_1 - totbulan2_1 + totbulan3_1
                             kolomrowD(1) = "LABA/(RUGI) BERSIH SEBELUM PAJAK "
                         Case Else
                     End Select
@@ -1154,8 +1165,8 @@ Public Class FrmGLRugiLabaPerbandingan
 
                             ' In month mode column 12 holds the label of the earlier period and
                             ' column 11 the label of the picked month. Example: "202403" gives
-                            ' "Febuari" and "Maret", each followed by 2024.
-                            kolomrowD(12) = Mid(str4periode, ((Integer.Parse(Microsoft.VisualBasic.Right(hrnperiode, 2)) - 1) * 9) + 1, 9) & " " & Microsoft.VisualBasic.Left(CboPeriod.Text, 4)
+                            ' "Febuari" and "Maret", each followed by 2024; "202401" gives "Desember 2023".
+                            kolomrowD(12) = Mid(str4periode, ((Integer.Parse(Microsoft.VisualBasic.Right(hrnperiode, 2)) - 1) * 9) + 1, 9) & " " & Microsoft.VisualBasic.Left(hrnperiode, 4)
                             kolomrowD(11) = Mid(str4periode, ((bulanlalu - 1) * 9) + 1, 9) & " " & Microsoft.VisualBasic.Left(CboPeriod.Text, 4)
                         Case Else
                     End Select
@@ -1165,9 +1176,11 @@ Public Class FrmGLRugiLabaPerbandingan
             End If
 
         Catch myerror As Exception
-            ' Any failure in the passes shows a message, and the report is still built from the
-            ' rows added before the error.
+            ' Any failure in the passes shows a message, closes the connection and shows no
+            ' report.
             Windows.Forms.MessageBox.Show("Error Code " & myerror.Message)
+            mySQLConnection.Close()
+            Exit Sub
         End Try
         mySQLConnection.Close()
 
