@@ -208,6 +208,38 @@ Public Class G7JobsTests
         Assert.AreEqual(300D, rows.Cast(Of DataRow).Single(Function(r) r("subrek") = "497-700-01-0001")("sak"))
     End Sub
 
+    ''' <summary>An account's opening rows of two months and its carried balance all reach its one row.</summary>
+    <Test>
+    Public Sub TrialBalanceAddsEveryOpeningRowOfAnAccount()
+        SeedLedger()
+        ExecIn(StrdbGL, "INSERT INTO trhsafa (branch,period,jenis_sa,norek,debet,kredit) VALUES ('01',@p0,'1','197700010001',500,0)", New Date(Now.Year, Now.Month, 1).AddMonths(-1))
+        ExecIn(StrdbGL, "INSERT INTO saldo_rekening (branch,period,norek,debet,kredit) VALUES ('01',@p0,'197700010001',200,0)", New Date(Now.Year, Now.Month, 1))
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLTrialBalancePrint = CType(OpenScreens("LapGL25", texts).Single, FrmGLTrialBalancePrint)
+        frm.DTPTgl1.Value = New Date(Now.Year, Now.Month, 1).AddMonths(-1)
+        frm.DTPTgl2.Value = Now.Date
+        texts = Messages(Sub() frm.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts)
+        Dim rows As DataRowCollection = ReportData(frm.CRptV).Tables("DtJurTrx").Rows
+        Assert.AreEqual(2000D, rows.Cast(Of DataRow).Single(Function(r) r("subrek") = "197-700-01-0001")("sak"))
+    End Sub
+
+    ''' <summary>A journal of the start month dated before the start day counts once, in the opening balance.</summary>
+    <Test>
+    Public Sub TrialBalanceCountsAnEntryBeforeTheStartDayOnce()
+        SeedLedger()
+        ExecIn(StrdbGL, "UPDATE trhjvfa SET trdate=@p0 WHERE Remarks='T7 jurnal'", New Date(Now.Year, Now.Month, 1))
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLTrialBalancePrint = CType(OpenScreens("LapGL25", texts).Single, FrmGLTrialBalancePrint)
+        frm.DTPTgl1.Value = New Date(Now.Year, Now.Month, 2)
+        frm.DTPTgl2.Value = New Date(Now.Year, Now.Month, 1).AddMonths(1).AddDays(-1)
+        texts = Messages(Sub() frm.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts)
+        Dim rows As DataRowCollection = ReportData(frm.CRptV).Tables("DtJurTrx").Rows
+        Assert.AreEqual(1300D, rows.Cast(Of DataRow).Single(Function(r) r("subrek") = "197-700-01-0001")("sak"))
+        Assert.AreEqual(300D, rows.Cast(Of DataRow).Single(Function(r) r("subrek") = "497-700-01-0001")("sak"))
+    End Sub
+
     Private Shared Sub PickThisMonth(ByVal cbo As Infragistics.Win.UltraWinGrid.UltraCombo)
         For i As Integer = 0 To cbo.Rows.Count - 1
             If cbo.Rows(i).Cells(1).Text = Now.ToString("yyyyMM") Then cbo.ActiveRow = cbo.Rows(i)
