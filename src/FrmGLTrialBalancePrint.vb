@@ -198,8 +198,8 @@ Public Class FrmGLTrialBalancePrint
         Dim strprinted As String
 
         ' The lookup needs an exact match on the trimmed name, and the first match wins. Text that
-        ' matches no name leaves strkls as "", so all projects are read while the header still
-        ' shows " - " and the typed text.
+        ' matches no name leaves strkls as "", so all projects are read and the header names no
+        ' project.
         If CboBra.Text.Trim <> "" Then
             For Each R As DataRow In DtProyek.Rows
                 If CboBra.Text.Trim = R(0).ToString.Trim Then
@@ -207,7 +207,7 @@ Public Class FrmGLTrialBalancePrint
                     Exit For
                 End If
             Next
-            strnamkls = strkls & " - " & CboBra.Text
+            If strkls <> "" Then strnamkls = strkls & " - " & CboBra.Text
         End If
 
         MySqlConn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbGL)
