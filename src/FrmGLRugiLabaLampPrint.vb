@@ -152,10 +152,10 @@ Public Class FrmGLRugiLabaLampPrint
     End Sub
 
     ''' <summary>
-    ''' Every key release, not only Enter, moves focus to the project combo.
+    ''' Enter moves focus to the project combo.
     ''' </summary>
     Private Sub CboPeriod_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CboPeriod.KeyUp
-        CboBra.Focus()
+        If e.KeyCode = Keys.Enter Then CboBra.Focus()
     End Sub
 
     ''' <summary>
@@ -199,7 +199,7 @@ Public Class FrmGLRugiLabaLampPrint
                     Exit For
                 End If
             Next
-            vLapHead2 = "Proyek/Cabang : " & vproyek & " - " & CboBra.Text
+            If vproyek <> "" Then vLapHead2 = "Proyek/Cabang : " & vproyek & " - " & CboBra.Text
         End If
 
         Conn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbGL)
@@ -882,7 +882,8 @@ Public Class FrmGLRugiLabaLampPrint
         Catch myerror As Exception
 
             MessageBox.Show("Error Code " & myerror.Message)
-
+            Conn.Close()
+            Exit Sub
         End Try
         Conn.Close()
 
