@@ -107,7 +107,7 @@ Public Class FrmGLNeracaLajurPrint
         CboPeriod.Focus()
     End Sub
     Private Sub CboPeriod_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CboPeriod.KeyUp
-        CboBra.Focus()
+        If e.KeyCode = Keys.Enter Then CboBra.Focus()
     End Sub
     Private Sub CboBra_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CboBra.KeyUp
         BtnPreview.Focus()
@@ -149,7 +149,7 @@ Public Class FrmGLNeracaLajurPrint
                     Exit For
                 End If
             Next
-            Proyek = "Proyek/Cabang : " & kdproy & " - " & CboBra.Text
+            If kdproy <> "" Then Proyek = "Proyek/Cabang : " & kdproy & " - " & CboBra.Text
         End If
 
         Squery = ""
