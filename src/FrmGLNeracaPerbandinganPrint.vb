@@ -131,10 +131,10 @@ Public Class FrmGLNeracaPerbandinganPrint
     End Sub
 
     ''' <summary>
-    ''' Any key release, including a typed character, moves focus to the project combo.
+    ''' Enter moves focus to the project combo.
     ''' </summary>
     Private Sub CboPeriod_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CboPeriod.KeyUp
-        CboBra.Focus()
+        If e.KeyCode = Keys.Enter Then CboBra.Focus()
     End Sub
 
     ''' <summary>
@@ -194,7 +194,7 @@ Public Class FrmGLNeracaPerbandinganPrint
                 End If
             Next
 
-            strCab = "Proyek/Cabang : " & wc2 & " - " & CboBra.Text
+            If wc2 <> "" Then strCab = "Proyek/Cabang : " & wc2 & " - " & CboBra.Text
         End If
 
         Dim strperiode As String = CboPeriod.Text.Trim
@@ -269,8 +269,7 @@ Public Class FrmGLNeracaPerbandinganPrint
 
         ' One connection serves all eight queries. Each reader is closed before the next
         ' ExecuteReader, because a MySqlConnection allows only one open reader at a time. If a
-        ' query fails, the message is shown and the report is still built from whatever rows rv
-        ' already holds.
+        ' query fails, the message is shown and no report is built.
         Try
             conn.Open()
             myCommand = New MySqlCommand(strSQL, conn)
@@ -925,8 +924,9 @@ Public Class FrmGLNeracaPerbandinganPrint
             myReader.Close()
         Catch myerror As Exception
             MessageBox.Show("Error Code " & myerror.Message)
+            conn.Close()
+            Exit Sub
         End Try
-        ' Closed after the Try, so the connection is also closed when a query fails.
         conn.Close()
 
         Dim Bulan01 As String = "Januari  Febuari  Maret    April    Mei      Juni     Juli     Agustus  SeptemberOktober  November Desember "
