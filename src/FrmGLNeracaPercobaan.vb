@@ -152,10 +152,10 @@ Public Class FrmGLNeracaPercobaan
     End Sub
 
     ''' <summary>
-    ''' Any key release moves focus on, not just Enter.
+    ''' Enter moves focus on.
     ''' </summary>
     Private Sub CboPeriod_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CboPeriod.KeyUp
-        CboBra.Focus()
+        If e.KeyCode = Keys.Enter Then CboBra.Focus()
     End Sub
 
     ''' <summary>
@@ -196,7 +196,7 @@ Public Class FrmGLNeracaPercobaan
                     Exit For
                 End If
             Next
-            stTitle2 = "Proyek/Cabang : " & stproyekcode & " - " & CboBra.Text
+            If stproyekcode <> "" Then stTitle2 = "Proyek/Cabang : " & stproyekcode & " - " & CboBra.Text
         End If
         'end proyek/cab
 
@@ -775,11 +775,10 @@ Public Class FrmGLNeracaPercobaan
 
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)
-
+            Cn.Close()
+            Exit Sub
         End Try
 
-        ' This runs whether or not the Try failed. After an error the report is still built from
-        ' whatever rows were collected.
         Cn.Close()
 
         Dim cryRpt As RptGLNeracaPercobaanPrint
