@@ -187,8 +187,7 @@ Public Class FrmGLBukuBesarPrint
         End If
 
         ' The project is found by matching its display name. With no match, straccpro stays empty,
-        ' so no project filter is applied, but strcab still carries " - " and the typed text into
-        ' the report header.
+        ' so no project filter is applied and the report header names no project.
         If CboBra.Text.Trim <> "" Then
             For Each ssp1 As DataRow In DtProyek.Rows
                 If CboBra.Text.Trim = ssp1.Item(0).ToString.Trim Then
@@ -196,7 +195,7 @@ Public Class FrmGLBukuBesarPrint
                     Exit For
                 End If
             Next
-            strcab = straccpro & " - " & CboBra.Text
+            If straccpro <> "" Then strcab = straccpro & " - " & CboBra.Text
         End If
 
         MyConn2 = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbGL)
