@@ -35,7 +35,7 @@ Partial Public Class FrmGLNeraca
                     Exit For
                 End If
             Next
-            Strfilter = "Proyek/Cabang : " + Stryearspace + " - " + CboBra.Text
+            If Stryearspace <> "" Then Strfilter = "Proyek/Cabang : " + Stryearspace + " - " + CboBra.Text
         End If
         Conn = F_con(Strsvr, strusr, strpass, StrdbGL)
         ' The period code in cell 1 must start with a 4-digit year and end with a 2-digit month.
@@ -469,6 +469,8 @@ Partial Public Class FrmGLNeraca
                 Rd.Close()
             Catch ex As Exception
                 MessageBox.Show("Error Code " + ex.Message)
+                Conn.Close()
+                Exit Sub
             End Try
             Conn.Close()
         End If
