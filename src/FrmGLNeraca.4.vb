@@ -54,7 +54,7 @@ Partial Public Class FrmGLNeraca
                     Exit For
                 End If
             Next
-            cWhere1 = "Proyek/Cabang : " & branchnm & " - " & CboBra.Text
+            If branchnm <> "" Then cWhere1 = "Proyek/Cabang : " & branchnm & " - " & CboBra.Text
         End If
 
         connection = F_con(Strsvr, strusr, strpass, StrdbGL)
@@ -478,6 +478,8 @@ Partial Public Class FrmGLNeraca
             dataReader.Close()
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)
+            connection.Close()
+            Exit Sub
         End Try
         connection.Close()
 
@@ -545,6 +547,8 @@ Partial Public Class FrmGLNeraca
                 dataReader.Close()
             Catch ex As Exception
                 MessageBox.Show("Error Code " & ex.Message)
+                connection.Close()
+                Exit Sub
             End Try
             connection.Close()
         End If
