@@ -45,7 +45,7 @@ Partial Public Class FrmGLRugiLaba
 
             Next
             ' The header line shows the name first and the typed code second.
-            vcab = "Proyek/Cabang : " & nmbra & " - " & CboBra.Text
+            If nmbra <> "" Then vcab = "Proyek/Cabang : " & nmbra & " - " & CboBra.Text
         End If
 
         conn = F_con(Strsvr, strusr, strpass, StrdbGL)
