@@ -26,8 +26,8 @@ Partial Public Class FrmGLRugiLaba
             Exit Sub
         End If
         ' The entered project or branch is looked up in DtProyek column 0, and its code is taken
-        ' from column 1. Without a match strbra stays empty, so the unfiltered queries run even
-        ' though strProyek still names the selection.
+        ' from column 1. Without a match strbra stays empty, so the unfiltered queries run and
+        ' strProyek names no selection.
         If CboBra.Text.Trim <> "" Then
             For Each DRow1 As DataRow In DtProyek.Rows
                 If CboBra.Text.Trim = DRow1(0).ToString.Trim Then
@@ -35,7 +35,7 @@ Partial Public Class FrmGLRugiLaba
                     Exit For
                 End If
             Next
-            strProyek = "Proyek/Cabang : " & strbra & " - " & CboBra.Text
+            If strbra <> "" Then strProyek = "Proyek/Cabang : " & strbra & " - " & CboBra.Text
         End If
 
         cn = F_con(Strsvr, strusr, strpass, StrdbGL)
