@@ -27,7 +27,7 @@ Partial Public Class FrmGLRugiLaba
 
         ' Column 0 of DtProyek is compared with the CboBra text, and column 1 supplies the code
         ' matched against the account. If nothing matches, StrFilBra stays empty and the report
-        ' covers everything, although StrNmBra still carries the label.
+        ' covers everything, with no label in StrNmBra.
         If CboBra.Text.Trim <> "" Then
             For Each ro As DataRow In DtProyek.Rows
                 If CboBra.Text.Trim = ro(0).ToString.Trim Then
@@ -35,7 +35,7 @@ Partial Public Class FrmGLRugiLaba
                     Exit For
                 End If
             Next
-            StrNmBra = "Proyek/Cabang : " + StrFilBra + " - " + CboBra.Text
+            If StrFilBra <> "" Then StrNmBra = "Proyek/Cabang : " + StrFilBra + " - " + CboBra.Text
         End If
 
         Dim con As New MySqlConnection
