@@ -130,6 +130,7 @@ Partial Public Class FrmGajiPrint
                         dr(4) = dr(4) & " THR: " & TglTHR & ")"
                     End If
 
+                    dr(5) = 0
                     If Ket = "+" Then
                         dr(5) += iGapok
                     End If
