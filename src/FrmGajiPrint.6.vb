@@ -216,6 +216,7 @@ Partial Public Class FrmGajiPrint
                     rowNew(2) = periode
                     rowNew(3) = resign
                     rowNew(4) = IIf(IsDBNull(da("total")) = True, 0, da("total"))
+                    rowNew(5) = 0
                     rowNew(6) = year
                     DSPayroll1.Tables("DtGajiPajak").Rows.Add(rowNew)
                 End If
