@@ -108,6 +108,26 @@ Public Class PayrollTaxTests
     End Sub
 
     <Test>
+    Public Sub DeletingAnEmployeesRowOfExtraPayKeepsHisOtherComponents()
+        MainWindow()
+        Staff()
+        ExecIn(StrdbPersonalia, "INSERT INTO krwn_sal_byr_pjk (branch, `year`, `month`, nik, cd_kom, kom_faktor, total) VALUES (@p0, @p1, 1, '20001', 17, '+', 750000), (@p0, @p1, 1, '20001', 12, '+', 500000)", strgbra, Now.Year)
+        Try
+            Dim frm As FrmGajiPajak = OpenScreen(Of FrmGajiPajak)("PayrollPajak1")
+            frm.CBoGjPeriod.SelectedItem = Now.Year & "01"
+            Assert.IsEmpty(Messages(Sub() frm.CBoGjKd.ActiveRow = frm.CBoGjKd.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text = "Premi")))
+            Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow = frm.GrdGaji.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text.Trim = "20001")
+            Shown(frm.GrdGaji).CurrentCell = Shown(frm.GrdGaji).Rows(row.Index).Cells(1)
+            Assert.IsEmpty(DeleteRows(frm.GrdGaji, row.Index))
+            ' Only the Premi (17) row goes; the Tunjangan 1 (12) of the same period stays.
+            Assert.AreEqual("12", ExecIn(StrdbPersonalia, "select group_concat(cd_kom) from krwn_sal_byr_pjk where branch=@p0 and `year`=@p1 and `month`=1 and nik='20001'", strgbra, Now.Year))
+            frm.Close()
+        Finally
+            ClearStaff()
+        End Try
+    End Sub
+
+    <Test>
     Public Sub Pph21OfTheMonthFollowsEachStaffsPtkpStatus()
         MainWindow()
         Staff()
@@ -170,6 +190,42 @@ Public Class PayrollTaxTests
             ' Of a fixed 10,000,000: the employee's 2% and the company's 3.7%, 0.24% and 0.3%.
             Dim jht As DataRow = ReportData(frmprint.CRptV).Tables("DtJht").Rows.Cast(Of DataRow).Single
             Assert.AreEqual("2-0001 T20 Ani 200000 370000 24000 30000 10000000", String.Join(" ", jht.ItemArray.Select(Function(o) If(TypeOf o Is Decimal, CDec(o).ToString("0"), o))))
+            frmprint.Close()
+            frm.Close()
+        Finally
+            ClearStaff()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub PayThrAndYearlyTaxListsEachStartAnEmployeesSumAtZero()
+        MainWindow()
+        Staff()
+        Try
+            Dim frm As FrmGaji = OpenScreen(Of FrmGaji)("pgaji")
+            frm.CBoHitGjPeriod.ActiveRow = frm.CBoHitGjPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = CStr(Now.Year) AndAlso r.Cells(2).Text = "1")
+            StringAssert.Contains("Perhitungan Gaji Selesai", String.Join("|", G6JobsTests.ClickConfirmed(frm.BtnHitGjHitung, "Konfirmasi Hitung Gaji")))
+            frm.CBoxTHR.Text = "Lebaran"
+            frm.DtpHitThr.Value = New Date(Now.Year, 1, 20)
+            frm.DtpHitThrbyr.Value = New Date(Now.Year, 1, 25)
+            StringAssert.Contains("Perhitungan THR Selesai", String.Join("|", G6JobsTests.ClickConfirmed(frm.BtnTHRHitGjHitung, "Konfirmasi Hitung THR")))
+            Dim before As Form() = frm.MdiParent.MdiChildren
+            Assert.IsEmpty(ClickTool(frm, "Print"))
+            Dim frmprint As FrmGajiPrint = CType(frm.MdiParent.MdiChildren.Except(before).Single, FrmGajiPrint)
+            frmprint.CboBra.ActiveRow = frmprint.CboBra.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = strgbra)
+            frmprint.CboPeriod.ActiveRow = frmprint.CboPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text.StartsWith(Now.Year & "  Januari"))
+            ' January's pay (global), the THR and the year's list for tax each sum the employee's rows from zero.
+            Dim row As Func(Of String, DataRow) = Function(strtable) ReportData(frmprint.CRptV).Tables(strtable).Rows.Cast(Of DataRow).Single(Function(r) r("nik").ToString = "2-0001")
+            frmprint.RBtn1.Checked = True
+            Assert.IsEmpty(Messages(AddressOf frmprint.BtnPreview.PerformClick))
+            Assert.AreEqual(10000000, row("DtGaji")("totl_gaji"))
+            frmprint.RBtn4.Checked = True
+            Assert.IsEmpty(Messages(AddressOf frmprint.BtnPreview.PerformClick))
+            Assert.AreEqual(10000000, row("DtGaji")("totl_gaji"))
+            ' The year's pay, the THR as other income, and twelve months worked.
+            frmprint.RBtn5.PerformClick()
+            Assert.IsEmpty(Messages(AddressOf frmprint.BtnPreview.PerformClick))
+            Assert.AreEqual("10000000 10000000 12", String.Format("{0:0} {1:0} {2}", row("DtGajiPajak")("Gaji"), row("DtGajiPajak")("Tunjangan"), row("DtGajiPajak")("masa_kerja")))
             frmprint.Close()
             frm.Close()
         Finally
