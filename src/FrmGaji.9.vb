@@ -268,7 +268,7 @@ Partial Public Class FrmGaji
     End Sub
 
     Private Sub TreeSetKompGj_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TreeSetKompGj.KeyUp
-        If TreeSetKompGj.ActiveNode.Key <> Nothing Then
+        If TreeSetKompGj.ActiveNode IsNot Nothing AndAlso TreeSetKompGj.ActiveNode.Key <> Nothing Then
             If e.KeyCode = Keys.Delete Then
                 If MessageBox.Show("Ingin menghapus data ini ", "Konfirmasi Hapus", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                     ' Taken from the node focused when Delete was pressed, not only from the last
@@ -317,7 +317,7 @@ Partial Public Class FrmGaji
 
 
     Private Sub TreeGjGj_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TreeGjGj.KeyUp
-        If TreeGjGj.ActiveNode.Key <> Nothing Then
+        If TreeGjGj.ActiveNode IsNot Nothing AndAlso TreeGjGj.ActiveNode.Key <> Nothing Then
             If e.KeyCode = Keys.Delete Then
                 If MessageBox.Show("Ingin menghapus data ini ", "Konfirmasi Hapus", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                     ' "D" asks PsavedGajiKar to delete. The save button passes "" instead.
@@ -331,7 +331,7 @@ Partial Public Class FrmGaji
 
     Private Sub TreeGjByr_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TreeGjByr.KeyUp
 
-        If Not TreeGjByr.ActiveNode.Key = Nothing Then
+        If TreeGjByr.ActiveNode IsNot Nothing AndAlso Not TreeGjByr.ActiveNode.Key = Nothing Then
 
             Dim Strthn, StrBulan, StrBra, StrNik As String
 
