@@ -305,6 +305,7 @@ Partial Public Class FrmGaji
                         myCommand.ExecuteNonQuery()
                     End If
                 Catch ex As Exception
+                    MessageBox.Show("Error insert kpi bm, Error code " & ex.Message)
                 End Try
                 mycn2.Close()
             End If
@@ -366,6 +367,7 @@ Partial Public Class FrmGaji
                         myCommand.ExecuteNonQuery()
                     End If
                 Catch ex As Exception
+                    MessageBox.Show("Error insert kpi sm, Error code " & ex.Message)
                 End Try
                 mycn2.Close()
             End If
@@ -427,6 +429,7 @@ Partial Public Class FrmGaji
                         myCommand.ExecuteNonQuery()
                     End If
                 Catch ex As Exception
+                    MessageBox.Show("Error insert kpi tl, Error code " & ex.Message)
                 End Try
                 mycn2.Close()
             End If
