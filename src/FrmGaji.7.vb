@@ -152,9 +152,9 @@ Partial Public Class FrmGaji
             ' The affected row count is not checked, so the message appears even when no row
             ' matched.
             If strstat = "D" Then
-                MessageBox.Show(Me.TBoxSetKompNama.Text.Trim & " telah dihapus ")
+                MessageBox.Show(CBoGjTbhKd.Text.Trim & " telah dihapus ")
             Else
-                MessageBox.Show(Me.TBoxSetKompNama.Text.Trim & " telah disimpan ")
+                MessageBox.Show(CBoGjTbhKd.Text.Trim & " telah disimpan ")
 
             End If
 
