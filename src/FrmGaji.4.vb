@@ -82,7 +82,7 @@ Partial Public Class FrmGaji
                         CBoxSetKomp3.Checked = False
                         StrSetKompCode = ""
                         OldStrSetKomNama = ""
-                        OldStrSetKomFak = "1"
+                        OldStrSetKomFak = "+"
                         OldStrSeKomHrKrj = ""
                         OldStrSETKomStat = "A"
                         TBoxSetKompNama.Focus()
