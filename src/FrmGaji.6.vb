@@ -76,8 +76,8 @@ Partial Public Class FrmGaji
             myCommand.Parameters.AddWithValue("@branch", strbra)
             Objek = myCommand.ExecuteReader
             While Objek.Read
-                intThn = IIf(IsDBNull(Objek.GetInt32("year")), 0, Objek.GetInt32("year"))
-                intBln = IIf(IsDBNull(Objek.GetInt32("month")), 0, Objek.GetInt32("month"))
+                intThn = IIf(IsDBNull(Objek.Item("year")), 0, Objek.Item("year"))
+                intBln = IIf(IsDBNull(Objek.Item("month")), 0, Objek.Item("month"))
                 boosdh = False
                 ' This skips a period already in the list, so each yyyyMM appears only once.
                 For intI = 0 To Me.CBoGjTbhPeriod.Items.Count - 1
