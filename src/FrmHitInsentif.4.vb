@@ -449,6 +449,9 @@ Partial Public Class FrmHitInsentif
 
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)
+            ' Partial tallies are dropped, so no points are computed or saved from them.
+            DtJual.Rows.Clear()
+            DtSales.Rows.Clear()
         End Try
         MyConn2.Close()
 
@@ -500,9 +503,9 @@ Partial Public Class FrmHitInsentif
 
                 ' Billing days over the attendance days typed in TBoxHadir: 18 of 20 gives
                 ' 0.9*Dec9.
-                If nRow.Item(9) > 0 And TBoxHadir.Text > 0 Then
+                If nRow.Item(9) > 0 And Val(TBoxHadir.Text) > 0 Then
                     'penagihan
-                    nRow_temp(9) = nRow.Item(9) / TBoxHadir.Text * Dec9 'punten
+                    nRow_temp(9) = nRow.Item(9) / Val(TBoxHadir.Text) * Dec9 'punten
                 End If
 
                 ' Presence is reset, then set to the flat Dec8 whenever column 8 is nonzero,
@@ -558,8 +561,8 @@ Partial Public Class FrmHitInsentif
 
                 nD_NEW.Item(10) = nRow.Item(9) 'Penagihan
                 nD_NEW.Item(11) = nRow.Item(8) 'presensi
-                ' The attendance text is stored as entered.
-                nD_NEW.Item(12) = TBoxHadir.Text
+                ' The attendance is stored as its number, 0 for an empty box.
+                nD_NEW.Item(12) = Val(TBoxHadir.Text)
                 nD_NEW.Item(13) = nRow_temp(0)
 
                 DtHit.Rows.Add(nD_NEW)
