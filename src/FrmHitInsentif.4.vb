@@ -80,7 +80,7 @@ Partial Public Class FrmHitInsentif
                 End If
 
                 Cariexist = False
-                For Each nRow As DataRow In DtJual.Select("sales='" & strsales.Replace("'", "''") & "' and produk='" & strproduk & "'", "sales,produk")
+                For Each nRow As DataRow In DtJual.Select("sales='" & strsales.Replace("'", "''") & "' and produk='" & strproduk.Replace("'", "''") & "'", "sales,produk")
                     nRow.Item(3) = nRow.Item(3) + intjual
                     ' Column 4 is unit value times accumulated quantity. A value of 5 with sales
                     ' of 3 and then 2 gives 5*5 = 25.
@@ -96,7 +96,7 @@ Partial Public Class FrmHitInsentif
                     nD_NEW.Item(2) = 0
                     ' The unit value comes from the first Dtnilai match. A product missing there
                     ' keeps 0, so its column 4 stays 0.
-                    For Each nRow As DataRow In Dtnilai.Select("produk='" & strproduk & "'", "produk")
+                    For Each nRow As DataRow In Dtnilai.Select("produk='" & strproduk.Replace("'", "''") & "'", "produk")
                         nD_NEW.Item(2) = nRow.Item(1)
                         Exit For
                     Next
