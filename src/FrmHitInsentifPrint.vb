@@ -43,6 +43,7 @@ Public Class FrmHitInsentifPrint
             End While
             DReadBra.Close()
         Catch myerror As Exception
+            MessageBox.Show("Error Code " + myerror.Message)
         End Try
 
         conDua.Close()
@@ -266,7 +267,7 @@ Public Class FrmHitInsentifPrint
                     ' Rows with the same period, salesperson and product label are merged. Only
                     ' jual (19) and total (21) are added up; the other columns keep the first
                     ' row's values.
-                    For Each r2 In DsMaster2.Tables("dtinsentif").Select("periode=" & r1(1) & " and sales='" & r1(3).ToString.Trim.Replace("'", "''") & "' and nom='" & r1(18).ToString.Trim & "'", "periode,sales,nom")
+                    For Each r2 In DsMaster2.Tables("dtinsentif").Select("periode=" & r1(1) & " and sales='" & r1(3).ToString.Trim.Replace("'", "''") & "' and nom='" & r1(18).ToString.Trim.Replace("'", "''") & "'", "periode,sales,nom")
                         intandx = True
                         r2(19) = r2(19) + r1(19)
                         r2(21) = r2(21) + r1(21)
