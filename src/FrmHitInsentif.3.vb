@@ -345,7 +345,7 @@ Partial Public Class FrmHitInsentif
 
             decjml = 0
             ' Column 4 of each DtJual row for this salesperson is added into their sales total.
-            For Each RdRowp In DtJual.[Select]("sales='" & Rdrow(0) & "'", "sales")
+            For Each RdRowp In DtJual.[Select]("sales='" & Rdrow(0).ToString.Replace("'", "''") & "'", "sales")
                 decjml = decjml + RdRowp(4)
             Next
             Rdrow(10) = decjml
