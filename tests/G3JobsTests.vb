@@ -299,6 +299,29 @@ Public Class G3JobsTests
         Assert.AreEqual(50D, Exec("SELECT `tl_insentif` FROM `master_product_insentif` WHERE `branch`='01' AND `product`='T3P'"))
     End Sub
 
+    <Test>
+    Public Sub ProductIncentiveSetBackToZeroAndAFinalRangeFromZeroAreSaved()
+        MainWindow()
+        CleanSalesData()
+        Exec("DELETE FROM `master_target_final` WHERE `branch`='01'")
+        Exec("INSERT INTO `master_product` (`product`,`desc`) VALUES ('T3P','T3 Produk')")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmInsentif = CType(OpenScreens("penjualan42", texts).Single, FrmInsentif)
+        Assert.IsEmpty(texts)
+        Dim T3PRow = Function() frm.GrdProduk.Rows.Cast(Of UltraGridRow).Single(Function(r) r.Cells(1).Text = "T3P").Index
+        TypeIn(frm.GrdProduk, T3PRow(), 3, "150")
+        Assert.AreEqual({":  Data telah disimpan"}, ClickTool(frm, "save").ToArray)
+        ' The incentive back to 0, and the first final range, which the grid starts at 0.
+        TypeIn(frm.GrdProduk, T3PRow(), 3, "0")
+        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.GridFinal, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        TypeIn(frm.GridFinal, 0, 1, "50")
+        TypeIn(frm.GridFinal, 0, 2, "5")
+        Assert.AreEqual({":  Data telah disimpan"}, ClickTool(frm, "save").ToArray)
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `master_product_insentif` WHERE `branch`='01' AND `product`='T3P'"))
+        Assert.AreEqual(5D, Exec("SELECT `fin_point` FROM `master_target_final` WHERE `branch`='01' AND `point1`=0 AND `point2`=50"))
+        Exec("DELETE FROM `master_target_final` WHERE `branch`='01'")
+    End Sub
+
     ''' <summary>Enters a value for salesperson T3S on a day of the screen opened by strkey and saves it.</summary>
     Private Shared Function SaveDailyValue(ByVal strkey As String) As List(Of String)
         SalesData()
