@@ -222,16 +222,18 @@ Public Class FrmKomisi
                     prm.Add(New MySqlParameter("@komisi" & n, drs(3)))
                     n = n + 1
                 Next
+                ' Old rows for the branch are always deleted, so when no product has a commission
+                ' above zero the stored rows are removed. The DELETE and INSERT run in one
+                ' transaction, so if the INSERT fails the stored rows are kept.
                 If strkomisi <> "" Then
-                    ' Old rows for the branch are deleted only inside this block. When no product
-                    ' has a commission above zero, nothing is deleted and the branch keeps its
-                    ' stored rows.
-                    strkomisi = "DELETE FROM mu_product_komisi WHERE `branch`=@branch; COMMIT; INSERT INTO mu_product_komisi (`branch`,`product`,`komisi`) " & strkomisi & ";"
-                    Sqlcmd = New MySqlCommand(strkomisi, mycnx)
-                    Sqlcmd.Parameters.AddWithValue("@branch", strgbra)
-                    Sqlcmd.Parameters.AddRange(prm.ToArray)
-                    Sqlcmd.ExecuteNonQuery()
+                    strkomisi = "START TRANSACTION; DELETE FROM mu_product_komisi WHERE `branch`=@branch; INSERT INTO mu_product_komisi (`branch`,`product`,`komisi`) " & strkomisi & "; COMMIT;"
+                Else
+                    strkomisi = "DELETE FROM mu_product_komisi WHERE `branch`=@branch;"
                 End If
+                Sqlcmd = New MySqlCommand(strkomisi, mycnx)
+                Sqlcmd.Parameters.AddWithValue("@branch", strgbra)
+                Sqlcmd.Parameters.AddRange(prm.ToArray)
+                Sqlcmd.ExecuteNonQuery()
 
                 Dim drt As DataRow
                 prm.Clear()
