@@ -740,6 +740,28 @@ Public Class G1JobsTests
         End Try
     End Sub
     <Test>
+    Public Sub GroupUserTickedAndUntickedAgainIsNotSavedIntoTheGroup()
+        MainWindow()
+        Exec("insert into master_group(code,name) values('T1G','T1 Group')")
+        Dim strgroup As String = Exec("select `group` from master_user where userid=@p0", TestUser)
+        Dim frm As FrmGroup = OpenScreen(Of FrmGroup)("group")
+        Try
+            frm.GrdGroup.ActiveRow = Row(frm.GrdGroup, 1, "T1G")
+            frm.TabSCtl.SelectedTab = frm.TabSCtl.Tabs("4")
+            ' The user nodes hang under company, branch and department.
+            Dim node As Infragistics.Win.UltraWinTree.UltraTreeNode = frm.TreePGroup.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).SelectMany(Function(c) c.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode)).SelectMany(Function(b) b.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode)).SelectMany(Function(d) d.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode)).Single(Function(n) n.Key = TestUser)
+            node.CheckedState = CheckState.Checked
+            node.CheckedState = CheckState.Unchecked
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual(strgroup, Exec("select `group` from master_user where userid=@p0", TestUser))
+        Finally
+            frm.Close()
+            Exec("update master_user set `group`=@p1 where userid=@p0", TestUser, strgroup)
+            Exec("delete from master_group where code='T1G'")
+        End Try
+    End Sub
+    <Test>
     Public Sub SalesSavesTheDepositUnitsOfASalesman()
         MainWindow()
         Exec("insert into master_sales(branch,code,name) values(@p0,'T1SU','T1 Unit')", strgbra)
