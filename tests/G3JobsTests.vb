@@ -447,6 +447,37 @@ Public Class G3JobsTests
     End Sub
 
     <Test>
+    Public Sub WeeklyIncentiveOfAMonthsFirstWeekIsScoredWithAnEmptyAttendanceBox()
+        MainWindow()
+        ' January 2031 starts on a Wednesday, so its first week runs from the 1st to the 4th.
+        Dim dtf1 As New Date(2031, 1, 4)
+        Dim CleanUp = Sub()
+                          Exec("DELETE FROM `trhinvfa` WHERE `branch`='01' AND `trno`=999032")
+                          Exec("DELETE FROM `master_customer` WHERE `code`='T3KC'")
+                          Exec("DELETE FROM `master_sales` WHERE `code`='T3K'")
+                          Exec("DELETE FROM `master_product` WHERE `product`='T3P'")
+                      End Sub
+        CleanUp()
+        Exec("INSERT INTO `master_sales` (`branch`,`code`,`name`,`status`,`level`,`nik`) VALUES ('01','T3K','T3 Komisi',1,'1','T3N')")
+        Exec("INSERT INTO `master_customer` (`branch`,`code`,`name`,`status`,`category`,`sales`) VALUES ('01','T3KC','T3 Pelanggan',1,2,'T3K')")
+        Exec("INSERT INTO `master_product` (`product`,`desc`) VALUES ('T3P','T3 Produk')")
+        Exec("INSERT INTO `trhinvfa` (`branch`,`trno`,`trdate`,`cd_cust`,`cd_sales`,`type_sales`,`type`) VALUES ('01',999032,@p0,'T3KC','T3K','4','002')", dtf1)
+        Exec("INSERT INTO `trdinvfa` (`branch`,`trno`,`product`,`qty`,`price`) VALUES ('01',999032,'T3P',3,1000)")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmHitInsentif = CType(OpenScreens("penjualan41", texts).Single, FrmHitInsentif)
+        Assert.IsEmpty(texts)
+        texts = Messages(Sub()
+                             frm.DtpFr1.Value = dtf1
+                             frm.TBoxHadir.Text = ""
+                             frm.BtnHit.PerformClick()
+                         End Sub)
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Assert.AreEqual("20310101", frm.TBoxNo.Text)
+        Assert.AreEqual(1, frm.DtHit.Rows.Count)
+        CleanUp()
+    End Sub
+
+    <Test>
     Public Sub AchievementOfAPayPeriodIsCalculatedSavedAndDeleted()
         MainWindow()
         Dim intyear As Integer = Now.Year - 1
