@@ -55,7 +55,7 @@ Partial Public Class FrmHitInsentif
             Loop
             myReader.Close()
 
-            sSql = "SELECT DISTINCT `week`,`sales`,`product`,`insentif`,`jual`,`total`,`tl` FROM `trdinsfB` WHERE branch=@branch and week=@week"
+            sSql = "SELECT DISTINCT `week`,`sales`,`product`,`insentif`,`jual`,`total`,`tl` FROM `trdinsfb` WHERE branch=@branch and week=@week"
 
             myCommand = New MySqlCommand(sSql, MyConn2)
             myCommand.Parameters.AddWithValue("@branch", strgbra)
