@@ -60,7 +60,7 @@ Partial Public Class FrmInv
                 ' Any period status other than "O" stops here, before the database delete.
                 If DcTrb.F_Period(DTpTgl.Value) <> "O" Then
                     MessageBox.Show("Periode tgl " + DTpTgl.Value + " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
-                    Exit Sub
+                    e.Cancel = True : Exit Sub
                 End If
                 ' The delete writes straight to the database. It is refused while any row in
                 ' DTSEV, DTINV (column 14) or DTINV1 (column 15) carries the edited flag "1", and
