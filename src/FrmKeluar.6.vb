@@ -56,7 +56,7 @@ Partial Public Class FrmKeluar
 
         ' Reference fields are required only for jenis 1.
         If CboCons.Text.Trim = "" And RBtnJnsSin1.Checked = True Then
-            ErrProv.SetError(TboxRef, "Jenis Referensi tidak boleh kosong")
+            ErrProv.SetError(CboCons, "Jenis Referensi tidak boleh kosong")
             IBool = True
         End If
         If CboKe.Text.Trim = "" Then
