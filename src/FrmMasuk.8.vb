@@ -38,7 +38,7 @@ Partial Public Class FrmMasuk
             booStat = True
         End If
         If CboCons.Text.Trim = "" Then
-            ErrProv.SetError(TboxRef, "Jenis Referensi tidak boleh kosong")
+            ErrProv.SetError(CboCons, "Jenis Referensi tidak boleh kosong")
             booStat = True
         End If
 
