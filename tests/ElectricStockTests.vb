@@ -132,6 +132,28 @@ Public Class ElectricStockTests
         Assert.AreEqual("10.00,10.00", stock(), "deleted")
     End Sub
 
+    ''' <summary>Electric and electric-unit lines topped up yesterday keep that date; loaded again
+    ''' beside a goods line of 3 x 1,000 less 500, the unit line of 5,000 keeps its own net.</summary>
+    <Test>
+    Public Sub ElectricLinesKeepTheirTopUpDateAndLoadBesideADiscountedGoodsLine()
+        Exec("INSERT INTO master_product (product, `desc`) VALUES ('T31G', 'T31 Barang')")
+        Dim frm As FrmInv = OpenScreen(Of FrmInv)("inv")
+        Dim trno As Object = SaveInvoice(frm, Sub()
+                                                  Dim row As DataRow = frm.DTINV.NewRow
+                                                  row("Produk") = "T31 Barang" : row("produk1") = "T31G" : row("Colli") = "" : row("Lokasi") = "T31L"
+                                                  row("Harga") = 1000D : row("Quantity") = 3D : row("DiscT") = 500D : row("Netto") = 2500D : row("harga_asli") = 1000D : row("new") = 1S
+                                                  frm.DTINV.Rows.Add(row)
+                                                  AddElectric(frm, 20000D)
+                                                  AddUnits(frm, "T31A", 1D)
+                                                  frm.DTSEV.Rows(0)(5) = Now.Date.AddDays(-1)
+                                                  frm.DTINV1.Rows(0)(21) = Now.Date.AddDays(-1)
+                                              End Sub, 27500D)
+        Assert.AreEqual(Now.Date.AddDays(-1), Exec("SELECT dt_topup FROM trdinvfb WHERE branch='01' AND trno=@p0", trno))
+        Assert.AreEqual(Now.Date.AddDays(-1), Exec("SELECT dt_topup FROM trdinvfc WHERE branch='01' AND trno=@p0", trno))
+        OpenAgain(frm, trno)
+        Assert.AreEqual(5000D, frm.DTINV1.Rows(0)(10))
+    End Sub
+
     ''' <summary>A transfer of 250,000 from the TLD to the SDe for another branch (T31, whose own number
     ''' it is) takes the amount from the TLD; the SDe is not credited, as the closing does not credit
     ''' it.</summary>
