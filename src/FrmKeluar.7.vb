@@ -413,6 +413,7 @@ Partial Public Class FrmKeluar
                 If e.Cancel Then Exit For
             Else
                 MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+                e.Cancel = True
                 Exit Sub
             End If
         End If
