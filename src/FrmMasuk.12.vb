@@ -36,6 +36,7 @@ Partial Public Class FrmMasuk
         If (dr.Cells(11).Value = 0) Then
             If Not Ntrans.F_Period(DTPTgl.Value) = "O" Then
                 MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+                e.Cancel = True
                 Exit Sub
             End If
             Dim rw As Integer
