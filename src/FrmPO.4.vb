@@ -284,6 +284,7 @@ Partial Public Class FrmPO
             ' Saved lines may be deleted only while the period of the order date is open ("O").
             If EMK1.F_Period(Me.DTPTgl.Value) <> "O" Then
                 MessageBox.Show("Periode tgl " & Me.DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+                e.Cancel = True
                 Exit Sub
             End If
 
