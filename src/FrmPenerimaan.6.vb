@@ -43,6 +43,7 @@ Partial Public Class FrmPenerimaan
             If strprd <> "O" Then
                 MessageBox.Show("Periode tgl " & DTPTgl.Value & _
                                       " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+                e.Cancel = True
                 Exit Sub
             End If
             Dim mycon As New MySqlConnection
