@@ -906,6 +906,7 @@ Public Class FrmSA
             If dr.Cells(9).Value = 0 Then
                 If objTra.F_Period(DTPTgl.Value) <> "O" Then
                     MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+                    e.Cancel = True
                     Exit Sub
                 End If
                 Dim CnHps As New MySql.Data.MySqlClient.MySqlConnection
