@@ -73,6 +73,7 @@ Partial Public Class FrmSetoranBank
         If dr.Cells(4).Value = 0 Then
             If E1.F_Period(DTPTgl.Value) <> "O" Then
                 MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+                e.Cancel = True
                 Exit Sub
             End If
             CurConn = New MySqlConnection
