@@ -776,11 +776,11 @@ Partial Public Class FrmHitungPajak
                             Case "bulan"
                                 dtrow(12) = Math.Round(dbpot1 / 12)
                                 dtrow(15) = Math.Round(dbbiayajab / 12)
-                                dtrow(23) = Math.Round(dbnetto_o / 12)
+                                dtrow(23) = Math.Max(0, Math.Round(dbnetto_o / 12))
                             Case "tahun"
                                 dtrow(12) = dbpot1
                                 dtrow(15) = dbbiayajab
-                                dtrow(23) = dbnetto_o
+                                dtrow(23) = Math.Max(0, dbnetto_o)
                         End Select
 
 
@@ -835,7 +835,7 @@ Partial Public Class FrmHitungPajak
 
                                     dtrow(15) = Math.Round(dbbiayajab / 12)
                                     dtrow(16) = Math.Round(dbbiayajabx / 12) - dtrow(15)
-                                    dtrow(23) = Math.Round(dbnetto / 12)
+                                    dtrow(23) = Math.Max(0, Math.Round(dbnetto / 12))
                                 Case "tahun"
                                     dtrow(12) += dbpph21xs
                                     dtrow(9) += dtrow(12)
@@ -843,7 +843,7 @@ Partial Public Class FrmHitungPajak
                                     dbbiayajab = hitung_biaya_jabatan(dtrow(9) - dbkrja, "tahun", 12)
                                     dtrow(15) = dbbiayajab
                                     dtrow(16) = dbbiayajabx - dbbiayajab
-                                    dtrow(23) = dbnetto
+                                    dtrow(23) = Math.Max(0, dbnetto)
 
                             End Select
                         End If
