@@ -94,16 +94,16 @@ Partial Public Class FrmHitungPajak
                 dr(0) = nrow
                 dr(1) = IIf(IsDBNull(mrd.Item("nik")), "", mrd.Item("nik"))
                 dr(2) = IIf(IsDBNull(mrd.Item("namek")), 0, mrd.Item("namek"))
-                dr(3) = IIf(IsDBNull(mrd.Item("1")), 0, mrd.GetInt32("1"))
-                dr(4) = IIf(IsDBNull(mrd.Item("2")), 0, mrd.GetInt32("2"))
-                dr(5) = IIf(IsDBNull(mrd.Item("3")), 0, mrd.GetInt32("3"))
-                dr(6) = IIf(IsDBNull(mrd.Item("4")), 0, mrd.GetInt32("4"))
-                dr(7) = IIf(IsDBNull(mrd.Item("6")), 0, mrd.GetInt32("6"))
-                dr(8) = IIf(IsDBNull(mrd.Item("7")), 0, mrd.GetInt32("7"))
+                dr(3) = If(IsDBNull(mrd.Item("1")), 0, mrd.GetInt32("1"))
+                dr(4) = If(IsDBNull(mrd.Item("2")), 0, mrd.GetInt32("2"))
+                dr(5) = If(IsDBNull(mrd.Item("3")), 0, mrd.GetInt32("3"))
+                dr(6) = If(IsDBNull(mrd.Item("4")), 0, mrd.GetInt32("4"))
+                dr(7) = If(IsDBNull(mrd.Item("6")), 0, mrd.GetInt32("6"))
+                dr(8) = If(IsDBNull(mrd.Item("7")), 0, mrd.GetInt32("7"))
 
-                dr(12) = IIf(IsDBNull(mrd.Item("5")), 0, mrd.GetInt32("5"))
-                dr(26) = IIf(IsDBNull(mrd.Item("12")), 0, mrd.GetInt32("12"))
-                dr(27) = IIf(IsDBNull(mrd.Item("13")), 0, mrd.GetInt32("13"))
+                dr(12) = If(IsDBNull(mrd.Item("5")), 0, mrd.GetInt32("5"))
+                dr(26) = If(IsDBNull(mrd.Item("12")), 0, mrd.GetInt32("12"))
+                dr(27) = If(IsDBNull(mrd.Item("13")), 0, mrd.GetInt32("13"))
                 ' Sum of columns 1, 2, 3, 4, 5 and 12, e.g. 100 + 200 + 0 + 0 + 50 + 10 = 360.
                 dr(9) = dr(3) + dr(4) + dr(5) + dr(6) + dr(12) + dr(26)
 
@@ -111,8 +111,8 @@ Partial Public Class FrmHitungPajak
                 dr(11) = IIf(IsDBNull(mrd.Item("npwp")), "", mrd.Item("npwp"))
                 ' Sum of columns 6, 7 and 13.
                 dr(13) = dr(7) + dr(8) + dr(27)
-                dr(15) = IIf(IsDBNull(mrd.Item("8")), 0, mrd.GetInt32("8"))
-                dr(16) = IIf(IsDBNull(mrd.Item("9")), 0, mrd.GetInt32("9"))
+                dr(15) = If(IsDBNull(mrd.Item("8")), 0, mrd.GetInt32("8"))
+                dr(16) = If(IsDBNull(mrd.Item("9")), 0, mrd.GetInt32("9"))
                 dr(17) = IIf(IsDBNull(mrd.Item("alamat")), "", mrd.Item("alamat"))
                 dr(18) = IIf(IsDBNull(mrd.Item("jk")), "", mrd.Item("jk"))
                 dr(19) = IIf(IsDBNull(mrd.Item("marital")), "", mrd.Item("marital"))
