@@ -70,13 +70,13 @@ Partial Public Class FrmHitungPajak
                 RowP(0) = cnt
                 RowP(1) = IIf(IsDBNull(rs1("nik")), "", rs1("nik"))
                 RowP(2) = IIf(IsDBNull(rs1("namek")), 0, rs1("namek"))
-                RowP(3) = IIf(IsDBNull(rs1.GetInt32("1")), 0, rs1.GetInt32("1"))
-                RowP(4) = IIf(IsDBNull(rs1.GetInt32("2")), 0, rs1.GetInt32("2"))
-                RowP(5) = IIf(IsDBNull(rs1.GetInt32("3")), 0, rs1.GetInt32("3"))
-                RowP(6) = IIf(IsDBNull(rs1.GetInt32("4")), 0, rs1.GetInt32("4"))
-                RowP(7) = IIf(IsDBNull(rs1.GetInt32("6")), 0, rs1.GetInt32("6"))
-                RowP(8) = IIf(IsDBNull(rs1.GetInt32("7")), 0, rs1.GetInt32("7"))
-                RowP(12) = IIf(IsDBNull(rs1.GetInt32("5")), 0, rs1.GetInt32("5"))
+                RowP(3) = If(IsDBNull(rs1.Item("1")), 0, rs1.GetInt32("1"))
+                RowP(4) = If(IsDBNull(rs1.Item("2")), 0, rs1.GetInt32("2"))
+                RowP(5) = If(IsDBNull(rs1.Item("3")), 0, rs1.GetInt32("3"))
+                RowP(6) = If(IsDBNull(rs1.Item("4")), 0, rs1.GetInt32("4"))
+                RowP(7) = If(IsDBNull(rs1.Item("6")), 0, rs1.GetInt32("6"))
+                RowP(8) = If(IsDBNull(rs1.Item("7")), 0, rs1.GetInt32("7"))
+                RowP(12) = If(IsDBNull(rs1.Item("5")), 0, rs1.GetInt32("5"))
                 ' The gross total is summed columns 1 to 4 plus the tax column (summed column 5,
                 ' stored in slot 12).
                 RowP(9) = RowP(3) + RowP(4) + RowP(5) + RowP(6) + RowP(12)
@@ -85,8 +85,8 @@ Partial Public Class FrmHitungPajak
                 ' Column 13 is summed columns 6 and 7. Column 25 keeps this loaded value while
                 ' column 13 may be recalculated below.
                 RowP(13) = RowP(7) + RowP(8)
-                RowP(15) = IIf(IsDBNull(rs1.GetInt32("8")), 0, rs1.GetInt32("8"))
-                RowP(16) = IIf(IsDBNull(rs1.GetInt32("9")), 0, rs1.GetInt32("9"))
+                RowP(15) = If(IsDBNull(rs1.Item("8")), 0, rs1.GetInt32("8"))
+                RowP(16) = If(IsDBNull(rs1.Item("9")), 0, rs1.GetInt32("9"))
                 RowP(17) = IIf(IsDBNull(rs1("alamat")), "", rs1("alamat"))
                 RowP(18) = IIf(IsDBNull(rs1("jk")), "", rs1("jk"))
                 RowP(19) = IIf(IsDBNull(rs1("marital")), "", rs1("marital"))
