@@ -152,6 +152,28 @@ Public Class PayrollTaxTests
     End Sub
 
     <Test>
+    Public Sub Pph21OfTheMonthCountsEachBasicPayOnceAndNoNegativeTaxableIncome()
+        MainWindow()
+        Staff()
+        ' 20001's 10,000,000 paid as two basic pay components (1 and 27); 20002 paid under the PTKP.
+        ExecIn(StrdbPersonalia, "INSERT INTO krwn_sal_byr (branch, `year`, `month`, nik, cd_kom, kom_faktor, total) VALUES (@p0, @p1, 1, '20001', 1, '+', 6000000), (@p0, @p1, 1, '20001', 27, '+', 4000000), (@p0, @p1, 1, '20002', 1, '+', 4000000)", strgbra, Now.Year)
+        Try
+            Dim frm As FrmHitungPajak = OpenScreen(Of FrmHitungPajak)("PayrollPajak2")
+            frm.CboPeriod.ActiveRow = frm.CboPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text = Now.Year & "01")
+            Assert.IsEmpty(Messages(Sub() frm.BtnPphGrossup.PerformClick()))
+            StringAssert.Contains("Telah disimpan", String.Join("|", ClickTool(frm, "save")))
+            ' Taxed as the single 10,000,000 above; K/2's 48,000,000 a year less job costs is under
+            ' its PTKP, so its taxable income (`11`) is 0.
+            Dim strtax As String = "select concat_ws(' ', st, `1`, `5`, `6`, `10`, `11`) from krwn_pjk_byr where branch=@p0 and `year`=@p1 and `month`=1 and nik=@p2"
+            Assert.AreEqual("TK/0 10000000 294118 294118 4500000 5294118", ExecIn(StrdbPersonalia, strtax, strgbra, Now.Year, "20001"))
+            Assert.AreEqual("K/2 4000000 0 0 5625000 0", ExecIn(StrdbPersonalia, strtax, strgbra, Now.Year, "20002"))
+            frm.Close()
+        Finally
+            ClearStaff()
+        End Try
+    End Sub
+
+    <Test>
     Public Sub A1PrintHandsTheEmployeesYearToTheForm()
         MainWindow()
         Staff()
@@ -165,6 +187,35 @@ Public Class PayrollTaxTests
             frm.TBoxPtempat.Text = "Medan"
             ' The print button of the employee's row (column 14) hands the row, all 28 values, to the A1 form.
             Assert.IsEmpty(TopUpTests.ClickButton(frm.GridPph1, 0, 14))
+            frm.Close()
+        Finally
+            ClearStaff()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub YearRecalculationTaxesAPartYearWithItsThr()
+        MainWindow()
+        Staff()
+        ' Months 3 to 8 saved: 20001 paid 10,000,000 a month and a THR of 10,000,000 in August;
+        ' 20002 paid 5,000,000 a month.
+        For intmonth As Integer = 3 To 8
+            ExecIn(StrdbPersonalia, "INSERT INTO krwn_pjk_byr (branch, `year`, `month`, nik, st, `1`, `4`) VALUES (@p0, @p1, @p2, '20001', 'TK/0', 10000000, @p3), (@p0, @p1, @p2, '20002', 'K/2', 5000000, 0)", strgbra, Now.Year, intmonth, If(intmonth = 8, 10000000, 0))
+        Next
+        Try
+            Dim frm As FrmHitungPajak = OpenScreen(Of FrmHitungPajak)("PayrollPajak2")
+            frm.TabCtr3.ActiveTab = frm.TabCtr3.Tabs("3")
+            Assert.IsEmpty(Messages(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.TabCtr3, {EventArgs.Empty})))
+            Dim texts As List(Of String) = AnsweringYes(Sub() GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.BtnHitungLagi, {EventArgs.Empty}))
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("Telah disimpan", texts(0))
+            ' Grossed up over 6 months (job costs capped at 3,000,000), TK/0: the pay's 60,000,000
+            ' taxed T = 5% of (T + 3,000,000) = 157,895; with the THR T = 5% of (T + 13,000,000) =
+            ' 684,210, so the THR's tax is 526,315 and the taxable income 13,684,210. K/2's 30,000,000
+            ' is under its PTKP: taxable income 0. The months run from March to August.
+            Dim strtax As String = "select concat_ws(' ', `1`, `4`, `6`, `7`, `11`, lama, masa) from krwn_pjk_byr1 where branch=@p0 and `year`=@p1 and nik=@p2"
+            Assert.AreEqual("60000000 10000000 157895 526315 13684210 6 0308", ExecIn(StrdbPersonalia, strtax, strgbra, Now.Year, "20001"))
+            Assert.AreEqual("30000000 0 0 0 0 6 0308", ExecIn(StrdbPersonalia, strtax, strgbra, Now.Year, "20002"))
             frm.Close()
         Finally
             ClearStaff()
