@@ -83,7 +83,7 @@ Partial Public Class FrmInv
                 Then
                 Else
                     MessageBox.Show("Periode tgl " & DTpTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
-
+                    e.Cancel = True
                     Exit Sub
                 End If
 
