@@ -178,9 +178,10 @@ Partial Public Class FrmKeluar
                 If GridKeluar.ActiveRow.Cells(5).Value <> GridKeluar.ActiveRow.Cells(12).Value Or GridKeluar.ActiveRow.Cells(2).Value <> GridKeluar.ActiveRow.Cells(13).Value Or GridKeluar.ActiveRow.Cells(3).Value <> GridKeluar.ActiveRow.Cells(14).Value Then
                     StkTmp = Cl.F_stok(GridKeluar.ActiveRow.Cells(3).Text, GridKeluar.ActiveRow.Cells(5).Value, GridKeluar.ActiveRow.Cells(2).Value)
                     If GridKeluar.ActiveRow.Cells(4).Value > StkTmp Then
-                        ' A changed item or location restores cells 2, 3, 4 and 11 from cells 13
-                        ' to 16; a changed package alone restores only cells 2 and 4.
+                        ' A changed item or location restores cells 5, 2, 3, 4 and 11 from cells
+                        ' 12 to 16; a changed package alone restores only cells 2 and 4.
                         If GridKeluar.ActiveRow.Cells(5).Value <> GridKeluar.ActiveRow.Cells(12).Value Or GridKeluar.ActiveRow.Cells(3).Value <> GridKeluar.ActiveRow.Cells(14).Value Then
+                            GridKeluar.ActiveRow.Cells(5).Value = GridKeluar.ActiveRow.Cells(12).Value
                             GridKeluar.ActiveRow.Cells(2).Value = GridKeluar.ActiveRow.Cells(13).Value
                             GridKeluar.ActiveRow.Cells(3).Value = GridKeluar.ActiveRow.Cells(14).Value
                             GridKeluar.ActiveRow.Cells(4).Value = GridKeluar.ActiveRow.Cells(15).Value
@@ -199,6 +200,7 @@ Partial Public Class FrmKeluar
                     StkTmp = Cl.F_stok(CboDrM.Text, GridKeluar.ActiveRow.Cells(5).Value, "*sev*")
                     If GridKeluar.ActiveRow.Cells(4).Value > StkTmp Then
                         If GridKeluar.ActiveRow.Cells(5).Value <> GridKeluar.ActiveRow.Cells(12).Value Then
+                            GridKeluar.ActiveRow.Cells(5).Value = GridKeluar.ActiveRow.Cells(12).Value
                             GridKeluar.ActiveRow.Cells(4).Value = GridKeluar.ActiveRow.Cells(15).Value
                             MessageBox.Show(" Produk tidak dapat diganti, Stok Produk hanya tinggal " & StkTmp)
                         End If
