@@ -65,8 +65,9 @@ Public Class FrmInvChkGT
             dr.Close()
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)
+            DTINV.Rows.Clear()
         End Try
-        ' Also runs after an error, so rows loaded before it are still compared below.
+        ' Also runs after an error; the table is then empty, so nothing is compared below.
         cn.Close()
         If DTINV.Rows.Count > 0 Then
             ' Select() copies the rows into an array first, so deleting rows inside this loop does
