@@ -256,6 +256,29 @@ Public Class InvoiceOwedTests
         Assert.AreEqual({"010.000." & Now.ToString("yy") & "-00000041", "Jakarta, 30-04-2010", "T14 Ttd"}, {row(0), row(11), row(12)})
     End Sub
 
+    <Test>
+    Public Sub TaxInvoiceIsPreviewedByTheRunningNumberTyped()
+        PreviewTaxInvoices(Function(f) f.RBtn1)
+        Dim frm As FrmInvAllPrint = MainWindow().MdiChildren.OfType(Of FrmInvAllPrint).Single
+        frm.TBoxINVNo1.Text = "41"
+        PressKey(frm.TBoxINVNo1, Keys.Enter)
+        Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+        Assert.AreEqual({"T14C"}, ReportData(frm.CRptV).Tables("DtFakturPajak").Rows.Cast(Of DataRow).Select(Function(r) r(5).ToString).ToArray)
+    End Sub
+
+    <Test>
+    Public Sub TaxInvoicesWithCentsAreGeneratedWhereTheDecimalSeparatorIsAComma()
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("id-ID")
+        Try
+            Exec("INSERT INTO trdinvfa (branch, trno, product, location, qty, price) VALUES ('01', 940145, 'T14A', 'T14L', 1, 0.5)")
+            Dim row As DataRow = PreviewTaxInvoices(Function(f) f.RBtn2)
+            Assert.AreEqual({4000.5D, 4000.5D}, {row(7), row(10)})
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
     ''' <summary>Reseller 0814RS of customer T14C, whose SD 0814SD holds 10 of denomination 5, and
     ''' 0814XX of an inactive customer through the same SD.</summary>
     Private Shared Sub SeedResellers()
