@@ -374,6 +374,7 @@ Public Class FrmInvExcel
                     strsd = ""
                     strket2 = ""
                     Strmsgpes = ""
+                    Dim TrxA As MySqlTransaction = Nothing
                     Try
                         ConA.Open()
                         ' If no customer matches the branch and msisdn2, the customer code, region
@@ -787,7 +788,9 @@ Public Class FrmInvExcel
                             If Not strket2 = "" Or Not Mysql = "" Then
                                 ConA.Open()
                                 strket2 = Mysql & vbCrLf & strket2
+                                TrxA = ConA.BeginTransaction()
                                 cmdA = New MySqlCommand(strket2, ConA)
+                                cmdA.Transaction = TrxA
                                 cmdA.Parameters.AddWithValue("@usr", strusr)
                                 cmdA.Parameters.AddWithValue("@grp", strgrp)
                                 cmdA.Parameters.AddWithValue("@bra", strgbra)
@@ -798,6 +801,8 @@ Public Class FrmInvExcel
                                 cmdA.Parameters.AddWithValue("@sales", a(11).ToString)
                                 cmdA.Parameters.AddWithValue("@wil", strsd)
                                 cmdA.ExecuteNonQuery()
+                                TrxA.Commit()
+                                TrxA = Nothing
 
                                 ' A non-zero Inv takes the row out of the "inv=0" filter, so
                                 ' pressing Generate Invoice again does not invoice it twice.
@@ -809,6 +814,12 @@ Public Class FrmInvExcel
                             End If
                         End If
                     Catch ex As Exception
+                        If TrxA IsNot Nothing Then
+                            Try
+                                TrxA.Rollback()
+                            Catch
+                            End Try
+                        End If
                         MessageBox.Show("Error Code " & ex.Message)
                     End Try
                     ConA.Close()
