@@ -226,6 +226,36 @@ Public Class G5JobsTests
         End Try
     End Sub
     <Test>
+    Public Sub ProductStockReportTakesEarlierTransfersOutOffTheOpeningStock()
+        Dim start As Date = Exec("select date_from from master_periode where branch='01' and (status='O' or status='C') order by date_from desc limit 1")
+        Exec("insert into master_product (`product`,`desc`) values ('T5P','T5 Product')")
+        Exec("insert into master_supplier (`branch`,`code`,`name`) values ('01','T5U','T5 Supplier')")
+        Exec("insert into master_stock_detail (`branch`,`location`,`product`,`bbq_mutasi`) values ('01','T5L','T5P',10)")
+        ' 3 sent out on the period's first day, before the report starts, and 2 on the day it starts.
+        Exec("insert into trhsinfa (`branch`,`trno`,`trdate`,`jenis_sin`,`type`,`cd_to`) values ('01',95013,@p0,'1','001','T5U'),('01',95014,@p1,'1','001','T5U')", start, start.AddDays(1))
+        Exec("insert into trdsinfa (`branch`,`trno`,`product`,`qty`) values ('01',95013,'T5P',3),('01',95014,'T5P',2)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapInvPersediaan", "DtPersediaanGlobal", msgs, Sub(frm)
+                                                                                               Dim f As FrmInvPersediaanPrint = frm
+                                                                                               f.RBtn3.PerformClick()
+                                                                                               f.CboProduk.ActiveRow = f.CboProduk.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Value = "T5P")
+                                                                                               f.DTPTgl1.Value = start.AddDays(1)
+                                                                                               f.DTPTgl2.Value = start.AddDays(1)
+                                                                                           End Sub)
+            Assert.IsEmpty(msgs)
+            ' Opening 10 less the 3 sent out before the start: 7; the 2 of the day leave 5.
+            Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single
+            Assert.AreEqual({7D, 5D}, {CDec(row(5)), CDec(row(15))})
+        Finally
+            Exec("delete from trdsinfa where branch='01' and trno in (95013,95014)")
+            Exec("delete from trhsinfa where branch='01' and trno in (95013,95014)")
+            Exec("delete from master_stock_detail where branch='01' and product='T5P'")
+            Exec("delete from master_supplier where branch='01' and code='T5U'")
+            Exec("delete from master_product where product='T5P'")
+        End Try
+    End Sub
+    <Test>
     Public Sub ElectricSalesReportListsTheTopUpsOfTheChosenKind()
         AddSales()
         Exec("insert into master_customer (`branch`,`code`,`name`) values ('01','T5C','T5 Customer')")

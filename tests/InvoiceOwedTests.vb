@@ -337,6 +337,18 @@ Public Class InvoiceOwedTests
     End Sub
 
     <Test>
+    Public Sub ExcelInvoiceIsMadeWithAPriceBoxLeftBlank()
+        SeedResellers()
+        Dim frm As FrmInvExcel = OpenFromInvoice(Of FrmInvExcel)(Function(f) f.BtnExcel)
+        ' A blank box, like 0, leaves its denomination to the price plan.
+        frm.TBoxC2.Text = "" : frm.TBoxC5.Text = "4900"
+        Dim good As DataRow = ExcelRow(frm, "0814RS")
+        Dim texts As List(Of String) = Messages(Sub() frm.BtnInv.PerformClick())
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Assert.AreEqual(9800D, Exec("SELECT tagihan FROM trdinvfc WHERE branch='01' AND trno=@p0 AND to_MSISDN='0814RS' AND product='5'", good(8)))
+    End Sub
+
+    <Test>
     Public Sub DailyRequestEditsItsRemarksAndOpeningLine()
         Exec("INSERT INTO master_product_category (code, name) VALUES (9914, 'T14 Kategori')")
         Exec("UPDATE master_product SET category=9914 WHERE product='T14A'")
