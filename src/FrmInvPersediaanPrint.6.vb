@@ -267,7 +267,7 @@ Partial Public Class FrmInvPersediaanPrint
                         ' are compared as yyyyMMdd text, which sorts the same as the dates
                         ' themselves. If no such row exists, or the lookup raises an error, the
                         ' price stays at whatever was found so far, which is 0 if nothing matched.
-                        For Each row1 As DataRow In DtProductPrc.Select("product='" & strproducts & "'", "product,tgl")
+                        For Each row1 As DataRow In DtProductPrc.Select("product='" & strproducts.Replace("'", "''") & "'", "product,tgl")
                             Select Case perioddate.ToString("yyyyMMdd")
                                 Case row1(1)
                                     account = CType(row1(2), Decimal)
