@@ -286,7 +286,7 @@ Partial Public Class FrmInvPersediaanPrint
                             ' wins at once; otherwise the last earlier price is kept, and the
                             ' first later date ends the search. Any error is swallowed, leaving
                             ' whatever price was set so far, or 0.
-                            For Each dr_prod As DataRow In DtProductPrc.Select("product='" + strprod + "'", "product,tgl")
+                            For Each dr_prod As DataRow In DtProductPrc.Select("product='" + strprod.Replace("'", "''") + "'", "product,tgl")
                                 Dim tglmutasi As String = Tgl.ToString("yyyyMMdd")
                                 Select Case tglmutasi
                                     Case Is = dr_prod(1)
