@@ -227,9 +227,8 @@ Partial Public Class FrmInvPersediaanPrint
                 Try
                     ' Rows come sorted by tgl. Equal dates take that price and stop, earlier dates
                     ' keep overwriting, and the first later date stops. With prices 1000 at
-                    ' 20130101 and 1200 at 20130601, a 20130415 sale costs 1000. A quote in the
-                    ' product name breaks the filter; the catch swallows it and the cost stays 0.
-                    For Each msg In DtProductPrc.Select("product='" & Productname & "'", "product,tgl")
+                    ' 20130101 and 1200 at 20130601, a 20130415 sale costs 1000.
+                    For Each msg In DtProductPrc.Select("product='" & Productname.Replace("'", "''") & "'", "product,tgl")
                         Select Case trdate.ToString("yyyyMMdd")
                             Case msg(1)
                                 price_modal = msg(2)
@@ -354,7 +353,7 @@ Partial Public Class FrmInvPersediaanPrint
                 ' back to the dated price list, which leaves 0 when nothing fits.
                 If harga <= 0 Then
                     Try
-                        For Each msg In DtProductPrc.Select("product='" & Productname & "'", "product,tgl")
+                        For Each msg In DtProductPrc.Select("product='" & Productname.Replace("'", "''") & "'", "product,tgl")
                             Select Case trdate.ToString("yyyyMMdd")
                                 Case msg(1)
                                     price_modal = msg(2)
