@@ -754,7 +754,7 @@ Partial Public Class FrmInvPersediaanPrint
                         ' transaction day. trdate is formatted as yyyyMMdd for the comparison, so
                         ' tgl must hold the same form for text order to match date order. With no
                         ' history for the product, hargamodal stays 0.
-                        Dim row() As DataRow = DtProductPrc.Select("product='" + product + "'", "product,tgl")
+                        Dim row() As DataRow = DtProductPrc.Select("product='" + product.Replace("'", "''") + "'", "product,tgl")
                         For Each row2 In row
 
                             If trdate.ToString("yyyyMMdd") = row2.Item(1) Then
