@@ -313,7 +313,7 @@ Partial Public Class FrmInvPersediaanPrint
                             ' the receipt date. Example: prices dated d1<d2<d3 and a receipt
                             ' between d2 and d3 get the d2 price. An exception ends the search
                             ' and keeps whatever hargabeli holds by then.
-                            For Each DrPrice In DtProductPrc.Select("product='" & branch & product & "'", "product,tgl")
+                            For Each DrPrice In DtProductPrc.Select("product='" & branch & product.Replace("'", "''") & "'", "product,tgl")
                                 tgltmp = trdate.ToString("yyyyMMdd")
                                 If tgltmp = DrPrice(1) Then
                                     hargabeli = DrPrice(2)
