@@ -71,7 +71,7 @@ Partial Public Class FrmInvPersediaanPrint
                     ' gets 100. Dates compare as text, so column 1 must hold yyyyMMdd. If nothing
                     ' matches, or an exception is thrown, the cost stays at zero or at the last
                     ' value found.
-                    Dim foundItemsByFilter() = DtProductPrc.Select("product='" & cabang & kd_brg & "'", "product,tgl")
+                    Dim foundItemsByFilter() = DtProductPrc.Select("product='" & cabang & kd_brg.Replace("'", "''") & "'", "product,tgl")
 
                     For Each row As Data.DataRow In foundItemsByFilter
 
@@ -245,7 +245,7 @@ Partial Public Class FrmInvPersediaanPrint
             ' the transaction date.
             If harga_modal <= 0 Then
                 Try
-                    Dim foundItemsByFilterHrg() = DtProductPrc.Select("product='" & cabang & kd_brg & "'", "product,tgl")
+                    Dim foundItemsByFilterHrg() = DtProductPrc.Select("product='" & cabang & kd_brg.Replace("'", "''") & "'", "product,tgl")
 
                     For Each row As Data.DataRow In foundItemsByFilterHrg
 
