@@ -868,7 +868,7 @@ Partial Public Class FrmInvPersediaanPrint
                     ' and continues; an earlier one stops. The result is the price of the latest
                     ' tgl not after the transaction. Any exception leaves decQty at the last price
                     ' taken, or 0.
-                    For Each drprModal As DataRow In DtProductPrc.Select("product='" & StrCab & StrCat & "'", "product,tgl")
+                    For Each drprModal As DataRow In DtProductPrc.Select("product='" & StrCab & StrCat.Replace("'", "''") & "'", "product,tgl")
                         Select Case dttgl.ToString("yyyyMMdd")
                             Case drprModal(1)
                                 decQty = drprModal(2)
