@@ -276,7 +276,7 @@ Partial Public Class FrmInvPersediaanPrint
                 ' compared as yyyyMMdd strings. For prices dated d1 < d2 < d3 and a trdate between
                 ' d2 and d3, the loop takes d1, then d2, and stops at d3. Any exception ends the
                 ' search and keeps the price found so far, or 0 if none was found.
-                For Each row3 In DtProductPrc.Select("product='" & RegionBefore + pd & "'", "product,tgl")
+                For Each row3 In DtProductPrc.Select("product='" & RegionBefore + pd.Replace("'", "''") & "'", "product,tgl")
                     If trdate.ToString("yyyyMMdd") = row3(1) Then
                         tlkmsel = row3(2)
                         Exit For
@@ -405,7 +405,7 @@ Partial Public Class FrmInvPersediaanPrint
             ' fall back to the price history.
             If TtlMdl <= 0 Then
                 Try
-                    For Each row3 In DtProductPrc.Select("product='" & RegionBefore + product & "'", "product,tgl")
+                    For Each row3 In DtProductPrc.Select("product='" & RegionBefore + product.Replace("'", "''") & "'", "product,tgl")
                         If trdate.ToString("yyyyMMdd") = row3(1) Then
                             tlkmsel = row3(2)
                             Exit For
