@@ -56,7 +56,7 @@ Partial Public Class FrmInvPersediaanPrint
                     type = IIf(IsDBNull(subReader.Item("type")), "", subReader.Item("type"))
                     codename = IIf(IsDBNull(subReader.Item("name")), "", subReader.Item("name"))
                     desc = IIf(IsDBNull(subReader.Item("desc")), "", subReader.Item("desc"))
-                    qty = IIf(IsDBNull(subReader.GetDecimal("qty")), 0, subReader.GetDecimal("qty"))
+                    qty = If(IsDBNull(subReader.Item("qty")), 0, subReader.GetDecimal("qty"))
                     colli = IIf(IsDBNull(subReader.Item("colli")), "", subReader.Item("colli"))
                     rowdetail = DSLapInventory1.Tables("DtPersediaanDetail").NewRow
                     rowdetail(0) = strcompany
@@ -190,7 +190,7 @@ Partial Public Class FrmInvPersediaanPrint
                                 ' lookup only matches rows whose trno holds the same dotted
                                 ' ref_cons.ref_no form, and it compares product against the
                                 ' description stored in column 7.
-                                For Each rowspk In DSLapInventory1.Tables("DtPersediaanDetail").Select("trno='" & noreff & "' and product='" & desc.Replace("'", "''") & "' and colli='" & colli & "'", "trno,product,colli")
+                                For Each rowspk In DSLapInventory1.Tables("DtPersediaanDetail").Select("trno='" & noreff & "' and product='" & desc.Replace("'", "''") & "' and colli='" & colli.Replace("'", "''") & "'", "trno,product,colli")
                                     ' Adding the returned qty offsets the earlier negative
                                     ' outflow. For example, an invoice row holding -10 in column 9
                                     ' becomes -6 after a return of 4. Types 002, 009, 010 and 011
