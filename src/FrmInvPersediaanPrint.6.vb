@@ -298,7 +298,7 @@ Partial Public Class FrmInvPersediaanPrint
                         ' Lines dated before DTPTgl1 go into opening stock whatever their type.
                         ' Later type 001 lines go to columns 7 and 8, and the other listed types
                         ' to 9 and 10.
-                        If perioddate < DTPTgl1.Value Then
+                        If perioddate < DTPTgl1.Value.Date Then
                             BrsDtl.Item(5) += harga
                             BrsDtl.Item(6) += ((harga * account) / (1.1))
                         Else
@@ -324,7 +324,7 @@ Partial Public Class FrmInvPersediaanPrint
                     newRow.Item(18) = 0
                     newRow.Item(3) = strproducts
                     newRow.Item(4) = strdesc
-                    If perioddate < DTPTgl1.Value Then
+                    If perioddate < DTPTgl1.Value.Date Then
                         newRow.Item(5) += harga
                         newRow.Item(6) += ((harga * account) / (1.1))
                     Else
