@@ -315,7 +315,7 @@ Partial Public Class FrmInvPersediaanPrint
                                 yt = True
                                 ' Receipts dated before DTPTgl1 but inside the window go to the
                                 ' opening columns 5 and 6 rather than to incoming.
-                                If Tgl < DTPTgl1.Value Then
+                                If Tgl < DTPTgl1.Value.Date Then
                                     drper(5) += qty
                                     drper(6) += (qty * harga) / 1.1
                                 Else
@@ -356,7 +356,7 @@ Partial Public Class FrmInvPersediaanPrint
                             newrows(18) = 0
                             newrows(3) = strprod
                             newrows(4) = strdesc
-                            If Tgl < DTPTgl1.Value Then
+                            If Tgl < DTPTgl1.Value.Date Then
                                 newrows(5) += qty
                                 newrows(6) += (qty * harga) / 1.1
                             Else
@@ -389,7 +389,7 @@ Partial Public Class FrmInvPersediaanPrint
                             If drper(3).ToString.Trim = strprod.Trim Then
                                 yt = True
 
-                                If Tgl < DTPTgl1.Value Then
+                                If Tgl < DTPTgl1.Value.Date Then
                                     drper(5) += qty
                                     drper(6) += (qty * harga) / 1.1
                                 Else
@@ -412,7 +412,7 @@ Partial Public Class FrmInvPersediaanPrint
                             newrows(18) = 0
                             newrows(3) = strprod
                             newrows(4) = strdesc
-                            If Tgl < DTPTgl1.Value Then
+                            If Tgl < DTPTgl1.Value.Date Then
                                 newrows(5) += qty
                                 newrows(6) += (qty * harga) / 1.1
                             Else
