@@ -128,10 +128,10 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each row2 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If row2.Item(3).ToString.Trim = Ckode.Trim Then
                         dtacc = True
-                        ' This compares the full DateTime, including its time of day. Transactions
+                        ' This compares calendar days, the time of day ignored. Transactions
                         ' dated before the report start raise the opening quantity and value (5/6)
                         ' rather than counting as receipts.
-                        If dtm < DTPTgl1.Value Then
+                        If dtm < DTPTgl1.Value.Date Then
                             row2.Item(5) += qty
                             row2.Item(6) += (qty * hrg) / 1.1
                         Else
@@ -175,7 +175,7 @@ Partial Public Class FrmInvPersediaanPrint
                     nrow(3) = Ckode
                     nrow(4) = nm
 
-                    If dtm < DTPTgl1.Value Then
+                    If dtm < DTPTgl1.Value.Date Then
                         nrow(5) += qty
                         nrow(6) += (qty * hrg) / 1.1
                     Else
@@ -232,7 +232,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each row2 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If row2.Item(3).ToString.Trim = Ckode.Trim Then
                         dtacc = True
-                        If dtm < DTPTgl1.Value Then
+                        If dtm < DTPTgl1.Value.Date Then
                             row2.Item(5) -= qty
                             row2.Item(6) -= (qty * hrg) / 1.1
                         Else
@@ -261,7 +261,7 @@ Partial Public Class FrmInvPersediaanPrint
                     nrow(3) = Ckode
                     nrow(4) = nm
 
-                    If dtm < DTPTgl1.Value Then
+                    If dtm < DTPTgl1.Value.Date Then
                         nrow(5) -= qty
                         nrow(6) -= (qty * hrg) / 1.1
                     Else
