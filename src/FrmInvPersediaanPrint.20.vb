@@ -90,7 +90,7 @@ Partial Public Class FrmInvPersediaanPrint
                         d_pstok = True
                         ' Movements dated before the report start date shift opening stock. Only
                         ' movements from DTPTgl1 onward count as in or out for the period.
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DRPstock(5) -= jualqty
                             DRPstock(6) -= jualqty * price_modal
                         Else
@@ -120,7 +120,7 @@ Partial Public Class FrmInvPersediaanPrint
                     For Each DRPstock As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                         If DRPstock(3).ToString.Trim = from_MSISDN.Trim Then
                             d_pstok = True
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 DRPstock(5) += jualqty
                                 DRPstock(6) += jualqty * price_modal
                             Else
@@ -177,7 +177,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each DRPstock As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If DRPstock(3).ToString.Trim = from_MSISDN.ToString.Trim Then
                         d_pstok = True
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DRPstock(5) -= jualqty
                             DRPstock(6) -= total_modal
                         Else
@@ -245,7 +245,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each DRPstock As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If DRPstock(3).ToString.Trim = acc_code Then
                         d_pstok = True
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DRPstock(5) -= jualqty
                             ' Values in the product queries are divided by 1.1, so 5 units at
                             ' 11000 give 50000. The kiosk queries above store quantity times cost
@@ -272,7 +272,7 @@ Partial Public Class FrmInvPersediaanPrint
                     For Each DRPstock As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                         If DRPstock(3).ToString.Trim = to_MSISDN + Productname Then
                             d_pstok = True
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 DRPstock(5) += jualqty
                                 DRPstock(6) += (jualqty * price_modal) / 1.1
                             Else
@@ -307,7 +307,7 @@ Partial Public Class FrmInvPersediaanPrint
 
                     NewRowpstock(3) = acc_code
                     NewRowpstock(4) = Productcode
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         NewRowpstock(5) -= jualqty
                         NewRowpstock(6) -= (jualqty * price_modal) / 1.1
                     Else
@@ -375,7 +375,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each DRPstock As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If DRPstock(3).ToString.Trim = acc_code Then
                         d_pstok = True
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DRPstock(5) -= jualqty
                             DRPstock(6) -= total_modal
                         Else
@@ -403,7 +403,7 @@ Partial Public Class FrmInvPersediaanPrint
                     NewRowpstock(18) = 0
                     NewRowpstock(3) = acc_code
                     NewRowpstock(4) = Productcode
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         NewRowpstock(5) -= jualqty
                         NewRowpstock(6) -= total_modal
                     Else
