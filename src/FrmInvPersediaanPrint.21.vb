@@ -531,7 +531,7 @@ Partial Public Class FrmInvPersediaanPrint
 
                         ' A row dated before DTPTgl1 adds to the opening columns whatever its
                         ' type.
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             dr.Item(5) = dr.Item(5) + qty
                             dr.Item(6) = dr.Item(6) + (qty * m_cogs)
                         Else
@@ -585,7 +585,7 @@ Partial Public Class FrmInvPersediaanPrint
                         ' zero quantity matches neither case and changes nothing.
                         Select Case qty
                             Case Is > 0
-                                If trdate < DTPTgl1.Value Then
+                                If trdate < DTPTgl1.Value.Date Then
                                     dr.Item(5) = dr.Item(5) + qty
                                     dr.Item(6) = dr.Item(6) + (qty * m_cogs)
                                 Else
@@ -593,7 +593,7 @@ Partial Public Class FrmInvPersediaanPrint
                                     dr.Item(10) = dr.Item(10) + (qty * m_cogs)
                                 End If
                             Case Is < 0
-                                If trdate < DTPTgl1.Value Then
+                                If trdate < DTPTgl1.Value.Date Then
                                     dr.Item(5) = dr.Item(5) + qty
                                     dr.Item(6) = dr.Item(6) + (qty * m_cogs)
                                 Else
@@ -604,7 +604,7 @@ Partial Public Class FrmInvPersediaanPrint
 
                         If totsubTotalglobal > 0 Then
 
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 dr.Item(6) = dr.Item(6) - totsubTotalglobal
                             Else
                                 dr.Item(14) = dr.Item(14) + totsubTotalglobal
@@ -776,7 +776,7 @@ Partial Public Class FrmInvPersediaanPrint
                         bolexist7 = True
                         ' Values are qty times hargamodal divided by 1.1. Example: 10 units at
                         ' 992.75 give 9025, the same as 10 units at the unscaled 902.5.
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             dr.Item(5) = dr.Item(5) + qty
                             dr.Item(6) = dr.Item(6) + ((qty * hargamodal) / 1.1)
                         Else
@@ -806,7 +806,7 @@ Partial Public Class FrmInvPersediaanPrint
                     drbaris.Item(3) = [global]
                     drbaris.Item(4) = productName
 
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         drbaris.Item(5) = drbaris.Item(5) + qty
                         drbaris.Item(6) = drbaris.Item(6) + ((qty * hargamodal) / 1.1)
                     Else
