@@ -95,7 +95,7 @@ Partial Public Class FrmInvPersediaanPrint
                         ada = True
                         ' A movement dated before DTPTgl1 changes opening stock. Only movements on
                         ' or after it count as outgoing transfers in columns 13 and 14.
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DR1(5) -= qty
                             DR1(6) -= qty * modal
 
@@ -121,7 +121,7 @@ Partial Public Class FrmInvPersediaanPrint
                     For Each DR1 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                         If DR1(3).ToString.Trim = vendor.Trim Then
                             ada = True
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 DR1(5) += qty
                                 DR1(6) += qty * modal
                             Else
@@ -174,7 +174,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each DR1 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If DR1(3).ToString.Trim = produk.ToString.Trim Then
                         adaPg = True
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DR1(5) -= qty
                             DR1(6) -= pg
                         Else
@@ -243,7 +243,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each DR1 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If DR1(3).ToString.Trim = Key Then
                         ada = True
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DR1(5) -= qty
                             ' Prices are divided by 1.1, so a price of 11,000 is valued at 10,000
                             ' per unit.
@@ -261,7 +261,7 @@ Partial Public Class FrmInvPersediaanPrint
                     For Each DR1 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                         If DR1(3).ToString.Trim = vendor + product Then
                             ada = True
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 DR1(5) += qty
                                 DR1(6) += qty * hargasev / 1.1
                             Else
@@ -285,7 +285,7 @@ Partial Public Class FrmInvPersediaanPrint
                     DR2(18) = 0
                     DR2(3) = Key
                     DR2(4) = desc
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         DR2(5) -= qty
                         DR2(6) -= qty * hargasev / 1.1
                     Else
@@ -353,7 +353,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each DR1 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If DR1(3).ToString.Trim = Key Then
                         adapg = True
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DR1(5) -= qty
                             DR1(6) -= sisa
                         Else
@@ -374,7 +374,7 @@ Partial Public Class FrmInvPersediaanPrint
                     DRpg(18) = 0
                     DRpg(3) = Key
                     DRpg(4) = desc
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         DRpg(5) -= qty
                         DRpg(6) -= sisa
                     Else
