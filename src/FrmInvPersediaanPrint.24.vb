@@ -348,7 +348,7 @@ Partial Public Class FrmInvPersediaanPrint
                             Cek = True
                             ' Movements dated before DTPTgl1 count as opening stock for the
                             ' report period, not as movements within it.
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 DrTmp(5) += qty
                                 DrTmp(6) += (qty * hargabeli) / 1.1
                             Else
@@ -399,7 +399,7 @@ Partial Public Class FrmInvPersediaanPrint
                         DrGbg(18) = 0
                         DrGbg(3) = product
                         DrGbg(4) = desc
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DrGbg(5) += qty
                             DrGbg(6) += (qty * hargabeli) / 1.1
 
@@ -439,7 +439,7 @@ Partial Public Class FrmInvPersediaanPrint
                     For Each DrTmp In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                         If DrTmp(3).ToString.Trim = product.Trim Then
                             Cek = True
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 DrTmp(5) += qty
                                 DrTmp(6) += (qty * hargabeli) / 1.1
 
@@ -462,7 +462,7 @@ Partial Public Class FrmInvPersediaanPrint
                         DrGbg(18) = 0
                         DrGbg(3) = product
                         DrGbg(4) = desc
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DrGbg(5) += qty
                             DrGbg(6) += (qty * hargabeli) / 1.1
 
