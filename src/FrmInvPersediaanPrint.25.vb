@@ -104,7 +104,7 @@ Partial Public Class FrmInvPersediaanPrint
                             Exists = True
                             ' Movements before the start date reduce the opening quantity and
                             ' value instead of counting as period movements.
-                            If tdate < DTPTgl1.Value Then
+                            If tdate < DTPTgl1.Value.Date Then
                                 DtTmp.Item(5) -= qty
                                 ' Value is quantity times cost divided by 1.1; 11 units at cost
                                 ' 100 give 1000.
@@ -149,7 +149,7 @@ Partial Public Class FrmInvPersediaanPrint
                     drbaru.Item(18) = 0 'Period
                     drbaru.Item(3) = kd_brg
                     drbaru.Item(4) = nm_brg
-                    If tdate < DTPTgl1.Value Then
+                    If tdate < DTPTgl1.Value.Date Then
                         ' On a new row this subtraction relies on the column defaulting to zero; a
                         ' DBNull value would make the late-bound arithmetic throw.
                         drbaru.Item(5) -= qty
@@ -179,7 +179,7 @@ Partial Public Class FrmInvPersediaanPrint
             For Each DtTmp In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                 If DtTmp.Item(3).ToString.Trim = kd_brg.Trim Then
                     Exists = True
-                    If tdate < DTPTgl1.Value Then
+                    If tdate < DTPTgl1.Value.Date Then
                         DtTmp.Item(5) -= qty
                         DtTmp.Item(6) -= (qty * harga_modal) / 1.1
                     Else
@@ -199,7 +199,7 @@ Partial Public Class FrmInvPersediaanPrint
                 drbaru.Item(18) = 0 'Period
                 drbaru.Item(3) = kd_brg
                 drbaru.Item(4) = nm_brg
-                If tdate < DTPTgl1.Value Then
+                If tdate < DTPTgl1.Value.Date Then
                     drbaru.Item(5) -= qty
                     drbaru.Item(6) -= (qty * harga_modal) / 1.1
                 Else
@@ -275,7 +275,7 @@ Partial Public Class FrmInvPersediaanPrint
             For Each DtTmp In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                 If DtTmp.Item(3).ToString.Trim = kd_brg.ToString.Trim Then
                     Exists = True
-                    If tdate < DTPTgl1.Value Then
+                    If tdate < DTPTgl1.Value.Date Then
                         DtTmp.Item(5) -= qty  'default posisi kuantitas awal rubah ke akhir bisa kurang bisa tambah
                         DtTmp.Item(6) -= hrg_final
                     Else
@@ -303,7 +303,7 @@ Partial Public Class FrmInvPersediaanPrint
                 drbaru.Item(18) = 0 'Period
                 drbaru.Item(3) = kd_brg
                 drbaru.Item(4) = nm_brg
-                If tdate < DTPTgl1.Value Then
+                If tdate < DTPTgl1.Value.Date Then
                     drbaru.Item(5) -= qty
                     drbaru.Item(6) -= hrg_final
                 Else
