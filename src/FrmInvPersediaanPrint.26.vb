@@ -600,7 +600,7 @@ Partial Public Class FrmInvPersediaanPrint
 
                     ' Transactions dated before DTPTgl1 go to the opening columns; the rest count
                     ' as movement within the period.
-                    If dttgl < DTPTgl1.Value Then
+                    If dttgl < DTPTgl1.Value.Date Then
                         dr(5) = dr(5) + dec1
                         dr(6) = dr(6) + (dec1 * Curr)
                     Else
@@ -681,7 +681,7 @@ Partial Public Class FrmInvPersediaanPrint
                     ' recomputed totals.
                     Select Case dec1
                         Case Is > 0
-                            If dttgl < DTPTgl1.Value Then
+                            If dttgl < DTPTgl1.Value.Date Then
                                 dr(5) = dr(5) + dec1
                                 dr(6) = dr(6) + (dec1 * Curr)
 
@@ -692,7 +692,7 @@ Partial Public Class FrmInvPersediaanPrint
                         ' A negative quantity dated before DTPTgl1 lowers the opening balance.
                         ' Inside the period, columns 13 and 14 both receive its absolute quantity.
                         Case Is < 0
-                            If dttgl < DTPTgl1.Value Then
+                            If dttgl < DTPTgl1.Value.Date Then
                                 dr(5) = dr(5) + dec1
                                 dr(6) = dr(6) + (dec1 * Curr)
                             Else
@@ -703,7 +703,7 @@ Partial Public Class FrmInvPersediaanPrint
                     End Select
 
                     If Curr2 > 0 Then
-                        If dttgl < DTPTgl1.Value Then
+                        If dttgl < DTPTgl1.Value.Date Then
                             dr(6) = dr(6) - Curr2
 
                         Else
@@ -888,7 +888,7 @@ Partial Public Class FrmInvPersediaanPrint
             For Each dr In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                 If dr(3).ToString.Trim = StrPONO Then
                     blnfound = True
-                    If dttgl < DTPTgl1.Value Then
+                    If dttgl < DTPTgl1.Value.Date Then
                         dr(5) = dr(5) + dec1
                         ' Value is quantity × unit price / 1.1, e.g. 5 × 9,405 / 1.1 = 42,750.
                         dr(6) = dr(6) + (dec1 * decQty / 1.1)
@@ -936,7 +936,7 @@ Partial Public Class FrmInvPersediaanPrint
                 drpr(3) = StrPONO
                 drpr(4) = strnm
 
-                If dttgl < DTPTgl1.Value Then
+                If dttgl < DTPTgl1.Value.Date Then
                     drpr(5) += dec1
                     drpr(6) += (dec1 * decQty / 1.1)
                 Else
