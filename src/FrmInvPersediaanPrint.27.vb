@@ -111,7 +111,7 @@ Partial Public Class FrmInvPersediaanPrint
             For Each row2 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                 If row2(3).ToString.Trim = menuno Then
                     ada = True
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         row2(5) = row2(5) - Qty
                         row2(6) = row2(6) - (Qty * (tlkmsel))
                     Else
@@ -132,7 +132,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each row2 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If row2(3).ToString.Trim = Menu Then
                         ada = True
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             row2(5) = row2(5) + Qty
                             row2(6) = row2(6) + (Qty * (tlkmsel))
                         Else
@@ -200,7 +200,7 @@ Partial Public Class FrmInvPersediaanPrint
             For Each row2 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                 If row2(3).ToString.Trim = product.Trim Then
                     ada = True
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         row2(5) = row2(5) - Qty
                         row2(6) = row2(6) - SubQty
                     ElseIf trtype = "005" Then
@@ -292,7 +292,7 @@ Partial Public Class FrmInvPersediaanPrint
             For Each row2 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                 If row2(3).ToString.Trim = produk Then
                     ada = True
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         row2(5) = row2(5) - Qty
                         ' Values in this block and the last are divided by 1.1, unlike the first
                         ' two blocks. Example: 10 × 1100 / 1.1 = 10000.
@@ -315,7 +315,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each row2 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If row2(3).ToString.Trim = menuno Then
                         ada = True
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             row2(5) = row2(5) + Qty
                             row2(6) = row2(6) + (Qty * (tlkmsel) / 1.1)
                         Else
@@ -340,7 +340,7 @@ Partial Public Class FrmInvPersediaanPrint
                 R(18) = 0
                 R(3) = produk
                 R(4) = desc
-                If trdate < DTPTgl1.Value Then
+                If trdate < DTPTgl1.Value.Date Then
                     R(5) = R(5) - Qty
                     R(6) = R(6) - (Qty * (tlkmsel) / 1.1)
                 Else
@@ -427,7 +427,7 @@ Partial Public Class FrmInvPersediaanPrint
             For Each row2 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                 If row2(3).ToString.Trim = produk Then
                     adaA = True
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         row2(5) = row2(5) - Qty
                         row2(6) = row2(6) - SubQty
                     ElseIf trtype = "005" Then
@@ -452,7 +452,7 @@ Partial Public Class FrmInvPersediaanPrint
                 R(4) = desc
                 ' Routing here matches the existing-row case above, so a product posts the same
                 ' way whether or not its row already existed.
-                If trdate < DTPTgl1.Value Then
+                If trdate < DTPTgl1.Value.Date Then
                     R(5) = R(5) - Qty
                     R(6) = R(6) - SubQty
                 ElseIf trtype = "005" Then
