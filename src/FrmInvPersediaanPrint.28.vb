@@ -82,7 +82,7 @@ Partial Public Class FrmInvPersediaanPrint
                     Xbacc = True
                     ' Transactions dated before DTPTgl1 go to the opening columns 5/6. Later ones
                     ' go to the movement columns 13/14.
-                    If XTrdate < DTPTgl1.Value Then
+                    If XTrdate < DTPTgl1.Value.Date Then
                         row(5) -= 0
                         row(6) -= XRP
                     Else
