@@ -44,7 +44,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             ' shows a previous call's opening balance.
             Decsarp = 0 : Decsaqty = 0
 
-            If Tanggal1 < DTPTgl1.Value Then
+            If Tanggal1 < DTPTgl1.Value.Date Then
                 P_TLDsevsa(strbranch)
             End If
             ' DtSev is the MSISDN-to-divided-cost lookup used by the purchase and D2 loops. It is
@@ -94,7 +94,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 ' rows.
                 dr = DSLapInventory1.Tables("DtPersediaanSev").NewRow
                 dr(0) = strcompany : dr(1) = strperiod : dr(2) = CboBra.Text : dr(3) = strhead : dr(4) = "A. SALDO AWAL TLD ( " & Sn & " )"
-                If Tanggal1 < DTPTgl1.Value Then
+                If Tanggal1 < DTPTgl1.Value.Date Then
                     dr(5) = Decsarp : dr(6) = Decsaqty
                     DecKurangQty = Decsaqty
                     DecKurangRp = Decsarp
