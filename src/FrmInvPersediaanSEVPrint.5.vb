@@ -128,10 +128,8 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 decPdt = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
 
                 ' BETWEEN in SQL lets in rows dated on the report start day itself. This check
-                ' keeps a row only if its trdate is earlier than DTPTgl1.Value, time of day
-                ' included. A row dated at midnight on the start day therefore passes whenever the
-                ' picker holds a later time.
-                If dtmtglb < DTPTgl1.Value Then
+                ' keeps a row only if its trdate is earlier than the day picked in DTPTgl1.
+                If dtmtglb < DTPTgl1.Value.Date Then
                     Decrp = Decrpawal
                     decQtyb = decQtyb + decPdt
                     decsarpb = decsarpb + (decPdt * Decrp)
@@ -165,7 +163,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 Decrp = 0
                 decPdt = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
 
-                If dtmtglb < DTPTgl1.Value Then
+                If dtmtglb < DTPTgl1.Value.Date Then
                     decQtyb = decQtyb + decPdt
                     decsarpb = decsarpb + decPdt
                 End If
@@ -210,7 +208,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 Decrp = Decrpawal
                 valid = False
 
-                If dtmtglb < DTPTgl1.Value Then
+                If dtmtglb < DTPTgl1.Value.Date Then
                     ' DtSev1 groups movements by trimmed MSISDN. Column 0 holds the MSISDN, 1 the
                     ' name, 2 the value and 3 the quantity. The lookup is a linear scan, so the
                     ' cost grows with rows times distinct MSISDNs.
@@ -272,7 +270,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 decPdt = IIf(IsDBNull(dr.GetDecimal("rp")), 0, dr.GetDecimal("rp"))
                 Decrp = Decrpawal
                 valid = False
-                If dtmtglb < DTPTgl1.Value Then
+                If dtmtglb < DTPTgl1.Value.Date Then
                     For Each bpplist1 In DtSev1.Rows
                         If strPdt.Trim = bpplist1(0).ToString.Trim Then
                             ' Adding 0 keeps the quantity column unchanged, so a return affects
@@ -330,7 +328,7 @@ jump:
                 decQtyawal = decPdt - decsastokawal
 
                 valid = False
-                If dtmtglb < DTPTgl1.Value Then
+                If dtmtglb < DTPTgl1.Value.Date Then
                     For Each bpplist1 In DtSev1.Rows
                         If strPdt.Trim = bpplist1(0).ToString.Trim Then
                             bpplist1(2) += decQtyawal
@@ -385,7 +383,7 @@ jump:
 
                 valid = False
 
-                If dtmtglb < DTPTgl1.Value Then
+                If dtmtglb < DTPTgl1.Value.Date Then
                     For Each bpplist1 In DtSev1.Rows
                         If strPdt.Trim = bpplist1(0).ToString.Trim Then
                             bpplist1(2) += decPdt * Decrp
@@ -439,7 +437,7 @@ jump:
 
                 valid = False
 
-                If dtmtglb < DTPTgl1.Value Then
+                If dtmtglb < DTPTgl1.Value.Date Then
                     For Each bpplist1 In DtSev1.Rows
                         If strPdt.Trim = bpplist1(0).ToString.Trim Then
                             bpplist1(2) += decPdt * Decrp
@@ -495,7 +493,7 @@ jump:
 
                 valid = False
 
-                If dtmtglb < DTPTgl1.Value Then
+                If dtmtglb < DTPTgl1.Value.Date Then
                     For Each bpplist1 In DtSev1.Rows
                         If strPdt.Trim = bpplist1(0).ToString.Trim Then
                             bpplist1(2) += decPdt * Decrp
@@ -547,7 +545,7 @@ jump:
 
                 valid = False
 
-                If dtmtglb < DTPTgl1.Value Then
+                If dtmtglb < DTPTgl1.Value.Date Then
                     For Each bpplist1 In DtSev1.Rows
                         If strPdt.Trim = bpplist1(0).ToString.Trim Then
                             bpplist1(2) += decPdt * Decrp
