@@ -73,7 +73,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             Dim decselisih, decselisihQty As Decimal
             ' This comparison picks the opening-balance source. The same test is repeated when the
             ' opening row is written.
-            If DtTgl2 < DTPTgl1.Value Then
+            If DtTgl2 < DTPTgl1.Value.Date Then
                 P_SDesevsa(strbranch, strmsisdnx, strmsisdnnm)
             End If
 
@@ -137,7 +137,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                     ' When the period date is before the start date, the opening figures are
                     ' Decsarp and Decsaqty as left after P_SDesevsa. Both were zeroed before that
                     ' call.
-                    If DtTgl2 < DTPTgl1.Value Then
+                    If DtTgl2 < DTPTgl1.Value.Date Then
 
 
                         .Item(5) = Decsarp
