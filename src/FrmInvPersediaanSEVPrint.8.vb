@@ -170,10 +170,9 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
 
                 DecHarga = DecHmdl
-                ' SQL already limits rows to the period. This check also drops rows at or after
-                ' DTPTgl1.Value, and that comparison includes the picker's time of day, so rows
-                ' dated on the report start day may or may not count.
-                If CDate(Dtmstdate) < DTPTgl1.Value Then
+                ' SQL already limits rows to the period. This check also drops rows dated on or
+                ' after the day picked in DTPTgl1.
+                If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     dQtylma = dQtylma + DecQty
                     dBylma = dBylma + (DecQty * DecHarga)
                 End If
@@ -198,7 +197,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
 
                 DecHarga = DecHmdl
 
-                If CDate(Dtmstdate) < DTPTgl1.Value Then
+                If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     dQtylma = dQtylma + DecQty
                     dBylma = dBylma + (DecQty * DecHarga)
                 End If
@@ -230,7 +229,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DecHarga = 0
                 DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
                 DecHarga = 0
-                If CDate(Dtmstdate) < DTPTgl1.Value Then
+                If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     dQtylma = dQtylma + DecQty
                     dBylma = dBylma + (DecQty)
                 End If
@@ -281,7 +280,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
 
 
                 i = False
-                If CDate(Dtmstdate) < DTPTgl1.Value Then
+                If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     For Each DtRW In DtSev1.Rows
                         If strmsisdn.Trim = DtRW.Item(0).ToString.Trim Then
                             DtRW(2) += DecQty * DecHarga
@@ -323,7 +322,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
 
 
                 i = False
-                If CDate(Dtmstdate) < DTPTgl1.Value Then
+                If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     For Each DtRW5 In DtSev1.Rows
                         If strmsisdn.Trim = DtRW5.Item(0).ToString.Trim Then
                             DtRW5(2) += DecQty * DecHarga
@@ -362,7 +361,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DecHarga = DecHmdl
 
                 i = False
-                If CDate(Dtmstdate) < DTPTgl1.Value Then
+                If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     For Each DtRW5 In DtSev1.Rows
                         If strmsisdn.Trim = DtRW5.Item(0).ToString.Trim Then
                             DtRW5(2) += DecQty
@@ -420,7 +419,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 Decsty = DecQty - Dechrgy
 
                 i = False
-                If CDate(Dtmstdate) < DTPTgl1.Value Then
+                If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     For Each DtRW6 In DtSev1.Rows
                         If strmsisdn.Trim = DtRW6.Item(0).ToString.Trim Then
                             DtRW6(2) += Decsty
@@ -457,7 +456,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DecHarga = DecHmdl
 
                 i = False
-                If CDate(Dtmstdate) < DTPTgl1.Value Then
+                If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     For Each DtRW7 In DtSev1.Rows
                         If strmsisdn.Trim = DtRW7.Item(0).ToString.Trim Then
                             DtRW7(2) += DecQty * DecHarga
@@ -512,7 +511,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DecHarga = DecHmdl
 
                 i = False
-                If CDate(Dtmstdate) < DTPTgl1.Value Then
+                If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     For Each DtRW2 In DtSev1.Rows
                         If strmsisdn.Trim = DtRW2.Item(0).ToString.Trim Then
                             DtRW2(2) += DecQty * DecHarga
@@ -549,7 +548,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DecHarga = DecHmdl
 
                 i = False
-                If CDate(Dtmstdate) < DTPTgl1.Value Then
+                If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     For Each DtRW3 In DtSev1.Rows
                         If strmsisdn.Trim = DtRW3.Item(0).ToString.Trim Then
                             DtRW3(2) += DecQty * DecHarga
@@ -602,7 +601,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DecHarga = DecHmdl
 
                 i = False
-                If CDate(Dtmstdate) < DTPTgl1.Value Then
+                If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     For Each DtRW6 In DtSev1.Rows
                         If strmsisdn.Trim = DtRW6.Item(0).ToString.Trim Then
                             DtRW6(2) += DecQty * DecHarga
@@ -655,7 +654,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DecHarga = DecHmdl
 
                 i = False
-                If CDate(Dtmstdate) < DTPTgl1.Value Then
+                If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     For Each DtRW7 In DtSev1.Rows
                         If strmsisdn.Trim = DtRW7.Item(0).ToString.Trim Then
                             DtRW7(2) += DecQty * DecHarga
@@ -697,7 +696,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 strusaha = ""
 
                 i = False
-                If CDate(Dtmstdate) < DTPTgl1.Value Then
+                If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     For Each DtRW5 In DtSev1.Rows
                         If strmsisdn.Trim = DtRW5.Item(0).ToString.Trim Then
                             DtRW5(2) += DecQty * DecHarga
