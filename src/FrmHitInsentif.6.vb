@@ -55,7 +55,7 @@ Partial Public Class FrmHitInsentif
             Loop
             myReader.Close()
 
-            sSql = "SELECT DISTINCT `week`,`sales`,`product`,`insentif`,`jual`,`total`,`tl` FROM `trdinsfB` WHERE branch=@branch and week=@week"
+            sSql = "SELECT DISTINCT `week`,`sales`,`product`,`insentif`,`jual`,`total`,`tl` FROM `trdinsfb` WHERE branch=@branch and week=@week"
 
             myCommand = New MySqlCommand(sSql, MyConn2)
             myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -190,7 +190,7 @@ Partial Public Class FrmHitInsentif
 
             ' Both sides of each comparison are numbers only after the range end held as a string
             ' is converted, so the ranges must stay in "start,end" form with digits only.
-            If xDay < xWeek1(1) Then
+            If xDay <= xWeek1(1) Then
                 Return (1)
             ElseIf xDay <= xWeek2(1) Then
                 Return (2)

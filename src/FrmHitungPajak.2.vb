@@ -55,12 +55,12 @@ Partial Public Class FrmHitungPajak
 
                         Select Case strnikplus.Trim
                             Case "+"
-                                myrow(3) += IIf(IsDBNull(rdruqkry.GetInt32("total")), 0, rdruqkry.GetInt32("total"))
+                                myrow(3) += If(rdruqkry.IsDBNull(rdruqkry.GetOrdinal("total")), 0, rdruqkry.GetInt32("total"))
                             Case "-"
-                                myrow(3) -= IIf(IsDBNull(rdruqkry.GetInt32("total")), 0, rdruqkry.GetInt32("total"))
+                                myrow(3) -= If(rdruqkry.IsDBNull(rdruqkry.GetOrdinal("total")), 0, rdruqkry.GetInt32("total"))
                         End Select
 
-                        myrow(9) += myrow(3)
+                        myrow(9) = myrow(3)
 
                         izin = True
                     Next
@@ -77,9 +77,9 @@ Partial Public Class FrmHitungPajak
 
                     Select Case strnikplus.Trim
                         Case "+"
-                            myrow(3) = IIf(IsDBNull(rdruqkry.GetInt32("total")), 0, rdruqkry.GetInt32("total"))
+                            myrow(3) = If(rdruqkry.IsDBNull(rdruqkry.GetOrdinal("total")), 0, rdruqkry.GetInt32("total"))
                         Case "-"
-                            myrow(3) -= IIf(IsDBNull(rdruqkry.GetInt32("total")), 0, rdruqkry.GetInt32("total"))
+                            myrow(3) -= If(rdruqkry.IsDBNull(rdruqkry.GetOrdinal("total")), 0, rdruqkry.GetInt32("total"))
                     End Select
 
 
@@ -249,7 +249,7 @@ Partial Public Class FrmHitungPajak
                     myrow(7) = 0
                     myrow(8) = 0
 
-                    myrow(9) -= myrow(4)
+                    myrow(9) = myrow(4)
 
                     myrow(10) = IIf(IsDBNull(rdruqkry("pph")), "", rdruqkry("pph"))
                     myrow(11) = IIf(IsDBNull(rdruqkry("npwp")), "", rdruqkry("npwp"))
@@ -776,11 +776,11 @@ Partial Public Class FrmHitungPajak
                             Case "bulan"
                                 dtrow(12) = Math.Round(dbpot1 / 12)
                                 dtrow(15) = Math.Round(dbbiayajab / 12)
-                                dtrow(23) = Math.Round(dbnetto_o / 12)
+                                dtrow(23) = Math.Max(0, Math.Round(dbnetto_o / 12))
                             Case "tahun"
                                 dtrow(12) = dbpot1
                                 dtrow(15) = dbbiayajab
-                                dtrow(23) = dbnetto_o
+                                dtrow(23) = Math.Max(0, dbnetto_o)
                         End Select
 
 
@@ -835,7 +835,7 @@ Partial Public Class FrmHitungPajak
 
                                     dtrow(15) = Math.Round(dbbiayajab / 12)
                                     dtrow(16) = Math.Round(dbbiayajabx / 12) - dtrow(15)
-                                    dtrow(23) = Math.Round(dbnetto / 12)
+                                    dtrow(23) = Math.Max(0, Math.Round(dbnetto / 12))
                                 Case "tahun"
                                     dtrow(12) += dbpph21xs
                                     dtrow(9) += dtrow(12)
@@ -843,7 +843,7 @@ Partial Public Class FrmHitungPajak
                                     dbbiayajab = hitung_biaya_jabatan(dtrow(9) - dbkrja, "tahun", 12)
                                     dtrow(15) = dbbiayajab
                                     dtrow(16) = dbbiayajabx - dbbiayajab
-                                    dtrow(23) = dbnetto
+                                    dtrow(23) = Math.Max(0, dbnetto)
 
                             End Select
                         End If
@@ -1024,7 +1024,7 @@ Partial Public Class FrmHitungPajak
             Next
 
         Catch ex As Exception
-
+            MessageBox.Show("Error Code " & ex.Message)
         End Try
 
     End Sub

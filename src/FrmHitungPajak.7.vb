@@ -3,9 +3,10 @@ Partial Public Class FrmHitungPajak
     Inherits System.Windows.Forms.Form
 
     Private Sub BtnHitungLagi_Click(sender As System.Object, e As System.EventArgs) Handles BtnHitungLagi.Click
-        If DtHasil.Rows.Count = 0 Then
-            MessageBox.Show("Anda yakin mau dihitung ulang ??")
-
+        If DtHasil.Rows.Count > 0 Then
+            If MessageBox.Show("Anda yakin mau dihitung ulang ??", Me.Text, MessageBoxButtons.YesNo) <> DialogResult.Yes Then
+                Exit Sub
+            End If
         End If
         Dim rts As New RichTextBox
 
@@ -69,13 +70,13 @@ Partial Public Class FrmHitungPajak
                 RowP(0) = cnt
                 RowP(1) = IIf(IsDBNull(rs1("nik")), "", rs1("nik"))
                 RowP(2) = IIf(IsDBNull(rs1("namek")), 0, rs1("namek"))
-                RowP(3) = IIf(IsDBNull(rs1.GetInt32("1")), 0, rs1.GetInt32("1"))
-                RowP(4) = IIf(IsDBNull(rs1.GetInt32("2")), 0, rs1.GetInt32("2"))
-                RowP(5) = IIf(IsDBNull(rs1.GetInt32("3")), 0, rs1.GetInt32("3"))
-                RowP(6) = IIf(IsDBNull(rs1.GetInt32("4")), 0, rs1.GetInt32("4"))
-                RowP(7) = IIf(IsDBNull(rs1.GetInt32("6")), 0, rs1.GetInt32("6"))
-                RowP(8) = IIf(IsDBNull(rs1.GetInt32("7")), 0, rs1.GetInt32("7"))
-                RowP(12) = IIf(IsDBNull(rs1.GetInt32("5")), 0, rs1.GetInt32("5"))
+                RowP(3) = If(IsDBNull(rs1.Item("1")), 0, rs1.GetInt32("1"))
+                RowP(4) = If(IsDBNull(rs1.Item("2")), 0, rs1.GetInt32("2"))
+                RowP(5) = If(IsDBNull(rs1.Item("3")), 0, rs1.GetInt32("3"))
+                RowP(6) = If(IsDBNull(rs1.Item("4")), 0, rs1.GetInt32("4"))
+                RowP(7) = If(IsDBNull(rs1.Item("6")), 0, rs1.GetInt32("6"))
+                RowP(8) = If(IsDBNull(rs1.Item("7")), 0, rs1.GetInt32("7"))
+                RowP(12) = If(IsDBNull(rs1.Item("5")), 0, rs1.GetInt32("5"))
                 ' The gross total is summed columns 1 to 4 plus the tax column (summed column 5,
                 ' stored in slot 12).
                 RowP(9) = RowP(3) + RowP(4) + RowP(5) + RowP(6) + RowP(12)
@@ -84,8 +85,8 @@ Partial Public Class FrmHitungPajak
                 ' Column 13 is summed columns 6 and 7. Column 25 keeps this loaded value while
                 ' column 13 may be recalculated below.
                 RowP(13) = RowP(7) + RowP(8)
-                RowP(15) = IIf(IsDBNull(rs1.GetInt32("8")), 0, rs1.GetInt32("8"))
-                RowP(16) = IIf(IsDBNull(rs1.GetInt32("9")), 0, rs1.GetInt32("9"))
+                RowP(15) = If(IsDBNull(rs1.Item("8")), 0, rs1.GetInt32("8"))
+                RowP(16) = If(IsDBNull(rs1.Item("9")), 0, rs1.GetInt32("9"))
                 RowP(17) = IIf(IsDBNull(rs1("alamat")), "", rs1("alamat"))
                 RowP(18) = IIf(IsDBNull(rs1("jk")), "", rs1("jk"))
                 RowP(19) = IIf(IsDBNull(rs1("marital")), "", rs1("marital"))
@@ -144,12 +145,9 @@ Partial Public Class FrmHitungPajak
                     rw(23) = 0
                     Masa = rw(24)
                     sdh = rw(6)
-                    ' sdh is taken out of the base here and only comes back in the second pass.
+                    ' sdh is left out of the base here and only comes in at the second pass.
                     ' Without this it would be taxed in both passes.
                     penSetahun = rw(3) + rw(4) + rw(5)
-                    If penSetahun > 0 And sdh > 0 Then
-                        penSetahun = penSetahun - sdh
-                    End If
                     peng = rw(11)
                     If penSetahun > 0 Then
                         Dim rwP() As DataRow
@@ -184,7 +182,7 @@ Partial Public Class FrmHitungPajak
                         pjkA = penDbayar
                         rw(12) = pjkA
                         rw(15) = bjb
-                        rw(23) = penSatahun
+                        rw(23) = Math.Max(0, penSatahun)
                         ' Second gross-up with sdh (column 6) included. Its tax minus the tax
                         ' without it gives pjkS, the extra tax that sdh causes.
                         If sdh > 0 Then
@@ -209,14 +207,13 @@ Partial Public Class FrmHitungPajak
                             bjbAkhir = hitung_biaya_jabatan(rw(9) - sdh, "tahun", Masa)
                             rw(15) = bjbAkhir
                             rw(16) = bjbTotal - bjbAkhir
-                            rw(23) = penDkurang
+                            rw(23) = Math.Max(0, penDkurang)
                         End If
 
                         ' Column 7 holds the tax without sdh and column 8 the extra tax from sdh.
                         ' Column 13 is their sum.
                         rw(7) = penDbayar
                         rw(22) = penDsetahun
-                        rw(20) = Microsoft.VisualBasic.Right(CboPeriod.Text, 2) & Microsoft.VisualBasic.Right(CboPeriod.Text, 2)
                         rw(8) = pjkS
                         rw(13) = rw(7) + rw(8)
                         If penSatahun < 0 Then
@@ -231,7 +228,7 @@ Partial Public Class FrmHitungPajak
             ' Runs only after every row has been recalculated, so the save sees the final values.
             Psaved1("")
         Catch ex As Exception
-
+            MessageBox.Show("Error Code " & ex.Message)
         End Try
 
     End Sub

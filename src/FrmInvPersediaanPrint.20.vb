@@ -90,7 +90,7 @@ Partial Public Class FrmInvPersediaanPrint
                         d_pstok = True
                         ' Movements dated before the report start date shift opening stock. Only
                         ' movements from DTPTgl1 onward count as in or out for the period.
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DRPstock(5) -= jualqty
                             DRPstock(6) -= jualqty * price_modal
                         Else
@@ -120,7 +120,7 @@ Partial Public Class FrmInvPersediaanPrint
                     For Each DRPstock As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                         If DRPstock(3).ToString.Trim = from_MSISDN.Trim Then
                             d_pstok = True
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 DRPstock(5) += jualqty
                                 DRPstock(6) += jualqty * price_modal
                             Else
@@ -177,7 +177,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each DRPstock As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If DRPstock(3).ToString.Trim = from_MSISDN.ToString.Trim Then
                         d_pstok = True
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DRPstock(5) -= jualqty
                             DRPstock(6) -= total_modal
                         Else
@@ -227,9 +227,8 @@ Partial Public Class FrmInvPersediaanPrint
                 Try
                     ' Rows come sorted by tgl. Equal dates take that price and stop, earlier dates
                     ' keep overwriting, and the first later date stops. With prices 1000 at
-                    ' 20130101 and 1200 at 20130601, a 20130415 sale costs 1000. A quote in the
-                    ' product name breaks the filter; the catch swallows it and the cost stays 0.
-                    For Each msg In DtProductPrc.Select("product='" & Productname & "'", "product,tgl")
+                    ' 20130101 and 1200 at 20130601, a 20130415 sale costs 1000.
+                    For Each msg In DtProductPrc.Select("product='" & Productname.Replace("'", "''") & "'", "product,tgl")
                         Select Case trdate.ToString("yyyyMMdd")
                             Case msg(1)
                                 price_modal = msg(2)
@@ -246,7 +245,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each DRPstock As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If DRPstock(3).ToString.Trim = acc_code Then
                         d_pstok = True
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DRPstock(5) -= jualqty
                             ' Values in the product queries are divided by 1.1, so 5 units at
                             ' 11000 give 50000. The kiosk queries above store quantity times cost
@@ -273,7 +272,7 @@ Partial Public Class FrmInvPersediaanPrint
                     For Each DRPstock As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                         If DRPstock(3).ToString.Trim = to_MSISDN + Productname Then
                             d_pstok = True
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 DRPstock(5) += jualqty
                                 DRPstock(6) += (jualqty * price_modal) / 1.1
                             Else
@@ -308,7 +307,7 @@ Partial Public Class FrmInvPersediaanPrint
 
                     NewRowpstock(3) = acc_code
                     NewRowpstock(4) = Productcode
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         NewRowpstock(5) -= jualqty
                         NewRowpstock(6) -= (jualqty * price_modal) / 1.1
                     Else
@@ -354,7 +353,7 @@ Partial Public Class FrmInvPersediaanPrint
                 ' back to the dated price list, which leaves 0 when nothing fits.
                 If harga <= 0 Then
                     Try
-                        For Each msg In DtProductPrc.Select("product='" & Productname & "'", "product,tgl")
+                        For Each msg In DtProductPrc.Select("product='" & Productname.Replace("'", "''") & "'", "product,tgl")
                             Select Case trdate.ToString("yyyyMMdd")
                                 Case msg(1)
                                     price_modal = msg(2)
@@ -376,7 +375,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each DRPstock As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If DRPstock(3).ToString.Trim = acc_code Then
                         d_pstok = True
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DRPstock(5) -= jualqty
                             DRPstock(6) -= total_modal
                         Else
@@ -404,7 +403,7 @@ Partial Public Class FrmInvPersediaanPrint
                     NewRowpstock(18) = 0
                     NewRowpstock(3) = acc_code
                     NewRowpstock(4) = Productcode
-                    If trdate < DTPTgl1.Value Then
+                    If trdate < DTPTgl1.Value.Date Then
                         NewRowpstock(5) -= jualqty
                         NewRowpstock(6) -= total_modal
                     Else

@@ -313,7 +313,7 @@ Partial Public Class FrmInvPersediaanPrint
                             ' the receipt date. Example: prices dated d1<d2<d3 and a receipt
                             ' between d2 and d3 get the d2 price. An exception ends the search
                             ' and keeps whatever hargabeli holds by then.
-                            For Each DrPrice In DtProductPrc.Select("product='" & branch & product & "'", "product,tgl")
+                            For Each DrPrice In DtProductPrc.Select("product='" & branch & product.Replace("'", "''") & "'", "product,tgl")
                                 tgltmp = trdate.ToString("yyyyMMdd")
                                 If tgltmp = DrPrice(1) Then
                                     hargabeli = DrPrice(2)
@@ -348,7 +348,7 @@ Partial Public Class FrmInvPersediaanPrint
                             Cek = True
                             ' Movements dated before DTPTgl1 count as opening stock for the
                             ' report period, not as movements within it.
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 DrTmp(5) += qty
                                 DrTmp(6) += (qty * hargabeli) / 1.1
                             Else
@@ -399,7 +399,7 @@ Partial Public Class FrmInvPersediaanPrint
                         DrGbg(18) = 0
                         DrGbg(3) = product
                         DrGbg(4) = desc
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DrGbg(5) += qty
                             DrGbg(6) += (qty * hargabeli) / 1.1
 
@@ -439,7 +439,7 @@ Partial Public Class FrmInvPersediaanPrint
                     For Each DrTmp In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                         If DrTmp(3).ToString.Trim = product.Trim Then
                             Cek = True
-                            If trdate < DTPTgl1.Value Then
+                            If trdate < DTPTgl1.Value.Date Then
                                 DrTmp(5) += qty
                                 DrTmp(6) += (qty * hargabeli) / 1.1
 
@@ -462,7 +462,7 @@ Partial Public Class FrmInvPersediaanPrint
                         DrGbg(18) = 0
                         DrGbg(3) = product
                         DrGbg(4) = desc
-                        If trdate < DTPTgl1.Value Then
+                        If trdate < DTPTgl1.Value.Date Then
                             DrGbg(5) += qty
                             DrGbg(6) += (qty * hargabeli) / 1.1
 

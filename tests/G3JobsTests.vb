@@ -299,6 +299,29 @@ Public Class G3JobsTests
         Assert.AreEqual(50D, Exec("SELECT `tl_insentif` FROM `master_product_insentif` WHERE `branch`='01' AND `product`='T3P'"))
     End Sub
 
+    <Test>
+    Public Sub ProductIncentiveSetBackToZeroAndAFinalRangeFromZeroAreSaved()
+        MainWindow()
+        CleanSalesData()
+        Exec("DELETE FROM `master_target_final` WHERE `branch`='01'")
+        Exec("INSERT INTO `master_product` (`product`,`desc`) VALUES ('T3P','T3 Produk')")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmInsentif = CType(OpenScreens("penjualan42", texts).Single, FrmInsentif)
+        Assert.IsEmpty(texts)
+        Dim T3PRow = Function() frm.GrdProduk.Rows.Cast(Of UltraGridRow).Single(Function(r) r.Cells(1).Text = "T3P").Index
+        TypeIn(frm.GrdProduk, T3PRow(), 3, "150")
+        Assert.AreEqual({":  Data telah disimpan"}, ClickTool(frm, "save").ToArray)
+        ' The incentive back to 0, and the first final range, which the grid starts at 0.
+        TypeIn(frm.GrdProduk, T3PRow(), 3, "0")
+        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.GridFinal, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        TypeIn(frm.GridFinal, 0, 1, "50")
+        TypeIn(frm.GridFinal, 0, 2, "5")
+        Assert.AreEqual({":  Data telah disimpan"}, ClickTool(frm, "save").ToArray)
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `master_product_insentif` WHERE `branch`='01' AND `product`='T3P'"))
+        Assert.AreEqual(5D, Exec("SELECT `fin_point` FROM `master_target_final` WHERE `branch`='01' AND `point1`=0 AND `point2`=50"))
+        Exec("DELETE FROM `master_target_final` WHERE `branch`='01'")
+    End Sub
+
     ''' <summary>Enters a value for salesperson T3S on a day of the screen opened by strkey and saves it.</summary>
     Private Shared Function SaveDailyValue(ByVal strkey As String) As List(Of String)
         SalesData()
@@ -420,6 +443,37 @@ Public Class G3JobsTests
         Assert.AreEqual({":  Data telah dihapus "}, ClickTool(frm, "delete").ToArray)
         Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `trhinsfa` WHERE `branch`='01' AND `week`=@p0", strweek))
         Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `trdinsfb` WHERE `branch`='01' AND `week`=@p0", strweek))
+        CleanUp()
+    End Sub
+
+    <Test>
+    Public Sub WeeklyIncentiveOfAMonthsFirstWeekIsScoredWithAnEmptyAttendanceBox()
+        MainWindow()
+        ' January 2031 starts on a Wednesday, so its first week runs from the 1st to the 4th.
+        Dim dtf1 As New Date(2031, 1, 4)
+        Dim CleanUp = Sub()
+                          Exec("DELETE FROM `trhinvfa` WHERE `branch`='01' AND `trno`=999032")
+                          Exec("DELETE FROM `master_customer` WHERE `code`='T3KC'")
+                          Exec("DELETE FROM `master_sales` WHERE `code`='T3K'")
+                          Exec("DELETE FROM `master_product` WHERE `product`='T3P'")
+                      End Sub
+        CleanUp()
+        Exec("INSERT INTO `master_sales` (`branch`,`code`,`name`,`status`,`level`,`nik`) VALUES ('01','T3K','T3 Komisi',1,'1','T3N')")
+        Exec("INSERT INTO `master_customer` (`branch`,`code`,`name`,`status`,`category`,`sales`) VALUES ('01','T3KC','T3 Pelanggan',1,2,'T3K')")
+        Exec("INSERT INTO `master_product` (`product`,`desc`) VALUES ('T3P','T3 Produk')")
+        Exec("INSERT INTO `trhinvfa` (`branch`,`trno`,`trdate`,`cd_cust`,`cd_sales`,`type_sales`,`type`) VALUES ('01',999032,@p0,'T3KC','T3K','4','002')", dtf1)
+        Exec("INSERT INTO `trdinvfa` (`branch`,`trno`,`product`,`qty`,`price`) VALUES ('01',999032,'T3P',3,1000)")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmHitInsentif = CType(OpenScreens("penjualan41", texts).Single, FrmHitInsentif)
+        Assert.IsEmpty(texts)
+        texts = Messages(Sub()
+                             frm.DtpFr1.Value = dtf1
+                             frm.TBoxHadir.Text = ""
+                             frm.BtnHit.PerformClick()
+                         End Sub)
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Assert.AreEqual("20310101", frm.TBoxNo.Text)
+        Assert.AreEqual(1, frm.DtHit.Rows.Count)
         CleanUp()
     End Sub
 
