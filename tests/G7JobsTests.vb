@@ -194,16 +194,21 @@ Public Class G7JobsTests
         Assert.AreEqual(0, ikt)
     End Sub
 
+    ''' <summary>Previews the trial balance (LapGL25) from dtfrom to dtto and returns its rows, one an account.</summary>
+    Private Function TrialBalance(ByVal dtfrom As Date, ByVal dtto As Date) As DataRowCollection
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLTrialBalancePrint = CType(OpenScreens("LapGL25", texts).Single, FrmGLTrialBalancePrint)
+        frm.DTPTgl1.Value = dtfrom
+        frm.DTPTgl2.Value = dtto
+        texts = Messages(Sub() frm.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts)
+        Return ReportData(frm.CRptV).Tables("DtJurTrx").Rows
+    End Function
+
     <Test>
     Public Sub TrialBalanceShowsTheClosingBalances()
         SeedLedger()
-        Dim texts As List(Of String) = Nothing
-        Dim frm As FrmGLTrialBalancePrint = CType(OpenScreens("LapGL25", texts).Single, FrmGLTrialBalancePrint)
-        frm.DTPTgl1.Value = New Date(Now.Year, Now.Month, 1)
-        frm.DTPTgl2.Value = Now.Date
-        texts = Messages(Sub() frm.BtnPreview.PerformClick())
-        Assert.IsEmpty(texts)
-        Dim rows As DataRowCollection = ReportData(frm.CRptV).Tables("DtJurTrx").Rows
+        Dim rows As DataRowCollection = TrialBalance(New Date(Now.Year, Now.Month, 1), Now.Date)
         Assert.AreEqual(1300D, rows.Cast(Of DataRow).Single(Function(r) r("subrek") = "197-700-01-0001")("sak"))
         Assert.AreEqual(300D, rows.Cast(Of DataRow).Single(Function(r) r("subrek") = "497-700-01-0001")("sak"))
     End Sub
@@ -214,13 +219,7 @@ Public Class G7JobsTests
         SeedLedger()
         ExecIn(StrdbGL, "INSERT INTO trhsafa (branch,period,jenis_sa,norek,debet,kredit) VALUES ('01',@p0,'1','197700010001',500,0)", New Date(Now.Year, Now.Month, 1).AddMonths(-1))
         ExecIn(StrdbGL, "INSERT INTO saldo_rekening (branch,period,norek,debet,kredit) VALUES ('01',@p0,'197700010001',200,0)", New Date(Now.Year, Now.Month, 1))
-        Dim texts As List(Of String) = Nothing
-        Dim frm As FrmGLTrialBalancePrint = CType(OpenScreens("LapGL25", texts).Single, FrmGLTrialBalancePrint)
-        frm.DTPTgl1.Value = New Date(Now.Year, Now.Month, 1).AddMonths(-1)
-        frm.DTPTgl2.Value = Now.Date
-        texts = Messages(Sub() frm.BtnPreview.PerformClick())
-        Assert.IsEmpty(texts)
-        Dim rows As DataRowCollection = ReportData(frm.CRptV).Tables("DtJurTrx").Rows
+        Dim rows As DataRowCollection = TrialBalance(New Date(Now.Year, Now.Month, 1).AddMonths(-1), Now.Date)
         Assert.AreEqual(2000D, rows.Cast(Of DataRow).Single(Function(r) r("subrek") = "197-700-01-0001")("sak"))
     End Sub
 
@@ -229,13 +228,7 @@ Public Class G7JobsTests
     Public Sub TrialBalanceCountsAnEntryBeforeTheStartDayOnce()
         SeedLedger()
         ExecIn(StrdbGL, "UPDATE trhjvfa SET trdate=@p0 WHERE Remarks='T7 jurnal'", New Date(Now.Year, Now.Month, 1))
-        Dim texts As List(Of String) = Nothing
-        Dim frm As FrmGLTrialBalancePrint = CType(OpenScreens("LapGL25", texts).Single, FrmGLTrialBalancePrint)
-        frm.DTPTgl1.Value = New Date(Now.Year, Now.Month, 2)
-        frm.DTPTgl2.Value = New Date(Now.Year, Now.Month, 1).AddMonths(1).AddDays(-1)
-        texts = Messages(Sub() frm.BtnPreview.PerformClick())
-        Assert.IsEmpty(texts)
-        Dim rows As DataRowCollection = ReportData(frm.CRptV).Tables("DtJurTrx").Rows
+        Dim rows As DataRowCollection = TrialBalance(New Date(Now.Year, Now.Month, 2), New Date(Now.Year, Now.Month, 1).AddMonths(1).AddDays(-1))
         Assert.AreEqual(1300D, rows.Cast(Of DataRow).Single(Function(r) r("subrek") = "197-700-01-0001")("sak"))
         Assert.AreEqual(300D, rows.Cast(Of DataRow).Single(Function(r) r("subrek") = "497-700-01-0001")("sak"))
     End Sub
@@ -475,17 +468,23 @@ Public Class G7JobsTests
         Assert.AreEqual("97005|T7 Cabang|5 x 100|4 x 90", String.Format("{0}|{1}|{2:0} x {3:0}|{4:0} x {5:0}", row("nopo"), row("to_branch"), CDec(row("qty")), CDec(row("price")), CDec(row("qty_po")), CDec(row("price_po"))))
     End Sub
 
-    <Test>
-    Public Sub PriceCheckListsTheSalesOffThePlansPrice()
+    ''' <summary>Adds the price plan "T7 Plan" (T7X at 100 for 1 to 10) and opens the price check on it.</summary>
+    Private Function PriceCheckOnT7Plan() As FrmCheckHargaJual
         Exec("INSERT INTO master_product_price_plan (branch,code,name) VALUES ('01',97,'T7 Plan')")
         Exec("INSERT INTO master_product_price_plan_detail (branch,cd_plan,product,jumlah1,jumlah2,hrg_jual,line_price_plan) SELECT '01',97,'T7X',1,10,100,line FROM master_product_price_plan WHERE name='T7 Plan'")
-        Exec("INSERT INTO trhinvfa (branch,trno,trdate,type_cust,cd_cust) VALUES ('01','97001',@p0,'3','T7C'),('01','97002',@p0,'3','T7C')", Now.Date)
-        Exec("INSERT INTO trdinvfa (branch,trno,product,qty,price) VALUES ('01','97001','T7X',5,100),('01','97002','T7X',5,120)")
         Dim texts As List(Of String) = Nothing
         Dim frm As FrmCheckHargaJual = CType(OpenScreens("MtoolsHrgJual", texts).Single, FrmCheckHargaJual)
         frm.CboHarga.ActiveRow = frm.CboHarga.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text = "T7 Plan")
+        Return frm
+    End Function
+
+    <Test>
+    Public Sub PriceCheckListsTheSalesOffThePlansPrice()
+        Exec("INSERT INTO trhinvfa (branch,trno,trdate,type_cust,cd_cust) VALUES ('01','97001',@p0,'3','T7C'),('01','97002',@p0,'3','T7C')", Now.Date)
+        Exec("INSERT INTO trdinvfa (branch,trno,product,qty,price) VALUES ('01','97001','T7X',5,100),('01','97002','T7X',5,120)")
+        Dim frm As FrmCheckHargaJual = PriceCheckOnT7Plan()
         frm.DTPTgl.Value = Now
-        texts = Messages(Sub() frm.BtnCheck.PerformClick())
+        Dim texts As List(Of String) = Messages(Sub() frm.BtnCheck.PerformClick())
         Assert.IsEmpty(texts)
         Dim rows As DataRow() = ReportData(frm.CRptV).Tables("DtHargaJual").Select("product='T7X'")
         Assert.AreEqual(1, rows.Length, "the sale at the plan's price is not listed")
@@ -509,17 +508,13 @@ Public Class G7JobsTests
     ''' branch lists its off-price line once.</summary>
     <Test>
     Public Sub PriceCheckOnTheServerChannelListsALineOnce()
-        Exec("INSERT INTO master_product_price_plan (branch,code,name) VALUES ('01',97,'T7 Plan')")
-        Exec("INSERT INTO master_product_price_plan_detail (branch,cd_plan,product,jumlah1,jumlah2,hrg_jual,line_price_plan) SELECT '01',97,'T7X',1,10,100,line FROM master_product_price_plan WHERE name='T7 Plan'")
         Exec("INSERT INTO master_customer (branch,code,name,category) VALUES ('01','T7C','T7 Server',6),('97','T7C','T7 Server',6)")
         Exec("INSERT INTO trhinvfa (branch,trno,trdate,type_cust,cd_cust) VALUES ('01','97001',@p0,'3','T7C')", Now.Date)
         Exec("INSERT INTO trdinvfc (branch,trno,topup_type,product,qty,price) VALUES ('01','97001','3','T7X',5,120)")
-        Dim texts As List(Of String) = Nothing
-        Dim frm As FrmCheckHargaJual = CType(OpenScreens("MtoolsHrgJual", texts).Single, FrmCheckHargaJual)
-        frm.CboHarga.ActiveRow = frm.CboHarga.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(0).Text = "T7 Plan")
+        Dim frm As FrmCheckHargaJual = PriceCheckOnT7Plan()
         frm.Rbtn4.PerformClick()
         frm.DTPTgl.Value = Now
-        texts = Messages(Sub() frm.BtnCheck.PerformClick())
+        Dim texts As List(Of String) = Messages(Sub() frm.BtnCheck.PerformClick())
         Assert.IsEmpty(texts)
         Assert.AreEqual(1, ReportData(frm.CRptV).Tables("DtHargaJual").Select("product='T7X'").Length)
     End Sub

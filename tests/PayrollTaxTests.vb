@@ -173,15 +173,21 @@ Public Class PayrollTaxTests
         End Try
     End Sub
 
+    ''' <summary>Opens PPh 21 (PayrollPajak2) on its year tab, with a click on the tab as a user gives it.</summary>
+    Private Function YearTab() As FrmHitungPajak
+        Dim frm As FrmHitungPajak = OpenScreen(Of FrmHitungPajak)("PayrollPajak2")
+        frm.TabCtr3.ActiveTab = frm.TabCtr3.Tabs("3")
+        Assert.IsEmpty(Messages(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.TabCtr3, {EventArgs.Empty})))
+        Return frm
+    End Function
+
     <Test>
     Public Sub A1PrintHandsTheEmployeesYearToTheForm()
         MainWindow()
         Staff()
         ExecIn(StrdbPersonalia, "INSERT INTO krwn_pjk_byr1 (branch, `year`, nik, st, `1`, `6`, masa, lama) VALUES (@p0, @p1, '20001', 'TK/0', 120000000, 3529412, '0112', 12)", strgbra, Now.Year)
         Try
-            Dim frm As FrmHitungPajak = OpenScreen(Of FrmHitungPajak)("PayrollPajak2")
-            frm.TabCtr3.ActiveTab = frm.TabCtr3.Tabs("3")
-            Assert.IsEmpty(Messages(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.TabCtr3, {EventArgs.Empty})))
+            Dim frm As FrmHitungPajak = YearTab()
             frm.TBoxPNama.Text = "T20 Penandatangan"
             frm.TBoxPnpwp.Text = "01.234.567.8-901.000"
             frm.TBoxPtempat.Text = "Medan"
@@ -203,9 +209,7 @@ Public Class PayrollTaxTests
             ExecIn(StrdbPersonalia, "INSERT INTO krwn_pjk_byr (branch, `year`, `month`, nik, st, `1`, `4`) VALUES (@p0, @p1, @p2, '20001', 'TK/0', 10000000, @p3), (@p0, @p1, @p2, '20002', 'K/2', 5000000, 0)", strgbra, Now.Year, intmonth, If(intmonth = 8, 10000000, 0))
         Next
         Try
-            Dim frm As FrmHitungPajak = OpenScreen(Of FrmHitungPajak)("PayrollPajak2")
-            frm.TabCtr3.ActiveTab = frm.TabCtr3.Tabs("3")
-            Assert.IsEmpty(Messages(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.TabCtr3, {EventArgs.Empty})))
+            Dim frm As FrmHitungPajak = YearTab()
             Dim texts As List(Of String) = AnsweringYes(Sub() GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.BtnHitungLagi, {EventArgs.Empty}))
             Assert.AreEqual(1, texts.Count, String.Join("|", texts))
             StringAssert.Contains("Telah disimpan", texts(0))
