@@ -216,12 +216,6 @@ Partial Public Class FrmHitungPajak
                         rw(22) = penDsetahun
                         rw(8) = pjkS
                         rw(13) = rw(7) + rw(8)
-                        If penSatahun < 0 Then
-                            penSatahun = 0
-                        End If
-                        If penDkurang < 0 Then
-                            penDkurang = 0
-                        End If
                     End If
                 End If
             Next
