@@ -41,10 +41,10 @@ Partial Public Class FrmInvPersediaanPrint
             myCommand = New MySqlCommand(mySQL, myConnectionSQL)
             myCommand.Parameters.AddWithValue("@branch", strbra)
             myReaderSQL = myCommand.ExecuteReader
+            strbracat = ""
             Do While myReaderSQL.Read
-                ' If several setup rows match, the last one wins. If none match, strbracat keeps
-                ' the value from the previously chosen branch, since it is a form field that is
-                ' not reset here.
+                ' If several setup rows match, the last one wins. If none match, strbracat stays
+                ' empty, since it is reset before the rows are read.
                 strbracat = IIf(IsDBNull(myReaderSQL("kode_category_supplier_cabang")), "", myReaderSQL("kode_category_supplier_cabang"))
             Loop
             myReaderSQL.Close()
@@ -62,13 +62,14 @@ Partial Public Class FrmInvPersediaanPrint
             ' period, the list stays empty and the date pickers keep their previous values.
             DtPeriod.Rows.Clear()
             Do While myReaderSQL.Read
-                bln2 = IIf(IsDBNull(myReaderSQL.GetInt16("month")), 0, myReaderSQL.GetInt16("month"))
-                thn = IIf(IsDBNull(myReaderSQL.GetInt16("year")), 0, myReaderSQL.GetInt16("year"))
+                bln2 = IIf(IsDBNull(myReaderSQL("month")), 0, myReaderSQL("month"))
+                thn = IIf(IsDBNull(myReaderSQL("year")), 0, myReaderSQL("year"))
                 Dim newRw As DataRow = DtPeriod.NewRow
                 ' Each month name fills 9 characters of this table, so month 3 starts at 9*(3-1)+1
                 ' = 19 and takes "Maret    ". The result is the year, two spaces, then the padded
                 ' month name.
-                newRw(0) = thn & "  " & Mid("Januari  Februari Maret    April    Mei      Juni     Juli     Agustus  SeptemberOktober  November Desember ", 9 * (bln2 - 1) + 1, 9)
+                newRw(0) = thn & "  "
+                If bln2 > 0 Then newRw(0) = newRw(0) & Mid("Januari  Februari Maret    April    Mei      Juni     Juli     Agustus  SeptemberOktober  November Desember ", 9 * (bln2 - 1) + 1, 9)
                 newRw(1) = myReaderSQL.GetDateTime("date_from")
                 newRw(2) = myReaderSQL.GetDateTime("date_to")
                 newRw(3) = bln2
@@ -91,7 +92,7 @@ Partial Public Class FrmInvPersediaanPrint
             Do While myReaderSQL.Read
                 Dim kode As String = IIf(IsDBNull(myReaderSQL("product")), "", myReaderSQL("product"))
 
-                Dim hargmodal As Decimal = IIf(IsDBNull(myReaderSQL.GetDecimal("hrg_modal")), 0, myReaderSQL.GetDecimal("hrg_modal"))
+                Dim hargmodal As Decimal = IIf(IsDBNull(myReaderSQL("hrg_modal")), 0, myReaderSQL("hrg_modal"))
                 Dim tglmdl As DateTime = myReaderSQL.GetDateTime("date")
 
                 Dim strtglmdl As String = ""
@@ -121,7 +122,7 @@ Partial Public Class FrmInvPersediaanPrint
             myCommand.Parameters.AddWithValue("@branch", strbra)
             Dim rdPn As MySqlDataReader
             rdPn = myCommand.ExecuteReader
-            Dim jmlrw As Int16 = 0
+            Dim jmlrw As Int32 = 0
             Dim jmlItm As Int32 = 0
             Dim Nmgrp As String = ""
             Dim Nmgrpbfr As String = ""
