@@ -312,7 +312,7 @@ Partial Public Class FrmInvPersediaanPrint
             Do While Mydatareader.Read = True
 
                 Dim Seq1 As String = IIf(IsDBNull(Mydatareader.Item("product")) = True, "", Mydatareader.Item("product"))
-                Dim Seq5 As Decimal = IIf(IsDBNull(Mydatareader.GetDecimal("hrg_modal")) = True, 0, Mydatareader.GetDecimal("hrg_modal"))
+                Dim Seq5 As Decimal = If(IsDBNull(Mydatareader.Item("hrg_modal")) = True, 0D, Mydatareader.GetDecimal("hrg_modal"))
                 Dim Seq4 As Date = Mydatareader.GetDateTime("date")
 
                 Dim TglSeq2 = ""
@@ -485,7 +485,7 @@ Partial Public Class FrmInvPersediaanPrint
             myCommand = New MySql.Data.MySqlClient.MySqlCommand(mySQL, ConToko)
             Mydatareader = myCommand.ExecuteReader
             Do While Mydatareader.Read = True
-                strkdsuppliercab = IIf(IsDBNull(Mydatareader.Item("kode_category_supplier_cabang")) = True, "", Mydatareader.Item("kode_category_supplier_cabang"))
+                If Mydatareader.Item("branch").ToString.Trim = strgbra.Trim Then strkdsuppliercab = IIf(IsDBNull(Mydatareader.Item("kode_category_supplier_cabang")) = True, "", Mydatareader.Item("kode_category_supplier_cabang"))
 
                 Dim DtRow5 As DataRow
                 DtRow5 = DtSupplierCab.NewRow
@@ -583,7 +583,7 @@ Partial Public Class FrmInvPersediaanPrint
                 DtRow14 = DtProductPrc.NewRow
                 DtRow14.Item(0) = IIf(IsDBNull(Mydatareader.Item("product")) = True, "", Mydatareader.Item("product"))
                 DtRow14.Item(1) = TglSeq2
-                DtRow14.Item(2) = IIf(IsDBNull(Mydatareader.GetDecimal("hrg_modal")) = True, 0, Mydatareader.GetDecimal("hrg_modal"))
+                DtRow14.Item(2) = If(IsDBNull(Mydatareader.Item("hrg_modal")) = True, 0D, Mydatareader.GetDecimal("hrg_modal"))
 
 
                 DtProductPrc.Rows.Add(DtRow14)
@@ -611,16 +611,16 @@ Partial Public Class FrmInvPersediaanPrint
     End Sub
 
     ''' <summary>
-    ''' Any key release moves focus on, not only Enter. The chain runs branch, start date, end date,
-    ''' then preview.
+    ''' The branch and start date move focus on at Enter; the end date moves on at any key release.
+    ''' The chain runs branch, start date, end date, then preview.
     ''' </summary>
     Private Sub CboBra_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CboBra.KeyUp
 
-        DTPTgl1.Focus()
+        If e.KeyCode = System.Windows.Forms.Keys.Enter Then DTPTgl1.Focus()
     End Sub
 
     Private Sub DTPTgl1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DTPTgl1.KeyUp
-        DTPTgl2.Focus()
+        If e.KeyCode = System.Windows.Forms.Keys.Enter Then DTPTgl2.Focus()
     End Sub
 
     Private Sub DTPTgl2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DTPTgl2.KeyUp
