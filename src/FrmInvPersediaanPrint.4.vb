@@ -259,7 +259,7 @@ Partial Public Class FrmInvPersediaanPrint
                     nrbaru1(14) = keluarqty1_ttl
                     nrbaru1(15) = masukrp1_ttl
                     nrbaru1(16) = keluarrp1_ttl
-                    nrbaru(18) = 0
+                    nrbaru1(18) = 0
                     nrbaru1(21) = masukqty2_ttl
                     nrbaru1(22) = keluarqty2_ttl
                     nrbaru1(23) = masukrp2_ttl
@@ -453,7 +453,7 @@ Partial Public Class FrmInvPersediaanPrint
                     nrbaru1(14) = keluarrp1_ttl
                     nrbaru1(15) = saldoakhirqty1_ttl
                     nrbaru1(16) = saldoakhirrp1_ttl
-                    nrbaru(18) = 0
+                    nrbaru1(18) = 0
                     DSLapInventory1.Tables("DtPersediaanGlobal").Rows.Add(nrbaru1)
                 End If
 
