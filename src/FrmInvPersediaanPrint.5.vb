@@ -219,7 +219,7 @@ Partial Public Class FrmInvPersediaanPrint
                 newrow3(14) = grandrph_penj
                 newrow3(15) = grandhpp_penj
                 newrow3(16) = grandqty_penj
-                newrow2(18) = 0
+                newrow3(18) = 0
                 newrow3(21) = grandrph_retur_penj
                 newrow3(22) = grandhpp_retur_penj
                 newrow3(23) = grandqty_retur_penj
