@@ -50,7 +50,7 @@ Partial Public Class FrmInvPersediaanPrint
                     TrDate = rd3.GetDateTime("trdate")
                     trdesc = IIf(IsDBNull(rd3.Item("desc")) = True, "", rd3.Item("desc"))
                     colli = IIf(IsDBNull(rd3.Item("colli")) = True, "", rd3.Item("colli"))
-                    curqty = IIf(IsDBNull(rd3.GetDecimal("qty")) = True, 0, rd3.GetDecimal("qty"))
+                    curqty = IIf(IsDBNull(rd3.Item("qty")) = True, 0, rd3.Item("qty"))
 
                     r = Me.DSLapInventory1.Tables("DtPersediaanDetail").NewRow
                     r(0) = strcompany
@@ -88,7 +88,7 @@ Partial Public Class FrmInvPersediaanPrint
                     strtype = IIf(IsDBNull(rd3.Item("type")) = True, "", rd3.Item("type"))
                     trdesc = IIf(IsDBNull(rd3.Item("desc")) = True, "", rd3.Item("desc"))
                     colli = IIf(IsDBNull(rd3.Item("colli")) = True, "", rd3.Item("colli"))
-                    curqty = IIf(IsDBNull(rd3.GetDecimal("qty")) = True, 0, rd3.GetDecimal("qty"))
+                    curqty = IIf(IsDBNull(rd3.Item("qty")) = True, 0, rd3.Item("qty"))
                     strform1 = IIf(IsDBNull(rd3.Item("name")) = True, "", rd3.Item("name"))
 
                     r = Me.DSLapInventory1.Tables("DtPersediaanDetail").NewRow
@@ -146,7 +146,7 @@ Partial Public Class FrmInvPersediaanPrint
                     TrDate = rd3.GetDateTime("trdate")
                     strtype = IIf(IsDBNull(rd3.Item("type")) = True, "", rd3.Item("type"))
                     trdesc = IIf(IsDBNull(rd3.Item("to_MSISDN")) = True, "", rd3.Item("to_MSISDN"))
-                    curqty = IIf(IsDBNull(rd3.GetDecimal("qty")) = True, 0, rd3.GetDecimal("qty"))
+                    curqty = IIf(IsDBNull(rd3.Item("qty")) = True, 0, rd3.Item("qty"))
                     strform1 = IIf(IsDBNull(rd3.Item("name")) = True, "", rd3.Item("name"))
 
                     r = Me.DSLapInventory1.Tables("DtPersediaanDetail").NewRow
@@ -186,7 +186,7 @@ Partial Public Class FrmInvPersediaanPrint
                 Do While rd3.Read
                     TrDate = rd3.GetDateTime("trdate")
                     trdesc = IIf(IsDBNull(rd3.Item("to_MSISDN")) = True, "", rd3.Item("to_MSISDN"))
-                    curqty = IIf(IsDBNull(rd3.GetDecimal("qty")) = True, 0, rd3.GetDecimal("qty"))
+                    curqty = IIf(IsDBNull(rd3.Item("qty")) = True, 0, rd3.Item("qty"))
 
                     r = Me.DSLapInventory1.Tables("DtPersediaanDetail").NewRow
                     r(0) = strcompany
