@@ -89,9 +89,6 @@ Partial Public Class FrmInvPersediaanSEVPrint
         DtName_sde.Caption = "Nama"
         DtMsisdn_sde.Caption = "Msisdn"
 
-        DtName_sde.Caption = "kode"
-        DtMsisdn_sde.Caption = "name"
-
         DtCustCode.Caption = "kode"
         DtCustCode.ColumnName = "kode"
         DtCustName.Caption = "name"
