@@ -211,7 +211,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             P_TLDsev(strbra)
         End If
         If RBtn2.Checked Then
-            If CBoSDe.Text.Trim = "" Then
+            If CBoSDe.Text.Trim = "" OrElse CBoSDe.ActiveRow Is Nothing Then
                 MessageBox.Show("SDe tidak boleh kosong")
             Else
                 P_SDesev(strbra, CBoSDe.ActiveRow.Cells(1).Text, CBoSDe.ActiveRow.Cells(0).Text)
