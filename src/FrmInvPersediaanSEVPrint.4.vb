@@ -58,12 +58,12 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 asal = asal + 1
                 Sn = IIf(IsDBNull(reader("msisdn")), "", reader("msisdn"))
                 nama = IIf(IsDBNull(reader("name")), "", reader("name"))
-                ' IIf evaluates both arguments, and GetDecimal on a NULL column throws before
-                ' IsDBNull sees a value. A NULL here therefore ends the report at the Catch
-                ' message rather than giving 0. The same holds for every GetDecimal read below.
-                Decbbq = IIf(IsDBNull(reader.GetDecimal("bbq")) = True, 0, reader.GetDecimal("bbq"))
-                Decbbqrp = IIf(IsDBNull(reader.GetDecimal("bbq_rp")) = True, 0, reader.GetDecimal("bbq_rp"))
-                DecHarPokSisa = IIf(IsDBNull(reader.GetDecimal("hrg_modal")) = True, 0, reader.GetDecimal("hrg_modal"))
+                ' If() evaluates only the branch it returns, so GetDecimal is not called on a
+                ' NULL column. A NULL here therefore gives 0. The same holds for every
+                ' GetDecimal read below.
+                Decbbq = If(IsDBNull(reader("bbq")), 0D, reader.GetDecimal("bbq"))
+                Decbbqrp = If(IsDBNull(reader("bbq_rp")), 0D, reader.GetDecimal("bbq_rp"))
+                DecHarPokSisa = If(IsDBNull(reader("hrg_modal")), 0D, reader.GetDecimal("hrg_modal"))
                 ' Positive costs are divided by 1.1, so hrg_modal 11000 becomes 10000. Zero or
                 ' negative costs pass through unchanged. DtSev and AwalDecHarPok both store the
                 ' divided figure.
@@ -147,7 +147,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 Tanggal2 = reader.GetDateTime("trdate")
                 nama = IIf(IsDBNull(reader("type")), "", reader("type"))
                 Sn = IIf(IsDBNull(reader("to_msisdn")), "", reader("to_msisdn"))
-                Decbbqsisa0 = IIf(IsDBNull(reader.GetDecimal("qty")) = True, 0, reader.GetDecimal("qty"))
+                Decbbqsisa0 = If(IsDBNull(reader("qty")), 0D, reader.GetDecimal("qty"))
                 DecHarPokSisa = 0
                 For Each drbr In DtSev.Rows
                     If Sn.Trim = drbr(0).ToString.Trim Then
@@ -181,7 +181,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 Tanggal2 = reader.GetDateTime("trdate")
                 Sn = IIf(IsDBNull(reader("to_msisdn")), "", reader("to_msisdn"))
                 DecHarPokSisa = 0
-                Decbbqsisa0 = IIf(IsDBNull(reader.GetDecimal("qty")) = True, 0, reader.GetDecimal("qty"))
+                Decbbqsisa0 = If(IsDBNull(reader("qty")), 0D, reader.GetDecimal("qty"))
                 Decbbqsisa = Decbbqsisa + Decbbqsisa0
                 Dechbbqrpsisa = Dechbbqrpsisa + Decbbqsisa0
             End While
@@ -240,7 +240,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While reader.Read
                 Tanggal2 = reader.GetDateTime("trdate")
                 Sn = IIf(IsDBNull(reader("to_MSISDN")), "", reader("to_MSISDN"))
-                Decbbq = IIf(IsDBNull(reader.GetDecimal("qty")) = True, 0, reader.GetDecimal("qty"))
+                Decbbq = If(IsDBNull(reader("qty")), 0D, reader.GetDecimal("qty"))
                 namabarang = IIf(IsDBNull(reader("name")), "", reader("name"))
                 DecHarPokSisa = AwalDecHarPok
                 stst = False
@@ -293,7 +293,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 Tanggal2 = reader.GetDateTime("trdate")
                 Sn = IIf(IsDBNull(reader("produk")), "", reader("produk"))
                 namabarang = IIf(IsDBNull(reader("name")), "", reader("name"))
-                Decbbqrp = IIf(IsDBNull(reader.GetDecimal("rp")) = True, 0, reader.GetDecimal("rp"))
+                Decbbqrp = If(IsDBNull(reader("rp")), 0D, reader.GetDecimal("rp"))
                 DecHarPokSisa = AwalDecHarPok
                 stst = False
                 For Each drbr In DtSev1.Rows
@@ -324,7 +324,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 Tanggal2 = reader.GetDateTime("trdate")
                 Sn = IIf(IsDBNull(reader("to_msisdn")), "", reader("to_msisdn"))
                 namabarang = IIf(IsDBNull(reader("name")), "", reader("name"))
-                Decbbqsisa0 = IIf(IsDBNull(reader.GetDecimal("qty")) = True, 0, reader.GetDecimal("qty"))
+                Decbbqsisa0 = If(IsDBNull(reader("qty")), 0D, reader.GetDecimal("qty"))
                 DecHarPokSisa = 0
                 For Each drbr In DtSev.Rows
                     If Sn.Trim = drbr(0).ToString.Trim Then
@@ -386,7 +386,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While reader.Read
                 Tanggal2 = reader.GetDateTime("trdate")
                 Sn = IIf(IsDBNull(reader("to_MSISDN")), "", reader("to_MSISDN"))
-                Decbbq = IIf(IsDBNull(reader.GetDecimal("qty")) = True, 0, reader.GetDecimal("qty"))
+                Decbbq = If(IsDBNull(reader("qty")), 0D, reader.GetDecimal("qty"))
                 namabarang = IIf(IsDBNull(reader("name")), "", reader("name"))
                 DecHarPokSisa = AwalDecHarPok
                 stst = False
@@ -415,8 +415,8 @@ Partial Public Class FrmInvPersediaanSEVPrint
             dr = DSLapInventory1.Tables("DtPersediaanSev").NewRow
             dr(0) = strcompany : dr(1) = strperiod : dr(2) = CboBra.Text : dr(3) = strhead : dr(4) = "      Jumlah Penjualan SDe" : dr(5) = Decbbqsisa : dr(6) = Decbbqrpsisa
             DSLapInventory1.Tables("DtPersediaanSev").Rows.Add(dr)
-            DecKurangQty = Decbbqrpsisa
-            DecKurangRp = Decbbqsisa
+            DecKurangQty = DecKurangQty + Decbbqrpsisa
+            DecKurangRp = DecKurangRp + Decbbqsisa
             dr = DSLapInventory1.Tables("DtPersediaanSev").NewRow
             dr(0) = strcompany : dr(1) = strperiod : dr(2) = CboBra.Text : dr(3) = strhead : dr(4) = "" : dr(7) = 1
             DSLapInventory1.Tables("DtPersediaanSev").Rows.Add(dr)
@@ -438,7 +438,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 Tanggal2 = reader.GetDateTime("trdate")
                 Sn = IIf(IsDBNull(reader("to_MSISDN")), "", reader("to_MSISDN"))
                 namabarang = IIf(IsDBNull(reader("name")), "", reader("name"))
-                Decbbq = IIf(IsDBNull(reader.GetDecimal("qty")) = True, 0, reader.GetDecimal("qty"))
+                Decbbq = If(IsDBNull(reader("qty")), 0D, reader.GetDecimal("qty"))
                 DecHarPokSisa = AwalDecHarPok
                 stst = False
                 For Each drbr1 In DtSev1.Rows
@@ -491,7 +491,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While reader.Read
                 Tanggal2 = reader.GetDateTime("trdate")
                 Sn = IIf(IsDBNull(reader("to_MSISDN")), "", reader("to_MSISDN"))
-                Decbbq = IIf(IsDBNull(reader.GetDecimal("qty")) = True, 0, reader.GetDecimal("qty"))
+                Decbbq = If(IsDBNull(reader("qty")), 0D, reader.GetDecimal("qty"))
                 namabarang = IIf(IsDBNull(reader("name")), "", reader("name"))
                 DecHarPokSisa = AwalDecHarPok
                 stst = False
@@ -541,7 +541,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 Tanggal2 = reader.GetDateTime("trdate")
                 Sn = IIf(IsDBNull(reader("to_MSISDN")), "", reader("to_MSISDN"))
                 namabarang = IIf(IsDBNull(reader("name")), "", reader("name"))
-                Decbbq = IIf(IsDBNull(reader.GetDecimal("qty")) = True, 0, reader.GetDecimal("qty"))
+                Decbbq = If(IsDBNull(reader("qty")), 0D, reader.GetDecimal("qty"))
                 DecHarPokSisa = AwalDecHarPok
                 stst = False
                 For Each drbr1 In DtSev1.Rows
