@@ -42,8 +42,8 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 sn = sn + 1
                 aKode = IIf(IsDBNull(MyRead.Item("msisdn")) = True, "", MyRead.Item("msisdn"))
                 aket = IIf(IsDBNull(MyRead.Item("name")) = True, "", MyRead.Item("name"))
-                ABbq = IIf(IsDBNull(MyRead.GetDecimal("bbq")) = True, 0, MyRead.GetDecimal("bbq"))
-                AHarga = IIf(IsDBNull(MyRead.GetDecimal("hrg_modal")) = True, 0, MyRead.GetDecimal("hrg_modal"))
+                ABbq = If(IsDBNull(MyRead.Item("bbq")) = True, 0D, MyRead.GetDecimal("bbq"))
+                AHarga = If(IsDBNull(MyRead.Item("hrg_modal")) = True, 0D, MyRead.GetDecimal("hrg_modal"))
                 AQty = ABbq
                 ' DtSev maps a TLD number (column 0) to its unit cost (column 2). The purchase and
                 ' bonus loops look up their cost here.
@@ -119,7 +119,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 date1 = MyRead.GetDateTime("trdate")
                 aType = IIf(IsDBNull(MyRead.Item("type")) = True, "", MyRead.Item("type"))
                 aKode = IIf(IsDBNull(MyRead.Item("to_msisdn")) = True, "", MyRead.Item("to_msisdn"))
-                AQty = IIf(IsDBNull(MyRead.GetDecimal("qty")) = True, 0, MyRead.GetDecimal("qty"))
+                AQty = If(IsDBNull(MyRead.Item("qty")) = True, 0D, MyRead.GetDecimal("qty"))
                 ' Reset for every row, so a to_MSISDN with no match in DtSev still adds its
                 ' quantity but adds nothing to the value. For example, 500 units to an unmatched
                 ' number give qty +500 and value +0.
@@ -164,7 +164,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 date1 = MyRead.GetDateTime("trdate")
                 aKode = IIf(IsDBNull(MyRead.Item("to_msisdn")) = True, "", MyRead.Item("to_msisdn"))
                 AHarga = 0
-                AQty = IIf(IsDBNull(MyRead.GetDecimal("qty")) = True, 0, MyRead.GetDecimal("qty"))
+                AQty = If(IsDBNull(MyRead.Item("qty")) = True, 0D, MyRead.GetDecimal("qty"))
                 AHarga = 0
                 For Each dr1 As DataRow In DtSev.Rows
                     If aKode.Trim = dr1.Item(0).ToString.Trim Then
@@ -281,8 +281,8 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 date1 = MyRead.GetDateTime("trdate")
                 aKode = IIf(IsDBNull(MyRead.Item("to_MSISDN")) = True, "", MyRead.Item("to_MSISDN"))
                 aket1 = IIf(IsDBNull(MyRead.Item("name")) = True, "", MyRead.Item("name"))
-                AQty = IIf(IsDBNull(MyRead.GetDecimal("qty")) = True, 0, MyRead.GetDecimal("qty"))
-                AHarga = IIf(IsDBNull(MyRead.GetDecimal("hrg_modal")) = True, 0, MyRead.GetDecimal("hrg_modal"))
+                AQty = If(IsDBNull(MyRead.Item("qty")) = True, 0D, MyRead.GetDecimal("qty"))
+                AHarga = If(IsDBNull(MyRead.Item("hrg_modal")) = True, 0D, MyRead.GetDecimal("hrg_modal"))
 
                 chk = False
                 ' Rows are matched on the trimmed MSISDN. The first row seen for a number sets the
@@ -321,9 +321,9 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While MyRead.Read
                 date1 = MyRead.GetDateTime("trdate")
                 aKode = IIf(IsDBNull(MyRead.Item("to_MSISDN")) = True, "", MyRead.Item("to_MSISDN"))
-                AQty = IIf(IsDBNull(MyRead.GetDecimal("qty")) = True, 0, MyRead.GetDecimal("qty"))
+                AQty = If(IsDBNull(MyRead.Item("qty")) = True, 0D, MyRead.GetDecimal("qty"))
                 aket1 = IIf(IsDBNull(MyRead.Item("name")) = True, "", MyRead.Item("name"))
-                AHarga = IIf(IsDBNull(MyRead.GetDecimal("bayar")) = True, 0, MyRead.GetDecimal("bayar"))
+                AHarga = If(IsDBNull(MyRead.Item("bayar")) = True, 0D, MyRead.GetDecimal("bayar"))
 
                 chk = False
                 For Each dr1 As DataRow In DtSev1.Rows
@@ -413,8 +413,8 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 date1 = MyRead.GetDateTime("trdate")
                 aKode = IIf(IsDBNull(MyRead.Item("to_MSISDN")) = True, "", MyRead.Item("to_MSISDN"))
                 aket1 = IIf(IsDBNull(MyRead.Item("name")) = True, "", MyRead.Item("name"))
-                AQty = IIf(IsDBNull(MyRead.GetDecimal("qty")) = True, 0, MyRead.GetDecimal("qty"))
-                AHarga = IIf(IsDBNull(MyRead.GetDecimal("hrg_modal")) = True, 0, MyRead.GetDecimal("hrg_modal"))
+                AQty = If(IsDBNull(MyRead.Item("qty")) = True, 0D, MyRead.GetDecimal("qty"))
+                AHarga = If(IsDBNull(MyRead.Item("hrg_modal")) = True, 0D, MyRead.GetDecimal("hrg_modal"))
 
                 chk = False
                 For Each dr1 As DataRow In DtSev1.Rows
@@ -447,9 +447,9 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While MyRead.Read
                 date1 = MyRead.GetDateTime("trdate")
                 aKode = IIf(IsDBNull(MyRead.Item("to_MSISDN")) = True, "", MyRead.Item("to_MSISDN"))
-                AQty = IIf(IsDBNull(MyRead.GetDecimal("qty")) = True, 0, MyRead.GetDecimal("qty"))
+                AQty = If(IsDBNull(MyRead.Item("qty")) = True, 0D, MyRead.GetDecimal("qty"))
                 aket1 = IIf(IsDBNull(MyRead.Item("name")) = True, "", MyRead.Item("name"))
-                AHarga = IIf(IsDBNull(MyRead.GetDecimal("bayar")) = True, 0, MyRead.GetDecimal("bayar"))
+                AHarga = If(IsDBNull(MyRead.Item("bayar")) = True, 0D, MyRead.GetDecimal("bayar"))
 
                 chk = False
                 For Each dr1 As DataRow In DtSev1.Rows
