@@ -98,9 +98,9 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 RowCounter = RowCounter + 1
                 strmsisdn = IIf(IsDBNull(RsTmp!msisdn) = True, "", RsTmp!msisdn)
                 strnamesev = IIf(IsDBNull(RsTmp!name) = True, "", RsTmp!name)
-                AA = IIf(IsDBNull(RsTmp.GetDecimal("bbq")) = True, 0, RsTmp.GetDecimal("bbq"))
-                AB = IIf(IsDBNull(RsTmp.GetDecimal("bbq_rp")) = True, 0, RsTmp.GetDecimal("bbq_rp"))
-                AD = IIf(IsDBNull(RsTmp.GetDecimal("hrg_modal")) = True, 0, RsTmp.GetDecimal("hrg_modal"))
+                AA = IIf(IsDBNull(RsTmp!bbq) = True, 0, RsTmp!bbq)
+                AB = IIf(IsDBNull(RsTmp!bbq_rp) = True, 0, RsTmp!bbq_rp)
+                AD = IIf(IsDBNull(RsTmp!hrg_modal) = True, 0, RsTmp!hrg_modal)
                 ' The cost is divided by 1.1 to get the net unit cost, e.g. hrg_modal 110 gives
                 ' 100. A zero or negative cost is left as it is.
                 If AD > 0 Then
@@ -167,7 +167,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 strtype = IIf(IsDBNull(RsTmp!type) = True, "", RsTmp!type)
                 strmsisdn = IIf(IsDBNull(RsTmp!to_msisdn) = True, "", RsTmp!to_msisdn)
 
-                DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
+                DecQty = IIf(IsDBNull(RsTmp!qty) = True, 0, RsTmp!qty)
 
                 DecHarga = DecHmdl
                 ' SQL already limits rows to the period. This check also drops rows dated on or
@@ -193,7 +193,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 strmsisdn = IIf(IsDBNull(RsTmp!to_MSISDN) = True, "", RsTmp!to_MSISDN)
 
 
-                DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
+                DecQty = IIf(IsDBNull(RsTmp!qty) = True, 0, RsTmp!qty)
 
                 DecHarga = DecHmdl
 
@@ -227,7 +227,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 Dtmstdate = RsTmp.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(RsTmp!to_msisdn) = True, "", RsTmp!to_msisdn)
                 DecHarga = 0
-                DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
+                DecQty = IIf(IsDBNull(RsTmp!qty) = True, 0, RsTmp!qty)
                 DecHarga = 0
                 If CDate(Dtmstdate) < DTPTgl1.Value.Date Then
                     dQtylma = dQtylma + DecQty
@@ -274,7 +274,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 strmsisdn = IIf(IsDBNull(RsTmp!to_MSISDN) = True, "", RsTmp!to_MSISDN)
                 strusaha = IIf(IsDBNull(RsTmp!name) = True, "", RsTmp!name)
 
-                DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
+                DecQty = IIf(IsDBNull(RsTmp!qty) = True, 0, RsTmp!qty)
 
                 DecHarga = DecHmdl
 
@@ -316,7 +316,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 strmsisdn = IIf(IsDBNull(RsTmp!to_MSISDN) = True, "", RsTmp!to_MSISDN)
                 strusaha = IIf(IsDBNull(RsTmp!name) = True, "", RsTmp!name)
 
-                DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
+                DecQty = IIf(IsDBNull(RsTmp!qty) = True, 0, RsTmp!qty)
 
                 DecHarga = DecHmdl
 
@@ -356,7 +356,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 strmsisdn = IIf(IsDBNull(RsTmp!produk) = True, "", RsTmp!produk)
                 strusaha = IIf(IsDBNull(RsTmp!name) = True, "", RsTmp!name)
 
-                DecQty = IIf(IsDBNull(RsTmp.GetDecimal("rp")) = True, 0, RsTmp.GetDecimal("rp"))
+                DecQty = IIf(IsDBNull(RsTmp!rp) = True, 0, RsTmp!rp)
 
                 DecHarga = DecHmdl
 
@@ -399,7 +399,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 Dtmstdate = RsTmp.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(RsTmp!to_msisdn) = True, "", RsTmp!to_msisdn)
                 strusaha = IIf(IsDBNull(RsTmp!name) = True, "", RsTmp!name)
-                DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
+                DecQty = IIf(IsDBNull(RsTmp!qty) = True, 0, RsTmp!qty)
                 DecHarga = 0
 
                 ' The unit cost comes from DtSev. If the account is not found there, DecHarga
@@ -451,7 +451,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While RsTmp.Read
                 Dtmstdate = RsTmp.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(RsTmp!to_MSISDN) = True, "", RsTmp!to_MSISDN)
-                DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
+                DecQty = IIf(IsDBNull(RsTmp!qty) = True, 0, RsTmp!qty)
                 strusaha = IIf(IsDBNull(RsTmp!name) = True, "", RsTmp!name)
                 DecHarga = DecHmdl
 
@@ -506,7 +506,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 strmsisdn = IIf(IsDBNull(RsTmp!to_MSISDN) = True, "", RsTmp!to_MSISDN)
                 strusaha = IIf(IsDBNull(RsTmp!name) = True, "", RsTmp!name)
 
-                DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
+                DecQty = IIf(IsDBNull(RsTmp!qty) = True, 0, RsTmp!qty)
 
                 DecHarga = DecHmdl
 
@@ -543,7 +543,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While RsTmp.Read
                 Dtmstdate = RsTmp.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(RsTmp!to_MSISDN) = True, "", RsTmp!to_MSISDN)
-                DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
+                DecQty = IIf(IsDBNull(RsTmp!qty) = True, 0, RsTmp!qty)
                 strusaha = IIf(IsDBNull(RsTmp!name) = True, "", RsTmp!name)
                 DecHarga = DecHmdl
 
@@ -596,7 +596,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While RsTmp.Read
                 Dtmstdate = RsTmp.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(RsTmp!to_MSISDN) = True, "", RsTmp!to_MSISDN)
-                DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
+                DecQty = IIf(IsDBNull(RsTmp!qty) = True, 0, RsTmp!qty)
                 strusaha = IIf(IsDBNull(RsTmp!name) = True, "", RsTmp!name)
                 DecHarga = DecHmdl
 
@@ -649,7 +649,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 strmsisdn = IIf(IsDBNull(RsTmp!to_MSISDN) = True, "", RsTmp!to_MSISDN)
                 strusaha = IIf(IsDBNull(RsTmp!name) = True, "", RsTmp!name)
 
-                DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
+                DecQty = IIf(IsDBNull(RsTmp!qty) = True, 0, RsTmp!qty)
 
                 DecHarga = DecHmdl
 
@@ -687,7 +687,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While RsTmp.Read
                 Dtmstdate = RsTmp.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(RsTmp!to_MSISDN) = True, "", RsTmp!to_MSISDN)
-                DecQty = IIf(IsDBNull(RsTmp.GetDecimal("qty")) = True, 0, RsTmp.GetDecimal("qty"))
+                DecQty = IIf(IsDBNull(RsTmp!qty) = True, 0, RsTmp!qty)
                 strcd = IIf(IsDBNull(RsTmp!cd_cust) = True, "", RsTmp!cd_cust)
                 strtype = IIf(IsDBNull(RsTmp!type_cust) = True, "", RsTmp!type_cust)
 
