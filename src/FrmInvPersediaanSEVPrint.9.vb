@@ -60,8 +60,8 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 Strname = IIf(IsDBNull(dr2("name")) = True, "", dr2("name"))
                 ' bbq is taken as the opening quantity and hrg_modal as the unit cost. For
                 ' example, 1,000 at 950 gives an opening value of 950,000.
-                Stritem = IIf(IsDBNull(dr2.GetDecimal("bbq")) = True, 0, dr2.GetDecimal("bbq"))
-                d = IIf(IsDBNull(dr2.GetDecimal("hrg_modal")) = True, 0, dr2.GetDecimal("hrg_modal"))
+                Stritem = If(IsDBNull(dr2("bbq")) = True, 0D, dr2.GetDecimal("bbq"))
+                d = If(IsDBNull(dr2("hrg_modal")) = True, 0D, dr2.GetDecimal("hrg_modal"))
                 c = Stritem
 
                 ' DtSev keeps one cost row per sales number. x is still False at this point, so a
@@ -147,7 +147,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 dt1 = dr2_2a.GetDateTime("trdate")
                 Txtket = IIf(IsDBNull(dr2_2a("type")) = True, "", dr2_2a("type"))
                 CkdVSDT = IIf(IsDBNull(dr2_2a("to_msisdn")) = True, "", dr2_2a("to_msisdn"))
-                qty2 = IIf(IsDBNull(dr2_2a.GetDecimal("qty")) = True, 0, dr2_2a.GetDecimal("qty"))
+                qty2 = If(IsDBNull(dr2_2a("qty")) = True, 0D, dr2_2a.GetDecimal("qty"))
                 ' d is reset for every row so that a number missing from DtSev is valued at zero
                 ' rather than at the previous row's cost.
                 d = 0
@@ -331,7 +331,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 Strname = IIf(IsDBNull(dr2_3("name")) = True, "", dr2_3("name"))
                 strnoitem = IIf(IsDBNull(dr2_3("to_MSISDN")) = True, "", dr2_3("to_MSISDN"))
                 s = IIf(IsDBNull(dr2_3.GetDecimal("qty")) = True, 0, dr2_3.GetDecimal("qty"))
-                d = IIf(IsDBNull(dr2_3.GetDecimal("hrg_modal")) = True, 0, dr2_3.GetDecimal("hrg_modal"))
+                d = If(IsDBNull(dr2_3("hrg_modal")) = True, 0D, dr2_3.GetDecimal("hrg_modal"))
                 x = False
                 ' Rows are grouped by recipient number, with value and quantity added onto an
                 ' existing row. A new recipient gets a new row in the order it is first seen.
