@@ -20,7 +20,7 @@ Partial Public Class FrmInvQEdit
             Dim hno As Integer
             Dim Sales As String = ""
 
-            If CboSales.Text <> "" Then
+            If CboSales.Text <> "" AndAlso CboSales.ActiveRow IsNot Nothing Then
                 ' Cell 1 of the combo row is the value compared with cd_sales.
                 Sales = CboSales.ActiveRow.Cells(1).Value
             End If
@@ -154,7 +154,7 @@ Partial Public Class FrmInvQEdit
             dateto = DtpTo.Value.ToString("yyyy-MM-dd")
             Dim Sales As String = ""
 
-            If CboSales.Text <> "" Then
+            If CboSales.Text <> "" AndAlso CboSales.ActiveRow IsNot Nothing Then
                 Sales = CboSales.ActiveRow.Cells(1).Value
             End If
 
@@ -233,16 +233,16 @@ Partial Public Class FrmInvQEdit
                     ' This reads the header's type column, not type_cust.
                     CustType = IIf(IsDBNull(drd("type")), "", drd("type"))
 
-                    Qty = IIf(IsDBNull(drd.GetDecimal("qty")), 0, drd.GetDecimal("qty"))
-                    Price = IIf(IsDBNull(drd.GetDecimal("price")), 0, drd.GetDecimal("price"))
-                    Disc = IIf(IsDBNull(drd.GetDecimal("disc")), 0, drd.GetDecimal("disc"))
-                    DisPerPcs = IIf(IsDBNull(drd.GetDecimal("disca")), 0, drd.GetDecimal("disca"))
-                    HrgModal = IIf(IsDBNull(drd.GetDecimal("harga_modal")), 0, drd.GetDecimal("harga_modal"))
+                    Qty = If(IsDBNull(drd("qty")), 0D, drd.GetDecimal("qty"))
+                    Price = If(IsDBNull(drd("price")), 0D, drd.GetDecimal("price"))
+                    Disc = If(IsDBNull(drd("disc")), 0D, drd.GetDecimal("disc"))
+                    DisPerPcs = If(IsDBNull(drd("disca")), 0D, drd.GetDecimal("disca"))
+                    HrgModal = If(IsDBNull(drd("harga_modal")), 0D, drd.GetDecimal("harga_modal"))
                     InvTot = Qty * Price - DisPerPcs
 
-                    LineDtl = IIf(IsDBNull(drd.GetInt16("line")), 0, drd.GetInt16("line"))
+                    LineDtl = If(IsDBNull(drd("line")), 0, drd.GetInt16("line"))
                     Seri = IIf(IsDBNull(drd("seri")), "", drd("seri"))
-                    lineRef = IIf(IsDBNull(drd.GetInt16("line_ref")), 0, drd.GetInt16("line_ref"))
+                    lineRef = If(IsDBNull(drd("line_ref")), 0, drd.GetInt16("line_ref"))
 
                     no = no + 1
                     rowd = DTINV.NewRow
