@@ -87,7 +87,7 @@ Partial Public Class FrmInvQEdit
                 disc_type = IIf(IsDBNull(DRt.Item("disc_type")) = True, "", DRt.Item("disc_type"))
                 from_MSISDN = IIf(IsDBNull(DRt.Item("from_MSISDN")) = True, "", DRt.Item("from_MSISDN"))
                 To_MSISDN = IIf(IsDBNull(DRt.Item("to_MSISDN")) = True, "", DRt.Item("to_MSISDN"))
-                dttopup = IIf(IsDBNull(DRt.GetDateTime("dt_topup")), Now, DRt.GetDateTime("dt_topup")) 'Dt_Topup
+                dttopup = IIf(IsDBNull(DRt.Item("dt_topup")), Now, DRt.Item("dt_topup")) 'Dt_Topup
                 hour_topup = IIf(IsDBNull(DRt.Item("hour_topup")) = True, "", DRt.Item("hour_topup"))
                 noref = IIf(IsDBNull(DRt.Item("noref")) = True, "", DRt.Item("noref"))
                 qty = IIf(IsDBNull(DRt.GetDecimal("qty")), 0, DRt.GetDecimal("qty")) 'qty
@@ -139,7 +139,7 @@ Partial Public Class FrmInvQEdit
                 row.Item(20) = topup_type
                 row.Item(21) = hour_topup
                 row.Item(22) = bayar
-                row.Item(23) = IIf(IsDBNull(DRt.GetDecimal("harga_modal")), 0, DRt.GetDecimal("harga_modal"))
+                row.Item(23) = IIf(IsDBNull(DRt.Item("harga_modal")), 0, DRt.Item("harga_modal"))
 
 
                 DTSEV.Rows.Add(row)
