@@ -82,6 +82,8 @@ Partial Public Class FrmInvQEdit
 
             Catch ex As Exception
                 MessageBox.Show("error " & ex.Message)
+                Strtrnoerr = StrTrno
+                StrTrno = ""
 
             End Try
             con.Close()
@@ -230,22 +232,22 @@ Partial Public Class FrmInvQEdit
                                     MySql = "UPDATE `trdinvfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "'," & MySql & " WHERE `branch`='" & strgbra & "' AND `trno`=@invno AND `line`=@line; "
                                     StrtrnoDel = MySql
                                     If decTotalAmt <> 0 Then
-                                        MySql = "UPDATE `trhinvfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`tagihan`=`tagihan`+" & decTotalAmt & ",`pay_cash`=`pay_cash`+" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trno`=@invno; "
+                                        MySql = "UPDATE `trhinvfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`tagihan`=`tagihan`+@amt,`pay_cash`=`pay_cash`+@amt WHERE `branch`='" & strgbra & "' AND `trno`=@invno; "
                                         StrtrnoDel = StrtrnoDel & MySql
                                         ' LIMIT 1 adjusts only one receivable row even when
                                         ' several match the invoice.
-                                        MySql = "UPDATE `trdarfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`pembayaran`=`pembayaran`+" & decTotalAmt & ",`cash`=`cash`+" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `inv_no`=@invno AND `inv_cons`='" & strinvcons & "' LIMIT 1; "
+                                        MySql = "UPDATE `trdarfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`pembayaran`=`pembayaran`+@amt,`cash`=`cash`+@amt WHERE `branch`='" & strgbra & "' AND `inv_no`=@invno AND `inv_cons`='" & strinvcons & "' LIMIT 1; "
                                         StrtrnoDel = StrtrnoDel & MySql
-                                        MySql = "UPDATE `trharfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`penerimaan`=`penerimaan`+" & decTotalAmt & ",`cash`=`cash`+" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trno`='" & _
+                                        MySql = "UPDATE `trharfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`penerimaan`=`penerimaan`+@amt,`cash`=`cash`+@amt WHERE `branch`='" & strgbra & "' AND `trno`='" & _
                                          trno & "'; "
                                         StrtrnoDel = StrtrnoDel & MySql
                                         ' Deposit totals are touched only when the invoice date
                                         ' was read.
                                         If sDate <> "" Then
-                                            MySql = "UPDATE `trdsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`+" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trdate`='" & sDate & "'; "
+                                            MySql = "UPDATE `trdsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`+@amt WHERE `branch`='" & strgbra & "' AND `trdate`='" & sDate & "'; "
                                             StrtrnoDel = StrtrnoDel & MySql
                                             If trnosbk > 0 Then
-                                                MySql = "UPDATE `trhsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`+" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trno`='" & _
+                                                MySql = "UPDATE `trhsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`+@amt WHERE `branch`='" & strgbra & "' AND `trno`='" & _
                                                 trnosbk & "'; "
                                                 StrtrnoDel = StrtrnoDel & MySql
                                             End If
@@ -261,6 +263,7 @@ Partial Public Class FrmInvQEdit
                                     cmd.Parameters.AddWithValue("@disc", dRow(6))
                                     cmd.Parameters.AddWithValue("@disca", dRow(7))
                                     cmd.Parameters.AddWithValue("@harga_modal", dRow(26))
+                                    cmd.Parameters.AddWithValue("@amt", decTotalAmt)
                                     ' A failure here is caught per row, so the remaining rows are
                                     ' still processed.
                                     cmd.ExecuteNonQuery()
@@ -286,18 +289,18 @@ Partial Public Class FrmInvQEdit
                                 ' For example, a line of 100 lowers tagihan, pay_cash, pembayaran,
                                 ' cash, penerimaan and setoran by 100.
                                 decTotalAmt = dRow(25)
-                                MySql = "UPDATE `trhinvfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`tagihan`=`tagihan`-" & decTotalAmt & ",`pay_cash`=`pay_cash`-" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trno`=@invno; "
+                                MySql = "UPDATE `trhinvfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`tagihan`=`tagihan`-@amt,`pay_cash`=`pay_cash`-@amt WHERE `branch`='" & strgbra & "' AND `trno`=@invno; "
                                 StrtrnoDel = StrtrnoDel & MySql
-                                MySql = "UPDATE `trdarfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`pembayaran`=`pembayaran`-" & decTotalAmt & ",`cash`=`cash`-" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `inv_no`=@invno AND `inv_cons`='" & strinvcons & "' LIMIT 1; "
+                                MySql = "UPDATE `trdarfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`pembayaran`=`pembayaran`-@amt,`cash`=`cash`-@amt WHERE `branch`='" & strgbra & "' AND `inv_no`=@invno AND `inv_cons`='" & strinvcons & "' LIMIT 1; "
                                 StrtrnoDel = StrtrnoDel & MySql
-                                MySql = "UPDATE `trharfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`penerimaan`=`penerimaan`-" & decTotalAmt & ",`cash`=`cash`-" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trno`='" & _
+                                MySql = "UPDATE `trharfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`penerimaan`=`penerimaan`-@amt,`cash`=`cash`-@amt WHERE `branch`='" & strgbra & "' AND `trno`='" & _
                                        trno & "'; "
                                 StrtrnoDel = StrtrnoDel & MySql
                                 If sDate <> "" Then
-                                    MySql = "UPDATE `trdsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`-" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trdate`='" & sDate & "'; "
+                                    MySql = "UPDATE `trdsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`-@amt WHERE `branch`='" & strgbra & "' AND `trdate`='" & sDate & "'; "
                                     StrtrnoDel = StrtrnoDel & MySql
                                     If trnosbk > 0 Then
-                                        MySql = "UPDATE `trhsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`-" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trno`='" & _
+                                        MySql = "UPDATE `trhsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`-@amt WHERE `branch`='" & strgbra & "' AND `trno`='" & _
                                         trnosbk & "'; "
                                         StrtrnoDel = StrtrnoDel & MySql
                                     End If
@@ -306,6 +309,7 @@ Partial Public Class FrmInvQEdit
                                 cmd = New MySqlCommand(StrtrnoDel, Con)
                                 cmd.Parameters.AddWithValue("@invno", dRow(18).ToString)
                                 cmd.Parameters.AddWithValue("@line", dRow(13).ToString)
+                                cmd.Parameters.AddWithValue("@amt", decTotalAmt)
                                 cmd.ExecuteNonQuery()
                                 If strtrnocrdel = "" Then
                                     strtrnocrdel = dRow(18).ToString & " (" & dRow(1).ToString & ")"
