@@ -149,6 +149,7 @@ Partial Public Class FrmInvQEdit
                             End If
 
                             If MySql.Trim <> "" Then
+                                Dim trx1 As MySqlTransaction = Nothing
                                 Try
                                     MySql = "UPDATE `trdinvfb` SET `user_update`=@usr,`grpu`=@grp," + MySql + " WHERE `branch`=@branch AND `trno`=@trno AND `line`=@line; "
                                     QSQL = MySql
@@ -180,7 +181,9 @@ Partial Public Class FrmInvQEdit
                                     ' All statements run as one command that shares one parameter
                                     ' set. Each parameter is added even if the batch never uses
                                     ' it, because the batch differs with selisih, stdt and strtop.
+                                    trx1 = acon.BeginTransaction()
                                     Dim cmdtmp As New MySqlCommand(QSQL, acon)
+                                    cmdtmp.Transaction = trx1
                                     cmdtmp.Parameters.AddWithValue("@usr", strusr)
                                     cmdtmp.Parameters.AddWithValue("@grp", strgrp)
                                     cmdtmp.Parameters.AddWithValue("@branch", strgbra)
@@ -200,6 +203,8 @@ Partial Public Class FrmInvQEdit
                                     cmdtmp.Parameters.AddWithValue("@bayar", dr(8))
                                     cmdtmp.Parameters.AddWithValue("@hargamodal", dr(23))
                                     cmdtmp.ExecuteNonQuery()
+                                    trx1.Commit()
+                                    trx1 = Nothing
                                     If QBB = "" Then
                                         QBB = dr(15).ToString + " (" + dr(1).ToString + ")"
                                     Else
@@ -209,6 +214,12 @@ Partial Public Class FrmInvQEdit
                                     ' An edit failure shows the error and is listed as "/ edit". A
                                     ' delete failure is only listed as "/ hapus", with no message
                                     ' shown.
+                                    If trx1 IsNot Nothing Then
+                                        Try
+                                            trx1.Rollback()
+                                        Catch
+                                        End Try
+                                    End If
                                     MessageBox.Show(ex.Message)
                                     If QDD = "" Then
                                         QDD = dr(15).ToString + " (" + dr(1).ToString + " / edit)"
@@ -218,6 +229,7 @@ Partial Public Class FrmInvQEdit
                                 End Try
                             End If
                         Case 2
+                            Dim trx2 As MySqlTransaction = Nothing
                             Try
                                 MySql = "DELETE FROM trdinvfb WHERE `branch`=@branch AND `trno`=@trno AND `line`=@line; "
                                 QSQL = MySql
@@ -242,7 +254,9 @@ Partial Public Class FrmInvQEdit
                                         QSQL = QSQL + MySql
                                     End If
                                 End If
+                                trx2 = acon.BeginTransaction()
                                 Dim cmdtmp2 As New MySqlCommand(QSQL, acon)
+                                cmdtmp2.Transaction = trx2
                                 cmdtmp2.Parameters.AddWithValue("@usr", strusr)
                                 cmdtmp2.Parameters.AddWithValue("@grp", strgrp)
                                 cmdtmp2.Parameters.AddWithValue("@branch", strgbra)
@@ -254,12 +268,15 @@ Partial Public Class FrmInvQEdit
                                 cmdtmp2.Parameters.AddWithValue("@stdt", stdt)
                                 cmdtmp2.Parameters.AddWithValue("@strtop", strtop.ToString)
                                 cmdtmp2.ExecuteNonQuery()
+                                trx2.Commit()
+                                trx2 = Nothing
                                 If QCC = "" Then
                                     QCC = dr(15).ToString + " (" + dr(1).ToString + ")"
                                 Else
                                     QCC = QCC + " , " + dr(15).ToString + " (" + dr(1).ToString + ")"
                                 End If
                             Catch ex As Exception
+                                If trx2 IsNot Nothing Then trx2.Rollback()
 
                                 If QDD = "" Then
                                     QDD = dr(15).ToString + " (" + dr(1).ToString + " / hapus )"
