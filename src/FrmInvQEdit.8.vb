@@ -185,7 +185,7 @@ Partial Public Class FrmInvQEdit
                         NStok = NorneMexT.F_stok(GridInv.ActiveRow.Cells(2).Value, GridInv.ActiveRow.Cells(9).Value, GridInv.ActiveRow.Cells(14).Value)
                         If (GridInv.ActiveRow.Cells(4).Value - GridInv.ActiveRow.Cells(16).Value) > NStok Then
                             GridInv.ActiveRow.Cells(4).Value = GridInv.ActiveRow.Cells(16).Value
-                            MessageBox.Show(" Stok hanya tinggal " & GridInv.ActiveRow.Cells(4).Value)
+                            MessageBox.Show(" Stok hanya tinggal " & NStok)
                         End If
                     End If
             End Select
@@ -219,7 +219,7 @@ Partial Public Class FrmInvQEdit
             Case "discp"
                 GridInv.ActiveRow.Cells(7).Value = GridInv.ActiveRow.Cells(5).Value * (GridInv.ActiveRow.Cells(6).Value / 100)
             Case "disct"
-                If GridInv.ActiveRow.Cells(7).Value > 0 Then
+                If GridInv.ActiveRow.Cells(7).Value > 0 And GridInv.ActiveRow.Cells(5).Value > 0 Then
                     ' Percent derived back from the amount, e.g. 1500 / 30000 × 100 = 5.
                     GridInv.ActiveRow.Cells(6).Value = (GridInv.ActiveRow.Cells(7).Value / GridInv.ActiveRow.Cells(5).Value) * 100
                 Else
@@ -254,8 +254,8 @@ Partial Public Class FrmInvQEdit
             ComA.Parameters.AddWithValue("@qty", CStr(decqty))
             DR = ComA.ExecuteReader
             While DR.Read
-                dechrg_jual = IIf(IsDBNull(DR.GetDecimal("hrg_jual")), 0, DR.GetDecimal("hrg_jual"))
-                dectpup = IIf(IsDBNull(DR.GetDecimal("topup")), 0, DR.GetDecimal("topup"))
+                dechrg_jual = If(IsDBNull(DR("hrg_jual")), 0D, DR.GetDecimal("hrg_jual"))
+                dectpup = If(IsDBNull(DR("topup")), 0D, DR.GetDecimal("topup"))
                 Exit While
             End While
             DR.Close()
@@ -267,8 +267,8 @@ Partial Public Class FrmInvQEdit
                 ComA.Parameters.AddWithValue("@qty", CStr(decqty))
                 DR = ComA.ExecuteReader
                 While DR.Read
-                    dechrg_jual = IIf(IsDBNull(DR.GetDecimal("hrg_jual")), 0, DR.GetDecimal("hrg_jual"))
-                    dectpup = IIf(IsDBNull(DR.GetDecimal("topup")), 0, DR.GetDecimal("topup"))
+                    dechrg_jual = If(IsDBNull(DR("hrg_jual")), 0D, DR.GetDecimal("hrg_jual"))
+                    dectpup = If(IsDBNull(DR("topup")), 0D, DR.GetDecimal("topup"))
                     Exit While
                 End While
                 DR.Close()
