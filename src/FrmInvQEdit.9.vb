@@ -51,7 +51,7 @@ Partial Public Class FrmInvQEdit
                 End If
 
             Case "disct"
-                If GridInvS.ActiveRow.Cells(5).Value > 0 And GridInvS.ActiveRow.Cells(7).Value > 0 Then
+                If GridInvS.ActiveRow.Cells(5).Value > 0 And GridInvS.ActiveRow.Cells(7).Value > 0 And (GridInvS.ActiveRow.Cells(17).Text.ToLower <> "pulsa" OrElse GridInvS.ActiveRow.Cells(8).Value > 0) Then
                     If GridInvS.ActiveRow.Cells(17).Text.ToLower = "pulsa" Then
                         ' The percent is taken from the net for pulsa and from the face for tunai,
                         ' to match how the discount amount is computed.
