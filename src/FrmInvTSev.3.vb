@@ -126,6 +126,8 @@ Partial Public Class FrmInvTSev
         If m_objComport.LastError() <> 0 Then
 
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Open failed, Error : " & m_objComport.GetErrorDescription(m_objComport.LastError) & vbCrLf)
+            BtnRefresh.Enabled = True
+            Exit Sub
         Else
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Open: SUCCESS" & vbCrLf)
         End If
@@ -141,9 +143,9 @@ Partial Public Class FrmInvTSev
         PBar.Value = 80
         ModemWait("at+stsf=1", "OK", "ERROR", False, BooStatus)
         Dim strtnd As String = ""
-        Do While strtnd.Contains("OK")
+        Do
             strtnd = ModemWait("at+cnmi=2,2,2,1,1", "OK", "ERROR", False, BooStatus)
-        Loop
+        Loop While strtnd.Contains("ERROR")
         PBar.Value = 100
         ModemWait("at+csmp=0,0,0,0", "OK", "ERROR", False, BooStatus)
         System.Threading.Thread.Sleep(intdelay_after_init)
