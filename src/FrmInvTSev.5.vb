@@ -30,6 +30,7 @@ Partial Public Class FrmInvTSev
         BtnRefresh.Enabled = False
 
         DisBut()
+        Try
         Dim isireg5k As Integer
         Dim isireg10k As Integer
         Dim isireg20k As Integer
@@ -1040,8 +1041,8 @@ Partial Public Class FrmInvTSev
                 Catch ex As Exception
                 End Try
 
-                ' In this section s10 is set only in the timeout branch, so it keeps whatever
-                ' value it had before for the other results.
+                ' s10 holds the trimmed reply text, replaced below for a timeout result.
+                s10 = s9
                 boosimg5 = True
                 If s9.Contains("SUKSES") Then
                     stat = "S"
@@ -1074,12 +1075,14 @@ Partial Public Class FrmInvTSev
                 Updatedatabase(intrx, strhp, "G", stat, s10, s8)
             End If
         End If
-        ' This is reached only when no section left early. The closing message appears even if
-        ' some sections ended as "G".
+        ' The buttons are re-enabled on every exit. The closing message is reached only when no
+        ' section left early, and appears even if some sections ended as "G".
+        Finally
         EnaBut()
         BtnRefresh.Enabled = True
         timer1.Enabled = False
         BooTopup = False
+        End Try
         MessageBox.Show("Transfer Selesai")
     End Sub
 End Class
