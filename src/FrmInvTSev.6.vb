@@ -25,6 +25,7 @@ Partial Public Class FrmInvTSev
 
         BtnRefresh.Enabled = False
         DisBut()
+        Try
         Dim Strsumm, Strtrans, Strnoref, strnosms As String
         Dim IntPd50, IntPd1, IntPd5, IntPdser, IntPr, intpd10 As Integer
         Dim intbig, inttimeaddon As Integer
@@ -331,8 +332,10 @@ Partial Public Class FrmInvTSev
             ' Slashes in the reference are turned into dashes before it is stored.
             Updatedatabase1(intrx, strhp, Strsumm, Strnoref.Replace("/", "-"), strnosms)
         End If
+        Finally
         EnaBut()
         BtnRefresh.Enabled = True
+        End Try
         timer1.Enabled = False
         BooTopup = False
         MessageBox.Show("Transfer Selesai")
