@@ -142,10 +142,10 @@ Partial Public Class FrmInvTSev
         If GridInv.Rows.Count > 0 AndAlso GridInv.ActiveRow IsNot Nothing AndAlso GridInv.ActiveRow.Cells(7).Text.Trim.ToUpper = "PENDING" Then
             If MessageBox.Show("Anda yakin mau SUKSESIN Inv No. " & GridInv.ActiveRow.Cells(1).Value & " ?", "SUKSESIN No. Inv dari Status PENDING", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
 
-                ' Every pending grid row of the invoice turns Sukses, but the database update
-                ' matches only the active row's MSISDN.
+                ' Every pending grid row of the invoice with the active row's MSISDN turns Sukses,
+                ' matching the database update.
                 For Each rowsd As UltraGridRow In GridInv.Rows
-                    If rowsd.Cells(1).Value = GridInv.ActiveRow.Cells(1).Value And rowsd.Cells(7).Text.Trim.ToUpper = "PENDING" Then
+                    If rowsd.Cells(1).Value = GridInv.ActiveRow.Cells(1).Value And rowsd.Cells(3).Text.Trim = GridInv.ActiveRow.Cells(3).Text.Trim And rowsd.Cells(7).Text.Trim.ToUpper = "PENDING" Then
                         rowsd.Cells(7).Value = "Sukses"
                     End If
                 Next
@@ -154,7 +154,7 @@ Partial Public Class FrmInvTSev
                 Try
                     conn.Open()
                     mySQL = " Update `trdinvfc` set `user_update`=@usr,`grpu`=@grp,`hour_topup`=@hour," & _
-                        "`dt_topup`=@dt,`Status_topup`='S' where `branch`=@branch and trno=@trno and `to_MSISDN`=@msisdn "
+                        "`dt_topup`=@dt,`Status_topup`='S' where `branch`=@branch and trno=@trno and `to_MSISDN`=@msisdn and `Status_topup`='P' "
                     If mySQL.Trim <> "" Then
                         Dim query As New MySqlCommand(mySQL, conn)
                         query.Parameters.AddWithValue("@usr", strusr)
