@@ -175,7 +175,7 @@ Partial Public Class FrmJualHarian
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         ' This sits outside the Try, so totals refresh even when a check throws.
@@ -207,7 +207,7 @@ Partial Public Class FrmJualHarian
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -216,10 +216,11 @@ Partial Public Class FrmJualHarian
     End Sub
 
     Sub PValStok2()
+        Dim mykey As String = ""
         Try
             ' The tab key is a string compared with numbers, so it is converted to a number. A
             ' non-numeric key throws, the exception is caught and nothing is checked.
-            Dim mykey As String = TabCtrl.ActiveTab.Key
+            mykey = TabCtrl.ActiveTab.Key
             Select Case mykey
                 Case 2
                     GridMinta1.UpdateData()
@@ -252,8 +253,8 @@ Partial Public Class FrmJualHarian
                             End If
                         End If
                     End If
-                    ' This is inside the Try, so totals refresh only when the checks finish
-                    ' without an exception.
+                    ' This is inside the Try. When a check throws, the Catch refreshes the
+                    ' totals instead.
                     P_total("minta1")
                 Case 3
                     GridMinta2.UpdateData()
@@ -282,12 +283,18 @@ Partial Public Class FrmJualHarian
                             End If
                         End If
                     End If
-                    ' This is inside the Try, so totals refresh only when the checks finish
-                    ' without an exception.
+                    ' This is inside the Try. When a check throws, the Catch refreshes the
+                    ' totals instead.
                     P_total("minta2")
             End Select
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
+            Select Case mykey
+                Case "2"
+                    P_total("minta1")
+                Case "3"
+                    P_total("minta2")
+            End Select
         End Try
     End Sub
 
