@@ -204,16 +204,17 @@ Partial Public Class FrmJualHarian
                             SendKeys.Send("{F2}")
                         End If
                 End Select
-            Case Else
-                ' KeyDown fires before the key's character reaches the box, so this compares the
-                ' text as it was before the current keystroke.
-                If TBoxKet.Text <> OldStrKet Then
-                    If intCreate = 1 And boobaru = True Or intEdit = 1 And boobaru = False And OldStrdst <> "006" Then
-                        TBarM.Tools(1).SharedProps.Enabled = True
-                    End If
-                End If
         End Select
       
+    End Sub
+
+    Private Sub TBoxKet_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxKet.KeyUp
+        ' KeyUp fires after the key's character reaches the box, so this sees the current text.
+        If TBoxKet.Text <> OldStrKet Then
+            If intCreate = 1 And boobaru = True Or intEdit = 1 And boobaru = False And OldStrdst <> "006" Then
+                TBarM.Tools(1).SharedProps.Enabled = True
+            End If
+        End If
     End Sub
 
 End Class
