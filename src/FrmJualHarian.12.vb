@@ -34,6 +34,7 @@ Partial Public Class FrmJualHarian
         ' field checks.
         If objtra.F_Period(DTpTgl.Value) <> "O" Then
             MessageBox.Show("Periode tgl " & DTpTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         ' The day-closing check is skipped entirely when BooPOSEdit is True. A result of 1 from
@@ -42,6 +43,7 @@ Partial Public Class FrmJualHarian
             inte = objtra.F_edit(DTpTgl.Value)
             If BooPOSEdit = False And inte = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTpTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
         End If
@@ -78,6 +80,7 @@ Partial Public Class FrmJualHarian
             End If
         End If
         If boocancel = True Then
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         ' Commits pending cell edits to the bound tables, so the last edited cell is included when
@@ -125,6 +128,8 @@ Partial Public Class FrmJualHarian
                 IntNo = objtra.F_Generate(strgbra, strformcode)
                 If IntNo = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    objcon.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
