@@ -10,12 +10,14 @@ Partial Public Class FrmJualHarian
         Me.Cursor = Cursors.WaitCursor
         Dim kosong As Boolean = False
         Dim er1 As New ObteNiaTra
+        Dim trans As MySqlTransaction = Nothing
         ' The closing-date check runs only when BooPOSEdit is False. F_edit returning 1 means the
         ' date is closed and nothing is saved.
         If BooPOSEdit = False Then
             Dim cekerr As Integer = (er1.F_edit(DTpTgl.Value))
             If BooPOSEdit = False And cekerr = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTpTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
         End If
@@ -40,6 +42,7 @@ Partial Public Class FrmJualHarian
                 End If
             End If
         End If
+        If kosong Then Me.Cursor = Cursors.Default
         If kosong Then Exit Sub
         Dim conn As New MySqlConnection
         conn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
@@ -54,6 +57,7 @@ Partial Public Class FrmJualHarian
             Dim qty_sisa As Short
             Dim urutd As Short
             conn.Open()
+            trans = conn.BeginTransaction()
             ' A blank or non-numeric order number throws here. The Catch then shows the error and
             ' no row is written.
             nomerd = Integer.Parse(Me.TBoxNo.Text)
@@ -152,6 +156,7 @@ Partial Public Class FrmJualHarian
 
                 End If
             Next
+            trans.Commit()
             ' The rows loop has no delete branch, so with "D" it writes the same edits as a save
             ' and only the message differs.
             If strstat = "D" Then
@@ -161,10 +166,11 @@ Partial Public Class FrmJualHarian
             End If
 
         Catch ex As Exception
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
             MessageBox.Show("Error code: " & ex.Message.ToString)
         End Try
         ' Closing sits after Try/Catch so the connection is closed on both success and error. Rows
-        ' written before an exception are not rolled back.
+        ' written before an exception are rolled back.
         conn.Close()
 
         Me.Cursor = Cursors.Default
@@ -352,12 +358,14 @@ Partial Public Class FrmJualHarian
     Private Sub BtnSisaStok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSisaStok.Click
         Dim er1 As New ObteNiaTra
         Dim nomer As Integer
+        Dim trans As MySqlTransaction = Nothing
         Dim conn As New MySqlConnection
         conn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         mySQL = ""
         Try
             Dim DReader As MySqlDataReader
             conn.Open()
+            trans = conn.BeginTransaction()
             nomer = Integer.Parse(Me.TBoxNo.Text.Trim)
             mySQL = ""
             ' The header is marked first, with dst '006', and stamps the current user as the one
@@ -418,12 +426,14 @@ Partial Public Class FrmJualHarian
                 myCommand = New MySqlCommand(RBoxstock.Text, conn)
                 myCommand.Parameters.AddWithValue("@bra", strgbra)
                 myCommand.Parameters.AddRange(stockParams.ToArray())
-                DReader = myCommand.ExecuteReader()
+                myCommand.ExecuteNonQuery()
             End If
+            trans.Commit()
             MessageBox.Show(Me.TBoxCons.Text.Trim & "." & nomer & " telah disimpan (Tarik Sisa Stok)")
 
 
         Catch ex As Exception
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
             MessageBox.Show("Error code: " & ex.Message.ToString)
         End Try
         conn.Close()
