@@ -34,6 +34,7 @@ Partial Public Class FrmJualHarian
                 If NorneMexMod.mybrw1 <> "" Then
                     myvar2 = NorneMexMod.mybrw1
                 End If
+                frmbrw.Dispose()
             Case "trnoxx"
                 Dim frmbrw As New FrmBrowse
                 Dim i As Int32
@@ -69,7 +70,7 @@ Partial Public Class FrmJualHarian
                             StrName = "Tgl Permintaan"
                         Case "sales"
                             StrName = "Salesman/Outlet"
-                        Case "remarks"
+                        Case "remarks", "Remarks"
                             StrName = "Keterangan"
                     End Select
                     ' Renames by position. s starts at 0 and advances once per column, so it stays
@@ -93,23 +94,22 @@ Partial Public Class FrmJualHarian
                         rowHeader.CellAppearance.BackGradientStyle = Infragistics.Win.GradientStyle.None
                     End If
 
-                    ' Column 4 holds type_sales. Type "4" is looked up in column 0 of DtSales and
-                    ' replaced by that row's column 1. Type "1" is looked up in column 1 of DtBra
-                    ' and replaced by that row's column 0. Only the first match is used, and no
-                    ' match leaves the text as read. Each table must be filled before a row of its
-                    ' type appears.
+                    ' Column 4 holds type_sales. For type "4" the code in column 2 is looked up in
+                    ' column 1 of DtSales, for type "1" in column 1 of DtBra, and replaced by that
+                    ' row's name in column 0. Only the first match is used, and no match leaves the
+                    ' text as read. Each table must be filled before a row of its type appears.
                     Select Case rowHeader.Cells(4).Text
                         Case "4"
                             For icol = 0 To DtSales.Rows.Count - 1
-                                If rowHeader.Cells(4).Text.Trim = DtSales.Rows(icol).Item(0).ToString.Trim Then
-                                    rowHeader.Cells(4).Value = DtSales.Rows(icol).Item(1)
+                                If rowHeader.Cells(2).Text.Trim = DtSales.Rows(icol).Item(1).ToString.Trim Then
+                                    rowHeader.Cells(2).Value = DtSales.Rows(icol).Item(0)
                                     Exit For
                                 End If
                             Next icol
                         Case "1"
                             For icol = 0 To DtBra.Rows.Count - 1
-                                If rowHeader.Cells(4).Text.Trim = DtBra.Rows(icol).Item(1).ToString.Trim Then
-                                    rowHeader.Cells(4).Value = DtBra.Rows(icol).Item(0)
+                                If rowHeader.Cells(2).Text.Trim = DtBra.Rows(icol).Item(1).ToString.Trim Then
+                                    rowHeader.Cells(2).Value = DtBra.Rows(icol).Item(0)
                                     Exit For
                                 End If
                             Next icol
@@ -139,6 +139,7 @@ Partial Public Class FrmJualHarian
                 If NorneMexMod.mybrw1 <> "" Then
                     myvar2 = NorneMexMod.mybrw1
                 End If
+                frmbrw.Dispose()
             Case "produk"
                 ' Set after the reset at the top, so only this lookup carries this value in the
                 ' shared field.
@@ -201,6 +202,7 @@ Partial Public Class FrmJualHarian
                 If NorneMexMod.mybrw1 <> "" Then
                     myvar2 = NorneMexMod.mybrw1
                 End If
+                frmbrw.Dispose()
             Case "colli", "lokasi"
                 ' Set after the reset at the top, so only this lookup carries these values in the
                 ' shared fields.
@@ -321,6 +323,7 @@ Partial Public Class FrmJualHarian
                 If NorneMexMod.mybrw1 <> "" Then
                     myvar2 = NorneMexMod.mybrw1
                 End If
+                frmbrw.Dispose()
             Case "stok"
                 Dim frmbrw As New FrmBrowse
                 Dim i As Int32
@@ -396,6 +399,7 @@ Partial Public Class FrmJualHarian
                 ' The pick from this list is not copied into myvar2, so the caller gets myvar2
                 ' back unchanged.
                 frmbrw.ShowDialog()
+                frmbrw.Dispose()
 
         End Select
 
