@@ -71,14 +71,14 @@ Partial Public Class FrmJualHarian
                 ' check further down therefore sees the database value, or "" if it is null.
                 OldStrdst = "006"
                 OldStrNo = strtrno
-                OldDTPTgl = IIf(IsDBNull(MyDR2.GetDateTime("trdate")), Now(), MyDR2.GetDateTime("trdate"))
+                OldDTPTgl = IIf(IsDBNull(MyDR2("trdate")), Now(), MyDR2("trdate"))
                 strtipesales = IIf(IsDBNull(MyDR2("type_sales")), "", MyDR2("type_sales"))
                 OldStrSales = IIf(IsDBNull(MyDR2("sales")), "", MyDR2("sales"))
                 OldStrKet = IIf(IsDBNull(MyDR2("remarks")), "", MyDR2("remarks"))
 
                 CboSales.Text = OldStrSales
-                CEdtBayarS.Value = IIf(IsDBNull(MyDR2.GetDecimal("total_jual_sev")), "", MyDR2.GetDecimal("total_jual_sev"))
-                CEdtBayarF.Value = IIf(IsDBNull(MyDR2.GetDecimal("total_jual_fisik")), "", MyDR2.GetDecimal("total_jual_fisik"))
+                CEdtBayarS.Value = IIf(IsDBNull(MyDR2("total_jual_sev")), 0, MyDR2("total_jual_sev"))
+                CEdtBayarF.Value = IIf(IsDBNull(MyDR2("total_jual_fisik")), 0, MyDR2("total_jual_fisik"))
 
                 strkas = IIf(IsDBNull(MyDR2("user_terima_sisa")), "", MyDR2("user_terima_sisa"))
                 If strkas.Trim <> "" Then
@@ -142,12 +142,12 @@ Partial Public Class FrmJualHarian
                     strdesc = IIf(IsDBNull(MyDR2("desc")), "", MyDR2("desc"))
                     strsat = IIf(IsDBNull(MyDR2("colli")), "", MyDR2("colli"))
                     strloc = IIf(IsDBNull(MyDR2("location")), "", MyDR2("location"))
-                    dec1sa = IIf(IsDBNull(MyDR2.GetDecimal("saldo_awal")), 0, MyDR2.GetDecimal("saldo_awal"))
-                    dec2trk = IIf(IsDBNull(MyDR2.GetDecimal("tarik")), 0, MyDR2.GetDecimal("tarik"))
-                    dec3minta1 = IIf(IsDBNull(MyDR2.GetDecimal("minta1")), 0, MyDR2.GetDecimal("minta1"))
-                    dec4minta2 = IIf(IsDBNull(MyDR2.GetDecimal("minta2")), 0, MyDR2.GetDecimal("minta2"))
-                    dec0jual = IIf(IsDBNull(MyDR2.GetDecimal("jual")), 0, MyDR2.GetDecimal("jual"))
-                    intline = IIf(IsDBNull(MyDR2.GetInt16("line")), 0, MyDR2.GetInt16("line"))
+                    dec1sa = IIf(IsDBNull(MyDR2("saldo_awal")), 0, MyDR2("saldo_awal"))
+                    dec2trk = IIf(IsDBNull(MyDR2("tarik")), 0, MyDR2("tarik"))
+                    dec3minta1 = IIf(IsDBNull(MyDR2("minta1")), 0, MyDR2("minta1"))
+                    dec4minta2 = IIf(IsDBNull(MyDR2("minta2")), 0, MyDR2("minta2"))
+                    dec0jual = IIf(IsDBNull(MyDR2("jual")), 0, MyDR2("jual"))
+                    intline = IIf(IsDBNull(MyDR2("line")), 0, MyDR2("line"))
                     strVoucherNo = IIf(IsDBNull(MyDR2("seri")), "", MyDR2("seri"))
 
                     decjml = dec1sa + dec3minta1 + dec4minta2
