@@ -296,13 +296,15 @@ Partial Public Class FrmJualHarian
         myCommand = New MySqlCommand(mySQL, sqlConn)
         sqlConn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         mySQL = ""
+        Dim trans As MySqlTransaction = Nothing
         Try
             sqlConn.Open()
+            trans = sqlConn.BeginTransaction()
 
             ' The branch's whole grouping is deleted and rebuilt from the tree, so the tree must
             ' hold every group and product to keep. An empty tree leaves the branch with no rows.
             mySQL = "DELETE FROM `trdppjfb` WHERE `branch`=@branch"
-            myCommand = New MySqlCommand(mySQL, sqlConn)
+            myCommand = New MySqlCommand(mySQL, sqlConn, trans)
             myCommand.Parameters.AddWithValue("@branch", strgbra)
             myCommand.ExecuteNonQuery()
 
@@ -315,7 +317,7 @@ Partial Public Class FrmJualHarian
                     ' of a group.
                     mySQL = "INSERT INTO `trdppjfb`(`user_edit`,`grpe`,`branch`,`name`)"
                     mySQL = mySQL & " VALUES(@user_edit,@grpe,@branch,@name)"
-                    myCommand = New MySqlCommand(mySQL, sqlConn)
+                    myCommand = New MySqlCommand(mySQL, sqlConn, trans)
                     myCommand.Parameters.AddWithValue("@user_edit", strusr)
                     myCommand.Parameters.AddWithValue("@grpe", strgrp)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -329,7 +331,7 @@ Partial Public Class FrmJualHarian
 
                             mySQL = "INSERT INTO `trdppjfb`(`user_edit`,`grpe`,`branch`,`name`,`product`)"
                             mySQL = mySQL & " VALUES(@user_edit,@grpe,@branch,@name,@product)"
-                            myCommand = New MySqlCommand(mySQL, sqlConn)
+                            myCommand = New MySqlCommand(mySQL, sqlConn, trans)
                             myCommand.Parameters.AddWithValue("@user_edit", strusr)
                             myCommand.Parameters.AddWithValue("@grpe", strgrp)
                             myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -342,10 +344,17 @@ Partial Public Class FrmJualHarian
                     End If
                 Next
             End If
+            trans.Commit()
             MessageBox.Show("Data Kelompok Produk telah di simpan")
             ' The entry grids are reloaded so they follow the saved grouping.
             PTampilItemRec()
         Catch ex As Exception
+            If trans IsNot Nothing Then
+                Try
+                    trans.Rollback()
+                Catch
+                End Try
+            End If
             MessageBox.Show("Error code: " & ex.Message.ToString)
         End Try
         sqlConn.Close()
@@ -368,7 +377,7 @@ Partial Public Class FrmJualHarian
         If Not IsNothing(Gridsa.ActiveRow) And Gridsa.Rows.Count > 0 Then
             ' The serial-number dialog opens only for products whose serial flag, column 14, is 1.
             ' Any other value does nothing.
-            If CDbl(Gridsa.ActiveRow.Cells(14).Text.Trim) = 1 Then
+            If Gridsa.ActiveRow.Cells(14).Text.Trim <> "" AndAlso CDbl(Gridsa.ActiveRow.Cells(14).Text.Trim) = 1 Then
                 If Gridsa.ActiveRow.Cells(3).Text.Trim = "" Then
                     MessageBox.Show("Lokasi tidak boleh kosong")
                     Exit Sub
