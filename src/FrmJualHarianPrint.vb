@@ -331,8 +331,16 @@ Public Class FrmJualHarianPrint
     Private Sub BtnPreview_Click(sender As System.Object, e As System.EventArgs) Handles BtnPreview.Click
         Dim vAwal As Integer = 0
         Dim vAkhir As Integer = 0
-        If TBoxNo1.Text.Trim <> "" Then vAwal = Me.TBoxNo1.Text.Trim
-        If TBoxNo2.Text.Trim <> "" Then vAkhir = Me.TBoxNo2.Text.Trim
+        If TBoxNo1.Text.Trim <> "" AndAlso Not Integer.TryParse(Me.TBoxNo1.Text.Trim, vAwal) Then
+            ErrProv.SetError(TBoxNo1, "No. Permintaan tidak ketemu")
+            TBoxNo1.Focus()
+            Exit Sub
+        End If
+        If TBoxNo2.Text.Trim <> "" AndAlso Not Integer.TryParse(Me.TBoxNo2.Text.Trim, vAkhir) Then
+            ErrProv.SetError(TBoxNo2, "No. Permintaan tidak ketemu")
+            TBoxNo2.Focus()
+            Exit Sub
+        End If
         ' An empty box counts as 0. A filled first box with an empty second box is rejected (5 to
         ' empty gives 0 < 5). An empty first box passes, and the query below then loads every
         ' request.
@@ -400,13 +408,13 @@ Public Class FrmJualHarianPrint
                 strsales = IIf(IsDBNull(MyRead("sales")), "", MyRead("sales"))
                 strremarks = IIf(IsDBNull(MyRead("remarks")), "", MyRead("remarks"))
                 strProduct = IIf(IsDBNull(MyRead("product")), "", MyRead("product"))
-                decSaldoAwal = IIf(IsDBNull(MyRead.GetDecimal("saldo_awal")), 0, MyRead.GetDecimal("saldo_awal"))
-                decTarik = IIf(IsDBNull(MyRead.GetDecimal("tarik")), 0, MyRead.GetDecimal("tarik"))
-                decMinta1 = IIf(IsDBNull(MyRead.GetDecimal("minta1")), 0, MyRead.GetDecimal("minta1"))
-                decMinta2 = IIf(IsDBNull(MyRead.GetDecimal("minta2")), 0, MyRead.GetDecimal("minta2"))
-                decJual = IIf(IsDBNull(MyRead.GetDecimal("jual")), 0, MyRead.GetDecimal("jual"))
-                decSaldoAhir = IIf(IsDBNull(MyRead.GetDecimal("total_jual_sev")), 0, MyRead.GetDecimal("total_jual_sev"))
-                decTTLJualFPak = IIf(IsDBNull(MyRead.GetDecimal("total_jual_fisik")), 0, MyRead.GetDecimal("total_jual_fisik"))
+                decSaldoAwal = If(IsDBNull(MyRead("saldo_awal")), 0D, MyRead.GetDecimal("saldo_awal"))
+                decTarik = If(IsDBNull(MyRead("tarik")), 0D, MyRead.GetDecimal("tarik"))
+                decMinta1 = If(IsDBNull(MyRead("minta1")), 0D, MyRead.GetDecimal("minta1"))
+                decMinta2 = If(IsDBNull(MyRead("minta2")), 0D, MyRead.GetDecimal("minta2"))
+                decJual = If(IsDBNull(MyRead("jual")), 0D, MyRead.GetDecimal("jual"))
+                decSaldoAhir = If(IsDBNull(MyRead("total_jual_sev")), 0D, MyRead.GetDecimal("total_jual_sev"))
+                decTTLJualFPak = If(IsDBNull(MyRead("total_jual_fisik")), 0D, MyRead.GetDecimal("total_jual_fisik"))
 
                 ' For type "4" the sales value is looked up among sales staff codes, and for type
                 ' "1" among branch codes. Any other type, or a code with no match, prints as
@@ -456,8 +464,8 @@ Public Class FrmJualHarianPrint
                                     ndataPortal(11) = ndataPortal(11) + decMinta1
                                     ndataPortal(12) = ndataPortal(12) + decMinta2
                                     ndataPortal(13) = ndataPortal(13) + decJual
-                                    ndataPortal(17) = ndataPortal(17) + ndataD(17)
-                                    ndataPortal(18) = ndataPortal(18) + ndataD(18)
+                                    ndataPortal(17) = ndataPortal(17) + decSaldoAwal + decMinta1 + decMinta2 - decTarik
+                                    ndataPortal(18) = ndataPortal(18) + decSaldoAwal + decMinta1 + decMinta2 - decTarik - decJual
                                     Exit For
                                 End If
                             Next
@@ -564,8 +572,8 @@ Public Class FrmJualHarianPrint
             MyRead = Cmd.ExecuteReader()
             jlhx = 0
             While MyRead.Read
-                nRef_no = IIf(IsDBNull(MyRead.GetInt32("ref_no")), 0, MyRead.GetInt32("ref_no"))
-                jlhx = IIf(IsDBNull(MyRead.GetInt32("jlh")), 0, MyRead.GetInt32("jlh"))
+                nRef_no = If(IsDBNull(MyRead("ref_no")), 0, MyRead.GetInt32("ref_no"))
+                jlhx = If(IsDBNull(MyRead("jlh")), 0, MyRead.GetInt32("jlh"))
 
                 ' The top-up header's ref_no is compared with the request number, and the count is
                 ' written to every row of that request.
