@@ -50,7 +50,7 @@ Partial Public Class FrmKeluar
 
 
                 OldStrNo = strtrno
-                OldDTPTgl = IIf(IsDBNull(myReader.GetDateTime("trdate")), Now, myReader.GetDateTime("trdate"))
+                OldDTPTgl = If(IsDBNull(myReader("trdate")), Now, myReader.GetDateTime("trdate"))
                 OldStrTipe = IIf(IsDBNull(myReader("type")), "", myReader("type"))
                 OldStrCons = IIf(IsDBNull(myReader("ref_cons")), "", myReader("ref_cons"))
                 OldStrRefno = IIf(IsDBNull(myReader("ref_no")), "", myReader("ref_no"))
@@ -188,7 +188,7 @@ Partial Public Class FrmKeluar
                     strfitur = IIf(IsDBNull(myReader("desc")), "", myReader("desc"))
                     strcoly = IIf(IsDBNull(myReader("colli")), "", myReader("colli"))
                     straddr = IIf(IsDBNull(myReader("location")), "", myReader("location"))
-                    strqty = IIf(IsDBNull(myReader.GetDecimal("qty")), 0, myReader.GetDecimal("qty"))
+                    strqty = If(IsDBNull(myReader("qty")), 0D, myReader.GetDecimal("qty"))
                     strline = IIf(IsDBNull(myReader.GetInt16("line")), 0, myReader.GetInt16("line"))
                     strserino = IIf(IsDBNull(myReader("seri")), "", myReader("seri"))
                     strjmlhari = IIf(IsDBNull(myReader("hour_topup")), "", myReader("hour_topup"))
@@ -218,7 +218,7 @@ Partial Public Class FrmKeluar
                     myrow(20) = strRef
                     myrow(21) = strjmlhari
                     myrow(22) = strRef
-                    myrow(23) = IIf(IsDBNull(myReader.GetDecimal("price")), 0, myReader.GetDecimal("price"))
+                    myrow(23) = If(IsDBNull(myReader("price")), 0D, myReader.GetDecimal("price"))
                     DTKeluar.Rows.Add(myrow)
 
                 End While
@@ -246,7 +246,7 @@ Partial Public Class FrmKeluar
                             myReader = myCommand.ExecuteReader()
                             While myReader.Read()
                                 strprod = IIf(IsDBNull(myReader("product")), "", myReader("product"))
-                                strqty = IIf(IsDBNull(myReader.GetDecimal("jumlah")), 0, myReader.GetDecimal("jumlah"))
+                                strqty = If(IsDBNull(myReader("jumlah")), 0D, myReader.GetDecimal("jumlah"))
 
                                 For V = 0 To DTKeluar.Rows.Count - 1
                                     ' Order lines are matched on product only. Every grid row with
@@ -270,7 +270,7 @@ Partial Public Class FrmKeluar
                             myReader = myCommand.ExecuteReader()
                             While myReader.Read()
                                 strprod = IIf(IsDBNull(myReader("product")), "", myReader("product"))
-                                strqty = IIf(IsDBNull(myReader.GetDecimal("jumlah")), 0, myReader.GetDecimal("jumlah"))
+                                strqty = If(IsDBNull(myReader("jumlah")), 0D, myReader.GetDecimal("jumlah"))
                                 strline = IIf(IsDBNull(myReader.GetInt16("line")), 0, myReader.GetInt16("line"))
                                 For V = 0 To DTKeluar.Rows.Count - 1
                                     ' Return lines are matched on both product and line_ref
