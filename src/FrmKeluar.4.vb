@@ -91,9 +91,9 @@ Partial Public Class FrmKeluar
                     Next
                 End If
 
-                disch = IIf(IsDBNull(data.GetDecimal("disch")) = True, 0, data.GetDecimal("disch"))
-                disc = IIf(IsDBNull(data.GetDecimal("disc")) = True, 0, data.GetDecimal("disc"))
-                harga = IIf(IsDBNull(data.GetDecimal("price")) = True, 0, data.GetDecimal("price"))
+                disch = IIf(IsDBNull(data("disch")) = True, 0, data("disch"))
+                disc = IIf(IsDBNull(data("disc")) = True, 0, data("disc"))
+                harga = IIf(IsDBNull(data("price")) = True, 0, data("price"))
                 ' The line discount is applied first, then the header discount on the reduced
                 ' price. They compound and are not added together. For example, 100 with 10% and
                 ' 5% gives 90, then 85.5, not 85.
