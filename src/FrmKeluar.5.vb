@@ -32,6 +32,7 @@ Partial Public Class FrmKeluar
                 ' its own loading. Only the mybrw1 result is read back.
                 brw.strtransaksi = strformcode
                 brw.ShowDialog()
+                brw.Dispose()
                 If Not NorneMexMod.mybrw1 = "" Then
                     myvar2 = NorneMexMod.mybrw1
                 End If
@@ -154,6 +155,7 @@ Partial Public Class FrmKeluar
                     Next MRow
                 End If
                 brw.ShowDialog()
+                brw.Dispose()
                 If Not NorneMexMod.mybrw1 = "" Then
                     myvar2 = NorneMexMod.mybrw1
                 End If
@@ -221,6 +223,7 @@ Partial Public Class FrmKeluar
                     Next MRow
                 End If
                 brw.ShowDialog()
+                brw.Dispose()
                 If Not NorneMexMod.mybrw1 = "" Then
                     myvar2 = NorneMexMod.mybrw1
                 End If
@@ -298,6 +301,7 @@ Partial Public Class FrmKeluar
                     Next MRow
                 End If
                 brw.ShowDialog()
+                brw.Dispose()
                 If Not NorneMexMod.mybrw1 = "" Then
                     myvar2 = NorneMexMod.mybrw1
                 End If
@@ -389,6 +393,7 @@ Partial Public Class FrmKeluar
                     Next MRow
                 End If
                 brw.ShowDialog()
+                brw.Dispose()
                 If Not NorneMexMod.mybrw1 = "" Then
                     myvar2 = NorneMexMod.mybrw1
                 End If
@@ -498,6 +503,7 @@ Partial Public Class FrmKeluar
                     Next MRow
                 End If
                 brw.ShowDialog()
+                brw.Dispose()
                 If Not NorneMexMod.mybrw1 = "" Then
                     myvar2 = NorneMexMod.mybrw1
                 End If
@@ -574,6 +580,7 @@ Partial Public Class FrmKeluar
                     Next MRow
                 End If
                 brw.ShowDialog()
+                brw.Dispose()
                 If Not NorneMexMod.mybrw1 = "" Then
                     myvar2 = NorneMexMod.mybrw1
                 End If
@@ -655,6 +662,7 @@ Partial Public Class FrmKeluar
                     Next MRow
                 End If
                 brw.ShowDialog()
+                brw.Dispose()
                 If Not NorneMexMod.mybrw1 = "" Then
                     myvar2 = NorneMexMod.mybrw1
                 End If
@@ -727,6 +735,7 @@ Partial Public Class FrmKeluar
                 ' This stock list only displays. mybrw1 is not read back afterwards, so the
                 ' function returns the text it was given.
                 brw.ShowDialog()
+                brw.Dispose()
         End Select
         ' Returns the code picked in the dialog, or the original text when nothing was picked or
         ' the key matched no case.
