@@ -97,6 +97,7 @@ Partial Public Class FrmKeluar
                 ' unchanged, nothing is written back to the row.
                 mybrw1 = "0"
                 mysubs.ShowDialog()
+                mysubs.Dispose()
 
                 Try
                     ' Only a positive count overwrites the quantity. A non-numeric value skips the
