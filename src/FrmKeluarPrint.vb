@@ -355,7 +355,7 @@ Public Class FrmKeluarPrint
                             strcol = "Jenis Tujuan"
                         Case "cd_to"
                             strcol = "Tujuan"
-                        Case "remarks"
+                        Case "remarks", "Remarks"
                             strcol = "Keterangan"
                     End Select
                     ' Columns are renamed by position, so this relies on the select list order
@@ -588,12 +588,12 @@ Public Class FrmKeluarPrint
                             colprila991 = DTtldrow(0) & " - " & DTtldrow(1)
                             Exit For
                         Next
-                    Case "2", "3", "5", "6" 'direct
+                    Case "002", "003", "005", "006" 'direct
                         For Each DTsdrow As DataRow In DtSD.Select("sd='" & colprila991.Replace("'", "''") & "'", "sd")
                             colprila991 = DTsdrow(0) & " - " & DTsdrow(1)
                             Exit For
                         Next
-                    Case "7" 'MO
+                    Case "007" 'MO
                         For Each DTrsrow As DataRow In DtRS.Select("rs='" & colprila991.Replace("'", "''") & "'", "rs")
                             colprila991 = DTrsrow(0) & " - " & DTrsrow(1)
                             Exit For
@@ -715,6 +715,7 @@ Public Class FrmKeluarPrint
                         Next
                     End If
                     Csn = ""
+                    If intdigit = 0 Then Csn = colprila992
                     If intdigit > 0 Then
                         blok1 = False
                         rSCount1 = 0
@@ -799,7 +800,7 @@ Public Class FrmKeluarPrint
                                     Exit For
                                 End If
                             Else
-                                i = jj
+                                i = jj - 1
                                 Exit For
                             End If
                             ' On the last row, i jumps to the end so the outer loop stops after
@@ -835,7 +836,11 @@ Public Class FrmKeluarPrint
                             ' The match uses trno, product code (12), colli (7) and location (8).
                             ' Only the first matching report row gets the text.
                             If intcol = Rrow(0) And colprila21 = Rrow(12) And colprila23 = Rrow(7) And colprila24 = Rrow(8) Then
-                                Rrow(10) = "SN : " & Csn
+                                If IsDBNull(Rrow(10)) OrElse Rrow(10).ToString = "" Then
+                                    Rrow(10) = "SN : " & Csn
+                                Else
+                                    Rrow(10) = Rrow(10) & ", " & Csn
+                                End If
                                 Exit For
                             End If
                         Next
