@@ -443,6 +443,7 @@ Public Class FrmKeluarRp
             ' BooPOSEdit the save or delete stops here, before any validation.
             If NorneMexMod.BooPOSEdit = False And vcekyuk = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTpTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             Else
                 NorneMexMod.BooPOSEdit = False
@@ -451,6 +452,7 @@ Public Class FrmKeluarRp
 
         If NorneMexMod.intCreate = 0 And NorneMexMod.intEdit = 0 And NorneMexMod.intDelete = 0 Then
             MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         If CBoProduk.Text.Trim = "" Then
@@ -464,18 +466,21 @@ Public Class FrmKeluarRp
             boojalan = True
         End If
 
-        ' An existing entry keeps its number. If TBoxNo was edited after loading, the save is
-        ' refused.
+        ' An existing entry keeps its number. If TBoxNo was edited after loading, the save or
+        ' delete is refused.
         If Not boobaru Then
             If Not TBoxNo.Text.Trim = OldStrno.Trim Then
                 ErrProv.SetError(DTpTgl, "NO. Mutasi tidak boleh diganti")
                 boojalan = True
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End If
         End If
 
-        ' Validation errors stop a save, but a delete ("D") goes on past them.
+        ' Other validation errors stop a save, but a delete ("D") goes on past them.
         If boojalan = True Then
             If Not strstat = "D" Then
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
         End If
@@ -522,6 +527,8 @@ Public Class FrmKeluarRp
                 ' code.
                 If Intnewno = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    mycn.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
