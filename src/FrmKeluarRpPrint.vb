@@ -144,6 +144,7 @@ Public Class FrmKeluarRpPrint
         ' A number that is found is copied to the second box, so one Enter previews a single
         ' transfer. A number that is not found is cleared. A blank box just moves focus on.
         If e.KeyCode = Keys.Enter Then
+            ErrProv.SetError(TBoxNo1, "")
             If TBoxNo1.Text.Trim <> "" Then
                 If Not FTampil1(TBoxNo1.Text) Then
                     ErrProv.SetError(TBoxNo1, "No. Keluar tidak ketemu")
@@ -168,6 +169,7 @@ Public Class FrmKeluarRpPrint
         End If
         ' Unlike the first box, a valid number here is not copied anywhere.
         If e.KeyCode = Keys.Enter Then
+            ErrProv.SetError(TBoxNo2, "")
             If TBoxNo2.Text.Trim <> "" Then
                 If Not FTampil1(TBoxNo2.Text) Then
                     ErrProv.SetError(TBoxNo2, "No. Keluar tidak ketemu")
@@ -262,9 +264,9 @@ Public Class FrmKeluarRpPrint
             MyBrw.DtGrid.DisplayLayout.Bands(0).Columns(1).Width = 100
             MyBrw.DtGrid.DisplayLayout.Bands(0).Columns(2).Width = 80
             MyBrw.DtGrid.DisplayLayout.Bands(0).Columns(3).Width = 100
-            MyBrw.DtGrid.DisplayLayout.Bands(0).Columns(4).MaskDisplayMode = UltraWinMaskedEdit.MaskMode.IncludeBoth
-            MyBrw.DtGrid.DisplayLayout.Bands(0).Columns(4).Width = 150
-            MyBrw.DtGrid.DisplayLayout.Bands(0).Columns(4).MaskInput = "{LOC}RP. n,nnn,nnn,nnn,nnn,nnn"
+            MyBrw.DtGrid.DisplayLayout.Bands(0).Columns(5).MaskDisplayMode = UltraWinMaskedEdit.MaskMode.IncludeBoth
+            MyBrw.DtGrid.DisplayLayout.Bands(0).Columns(5).Width = 150
+            MyBrw.DtGrid.DisplayLayout.Bands(0).Columns(5).MaskInput = "{LOC}RP. n,nnn,nnn,nnn,nnn,nnn"
             ' The first row whose number starts with the typed text, ignoring case, is
             ' preselected.
             If myvar2.Trim <> "" Then
@@ -277,6 +279,7 @@ Public Class FrmKeluarRpPrint
                 Next
             End If
             MyBrw.ShowDialog()
+            MyBrw.Dispose()
             ' If nothing was picked in the list, the typed text is returned.
             If mybrw1 <> "" Then
                 myvar2 = mybrw1
@@ -323,8 +326,17 @@ Public Class FrmKeluarRpPrint
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
         Dim NNoKeluar1, NNoKeluar2 As Integer
         NNoKeluar1 = 0 : NNoKeluar2 = 0
-        If TBoxNo1.Text.Trim <> "" Then NNoKeluar1 = TBoxNo1.Text.Trim
-        If TBoxNo2.Text.Trim <> "" Then NNoKeluar2 = TBoxNo2.Text.Trim
+        ErrProv.Clear()
+        If TBoxNo1.Text.Trim <> "" AndAlso Not Integer.TryParse(TBoxNo1.Text.Trim, NNoKeluar1) Then
+            ErrProv.SetError(TBoxNo1, "No. Keluar tidak ketemu")
+            TBoxNo1.Focus()
+            Return
+        End If
+        If TBoxNo2.Text.Trim <> "" AndAlso Not Integer.TryParse(TBoxNo2.Text.Trim, NNoKeluar2) Then
+            ErrProv.SetError(TBoxNo2, "No. Keluar tidak ketemu")
+            TBoxNo2.Focus()
+            Return
+        End If
         ' A blank box counts as 0. From 5 to 3 is rejected. From 15 to blank (0) is also rejected.
         ' From blank to 7 passes.
         If NNoKeluar2 < NNoKeluar1 Then
@@ -376,7 +388,7 @@ Public Class FrmKeluarRpPrint
                 wprod1 = IIf(IsDBNull(mrd.Item("produk1")), "", mrd.Item("produk1"))
                 wprod2 = IIf(IsDBNull(mrd.Item("produk2")), "", mrd.Item("produk2"))
                 mkljenis = IIf(IsDBNull(mrd.Item("jns_cus")), "", mrd.Item("jns_cus"))
-                mrp = IIf(IsDBNull(mrd.GetDecimal("rp")), 0, mrd.GetDecimal("rp"))
+                mrp = IIf(IsDBNull(mrd.Item("rp")), 0, mrd.Item("rp"))
                 ' For type 1, the raw product code is replaced by its description. If no match is
                 ' found, the raw `produk` value stays as the name.
                 If mjenis = "1" Then
