@@ -58,7 +58,7 @@ Partial Public Class FrmKeluarSEV
 
 
                 ' A NULL field falls back to Now() for dates, 0 for amounts and "" for text.
-                OldDTPTgl = IIf(IsDBNull(myReader.GetDateTime("trdate")) = True, Now(), myReader.GetDateTime("trdate"))
+                OldDTPTgl = If(IsDBNull(myReader.Item("trdate")) = True, Now(), myReader.GetDateTime("trdate"))
                 OldstrJenis = IIf(IsDBNull(myReader.Item("jenis")) = True, "", myReader.Item("jenis"))
                 OldstrKe = IIf(IsDBNull(myReader.Item("to_branch")) = True, "", myReader.Item("to_branch"))
                 OldKeBra = IIf(IsDBNull(myReader.Item("branch1")) = True, "", myReader.Item("branch1"))
@@ -66,10 +66,10 @@ Partial Public Class FrmKeluarSEV
                 OldStrMSISDNDariNo = IIf(IsDBNull(myReader.Item("from_MSISDN")) = True, "", myReader.Item("from_MSISDN"))
                 OldStrMSISDNKeNo = IIf(IsDBNull(myReader.Item("to_MSISDN")) = True, "", myReader.Item("to_MSISDN"))
 
-                OldDTPTopUp = IIf(IsDBNull(myReader.GetDateTime("dt_topup")) = True, Now(), myReader.GetDateTime("dt_topup"))
+                OldDTPTopUp = If(IsDBNull(myReader.Item("dt_topup")) = True, Now(), myReader.GetDateTime("dt_topup"))
                 OldStrJam = IIf(IsDBNull(myReader.Item("hour_topup")) = True, "", myReader.Item("hour_topup"))
-                OldDecJlh = IIf(IsDBNull(myReader.GetDecimal("qty")) = True, 0, myReader.GetDecimal("qty"))
-                OldDecModal = IIf(IsDBNull(myReader.GetDecimal("modal")) = True, 0, myReader.GetDecimal("modal"))
+                OldDecJlh = If(IsDBNull(myReader.Item("qty")) = True, 0D, myReader.GetDecimal("qty"))
+                OldDecModal = If(IsDBNull(myReader.Item("modal")) = True, 0D, myReader.GetDecimal("modal"))
 
                 OldTupNoRef = IIf(IsDBNull(myReader.Item("Refno1")) = True, "", myReader.Item("Refno1"))
 
