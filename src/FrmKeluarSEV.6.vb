@@ -19,6 +19,7 @@ Partial Public Class FrmKeluarSEV
         ' the save.
         If ClsTra.F_Period(DTpTgl.Value) <> "O" Then
             MessageBox.Show("Periode tgl " & DTpTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
@@ -29,6 +30,7 @@ Partial Public Class FrmKeluarSEV
             ' F_edit returning 1 blocks the save only when no override is active.
             If BooPOSEdit = False And int = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTpTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
             ' This clears the BooPOSEdit override, so a later save is checked against closing
@@ -41,6 +43,7 @@ Partial Public Class FrmKeluarSEV
         ' is not matched to the action requested.
         If intCreate = 0 And intEdit = 0 And intDelete = 0 Then
             MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         'edn gen
@@ -68,7 +71,7 @@ Partial Public Class FrmKeluarSEV
             ErrProv.SetError(DTpTgl, "NO. Mutasi tidak boleh diganti")
             bool = True
         End If
-        If bool = True Then Exit Sub
+        If bool = True Then Me.Cursor = Cursors.Default : Exit Sub
         myConn = New MySqlConnection
         myCommand = New MySqlCommand(mySQL, myConn)
         myConn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
@@ -117,6 +120,8 @@ Partial Public Class FrmKeluarSEV
 
                 If int = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    myConn.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
