@@ -204,11 +204,11 @@ Partial Public Class FrmKeluarSEV
 
     End Sub
     Private Sub RBtn1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBtn1.CheckedChanged
-        ' When boobaru is False and a type is stored, checking any other button moves Checked to a
-        ' fallback. RBtn1 goes to RBtn2, RBtn2 and RBtn3 go to RBtn1, and RBtn5 to RBtn7 go to
+        ' When boobaru is False and a type is stored, checking any other button usually moves Checked to a
+        ' fallback. RBtn1 goes to RBtn2 only when the stored type is 2, RBtn2 and RBtn3 go to RBtn1, and RBtn5 to RBtn7 go to
         ' RBtn4. Setting Checked raises the target's own CheckedChanged.
         If boobaru = False And OldstrJenis <> "" Then
-            If Me.RBtn1.Checked = True And OldstrJenis <> "1" Then
+            If Me.RBtn1.Checked = True And OldstrJenis = "2" Then
                 Me.RBtn2.Checked = True
             End If
         End If
