@@ -298,8 +298,16 @@ Public Class FrmKeluarSEVPrint
         Dim intNo1 As Integer = 0
         Dim intNo2 As Integer = 0
 
-        If Not Me.TBoxNo1.Text.Trim = "" Then intNo1 = Me.TBoxNo1.Text.Trim
-        If Not Me.TBoxNo2.Text.Trim = "" Then intNo2 = Me.TBoxNo2.Text.Trim
+        If Not Me.TBoxNo1.Text.Trim = "" AndAlso Not Integer.TryParse(Me.TBoxNo1.Text.Trim, intNo1) Then
+            ErrProv.SetError(Me.TBoxNo1, "No. Keluar\Mutasi tidak ketemu")
+            Me.TBoxNo1.Focus()
+            Exit Sub
+        End If
+        If Not Me.TBoxNo2.Text.Trim = "" AndAlso Not Integer.TryParse(Me.TBoxNo2.Text.Trim, intNo2) Then
+            ErrProv.SetError(Me.TBoxNo2, "No. Keluar\Mutasi tidak ketemu")
+            Me.TBoxNo2.Focus()
+            Exit Sub
+        End If
         ' Only the bounds' order is checked here. With From 5 and To empty, To counts as 0 and is
         ' rejected. With From empty and To 5, the check passes and the query below prints every
         ' transaction.
@@ -353,6 +361,7 @@ Public Class FrmKeluarSEVPrint
             ' Cleared so a second preview does not add to the rows of the first.
             ds.Tables("dtkeluarsev").Clear()
             While Myreader.Read
+                strnama = "" : detil_msisdn = ""
                 intNo = IIf(IsDBNull(Myreader.GetInt32("trno")) = True, 0, Myreader.GetInt32("trno"))
                 ' For example, transaction 12 gives strcons & ".12".
                 stno = strcons & "." & intNo
@@ -364,7 +373,7 @@ Public Class FrmKeluarSEVPrint
                 strnmKpd = IIf(IsDBNull(Myreader("to_MSISDN")) = True, "", Myreader("to_MSISDN"))
                 waktu_trx = IIf(IsDBNull(Myreader("hour_topup")) = True, "", Myreader("hour_topup"))
                 refno = IIf(IsDBNull(Myreader("Refno1")) = True, "", Myreader("Refno1"))
-                decValue = IIf(IsDBNull(Myreader.GetDecimal("qty")) = True, 0, Myreader.GetDecimal("qty"))
+                decValue = IIf(IsDBNull(Myreader("qty")) = True, 0, Myreader("qty"))
 
                 ' The branch code becomes its name when found. Otherwise the code is printed as
                 ' read.
