@@ -28,6 +28,7 @@ Partial Public Class FrmKeluarTSev
 
         BtnRefresh.Enabled = False
         DisBut() 'Disable button
+        Try
 
         Dim intProc As Integer = 0
 
@@ -109,6 +110,7 @@ Partial Public Class FrmKeluarTSev
 
         If int2 > 0 And int12 > 0 Then
             MessageBox.Show("Trx GAGAL, Nom 2 dan 12 tidak bisa ditopup secara bersamaan")
+            BooTopup = False
             Exit Sub
         End If
 
@@ -970,10 +972,12 @@ Partial Public Class FrmKeluarTSev
 
             End If
         End If
-        ' This closing block runs when the dialogue ends normally or when no counted denomination
-        ' was selected. The modem-error exits above return before reaching it.
+        ' The buttons come back on every exit. The rest of this closing block runs when the dialogue
+        ' ends normally or when no counted denomination was selected.
+        Finally
         EnaBut()
         BtnRefresh.Enabled = True
+        End Try
         timer1.Enabled = False
         BooTopup = False
         MessageBox.Show("Transfer Selesai")
