@@ -28,6 +28,7 @@ Partial Public Class FrmKeluarTSev
         End If
         BtnRefresh.Enabled = False
         DisBut()
+        Try
         Dim BooReady As Boolean
         Dim introw As Integer = 0
         Dim intisistub, int100, int1000, int300, int50 As Integer
@@ -253,21 +254,20 @@ Partial Public Class FrmKeluarTSev
                 Return
             End If
             ' The top-up has been sent. The result stays pending ("P") until the reply is parsed.
-            ' If the read below fails, the method returns before recording anything.
+            ' If the read below fails, it is recorded as failed ("G"); a timeout stays pending ("P").
             BooReady = True
             strresult = "P"
             BooTopup = True
             PBar.Value = 90
             ' Sends no command and only waits for reply text containing "Ref.".
             strreadatzb = ModemWait("", "Ref.", "ERROR", False, BooStatus)
-            If BooStatus = False Then
+            If BooStatus = False And strreadatzb.Contains("Modem Timeout") = False Then
                 strresult = "G"
                 strmsg = "GAGAL, Modem Error"
                 RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
-                Return
-            End If
+            Else
             Try
                 ' InStr is 1-based and returns 0 when "CMT:" is missing. With "CMT:" at position
                 ' 5, intindex is 19 and the first 19 characters are dropped. If the text is
@@ -311,6 +311,7 @@ Partial Public Class FrmKeluarTSev
                 strresult = "P"
                 strmsg = "Unknow Error"
             End Try
+            End If
             PBar.Value = 100
             RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " " & strreadatzb & vbCrLf)  'logging
 
@@ -326,9 +327,11 @@ Partial Public Class FrmKeluarTSev
             ' Slashes in the message are stored as hyphens.
             Updatedatabase1(intrx, strhp, strresult, strmsg.Replace("/", "-"), strsts)    'update database
         End If
+        Finally
         EnaBut()
 
         BtnRefresh.Enabled = True
+        End Try
         timer1.Enabled = False
         BooTopup = False
         ' This is also shown when no amount was found and nothing was sent.
