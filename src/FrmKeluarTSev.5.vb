@@ -139,8 +139,8 @@ Partial Public Class FrmKeluarTSev
         If FlgTSev5t > 0 Or FlgTSev10t > 0 Then
 
             timer1.Enabled = True
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " + strhp) + vbCrLf)
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " + strhp) + vbCrLf)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") + " Isi Reguler ke " + strhp + vbCrLf)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " Isi Reguler ke " + strhp + vbCrLf)
 
 
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") + " delay.... " + vbCrLf)
@@ -163,9 +163,11 @@ Partial Public Class FrmKeluarTSev
 
             ' BooStatus is checked only once for the five commands above.
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
@@ -176,10 +178,12 @@ Partial Public Class FrmKeluarTSev
             ModemWait("AT+STGR=0,1,5", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
@@ -188,40 +192,48 @@ Partial Public Class FrmKeluarTSev
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
             ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
@@ -230,10 +242,12 @@ Partial Public Class FrmKeluarTSev
             ModemWait(strhp + Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
@@ -241,10 +255,12 @@ Partial Public Class FrmKeluarTSev
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
@@ -258,30 +274,36 @@ Partial Public Class FrmKeluarTSev
             End If
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
@@ -295,50 +317,60 @@ Partial Public Class FrmKeluarTSev
             End If
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
             ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
             ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
@@ -347,10 +379,12 @@ Partial Public Class FrmKeluarTSev
             ModemWait(TBoxPin.Text + Chr(26), "+STIN", "ERROR", True, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
@@ -393,10 +427,13 @@ Partial Public Class FrmKeluarTSev
             If BooStatus = False Then
                 STatusBu = "G"
                 AntPesan = "GAGAL, Modem Error"
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") + vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") + " GAGAL, Modem Error " + vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
 
+                Call Updatedatabase2(intrx, strhp, STatusBu, AntPesan.Replace("/", "-"), StrStockF, StrHpPesan)
+                Call EnaBut()
+                BtnRefresh.Enabled = True
                 Exit Sub
             End If
 
@@ -414,12 +451,11 @@ Partial Public Class FrmKeluarTSev
                     Try
                         ' "trx id" is 6 chars, so InStr + 5 skips past it. Example: "... trx id
                         ' 123 berhasil" yields "123". If "berhasil" is not found after the id,
-                        ' Left gets -1 and throws. StrStockF then keeps the whole remainder, uncut
-                        ' to 20 chars.
+                        ' StrStockF keeps the whole remainder, which is then cut to 20 chars.
                         intStartString = InStr(HslTopupOl, "trx id", CompareMethod.Text) + 5
                         StrStockF = Microsoft.VisualBasic.Right(HslTopupOl, HslTopupOl.Length - intStartString).Trim
                         intStartString = InStr(StrStockF, "berhasil", CompareMethod.Text) - 1
-                        StrStockF = Microsoft.VisualBasic.Left(StrStockF, intStartString).Trim
+                        If intStartString >= 0 Then StrStockF = Microsoft.VisualBasic.Left(StrStockF, intStartString).Trim
 
                         StrStockF = Microsoft.VisualBasic.Left(StrStockF, 20)
                     Catch ex As Exception
