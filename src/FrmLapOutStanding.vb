@@ -105,6 +105,11 @@ Public Class FrmLapOutStanding
         ' An empty supplier text means all suppliers. Otherwise column 1 of the active row
         ' supplies the code.
         If (CBoSup.Text.Trim = "") Then
+        ElseIf CBoSup.ActiveRow Is Nothing Then
+            ErrProv.SetError(CBoSup, "Supplier tidak ditemukan")
+            Me.Cursor = Cursors.Default
+            CBoSup.Focus()
+            Exit Sub
         Else
             mySupc = CBoSup.ActiveRow.Cells(1).Text.Trim
         End If
