@@ -20,6 +20,7 @@ Partial Public Class FrmInvTSev
         If strhp = "" Then MessageBox.Show("Masukkan No Hp") : BooTopup = False : Exit Sub
         BtnRefresh.Enabled = False
         DisBut()
+        Try
 
         Dim c As Integer = 0
         Dim strsmstop As String
@@ -481,8 +482,10 @@ Partial Public Class FrmInvTSev
 
         End If
 
+        Finally
         EnaBut()
         BtnRefresh.Enabled = True
+        End Try
         timer1.Enabled = False
         BooTopup = False
         MessageBox.Show("Transfer Selesai")
