@@ -22,6 +22,7 @@ Partial Public Class FrmKeluarTSev
 
         BtnRefresh.Enabled = False
         DisBut()
+        Try
         ' These flags decide whether each section's result is written to the database.
         Dim BooIsi, BooDRReg, BooDRSMS, BooDRGPRS As Boolean
         Dim intstprsend As Integer
@@ -979,8 +980,10 @@ Partial Public Class FrmKeluarTSev
             End If
         End If
         '=====================================================================================================================
+        Finally
         EnaBut()
         BtnRefresh.Enabled = True
+        End Try
         timer1.Enabled = False
         BooTopup = False
         MessageBox.Show("Transfer Selesai")
