@@ -27,7 +27,7 @@ Partial Public Class FrmInvTSev
 
             ModemWait("at+stgi=0", "OK", "ERROR", False, BooStatus)
             If Not BooStatus Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)
                 timer1.Enabled = False
                 Exit Sub
             End If
@@ -37,7 +37,7 @@ Partial Public Class FrmInvTSev
             ' number: 6 here, then 3.
             ModemWait("at+stgr=0,1,3", "+STIN: 6", "ERROR", False, BooStatus)
             If Not BooStatus Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)
                 timer1.Enabled = False
                 Exit Sub
             End If
@@ -46,7 +46,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 20
             ModemWait("at+stgi=6", "OK", "ERROR", False, BooStatus)
             If Not BooStatus Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)
                 timer1.Enabled = False
                 Exit Sub
             End If
@@ -55,7 +55,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 30
             ModemWait("at+stgr=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
             If Not BooStatus Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)
                 timer1.Enabled = False
                 Exit Sub
             End If
@@ -63,7 +63,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 40
             ModemWait("at+stgi=3", "OK", "ERROR", False, BooStatus)
             If Not BooStatus Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)
                 timer1.Enabled = False
                 Exit Sub
             End If
@@ -72,7 +72,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 50
             ModemWait("at+stgr=3,1", ">", "ERROR", False, BooStatus)
             If Not BooStatus Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)
                 timer1.Enabled = False
                 Exit Sub
             End If
@@ -82,7 +82,7 @@ Partial Public Class FrmInvTSev
             ' that input. The reply is only accepted once it contains "Jumlah".
             strtnd = ModemWait(TBoxPin.Text & Chr(26), "Jumlah", "ERROR", True, BooStatus)
             If Not BooStatus Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)
                 timer1.Enabled = False
                 Exit Sub
             End If
