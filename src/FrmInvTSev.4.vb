@@ -112,8 +112,8 @@ Partial Public Class FrmInvTSev
         If Nom2 > 0 Or Nom5 > 0 Or Nom10 > 0 Or Nom12 > 0 Or Nom20 > 0 _
             Or Nom25 > 0 Or Nom50 > 0 Or Nom100 > 0 Or tNom10 > 0 Or tNom30 > 0 Then
             timer1.Enabled = True
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbNewLine)
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbNewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbNewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbNewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbNewLine)
             PBar.Value = 2
             ' Per 3GPP 27.005, AT+CNMI with mt=2 forwards new SMS straight to the serial line
@@ -129,88 +129,88 @@ Partial Public Class FrmInvTSev
             ' Every modem step below is followed by this check. On failure it logs "GAGAL, Modem
             ' Error", stops timer1, clears BooTopup and leaves the method, so no later step is
             ' sent to a menu at an unexpected screen.
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 6
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 8
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 10
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 12
             ' Each input screen uses the same cycle. AT+STGI=3 reads the prompt, AT+STGR=3,1
             ' answers it and waits for ">", and the value is sent ending in Chr(26) (Ctrl-Z). The
             ' method then waits for the next +STIN indication.
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 14
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 16
             ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 18
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 20
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 22
             ' The regular amounts go in a fixed order: phone, Nom5, Nom10, Nom20, Nom25, Nom50,
             ' Nom100. Each is sent even when it is zero, so every answer lands on its own screen.
             ' Reordering these blocks shifts the answers onto the wrong screens.
             ModemWait(Nom5 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 24
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 26
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 28
             ModemWait(Nom10 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 30
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 32
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 34
             ModemWait(Nom20 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 36
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 38
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 40
             ModemWait(Nom25 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 42
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 44
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 46
             ModemWait(Nom50 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 48
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 52
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 54
             ModemWait(Nom100 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             PBar.Value = 56
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
-            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+            If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
             Dim boolskip As Boolean = True
             ' Each optional entry (Nom2, Nom12, tNom10, tNom30) has the same shape. It enters with
             ' AT+STGR=6,1,1, sends a fixed value on the first screen, then sends the quantity on
@@ -219,28 +219,28 @@ Partial Public Class FrmInvTSev
                 boolskip = False
                 PBar.Value = 58
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 60
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 62
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 64
                 ModemWait("2000" & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 66
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 68
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 70
                 ModemWait(Nom2 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 72
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 boolskip = True
             End If
 
@@ -248,24 +248,24 @@ Partial Public Class FrmInvTSev
                 boolskip = False
                 PBar.Value = 73
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 74
                 ModemWait("12000" & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 75
                 ModemWait(Nom12 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 76
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 boolskip = True
             End If
 
@@ -273,28 +273,28 @@ Partial Public Class FrmInvTSev
                 boolskip = False
                 PBar.Value = 58
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 60
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 62
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 64
                 ModemWait("150" & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 66
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 68
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 70
                 ModemWait(Nom150 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 72
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 boolskip = True
             End If
 
@@ -302,28 +302,28 @@ Partial Public Class FrmInvTSev
                 boolskip = False
                 PBar.Value = 74
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 78
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 80
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 82
                 ModemWait("8000" & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 83
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 84
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 85
                 ModemWait(tNom10 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 86
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 boolskip = True
             End If
 
@@ -331,33 +331,33 @@ Partial Public Class FrmInvTSev
                 boolskip = False
                 PBar.Value = 87
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 88
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 89
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 90
                 ModemWait(30000 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 91
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 92
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 93
                 If tNom10 > 0 Then
                     ModemWait(tNom30 & Chr(26), "+STIN: 1", "ERROR", False, BooStatus)
-                    If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                    If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                     boolskip = True
                 Else
                     ModemWait(tNom30 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
-                    If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                    If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                     PBar.Value = 94
                     ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
-                    If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                    If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                     boolskip = True
                 End If
 
@@ -370,20 +370,20 @@ Partial Public Class FrmInvTSev
 
                     PBar.Value = 95
                     ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
-                    If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                    If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 End If
                 PBar.Value = 96
                 ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 97
                 ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 98
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 PBar.Value = 99
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
-                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
+                If Not BooStatus Then RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False : BooTopup = False : Exit Sub
                 Receive = ModemWait(TBoxPin.Text, "SUKSES", "ERROR", True, BooStatus)
                 PBar.Value = 100
                 ' A timeout is not handled as a failure here. It goes through the parsing branch,
@@ -393,7 +393,7 @@ Partial Public Class FrmInvTSev
                     boolsmscab = False
                     StrError = "G"
                     strbal = "GAGAL, Modem Error"
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine) : timer1.Enabled = False
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine) : timer1.Enabled = False
                     EnaBut() : BooTopup = False : Exit Sub
                 Else
                     Try
