@@ -113,8 +113,8 @@ Partial Public Class FrmInvTSev
         ' then entered, zeros included.
         If isireg5k > 0 Or isireg10k > 0 Or isireg20k > 0 Or isireg25k > 0 Or isireg50k > 0 Or isireg100k > 0 Or isireg150k > 0 Then
             timer1.Enabled = True
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbNewLine)
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbNewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbNewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbNewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbNewLine)
             PBar.Value = 2
             ModemWait("at+cnmi=2,2,2,1,1", "OK", "ERROR", False, BooStatus)
@@ -131,7 +131,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+CMGD=3", "OK", "ERROR", False, BooStatus)
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -141,7 +141,7 @@ Partial Public Class FrmInvTSev
             ' adding or reordering a step puts every later expected reply out of step.
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -150,7 +150,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 8
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -161,7 +161,7 @@ Partial Public Class FrmInvTSev
             ' the field.
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -171,7 +171,7 @@ Partial Public Class FrmInvTSev
             ' is a selection, which is why it is answered with STGI=6 and STGR=6.
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -179,7 +179,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 14
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -187,7 +187,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 16
             ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -196,7 +196,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 18
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -206,7 +206,7 @@ Partial Public Class FrmInvTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -217,7 +217,7 @@ Partial Public Class FrmInvTSev
             ' expects one entry per denomination in this order: 5, 10, 20, 25, 50, 100.
             ModemWait(isireg5k & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -226,7 +226,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 24
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -235,7 +235,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 26
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -244,7 +244,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 28
             ModemWait(isireg10k & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -253,7 +253,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 30
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -262,7 +262,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 32
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -271,7 +271,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 34
             ModemWait(isireg20k & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -280,7 +280,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 36
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -289,7 +289,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 38
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -298,7 +298,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 40
             ModemWait(isireg25k & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -307,7 +307,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 42
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -316,7 +316,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 44
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -325,7 +325,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 46
             ModemWait(isireg50k & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -334,7 +334,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 48
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -343,7 +343,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 52
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -354,7 +354,7 @@ Partial Public Class FrmInvTSev
             ' rather than another text field.
             ModemWait(isireg100k & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -363,7 +363,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 56
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -378,7 +378,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 58
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -387,7 +387,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 60
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -396,7 +396,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 62
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -407,7 +407,7 @@ Partial Public Class FrmInvTSev
                 ' steps later.
                 ModemWait(150 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -416,7 +416,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 66
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -425,7 +425,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 68
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -434,7 +434,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 70
                 ModemWait(isireg150k & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -443,7 +443,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 72
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -457,7 +457,7 @@ Partial Public Class FrmInvTSev
                 ' prompt, and the last text prompt then takes the PIN.
                 ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -466,7 +466,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 76
                 ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -475,7 +475,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 80
                 ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -484,7 +484,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 90
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -493,7 +493,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 96
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -510,7 +510,7 @@ Partial Public Class FrmInvTSev
                     booSIMT = False
                     stat = "G"
                     s10 = "GAGAL, Modem Error"
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     EnaBut()
                     BooTopup = False
@@ -581,8 +581,8 @@ Partial Public Class FrmInvTSev
         If isis5 > 0 Or isis8 > 0 Or isis30 > 0 Then
             Label16.Text = 0
             timer1.Enabled = True
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] Isi SMS ke " & strhp) & vbNewLine)
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ] Isi SMS ke " & strhp) & vbNewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi SMS ke " & strhp & vbNewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi SMS ke " & strhp & vbNewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbNewLine)
             PBar.Value = 4
             ModemWait("at+cnmi=2,2,2,1,1", "OK", "ERROR", False, BooStatus)
@@ -593,7 +593,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+CMGD=1", "OK", "ERROR", False, BooStatus)
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -601,7 +601,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 12
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -610,7 +610,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 16
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -618,7 +618,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 20
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -629,7 +629,7 @@ Partial Public Class FrmInvTSev
             ' announces a selection.
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", True, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -637,7 +637,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 28
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -647,7 +647,7 @@ Partial Public Class FrmInvTSev
             ' prompt is read explicitly by the next STGI=3.
             ModemWait("AT+STGR=6,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -656,7 +656,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 36
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -664,7 +664,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 40
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -675,7 +675,7 @@ Partial Public Class FrmInvTSev
             ' 6", which leads to the closing selection.
             ModemWait(isis5 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -683,7 +683,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 46
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -692,7 +692,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 50
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -700,7 +700,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 54
             ModemWait(isis8 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -709,7 +709,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 58
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -718,7 +718,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 62
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -727,7 +727,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 66
             ModemWait(isis30 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -736,7 +736,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 70
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -745,7 +745,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 74
             ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -755,7 +755,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -764,7 +764,7 @@ Partial Public Class FrmInvTSev
 
             ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -773,7 +773,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
                 timer1.Enabled = False
                 BooTopup = False
@@ -783,7 +783,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 90
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
                 timer1.Enabled = False
                 BooTopup = False
@@ -797,7 +797,7 @@ Partial Public Class FrmInvTSev
                 booSimS = False
                 stat = "G"
                 s10 = "GAGAL, Modem Error"
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -857,8 +857,8 @@ Partial Public Class FrmInvTSev
             PBar.Value = 0
             Label16.Text = 0
             timer1.Enabled = True
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss] Isi GPRS ke " & strhp) & vbNewLine)
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss] Isi GPRS ke " & strhp) & vbNewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss]") & " Isi GPRS ke " & strhp & vbNewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss]") & " Isi GPRS ke " & strhp & vbNewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbNewLine)
             PBar.Value = 5
             ModemWait("at+cnmi=2,2,2,1,1", "OK", "ERROR", False, BooStatus)
@@ -870,7 +870,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+CMGD=1", "OK", "ERROR", False, BooStatus)
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -878,7 +878,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 15
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -886,7 +886,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 20
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -894,7 +894,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 25
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -902,7 +902,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 30
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -910,7 +910,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 35
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -921,7 +921,7 @@ Partial Public Class FrmInvTSev
             ' for the PIN step.
             ModemWait("AT+STGR=6,1,3", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -929,7 +929,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 45
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -938,7 +938,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 50
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -948,7 +948,7 @@ Partial Public Class FrmInvTSev
             ' next.
             ModemWait(isig5 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -956,7 +956,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 60
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -965,7 +965,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 65
             ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -975,7 +975,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
                 timer1.Enabled = False
                 BooTopup = False
@@ -987,7 +987,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
                 timer1.Enabled = False
                 BooTopup = False
@@ -999,7 +999,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
                 timer1.Enabled = False
                 BooTopup = False
@@ -1011,7 +1011,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
                 timer1.Enabled = False
                 BooTopup = False
@@ -1026,7 +1026,7 @@ Partial Public Class FrmInvTSev
                 boosimg5 = False
                 stat = "G"
                 s10 = "GAGAL, Modem Error"
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
 
                 timer1.Enabled = False
