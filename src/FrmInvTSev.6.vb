@@ -70,8 +70,8 @@ Partial Public Class FrmInvTSev
         If CBool((IntPd50 > 0 Or IntPd1 > 0 Or IntPd5 > 0)) Or CBool(intpd10) Or CBool(IntPr > 0) Then
 
             timer1.Enabled = True
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & ControlChars.NewLine)
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & ControlChars.NewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & ControlChars.NewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & ControlChars.NewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & ControlChars.NewLine)
             PBar.Value = 2
             ' Sets how new SMS are reported, so the operator's reply arrives on the port as a
@@ -91,7 +91,7 @@ Partial Public Class FrmInvTSev
             ' BooStatus holds only the result of the last ModemWait, so this checks AT+STGI=0
             ' alone.
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -101,7 +101,7 @@ Partial Public Class FrmInvTSev
             ' must stay in this order.
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -109,7 +109,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 8
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -120,7 +120,7 @@ Partial Public Class FrmInvTSev
             If IntPd50 > 0 Then
                 ModemWait("AT+STGR=6,1,1", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -129,7 +129,7 @@ Partial Public Class FrmInvTSev
             If IntPd1 > 0 Then
                 ModemWait("AT+STGR=6,1,2", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -138,7 +138,7 @@ Partial Public Class FrmInvTSev
             If IntPd5 > 0 Then
                 ModemWait("AT+STGR=6,1,3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -147,7 +147,7 @@ Partial Public Class FrmInvTSev
             If intpd10 > 0 Then
                 ModemWait("AT+STGR=6,1,4", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -159,7 +159,7 @@ Partial Public Class FrmInvTSev
                 ' than "OK".
                 ModemWait("AT+STGR=6,1,5", "+STIN", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -167,14 +167,14 @@ Partial Public Class FrmInvTSev
 
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
                 End If
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -184,7 +184,7 @@ Partial Public Class FrmInvTSev
                 ' PIN entries below use the same pattern.
                 ModemWait(IntPr & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -194,7 +194,7 @@ Partial Public Class FrmInvTSev
 
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -203,7 +203,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 50
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -211,7 +211,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 55
             ModemWait(strhp & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -219,7 +219,7 @@ Partial Public Class FrmInvTSev
 
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -227,14 +227,14 @@ Partial Public Class FrmInvTSev
             PBar.Value = 70
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
             End If
             ModemWait(TBoxPin.Text & Chr(26), "+STIN", "ERROR", True, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -242,7 +242,7 @@ Partial Public Class FrmInvTSev
 
             ModemWait("AT+STGI=1", "OK", "ERROR", True, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -250,7 +250,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 80
             ModemWait("AT+STGR=1", "+STIN:", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -267,7 +267,7 @@ Partial Public Class FrmInvTSev
             If BooStatus = False Then
                 Strsumm = "G"
                 Strnoref = "GAGAL, Modem Error"
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & ControlChars.NewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & ControlChars.NewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
