@@ -127,8 +127,8 @@ Partial Public Class FrmKeluarTSev
         ' nothing recorded.
         If int2 > 0 Or int5 > 0 Or int10 > 0 Or int12 > 0 Or int20 > 0 Or int25 > 0 Or int50 > 0 Or int100 > 0 Or intS8 > 0 Or intS30 > 0 Then
             timer1.Enabled = True
-            RTBoxAt.AppendText((Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbCrLf))
-            RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp)) & vbCrLf)
+            RTBoxAt.AppendText((Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbCrLf))
+            RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp) & vbCrLf)
 
             RTBoxAt.AppendText((Now.ToString("[ HH:mm:ss ]") & " delay.... ") & vbCrLf)
             PBar.Value = 2
@@ -151,7 +151,7 @@ Partial Public Class FrmKeluarTSev
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -161,7 +161,7 @@ Partial Public Class FrmKeluarTSev
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -173,7 +173,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -184,7 +184,7 @@ Partial Public Class FrmKeluarTSev
             ' ended with Chr(26), Ctrl-Z.
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -196,7 +196,7 @@ Partial Public Class FrmKeluarTSev
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -206,7 +206,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -219,7 +219,7 @@ Partial Public Class FrmKeluarTSev
             ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -229,7 +229,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -239,7 +239,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -252,7 +252,7 @@ Partial Public Class FrmKeluarTSev
             ' put every later count in the wrong slot.
             ModemWait(int5 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -260,7 +260,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 24
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -269,7 +269,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -278,7 +278,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait(int10 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -286,7 +286,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 30
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -295,7 +295,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -304,7 +304,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait(int20 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -312,7 +312,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 36
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -321,7 +321,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -330,7 +330,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait(int25 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -338,7 +338,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 42
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -348,7 +348,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -358,7 +358,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait(int50 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -367,7 +367,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 48
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -377,7 +377,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -389,7 +389,7 @@ Partial Public Class FrmKeluarTSev
             ' another input prompt. Every optional block below starts from that menu.
             ModemWait(int100 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -398,7 +398,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 56
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -418,7 +418,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -427,7 +427,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 60
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -436,7 +436,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -447,7 +447,7 @@ Partial Public Class FrmKeluarTSev
                 ' in the same way the other blocks send their own fixed value first.
                 ModemWait(2000 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -456,7 +456,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -466,7 +466,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -476,7 +476,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait(int2 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -485,7 +485,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 72
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -499,7 +499,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 73
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -507,7 +507,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -515,7 +515,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -526,7 +526,7 @@ Partial Public Class FrmKeluarTSev
                 ' The card takes the fixed value for this block first, then asks for int12.
                 ModemWait(12000 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -534,7 +534,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -542,7 +542,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -552,7 +552,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait(int12 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -561,7 +561,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 76
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -576,7 +576,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -585,7 +585,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 60
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -594,7 +594,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -603,7 +603,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait(150 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -612,7 +612,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -622,7 +622,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -632,7 +632,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait(int150 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -641,7 +641,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 72
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -657,7 +657,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -665,7 +665,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 78
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -674,7 +674,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -683,7 +683,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait(8000 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -691,7 +691,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 83
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -700,7 +700,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -709,7 +709,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait(intS8 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -717,7 +717,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 86
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -730,7 +730,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 87
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -738,7 +738,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 88
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -746,7 +746,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 89
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -754,7 +754,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 90
                 ModemWait(30000 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -762,7 +762,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 91
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -771,7 +771,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -782,7 +782,7 @@ Partial Public Class FrmKeluarTSev
                 If intS8 > 0 Then
                     ModemWait(intS30 & Chr(26), "+STIN: 1", "ERROR", False, BooStatus)
                     If BooStatus = False Then
-                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                         timer1.Enabled = False
                         BooTopup = False
                         Exit Sub
@@ -791,7 +791,7 @@ Partial Public Class FrmKeluarTSev
                 Else
                     ModemWait(intS30 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                     If BooStatus = False Then
-                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                         timer1.Enabled = False
                         BooTopup = False
                         Exit Sub
@@ -799,7 +799,7 @@ Partial Public Class FrmKeluarTSev
                     PBar.Value = 94
                     ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                     If BooStatus = False Then
-                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                         timer1.Enabled = False
                         BooTopup = False
                         Exit Sub
@@ -820,7 +820,7 @@ Partial Public Class FrmKeluarTSev
                     ' 1). STGI=1 reads the display and STGR=1 acknowledges it.
                     ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
                     If BooStatus = False Then
-                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                         timer1.Enabled = False
                         BooTopup = False
                         Exit Sub
@@ -830,7 +830,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 96
                 ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -839,7 +839,7 @@ Partial Public Class FrmKeluarTSev
                 ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
 
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -848,7 +848,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -859,7 +859,7 @@ Partial Public Class FrmKeluarTSev
                 ' "SUKSES", is kept in strRefno for parsing.
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -873,7 +873,7 @@ Partial Public Class FrmKeluarTSev
                     BooTrx = False
                     strStatus = "G"
                     strresult = "GAGAL, Modem Error"
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     EnaBut()
                     BooTopup = False
