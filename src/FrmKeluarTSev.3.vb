@@ -88,8 +88,8 @@ Partial Public Class FrmKeluarTSev
         ' table with only SMS codes skips straight to the SMS section.
         If intAmStTN > 0 Or intAmStRg > 0 Or intAmStNg > 0 Or intAmStXl > 0 Or intAmStEs > 0 Or intAmStSm > 0 Or intAmStVH > 0 Then
             timer1.Enabled = True
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbNewLine)
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbNewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbNewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbNewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbNewLine)
             'menghilangkan SMS dan DR
             PBar.Value = 2
@@ -113,7 +113,7 @@ Partial Public Class FrmKeluarTSev
             ' Any modem error ends the whole sub here. Later sections do not run, rows already
             ' written by earlier sections stay, and "Transfer Selesai" is not shown.
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -121,7 +121,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 6
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -129,7 +129,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 8
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -139,7 +139,7 @@ Partial Public Class FrmKeluarTSev
             ' line.
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -147,7 +147,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 12
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -155,7 +155,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 14
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -166,7 +166,7 @@ Partial Public Class FrmKeluarTSev
             ' GPRS section. The rest of each walk follows from that choice.
             ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -174,7 +174,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 18
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -182,7 +182,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 20
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -193,7 +193,7 @@ Partial Public Class FrmKeluarTSev
             ' these blocks must keep this order.
             ModemWait(intAmStTN & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -201,7 +201,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 24
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -210,7 +210,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 26
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -218,7 +218,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 28
             ModemWait(intAmStRg & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -226,7 +226,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 30
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -234,7 +234,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 32
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -242,7 +242,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 34
             ModemWait(intAmStNg & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -250,7 +250,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 36
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -258,7 +258,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 38
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -266,7 +266,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 40
             ModemWait(intAmStXl & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -274,7 +274,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 42
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -282,7 +282,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 44
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -290,7 +290,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 46
             ModemWait(intAmStEs & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -298,7 +298,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 48
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -307,7 +307,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 52
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -317,7 +317,7 @@ Partial Public Class FrmKeluarTSev
             ' selection follows instead of another input.
             ModemWait(intAmStSm & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -325,7 +325,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 56
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -339,7 +339,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 58
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -347,7 +347,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 60
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -355,7 +355,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 62
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -363,7 +363,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 64
                 ModemWait(150 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -371,7 +371,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 66
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -379,7 +379,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 68
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -387,7 +387,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 70
                 ModemWait(intAmStVH & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -395,7 +395,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 72
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -408,7 +408,7 @@ Partial Public Class FrmKeluarTSev
                 ' PIN entry.
                 ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -416,7 +416,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 76
                 ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -425,7 +425,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 80
                 ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -433,7 +433,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 90
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -441,7 +441,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 96
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -458,7 +458,7 @@ Partial Public Class FrmKeluarTSev
                     BooDRReg = False
                     strStatus = "G"
                     strNote = "GAGAL, Modem Error"
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     EnaBut()
                     BooTopup = False
@@ -526,8 +526,8 @@ Partial Public Class FrmKeluarTSev
         If intAmStST > 0 Or intAmStPK > 0 Or intAmStPW > 0 Then
             Label16.Text = 0
             timer1.Enabled = True
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] Isi SMS ke " & strhp) & vbNewLine)
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ] Isi SMS ke " & strhp) & vbNewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi SMS ke " & strhp & vbNewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi SMS ke " & strhp & vbNewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbNewLine)
             'menghilangkan SMS dan DR
             PBar.Value = 4
@@ -538,7 +538,7 @@ Partial Public Class FrmKeluarTSev
             ModemWait("AT+CMGD=1", "OK", "ERROR", False, BooStatus)
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -546,7 +546,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 12
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -554,7 +554,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 16
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -562,7 +562,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 20
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -570,7 +570,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 24
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", True, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -578,7 +578,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 28
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -588,7 +588,7 @@ Partial Public Class FrmKeluarTSev
             ' This selection waits for "OK" rather than a "+STIN" indication before AT+STGI=3.
             ModemWait("AT+STGR=6,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -596,7 +596,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 36
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -604,7 +604,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 40
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -614,7 +614,7 @@ Partial Public Class FrmKeluarTSev
             ' The last one is followed by "+STIN: 6", not 3.
             ModemWait(intAmStST & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -622,7 +622,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 46
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -630,7 +630,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 50
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -638,7 +638,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 54
             ModemWait(intAmStPK & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -646,7 +646,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 58
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -654,7 +654,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 62
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -662,7 +662,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 66
             ModemWait(intAmStPW & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -671,7 +671,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 70
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -679,7 +679,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 74
             ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -687,7 +687,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 78
             ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -695,7 +695,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 82
             ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -703,7 +703,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 86
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -711,7 +711,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 90
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -722,7 +722,7 @@ Partial Public Class FrmKeluarTSev
                 BooDRSMS = False
                 strStatus = "G"
                 strNote = "GAGAL, Modem Error"
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -780,8 +780,8 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 0
             Label16.Text = 0
             timer1.Enabled = True
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss] Isi GPRS ke " & strhp) & vbNewLine)
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss] Isi GPRS ke " & strhp) & vbNewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss]") & " Isi GPRS ke " & strhp & vbNewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss]") & " Isi GPRS ke " & strhp & vbNewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbNewLine)
             'menghilangkan sms dan dr
             PBar.Value = 5
@@ -793,7 +793,7 @@ Partial Public Class FrmKeluarTSev
             ModemWait("AT+CMGD=1", "OK", "ERROR", False, BooStatus)
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -801,7 +801,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 15
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -810,7 +810,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 20
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -818,7 +818,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 25
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -826,7 +826,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 30
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -835,7 +835,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 35
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -844,7 +844,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 40
             ModemWait("AT+STGR=6,1,3", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -853,7 +853,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 45
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -861,7 +861,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 50
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -870,7 +870,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 55
             ModemWait(intAmGPRS & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -878,7 +878,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 60
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -887,7 +887,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 65
             ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -896,7 +896,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 70
             ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -905,7 +905,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 75
             ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -913,7 +913,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 80
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -921,7 +921,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 85
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -935,7 +935,7 @@ Partial Public Class FrmKeluarTSev
                 BooDRGPRS = False
                 strStatus = "G"
                 strNote = "GAGAL, Modem Error"
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
