@@ -68,8 +68,8 @@ Partial Public Class FrmKeluarTSev
         ' below.
         If int50 > 0 Or int100 > 0 Or int300 > 0 Or int1000 Or intisistub > 0 Then
             timer1.Enabled = True
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbCrLf)  'logging
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbCrLf)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbCrLf)  'logging
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbCrLf)
             'logging
 
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbCrLf)  'logging
@@ -91,7 +91,7 @@ Partial Public Class FrmKeluarTSev
             ' failed delete above does not stop the top-up.
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -100,7 +100,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 6
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
 
@@ -110,7 +110,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 8
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -121,7 +121,7 @@ Partial Public Class FrmKeluarTSev
             If int50 > 0 Then
                 ModemWait("AT+STGR=6,1,1", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
@@ -131,7 +131,7 @@ Partial Public Class FrmKeluarTSev
             If int100 > 0 Then
                 ModemWait("AT+STGR=6,1,2", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
@@ -141,7 +141,7 @@ Partial Public Class FrmKeluarTSev
             If int300 > 0 Then
                 ModemWait("AT+STGR=6,1,3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
@@ -151,7 +151,7 @@ Partial Public Class FrmKeluarTSev
             If int1000 > 0 Then
                 ModemWait("AT+STGR=6,1,4", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
@@ -162,21 +162,21 @@ Partial Public Class FrmKeluarTSev
                 ' This item answers with the next menu prompt (+STIN) rather than OK.
                 ModemWait("AT+STGR=6,1,5", "+STIN", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
                 End If
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
                 End If
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
@@ -185,7 +185,7 @@ Partial Public Class FrmKeluarTSev
                 ' Chr(26) is Ctrl-Z, which ends text entered after the ">" prompt.
                 ModemWait(intisistub & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
@@ -193,7 +193,7 @@ Partial Public Class FrmKeluarTSev
             End If
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -201,7 +201,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 50
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -209,7 +209,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 55
             ModemWait(strhp & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -217,7 +217,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -226,21 +226,21 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
             End If
             ModemWait(TBoxPin.Text & Chr(26), "+STIN", "ERROR", True, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
             End If
             ModemWait("AT+STGI=1", "OK", "ERROR", True, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -248,7 +248,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 80
             ModemWait("AT+STGR=1", "+STIN:", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -264,7 +264,7 @@ Partial Public Class FrmKeluarTSev
             If BooStatus = False And strreadatzb.Contains("Modem Timeout") = False Then
                 strresult = "G"
                 strmsg = "GAGAL, Modem Error"
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
             Else
