@@ -398,4 +398,27 @@ Public Class G2JobsTests
             Exec("DELETE FROM trhsopfa WHERE trno=9206")
         End Try
     End Sub
+    ''' <summary>A saved transfer of type 3 (SDe to SDe), loaded by its number: checking the first type
+    ''' leaves it checked instead of the type buttons handing Checked back and forth for good.</summary>
+    <Test>
+    Public Sub ElectricOutLoadedOfType3TakesTheFirstType()
+        Try
+            Dim frm As FrmKeluarSEV = OpenScreen(Of FrmKeluarSEV)("sinsev")
+            PressKey(frm.TBoxNo, Keys.Enter)
+            frm.RBtn3.Checked = True
+            frm.Cboke.Text = "Pusat"
+            frm.CBOMSIDNDari.Text = "0811"
+            frm.CBOMSIDNKe.Text = "0812"
+            frm.TBoxKet.Text = "T2 keluar sev 3"
+            frm.CEdtJlh.Value = 25000
+            StringAssert.Contains("telah disimpan", ClickTool(frm, "save").Single)
+            frm.TBoxNo.Text = Exec("SELECT trno FROM trhsinefa WHERE Remarks='T2 keluar sev 3'").ToString
+            PressKey(frm.TBoxNo, Keys.Enter)
+            Assert.IsTrue(frm.RBtn3.Checked)
+            frm.RBtn1.Checked = True
+            Assert.IsTrue(frm.RBtn1.Checked)
+        Finally
+            Exec("DELETE FROM trhsinefa WHERE Remarks LIKE 'T2%'")
+        End Try
+    End Sub
 End Class

@@ -129,4 +129,21 @@ Public Class TopUpTests
         StringAssert.Contains("Open: SUCCESS", frm.RTBoxAt.Text)
         StringAssert.Contains("Modem Timeout", frm.RTBoxAt.Text)
     End Sub
+
+    ''' <summary>A modem that does not answer within the wait limit (0 seconds) ends the electric
+    ''' stock-out's transfer in "Modem Error", and the screen gives its buttons back.</summary>
+    <Test>
+    Public Sub ElectricOutModemErrorGivesTheButtonsBack()
+        Exec("INSERT INTO trhsinfa (branch, trno, trdate, jenis_sin, fr_msisdn, to_msisdn) VALUES ('01', 92101, CURDATE(), '2', @p0, '0812000333')", Tld)
+        Exec("INSERT INTO trdsinfa (branch, trno, product, qty) VALUES ('01', 92101, '5', 2)")
+        Dim frm As FrmKeluarTSev = ConnectedScreen(Of FrmKeluarTSev)("sin", "SIMMODEM", "5")
+        frm.TBoxPin.Text = "1234"
+        frm.CboSDe.Text = Tld
+        Assert.IsEmpty(Messages(AddressOf frm.BtnRefresh.PerformClick))
+        frm.TBoxModemWaitLimit.Text = "0"
+        Assert.IsEmpty(ClickButton(frm.GridInv, 0, 12))
+        StringAssert.Contains("Modem Error", frm.RTBoxSum.Text)
+        Assert.IsTrue(frm.BtnRefresh.Enabled)
+        Assert.IsTrue(frm.BtnSaldo.Enabled)
+    End Sub
 End Class
