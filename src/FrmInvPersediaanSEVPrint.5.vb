@@ -57,9 +57,9 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 shrno = shrno + 1
                 strPdt = IIf(IsDBNull(dr.Item("msisdn")), "", dr.Item("msisdn"))
                 strDpdt = IIf(IsDBNull(dr.Item("name")), "", dr.Item("name"))
-                Decapreq = IIf(IsDBNull(dr.GetDecimal("bbq")), 0, dr.GetDecimal("bbq"))
-                Decsaldoreq = IIf(IsDBNull(dr.GetDecimal("bbq_rp")), 0, dr.GetDecimal("bbq_rp"))
-                Decrp = IIf(IsDBNull(dr.GetDecimal("hrg_modal")), 0, dr.GetDecimal("hrg_modal"))
+                Decapreq = If(IsDBNull(dr.Item("bbq")), 0D, dr.GetDecimal("bbq"))
+                Decsaldoreq = If(IsDBNull(dr.Item("bbq_rp")), 0D, dr.GetDecimal("bbq_rp"))
+                Decrp = If(IsDBNull(dr.Item("hrg_modal")), 0D, dr.GetDecimal("hrg_modal"))
                 ' The price is divided by 1.1 only when it is positive. For example, 11000 becomes
                 ' 10000. A zero or negative price is left as it is.
                 If Decrp > 0 Then
@@ -125,7 +125,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 dtmtglb = dr.GetDateTime("trdate")
                 strtype = IIf(IsDBNull(dr.Item("type")), "", dr.Item("type"))
                 strPdt = IIf(IsDBNull(dr.Item("to_msisdn")), "", dr.Item("to_msisdn"))
-                decPdt = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
+                decPdt = If(IsDBNull(dr.Item("qty")), 0D, dr.GetDecimal("qty"))
 
                 ' BETWEEN in SQL lets in rows dated on the report start day itself. This check
                 ' keeps a row only if its trdate is earlier than the day picked in DTPTgl1.
@@ -161,7 +161,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 ' Decrp is set to 0 here, and the value total below accumulates quantity rather
                 ' than quantity times price.
                 Decrp = 0
-                decPdt = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
+                decPdt = If(IsDBNull(dr.Item("qty")), 0D, dr.GetDecimal("qty"))
 
                 If dtmtglb < DTPTgl1.Value.Date Then
                     decQtyb = decQtyb + decPdt
@@ -202,7 +202,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While dr.Read
                 dtmtglb = dr.GetDateTime("trdate")
                 strPdt = IIf(IsDBNull(dr.Item("to_MSISDN")), "", dr.Item("to_MSISDN"))
-                decPdt = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
+                decPdt = If(IsDBNull(dr.Item("qty")), 0D, dr.GetDecimal("qty"))
                 strDpdt = IIf(IsDBNull(dr.Item("name")), "", dr.Item("name"))
 
                 Decrp = Decrpawal
@@ -267,7 +267,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 dtmtglb = dr.GetDateTime("trdate")
                 strPdt = IIf(IsDBNull(dr.Item("produk")), "", dr.Item("produk"))
                 strDpdt = IIf(IsDBNull(dr.Item("name")), "", dr.Item("name"))
-                decPdt = IIf(IsDBNull(dr.GetDecimal("rp")), 0, dr.GetDecimal("rp"))
+                decPdt = If(IsDBNull(dr.Item("rp")), 0D, dr.GetDecimal("rp"))
                 Decrp = Decrpawal
                 valid = False
                 If dtmtglb < DTPTgl1.Value.Date Then
@@ -310,7 +310,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 dtmtglb = dr.GetDateTime("trdate")
                 strPdt = IIf(IsDBNull(dr.Item("to_msisdn")), "", dr.Item("to_msisdn"))
                 strDpdt = IIf(IsDBNull(dr.Item("name")), "", dr.Item("name"))
-                decPdt = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
+                decPdt = If(IsDBNull(dr.Item("qty")), 0D, dr.GetDecimal("qty"))
                 Decrp = 0
                 ' This looks up the price of this MSISDN in DtSev, which was filled from the
                 ' master table. GoTo leaves the loop at the first match. If no row matches, Decrp
@@ -376,7 +376,7 @@ jump:
             While dr.Read
                 dtmtglb = dr.GetDateTime("trdate")
                 strPdt = IIf(IsDBNull(dr.Item("to_MSISDN")), "", dr.Item("to_MSISDN"))
-                decPdt = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
+                decPdt = If(IsDBNull(dr.Item("qty")), 0D, dr.GetDecimal("qty"))
                 strDpdt = IIf(IsDBNull(dr.Item("name")), "", dr.Item("name"))
 
                 Decrp = Decrpawal
@@ -413,8 +413,8 @@ jump:
                 decqty += bpplist(3)
                 decrptot += bpplist(2)
             Next
-            Decaqty = decqty
-            Decsawal = decrptot
+            Decaqty = Decaqty + decqty
+            Decsawal = Decsawal + decrptot
             DtSev1.Rows.Clear()
 
             ' Rows from trhsinefa are valued at Decrpawal. The hrg_modal column selected here is
@@ -431,7 +431,7 @@ jump:
                 dtmtglb = dr.GetDateTime("trdate")
                 strPdt = IIf(IsDBNull(dr.Item("to_MSISDN")), "", dr.Item("to_MSISDN"))
                 strDpdt = IIf(IsDBNull(dr.Item("name")), "", dr.Item("name"))
-                decPdt = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
+                decPdt = If(IsDBNull(dr.Item("qty")), 0D, dr.GetDecimal("qty"))
 
                 Decrp = Decrpawal
 
@@ -486,7 +486,7 @@ jump:
             While dr.Read
                 dtmtglb = dr.GetDateTime("trdate")
                 strPdt = IIf(IsDBNull(dr.Item("to_MSISDN")), "", dr.Item("to_MSISDN"))
-                decPdt = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
+                decPdt = If(IsDBNull(dr.Item("qty")), 0D, dr.GetDecimal("qty"))
                 strDpdt = IIf(IsDBNull(dr.Item("name")), "", dr.Item("name"))
 
                 Decrp = Decrpawal
@@ -539,7 +539,7 @@ jump:
                 dtmtglb = dr.GetDateTime("trdate")
                 strPdt = IIf(IsDBNull(dr.Item("to_MSISDN")), "", dr.Item("to_MSISDN"))
                 strDpdt = IIf(IsDBNull(dr.Item("name")), "", dr.Item("name"))
-                decPdt = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
+                decPdt = If(IsDBNull(dr.Item("qty")), 0D, dr.GetDecimal("qty"))
 
                 Decrp = Decrpawal
 
