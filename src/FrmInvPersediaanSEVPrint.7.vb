@@ -92,9 +92,9 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 strmsisdn = IIf(IsDBNull(Sqlrd("msisdn")) = True, "", Sqlrd("msisdn"))
                 strsevnm = IIf(IsDBNull(Sqlrd("name")) = True, "", Sqlrd("name"))
 
-                decKwQty = IIf(IsDBNull(Sqlrd.GetDecimal("bbq")) = True, 0, Sqlrd.GetDecimal("bbq"))
-                decbbq_rp = IIf(IsDBNull(Sqlrd.GetDecimal("bbq_rp")) = True, 0, Sqlrd.GetDecimal("bbq_rp"))
-                dechrg = IIf(IsDBNull(Sqlrd.GetDecimal("hrg_modal")) = True, 0, Sqlrd.GetDecimal("hrg_modal"))
+                decKwQty = If(IsDBNull(Sqlrd("bbq")), 0D, Sqlrd.GetDecimal("bbq"))
+                decbbq_rp = If(IsDBNull(Sqlrd("bbq_rp")), 0D, Sqlrd.GetDecimal("bbq_rp"))
+                dechrg = If(IsDBNull(Sqlrd("hrg_modal")), 0D, Sqlrd.GetDecimal("hrg_modal"))
 
                 If dechrg > 0 Then
                     ' For example, hrg_modal 11,000 becomes 10,000. A zero or negative cost is
@@ -233,7 +233,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 strmsisdnsa = IIf(IsDBNull(Sqlrd("to_msisdn")) = True, "", Sqlrd("to_msisdn"))
                 strmsisdn = strmsisdnsa
 
-                dech2 = IIf(IsDBNull(Sqlrd.GetDecimal("qty")) = True, 0, Sqlrd.GetDecimal("qty"))
+                dech2 = If(IsDBNull(Sqlrd("qty")), 0D, Sqlrd.GetDecimal("qty"))
                 ' For example, 200 units at a net cost of 10,000 add 2,000,000.
                 dech = Decbbqrp
 
@@ -283,7 +283,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DtTrno = Sqlrd.GetDateTime("trdate")
                 strbarcode1 = IIf(IsDBNull(Sqlrd("to_MSISDN")) = True, "", Sqlrd("to_MSISDN"))
                 strmsisdn = strbarcode1
-                dech2 = IIf(IsDBNull(Sqlrd.GetDecimal("qty")) = True, 0, Sqlrd.GetDecimal("qty"))
+                dech2 = If(IsDBNull(Sqlrd("qty")), 0D, Sqlrd.GetDecimal("qty"))
                 dech = Decbbqrp
 
                 decqty = decqty + dech2
@@ -324,7 +324,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DtTrno = Sqlrd.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(Sqlrd("to_msisdn")) = True, "", Sqlrd("to_msisdn"))
                 dech = 0
-                dech2 = IIf(IsDBNull(Sqlrd.GetDecimal("qty")) = True, 0, Sqlrd.GetDecimal("qty"))
+                dech2 = If(IsDBNull(Sqlrd("qty")), 0D, Sqlrd.GetDecimal("qty"))
 
                 decqty = decqty + dech2
 
@@ -462,7 +462,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While Sqlrd.Read
                 DtTrno = Sqlrd.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(Sqlrd("to_MSISDN")) = True, "", Sqlrd("to_MSISDN"))
-                decqty = IIf(IsDBNull(Sqlrd.GetDecimal("qty")) = True, 0, Sqlrd.GetDecimal("qty"))
+                decqty = If(IsDBNull(Sqlrd("qty")), 0D, Sqlrd.GetDecimal("qty"))
                 strtype_cust = IIf(IsDBNull(Sqlrd("name")) = True, "", Sqlrd("name"))
                 dech = Decbbqrp
                 j = False
@@ -580,7 +580,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DtTrno = Sqlrd.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(Sqlrd("to_MSISDN")) = True, "", Sqlrd("to_MSISDN"))
                 strtype_cust = IIf(IsDBNull(Sqlrd("name")) = True, "", Sqlrd("name"))
-                decqty = IIf(IsDBNull(Sqlrd.GetDecimal("qty")) = True, 0, Sqlrd.GetDecimal("qty"))
+                decqty = If(IsDBNull(Sqlrd("qty")), 0D, Sqlrd.GetDecimal("qty"))
                 dech = Decbbqrp
                 j = False
                 For Each Drsup In DtSev1.Rows
@@ -688,7 +688,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While Sqlrd.Read
                 DtTrno = Sqlrd.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(Sqlrd("to_MSISDN")) = True, "", Sqlrd("to_MSISDN"))
-                decqty = IIf(IsDBNull(Sqlrd.GetDecimal("qty")) = True, 0, Sqlrd.GetDecimal("qty"))
+                decqty = If(IsDBNull(Sqlrd("qty")), 0D, Sqlrd.GetDecimal("qty"))
                 strtype_cust = IIf(IsDBNull(Sqlrd("name")) = True, "", Sqlrd("name"))
                 dech = Decbbqrp
                 j = False
@@ -797,7 +797,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
 
                 strmsisdn = IIf(IsDBNull(Sqlrd("to_MSISDN")) = True, "", Sqlrd("to_MSISDN"))
                 strtype_cust = IIf(IsDBNull(Sqlrd("name")) = True, "", Sqlrd("name"))
-                decqty = IIf(IsDBNull(Sqlrd.GetDecimal("qty")) = True, 0, Sqlrd.GetDecimal("qty"))
+                decqty = If(IsDBNull(Sqlrd("qty")), 0D, Sqlrd.GetDecimal("qty"))
 
                 dech = Decbbqrp
                 j = False
@@ -833,13 +833,12 @@ Partial Public Class FrmInvPersediaanSEVPrint
             Sqlcmd.Parameters.AddWithValue("@branch", strbranch)
             Sqlcmd.Parameters.AddWithValue("@msisdn", strmsisdnx)
             Sqlrd = Sqlcmd.ExecuteReader
-            DtSev1.Rows.Clear()
             While Sqlrd.Read
                 DtTrno = Sqlrd.GetDateTime("trdate")
 
                 strmsisdn = IIf(IsDBNull(Sqlrd("produk")) = True, "", Sqlrd("produk"))
                 strtype_cust = IIf(IsDBNull(Sqlrd("name")) = True, "", Sqlrd("name"))
-                decqty = IIf(IsDBNull(Sqlrd.GetDecimal("rp")) = True, 0, Sqlrd.GetDecimal("rp"))
+                decqty = If(IsDBNull(Sqlrd("rp")), 0D, Sqlrd.GetDecimal("rp"))
 
                 dech = Decbbqrp
                 j = False
@@ -886,7 +885,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DtTrno = Sqlrd.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(Sqlrd("to_msisdn")) = True, "", Sqlrd("to_msisdn"))
                 strtype_cust = IIf(IsDBNull(Sqlrd("name")) = True, "", Sqlrd("name"))
-                decqty = IIf(IsDBNull(Sqlrd.GetDecimal("qty")) = True, 0, Sqlrd.GetDecimal("qty"))
+                decqty = If(IsDBNull(Sqlrd("qty")), 0D, Sqlrd.GetDecimal("qty"))
 
                 dech = 0
 
@@ -1021,7 +1020,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While Sqlrd.Read
                 DtTrno = Sqlrd.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(Sqlrd("to_MSISDN")) = True, "", Sqlrd("to_MSISDN"))
-                decqty = IIf(IsDBNull(Sqlrd.GetDecimal("qty")) = True, 0, Sqlrd.GetDecimal("qty"))
+                decqty = If(IsDBNull(Sqlrd("qty")), 0D, Sqlrd.GetDecimal("qty"))
                 strtype_cust = IIf(IsDBNull(Sqlrd("name")) = True, "", Sqlrd("name"))
                 dech = Decbbqrp
                 j = False
@@ -1132,7 +1131,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DtTrno = Sqlrd.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(Sqlrd("to_MSISDN")) = True, "", Sqlrd("to_MSISDN"))
                 strtype_cust = IIf(IsDBNull(Sqlrd("name")) = True, "", Sqlrd("name"))
-                decqty = IIf(IsDBNull(Sqlrd.GetDecimal("qty")) = True, 0, Sqlrd.GetDecimal("qty"))
+                decqty = If(IsDBNull(Sqlrd("qty")), 0D, Sqlrd.GetDecimal("qty"))
 
                 dech = Decbbqrp
                 j = False
@@ -1241,7 +1240,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
             While Sqlrd.Read
                 DtTrno = Sqlrd.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(Sqlrd("to_MSISDN")) = True, "", Sqlrd("to_MSISDN"))
-                decqty = IIf(IsDBNull(Sqlrd.GetDecimal("qty")) = True, 0, Sqlrd.GetDecimal("qty"))
+                decqty = If(IsDBNull(Sqlrd("qty")), 0D, Sqlrd.GetDecimal("qty"))
                 strbarcodecode = IIf(IsDBNull(Sqlrd("cd_cust")) = True, "", Sqlrd("cd_cust"))
                 strtype_cust = IIf(IsDBNull(Sqlrd("type_cust")) = True, "", Sqlrd("type_cust"))
 
@@ -1396,7 +1395,7 @@ Partial Public Class FrmInvPersediaanSEVPrint
                 DtTrno = Sqlrd.GetDateTime("trdate")
                 strmsisdn = IIf(IsDBNull(Sqlrd("to_MSISDN")) = True, "", Sqlrd("to_MSISDN"))
                 strtype_cust = IIf(IsDBNull(Sqlrd("name")) = True, "", Sqlrd("name"))
-                decqty = IIf(IsDBNull(Sqlrd.GetDecimal("qty")) = True, 0, Sqlrd.GetDecimal("qty"))
+                decqty = If(IsDBNull(Sqlrd("qty")), 0D, Sqlrd.GetDecimal("qty"))
 
 
                 dech = Decbbqrp
