@@ -308,4 +308,64 @@ Public Class G5JobsTests
             Exec("delete from master_product where product='T6VF'")
         End Try
     End Sub
+
+    ''' <summary>Electric stock report (TLD, or the SDe of the typed name) of today, with the texts of
+    ''' the message boxes.</summary>
+    Private Function SevStock(ByVal strsde As String, ByRef msgs As List(Of String)) As DataTable
+        Return Preview("LapInvPersediaanSev", "DtPersediaanSev", msgs, Sub(frm)
+                                                                            Dim f As FrmInvPersediaanSEVPrint = frm
+                                                                            If strsde <> "" Then f.RBtn2.PerformClick() : f.CBoSDe.Text = strsde
+                                                                            f.DTPTgl1.Value = Today
+                                                                            f.DTPTgl2.Value = Today
+                                                                        End Sub)
+    End Function
+
+    ''' <summary>A TLD number and two SDe numbers of branch 01; runs the test and removes them and the
+    ''' electric rows it added.</summary>
+    Private Sub WithSevNumbers(ByVal test As Action)
+        Exec("insert into master_sev_tld (`branch`,`msisdn`,`name`) values ('01','T5T1','T5 TLD')")
+        Exec("insert into master_sev_sd (`branch`,`msisdn`,`jenis`,`name`) values ('01','T5D1','1','T5 SDe A'),('01','T5D2','1','T5 SDe B')")
+        Try
+            test()
+        Finally
+            Exec("delete from trhsinefa where branch='01' and trno=95032")
+            Exec("delete from trdinvfb where branch='01' and trno=95031")
+            Exec("delete from trhinvfa where branch='01' and trno=95031")
+            Exec("delete from master_sev_sd where branch='01' and msisdn in ('T5D1','T5D2')")
+            Exec("delete from master_sev_tld where branch='01' and msisdn='T5T1'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub SevStockReportTakesTheSalesToTldAndToSdeOffTogether()
+        WithSevNumbers(Sub()
+                           Exec("insert into trhinvfa (`branch`,`trno`,`trdate`) values ('01',95031,@p0)", Today)
+                           Exec("insert into trdinvfb (`branch`,`trno`,`topup_type`,`from_MSISDN`,`to_MSISDN`,`dt_topup`,`Qty`) values ('01',95031,'7','T5F','T5T1',@p0,10),('01',95031,'2','T5F','T5D1',@p0,20)", Today)
+                           Dim msgs As List(Of String) = Nothing
+                           Dim row As DataRow = SevStock("", msgs).Rows.Cast(Of DataRow).Single(Function(r) r(4).ToString.Trim = "Jumlah Pengurangan SEV")
+                           Assert.IsEmpty(msgs)
+                           ' 10 sold to the TLD (D1) and 20 to the SDe (D3).
+                           Assert.AreEqual(30D, CDec(row(6)))
+                       End Sub)
+    End Sub
+
+    <Test>
+    Public Sub SevStockReportOfAnSdeListsItsTransfersToOtherSde()
+        WithSevNumbers(Sub()
+                           Exec("insert into trhsinefa (`branch`,`trno`,`trdate`,`jenis`,`from_MSISDN`,`to_MSISDN`,`Qty`) values ('01',95032,@p0,'3','T5D1','T5D2',7)", Today)
+                           Dim msgs As List(Of String) = Nothing
+                           Dim row As DataRow = SevStock("T5 SDe A", msgs).Rows.Cast(Of DataRow).Single(Function(r) r(4).ToString.Trim = "Jumlah Mutasi SDe")
+                           Assert.IsEmpty(msgs)
+                           Assert.AreEqual(7D, CDec(row(6)))
+                       End Sub)
+    End Sub
+
+    <Test>
+    Public Sub SevStockReportAsksForTheSdeWhenTheTypedNameMatchesNone()
+        WithSevNumbers(Sub()
+                           Dim msgs As List(Of String) = Nothing
+                           Assert.AreEqual(0, SevStock("T5 no SDe", msgs).Rows.Count)
+                           Assert.AreEqual(1, msgs.Where(Function(m) m.EndsWith("SDe tidak boleh kosong")).Count, String.Join("|", msgs))
+                       End Sub)
+    End Sub
 End Class
