@@ -224,6 +224,7 @@ Partial Public Class FrmInvQEdit
                             ' Nothing is written, and the amount difference is not applied, unless
                             ' at least one of the compared columns changed.
                             If MySql.Trim <> "" Then
+                                Dim trx1 As MySqlTransaction = Nothing
                                 Try
 
                                     ' The line update and all total adjustments are joined into
@@ -253,7 +254,9 @@ Partial Public Class FrmInvQEdit
                                             End If
                                         End If
                                     End If
+                                    trx1 = Con.BeginTransaction()
                                     cmd = New MySqlCommand(StrtrnoDel, Con)
+                                    cmd.Transaction = trx1
                                     ' @invno is the invoice number from column 18; it matches trno
                                     ' in the invoice tables and inv_no in trdarfa.
                                     cmd.Parameters.AddWithValue("@invno", dRow(18).ToString)
@@ -267,12 +270,15 @@ Partial Public Class FrmInvQEdit
                                     ' A failure here is caught per row, so the remaining rows are
                                     ' still processed.
                                     cmd.ExecuteNonQuery()
+                                    trx1.Commit()
+                                    trx1 = Nothing
                                     If Strtrno = "" Then
                                         Strtrno = dRow(18).ToString & " (" & dRow(1).ToString & ")"
                                     Else
                                         Strtrno = Strtrno & " , " & dRow(18).ToString & " (" & dRow(1).ToString & ")"
                                     End If
                                 Catch ex As Exception
+                                    If trx1 IsNot Nothing Then trx1.Rollback()
                                     MessageBox.Show("Error " & ex.Message)
                                     If StrtrnoErr = "" Then
                                         StrtrnoErr = dRow(18).ToString & " (" & dRow(1).ToString & " / " & "hapus )"
@@ -282,6 +288,7 @@ Partial Public Class FrmInvQEdit
                                 End Try
                             End If
                         Case 2
+                            Dim trx2 As MySqlTransaction = Nothing
                             Try
                                 MySql = "DELETE FROM trdinvfa WHERE `branch`='" & strgbra & "' AND `trno`=@invno AND `line`=@line; "
                                 StrtrnoDel = MySql
@@ -306,11 +313,15 @@ Partial Public Class FrmInvQEdit
                                     End If
                                 End If
 
+                                trx2 = Con.BeginTransaction()
                                 cmd = New MySqlCommand(StrtrnoDel, Con)
+                                cmd.Transaction = trx2
                                 cmd.Parameters.AddWithValue("@invno", dRow(18).ToString)
                                 cmd.Parameters.AddWithValue("@line", dRow(13).ToString)
                                 cmd.Parameters.AddWithValue("@amt", decTotalAmt)
                                 cmd.ExecuteNonQuery()
+                                trx2.Commit()
+                                trx2 = Nothing
                                 If strtrnocrdel = "" Then
                                     strtrnocrdel = dRow(18).ToString & " (" & dRow(1).ToString & ")"
                                 Else
@@ -318,6 +329,7 @@ Partial Public Class FrmInvQEdit
                                 End If
 
                             Catch ex As Exception
+                                If trx2 IsNot Nothing Then trx2.Rollback()
                                 If StrtrnoErr = "" Then
                                     StrtrnoErr = dRow(18).ToString & " (" & dRow(1).ToString & " / " & "edit)"
                                 Else
