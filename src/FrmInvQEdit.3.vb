@@ -40,7 +40,7 @@ Partial Public Class FrmInvQEdit
 
             Dim Sales As String
             Sales = ""
-            If CboSales.Text <> "" Then
+            If CboSales.Text <> "" AndAlso CboSales.ActiveRow IsNot Nothing Then
                 Dim row1 As UltraGridRow = CboSales.ActiveRow
                 Sales = row1.Cells(1).Value
             End If
@@ -186,7 +186,7 @@ Partial Public Class FrmInvQEdit
 
             Dim Sales As String
             Sales = ""
-            If CboSales.Text <> "" Then
+            If CboSales.Text <> "" AndAlso CboSales.ActiveRow IsNot Nothing Then
                 Dim row1 As UltraGridRow = CboSales.ActiveRow
                 ' Sales takes cell 1 of the chosen combo row, not the text shown in the combo.
                 Sales = row1.Cells(1).Value
