@@ -397,13 +397,13 @@ Public Class FrmInvPrint
             myReader2 = myCommand2.ExecuteReader
             While myReader2.Read
                 almtcomp = IIf(IsDBNull(myReader2.Item("addr")), "", myReader2.Item("addr"))
-                If almtcomp.Trim = "" Then
+                If myReader2.Item("city").ToString.Trim <> "" Then
                     almtcomp = almtcomp & " " & IIf(IsDBNull(myReader2.Item("city")), "", myReader2.Item("city"))
                 End If
-                If almtcomp.Trim = "" Then
+                If myReader2.Item("zip").ToString.Trim <> "" Then
                     almtcomp = almtcomp & " " & IIf(IsDBNull(myReader2.Item("zip")), "", myReader2.Item("zip"))
                 End If
-                If almtcomp.Trim = "" Then
+                If myReader2.Item("phone").ToString.Trim <> "" Then
                     almtcomp = almtcomp & " Ph." & IIf(IsDBNull(myReader2.Item("phone")), "", myReader2.Item("phone"))
                 End If
             End While
@@ -438,13 +438,13 @@ Public Class FrmInvPrint
                 ' and the Catch then stops the rest of the data from loading.
                 Dim trdate As Date = myReader!trdate
                 Dim duedate As Date = myReader!dt_due_pay
-                Dim disc As Decimal = IIf(IsDBNull(myReader.GetDecimal("disc")), 0, myReader.GetDecimal("disc"))
-                Dim disca As Decimal = IIf(IsDBNull(myReader.GetDecimal("disca")), 0, myReader.GetDecimal("disca"))
-                Dim pay_cash As Decimal = IIf(IsDBNull(myReader.GetDecimal("pay_cash")), 0, myReader.GetDecimal("pay_cash"))
-                Dim pay_cek As Decimal = IIf(IsDBNull(myReader.GetDecimal("pay_cek")), 0, myReader.GetDecimal("pay_cek"))
-                Dim pay_ebank As Decimal = IIf(IsDBNull(myReader.GetDecimal("pay_ebank")), 0, myReader.GetDecimal("pay_ebank"))
-                Dim pay_credit As Decimal = IIf(IsDBNull(myReader.GetDecimal("pay_credit")), 0, myReader.GetDecimal("pay_credit"))
-                Dim tagihan As Decimal = IIf(IsDBNull(myReader.GetDecimal("tagihan")), 0, myReader.GetDecimal("tagihan"))
+                Dim disc As Decimal = IIf(IsDBNull(myReader.Item("disc")), 0, myReader.Item("disc"))
+                Dim disca As Decimal = IIf(IsDBNull(myReader.Item("disca")), 0, myReader.Item("disca"))
+                Dim pay_cash As Decimal = IIf(IsDBNull(myReader.Item("pay_cash")), 0, myReader.Item("pay_cash"))
+                Dim pay_cek As Decimal = IIf(IsDBNull(myReader.Item("pay_cek")), 0, myReader.Item("pay_cek"))
+                Dim pay_ebank As Decimal = IIf(IsDBNull(myReader.Item("pay_ebank")), 0, myReader.Item("pay_ebank"))
+                Dim pay_credit As Decimal = IIf(IsDBNull(myReader.Item("pay_credit")), 0, myReader.Item("pay_credit"))
+                Dim tagihan As Decimal = IIf(IsDBNull(myReader.Item("tagihan")), 0, myReader.Item("tagihan"))
 
                 jnscust = IIf(IsDBNull(myReader.Item("type_cust")), "", myReader.Item("type_cust")) : nmcust = IIf(IsDBNull(myReader.Item("cd_cust")), "", myReader.Item("cd_cust"))
                 tipe = IIf(IsDBNull(myReader.Item("type")), "", myReader.Item("type"))
@@ -561,10 +561,10 @@ Public Class FrmInvPrint
                 Dim desc As String = IIf(IsDBNull(myReader.Item("desc")), "", myReader.Item("desc"))
                 Dim colli As String = IIf(IsDBNull(myReader.Item("colli")), "", myReader.Item("colli"))
                 Dim rak As String = IIf(IsDBNull(myReader.Item("location")), "", myReader.Item("location"))
-                Dim qty As Decimal = IIf(IsDBNull(myReader.GetDecimal("qty")), "", myReader.GetDecimal("qty"))
-                Dim price As Decimal = IIf(IsDBNull(myReader.GetDecimal("price")), "", myReader.GetDecimal("price"))
-                Dim disc As Decimal = IIf(IsDBNull(myReader.GetDecimal("disc")), "", myReader.GetDecimal("disc"))
-                Dim disca As Decimal = IIf(IsDBNull(myReader.GetDecimal("disca")), "", myReader.GetDecimal("disca"))
+                Dim qty As Decimal = IIf(IsDBNull(myReader.Item("qty")), 0, myReader.Item("qty"))
+                Dim price As Decimal = IIf(IsDBNull(myReader.Item("price")), 0, myReader.Item("price"))
+                Dim disc As Decimal = IIf(IsDBNull(myReader.Item("disc")), 0, myReader.Item("disc"))
+                Dim disca As Decimal = IIf(IsDBNull(myReader.Item("disca")), 0, myReader.Item("disca"))
                 Dim row As DataRow = DS_Penjualan.Tables("dtinvfisik").NewRow
                 row.Item(0) = trno
                 row.Item(1) = desc
@@ -622,10 +622,10 @@ Public Class FrmInvPrint
                 ' data building.
                 dt_topup = myReader.Item("dt_topup")
                 hour_topup = IIf(IsDBNull(myReader.Item("hour_topup")), "", myReader.Item("hour_topup"))
-                qty = IIf(IsDBNull(myReader.GetDecimal("qty")), "", myReader.GetDecimal("qty"))
-                bayar = IIf(IsDBNull(myReader.GetDecimal("bayar")), "", myReader.GetDecimal("bayar"))
-                disc = IIf(IsDBNull(myReader.GetDecimal("disc")), "", myReader.GetDecimal("disc"))
-                disca = IIf(IsDBNull(myReader.GetDecimal("disca")), "", myReader.GetDecimal("disca"))
+                qty = IIf(IsDBNull(myReader.Item("qty")), 0, myReader.Item("qty"))
+                bayar = IIf(IsDBNull(myReader.Item("bayar")), 0, myReader.Item("bayar"))
+                disc = IIf(IsDBNull(myReader.Item("disc")), 0, myReader.Item("disc"))
+                disca = IIf(IsDBNull(myReader.Item("disca")), 0, myReader.Item("disca"))
 
                 Dim rowx As DataRow = DS_Penjualan.Tables("dtsev").NewRow
                 rowx.Item(0) = trno
@@ -682,10 +682,10 @@ Public Class FrmInvPrint
                 desc = IIf(IsDBNull(myReader.Item("desc")), "", myReader.Item("desc"))
                 dt_topup = myReader.Item("dt_topup")
                 hour_topup = IIf(IsDBNull(myReader.Item("hour_topup")), "", myReader.Item("hour_topup"))
-                qty = IIf(IsDBNull(myReader.GetDecimal("qty")), "", myReader.GetDecimal("qty"))
-                harga = IIf(IsDBNull(myReader.GetDecimal("price")), "", myReader.GetDecimal("price"))
-                disc = IIf(IsDBNull(myReader.GetDecimal("disc")), "", myReader.GetDecimal("disc"))
-                disca = IIf(IsDBNull(myReader.GetDecimal("disca")), "", myReader.GetDecimal("disca"))
+                qty = IIf(IsDBNull(myReader.Item("qty")), 0, myReader.Item("qty"))
+                harga = IIf(IsDBNull(myReader.Item("price")), 0, myReader.Item("price"))
+                disc = IIf(IsDBNull(myReader.Item("disc")), 0, myReader.Item("disc"))
+                disca = IIf(IsDBNull(myReader.Item("disca")), 0, myReader.Item("disca"))
 
                 Dim rowy As DataRow = DS_Penjualan.Tables("dtsevunit").NewRow
                 rowy.Item(0) = trno
@@ -784,8 +784,8 @@ Public Class FrmInvPrint
                                         toneg = toneg + 1
                                         shr = dsSN.Tables("MyTable").Rows(numx).Item(4).ToString.Trim
                                         inx = 0
-                                    ElseIf Decimal.Parse(Mid(dsSN.Tables("MyTable").Rows(numx).Item(4), (intlpos - intpos) + 1, intpos + 1)) - _
-                                        Decimal.Parse(Mid(shr, (intlpos - intpos) + 1, intpos)) = 1 And intc = dsSN.Tables("MyTable").Rows(numx).Item(0) Then
+                                    ElseIf FSnTail(Mid(dsSN.Tables("MyTable").Rows(numx).Item(4), (intlpos - intpos) + 1, intpos + 1)) - _
+                                        FSnTail(Mid(shr, (intlpos - intpos) + 1, intpos)) = 1 And intc = dsSN.Tables("MyTable").Rows(numx).Item(0) Then
                                         vstatus = False
                                         ' When the lengths match, intlast becomes the length from
                                         ' the first character that differs from the range start.
@@ -838,7 +838,7 @@ Public Class FrmInvPrint
                                     Exit For
                                 End If
                             Else
-                                x = numx
+                                x = numx - 1
                                 Exit For
                             End If
                             If numx = dsSN.Tables("MyTable").Rows.Count - 1 Then
@@ -865,6 +865,8 @@ Public Class FrmInvPrint
                             toneg = 0
                             inx = 0
                         End If
+                    Else
+                        strsn = prosn
                     End If
                     'END SN 
                     inx = 0
@@ -874,7 +876,11 @@ Public Class FrmInvPrint
                         For Each rowxx As DataRow In DS_Penjualan.Tables("dtinvfisik").Rows
                             If (trno = rowxx.Item(0)) And (desc = rowxx.Item(10)) _
                                  And (colli = rowxx.Item(2)) And (rak = rowxx.Item(3)) Then
-                                rowxx.Item(9) = "SN : " + strsn
+                                If IsDBNull(rowxx.Item(9)) OrElse rowxx.Item(9).ToString = "" Then
+                                    rowxx.Item(9) = "SN : " + strsn
+                                Else
+                                    rowxx.Item(9) = rowxx.Item(9).ToString + ", " + strsn
+                                End If
                                 Exit For
                             End If
                         Next
@@ -915,5 +921,13 @@ Public Class FrmInvPrint
         End If
         Cursor = Cursors.Default
     End Sub
+
+    Private Function FSnTail(ByVal strtail As String) As Decimal
+        Dim dectail As Decimal
+        If Decimal.TryParse(strtail, dectail) Then
+            Return dectail
+        End If
+        Return -1
+    End Function
 
 End Class
