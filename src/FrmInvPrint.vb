@@ -610,7 +610,7 @@ Public Class FrmInvPrint
             While myReader.Read
                 Dim bayar As Decimal
                 Dim trno, topup_type, disc_type, from_ As String : Dim to_ As String : Dim hour_topup As String : Dim noref_ As String
-                Dim dt_topup As Date
+                Dim dt_topup As Object
                 Dim qty, disc, disca As Decimal
                 trno = strcons + "." & IIf(IsDBNull(myReader.Item("trno")), 0, myReader.Item("trno"))
                 topup_type = IIf(IsDBNull(myReader.Item("topup_type")), "", myReader.Item("topup_type"))
@@ -618,8 +618,7 @@ Public Class FrmInvPrint
                 from_ = IIf(IsDBNull(myReader.Item("from_MSISDN")), "", myReader.Item("from_MSISDN"))
                 to_ = IIf(IsDBNull(myReader.Item("to_MSISDN")), "", myReader.Item("to_MSISDN"))
                 noref_ = IIf(IsDBNull(myReader.Item("noref")), "", myReader.Item("noref"))
-                ' dt_topup is converted to Date directly, so a NULL throws and the Catch ends the
-                ' data building.
+                ' A NULL dt_topup is passed on as it is, so the line's date is left blank.
                 dt_topup = myReader.Item("dt_topup")
                 hour_topup = IIf(IsDBNull(myReader.Item("hour_topup")), "", myReader.Item("hour_topup"))
                 qty = IIf(IsDBNull(myReader.Item("qty")), 0, myReader.Item("qty"))
@@ -672,7 +671,7 @@ Public Class FrmInvPrint
             While myReader.Read
                 Dim trno, topup_type As String
                 Dim from_ As String : Dim to_ As String : Dim hour_topup As String : Dim noref As String
-                Dim dt_topup As Date : Dim qty, harga, disc, disca As Decimal
+                Dim dt_topup As Object : Dim qty, harga, disc, disca As Decimal
                 Dim desc As String
                 trno = strcons + "." & IIf(IsDBNull(myReader.Item("trno")), 0, myReader.Item("trno"))
                 topup_type = IIf(IsDBNull(myReader.Item("topup_type")), "", myReader.Item("topup_type"))
