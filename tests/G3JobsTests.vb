@@ -555,4 +555,62 @@ Public Class G3JobsTests
         Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM `mu_sis` WHERE `cd_sls`='T3K'"))
         Exec("DELETE FROM `master_sales` WHERE `code`='T3K'")
     End Sub
+
+    ''' <summary>The invoice previewed in the print screen its print tool opens, with no message.</summary>
+    Private Shared Function PrintPreview(ByVal frm As FrmInv, ByVal trno As Object) As DataSet
+        Assert.IsEmpty(ClickTool(frm, "print"))
+        Dim frmp As FrmInvPrint = MainWindow().MdiChildren.OfType(Of FrmInvPrint).Single
+        frmp.TBoxINVNo1.Text = trno.ToString
+        Dim texts As List(Of String) = Messages(Sub() frmp.BtnPreview.PerformClick())
+        Assert.IsEmpty(texts, String.Join(vbLf, texts))
+        Return ReportData(frmp.CRptV)
+    End Function
+
+    ''' <summary>Each goods line prints all its serials: a run, one after a gap, and the next line's.</summary>
+    <Test>
+    Public Sub InvoicePrintListsEverySerialOfEachGoodsLine()
+        SalesData()
+        Exec("INSERT INTO `master_product` (`product`,`desc`) VALUES ('T3Q','T3 Produk Q')")
+        Exec("INSERT INTO `master_stock_detail` (`branch`,`location`,`product`,`colli`,`qty`) VALUES ('01','T3L','T3Q','',10)")
+        Try
+            Dim frm As FrmInv = NewInvoice("T3-0005")
+            frm.DTINV.Rows.Add(frm.DTINV.NewRow)
+            Dim row As DataRow = frm.DTINV.Rows(1)
+            row("Produk") = "T3 Produk Q" : row("produk1") = "T3Q" : row("Colli") = "" : row("Lokasi") = "T3L"
+            row("Harga") = 1000D : row("Quantity") = 1D : row("Netto") = 1000D : row("harga_asli") = 1000D : row("new") = 1S
+            frm.CEdtTotal.Value = 4000D
+            frm.CEdtCredit.Value = 4000D
+            frm.CEdtCash.Value = 0D
+            Assert.AreEqual(1, ClickTool(frm, "save").Count)
+            Dim trno As Object = Exec("SELECT `trno` FROM `trhinvfa` WHERE `branch`='01' AND `cd_cust`='T3C'")
+            Exec("INSERT INTO `trdserfa` (`branch`,`form_code`,`trno`,`product`,`location`,`sn`) VALUES ('01','INV',@p0,'T3P','T3L','SN1001'),('01','INV',@p0,'T3P','T3L','SN1002'),('01','INV',@p0,'T3P','T3L','SN1005'),('01','INV',@p0,'T3Q','T3L','SQ2001')", trno)
+            Dim lines As DataTable = PrintPreview(frm, trno).Tables("dtinvfisik")
+            Assert.AreEqual({"SN : SN1001-2, SN1005", "SN : SQ2001"}, lines.Rows.Cast(Of DataRow).OrderBy(Function(r) r(10)).Select(Function(r) r(9).ToString).ToArray)
+        Finally
+            Exec("DELETE FROM `trdserfa` WHERE `branch`='01' AND `product` IN ('T3P','T3Q')")
+            Exec("DELETE FROM `trhinvfa` WHERE `branch`='01' AND `cd_cust`='T3C'")
+            Exec("DELETE FROM `master_stock_detail` WHERE `product`='T3Q'")
+            Exec("DELETE FROM `master_product` WHERE `product`='T3Q'")
+        End Try
+    End Sub
+
+    ''' <summary>An electric-unit line saved without a top-up date, as the Excel invoice saves it,
+    ''' prints with the date blank.</summary>
+    <Test>
+    Public Sub InvoicePrintShowsAnElectricUnitLineWithNoTopUpDate()
+        SalesData()
+        Dim frm As FrmInv = NewInvoice("T3-0006")
+        Assert.AreEqual(1, ClickTool(frm, "save").Count)
+        Dim trno As Object = Exec("SELECT `trno` FROM `trhinvfa` WHERE `branch`='01' AND `cd_cust`='T3C'")
+        Exec("INSERT INTO `trdinvfc` (`branch`,`trno`,`topup_type`,`from_MSISDN`,`to_MSISDN`,`product`,`qty`,`price`,`original_price`) VALUES ('01',@p0,'2','0813T3SD','0813T3RS','T3P',1,5000,5000)", trno)
+        Try
+            Dim units As DataTable = PrintPreview(frm, trno).Tables("dtsevunit")
+            Assert.AreEqual(1, units.Rows.Count)
+            Assert.AreEqual({"0813T3RS", "T3 Produk"}, {units.Rows(0)(2), units.Rows(0)(6)})
+            Assert.IsTrue(IsDBNull(units.Rows(0)(4)))
+        Finally
+            Exec("DELETE FROM `trhinvfa` WHERE `branch`='01' AND `cd_cust`='T3C'")
+            Exec("DELETE FROM `master_stock_detail1` WHERE `msisdn`='0813T3SD'")
+        End Try
+    End Sub
 End Class
