@@ -613,4 +613,41 @@ Public Class G3JobsTests
             Exec("DELETE FROM `master_stock_detail1` WHERE `msisdn`='0813T3SD'")
         End Try
     End Sub
+
+    ''' <summary>A goods line's quantity changed in the invoice screen's quick edit where the decimal
+    ''' separator is a comma (id-ID): the line and the invoice's total are saved.</summary>
+    <Test>
+    Public Sub QuickEditSavesAGoodsLinesNewAmountWhereTheDecimalSeparatorIsAComma()
+        SalesData()
+        Dim frm As FrmInv = NewInvoice("T3-0007")
+        Assert.AreEqual(1, ClickTool(frm, "save").Count)
+        Dim trno As Object = Exec("SELECT `trno` FROM `trhinvfa` WHERE `branch`='01' AND `cd_cust`='T3C'")
+        Dim texts As New List(Of String)
+        Dim driver As New Timer With {.Interval = 50}
+        AddHandler driver.Tick, Sub()
+                                    Dim dlg As FrmInvQEdit = Application.OpenForms.OfType(Of FrmInvQEdit).FirstOrDefault(Function(f) f.Visible)
+                                    If dlg Is Nothing Then Return
+                                    driver.Stop()
+                                    texts.AddRange(Messages(Sub()
+                                                                dlg.TabCtrl.SelectedTab = dlg.TabCtrl.Tabs("2")
+                                                                Dim introw As Integer = dlg.GridInv.Rows.Cast(Of UltraGridRow).Single(Function(r) r.Cells(18).Value.ToString = trno.ToString).Index
+                                                                TypeIn(dlg.GridInv, introw, 4, "2")
+                                                                PressKey(dlg.GridInv, Keys.Enter)
+                                                                dlg.BtnSave.PerformClick()
+                                                            End Sub))
+                                    dlg.Close()
+                                End Sub
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("id-ID")
+        Try
+            driver.Start()
+            frm.Btnedit.PerformClick()
+        Finally
+            driver.Stop()
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        StringAssert.Contains("berhasil disimpan", String.Join(vbLf, texts))
+        Assert.AreEqual(2D, Exec("SELECT `qty` FROM `trdinvfa` WHERE `branch`='01' AND `trno`=@p0", trno))
+        Assert.AreEqual(2000D, Exec("SELECT `tagihan` FROM `trhinvfa` WHERE `branch`='01' AND `trno`=@p0", trno))
+    End Sub
 End Class
