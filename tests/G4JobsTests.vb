@@ -585,4 +585,14 @@ Public Class G4JobsTests
             Exec("DELETE FROM sdb_sms WHERE trno BETWEEN 940001 AND 940004")
         End Try
     End Sub
+
+    ''' <summary>A supplier typed that is not in the list is marked on its box, with no preview.</summary>
+    <Test>
+    Public Sub OutstandingPurchaseReportMarksASupplierNotInTheList()
+        Dim frm As FrmLapOutStanding = OpenScreen(Of FrmLapOutStanding)("LapPembelian1")
+        frm.CBoSup.Text = "T4 Tidak Ada"
+        Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+        Assert.AreEqual("Supplier tidak ditemukan", frm.ErrProv.GetError(frm.CBoSup))
+        Assert.AreEqual(Cursors.Default, frm.Cursor)
+    End Sub
 End Class
