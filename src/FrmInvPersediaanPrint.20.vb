@@ -68,9 +68,9 @@ Partial Public Class FrmInvPersediaanPrint
                 from_MSISDN = IIf(IsDBNull(readers.Item("to_msisdn")), "", readers.Item("to_msisdn"))
                 branch_to = IIf(IsDBNull(readers.Item("branch1")), "", readers.Item("branch1"))
                 type_trans = IIf(IsDBNull(readers.Item("jenis")), "", readers.Item("jenis"))
-                jualqty = IIf(IsDBNull(readers.GetDecimal("Qty")), 0, readers.GetDecimal("Qty"))
+                jualqty = IIf(IsDBNull(readers.Item("Qty")), 0, readers.Item("Qty"))
                 price_modal = 0
-                price_modal = IIf(IsDBNull(readers.GetDecimal("modal")), 0, readers.GetDecimal("modal"))
+                price_modal = IIf(IsDBNull(readers.Item("modal")), 0, readers.Item("modal"))
                 ' "yyyy" is always four digits, so this string compare orders years correctly.
                 ' Before 2013 the cost comes from the first DtSev row whose column 0 matches the
                 ' kiosk. With no match, the modal value from the transfer row stays.
@@ -271,7 +271,6 @@ Partial Public Class FrmInvPersediaanPrint
                 If type_trans = "1" And CD_to = strbranch And (trtype = "001" Or trtype = "002" Or trtype = "003") Then
                     For Each DRPstock As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                         If DRPstock(3).ToString.Trim = to_MSISDN + Productname Then
-                            d_pstok = True
                             If trdate < DTPTgl1.Value.Date Then
                                 DRPstock(5) += jualqty
                                 DRPstock(6) += (jualqty * price_modal) / 1.1
@@ -293,8 +292,8 @@ Partial Public Class FrmInvPersediaanPrint
                     Next
                 End If
 
-                ' Neither loop matched, so a row is added under the sender key only. A receiving
-                ' kiosk without an existing row gets nothing from this transfer.
+                ' The sender loop found no row, so a row is added under the sender key only. A
+                ' receiving kiosk without an existing row gets nothing from this transfer.
                 If d_pstok = False Then
                     Dim NewRowpstock As DataRow
                     NewRowpstock = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow()
@@ -342,11 +341,11 @@ Partial Public Class FrmInvPersediaanPrint
                 Productcode = IIf(IsDBNull(readers.Item("desc")), "", readers.Item("desc"))
                 trtype = IIf(IsDBNull(readers.Item("type")), "", readers.Item("type"))
                 from_MSISDN = IIf(IsDBNull(readers.Item("from_MSISDN")), "", readers.Item("from_MSISDN"))
-                jualqty = IIf(IsDBNull(readers.GetDecimal("qty")), 0, readers.GetDecimal("qty")) 'digunakan untung qty jual
-                H_disc = IIf(IsDBNull(readers.GetDecimal("disc")), 0, readers.GetDecimal("disc"))
-                H_discI = IIf(IsDBNull(readers.GetDecimal("disca")), 0, readers.GetDecimal("disca"))
-                h_harga = IIf(IsDBNull(readers.GetDecimal("price")), 0, readers.GetDecimal("price"))
-                harga = IIf(IsDBNull(readers.GetDecimal("harga_modal")), 0, readers.GetDecimal("harga_modal"))
+                jualqty = IIf(IsDBNull(readers.Item("qty")), 0, readers.Item("qty")) 'digunakan untung qty jual
+                H_disc = IIf(IsDBNull(readers.Item("disc")), 0, readers.Item("disc"))
+                H_discI = IIf(IsDBNull(readers.Item("disca")), 0, readers.Item("disca"))
+                h_harga = IIf(IsDBNull(readers.Item("price")), 0, readers.Item("price"))
+                harga = IIf(IsDBNull(readers.Item("harga_modal")), 0, readers.Item("harga_modal"))
                 acc_code = from_MSISDN & Productname
                 price_modal = 0
                 ' A positive harga_modal on the sale line is used as is. Zero or negative falls
