@@ -144,9 +144,9 @@ Partial Public Class FrmInvPersediaanPrint
                 no = no + 1
                 msisdn = IIf(IsDBNull(sqlDR1.Item("msisdn")), "", sqlDR1.Item("msisdn"))
                 productName = IIf(IsDBNull(sqlDR1.Item("name")), "", sqlDR1.Item("name"))
-                qty = IIf(IsDBNull(sqlDR1.GetDecimal("bbq")), 0, sqlDR1.GetDecimal("bbq"))
-                price = IIf(IsDBNull(sqlDR1.GetDecimal("bbq_rp")), 0, sqlDR1.GetDecimal("bbq_rp"))
-                m_cogs = IIf(IsDBNull(sqlDR1.GetDecimal("hrg_modal")), 0, sqlDR1.GetDecimal("hrg_modal"))
+                qty = IIf(IsDBNull(sqlDR1.Item("bbq")), 0, sqlDR1.Item("bbq"))
+                price = IIf(IsDBNull(sqlDR1.Item("bbq_rp")), 0, sqlDR1.Item("bbq_rp"))
+                m_cogs = IIf(IsDBNull(sqlDR1.Item("hrg_modal")), 0, sqlDR1.Item("hrg_modal"))
                 ' m_cogs_bbm holds the bbq quantity here, not a value.
                 m_cogs_bbm = qty
                 Dim bolexist7 As Boolean = False
