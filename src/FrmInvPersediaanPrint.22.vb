@@ -68,9 +68,9 @@ Partial Public Class FrmInvPersediaanPrint
                 vendor = IIf(IsDBNull(myReader("to_msisdn")), "", myReader("to_msisdn"))
                 branch1 = IIf(IsDBNull(myReader("branch1")), "", myReader("branch1"))
                 jenis1 = IIf(IsDBNull(myReader("jenis")), "", myReader("jenis"))
-                qty = IIf(IsDBNull(myReader.GetDecimal("Qty")), 0, myReader.GetDecimal("Qty"))
+                qty = If(IsDBNull(myReader("Qty")), 0D, myReader.GetDecimal("Qty"))
                 harga_jual = 0
-                modal = IIf(IsDBNull(myReader.GetDecimal("modal")), 0, myReader.GetDecimal("modal"))
+                modal = If(IsDBNull(myReader("modal")), 0D, myReader.GetDecimal("modal"))
 
                 ' A four-digit year compares as a string in the same order as a number.
                 ' Transactions before 2013 take their cost from column 2 of the first DtSev row
