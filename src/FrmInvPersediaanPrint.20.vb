@@ -153,14 +153,14 @@ Partial Public Class FrmInvPersediaanPrint
             readers = comms.ExecuteReader()
             Do While readers.Read
                 trdate = readers.GetDateTime("trdate")
-                H_disc = IIf(IsDBNull(readers.GetDecimal("disc")), 0, readers.GetDecimal("disc"))
+                H_disc = IIf(IsDBNull(readers.Item("disc")), 0, readers.Item("disc"))
                 from_MSISDN = IIf(IsDBNull(readers.Item("from_MSISDN")), "", readers.Item("from_MSISDN"))
                 trtype = IIf(IsDBNull(readers.Item("type")), "", readers.Item("type"))
-                jualqty = IIf(IsDBNull(readers.GetDecimal("qty")), 0, readers.GetDecimal("qty"))
-                bayar = IIf(IsDBNull(readers.GetDecimal("bayar")), 0, readers.GetDecimal("bayar"))
+                jualqty = IIf(IsDBNull(readers.Item("qty")), 0, readers.Item("qty"))
+                bayar = IIf(IsDBNull(readers.Item("bayar")), 0, readers.Item("bayar"))
                 h_harga = 0
                 price_modal = 0
-                price_modal = IIf(IsDBNull(readers.GetDecimal("harga_modal")), 0, readers.GetDecimal("harga_modal"))
+                price_modal = IIf(IsDBNull(readers.Item("harga_modal")), 0, readers.Item("harga_modal"))
                 If trdate.ToString("yyyy") < "2013" Then
 
                     For Each DRsev As DataRow In DtSev.Rows
@@ -217,7 +217,7 @@ Partial Public Class FrmInvPersediaanPrint
                 type_trans = IIf(IsDBNull(readers.Item("type_to")), "", readers.Item("type_to"))
                 CD_to = IIf(IsDBNull(readers.Item("cd_to")), "", readers.Item("cd_to"))
                 Productcode = IIf(IsDBNull(readers.Item("desc")), "", readers.Item("desc"))
-                jualqty = IIf(IsDBNull(readers.GetDecimal("qty")), 0, readers.GetDecimal("qty"))    'Digunakan untuk qty transfer
+                jualqty = IIf(IsDBNull(readers.Item("qty")), 0, readers.Item("qty"))    'Digunakan untuk qty transfer
                 from_MSISDN = IIf(IsDBNull(readers.Item("fr_msisdn")), "", readers.Item("fr_msisdn"))
                 to_MSISDN = IIf(IsDBNull(readers.Item("to_msisdn")), "", readers.Item("to_msisdn"))
                 ' The row key is sender MSISDN followed by product code. It is compared untrimmed
