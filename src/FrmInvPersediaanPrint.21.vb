@@ -261,9 +261,9 @@ Partial Public Class FrmInvPersediaanPrint
                 no = no + 1
                 msisdn = IIf(IsDBNull(sqlDR1.Item("msisdn")), "", sqlDR1.Item("msisdn"))
                 productName = IIf(IsDBNull(sqlDR1.Item("name")), "", sqlDR1.Item("name"))
-                qty = IIf(IsDBNull(sqlDR1.GetDecimal("bbq")), 0, sqlDR1.GetDecimal("bbq"))
-                price = IIf(IsDBNull(sqlDR1.GetDecimal("bbq_rp")), 0, sqlDR1.GetDecimal("bbq_rp"))
-                m_cogs = IIf(IsDBNull(sqlDR1.GetDecimal("hrg_modal")), 0, sqlDR1.GetDecimal("hrg_modal"))
+                qty = IIf(IsDBNull(sqlDR1.Item("bbq")), 0, sqlDR1.Item("bbq"))
+                price = IIf(IsDBNull(sqlDR1.Item("bbq_rp")), 0, sqlDR1.Item("bbq_rp"))
+                m_cogs = IIf(IsDBNull(sqlDR1.Item("hrg_modal")), 0, sqlDR1.Item("hrg_modal"))
                 m_cogs_bbm = qty
                 Dim bolexist7 As Boolean = False
                 For Each dr As DataRow In DtSev.Rows
@@ -362,9 +362,9 @@ Partial Public Class FrmInvPersediaanPrint
                 no = no + 1
                 msisdn = IIf(IsDBNull(sqlDR1.Item("msisdn")), "", sqlDR1.Item("msisdn"))
                 productName = IIf(IsDBNull(sqlDR1.Item("name")), "", sqlDR1.Item("name"))
-                qty = IIf(IsDBNull(sqlDR1.GetDecimal("bbq")), 0, sqlDR1.GetDecimal("bbq"))
-                price = IIf(IsDBNull(sqlDR1.GetDecimal("bbq_rp")), 0, sqlDR1.GetDecimal("bbq_rp"))
-                m_cogs = IIf(IsDBNull(sqlDR1.GetDecimal("hrg_modal")), 0, sqlDR1.GetDecimal("hrg_modal"))
+                qty = IIf(IsDBNull(sqlDR1.Item("bbq")), 0, sqlDR1.Item("bbq"))
+                price = IIf(IsDBNull(sqlDR1.Item("bbq_rp")), 0, sqlDR1.Item("bbq_rp"))
+                m_cogs = IIf(IsDBNull(sqlDR1.Item("hrg_modal")), 0, sqlDR1.Item("hrg_modal"))
                 m_cogs_bbm = qty
                 Dim bolexist7 As Boolean = False
                 For Each dr As DataRow In DtSev.Rows
@@ -468,8 +468,8 @@ Partial Public Class FrmInvPersediaanPrint
                 msisdn = IIf(IsDBNull(sqlDR1.Item("msisdn")), "", sqlDR1.Item("msisdn"))
                 product = IIf(IsDBNull(sqlDR1.Item("product")), "", sqlDR1.Item("product"))
                 productName = IIf(IsDBNull(sqlDR1.Item("desc")), "", sqlDR1.Item("desc"))
-                qty = IIf(IsDBNull(sqlDR1.GetDecimal("bbq")), 0, sqlDR1.GetDecimal("bbq"))
-                price = IIf(IsDBNull(sqlDR1.GetDecimal("bbq_rp")), 0, sqlDR1.GetDecimal("bbq_rp"))
+                qty = IIf(IsDBNull(sqlDR1.Item("bbq")), 0, sqlDR1.Item("bbq"))
+                price = IIf(IsDBNull(sqlDR1.Item("bbq_rp")), 0, sqlDR1.Item("bbq_rp"))
                 m_cogs = 0
                 [global] = msisdn & product
 
@@ -520,9 +520,9 @@ Partial Public Class FrmInvPersediaanPrint
                 trdate = sqlDR1.GetDateTime("trdate")
                 trtype = IIf(IsDBNull(sqlDR1.Item("type")), "", sqlDR1.Item("type"))
                 to_msisdn = IIf(IsDBNull(sqlDR1.Item("to_msisdn")), "", sqlDR1.Item("to_msisdn"))
-                qty = IIf(IsDBNull(sqlDR1.GetDecimal("qty")), 0, sqlDR1.GetDecimal("qty"))
+                qty = IIf(IsDBNull(sqlDR1.Item("qty")), 0, sqlDR1.Item("qty"))
                 m_cogs = 0
-                m_cogs = IIf(IsDBNull(sqlDR1.GetDecimal("modal")), 0, sqlDR1.GetDecimal("modal"))
+                m_cogs = IIf(IsDBNull(sqlDR1.Item("modal")), 0, sqlDR1.Item("modal"))
                 Dim bolexist7 As Boolean = False
                 For Each dr As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If dr.Item(3).ToString.Trim = to_msisdn.Trim Then
@@ -567,8 +567,8 @@ Partial Public Class FrmInvPersediaanPrint
                 trdate = sqlDR1.GetDateTime("trdate")
                 to_msisdn = IIf(IsDBNull(sqlDR1.Item("to_msisdn")), "", sqlDR1.Item("to_msisdn"))
                 m_cogs = 0
-                qty = IIf(IsDBNull(sqlDR1.GetDecimal("qty")), 0, sqlDR1.GetDecimal("qty"))
-                m_cogs = IIf(IsDBNull(sqlDR1.GetDecimal("modal")), 0, sqlDR1.GetDecimal("modal"))
+                qty = IIf(IsDBNull(sqlDR1.Item("qty")), 0, sqlDR1.Item("qty"))
+                m_cogs = IIf(IsDBNull(sqlDR1.Item("modal")), 0, sqlDR1.Item("modal"))
                 m_cogs_bbm = 0
                 totsubTotalglobal = 0
                 m_cogs_bbm = m_cogs * qty
@@ -635,7 +635,7 @@ Partial Public Class FrmInvPersediaanPrint
                 trno = IIf(IsDBNull(sqlDR1.Item("trno")), "", sqlDR1.Item("trno"))
                 faktur_pajak = IIf(IsDBNull(sqlDR1.Item("ppn_type")), "", sqlDR1.Item("ppn_type"))
                 product = IIf(IsDBNull(sqlDR1.Item("product")), "", sqlDR1.Item("product"))
-                price = IIf(IsDBNull(sqlDR1.GetDecimal("total")), 0, sqlDR1.GetDecimal("total"))
+                price = IIf(IsDBNull(sqlDR1.Item("total")), 0, sqlDR1.Item("total"))
                 ' ppn_type "1" and "3" scale the unit price by 1.1, while "2" and any other value
                 ' leave it unchanged. Example: 902.5 becomes 992.75.
                 Select Case faktur_pajak
@@ -683,7 +683,7 @@ Partial Public Class FrmInvPersediaanPrint
                 trno = IIf(IsDBNull(sqlDR1.Item("trno")), "", sqlDR1.Item("trno"))
                 faktur_pajak = IIf(IsDBNull(sqlDR1.Item("ppn_type")), "", sqlDR1.Item("ppn_type"))
                 product = IIf(IsDBNull(sqlDR1.Item("product")), "", sqlDR1.Item("product"))
-                price = IIf(IsDBNull(sqlDR1.GetDecimal("total")), 0, sqlDR1.GetDecimal("total"))
+                price = IIf(IsDBNull(sqlDR1.Item("total")), 0, sqlDR1.Item("total"))
                 Select Case faktur_pajak
                     Case "1"
                         price = price * 1.1
@@ -728,7 +728,7 @@ Partial Public Class FrmInvPersediaanPrint
                 trtype = IIf(IsDBNull(sqlDR1.Item("type")), "", sqlDR1.Item("type"))
                 product = IIf(IsDBNull(sqlDR1.Item("product")), "", sqlDR1.Item("product"))
                 productName = IIf(IsDBNull(sqlDR1.Item("desc")), "", sqlDR1.Item("desc"))
-                qty = IIf(IsDBNull(sqlDR1.GetDecimal("qty")), 0, sqlDR1.GetDecimal("qty"))
+                qty = IIf(IsDBNull(sqlDR1.Item("qty")), 0, sqlDR1.Item("qty"))
                 [global] = msisdn & product
                 hargamodal = 0
                 ' A type 001 receipt takes its cost from the PO line named by ref_no and product.
