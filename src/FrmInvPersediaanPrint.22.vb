@@ -150,13 +150,13 @@ Partial Public Class FrmInvPersediaanPrint
             myReader = myCommand.ExecuteReader
             Do While myReader.Read
                 trdate = myReader.GetDateTime("trdate")
-                disc = IIf(IsDBNull(myReader.GetDecimal("disc")), 0, myReader.GetDecimal("disc"))
+                disc = If(IsDBNull(myReader("disc")), 0D, myReader.GetDecimal("disc"))
                 produk = IIf(IsDBNull(myReader("from_MSISDN")), "", myReader("from_MSISDN"))
-                qty = IIf(IsDBNull(myReader.GetDecimal("qty")), 0, myReader.GetDecimal("qty"))
-                Bayar = IIf(IsDBNull(myReader.GetDecimal("bayar")), 0, myReader.GetDecimal("bayar"))
+                qty = If(IsDBNull(myReader("qty")), 0D, myReader.GetDecimal("qty"))
+                Bayar = If(IsDBNull(myReader("bayar")), 0D, myReader.GetDecimal("bayar"))
                 persen = 0
                 modal = 0
-                modal = IIf(IsDBNull(myReader.GetDecimal("harga_modal")), 0, myReader.GetDecimal("harga_modal"))
+                modal = If(IsDBNull(myReader("harga_modal")), 0D, myReader.GetDecimal("harga_modal"))
                 If trdate.ToString("yyyy") < "2013" Then
                     For Each DRNC In DtSev.Rows
                         If produk.Trim = DRNC(0).ToString.Trim Then
@@ -211,7 +211,7 @@ Partial Public Class FrmInvPersediaanPrint
                 desc = IIf(IsDBNull(myReader("desc")), "", myReader("desc"))
 
 
-                qty = IIf(IsDBNull(myReader.GetDecimal("qty")), 0, myReader.GetDecimal("qty"))
+                qty = If(IsDBNull(myReader("qty")), 0D, myReader.GetDecimal("qty"))
                 produk = IIf(IsDBNull(myReader("fr_msisdn")), "", myReader("fr_msisdn"))
                 vendor = IIf(IsDBNull(myReader("to_msisdn")), "", myReader("to_msisdn"))
                 ' Row keys join the source code and the product code with no separator. The
@@ -315,11 +315,11 @@ Partial Public Class FrmInvPersediaanPrint
                 product = IIf(IsDBNull(myReader("product")), "", myReader("product"))
                 desc = IIf(IsDBNull(myReader("desc")), "", myReader("desc"))
                 produk = IIf(IsDBNull(myReader("from_MSISDN")), "", myReader("from_MSISDN"))
-                qty = IIf(IsDBNull(myReader.GetDecimal("qty")), 0, myReader.GetDecimal("qty"))
-                disc = IIf(IsDBNull(myReader.GetDecimal("disc")), 0, myReader.GetDecimal("disc"))
-                Totdisc = IIf(IsDBNull(myReader.GetDecimal("disca")), 0, myReader.GetDecimal("disca"))
-                Harga = IIf(IsDBNull(myReader.GetDecimal("price")), 0, myReader.GetDecimal("price"))
-                marginHJ = IIf(IsDBNull(myReader.GetDecimal("harga_modal")), 0, myReader.GetDecimal("harga_modal"))
+                qty = If(IsDBNull(myReader("qty")), 0D, myReader.GetDecimal("qty"))
+                disc = If(IsDBNull(myReader("disc")), 0D, myReader.GetDecimal("disc"))
+                Totdisc = If(IsDBNull(myReader("disca")), 0D, myReader.GetDecimal("disca"))
+                Harga = If(IsDBNull(myReader("price")), 0D, myReader.GetDecimal("price"))
+                marginHJ = If(IsDBNull(myReader("harga_modal")), 0D, myReader.GetDecimal("harga_modal"))
 
 
                 Key = produk & product
