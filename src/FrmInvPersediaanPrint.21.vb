@@ -133,7 +133,7 @@ Partial Public Class FrmInvPersediaanPrint
 
             Dim mySqlCmd1 As MySqlCommand
             Dim sqlDR1 As MySqlDataReader
-            Dim no As Int16 = 0
+            Dim no As Int32 = 0
 
             strSQL = "SELECT `msisdn`,`name`,`bbq`,`bbq_rp`,`hrg_modal`,`saldo` FROM `master_sev_tld` where `branch`=@branch order by `name`"
 
