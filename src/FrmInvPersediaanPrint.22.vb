@@ -260,7 +260,6 @@ Partial Public Class FrmInvPersediaanPrint
                 If jenis1 = "1" And branchtpo = strbranch And (jenis = "001" Or jenis = "002" Or jenis = "003") Then
                     For Each DR1 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                         If DR1(3).ToString.Trim = vendor + product Then
-                            ada = True
                             If trdate < DTPTgl1.Value.Date Then
                                 DR1(5) += qty
                                 DR1(6) += qty * hargasev / 1.1
@@ -274,8 +273,8 @@ Partial Public Class FrmInvPersediaanPrint
                         End If
                     Next
                 End If
-                ' A new row is created only when neither the source row nor the destination row
-                ' was found. It records only the outgoing side, keyed on Key.
+                ' A new row is created only when the source row was not found. It records only
+                ' the outgoing side, keyed on Key.
                 If ada = False Then
                     Dim DR2 As DataRow = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow
 
