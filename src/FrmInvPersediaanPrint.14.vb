@@ -113,7 +113,7 @@ Partial Public Class FrmInvPersediaanPrint
                 While (subReader.Read())
                     Dim DateTrans As Date = subReader.GetDateTime("trdate")
                     desc = IIf(IsDBNull(subReader.Item("desc")), "", subReader.Item("desc"))
-                    qty = IIf(IsDBNull(subReader.GetDecimal("qty")), 0, subReader.GetDecimal("qty"))
+                    qty = If(IsDBNull(subReader.Item("qty")), 0, subReader.GetDecimal("qty"))
                     colli = IIf(IsDBNull(subReader.Item("colli")), "", subReader.Item("colli"))
                     rowdetail = DSLapInventory1.Tables("DtPersediaanDetail").NewRow
                     rowdetail(0) = strcompany
@@ -151,7 +151,7 @@ Partial Public Class FrmInvPersediaanPrint
                     Dim DateTrans As Date = subReader.GetDateTime("trdate")
                     type = IIf(IsDBNull(subReader.Item("type")), "", subReader.Item("type"))
                     desc = IIf(IsDBNull(subReader.Item("desc")), "", subReader.Item("desc"))
-                    qty = IIf(IsDBNull(subReader.GetDecimal("qty")), 0, subReader.GetDecimal("qty"))
+                    qty = If(IsDBNull(subReader.Item("qty")), 0, subReader.GetDecimal("qty"))
                     colli = IIf(IsDBNull(subReader.Item("colli")), "", subReader.Item("colli"))
                     codename = IIf(IsDBNull(subReader.Item("name")), "", subReader.Item("name"))
                     refno = IIf(IsDBNull(subReader.Item("ref_no")), 0, subReader.Item("ref_no"))
@@ -222,7 +222,7 @@ Partial Public Class FrmInvPersediaanPrint
                     Dim DateTrans As Date = subReader.GetDateTime("trdate")
                     produk = IIf(IsDBNull(subReader.Item("from_MSISDN")), "", subReader.Item("from_MSISDN"))
                     msisdn1 = IIf(IsDBNull(subReader.Item("to_MSISDN")), "", subReader.Item("to_MSISDN"))
-                    qty = IIf(IsDBNull(subReader.GetDecimal("qty")), 0, subReader.GetDecimal("qty"))
+                    qty = If(IsDBNull(subReader.Item("qty")), 0, subReader.GetDecimal("qty"))
                     branch1 = IIf(IsDBNull(subReader.Item("branch1")), "", subReader.Item("branch1"))
                     strjenis = IIf(IsDBNull(subReader.Item("jenis")), "", subReader.Item("jenis"))
                     append = True
@@ -293,7 +293,7 @@ Partial Public Class FrmInvPersediaanPrint
                 While (subReader.Read())
                     Dim DateTrans As Date = subReader.GetDateTime("trdate")
                     produk = IIf(IsDBNull(subReader.Item("from_MSISDN")), "", subReader.Item("from_MSISDN"))
-                    qty = IIf(IsDBNull(subReader.GetDecimal("qty")), 0, subReader.GetDecimal("qty"))
+                    qty = If(IsDBNull(subReader.Item("qty")), 0, subReader.GetDecimal("qty"))
                     rowdetail = DSLapInventory1.Tables("DtPersediaanDetail").NewRow
                     rowdetail(0) = strcompany
                     rowdetail(1) = strperiod
