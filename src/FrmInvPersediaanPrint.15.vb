@@ -199,12 +199,12 @@ Partial Public Class FrmInvPersediaanPrint
                 Dim StrDesc As String = IIf(IsDBNull(reader.Item("desc")) = True, "", reader.Item("desc"))
                 Dim StrNotaMutasi As String = IIf(IsDBNull(reader.Item("type")) = True, "", reader.Item("type"))
 
-                DecQty = IIf(IsDBNull(reader.GetDecimal("qty")) = True, 0, reader.GetDecimal("qty"))
-                DecDisc = IIf(IsDBNull(reader.GetDecimal("disc")) = True, 0, reader.GetDecimal("disc"))
-                DecDisca = IIf(IsDBNull(reader.GetDecimal("disca")) = True, 0, reader.GetDecimal("disca"))
-                DecPrice = IIf(IsDBNull(reader.GetDecimal("price")) = True, 0, reader.GetDecimal("price"))
+                DecQty = If(IsDBNull(reader.Item("qty")) = True, 0, reader.GetDecimal("qty"))
+                DecDisc = If(IsDBNull(reader.Item("disc")) = True, 0, reader.GetDecimal("disc"))
+                DecDisca = If(IsDBNull(reader.Item("disca")) = True, 0, reader.GetDecimal("disca"))
+                DecPrice = If(IsDBNull(reader.Item("price")) = True, 0, reader.GetDecimal("price"))
 
-                DecHargaModal = IIf(IsDBNull(reader.GetDecimal("harga_modal")) = True, 0, reader.GetDecimal("harga_modal"))
+                DecHargaModal = If(IsDBNull(reader.Item("harga_modal")) = True, 0, reader.GetDecimal("harga_modal"))
 
                 'Cari harga modal
 
