@@ -44,8 +44,8 @@ Partial Public Class FrmInvPersediaanPrint
         Dim decprice, decall, decqty, decTotal As Decimal
         ' Counts every outlet read in the current block, whether it matched an existing row or
         ' not. It numbers the labels, detects the block's first row and tells whether a total row
-        ' is needed. It is Int16, so it caps at 32767 outlets per block.
-        Dim inti As Int16
+        ' is needed.
+        Dim inti As Int32
         Try
             ' All readers share this connection, and a MySQL connection allows only one open
             ' reader. Each DR must be closed before the next ExecuteReader.
