@@ -51,13 +51,14 @@ Partial Public Class FrmInvPersediaanPrint
         Dim DrCekGbg As Boolean
         Dim branch, supplier, StrType, product, desc As String
         Dim qty, harga, hargabeli As Decimal
-        Dim MyRead As MySqlClient.MySqlDataReader
+        Dim MyRead As MySqlClient.MySqlDataReader = Nothing
         Dim sqlcmd As MySqlClient.MySqlCommand
         Dim trdate As Date
         Dim tgltmp, StrTmp, brancht As String
         Dim Cek As Boolean
         Dim DrPrice, DrCab As DataRow
         StrTmp = ""
+        Try
         Mysqlconn.Open()
         '---PO Masuk-----
         '===Dtline PO Masuk===
@@ -132,7 +133,7 @@ Partial Public Class FrmInvPersediaanPrint
             IIf(IsDBNull(MyRead.Item("trno")) = True, "", MyRead.Item("trno"))
             StrType = IIf(IsDBNull(MyRead.Item("ppn_type")) = True, "", MyRead.Item("ppn_type"))
             product = IIf(IsDBNull(MyRead.Item("product")) = True, "", MyRead.Item("product"))
-            harga = IIf(IsDBNull(MyRead.GetDecimal("total")) = True, 0, MyRead.GetDecimal("total"))
+            harga = IIf(IsDBNull(MyRead.Item("total")) = True, 0, MyRead.Item("total"))
             Select Case StrType
                 Case "1"
                     harga = harga * 1.1  'PPN 
@@ -253,8 +254,6 @@ Partial Public Class FrmInvPersediaanPrint
                 DrGbg(4) = desc
                 DrGbg(5) += qty
                 DrGbg(6) += (qty * hargabeli) / 1.1
-                DrGbg(9) += qty
-                DrGbg(10) += (qty * hargabeli) / 1.1
 
                 DrGbg(15) = DrGbg(5) + DrGbg(7) + DrGbg(9) + DrGbg(21) - (DrGbg(11) + DrGbg(13) + DrGbg(23)) ' End
                 DrGbg(16) = DrGbg(6) + DrGbg(8) + DrGbg(10) + DrGbg(22) - (DrGbg(12) + DrGbg(14) + DrGbg(24)) ' End
@@ -355,6 +354,7 @@ Partial Public Class FrmInvPersediaanPrint
                                 If StrType = "001" Then 'Sub Cabang
                                     ' The first DtSupplierCab row for the branch gives the
                                     ' supplier category that marks an inter-branch sender.
+                                    StrTmp = ""
                                     For Each DrCab In DtSupplierCab.Select("cabang='" & branch & "'", "cabang")
                                         StrTmp = DrCab(1)
                                         Exit For
@@ -406,6 +406,7 @@ Partial Public Class FrmInvPersediaanPrint
                         Else
 
                             If StrType = "001" Then 'Sub Cabang
+                                StrTmp = ""
                                 For Each DrCab In DtSupplierCab.Select("cabang='" & branch & "'", "cabang")
 
                                     StrTmp = DrCab(1)
@@ -482,6 +483,9 @@ Partial Public Class FrmInvPersediaanPrint
 
         Loop
         MyRead.Close()
-        Mysqlconn.Close()
+        Finally
+            If MyRead IsNot Nothing AndAlso Not MyRead.IsClosed Then MyRead.Close()
+            Mysqlconn.Close()
+        End Try
     End Sub
 End Class
