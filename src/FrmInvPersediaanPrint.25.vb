@@ -32,6 +32,7 @@ Partial Public Class FrmInvPersediaanPrint
 
         suplier = ""
         strcnInv.Open()
+        Try
         If CBoRegion.Text.ToLower.Trim = "all" Then
             SqlString = "select a.`branch`,a.`trdate`,a.`type`,d.category,b.`product`,b.`qty`,c.`desc`,b.price from trhsinfa a left join master_supplier d on (a.`branch`=d.`branch` and a.cd_to=d.code),trdsinfa b,master_product c,`master_region_detail` e where  a.`branch`=b.`branch` AND a.`trno`=b.`trno` " & _
                                   "AND b.`product`= c.`product` AND c.`category`<>3 AND a.`jenis_sin`='1' AND a.`branch`=e.`kd_branch` AND (a.`trdate` BETWEEN @tglawal AND @tglakhir) order by a.`branch`,a.`trno`,c.`desc`"
@@ -111,8 +112,8 @@ Partial Public Class FrmInvPersediaanPrint
                                 DtTmp.Item(6) -= (qty * harga_modal) / 1.1
                             Else
                                 ' Only the first matching row is used. If the branch has none,
-                                ' suplier keeps the value from an earlier row, or the empty string
-                                ' set before the loop.
+                                ' suplier is the empty string.
+                                suplier = ""
                                 For Each dr As Data.DataRow In DtSupplierCab.Select("cabang='" & cabang & "'", "cabang")
                                     suplier = dr.Item(1)
                                     Exit For
@@ -155,6 +156,7 @@ Partial Public Class FrmInvPersediaanPrint
                         drbaru.Item(5) -= qty
                         drbaru.Item(6) -= (qty * harga_modal) / 1.1
                     Else
+                        suplier = ""
                         For Each dr As Data.DataRow In DtSupplierCab.Select("cabang='" & cabang & "'", "cabang")
                             suplier = dr.Item(1)
                             Exit For
@@ -321,6 +323,8 @@ Partial Public Class FrmInvPersediaanPrint
             End If
         End While
         DrBrowse.Close()
+        Finally
         strcnInv.Close()
+        End Try
     End Sub
 End Class
