@@ -74,6 +74,7 @@ Partial Public Class FrmInvPersediaanPrint
         StrCabSupl = ""
         ''TLD
         cn_CONR.Open()
+        Try
 
         ' count is Int16, so more than 32,767 master rows in one section overflows.
         Dim count As Int16
@@ -577,7 +578,7 @@ Partial Public Class FrmInvPersediaanPrint
         Do While dr_cnR.Read()
             StrCab = IIf(IsDBNull(dr_cnR.Item("branch")) = True, "", dr_cnR.Item("branch"))
             dttgl = dr_cnR.GetDateTime("trdate")
-            StrTrtype = IIf(IsDBNull(dr_cnR.Item("jenis_sev")) = True, "", dr_cnR.Item("jenis_sev"))
+            StrTrtype = IIf(IsDBNull(dr_cnR.Item("to")) = True, "", dr_cnR.Item("to"))
             strnm = IIf(IsDBNull(dr_cnR.Item("type")) = True, "", dr_cnR.Item("type"))
             StrSuplCat = IIf(IsDBNull(dr_cnR.Item("category")) = True, "", dr_cnR.Item("category"))
             strmsisdn = IIf(IsDBNull(dr_cnR.Item("to_msisdn")) = True, "", dr_cnR.Item("to_msisdn"))
@@ -609,9 +610,9 @@ Partial Public Class FrmInvPersediaanPrint
                         ' otherwise. Every other type goes to 9/10. Values here are qty × modal
                         ' with no division.
                         If strnm.Trim = "001" Then
-                            ' StrCabSupl is not reset per record. If DtSupplierCab has no row for
-                            ' this branch, the comparison uses the value from the last match, or
-                            ' "" before any match.
+                            ' StrCabSupl is reset per record. If DtSupplierCab has no row for
+                            ' this branch, the comparison uses "".
+                            StrCabSupl = ""
                             For Each drSup As DataRow In DtSupplierCab.Select("cabang='" & StrCab & "'", "cabang")
                                 StrCabSupl = drSup(1)
                                 Exit For
@@ -657,7 +658,7 @@ Partial Public Class FrmInvPersediaanPrint
             Curr = 0
             dec1 = IIf(IsDBNull(dr_cnR.GetDecimal("qty")) = True, 0, dr_cnR.GetDecimal("qty"))
 
-            StrTrtype = IIf(IsDBNull(dr_cnR.Item("jenis_sev")) = True, "", dr_cnR.Item("jenis_sev"))
+            StrTrtype = IIf(IsDBNull(dr_cnR.Item("to")) = True, "", dr_cnR.Item("to"))
             Select Case StrTrtype
                 Case "1"
                     StrTrtype = "TLD"
@@ -690,14 +691,15 @@ Partial Public Class FrmInvPersediaanPrint
                                 dr(10) = dr(10) + (dec1 * Curr)
                             End If
                         ' A negative quantity dated before DTPTgl1 lowers the opening balance.
-                        ' Inside the period, columns 13 and 14 both receive its absolute quantity.
+                        ' Inside the period, column 13 receives its absolute quantity and 14 that
+                        ' quantity × modal.
                         Case Is < 0
                             If dttgl < DTPTgl1.Value.Date Then
                                 dr(5) = dr(5) + dec1
                                 dr(6) = dr(6) + (dec1 * Curr)
                             Else
                                 dr(13) = dr(13) - dec1
-                                dr(14) = dr(14) - dec1
+                                dr(14) = dr(14) - (dec1 * Curr)
 
                             End If
                     End Select
@@ -971,7 +973,9 @@ Partial Public Class FrmInvPersediaanPrint
             End If
         Loop
         dr_cnR.Close()
-        cn_CONR.Close()
+        Finally
+            cn_CONR.Close()
+        End Try
     End Sub
 
 
