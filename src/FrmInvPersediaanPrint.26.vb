@@ -741,7 +741,7 @@ Partial Public Class FrmInvPersediaanPrint
             StrPONO = IIf(IsDBNull(dr_cnR.Item("branch")) = True, "", dr_cnR.Item("branch")) & IIf(IsDBNull(dr_cnR.Item("trno")) = True, "", dr_cnR.Item("trno"))
             StrTrtype = IIf(IsDBNull(dr_cnR.Item("ppn_type")) = True, "", dr_cnR.Item("ppn_type"))
             StrCat = IIf(IsDBNull(dr_cnR.Item("product")) = True, "", dr_cnR.Item("product"))
-            dec1 = IIf(IsDBNull(dr_cnR.GetDecimal("total")) = True, 0, dr_cnR.GetDecimal("total"))
+            dec1 = IIf(IsDBNull(dr_cnR.Item("total")) = True, 0, dr_cnR.Item("total"))
             Select Case StrTrtype
                 Case "1"
                     ' ppn_type 1 and 3 multiply the unit price by 1.1 (8,550 becomes 9,405). Type
@@ -789,7 +789,7 @@ Partial Public Class FrmInvPersediaanPrint
             StrPONO = IIf(IsDBNull(dr_cnR.Item("branch")) = True, "", dr_cnR.Item("branch")) & IIf(IsDBNull(dr_cnR.Item("trno")) = True, "", dr_cnR.Item("trno"))
             StrTrtype = IIf(IsDBNull(dr_cnR.Item("ppn_type")) = True, "", dr_cnR.Item("ppn_type"))
             StrCat = IIf(IsDBNull(dr_cnR.Item("product")) = True, "", dr_cnR.Item("product"))
-            dec1 = IIf(IsDBNull(dr_cnR.GetDecimal("total")) = True, 0, dr_cnR.GetDecimal("total"))
+            dec1 = IIf(IsDBNull(dr_cnR.Item("total")) = True, 0, dr_cnR.Item("total"))
             Select Case StrTrtype
                 Case "1"
                     dec1 = dec1 * 1.1
@@ -843,6 +843,7 @@ Partial Public Class FrmInvPersediaanPrint
             dec1 = IIf(IsDBNull(dr_cnR.GetDecimal("qty")) = True, 0, dr_cnR.GetDecimal("qty"))
             StrPONO = strmsisdn & StrCat
             decQty = 0
+            StrCabSupl = ""
             Select Case StrTrtype
                 Case "1"
                     StrTrtype = "TLD"
