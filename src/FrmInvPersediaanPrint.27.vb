@@ -37,6 +37,7 @@ Partial Public Class FrmInvPersediaanPrint
         tgl = DTPTgl2.Value
         Tgl3 = tgl.ToString("yyyy-MM-dd")
         cn.Open()
+        Try
 
         Dim SqlStr1, SqlStr2, SqlStr3, SqlStr4 As String
         Dim tglfrom, tglto As String
@@ -73,7 +74,7 @@ Partial Public Class FrmInvPersediaanPrint
             to_msisdn = IIf(IsDBNull(rd.Item("to_msisdn")) = True, "", rd.Item("to_msisdn"))
             kd_branch1 = IIf(IsDBNull(rd.Item("branch1")) = True, "", rd.Item("branch1"))
             product = IIf(IsDBNull(rd.Item("jenis")) = True, "", rd.Item("jenis"))
-            Qty = IIf(IsDBNull(rd.GetDecimal("Qty")) = True, 0, rd.GetDecimal("Qty"))
+            Qty = If(IsDBNull(rd.Item("Qty")) = True, 0, rd.GetDecimal("Qty"))
             tlkmsel = 0
             menuno = ""
             Menu = ""
@@ -92,7 +93,7 @@ Partial Public Class FrmInvPersediaanPrint
                     menuno = "RS"
                     Menu = "SD"
             End Select
-            tlkmsel = IIf(IsDBNull(rd.GetDecimal("modal")) = True, 0, rd.GetDecimal("modal"))
+            tlkmsel = If(IsDBNull(rd.Item("modal")) = True, 0, rd.GetDecimal("modal"))
 
             ' The year is compared as text, which orders correctly for four-digit years. For these
             ' rows the cost comes from the first DtSev row keyed by branch + from_msisdn; if none
@@ -167,12 +168,12 @@ Partial Public Class FrmInvPersediaanPrint
         While rd.Read
             trdate = rd.GetDateTime("trdate")
             RegionBefore = IIf(IsDBNull(rd.Item("branch")) = True, "", rd.Item("branch"))
-            DisBayar = IIf(IsDBNull(rd.GetDecimal("disc")) = True, 0, rd.GetDecimal("disc"))
+            DisBayar = If(IsDBNull(rd.Item("disc")) = True, 0, rd.GetDecimal("disc"))
             jns_kluar = IIf(IsDBNull(rd.Item("from_MSISDN")) = True, "", rd.Item("from_MSISDN"))
             trtype = IIf(IsDBNull(rd.Item("type")) = True, "", rd.Item("type"))
             product = IIf(IsDBNull(rd.Item("topup_type")) = True, "", rd.Item("topup_type"))
-            Qty = IIf(IsDBNull(rd.GetDecimal("qty")) = True, 0, rd.GetDecimal("qty"))
-            DisQty = IIf(IsDBNull(rd.GetDecimal("bayar")) = True, 0, rd.GetDecimal("bayar"))
+            Qty = If(IsDBNull(rd.Item("qty")) = True, 0, rd.GetDecimal("qty"))
+            DisQty = If(IsDBNull(rd.Item("bayar")) = True, 0, rd.GetDecimal("bayar"))
             ' Unmapped topup_type values stay as the raw code and are matched against column 3 as
             ' they are.
             Select Case product
@@ -185,7 +186,7 @@ Partial Public Class FrmInvPersediaanPrint
             End Select
             price = 0
             tlkmsel = 0
-            tlkmsel = IIf(IsDBNull(rd.GetDecimal("harga_modal")) = True, 0, rd.GetDecimal("harga_modal"))
+            tlkmsel = If(IsDBNull(rd.Item("harga_modal")) = True, 0, rd.GetDecimal("harga_modal"))
             If trdate.ToString("yyyy") < "2013" Then
                 For Each rowDS As System.Data.DataRow In DtSev.Rows
                     If RegionBefore + jns_kluar.Trim = rowDS(0).ToString.Trim Then
@@ -249,7 +250,7 @@ Partial Public Class FrmInvPersediaanPrint
             trtypeTo = IIf(IsDBNull(rd.Item("type_to")) = True, "", rd.Item("type_to"))
             cd_to = IIf(IsDBNull(rd.Item("cd_to")) = True, "", rd.Item("cd_to"))
             desc = IIf(IsDBNull(rd.Item("desc")) = True, "", rd.Item("desc"))
-            Qty = IIf(IsDBNull(rd.GetDecimal("qty")) = True, 0, rd.GetDecimal("qty"))
+            Qty = If(IsDBNull(rd.Item("qty")) = True, 0, rd.GetDecimal("qty"))
             jns_kluar = IIf(IsDBNull(rd.Item("fr_msisdn")) = True, "", rd.Item("fr_msisdn"))
             to_msisdn = IIf(IsDBNull(rd.Item("to_msisdn")) = True, "", rd.Item("to_msisdn"))
             ' The lookup key defaults to fr_msisdn + product. Only types 001 and 004 replace it
@@ -314,7 +315,7 @@ Partial Public Class FrmInvPersediaanPrint
             If trtypeTo = "1" And cd_to = RegionBefore And (trtype = "001" Or trtype = "002" Or trtype = "003") Then
                 For Each row2 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If row2(3).ToString.Trim = menuno Then
-                        ada = True
+                        adaA = True
                         If trdate < DTPTgl1.Value.Date Then
                             row2(5) = row2(5) + Qty
                             row2(6) = row2(6) + (Qty * (tlkmsel) / 1.1)
@@ -328,9 +329,9 @@ Partial Public Class FrmInvPersediaanPrint
                     End If
                 Next
             End If
-            ' ada is also set when only the transfer-destination row matched, so in that case no
-            ' source row is created. A new row starts from the column defaults of the dataset
-            ' table.
+            ' ada reflects only the source row, so a source row is created even when the
+            ' transfer-destination row matched. A new row starts from the column defaults of the
+            ' dataset table.
             If ada = False Then
                 Dim R As DataRow = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow
                 R(0) = strcompany
@@ -343,6 +344,9 @@ Partial Public Class FrmInvPersediaanPrint
                 If trdate < DTPTgl1.Value.Date Then
                     R(5) = R(5) - Qty
                     R(6) = R(6) - (Qty * (tlkmsel) / 1.1)
+                ElseIf trtype = "001" Then
+                    R(23) = R(23) + Qty
+                    R(24) = R(24) + (Qty * (tlkmsel) / 1.1)
                 Else
                     R(13) = R(13) + Qty
                     R(14) = R(14) + (Qty * (tlkmsel) / 1.1)
@@ -383,11 +387,11 @@ Partial Public Class FrmInvPersediaanPrint
             trtype = IIf(IsDBNull(rd.Item("type")) = True, "", rd.Item("type"))
             trtypeTo = IIf(IsDBNull(rd.Item("topup_type")) = True, "", rd.Item("topup_type"))
             jns_kluar = IIf(IsDBNull(rd.Item("from_MSISDN")) = True, "", rd.Item("from_MSISDN"))
-            Qty = IIf(IsDBNull(rd.GetDecimal("qty")) = True, 0, rd.GetDecimal("qty"))
-            DisBayar = IIf(IsDBNull(rd.GetDecimal("disc")) = True, 0, rd.GetDecimal("disc"))
-            DisQty = IIf(IsDBNull(rd.GetDecimal("disca")) = True, 0, rd.GetDecimal("disca"))
-            price = IIf(IsDBNull(rd.GetDecimal("price")) = True, 0, rd.GetDecimal("price"))
-            TtlMdl = IIf(IsDBNull(rd.GetDecimal("harga_modal")) = True, 0, rd.GetDecimal("harga_modal"))
+            Qty = If(IsDBNull(rd.Item("qty")) = True, 0, rd.GetDecimal("qty"))
+            DisBayar = If(IsDBNull(rd.Item("disc")) = True, 0, rd.GetDecimal("disc"))
+            DisQty = If(IsDBNull(rd.Item("disca")) = True, 0, rd.GetDecimal("disca"))
+            price = If(IsDBNull(rd.Item("price")) = True, 0, rd.GetDecimal("price"))
+            TtlMdl = If(IsDBNull(rd.Item("harga_modal")) = True, 0, rd.GetDecimal("harga_modal"))
             produk = jns_kluar + product
             Select Case trtypeTo
                 Case "1", "2", "7"
@@ -468,7 +472,10 @@ Partial Public Class FrmInvPersediaanPrint
             End If
         End While
         rd.Close()
-        cn.Close()
+        Finally
+            If rd IsNot Nothing AndAlso Not rd.IsClosed Then rd.Close()
+            cn.Close()
+        End Try
 
     End Sub
 
