@@ -117,7 +117,7 @@ Partial Public Class FrmInvPersediaanPrint
                 strnopo = IIf(IsDBNull(Reader3.Item("trno")) = True, "", Reader3.Item("trno"))
                 strppn = IIf(IsDBNull(Reader3.Item("ppn_type")) = True, "", Reader3.Item("ppn_type"))
                 strproducts = IIf(IsDBNull(Reader3.Item("product")) = True, "", Reader3.Item("product"))
-                harga = IIf(IsDBNull(Reader3.GetDecimal("total")) = True, 0, Reader3.GetDecimal("total"))
+                harga = IIf(IsDBNull(Reader3.Item("total")) = True, 0, Reader3.Item("total"))
                 Select Case strppn
                     Case "1"
                         harga = harga * (1.1)
@@ -225,10 +225,6 @@ Partial Public Class FrmInvPersediaanPrint
                     newRow.Item(4) = strdesc
                     newRow.Item(5) += harga
                     newRow.Item(6) += ((harga * account) / (1.1))
-                    ' For a product that has no row yet, the adjustment is also recorded in
-                    ' columns 9 and 10.
-                    newRow.Item(9) += harga
-                    newRow.Item(10) += ((harga * account) / (1.1))
                     newRow.Item(15) = (newRow.Item(5) + newRow.Item(7) + newRow.Item(9)) - (newRow.Item(11) + newRow.Item(13))
                     newRow.Item(16) = (newRow.Item(6) + newRow.Item(8) + newRow.Item(10)) - (newRow.Item(12) + newRow.Item(14))
                     DSLapInventory1.Tables("DtPersediaanGlobal").Rows.Add(newRow)
