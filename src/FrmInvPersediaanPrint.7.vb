@@ -114,7 +114,7 @@ Partial Public Class FrmInvPersediaanPrint
                 stremp = IIf(IsDBNull(DR3.Item("trno")) = True, "", DR3.Item("trno"))
                 strppn = IIf(IsDBNull(DR3.Item("ppn_type")) = True, "", DR3.Item("ppn_type"))
                 strprod = IIf(IsDBNull(DR3.Item("product")) = True, "", DR3.Item("product"))
-                harga = IIf(IsDBNull(DR3.GetDecimal("total")) = True, 0, DR3.GetDecimal("total"))
+                harga = IIf(IsDBNull(DR3.Item("total")) = True, 0, DR3.Item("total"))
 
                 Select Case strppn
                     Case "1"
@@ -237,8 +237,6 @@ Partial Public Class FrmInvPersediaanPrint
                     newrows(4) = strdesc
                     newrows(5) += qty
                     newrows(6) += (qty * harga) / 1.1
-                    newrows(9) += qty
-                    newrows(10) += (qty * harga) / 1.1
                     'total beg 
                     newrows(15) = newrows(5) + newrows(7) + newrows(9) + newrows(21) - (newrows(11) + newrows(13) + newrows(23))
                     'total beg rp
