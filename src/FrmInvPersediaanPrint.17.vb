@@ -626,7 +626,7 @@ Partial Public Class FrmInvPersediaanPrint
                 strnm = IIf(IsDBNull(sdr1("trno")), "", sdr1("trno"))
                 strppn = IIf(IsDBNull(sdr1("ppn_type")), "", sdr1("ppn_type"))
                 strprod = IIf(IsDBNull(sdr1("product")), "", sdr1("product"))
-                mtgnetto = IIf(IsDBNull(sdr1.GetDecimal("total")), 0, sdr1.GetDecimal("total"))
+                mtgnetto = IIf(IsDBNull(sdr1("total")), 0, sdr1("total"))
 
                 ' Types 1 and 3 get 10% added, so the later / 1.1 gives back the net price (855 →
                 ' 940.5 → 855). Type 2 and any other type stay as they are, so the later division
@@ -671,7 +671,7 @@ Partial Public Class FrmInvPersediaanPrint
                 strnm = IIf(IsDBNull(sdr1("trno")), "", sdr1("trno"))
                 strppn = IIf(IsDBNull(sdr1("ppn_type")), "", sdr1("ppn_type"))
                 strprod = IIf(IsDBNull(sdr1("product")), "", sdr1("product"))
-                mtgnetto = IIf(IsDBNull(sdr1.GetDecimal("total")), 0, sdr1.GetDecimal("total"))
+                mtgnetto = IIf(IsDBNull(sdr1("total")), 0, sdr1("total"))
 
                 Select Case strppn
                     Case "1"
