@@ -216,7 +216,6 @@ Partial Public Class FrmInvPersediaanPrint
                 If Cabang = "1" And CdTo = strbranch And (Type = "001" Or Type = "002" Or Type = "003") Then
                     For Each DRLbh As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                         If DRLbh(3).ToString.Trim = To_MSISDN & ProductCD Then
-                            ada = True
 
                             If trdate < DTPTgl1.Value.Date Then
                                 DRLbh(5) += Qty1
@@ -232,8 +231,8 @@ Partial Public Class FrmInvPersediaanPrint
                         End If
                     Next
                 End If
-                ' If neither side matched, a new item row is added so the voucher still shows up
-                ' in the report.
+                ' If the sending row did not match, a new item row is added so the voucher still
+                ' shows up in the report.
                 If Not ada Then
 
                     Dim DRbaru As DataRow = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow
