@@ -368,4 +368,31 @@ Public Class G5JobsTests
                            Assert.AreEqual(1, msgs.Where(Function(m) m.EndsWith("SDe tidak boleh kosong")).Count, String.Join("|", msgs))
                        End Sub)
     End Sub
+    <Test>
+    Public Sub StockReportFlagsTheBlankRowAboveTheGrandTotalAsAHeading()
+        Exec("insert into master_product (`product`,`desc`) values ('T5P','T5 Product')")
+        Exec("insert into master_stock_detail (`branch`,`location`,`product`,`bbq`,`bbq_rp`) values ('01','T5L','T5P',10,10000)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapInvPersediaan", "DtPersediaanGlobal", msgs)
+            Assert.IsEmpty(msgs)
+            Assert.AreEqual(1, CInt(dt.Rows.Cast(Of DataRow).Single(Function(r) r(4).ToString = " ")(18)))
+        Finally
+            Exec("delete from master_stock_detail where branch='01' and product='T5P'")
+            Exec("delete from master_product where product='T5P'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub StockReportStartDateKeepsTheFocusUntilEnter()
+        Dim frm As FrmInvPersediaanPrint = OpenScreen(Of FrmInvPersediaanPrint)("LapInvPersediaan")
+        Try
+            frm.DTPTgl1.Focus()
+            PressKey(frm.DTPTgl1, Keys.D1)
+            Assert.IsTrue(frm.DTPTgl1.Focused)
+            PressKey(frm.DTPTgl1, Keys.Enter)
+            Assert.IsTrue(frm.DTPTgl2.Focused)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
 End Class
