@@ -9,6 +9,7 @@ Partial Public Class FrmKeluar
         Dim IBool, bFound As Boolean
         Dim decprice As Decimal
         Dim ss As New ObteNiaTra
+        Dim myTrans As MySqlTransaction = Nothing
 
         Me.Cursor = Cursors.WaitCursor
         IBool = False
@@ -16,6 +17,7 @@ Partial Public Class FrmKeluar
         ' save before any other check or write.
         If ss.F_Period(DTPTgl.Value) <> "O" Then
             MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
@@ -26,6 +28,7 @@ Partial Public Class FrmKeluar
             bool = ss.F_edit(DTPTgl.Value)
             If BooPOSEdit = False And bool = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTPTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
             BooPOSEdit = False
@@ -60,7 +63,7 @@ Partial Public Class FrmKeluar
             IBool = True
         End If
         If CboKe.Text.Trim = "" Then
-            ErrProv.SetError(CboKe1, "Jenis Tujuan (Ke) tidak boleh kosong")
+            ErrProv.SetError(CboKe, "Jenis Tujuan (Ke) tidak boleh kosong")
             IBool = True
         End If
         If CboKe1.Text.Trim = "" Then
@@ -100,6 +103,7 @@ Partial Public Class FrmKeluar
             End If
         End If
         If IBool = True Then
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         myConn = New MySqlConnection
@@ -174,11 +178,14 @@ Partial Public Class FrmKeluar
                 intres = ss.F_Generate(strgbra, strformcode)
                 If intres = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    myConn.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
                 intres = Integer.Parse(TBoxNo.Text)
             End If
+            myTrans = myConn.BeginTransaction()
             mySQL = ""
             ' Delete removes the header and the trdserfa rows tagged WKB for this number, then
             ' skips the save steps through Jump.
@@ -186,11 +193,13 @@ Partial Public Class FrmKeluar
                 'detail Delete Flag 
                 mySQL = "DELETE FROM trhsinfa WHERE `branch`=@branch AND `trno`=@trno"
                 myCommand = New MySqlCommand(mySQL, myConn)
+                myCommand.Transaction = myTrans
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 myCommand.Parameters.AddWithValue("@trno", intres.ToString)
                 myCommand.ExecuteNonQuery()
                 mySQL = "DELETE FROM trdserfa WHERE `branch`=@branch AND `trno`=@trno and form_code='WKB'"
                 myCommand = New MySqlCommand(mySQL, myConn)
+                myCommand.Transaction = myTrans
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 myCommand.Parameters.AddWithValue("@trno", intres.ToString)
                 myCommand.ExecuteNonQuery()
@@ -307,6 +316,7 @@ Partial Public Class FrmKeluar
             ' the header is not written.
             If mySQL <> "" Then
                 myCommand = New MySqlCommand(mySQL, myConn)
+                myCommand.Transaction = myTrans
                 myCommand.Parameters.AddWithValue("@user", strusr)
                 myCommand.Parameters.AddWithValue("@grp", strgrp)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -389,6 +399,7 @@ Partial Public Class FrmKeluar
                     End If
                     If mySQL <> "" Then
                         myCommand = New MySqlCommand(mySQL, myConn)
+                        myCommand.Transaction = myTrans
                         myCommand.Parameters.AddWithValue("@user", strusr)
                         myCommand.Parameters.AddWithValue("@grp", strgrp)
                         myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -411,6 +422,7 @@ Partial Public Class FrmKeluar
 ' Both the save path and the delete path reach this point. The message shows intres, so a new
 ' record reports its generated number.
 Jump:
+            myTrans.Commit()
             Dim SubjCode As String = ""
             If strstat = "D" Then
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intres & " telah dihapus ")
@@ -418,6 +430,12 @@ Jump:
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intres & " telah disimpan ")
             End If
         Catch ex As Exception
+            If myTrans IsNot Nothing Then
+                Try
+                    myTrans.Rollback()
+                Catch
+                End Try
+            End If
             MessageBox.Show("Error code: " & ex.Message.ToString)
         End Try
 
