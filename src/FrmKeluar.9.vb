@@ -286,6 +286,7 @@ Partial Public Class FrmKeluar
                                     ' row unchanged.
                                     NorneMexMod.mybrw1 = "0"
                                     FrmNoSeri1.ShowDialog()
+                                    FrmNoSeri1.Dispose()
                                     Try
                                         ' Only a positive count replaces the quantity and stamps
                                         ' cell 18 with the transaction number. A non-numeric
@@ -365,6 +366,7 @@ Partial Public Class FrmKeluar
                                     End If
                                     NorneMexMod.mybrw1 = "0"
                                     FrmNoSeri1.ShowDialog()
+                                    FrmNoSeri1.Dispose()
                                     Try
                                         If Integer.Parse(NorneMexMod.mybrw1) > 0 Then
                                             GridKeluar.ActiveRow.Cells(4).Value = Integer.Parse(NorneMexMod.mybrw1)
