@@ -299,6 +299,7 @@ Public Class FrmKeluarRp
                 brw1 = New FrmBrowse1
                 brw1.strtransaksi = strformcode
                 brw1.ShowDialog()
+                brw1.Dispose()
 
                 If NorneMexMod.mybrw1 <> "" Then
                     myvar2 = NorneMexMod.mybrw1
