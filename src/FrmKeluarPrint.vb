@@ -441,6 +441,7 @@ Public Class FrmKeluarPrint
                     Next
                 End If
                 myfrm1.ShowDialog()
+                myfrm1.Dispose()
                 ' mybrw1 holds the choice after the dialog closes. Empty means keep the typed
                 ' value.
                 If mybrw1 <> "" Then
