@@ -264,6 +264,7 @@ Public Class FrmKeluarPrint
         ' Enter with a valid number copies it into the To box, so a single document is printed by
         ' default. An empty box just moves focus on.
         If e.KeyCode = Keys.Enter Then
+            ErrProv.SetError(TBoxNo1, "")
             If TBoxNo1.Text.Trim <> "" Then
                 If FTampil1(TBoxNo1.Text) = False Then
                     ErrProv.SetError(TBoxNo1, "No. Keluar tidak ketemu")
@@ -287,6 +288,7 @@ Public Class FrmKeluarPrint
             TBoxNo2.Text = FBrw("trno", TBoxNo2.Text)
         End If
         If e.KeyCode = Keys.Enter Then
+            ErrProv.SetError(TBoxNo2, "")
             If TBoxNo2.Text.Trim <> "" Then
                 If FTampil1(TBoxNo2.Text) = False Then
                     ErrProv.SetError(TBoxNo2, "No. Keluar tidak ketemu")
@@ -499,13 +501,16 @@ Public Class FrmKeluarPrint
         Dim myReader As MySqlDataReader
         intcol = 0
         intno = 0
-        ' The masks allow ten digits, but CInt accepts only Int32 values and throws here, outside
-        ' the Try.
-        If TBoxNo1.Text.Trim <> "" Then
-            intcol = CInt(TBoxNo1.Text.Trim)
+        ErrProv.Clear()
+        If TBoxNo1.Text.Trim <> "" AndAlso Not Integer.TryParse(TBoxNo1.Text.Trim, intcol) Then
+            ErrProv.SetError(TBoxNo1, "No. Keluar tidak ketemu")
+            TBoxNo1.Focus()
+            Exit Sub
         End If
-        If TBoxNo2.Text.Trim <> "" Then
-            intno = CInt(TBoxNo2.Text.Trim)
+        If TBoxNo2.Text.Trim <> "" AndAlso Not Integer.TryParse(TBoxNo2.Text.Trim, intno) Then
+            ErrProv.SetError(TBoxNo2, "No. Keluar tidak ketemu")
+            TBoxNo2.Focus()
+            Exit Sub
         End If
         ' Empty boxes count as 0. A From number with an empty To number fails this check. An empty
         ' From with any To number passes, and every document of the branch is printed.
