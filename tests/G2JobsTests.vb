@@ -421,4 +421,46 @@ Public Class G2JobsTests
             Exec("DELETE FROM trhsinefa WHERE Remarks LIKE 'T2%'")
         End Try
     End Sub
+
+    ''' <summary>A loaded Rp transfer whose number is then typed over is not deleted: neither it nor
+    ''' the entry under the typed number goes.</summary>
+    <Test>
+    Public Sub RpTransferDeleteKeepsAnEntryItDidNotLoad()
+        Exec("INSERT INTO trhsinefb (branch, trno, trdate, jenis, produk, rp, Remarks) VALUES ('01', 9208, CURDATE(), '1', 'T2P1', 1000, 'T2 rp'), ('01', 9209, CURDATE(), '1', 'T2P1', 2000, 'T2 rp')")
+        Try
+            Dim frm As FrmKeluarRp = OpenScreen(Of FrmKeluarRp)("sinrp")
+            frm.TBoxNo.Text = "9208"
+            Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
+            frm.TBoxNo.Text = "9209"
+            ClickTool(frm, "Delete")
+            Assert.AreEqual(2L, Exec("SELECT COUNT(*) FROM trhsinefb WHERE trno IN (9208, 9209)"))
+        Finally
+            Exec("DELETE FROM trhsinefb WHERE Remarks LIKE 'T2%'")
+        End Try
+    End Sub
+
+    ''' <summary>The goods out print shows each line's serials: A100 and A101 of T2P1, B200 of
+    ''' T2P2, and C300, C302 of T2P3 (a gap).</summary>
+    <Test>
+    Public Sub GoodsOutPrintShowsEveryLinesSerials()
+        Exec("INSERT INTO master_product (product, `desc`, seri) VALUES ('T2P1', 'T2 Satu', '1'), ('T2P2', 'T2 Dua', '1'), ('T2P3', 'T2 Tiga', '1')")
+        Exec("INSERT INTO trhsinfa (branch, trno, trdate, jenis_sin, type, type_to, cd_to, Remarks) VALUES ('01', 9210, CURDATE(), '1', '002', '1', '01', 'T2 serial')")
+        Exec("INSERT INTO trdsinfa (branch, trno, product, colli, location, qty) VALUES ('01', 9210, 'T2P1', 'PCS', 'G1', 2), ('01', 9210, 'T2P2', 'PCS', 'G1', 1), ('01', 9210, 'T2P3', 'PCS', 'G1', 2)")
+        Exec("INSERT INTO trdserfa (branch, form_code, trno, product, colli, location, sn) VALUES ('01', 'WKB', '9210', 'T2P1', 'PCS', 'G1', 'A100'), ('01', 'WKB', '9210', 'T2P1', 'PCS', 'G1', 'A101'), ('01', 'WKB', '9210', 'T2P2', 'PCS', 'G1', 'B200'), ('01', 'WKB', '9210', 'T2P3', 'PCS', 'G1', 'C300'), ('01', 'WKB', '9210', 'T2P3', 'PCS', 'G1', 'C302')")
+        Try
+            Dim frm As FrmKeluar = OpenScreen(Of FrmKeluar)("sin")
+            Dim before As Form() = MainWindow().MdiChildren
+            Assert.IsEmpty(ClickTool(frm, "Print"))
+            Dim print As FrmKeluarPrint = MainWindow().MdiChildren.Except(before).OfType(Of FrmKeluarPrint).Single
+            print.TBoxNo1.Text = "9210" : print.TBoxNo2.Text = "9210"
+            Assert.IsEmpty(Messages(Sub() print.BtnPreview.PerformClick()))
+            Dim table As DataTable = ReportData(print.CRptV).Tables("dtkeluar")
+            Assert.AreEqual({"T2P1 SN : A100-1", "T2P2 SN : B200", "T2P3 SN : C300, C302"}, table.Rows.Cast(Of DataRow).Select(Function(r) r(12) & " " & r(10).ToString).OrderBy(Function(t) t).ToArray)
+        Finally
+            Exec("DELETE FROM trdserfa WHERE trno='9210'")
+            Exec("DELETE FROM trhsinfa WHERE trno=9210")
+            Exec("DELETE FROM master_stock_detail WHERE product LIKE 'T2P_'")
+            Exec("DELETE FROM master_product WHERE product LIKE 'T2P_'")
+        End Try
+    End Sub
 End Class
