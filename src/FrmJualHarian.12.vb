@@ -297,6 +297,7 @@ Partial Public Class FrmJualHarian
         Dim boocancel As Boolean
         Dim objcon As MySql.Data.MySqlClient.MySqlConnection
         Dim inte As Integer
+        Dim trans As MySqlTransaction = Nothing
         Me.Cursor = Cursors.WaitCursor
         boocancel = False
         Dim objtra As New ObteNiaTra
@@ -304,6 +305,7 @@ Partial Public Class FrmJualHarian
             inte = objtra.F_edit(DTpTgl.Value)
             If BooPOSEdit = False And inte = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTpTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
         End If
@@ -329,6 +331,7 @@ Partial Public Class FrmJualHarian
             End If
         End If
         If boocancel = True Then
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         objcon = New MySql.Data.MySqlClient.MySqlConnection
@@ -338,6 +341,7 @@ Partial Public Class FrmJualHarian
         mySQL = ""
         Try
             objcon.Open()
+            trans = objcon.BeginTransaction()
             ' The request must already have a number. Empty or non-numeric text throws into the
             ' Catch.
             IntNo = Integer.Parse(TBoxNo.Text)
@@ -385,8 +389,10 @@ Partial Public Class FrmJualHarian
                     End If
                 End If
             Next
+            trans.Commit()
             MessageBox.Show(TBoxCons.Text.Trim & "." & IntNo & " telah disimpan (Penarikan)")
         Catch myerror As Exception
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
             MessageBox.Show("Error code: " & myerror.Message.ToString)
         End Try
         objcon.Close()
