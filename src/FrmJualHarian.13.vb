@@ -189,10 +189,12 @@ Partial Public Class FrmJualHarian
         Me.Cursor = Cursors.WaitCursor
         Dim kosong As Boolean = False
         Dim er1 As New ObteNiaTra
+        Dim trans As MySqlTransaction = Nothing
         If BooPOSEdit = False Then
             Dim cekerr As Integer = (er1.F_edit(DTpTgl.Value))
             If BooPOSEdit = False And cekerr = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTpTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
         End If
@@ -214,6 +216,7 @@ Partial Public Class FrmJualHarian
                 End If
             End If
         End If
+        If kosong Then Me.Cursor = Cursors.Default
         If kosong Then Exit Sub
         Dim conn As New MySqlConnection
         conn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
@@ -228,6 +231,7 @@ Partial Public Class FrmJualHarian
             Dim qty_sisa As Short
             Dim urutd As Short
             conn.Open()
+            trans = conn.BeginTransaction()
             nomerd = Integer.Parse(Me.TBoxNo.Text)
             mySQL = ""
             For Each row As UltraGridRow In Me.GridMinta2.Rows
@@ -315,6 +319,7 @@ Partial Public Class FrmJualHarian
 
                 End If
             Next
+            trans.Commit()
             If strstat = "D" Then
                 MessageBox.Show(Me.TBoxCons.Text.Trim & "." & nomerd & " telah dihapus ")
             Else
@@ -322,6 +327,7 @@ Partial Public Class FrmJualHarian
             End If
 
         Catch ex As Exception
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
             MessageBox.Show("Error code: " & ex.Message.ToString)
         End Try
         conn.Close()
