@@ -120,7 +120,7 @@ Partial Public Class FrmJualHarian
                             ' Serial numbers are asked for only on Enter, and only for rows whose
                             ' cell 14 is 1. A location is required first because it is passed to
                             ' FrmNoSeri.
-                            If Gridsa.ActiveRow.Cells(14).Text.Trim = 1 Then
+                            If Gridsa.ActiveRow.Cells(14).Text.Trim = "1" Then
                                 If Gridsa.ActiveRow.Cells(3).Text.Trim = "" Then
                                     MessageBox.Show("Lokasi tidak boleh kosong")
                                     Exit Sub
@@ -190,7 +190,7 @@ Partial Public Class FrmJualHarian
                     ' same rules.
                     Case "seri1"
                         If e.KeyCode = Keys.Enter Then
-                            If Gridsa.ActiveRow.Cells(14).Text.Trim = 1 Then
+                            If Gridsa.ActiveRow.Cells(14).Text.Trim = "1" Then
                                 If Gridsa.ActiveRow.Cells(3).Text.Trim = "" Then
                                     MessageBox.Show("Lokasi tidak boleh kosong")
                                     Exit Sub
