@@ -4,7 +4,7 @@ Partial Public Class FrmJualHarian
     Private Sub GridTarik_ClickCellButton(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles GridTarik.ClickCellButton
         If IsNothing(GridTarik.ActiveRow) = False And GridTarik.Rows.Count > 0 Then
             ' The serial dialog opens only for rows whose column 13 reads 1.
-            If GridTarik.ActiveRow.Cells(13).Text.Trim <> 1 Then Exit Sub
+            If GridTarik.ActiveRow.Cells(13).Text.Trim <> "1" Then Exit Sub
             If GridTarik.ActiveRow.Cells(3).Text.Trim = "" Then
                 MessageBox.Show("Lokasi tidak boleh kosong")
                 Exit Sub
@@ -115,7 +115,7 @@ Partial Public Class FrmJualHarian
                         End If
                         ' Only Enter on the qty column opens the serial dialog. Right moves on
                         ' without it.
-                        If e.KeyCode = Keys.Enter AndAlso GridTarik.ActiveRow.Cells(13).Text.Trim = 1 Then
+                        If e.KeyCode = Keys.Enter AndAlso GridTarik.ActiveRow.Cells(13).Text.Trim = "1" Then
                             If GridTarik.ActiveRow.Cells(3).Text.Trim = "" Then
                                 MessageBox.Show("Lokasi tidak boleh kosong")
                                 Exit Sub
@@ -166,7 +166,7 @@ Partial Public Class FrmJualHarian
                             SendKeys.Send("{F2}")
                         End If
                     Case "seri1"
-                        If e.KeyCode = Keys.Enter AndAlso GridTarik.ActiveRow.Cells(13).Text.Trim = 1 Then
+                        If e.KeyCode = Keys.Enter AndAlso GridTarik.ActiveRow.Cells(13).Text.Trim = "1" Then
                             If GridTarik.ActiveRow.Cells(3).Text.Trim = "" Then
                                 MessageBox.Show("Lokasi tidak boleh kosong")
                                 Exit Sub
@@ -277,7 +277,7 @@ Partial Public Class FrmJualHarian
             ' In GridMinta1, column 11 is the serial flag, column 4 the quantity, column 6 the
             ' compared value and column 13 the transaction number. Its dialog type is "003", where
             ' GridTarik uses "002".
-            If GridMinta1.ActiveRow.Cells(11).Text.Trim <> 1 Then Exit Sub
+            If GridMinta1.ActiveRow.Cells(11).Text.Trim <> "1" Then Exit Sub
             If GridMinta1.ActiveRow.Cells(3).Text.Trim = "" Then
                 MessageBox.Show("Lokasi tidak boleh kosong")
                 Exit Sub
