@@ -106,7 +106,7 @@ Partial Public Class FrmJualHarian
                         If e.KeyCode = Keys.Enter Then
                             ' Only rows whose cell 11 equals 1 go to serial entry. CDbl throws
                             ' when that cell is blank or non-numeric.
-                            If CDbl(GridMinta1.ActiveRow.Cells(11).Text.Trim) = 1 Then
+                            If GridMinta1.ActiveRow.Cells(11).Text.Trim <> "" AndAlso CDbl(GridMinta1.ActiveRow.Cells(11).Text.Trim) = 1 Then
                                 If GridMinta1.ActiveRow.Cells(3).Text.Trim = "" Then
                                     MessageBox.Show("Lokasi tidak boleh kosong")
                                     Exit Sub
@@ -172,7 +172,7 @@ Partial Public Class FrmJualHarian
                     ' first.
                     Case "seri1"
                         If e.KeyCode = Keys.Enter Then
-                            If CDbl(GridMinta1.ActiveRow.Cells(11).Text.Trim) = 1 Then
+                            If GridMinta1.ActiveRow.Cells(11).Text.Trim <> "" AndAlso CDbl(GridMinta1.ActiveRow.Cells(11).Text.Trim) = 1 Then
                                 If GridMinta1.ActiveRow.Cells(3).Text.Trim = "" Then
                                     MessageBox.Show("Lokasi tidak boleh kosong")
                                     Exit Sub
@@ -327,7 +327,7 @@ Partial Public Class FrmJualHarian
     ''' </summary>
     Private Sub GridMinta2_ClickCellButton(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles GridMinta2.ClickCellButton
         If Not IsNothing(GridMinta2.ActiveRow()) And GridMinta2.Rows.Count > 0 Then
-            If CDbl(GridMinta2.ActiveRow.Cells(11).Text.Trim) = 1 Then
+            If GridMinta2.ActiveRow.Cells(11).Text.Trim <> "" AndAlso CDbl(GridMinta2.ActiveRow.Cells(11).Text.Trim) = 1 Then
                 If GridMinta2.ActiveRow.Cells(3).Text.Trim = "" Then
                     MessageBox.Show("Lokasi tidak boleh kosong")
                     Exit Sub
