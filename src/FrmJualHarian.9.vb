@@ -112,7 +112,7 @@ Partial Public Class FrmJualHarian
                         ' Serial capture runs only on Enter, and only for lines whose cell 11
                         ' reads 1. Right skips it and just moves on.
                         If e.KeyCode = Keys.Enter Then
-                            If CType(GridMinta2.ActiveRow.Cells(11), Infragistics.Win.UltraWinGrid.UltraGridCell).Text.Trim = 1 Then
+                            If CType(GridMinta2.ActiveRow.Cells(11), Infragistics.Win.UltraWinGrid.UltraGridCell).Text.Trim = "1" Then
                                 ' FrmNoSeri needs the location, so a line without lokasi stops
                                 ' here and focus stays on qty.
                                 If CType(GridMinta2.ActiveRow.Cells(3), Infragistics.Win.UltraWinGrid.UltraGridCell).Text.Trim = "" Then
@@ -184,7 +184,7 @@ Partial Public Class FrmJualHarian
                     ' step.
                     Case "seri1"
                         If e.KeyCode = Keys.Enter Then
-                            If CType(GridMinta2.ActiveRow.Cells(11), Infragistics.Win.UltraWinGrid.UltraGridCell).Text.Trim = 1 Then
+                            If CType(GridMinta2.ActiveRow.Cells(11), Infragistics.Win.UltraWinGrid.UltraGridCell).Text.Trim = "1" Then
                                 If CType(GridMinta2.ActiveRow.Cells(3), Infragistics.Win.UltraWinGrid.UltraGridCell).Text.Trim = "" Then
                                     MessageBox.Show("Lokasi tidak boleh kosong")
                                     Exit Sub
