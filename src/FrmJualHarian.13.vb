@@ -466,6 +466,7 @@ Partial Public Class FrmJualHarian
         ' browse window closes.
         ShowForm.strtransaksi = "INPnolunas"
         ShowForm.ShowDialog()
+        ShowForm.Dispose()
     End Sub
 #End Region
 
