@@ -25,13 +25,12 @@ Partial Public Class FrmJualHarian
 
         ' Only an unsaved new transaction (boobaru True) with a number loses its trdserfa rows on
         ' close. A loaded transaction keeps its rows.
-        If boobaru = True And TBoxNo.Text.Trim <> "" Then
+        Dim curtrno As Integer
+        ' Text that is not an integer has no rows. Routing it through Integer gives a normalised
+        ' trno, e.g. "007" is sent as "7".
+        If boobaru = True And Integer.TryParse(TBoxNo.Text, curtrno) Then
             Dim [myclass] As New ObteNiaTra
-            Dim curtrno As Integer
             Dim mycon As MySqlConnection = New MySqlConnection
-            ' The parse runs before the Try, so TBoxNo must hold an integer here. Routing it
-            ' through Integer gives a normalised trno, e.g. "007" is sent as "7".
-            curtrno = (Integer.Parse(TBoxNo.Text))
             mycon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
             Try
                 mycon.Open()
@@ -244,11 +243,10 @@ Partial Public Class FrmJualHarian
 
         ' Detail rows are dropped only for an unsaved new transaction. For a loaded transaction,
         ' clearing just resets the screen.
-        If boobaru = True And TBoxNo.Text.Trim <> "" Then
+        Dim curtrno As Integer
+        If boobaru = True And Integer.TryParse(TBoxNo.Text, curtrno) Then
             Dim [myclass] As New ObteNiaTra
-            Dim curtrno As Integer
             Dim mycon As MySqlConnection = New MySqlConnection
-            curtrno = (Integer.Parse(TBoxNo.Text))
             mycon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
             Try
                 mycon.Open()
