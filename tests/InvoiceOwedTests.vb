@@ -372,4 +372,38 @@ Public Class InvoiceOwedTests
         Assert.AreEqual(3D, Exec("SELECT saldo_awal FROM trdppjfa WHERE branch='01' AND trno=940144 AND product='T14A'"))
         Assert.AreEqual(TestUser, Exec("SELECT user_update FROM trdppjfa WHERE branch='01' AND trno=940144 AND product='T14A'"))
     End Sub
+
+    <Test>
+    Public Sub DailyRequestSavesRemarksChangedByOneKey()
+        Exec("INSERT INTO master_product_category (code, name) VALUES (9914, 'T14 Kategori')")
+        Exec("UPDATE master_product SET category=9914 WHERE product='T14A'")
+        Exec("INSERT INTO trdppjfb (branch, product, name) VALUES ('01', 'T14A', 'T14')")
+        Exec("INSERT INTO trhppjfa (branch, trno, trdate, type_sales, sales, Remarks) VALUES ('01', 940147, @p0, '4', 'T14S', 'T14 awal')", Now.Date)
+        Exec("INSERT INTO trdppjfa (branch, trno, location, product, colli, saldo_awal) VALUES ('01', 940147, 'T14L', 'T14A', '', 2)")
+        Dim frm As FrmJualHarian = OpenScreen(Of FrmJualHarian)("sinjual")
+        frm.TBoxNo.Text = "940147"
+        Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+        ' One key typed at the end of the remarks: down, its character, up.
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.TBoxKet, {New KeyEventArgs(Keys.X)})
+        frm.TBoxKet.AppendText("x")
+        Assert.IsEmpty(KeyUp(frm.TBoxKet, Keys.X))
+        StringAssert.Contains("telah disimpan", String.Join(vbLf, ClickTool(frm, "save")))
+        Assert.AreEqual("T14 awalx", Exec("SELECT Remarks FROM trhppjfa WHERE branch='01' AND trno=940147"))
+    End Sub
+
+    <Test>
+    Public Sub DailyRequestPrintCountsAProductOnTwoLinesOnceInItsSetTotal()
+        Exec("INSERT INTO trdppjfb (branch, product, name) VALUES ('01', 'T14A', 'T14')")
+        Exec("INSERT INTO trhppjfa (branch, trno, trdate, type_sales, sales) VALUES ('01', 940148, @p0, '4', 'T14S')", Now.Date)
+        Exec("INSERT INTO trdppjfa (branch, trno, location, product, colli, saldo_awal, jual) VALUES ('01', 940148, 'T14L', 'T14A', 'C1', 2, 0), ('01', 940148, 'T14L', 'T14A', 'C2', 3, 1)")
+        Dim frm As FrmJualHarian = OpenScreen(Of FrmJualHarian)("sinjual")
+        Assert.IsEmpty(ClickTool(frm, "print"))
+        Dim frmp As FrmJualHarianPrint = MainWindow().MdiChildren.OfType(Of FrmJualHarianPrint).Single
+        frmp.TBoxNo1.Text = "940148"
+        frmp.TBoxNo2.Text = "940148"
+        Assert.IsEmpty(Messages(Sub() frmp.BtnPreview.PerformClick()))
+        Dim rows As DataRow() = ReportData(frmp.CRptV).Tables("dtjualharian").Select().Where(Function(r) r(1).ToString = "940148").ToArray
+        Dim total As DataRow = rows.Single(Function(r) r(8).ToString = "TTL T14")
+        Assert.AreEqual({5D, 4D}, {total(17), total(18)})
+    End Sub
 End Class
