@@ -68,9 +68,9 @@ Partial Public Class FrmInvPersediaanPrint
                 vendor = IIf(IsDBNull(myReader("to_msisdn")), "", myReader("to_msisdn"))
                 branch1 = IIf(IsDBNull(myReader("branch1")), "", myReader("branch1"))
                 jenis1 = IIf(IsDBNull(myReader("jenis")), "", myReader("jenis"))
-                qty = IIf(IsDBNull(myReader.GetDecimal("Qty")), 0, myReader.GetDecimal("Qty"))
+                qty = If(IsDBNull(myReader("Qty")), 0D, myReader.GetDecimal("Qty"))
                 harga_jual = 0
-                modal = IIf(IsDBNull(myReader.GetDecimal("modal")), 0, myReader.GetDecimal("modal"))
+                modal = If(IsDBNull(myReader("modal")), 0D, myReader.GetDecimal("modal"))
 
                 ' A four-digit year compares as a string in the same order as a number.
                 ' Transactions before 2013 take their cost from column 2 of the first DtSev row
@@ -150,13 +150,13 @@ Partial Public Class FrmInvPersediaanPrint
             myReader = myCommand.ExecuteReader
             Do While myReader.Read
                 trdate = myReader.GetDateTime("trdate")
-                disc = IIf(IsDBNull(myReader.GetDecimal("disc")), 0, myReader.GetDecimal("disc"))
+                disc = If(IsDBNull(myReader("disc")), 0D, myReader.GetDecimal("disc"))
                 produk = IIf(IsDBNull(myReader("from_MSISDN")), "", myReader("from_MSISDN"))
-                qty = IIf(IsDBNull(myReader.GetDecimal("qty")), 0, myReader.GetDecimal("qty"))
-                Bayar = IIf(IsDBNull(myReader.GetDecimal("bayar")), 0, myReader.GetDecimal("bayar"))
+                qty = If(IsDBNull(myReader("qty")), 0D, myReader.GetDecimal("qty"))
+                Bayar = If(IsDBNull(myReader("bayar")), 0D, myReader.GetDecimal("bayar"))
                 persen = 0
                 modal = 0
-                modal = IIf(IsDBNull(myReader.GetDecimal("harga_modal")), 0, myReader.GetDecimal("harga_modal"))
+                modal = If(IsDBNull(myReader("harga_modal")), 0D, myReader.GetDecimal("harga_modal"))
                 If trdate.ToString("yyyy") < "2013" Then
                     For Each DRNC In DtSev.Rows
                         If produk.Trim = DRNC(0).ToString.Trim Then
@@ -211,7 +211,7 @@ Partial Public Class FrmInvPersediaanPrint
                 desc = IIf(IsDBNull(myReader("desc")), "", myReader("desc"))
 
 
-                qty = IIf(IsDBNull(myReader.GetDecimal("qty")), 0, myReader.GetDecimal("qty"))
+                qty = If(IsDBNull(myReader("qty")), 0D, myReader.GetDecimal("qty"))
                 produk = IIf(IsDBNull(myReader("fr_msisdn")), "", myReader("fr_msisdn"))
                 vendor = IIf(IsDBNull(myReader("to_msisdn")), "", myReader("to_msisdn"))
                 ' Row keys join the source code and the product code with no separator. The
@@ -260,7 +260,6 @@ Partial Public Class FrmInvPersediaanPrint
                 If jenis1 = "1" And branchtpo = strbranch And (jenis = "001" Or jenis = "002" Or jenis = "003") Then
                     For Each DR1 As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                         If DR1(3).ToString.Trim = vendor + product Then
-                            ada = True
                             If trdate < DTPTgl1.Value.Date Then
                                 DR1(5) += qty
                                 DR1(6) += qty * hargasev / 1.1
@@ -274,8 +273,8 @@ Partial Public Class FrmInvPersediaanPrint
                         End If
                     Next
                 End If
-                ' A new row is created only when neither the source row nor the destination row
-                ' was found. It records only the outgoing side, keyed on Key.
+                ' A new row is created only when the source row was not found. It records only
+                ' the outgoing side, keyed on Key.
                 If ada = False Then
                     Dim DR2 As DataRow = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow
 
@@ -315,11 +314,11 @@ Partial Public Class FrmInvPersediaanPrint
                 product = IIf(IsDBNull(myReader("product")), "", myReader("product"))
                 desc = IIf(IsDBNull(myReader("desc")), "", myReader("desc"))
                 produk = IIf(IsDBNull(myReader("from_MSISDN")), "", myReader("from_MSISDN"))
-                qty = IIf(IsDBNull(myReader.GetDecimal("qty")), 0, myReader.GetDecimal("qty"))
-                disc = IIf(IsDBNull(myReader.GetDecimal("disc")), 0, myReader.GetDecimal("disc"))
-                Totdisc = IIf(IsDBNull(myReader.GetDecimal("disca")), 0, myReader.GetDecimal("disca"))
-                Harga = IIf(IsDBNull(myReader.GetDecimal("price")), 0, myReader.GetDecimal("price"))
-                marginHJ = IIf(IsDBNull(myReader.GetDecimal("harga_modal")), 0, myReader.GetDecimal("harga_modal"))
+                qty = If(IsDBNull(myReader("qty")), 0D, myReader.GetDecimal("qty"))
+                disc = If(IsDBNull(myReader("disc")), 0D, myReader.GetDecimal("disc"))
+                Totdisc = If(IsDBNull(myReader("disca")), 0D, myReader.GetDecimal("disca"))
+                Harga = If(IsDBNull(myReader("price")), 0D, myReader.GetDecimal("price"))
+                marginHJ = If(IsDBNull(myReader("harga_modal")), 0D, myReader.GetDecimal("harga_modal"))
 
 
                 Key = produk & product

@@ -82,6 +82,8 @@ Partial Public Class FrmInvQEdit
 
             Catch ex As Exception
                 MessageBox.Show("error " & ex.Message)
+                Strtrnoerr = StrTrno
+                StrTrno = ""
 
             End Try
             con.Close()
@@ -222,6 +224,7 @@ Partial Public Class FrmInvQEdit
                             ' Nothing is written, and the amount difference is not applied, unless
                             ' at least one of the compared columns changed.
                             If MySql.Trim <> "" Then
+                                Dim trx1 As MySqlTransaction = Nothing
                                 Try
 
                                     ' The line update and all total adjustments are joined into
@@ -230,28 +233,30 @@ Partial Public Class FrmInvQEdit
                                     MySql = "UPDATE `trdinvfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "'," & MySql & " WHERE `branch`='" & strgbra & "' AND `trno`=@invno AND `line`=@line; "
                                     StrtrnoDel = MySql
                                     If decTotalAmt <> 0 Then
-                                        MySql = "UPDATE `trhinvfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`tagihan`=`tagihan`+" & decTotalAmt & ",`pay_cash`=`pay_cash`+" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trno`=@invno; "
+                                        MySql = "UPDATE `trhinvfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`tagihan`=`tagihan`+@amt,`pay_cash`=`pay_cash`+@amt WHERE `branch`='" & strgbra & "' AND `trno`=@invno; "
                                         StrtrnoDel = StrtrnoDel & MySql
                                         ' LIMIT 1 adjusts only one receivable row even when
                                         ' several match the invoice.
-                                        MySql = "UPDATE `trdarfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`pembayaran`=`pembayaran`+" & decTotalAmt & ",`cash`=`cash`+" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `inv_no`=@invno AND `inv_cons`='" & strinvcons & "' LIMIT 1; "
+                                        MySql = "UPDATE `trdarfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`pembayaran`=`pembayaran`+@amt,`cash`=`cash`+@amt WHERE `branch`='" & strgbra & "' AND `inv_no`=@invno AND `inv_cons`='" & strinvcons & "' LIMIT 1; "
                                         StrtrnoDel = StrtrnoDel & MySql
-                                        MySql = "UPDATE `trharfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`penerimaan`=`penerimaan`+" & decTotalAmt & ",`cash`=`cash`+" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trno`='" & _
+                                        MySql = "UPDATE `trharfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`penerimaan`=`penerimaan`+@amt,`cash`=`cash`+@amt WHERE `branch`='" & strgbra & "' AND `trno`='" & _
                                          trno & "'; "
                                         StrtrnoDel = StrtrnoDel & MySql
                                         ' Deposit totals are touched only when the invoice date
                                         ' was read.
                                         If sDate <> "" Then
-                                            MySql = "UPDATE `trdsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`+" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trdate`='" & sDate & "'; "
+                                            MySql = "UPDATE `trdsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`+@amt WHERE `branch`='" & strgbra & "' AND `trdate`='" & sDate & "'; "
                                             StrtrnoDel = StrtrnoDel & MySql
                                             If trnosbk > 0 Then
-                                                MySql = "UPDATE `trhsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`+" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trno`='" & _
+                                                MySql = "UPDATE `trhsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`+@amt WHERE `branch`='" & strgbra & "' AND `trno`='" & _
                                                 trnosbk & "'; "
                                                 StrtrnoDel = StrtrnoDel & MySql
                                             End If
                                         End If
                                     End If
+                                    trx1 = Con.BeginTransaction()
                                     cmd = New MySqlCommand(StrtrnoDel, Con)
+                                    cmd.Transaction = trx1
                                     ' @invno is the invoice number from column 18; it matches trno
                                     ' in the invoice tables and inv_no in trdarfa.
                                     cmd.Parameters.AddWithValue("@invno", dRow(18).ToString)
@@ -261,15 +266,19 @@ Partial Public Class FrmInvQEdit
                                     cmd.Parameters.AddWithValue("@disc", dRow(6))
                                     cmd.Parameters.AddWithValue("@disca", dRow(7))
                                     cmd.Parameters.AddWithValue("@harga_modal", dRow(26))
+                                    cmd.Parameters.AddWithValue("@amt", decTotalAmt)
                                     ' A failure here is caught per row, so the remaining rows are
                                     ' still processed.
                                     cmd.ExecuteNonQuery()
+                                    trx1.Commit()
+                                    trx1 = Nothing
                                     If Strtrno = "" Then
                                         Strtrno = dRow(18).ToString & " (" & dRow(1).ToString & ")"
                                     Else
                                         Strtrno = Strtrno & " , " & dRow(18).ToString & " (" & dRow(1).ToString & ")"
                                     End If
                                 Catch ex As Exception
+                                    If trx1 IsNot Nothing Then trx1.Rollback()
                                     MessageBox.Show("Error " & ex.Message)
                                     If StrtrnoErr = "" Then
                                         StrtrnoErr = dRow(18).ToString & " (" & dRow(1).ToString & " / " & "hapus )"
@@ -279,6 +288,7 @@ Partial Public Class FrmInvQEdit
                                 End Try
                             End If
                         Case 2
+                            Dim trx2 As MySqlTransaction = Nothing
                             Try
                                 MySql = "DELETE FROM trdinvfa WHERE `branch`='" & strgbra & "' AND `trno`=@invno AND `line`=@line; "
                                 StrtrnoDel = MySql
@@ -286,27 +296,32 @@ Partial Public Class FrmInvQEdit
                                 ' For example, a line of 100 lowers tagihan, pay_cash, pembayaran,
                                 ' cash, penerimaan and setoran by 100.
                                 decTotalAmt = dRow(25)
-                                MySql = "UPDATE `trhinvfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`tagihan`=`tagihan`-" & decTotalAmt & ",`pay_cash`=`pay_cash`-" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trno`=@invno; "
+                                MySql = "UPDATE `trhinvfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`tagihan`=`tagihan`-@amt,`pay_cash`=`pay_cash`-@amt WHERE `branch`='" & strgbra & "' AND `trno`=@invno; "
                                 StrtrnoDel = StrtrnoDel & MySql
-                                MySql = "UPDATE `trdarfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`pembayaran`=`pembayaran`-" & decTotalAmt & ",`cash`=`cash`-" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `inv_no`=@invno AND `inv_cons`='" & strinvcons & "' LIMIT 1; "
+                                MySql = "UPDATE `trdarfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`pembayaran`=`pembayaran`-@amt,`cash`=`cash`-@amt WHERE `branch`='" & strgbra & "' AND `inv_no`=@invno AND `inv_cons`='" & strinvcons & "' LIMIT 1; "
                                 StrtrnoDel = StrtrnoDel & MySql
-                                MySql = "UPDATE `trharfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`penerimaan`=`penerimaan`-" & decTotalAmt & ",`cash`=`cash`-" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trno`='" & _
+                                MySql = "UPDATE `trharfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`penerimaan`=`penerimaan`-@amt,`cash`=`cash`-@amt WHERE `branch`='" & strgbra & "' AND `trno`='" & _
                                        trno & "'; "
                                 StrtrnoDel = StrtrnoDel & MySql
                                 If sDate <> "" Then
-                                    MySql = "UPDATE `trdsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`-" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trdate`='" & sDate & "'; "
+                                    MySql = "UPDATE `trdsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`-@amt WHERE `branch`='" & strgbra & "' AND `trdate`='" & sDate & "'; "
                                     StrtrnoDel = StrtrnoDel & MySql
                                     If trnosbk > 0 Then
-                                        MySql = "UPDATE `trhsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`-" & decTotalAmt & " WHERE `branch`='" & strgbra & "' AND `trno`='" & _
+                                        MySql = "UPDATE `trhsbkfa` SET `user_update`='" & strusr & "',`grpu`='" & strgrp & "',`setoran`=`setoran`-@amt WHERE `branch`='" & strgbra & "' AND `trno`='" & _
                                         trnosbk & "'; "
                                         StrtrnoDel = StrtrnoDel & MySql
                                     End If
                                 End If
 
+                                trx2 = Con.BeginTransaction()
                                 cmd = New MySqlCommand(StrtrnoDel, Con)
+                                cmd.Transaction = trx2
                                 cmd.Parameters.AddWithValue("@invno", dRow(18).ToString)
                                 cmd.Parameters.AddWithValue("@line", dRow(13).ToString)
+                                cmd.Parameters.AddWithValue("@amt", decTotalAmt)
                                 cmd.ExecuteNonQuery()
+                                trx2.Commit()
+                                trx2 = Nothing
                                 If strtrnocrdel = "" Then
                                     strtrnocrdel = dRow(18).ToString & " (" & dRow(1).ToString & ")"
                                 Else
@@ -314,6 +329,7 @@ Partial Public Class FrmInvQEdit
                                 End If
 
                             Catch ex As Exception
+                                If trx2 IsNot Nothing Then trx2.Rollback()
                                 If StrtrnoErr = "" Then
                                     StrtrnoErr = dRow(18).ToString & " (" & dRow(1).ToString & " / " & "edit)"
                                 Else

@@ -30,6 +30,7 @@ Partial Public Class FrmInvTSev
         BtnRefresh.Enabled = False
 
         DisBut()
+        Try
         Dim isireg5k As Integer
         Dim isireg10k As Integer
         Dim isireg20k As Integer
@@ -112,8 +113,8 @@ Partial Public Class FrmInvTSev
         ' then entered, zeros included.
         If isireg5k > 0 Or isireg10k > 0 Or isireg20k > 0 Or isireg25k > 0 Or isireg50k > 0 Or isireg100k > 0 Or isireg150k > 0 Then
             timer1.Enabled = True
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbNewLine)
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbNewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbNewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbNewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbNewLine)
             PBar.Value = 2
             ModemWait("at+cnmi=2,2,2,1,1", "OK", "ERROR", False, BooStatus)
@@ -130,7 +131,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+CMGD=3", "OK", "ERROR", False, BooStatus)
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -140,7 +141,7 @@ Partial Public Class FrmInvTSev
             ' adding or reordering a step puts every later expected reply out of step.
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -149,7 +150,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 8
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -160,7 +161,7 @@ Partial Public Class FrmInvTSev
             ' the field.
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -170,7 +171,7 @@ Partial Public Class FrmInvTSev
             ' is a selection, which is why it is answered with STGI=6 and STGR=6.
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -178,7 +179,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 14
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -186,7 +187,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 16
             ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -195,7 +196,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 18
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -205,7 +206,7 @@ Partial Public Class FrmInvTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -216,7 +217,7 @@ Partial Public Class FrmInvTSev
             ' expects one entry per denomination in this order: 5, 10, 20, 25, 50, 100.
             ModemWait(isireg5k & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -225,7 +226,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 24
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -234,7 +235,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 26
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -243,7 +244,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 28
             ModemWait(isireg10k & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -252,7 +253,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 30
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -261,7 +262,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 32
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -270,7 +271,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 34
             ModemWait(isireg20k & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -279,7 +280,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 36
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -288,7 +289,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 38
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -297,7 +298,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 40
             ModemWait(isireg25k & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -306,7 +307,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 42
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -315,7 +316,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 44
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -324,7 +325,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 46
             ModemWait(isireg50k & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -333,7 +334,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 48
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -342,7 +343,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 52
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -353,7 +354,7 @@ Partial Public Class FrmInvTSev
             ' rather than another text field.
             ModemWait(isireg100k & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -362,7 +363,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 56
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -377,7 +378,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 58
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -386,7 +387,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 60
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -395,7 +396,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 62
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -406,7 +407,7 @@ Partial Public Class FrmInvTSev
                 ' steps later.
                 ModemWait(150 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -415,7 +416,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 66
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -424,7 +425,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 68
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -433,7 +434,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 70
                 ModemWait(isireg150k & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -442,7 +443,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 72
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -456,7 +457,7 @@ Partial Public Class FrmInvTSev
                 ' prompt, and the last text prompt then takes the PIN.
                 ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -465,7 +466,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 76
                 ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -474,7 +475,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 80
                 ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -483,7 +484,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 90
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -492,7 +493,7 @@ Partial Public Class FrmInvTSev
                 PBar.Value = 96
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -509,7 +510,7 @@ Partial Public Class FrmInvTSev
                     booSIMT = False
                     stat = "G"
                     s10 = "GAGAL, Modem Error"
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     EnaBut()
                     BooTopup = False
@@ -580,8 +581,8 @@ Partial Public Class FrmInvTSev
         If isis5 > 0 Or isis8 > 0 Or isis30 > 0 Then
             Label16.Text = 0
             timer1.Enabled = True
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] Isi SMS ke " & strhp) & vbNewLine)
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ] Isi SMS ke " & strhp) & vbNewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi SMS ke " & strhp & vbNewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi SMS ke " & strhp & vbNewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbNewLine)
             PBar.Value = 4
             ModemWait("at+cnmi=2,2,2,1,1", "OK", "ERROR", False, BooStatus)
@@ -592,7 +593,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+CMGD=1", "OK", "ERROR", False, BooStatus)
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -600,7 +601,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 12
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -609,7 +610,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 16
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -617,7 +618,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 20
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -628,7 +629,7 @@ Partial Public Class FrmInvTSev
             ' announces a selection.
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", True, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -636,7 +637,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 28
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -646,7 +647,7 @@ Partial Public Class FrmInvTSev
             ' prompt is read explicitly by the next STGI=3.
             ModemWait("AT+STGR=6,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -655,7 +656,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 36
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -663,7 +664,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 40
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -674,7 +675,7 @@ Partial Public Class FrmInvTSev
             ' 6", which leads to the closing selection.
             ModemWait(isis5 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -682,7 +683,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 46
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -691,7 +692,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 50
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -699,7 +700,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 54
             ModemWait(isis8 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -708,7 +709,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 58
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -717,7 +718,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 62
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -726,7 +727,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 66
             ModemWait(isis30 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -735,7 +736,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 70
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -744,7 +745,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 74
             ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -754,7 +755,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -763,7 +764,7 @@ Partial Public Class FrmInvTSev
 
             ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -772,7 +773,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
                 timer1.Enabled = False
                 BooTopup = False
@@ -782,7 +783,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 90
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
                 timer1.Enabled = False
                 BooTopup = False
@@ -796,7 +797,7 @@ Partial Public Class FrmInvTSev
                 booSimS = False
                 stat = "G"
                 s10 = "GAGAL, Modem Error"
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -856,8 +857,8 @@ Partial Public Class FrmInvTSev
             PBar.Value = 0
             Label16.Text = 0
             timer1.Enabled = True
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss] Isi GPRS ke " & strhp) & vbNewLine)
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss] Isi GPRS ke " & strhp) & vbNewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss]") & " Isi GPRS ke " & strhp & vbNewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss]") & " Isi GPRS ke " & strhp & vbNewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbNewLine)
             PBar.Value = 5
             ModemWait("at+cnmi=2,2,2,1,1", "OK", "ERROR", False, BooStatus)
@@ -869,7 +870,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+CMGD=1", "OK", "ERROR", False, BooStatus)
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -877,7 +878,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 15
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -885,7 +886,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 20
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -893,7 +894,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 25
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -901,7 +902,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 30
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -909,7 +910,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 35
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -920,7 +921,7 @@ Partial Public Class FrmInvTSev
             ' for the PIN step.
             ModemWait("AT+STGR=6,1,3", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -928,7 +929,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 45
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -937,7 +938,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 50
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -947,7 +948,7 @@ Partial Public Class FrmInvTSev
             ' next.
             ModemWait(isig5 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -955,7 +956,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 60
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -964,7 +965,7 @@ Partial Public Class FrmInvTSev
             PBar.Value = 65
             ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -974,7 +975,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
                 timer1.Enabled = False
                 BooTopup = False
@@ -986,7 +987,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
                 timer1.Enabled = False
                 BooTopup = False
@@ -998,7 +999,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
                 timer1.Enabled = False
                 BooTopup = False
@@ -1010,7 +1011,7 @@ Partial Public Class FrmInvTSev
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
                 timer1.Enabled = False
                 BooTopup = False
@@ -1025,7 +1026,7 @@ Partial Public Class FrmInvTSev
                 boosimg5 = False
                 stat = "G"
                 s10 = "GAGAL, Modem Error"
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
 
 
                 timer1.Enabled = False
@@ -1040,8 +1041,8 @@ Partial Public Class FrmInvTSev
                 Catch ex As Exception
                 End Try
 
-                ' In this section s10 is set only in the timeout branch, so it keeps whatever
-                ' value it had before for the other results.
+                ' s10 holds the trimmed reply text, replaced below for a timeout result.
+                s10 = s9
                 boosimg5 = True
                 If s9.Contains("SUKSES") Then
                     stat = "S"
@@ -1074,12 +1075,14 @@ Partial Public Class FrmInvTSev
                 Updatedatabase(intrx, strhp, "G", stat, s10, s8)
             End If
         End If
-        ' This is reached only when no section left early. The closing message appears even if
-        ' some sections ended as "G".
+        ' The buttons are re-enabled on every exit. The closing message is reached only when no
+        ' section left early, and appears even if some sections ended as "G".
+        Finally
         EnaBut()
         BtnRefresh.Enabled = True
         timer1.Enabled = False
         BooTopup = False
+        End Try
         MessageBox.Show("Transfer Selesai")
     End Sub
 End Class

@@ -34,6 +34,7 @@ Partial Public Class FrmJualHarian
         ' field checks.
         If objtra.F_Period(DTpTgl.Value) <> "O" Then
             MessageBox.Show("Periode tgl " & DTpTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         ' The day-closing check is skipped entirely when BooPOSEdit is True. A result of 1 from
@@ -42,6 +43,7 @@ Partial Public Class FrmJualHarian
             inte = objtra.F_edit(DTpTgl.Value)
             If BooPOSEdit = False And inte = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTpTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
         End If
@@ -78,6 +80,7 @@ Partial Public Class FrmJualHarian
             End If
         End If
         If boocancel = True Then
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         ' Commits pending cell edits to the bound tables, so the last edited cell is included when
@@ -125,6 +128,8 @@ Partial Public Class FrmJualHarian
                 IntNo = objtra.F_Generate(strgbra, strformcode)
                 If IntNo = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    objcon.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
@@ -292,6 +297,7 @@ Partial Public Class FrmJualHarian
         Dim boocancel As Boolean
         Dim objcon As MySql.Data.MySqlClient.MySqlConnection
         Dim inte As Integer
+        Dim trans As MySqlTransaction = Nothing
         Me.Cursor = Cursors.WaitCursor
         boocancel = False
         Dim objtra As New ObteNiaTra
@@ -299,6 +305,7 @@ Partial Public Class FrmJualHarian
             inte = objtra.F_edit(DTpTgl.Value)
             If BooPOSEdit = False And inte = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTpTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
         End If
@@ -324,6 +331,7 @@ Partial Public Class FrmJualHarian
             End If
         End If
         If boocancel = True Then
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         objcon = New MySql.Data.MySqlClient.MySqlConnection
@@ -333,6 +341,7 @@ Partial Public Class FrmJualHarian
         mySQL = ""
         Try
             objcon.Open()
+            trans = objcon.BeginTransaction()
             ' The request must already have a number. Empty or non-numeric text throws into the
             ' Catch.
             IntNo = Integer.Parse(TBoxNo.Text)
@@ -380,8 +389,10 @@ Partial Public Class FrmJualHarian
                     End If
                 End If
             Next
+            trans.Commit()
             MessageBox.Show(TBoxCons.Text.Trim & "." & IntNo & " telah disimpan (Penarikan)")
         Catch myerror As Exception
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
             MessageBox.Show("Error code: " & myerror.Message.ToString)
         End Try
         objcon.Close()

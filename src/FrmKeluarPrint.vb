@@ -264,6 +264,7 @@ Public Class FrmKeluarPrint
         ' Enter with a valid number copies it into the To box, so a single document is printed by
         ' default. An empty box just moves focus on.
         If e.KeyCode = Keys.Enter Then
+            ErrProv.SetError(TBoxNo1, "")
             If TBoxNo1.Text.Trim <> "" Then
                 If FTampil1(TBoxNo1.Text) = False Then
                     ErrProv.SetError(TBoxNo1, "No. Keluar tidak ketemu")
@@ -287,6 +288,7 @@ Public Class FrmKeluarPrint
             TBoxNo2.Text = FBrw("trno", TBoxNo2.Text)
         End If
         If e.KeyCode = Keys.Enter Then
+            ErrProv.SetError(TBoxNo2, "")
             If TBoxNo2.Text.Trim <> "" Then
                 If FTampil1(TBoxNo2.Text) = False Then
                     ErrProv.SetError(TBoxNo2, "No. Keluar tidak ketemu")
@@ -355,7 +357,7 @@ Public Class FrmKeluarPrint
                             strcol = "Jenis Tujuan"
                         Case "cd_to"
                             strcol = "Tujuan"
-                        Case "remarks"
+                        Case "remarks", "Remarks"
                             strcol = "Keterangan"
                     End Select
                     ' Columns are renamed by position, so this relies on the select list order
@@ -441,6 +443,7 @@ Public Class FrmKeluarPrint
                     Next
                 End If
                 myfrm1.ShowDialog()
+                myfrm1.Dispose()
                 ' mybrw1 holds the choice after the dialog closes. Empty means keep the typed
                 ' value.
                 If mybrw1 <> "" Then
@@ -498,13 +501,16 @@ Public Class FrmKeluarPrint
         Dim myReader As MySqlDataReader
         intcol = 0
         intno = 0
-        ' The masks allow ten digits, but CInt accepts only Int32 values and throws here, outside
-        ' the Try.
-        If TBoxNo1.Text.Trim <> "" Then
-            intcol = CInt(TBoxNo1.Text.Trim)
+        ErrProv.Clear()
+        If TBoxNo1.Text.Trim <> "" AndAlso Not Integer.TryParse(TBoxNo1.Text.Trim, intcol) Then
+            ErrProv.SetError(TBoxNo1, "No. Keluar tidak ketemu")
+            TBoxNo1.Focus()
+            Exit Sub
         End If
-        If TBoxNo2.Text.Trim <> "" Then
-            intno = CInt(TBoxNo2.Text.Trim)
+        If TBoxNo2.Text.Trim <> "" AndAlso Not Integer.TryParse(TBoxNo2.Text.Trim, intno) Then
+            ErrProv.SetError(TBoxNo2, "No. Keluar tidak ketemu")
+            TBoxNo2.Focus()
+            Exit Sub
         End If
         ' Empty boxes count as 0. A From number with an empty To number fails this check. An empty
         ' From with any To number passes, and every document of the branch is printed.
@@ -588,12 +594,12 @@ Public Class FrmKeluarPrint
                             colprila991 = DTtldrow(0) & " - " & DTtldrow(1)
                             Exit For
                         Next
-                    Case "2", "3", "5", "6" 'direct
+                    Case "002", "003", "005", "006" 'direct
                         For Each DTsdrow As DataRow In DtSD.Select("sd='" & colprila991.Replace("'", "''") & "'", "sd")
                             colprila991 = DTsdrow(0) & " - " & DTsdrow(1)
                             Exit For
                         Next
-                    Case "7" 'MO
+                    Case "007" 'MO
                         For Each DTrsrow As DataRow In DtRS.Select("rs='" & colprila991.Replace("'", "''") & "'", "rs")
                             colprila991 = DTrsrow(0) & " - " & DTrsrow(1)
                             Exit For
@@ -715,6 +721,7 @@ Public Class FrmKeluarPrint
                         Next
                     End If
                     Csn = ""
+                    If intdigit = 0 Then Csn = colprila992
                     If intdigit > 0 Then
                         blok1 = False
                         rSCount1 = 0
@@ -799,7 +806,7 @@ Public Class FrmKeluarPrint
                                     Exit For
                                 End If
                             Else
-                                i = jj
+                                i = jj - 1
                                 Exit For
                             End If
                             ' On the last row, i jumps to the end so the outer loop stops after
@@ -835,7 +842,11 @@ Public Class FrmKeluarPrint
                             ' The match uses trno, product code (12), colli (7) and location (8).
                             ' Only the first matching report row gets the text.
                             If intcol = Rrow(0) And colprila21 = Rrow(12) And colprila23 = Rrow(7) And colprila24 = Rrow(8) Then
-                                Rrow(10) = "SN : " & Csn
+                                If IsDBNull(Rrow(10)) OrElse Rrow(10).ToString = "" Then
+                                    Rrow(10) = "SN : " & Csn
+                                Else
+                                    Rrow(10) = Rrow(10) & ", " & Csn
+                                End If
                                 Exit For
                             End If
                         Next

@@ -28,6 +28,7 @@ Partial Public Class FrmKeluarTSev
 
         BtnRefresh.Enabled = False
         DisBut() 'Disable button
+        Try
 
         Dim intProc As Integer = 0
 
@@ -109,6 +110,7 @@ Partial Public Class FrmKeluarTSev
 
         If int2 > 0 And int12 > 0 Then
             MessageBox.Show("Trx GAGAL, Nom 2 dan 12 tidak bisa ditopup secara bersamaan")
+            BooTopup = False
             Exit Sub
         End If
 
@@ -125,8 +127,8 @@ Partial Public Class FrmKeluarTSev
         ' nothing recorded.
         If int2 > 0 Or int5 > 0 Or int10 > 0 Or int12 > 0 Or int20 > 0 Or int25 > 0 Or int50 > 0 Or int100 > 0 Or intS8 > 0 Or intS30 > 0 Then
             timer1.Enabled = True
-            RTBoxAt.AppendText((Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbCrLf))
-            RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp)) & vbCrLf)
+            RTBoxAt.AppendText((Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbCrLf))
+            RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp) & vbCrLf)
 
             RTBoxAt.AppendText((Now.ToString("[ HH:mm:ss ]") & " delay.... ") & vbCrLf)
             PBar.Value = 2
@@ -149,7 +151,7 @@ Partial Public Class FrmKeluarTSev
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -159,7 +161,7 @@ Partial Public Class FrmKeluarTSev
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -171,7 +173,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -182,7 +184,7 @@ Partial Public Class FrmKeluarTSev
             ' ended with Chr(26), Ctrl-Z.
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -194,7 +196,7 @@ Partial Public Class FrmKeluarTSev
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -204,7 +206,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -217,7 +219,7 @@ Partial Public Class FrmKeluarTSev
             ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
 
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -227,7 +229,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -237,7 +239,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -250,7 +252,7 @@ Partial Public Class FrmKeluarTSev
             ' put every later count in the wrong slot.
             ModemWait(int5 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -258,7 +260,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 24
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -267,7 +269,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -276,7 +278,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait(int10 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -284,7 +286,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 30
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -293,7 +295,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -302,7 +304,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait(int20 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -310,7 +312,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 36
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -319,7 +321,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -328,7 +330,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait(int25 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -336,7 +338,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 42
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -346,7 +348,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -356,7 +358,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait(int50 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -365,7 +367,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 48
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -375,7 +377,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -387,7 +389,7 @@ Partial Public Class FrmKeluarTSev
             ' another input prompt. Every optional block below starts from that menu.
             ModemWait(int100 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -396,7 +398,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 56
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -416,7 +418,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -425,7 +427,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 60
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -434,7 +436,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -445,7 +447,7 @@ Partial Public Class FrmKeluarTSev
                 ' in the same way the other blocks send their own fixed value first.
                 ModemWait(2000 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -454,7 +456,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -464,7 +466,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -474,7 +476,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait(int2 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -483,7 +485,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 72
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -497,7 +499,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 73
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -505,7 +507,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -513,7 +515,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -524,7 +526,7 @@ Partial Public Class FrmKeluarTSev
                 ' The card takes the fixed value for this block first, then asks for int12.
                 ModemWait(12000 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -532,7 +534,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -540,7 +542,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -550,7 +552,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait(int12 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -559,7 +561,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 76
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -574,7 +576,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -583,7 +585,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 60
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -592,7 +594,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -601,7 +603,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait(150 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -610,7 +612,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -620,7 +622,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -630,7 +632,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait(int150 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -639,7 +641,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 72
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -655,7 +657,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -663,7 +665,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 78
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -672,7 +674,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -681,7 +683,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait(8000 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -689,7 +691,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 83
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -698,7 +700,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -707,7 +709,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait(intS8 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -715,7 +717,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 86
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -728,7 +730,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 87
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -736,7 +738,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 88
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -744,7 +746,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 89
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -752,7 +754,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 90
                 ModemWait(30000 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -760,7 +762,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 91
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -769,7 +771,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -780,7 +782,7 @@ Partial Public Class FrmKeluarTSev
                 If intS8 > 0 Then
                     ModemWait(intS30 & Chr(26), "+STIN: 1", "ERROR", False, BooStatus)
                     If BooStatus = False Then
-                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                         timer1.Enabled = False
                         BooTopup = False
                         Exit Sub
@@ -789,7 +791,7 @@ Partial Public Class FrmKeluarTSev
                 Else
                     ModemWait(intS30 & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                     If BooStatus = False Then
-                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                         timer1.Enabled = False
                         BooTopup = False
                         Exit Sub
@@ -797,7 +799,7 @@ Partial Public Class FrmKeluarTSev
                     PBar.Value = 94
                     ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                     If BooStatus = False Then
-                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                         timer1.Enabled = False
                         BooTopup = False
                         Exit Sub
@@ -818,7 +820,7 @@ Partial Public Class FrmKeluarTSev
                     ' 1). STGI=1 reads the display and STGR=1 acknowledges it.
                     ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
                     If BooStatus = False Then
-                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                        RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                         timer1.Enabled = False
                         BooTopup = False
                         Exit Sub
@@ -828,7 +830,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 96
                 ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -837,7 +839,7 @@ Partial Public Class FrmKeluarTSev
                 ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
 
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -846,7 +848,7 @@ Partial Public Class FrmKeluarTSev
 
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -857,7 +859,7 @@ Partial Public Class FrmKeluarTSev
                 ' "SUKSES", is kept in strRefno for parsing.
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -871,7 +873,7 @@ Partial Public Class FrmKeluarTSev
                     BooTrx = False
                     strStatus = "G"
                     strresult = "GAGAL, Modem Error"
-                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ")) & vbCrLf)
+                    RTBoxSum.AppendText((Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error ") & vbCrLf)
                     timer1.Enabled = False
                     EnaBut()
                     BooTopup = False
@@ -970,10 +972,12 @@ Partial Public Class FrmKeluarTSev
 
             End If
         End If
-        ' This closing block runs when the dialogue ends normally or when no counted denomination
-        ' was selected. The modem-error exits above return before reaching it.
+        ' The buttons come back on every exit. The rest of this closing block runs when the dialogue
+        ' ends normally or when no counted denomination was selected.
+        Finally
         EnaBut()
         BtnRefresh.Enabled = True
+        End Try
         timer1.Enabled = False
         BooTopup = False
         MessageBox.Show("Transfer Selesai")

@@ -22,6 +22,7 @@ Partial Public Class FrmKeluarTSev
 
         BtnRefresh.Enabled = False
         DisBut()
+        Try
         ' These flags decide whether each section's result is written to the database.
         Dim BooIsi, BooDRReg, BooDRSMS, BooDRGPRS As Boolean
         Dim intstprsend As Integer
@@ -87,8 +88,8 @@ Partial Public Class FrmKeluarTSev
         ' table with only SMS codes skips straight to the SMS section.
         If intAmStTN > 0 Or intAmStRg > 0 Or intAmStNg > 0 Or intAmStXl > 0 Or intAmStEs > 0 Or intAmStSm > 0 Or intAmStVH > 0 Then
             timer1.Enabled = True
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbNewLine)
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbNewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbNewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbNewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbNewLine)
             'menghilangkan SMS dan DR
             PBar.Value = 2
@@ -112,7 +113,7 @@ Partial Public Class FrmKeluarTSev
             ' Any modem error ends the whole sub here. Later sections do not run, rows already
             ' written by earlier sections stay, and "Transfer Selesai" is not shown.
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -120,7 +121,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 6
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -128,7 +129,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 8
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -138,7 +139,7 @@ Partial Public Class FrmKeluarTSev
             ' line.
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -146,7 +147,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 12
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -154,7 +155,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 14
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -165,7 +166,7 @@ Partial Public Class FrmKeluarTSev
             ' GPRS section. The rest of each walk follows from that choice.
             ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -173,7 +174,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 18
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -181,7 +182,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 20
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -192,7 +193,7 @@ Partial Public Class FrmKeluarTSev
             ' these blocks must keep this order.
             ModemWait(intAmStTN & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -200,7 +201,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 24
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -209,7 +210,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 26
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -217,7 +218,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 28
             ModemWait(intAmStRg & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -225,7 +226,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 30
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -233,7 +234,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 32
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -241,7 +242,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 34
             ModemWait(intAmStNg & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -249,7 +250,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 36
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -257,7 +258,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 38
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -265,7 +266,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 40
             ModemWait(intAmStXl & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -273,7 +274,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 42
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -281,7 +282,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 44
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -289,7 +290,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 46
             ModemWait(intAmStEs & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -297,7 +298,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 48
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -306,7 +307,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 52
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -316,7 +317,7 @@ Partial Public Class FrmKeluarTSev
             ' selection follows instead of another input.
             ModemWait(intAmStSm & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -324,7 +325,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 56
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -338,7 +339,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 58
                 ModemWait("AT+STGR=6,1,1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -346,7 +347,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 60
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -354,7 +355,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 62
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -362,7 +363,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 64
                 ModemWait(150 & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -370,7 +371,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 66
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -378,7 +379,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 68
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -386,7 +387,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 70
                 ModemWait(intAmStVH & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -394,7 +395,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 72
                 ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -407,7 +408,7 @@ Partial Public Class FrmKeluarTSev
                 ' PIN entry.
                 ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -415,7 +416,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 76
                 ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -424,7 +425,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 80
                 ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -432,7 +433,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 90
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -440,7 +441,7 @@ Partial Public Class FrmKeluarTSev
                 PBar.Value = 96
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     BooTopup = False
                     Exit Sub
@@ -457,7 +458,7 @@ Partial Public Class FrmKeluarTSev
                     BooDRReg = False
                     strStatus = "G"
                     strNote = "GAGAL, Modem Error"
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                     timer1.Enabled = False
                     EnaBut()
                     BooTopup = False
@@ -525,8 +526,8 @@ Partial Public Class FrmKeluarTSev
         If intAmStST > 0 Or intAmStPK > 0 Or intAmStPW > 0 Then
             Label16.Text = 0
             timer1.Enabled = True
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] Isi SMS ke " & strhp) & vbNewLine)
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ] Isi SMS ke " & strhp) & vbNewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi SMS ke " & strhp & vbNewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi SMS ke " & strhp & vbNewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbNewLine)
             'menghilangkan SMS dan DR
             PBar.Value = 4
@@ -537,7 +538,7 @@ Partial Public Class FrmKeluarTSev
             ModemWait("AT+CMGD=1", "OK", "ERROR", False, BooStatus)
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -545,7 +546,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 12
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -553,7 +554,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 16
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -561,7 +562,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 20
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -569,7 +570,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 24
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", True, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -577,7 +578,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 28
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -587,7 +588,7 @@ Partial Public Class FrmKeluarTSev
             ' This selection waits for "OK" rather than a "+STIN" indication before AT+STGI=3.
             ModemWait("AT+STGR=6,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -595,7 +596,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 36
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -603,7 +604,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 40
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -613,7 +614,7 @@ Partial Public Class FrmKeluarTSev
             ' The last one is followed by "+STIN: 6", not 3.
             ModemWait(intAmStST & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -621,7 +622,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 46
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -629,7 +630,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 50
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -637,7 +638,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 54
             ModemWait(intAmStPK & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -645,7 +646,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 58
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -653,7 +654,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 62
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -661,7 +662,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 66
             ModemWait(intAmStPW & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -670,7 +671,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 70
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -678,7 +679,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 74
             ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -686,7 +687,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 78
             ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -694,7 +695,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 82
             ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -702,7 +703,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 86
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -710,7 +711,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 90
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -721,7 +722,7 @@ Partial Public Class FrmKeluarTSev
                 BooDRSMS = False
                 strStatus = "G"
                 strNote = "GAGAL, Modem Error"
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -779,8 +780,8 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 0
             Label16.Text = 0
             timer1.Enabled = True
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss] Isi GPRS ke " & strhp) & vbNewLine)
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss] Isi GPRS ke " & strhp) & vbNewLine)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss]") & " Isi GPRS ke " & strhp & vbNewLine)
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss]") & " Isi GPRS ke " & strhp & vbNewLine)
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbNewLine)
             'menghilangkan sms dan dr
             PBar.Value = 5
@@ -792,7 +793,7 @@ Partial Public Class FrmKeluarTSev
             ModemWait("AT+CMGD=1", "OK", "ERROR", False, BooStatus)
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -800,7 +801,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 15
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -809,7 +810,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 20
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -817,7 +818,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 25
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -825,7 +826,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 30
             ModemWait(strhp & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -834,7 +835,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 35
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -843,7 +844,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 40
             ModemWait("AT+STGR=6,1,3", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -852,7 +853,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 45
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -860,7 +861,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 50
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -869,7 +870,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 55
             ModemWait(intAmGPRS & Chr(26), "+STIN: 6", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -877,7 +878,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 60
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -886,7 +887,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 65
             ModemWait("AT+STGR=6,1,2", "+STIN: 1", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -895,7 +896,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 70
             ModemWait("AT+STGI=1", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -904,7 +905,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 75
             ModemWait("AT+STGR=1", "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -912,7 +913,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 80
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -920,7 +921,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 85
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -934,7 +935,7 @@ Partial Public Class FrmKeluarTSev
                 BooDRGPRS = False
                 strStatus = "G"
                 strNote = "GAGAL, Modem Error"
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbNewLine)
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbNewLine)
                 timer1.Enabled = False
                 BooTopup = False
                 Exit Sub
@@ -979,8 +980,10 @@ Partial Public Class FrmKeluarTSev
             End If
         End If
         '=====================================================================================================================
+        Finally
         EnaBut()
         BtnRefresh.Enabled = True
+        End Try
         timer1.Enabled = False
         BooTopup = False
         MessageBox.Show("Transfer Selesai")

@@ -28,6 +28,7 @@ Partial Public Class FrmKeluarTSev
         End If
         BtnRefresh.Enabled = False
         DisBut()
+        Try
         Dim BooReady As Boolean
         Dim introw As Integer = 0
         Dim intisistub, int100, int1000, int300, int50 As Integer
@@ -67,8 +68,8 @@ Partial Public Class FrmKeluarTSev
         ' below.
         If int50 > 0 Or int100 > 0 Or int300 > 0 Or int1000 Or intisistub > 0 Then
             timer1.Enabled = True
-            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbCrLf)  'logging
-            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] Isi Reguler ke " & strhp) & vbCrLf)
+            RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbCrLf)  'logging
+            RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & vbCrLf)
             'logging
 
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " delay.... " & vbCrLf)  'logging
@@ -90,7 +91,7 @@ Partial Public Class FrmKeluarTSev
             ' failed delete above does not stop the top-up.
             ModemWait("AT+STGI=0", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -99,7 +100,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 6
             ModemWait("AT+STGR=0,1,2", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
 
@@ -109,7 +110,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 8
             ModemWait("AT+STGI=6", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -120,7 +121,7 @@ Partial Public Class FrmKeluarTSev
             If int50 > 0 Then
                 ModemWait("AT+STGR=6,1,1", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
@@ -130,7 +131,7 @@ Partial Public Class FrmKeluarTSev
             If int100 > 0 Then
                 ModemWait("AT+STGR=6,1,2", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
@@ -140,7 +141,7 @@ Partial Public Class FrmKeluarTSev
             If int300 > 0 Then
                 ModemWait("AT+STGR=6,1,3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
@@ -150,7 +151,7 @@ Partial Public Class FrmKeluarTSev
             If int1000 > 0 Then
                 ModemWait("AT+STGR=6,1,4", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
@@ -161,21 +162,21 @@ Partial Public Class FrmKeluarTSev
                 ' This item answers with the next menu prompt (+STIN) rather than OK.
                 ModemWait("AT+STGR=6,1,5", "+STIN", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
                 End If
                 ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
                 End If
                 ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
@@ -184,7 +185,7 @@ Partial Public Class FrmKeluarTSev
                 ' Chr(26) is Ctrl-Z, which ends text entered after the ">" prompt.
                 ModemWait(intisistub & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
                 If BooStatus = False Then
-                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                    RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                     timer1.Enabled = False
                     BooTopup = False
                     Return
@@ -192,7 +193,7 @@ Partial Public Class FrmKeluarTSev
             End If
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -200,7 +201,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 50
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -208,7 +209,7 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 55
             ModemWait(strhp & Chr(26), "+STIN: 3", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -216,7 +217,7 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGI=3", "OK", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -225,21 +226,21 @@ Partial Public Class FrmKeluarTSev
 
             ModemWait("AT+STGR=3,1", ">", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
             End If
             ModemWait(TBoxPin.Text & Chr(26), "+STIN", "ERROR", True, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
             End If
             ModemWait("AT+STGI=1", "OK", "ERROR", True, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
@@ -247,27 +248,26 @@ Partial Public Class FrmKeluarTSev
             PBar.Value = 80
             ModemWait("AT+STGR=1", "+STIN:", "ERROR", False, BooStatus)
             If BooStatus = False Then
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
                 Return
             End If
             ' The top-up has been sent. The result stays pending ("P") until the reply is parsed.
-            ' If the read below fails, the method returns before recording anything.
+            ' If the read below fails, it is recorded as failed ("G"); a timeout stays pending ("P").
             BooReady = True
             strresult = "P"
             BooTopup = True
             PBar.Value = 90
             ' Sends no command and only waits for reply text containing "Ref.".
             strreadatzb = ModemWait("", "Ref.", "ERROR", False, BooStatus)
-            If BooStatus = False Then
+            If BooStatus = False And strreadatzb.Contains("Modem Timeout") = False Then
                 strresult = "G"
                 strmsg = "GAGAL, Modem Error"
-                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ] GAGAL, Modem Error ") & vbCrLf)  'logging
+                RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " GAGAL, Modem Error " & vbCrLf)  'logging
                 timer1.Enabled = False
                 BooTopup = False
-                Return
-            End If
+            Else
             Try
                 ' InStr is 1-based and returns 0 when "CMT:" is missing. With "CMT:" at position
                 ' 5, intindex is 19 and the first 19 characters are dropped. If the text is
@@ -311,6 +311,7 @@ Partial Public Class FrmKeluarTSev
                 strresult = "P"
                 strmsg = "Unknow Error"
             End Try
+            End If
             PBar.Value = 100
             RTBoxSum.AppendText(Now.ToString("[ HH:mm:ss ]") & " " & strreadatzb & vbCrLf)  'logging
 
@@ -326,9 +327,11 @@ Partial Public Class FrmKeluarTSev
             ' Slashes in the message are stored as hyphens.
             Updatedatabase1(intrx, strhp, strresult, strmsg.Replace("/", "-"), strsts)    'update database
         End If
+        Finally
         EnaBut()
 
         BtnRefresh.Enabled = True
+        End Try
         timer1.Enabled = False
         BooTopup = False
         ' This is also shown when no amount was found and nothing was sent.
