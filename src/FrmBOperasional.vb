@@ -155,12 +155,7 @@ Public Class FrmBOperasional
                 MessageBox.Show(" Data telah disimpan")
             End If
         Catch ex As Exception
-            If trans IsNot Nothing Then
-                Try
-                    trans.Rollback()
-                Catch
-                End Try
-            End If
+            PRollback(trans)
             MessageBox.Show("Error code: " & ex.Message.ToString)
         End Try
 

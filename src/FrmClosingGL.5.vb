@@ -496,12 +496,7 @@ Partial Public Class FrmClosingGL
                     Next
                     trans.Commit()
                 Catch ex As Exception
-                    If trans IsNot Nothing Then
-                        Try
-                            trans.Rollback()
-                        Catch
-                        End Try
-                    End If
+                    PRollback(trans)
                     MessageBox.Show("Error Code " & ex.Message)
                 End Try
 

@@ -75,12 +75,7 @@ Partial Public Class FrmCus
             Saved = True
 
         Catch ex As Exception
-            If Trans IsNot Nothing Then
-                Try
-                    Trans.Rollback()
-                Catch
-                End Try
-            End If
+            PRollback(Trans)
             MessageBox.Show("Error Code " & ex.Message)
         End Try
         Conn3.Close()

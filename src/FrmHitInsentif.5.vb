@@ -122,12 +122,7 @@ Partial Public Class FrmHitInsentif
                 MessageBox.Show(" Data telah disimpan")
             End If
         Catch ex As Exception
-            If Trans IsNot Nothing Then
-                Try
-                    Trans.Rollback()
-                Catch
-                End Try
-            End If
+            PRollback(Trans)
             MessageBox.Show("Error code: " & ex.Message.ToString)
             Cons.Close()
             Cursor = Cursors.Default

@@ -228,12 +228,7 @@ Partial Public Class FrmHitungPajak
                     trans.Commit()
                     MessageBox.Show("Data Telah disimpan")
                 Catch ex As Exception
-                    If trans IsNot Nothing Then
-                        Try
-                            trans.Rollback()
-                        Catch
-                        End Try
-                    End If
+                    PRollback(trans)
                     MessageBox.Show("Error Code : " & ex.Message)
                 End Try
                 mycn.Close()

@@ -814,12 +814,7 @@ Public Class FrmInvExcel
                             End If
                         End If
                     Catch ex As Exception
-                        If TrxA IsNot Nothing Then
-                            Try
-                                TrxA.Rollback()
-                            Catch
-                            End Try
-                        End If
+                        PRollback(TrxA)
                         MessageBox.Show("Error Code " & ex.Message)
                     End Try
                     ConA.Close()

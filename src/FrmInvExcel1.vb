@@ -844,12 +844,7 @@ nAp:
                         End If
                     Catch ex As Exception
                         ' A failed row keeps Inv 0 and is attempted again on the next press.
-                        If TrxMySql IsNot Nothing Then
-                            Try
-                                TrxMySql.Rollback()
-                            Catch
-                            End Try
-                        End If
+                        PRollback(TrxMySql)
                         MessageBox.Show("Error Code " & ex.Message)
                     End Try
                     ConMySql.Close()

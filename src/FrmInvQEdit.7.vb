@@ -214,12 +214,7 @@ Partial Public Class FrmInvQEdit
                                     ' An edit failure shows the error and is listed as "/ edit". A
                                     ' delete failure is only listed as "/ hapus", with no message
                                     ' shown.
-                                    If trx1 IsNot Nothing Then
-                                        Try
-                                            trx1.Rollback()
-                                        Catch
-                                        End Try
-                                    End If
+                                    PRollback(trx1)
                                     MessageBox.Show(ex.Message)
                                     If QDD = "" Then
                                         QDD = dr(15).ToString + " (" + dr(1).ToString + " / edit)"

@@ -349,12 +349,7 @@ Partial Public Class FrmJualHarian
             ' The entry grids are reloaded so they follow the saved grouping.
             PTampilItemRec()
         Catch ex As Exception
-            If trans IsNot Nothing Then
-                Try
-                    trans.Rollback()
-                Catch
-                End Try
-            End If
+            PRollback(trans)
             MessageBox.Show("Error code: " & ex.Message.ToString)
         End Try
         sqlConn.Close()

@@ -430,12 +430,7 @@ Jump:
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intres & " telah disimpan ")
             End If
         Catch ex As Exception
-            If myTrans IsNot Nothing Then
-                Try
-                    myTrans.Rollback()
-                Catch
-                End Try
-            End If
+            PRollback(myTrans)
             MessageBox.Show("Error code: " & ex.Message.ToString)
         End Try
 

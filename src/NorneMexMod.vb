@@ -52,6 +52,19 @@ Public Module NorneMexMod
     Public Sub F_frmrights(ByVal strgroup As String, ByVal strmodule As String)
         Call New NorneMexUser().F_frmrights(strgroup, strmodule)
     End Sub
+
+    ''' <summary>
+    ''' Rolls back a save's transaction in its Catch, if it was begun. An error of the rollback
+    ''' itself is ignored, so that the save's own error is the one shown.
+    ''' </summary>
+    Public Sub PRollback(ByVal trans As MySql.Data.MySqlClient.MySqlTransaction)
+        If trans IsNot Nothing Then
+            Try
+                trans.Rollback()
+            Catch
+            End Try
+        End If
+    End Sub
     ' G2
     ' What the browse lists (FrmBrowse, FrmBrowse1) hand back: the picked row's first cells, and
     ' the column numbers to read them from.
