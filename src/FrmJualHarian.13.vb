@@ -42,8 +42,7 @@ Partial Public Class FrmJualHarian
                 End If
             End If
         End If
-        If kosong Then Me.Cursor = Cursors.Default
-        If kosong Then Exit Sub
+        If kosong Then Me.Cursor = Cursors.Default : Exit Sub
         Dim conn As New MySqlConnection
         conn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         mySQL = ""
@@ -216,8 +215,7 @@ Partial Public Class FrmJualHarian
                 End If
             End If
         End If
-        If kosong Then Me.Cursor = Cursors.Default
-        If kosong Then Exit Sub
+        If kosong Then Me.Cursor = Cursors.Default : Exit Sub
         Dim conn As New MySqlConnection
         conn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         mySQL = ""
