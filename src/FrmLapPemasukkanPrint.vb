@@ -141,22 +141,22 @@ Public Class FrmLapPemasukkanPrint
 
             ' There are four selects, one per type_from value 1 to 4. Each joins d to a different
             ' master table (branch, supplier, location, customer) on the same branch and cd_from,
-            ' and all four feed the nmsup column. BETWEEN includes both end dates. UNION, not
-            ' UNION ALL, merges rows that are identical in every column.
+            ' and all four feed the nmsup column. BETWEEN includes both end dates. UNION ALL
+            ' keeps rows that are identical in every column.
             If tipe_barang.Trim = "" Then
                 Sqlstr = " select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.msisdn,a.`ref_cons`, a.`ref_no`,a.`sjno`,a.`po_no`,"
                 Sqlstr = Sqlstr & " b.`product`,c.`desc` as productnm,b.`qty` from trhsrnfa a,trdsrnfa b, master_product c, master_branch d where a.`branch`=b.`branch`"
                 Sqlstr = Sqlstr & " and a.`trno`=b.`trno` and b.product=c.product and a.`type_from`='1' and a.`branch`=d.`branch` and a.`cd_from`=d.`code` " & tipe_srn & " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & " AND " & Dtp2.Value.ToString("yyyyMMdd") & ")"
 
-                Sqlstr = Sqlstr & " UNION select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.msisdn,a.`ref_cons`, a.`ref_no`,a.`sjno`,a.`po_no`,"
+                Sqlstr = Sqlstr & " UNION ALL select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.msisdn,a.`ref_cons`, a.`ref_no`,a.`sjno`,a.`po_no`,"
                 Sqlstr = Sqlstr & " b.`product`,c.`desc` as productnm,b.`qty` from trhsrnfa a,trdsrnfa b, master_product c, master_supplier d where a.`branch`=b.`branch`"
                 Sqlstr = Sqlstr & " and a.`trno`=b.`trno` and b.product=c.product and a.`type_from`='2' and a.`branch`=d.`branch` and a.`cd_from`=d.`code` " & tipe_srn & " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & " AND " & Dtp2.Value.ToString("yyyyMMdd") & ")"
 
-                Sqlstr = Sqlstr & " UNION select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.msisdn,a.`ref_cons`, a.`ref_no`,a.`sjno`,a.`po_no`,"
+                Sqlstr = Sqlstr & " UNION ALL select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.msisdn,a.`ref_cons`, a.`ref_no`,a.`sjno`,a.`po_no`,"
                 Sqlstr = Sqlstr & " b.`product`,c.`desc` as productnm,b.`qty` from trhsrnfa a,trdsrnfa b, master_product c, master_location d where a.`branch`=b.`branch`"
                 Sqlstr = Sqlstr & " and a.`trno`=b.`trno` and b.product=c.product and a.`type_from`='3' and a.`branch`=d.`branch` and a.`cd_from`=d.`code` " & tipe_srn & " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & " AND " & Dtp2.Value.ToString("yyyyMMdd") & ") "
 
-                Sqlstr = Sqlstr & " UNION select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.msisdn,a.`ref_cons`, a.`ref_no`,a.`sjno`,a.`po_no`,"
+                Sqlstr = Sqlstr & " UNION ALL select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.msisdn,a.`ref_cons`, a.`ref_no`,a.`sjno`,a.`po_no`,"
                 Sqlstr = Sqlstr & " b.`product`,c.`desc` as productnm,b.`qty` from trhsrnfa a,trdsrnfa b, master_product c, master_customer d where a.`branch`=b.`branch`"
                 Sqlstr = Sqlstr & " and a.`trno`=b.`trno` and b.product=c.product and a.`type_from`='4' and a.`branch`=d.`branch` and a.`cd_from`=d.`code` " & tipe_srn & " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & " AND " & Dtp2.Value.ToString("yyyyMMdd") & ")  ORDER BY `trno`,`trdate`"
             Else
@@ -166,15 +166,15 @@ Public Class FrmLapPemasukkanPrint
                 Sqlstr = Sqlstr & " b.`product`,c.`desc` as productnm,b.`qty` from trhsrnfa a,trdsrnfa b, master_product c, master_branch d where a.`branch`=b.`branch`"
                 Sqlstr = Sqlstr & " and a.`trno`=b.`trno` and b.product=c.product and a.`type_from`='1' and a.`branch`=d.`branch` and a.`cd_from`=d.`code` " & tipe_srn & " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & " AND " & Dtp2.Value.ToString("yyyyMMdd") & ")  AND a.`type`=@tipe"
 
-                Sqlstr = Sqlstr & " UNION select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.msisdn,a.`ref_cons`, a.`ref_no`,a.`sjno`,a.`po_no`,"
+                Sqlstr = Sqlstr & " UNION ALL select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.msisdn,a.`ref_cons`, a.`ref_no`,a.`sjno`,a.`po_no`,"
                 Sqlstr = Sqlstr & " b.`product`,c.`desc` as productnm,b.`qty` from trhsrnfa a,trdsrnfa b, master_product c, master_supplier d where a.`branch`=b.`branch`"
                 Sqlstr = Sqlstr & " and a.`trno`=b.`trno` and b.product=c.product and a.`type_from`='2' and a.`branch`=d.`branch` and a.`cd_from`=d.`code` " & tipe_srn & " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & " AND " & Dtp2.Value.ToString("yyyyMMdd") & ")  AND a.`type`=@tipe"
 
-                Sqlstr = Sqlstr & " UNION select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.msisdn,a.`ref_cons`, a.`ref_no`,a.`sjno`,a.`po_no`,"
+                Sqlstr = Sqlstr & " UNION ALL select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.msisdn,a.`ref_cons`, a.`ref_no`,a.`sjno`,a.`po_no`,"
                 Sqlstr = Sqlstr & " b.`product`,c.`desc` as productnm,b.`qty` from trhsrnfa a,trdsrnfa b, master_product c, master_location d where a.`branch`=b.`branch`"
                 Sqlstr = Sqlstr & " and a.`trno`=b.`trno` and b.product=c.product and a.`type_from`='3' and a.`branch`=d.`branch` and a.`cd_from`=d.`code` " & tipe_srn & " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & " AND " & Dtp2.Value.ToString("yyyyMMdd") & ") AND a.`type`=@tipe"
 
-                Sqlstr = Sqlstr & " UNION select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.msisdn,a.`ref_cons`, a.`ref_no`,a.`sjno`,a.`po_no`,"
+                Sqlstr = Sqlstr & " UNION ALL select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.msisdn,a.`ref_cons`, a.`ref_no`,a.`sjno`,a.`po_no`,"
                 Sqlstr = Sqlstr & " b.`product`,c.`desc` as productnm,b.`qty` from trhsrnfa a,trdsrnfa b, master_product c, master_customer d where a.`branch`=b.`branch`"
                 Sqlstr = Sqlstr & " and a.`trno`=b.`trno` and b.product=c.product and a.`type_from`='4' and a.`branch`=d.`branch` and a.`cd_from`=d.`code` " & tipe_srn & " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & " AND " & Dtp2.Value.ToString("yyyyMMdd") & ")  AND a.`type`=@tipe ORDER BY `trno`,`trdate`"
 
@@ -206,7 +206,7 @@ Public Class FrmLapPemasukkanPrint
                 DRow(11) = IIf(IsDBNull(mydata.Item("po_no")), "", mydata.Item("po_no"))
                 DRow(12) = IIf(IsDBNull(mydata.Item("product")), "", mydata.Item("product"))
                 DRow(13) = IIf(IsDBNull(mydata.Item("productnm")), "", mydata.Item("productnm"))
-                DRow(14) = IIf(IsDBNull(mydata.GetDecimal("qty")), 0, mydata.GetDecimal("qty"))
+                DRow(14) = If(IsDBNull(mydata.Item("qty")), 0D, mydata.GetDecimal("qty"))
                 DRow(15) = IIf(IsDBNull(mydata.Item("msisdn")), "", mydata.Item("msisdn"))
                 DSR.Tables("DtMasuk").Rows.Add(DRow)
             Loop
