@@ -125,6 +125,7 @@ Public Class FrmLapPengeluaranPrint
         mycon = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
         Dim RptInv As New DSLapInventory
 
+        Try
         mycon.Open()
 
         strnmtipe = NorneMexTra1.F_formcode("WKB")
@@ -134,8 +135,8 @@ Public Class FrmLapPengeluaranPrint
         ' "a.`type`=@tipe" added.
         If strtipe.Trim = "" Then
             ' The four selects differ only in `type_to` (1 to 4) and the master table that
-            ' supplies the destination name: branch, supplier, location and customer. UNION drops
-            ' rows that are identical in every column.
+            ' supplies the destination name: branch, supplier, location and customer. UNION ALL
+            ' keeps rows that are identical in every column.
             strSQL = " select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.`ref_cons`, a.`ref_no`,a.fr_msisdn,a.to_msisdn,"
             strSQL = strSQL + " b.`product`,c.`desc` as productnm,b.`qty` from trhsinfa a,trdsinfa b, master_product c, master_branch d where a.`branch`=b.`branch`"
             strSQL = strSQL + " and a.`trno`=b.`trno` and b.product=c.product and a.`type_to`='1' and a.`branch`=d.`branch` and a.`cd_to`=d.`code` " & strjen
@@ -143,17 +144,17 @@ Public Class FrmLapPengeluaranPrint
             ' one-day range still returns that day.
             strSQL = strSQL + " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & _
                              " AND " & Dtp2.Value.ToString("yyyyMMdd") & ") "
-            strSQL = strSQL + " UNION select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.`ref_cons`, a.`ref_no`,a.fr_msisdn,a.to_msisdn,"
+            strSQL = strSQL + " UNION ALL select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.`ref_cons`, a.`ref_no`,a.fr_msisdn,a.to_msisdn,"
             strSQL = strSQL + " b.`product`,c.`desc` as productnm,b.`qty` from trhsinfa a,trdsinfa b, master_product c, master_supplier d where a.`branch`=b.`branch`"
             strSQL = strSQL + " and a.`trno`=b.`trno` and b.product=c.product and a.`type_to`='2' and a.`branch`=d.`branch` and a.`cd_to`=d.`code` " & strjen
             strSQL = strSQL + " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & _
                            " AND " & Dtp2.Value.ToString("yyyyMMdd") & ")"
-            strSQL = strSQL + " UNION select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.`ref_cons`, a.`ref_no`,a.fr_msisdn,a.to_msisdn,"
+            strSQL = strSQL + " UNION ALL select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.`ref_cons`, a.`ref_no`,a.fr_msisdn,a.to_msisdn,"
             strSQL = strSQL + " b.`product`,c.`desc` as productnm,b.`qty` from trhsinfa a,trdsinfa b, master_product c, master_location d where a.`branch`=b.`branch`"
             strSQL = strSQL + " and a.`trno`=b.`trno` and b.product=c.product and a.`type_to`='3' and a.`branch`=d.`branch` and a.`cd_to`=d.`code` " & strjen
             strSQL = strSQL + " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & _
                          " AND " & Dtp2.Value.ToString("yyyyMMdd") & ")"
-            strSQL = strSQL + " UNION select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.`ref_cons`, a.`ref_no`,a.fr_msisdn,a.to_msisdn,"
+            strSQL = strSQL + " UNION ALL select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.`ref_cons`, a.`ref_no`,a.fr_msisdn,a.to_msisdn,"
             strSQL = strSQL + " b.`product`,c.`desc` as productnm,b.`qty` from trhsinfa a,trdsinfa b, master_product c, master_customer d where a.`branch`=b.`branch`"
             strSQL = strSQL + " and a.`trno`=b.`trno` and b.product=c.product and a.`type_to`='4' and a.`branch`=d.`branch` and a.`cd_to`=d.`code` " & strjen
             ' This ORDER BY sorts the combined result of all four selects.
@@ -165,17 +166,17 @@ Public Class FrmLapPengeluaranPrint
             strSQL = strSQL + " and a.`trno`=b.`trno` and b.product=c.product and a.`type_to`='1' and a.`branch`=d.`branch` and a.`cd_to`=d.`code` " & strjen
             strSQL = strSQL + " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & _
                                 " AND " & Dtp2.Value.ToString("yyyyMMdd") & ")  AND a.`type`=@tipe"
-            strSQL = strSQL + " UNION select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.`ref_cons`, a.`ref_no`,a.fr_msisdn,a.to_msisdn,"
+            strSQL = strSQL + " UNION ALL select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.`ref_cons`, a.`ref_no`,a.fr_msisdn,a.to_msisdn,"
             strSQL = strSQL + " b.`product`,c.`desc` as productnm,b.`qty` from trhsinfa a,trdsinfa b, master_product c, master_supplier d where a.`branch`=b.`branch`"
             strSQL = strSQL + " and a.`trno`=b.`trno` and b.product=c.product and a.`type_to`='2' and a.`branch`=d.`branch` and a.`cd_to`=d.`code` " & strjen
             strSQL = strSQL + " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & _
                                 " AND " & Dtp2.Value.ToString("yyyyMMdd") & ")  AND a.`type`=@tipe"
-            strSQL = strSQL + " UNION select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.`ref_cons`, a.`ref_no`,a.fr_msisdn,a.to_msisdn,"
+            strSQL = strSQL + " UNION ALL select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.`ref_cons`, a.`ref_no`,a.fr_msisdn,a.to_msisdn,"
             strSQL = strSQL + " b.`product`,c.`desc` as productnm,b.`qty` from trhsinfa a,trdsinfa b, master_product c, master_location d where a.`branch`=b.`branch`"
             strSQL = strSQL + " and a.`trno`=b.`trno` and b.product=c.product and a.`type_to`='3' and a.`branch`=d.`branch` and a.`cd_to`=d.`code` " & strjen
             strSQL = strSQL + " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & _
                                 " AND " & Dtp2.Value.ToString("yyyyMMdd") & ")  AND a.`type`=@tipe"
-            strSQL = strSQL + " UNION select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.`ref_cons`, a.`ref_no`,a.fr_msisdn,a.to_msisdn,"
+            strSQL = strSQL + " UNION ALL select a.`trno`,a.`trdate`,a.`type`,d.`name` as nmsup,a.`ref_cons`, a.`ref_no`,a.fr_msisdn,a.to_msisdn,"
             strSQL = strSQL + " b.`product`,c.`desc` as productnm,b.`qty` from trhsinfa a,trdsinfa b, master_product c, master_customer d where a.`branch`=b.`branch`"
             strSQL = strSQL + " and a.`trno`=b.`trno` and b.product=c.product and a.`type_to`='4' and a.`branch`=d.`branch` and a.`cd_to`=d.`code` " & strjen
             strSQL = strSQL + " and a.`branch`=@branch AND (a.`trdate` BETWEEN " & Dtp1.Value.ToString("yyyyMMdd") & _
@@ -207,13 +208,16 @@ Public Class FrmLapPengeluaranPrint
             Dtmkt(10) = IIf(IsDBNull(myread("nmsup")), "", myread("nmsup"))
             Dtmkt(12) = IIf(IsDBNull(myread("product")), "", myread("product"))
             Dtmkt(13) = IIf(IsDBNull(myread("productnm")), "", myread("productnm"))
-            Dtmkt(14) = IIf(IsDBNull(myread.GetDecimal("qty")), 0, myread.GetDecimal("qty"))
+            Dtmkt(14) = IIf(IsDBNull(myread("qty")), 0, myread("qty"))
             Dtmkt(15) = IIf(IsDBNull(myread("fr_msisdn")), "", myread("fr_msisdn"))
             Dtmkt(16) = IIf(IsDBNull(myread("to_msisdn")), "", myread("to_msisdn"))
             RptInv.Tables("DtMasuk").Rows.Add(Dtmkt)
         Loop
         myread.Close()
+        Finally
         mycon.Close()
+        Me.Cursor = Cursors.Default
+        End Try
 
         Dim RptFrmWIB As New RptLapFrmPengeluaranPrint
 
