@@ -175,8 +175,8 @@ Public Class FrmLapPiuSAAR
                 notrans = fno1 & "." & CStr(nodoc)
                 dtdoc = dr.Item("trdate")
                 namasls = iif(IsDBNull(dr.Item("name")) = True, "", dr.Item("name"))
-                tagih = iif(IsDBNull(dr.GetDecimal("tagihan")) = True, 0, dr.GetDecimal("tagihan"))
-                bayar = iif(IsDBNull(dr.GetDecimal("penerimaan")) = True, 0, dr.GetDecimal("penerimaan"))
+                tagih = If(IsDBNull(dr.Item("tagihan")) = True, 0D, dr.GetDecimal("tagihan"))
+                bayar = If(IsDBNull(dr.Item("penerimaan")) = True, 0D, dr.GetDecimal("penerimaan"))
 
                 barisk = Ds1.Tables("DtSaldoAwalAr").NewRow
                 barisk.Item(0) = notrans
@@ -217,8 +217,8 @@ Public Class FrmLapPiuSAAR
                 dtdoc = dr.Item("trdate")
                 dtbayar = dr.Item("dt_bayar")
                 namasls = iif(IsDBNull(dr.Item("name")) = True, "", dr.Item("name"))
-                tagih = iif(IsDBNull(dr.GetDecimal("tagihan")) = True, 0, dr.GetDecimal("tagihan"))
-                bayar = iif(IsDBNull(dr.GetDecimal("penerimaan")) = True, 0, dr.GetDecimal("penerimaan"))
+                tagih = If(IsDBNull(dr.Item("tagihan")) = True, 0D, dr.GetDecimal("tagihan"))
+                bayar = If(IsDBNull(dr.Item("penerimaan")) = True, 0D, dr.GetDecimal("penerimaan"))
                 jumtagih = iif(IsDBNull(dr.GetDecimal("bayar")) = True, 0, dr.GetDecimal("bayar"))
                 adadet = False
                 ' The first payment of an invoice fills the invoice row whose column 8 is still
