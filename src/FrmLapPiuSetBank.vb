@@ -171,12 +171,12 @@ Lanjut:
             readerPiutangSetB = commandPiutangSetB.ExecuteReader
             nr.Tables("DtSBank").Clear()
             While readerPiutangSetB.Read
-                no = IIf(IsDBNull(readerPiutangSetB.GetInt32("trno")) = True, 0, readerPiutangSetB.GetInt32("trno"))
+                no = If(IsDBNull(readerPiutangSetB("trno")) = True, 0, readerPiutangSetB.GetInt32("trno"))
                 queryPiutangSetB = CStr(no)
                 Xtgl = readerPiutangSetB("trdate")
                 Xtgl1 = readerPiutangSetB("tgl_setor")
                 XSales = IIf(IsDBNull(readerPiutangSetB("name")) = True, "", readerPiutangSetB("name"))
-                xSetoran = IIf(IsDBNull(readerPiutangSetB.GetDecimal("setoran")) = True, 0, readerPiutangSetB.GetDecimal("setoran"))
+                xSetoran = If(IsDBNull(readerPiutangSetB("setoran")) = True, 0D, readerPiutangSetB.GetDecimal("setoran"))
 
 
                 nRow = nr.Tables("DtSBank").NewRow
