@@ -257,6 +257,20 @@ Public Class FrmLapRekapTunaiHarian
         CrtSO = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         Try
             CrtSO.Open()
+            DtBra1.Rows.Clear()
+            mySQL = "select `code`, `name` from `master_branch` where branch=@branch order by `code`"
+            myCommand = New MySqlCommand(mySQL, CrtSO)
+            myCommand.Parameters.AddWithValue("@branch", strcode)
+            MyDtr = myCommand.ExecuteReader
+            Do While MyDtr.Read
+                str1 = IIf(IsDBNull(MyDtr.Item("name")), "", MyDtr.Item("name"))
+                str = IIf(IsDBNull(MyDtr.Item("code")), "", MyDtr.Item("code"))
+                DR = DtBra1.NewRow
+                DR(0) = str
+                DR(1) = str1
+                DtBra1.Rows.Add(DR)
+            Loop
+            MyDtr.Close()
             DtSup.Clear()
             mySQL = "select `code`, `name` from `master_supplier` where branch=@branch order by `code`"
             myCommand = New MySqlCommand(mySQL, CrtSO)
