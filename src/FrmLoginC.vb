@@ -26,6 +26,7 @@ Public Class FrmLoginC
             Try
                 myCon.Open()
                 BooLewat = True
+                ErrProv.SetError(TBoxOPass, "")
                 myCon.Close()
                 TBoxNPass.Focus()
             Catch ex As Exception
@@ -76,6 +77,11 @@ Public Class FrmLoginC
         If TBoxNPass.Text <> TBoxCPass.Text Then
             ErrProv.SetError(TBoxCPass, "Kata Sandi Baru dan Kata Sandi Konfirmasi tidak sama, Silahkan mencoba lagi")
             TBoxCPass.Focus()
+            Exit Sub
+        End If
+        If TBoxNPass.Text = "" Then
+            ErrProv.SetError(TBoxNPass, "Kata Sandi Baru tidak boleh kosong, Silahkan mencoba lagi")
+            TBoxNPass.Focus()
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
