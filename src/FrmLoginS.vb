@@ -65,6 +65,7 @@ Public Class FrmLoginS
             MessageBox.Show("Pemakai atau Kata Sandi salah, silahkan ulangi lagi", "Informasi Login", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             TboxUserid.Focus()
             Me.Cursor = Cursors.Default
+            connection1.Close()
             Exit Sub
         End Try
         connection1.Close()
