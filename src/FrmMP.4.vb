@@ -138,7 +138,7 @@ Partial Public Class FrmMP
                 Strdep = IIf(IsDBNull(myreader("cd_dep")) = True, "", myreader("cd_dep"))
                 StrJab = IIf(IsDBNull(myreader("cd_jab")) = True, "", myreader("cd_jab"))
                 StrBag = IIf(IsDBNull(myreader("cd_bagian")) = True, "", myreader("cd_bagian"))
-                Dim dtgl As Date = IIf(IsDBNull(myreader.GetDateTime("tgl_mskkrj")) = True, "", myreader.GetDateTime("tgl_mskkrj"))
+                Dim dtgl As Date = If(IsDBNull(myreader("tgl_mskkrj")), DTP1.Value, myreader.GetDateTime("tgl_mskkrj"))
                 strpercobaan = IIf(IsDBNull(myreader("ms_percb")) = True, "", myreader("ms_percb"))
                 If Strdep.Trim <> "" Then
 
