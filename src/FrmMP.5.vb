@@ -33,6 +33,7 @@ Partial Public Class FrmMP
         ' Both checks run before this exit, so the user sees every error provider message at once
         ' instead of one per attempt. Nothing touches the connection before this point.
         If noerr = True Then
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         ' mySQL and myCommand are shared with the rest of the class. Resetting mySQL here keeps
@@ -233,7 +234,7 @@ Partial Public Class FrmMP
                         sqlParams.Add(New MySqlParameter("@p_dt_berhenti", vDtberhenti))
                     End If
 
-                    If TBoxI1.Text <> OldIntI1 Then
+                    If TBoxS1.Text <> OldIntS1 Then
                         If mySQL.Trim = "" Then
                             mySQL = "`1Sakit`=@p_1Sakit"
                         Else
@@ -242,7 +243,7 @@ Partial Public Class FrmMP
                         ' A blank or whitespace-only count is sent as the number 0 instead of
                         ' empty text. Non-blank text is sent exactly as typed, untrimmed, and the
                         ' server converts it to the column type.
-                        sqlParams.Add(New MySqlParameter("@p_1Sakit", IIf(TBoxI1.Text.Trim = "", 0, TBoxI1.Text)))
+                        sqlParams.Add(New MySqlParameter("@p_1Sakit", IIf(TBoxS1.Text.Trim = "", 0, TBoxS1.Text)))
                     End If
                     If TBoxI1.Text <> OldIntI1 Then
                         If mySQL.Trim = "" Then
@@ -269,13 +270,13 @@ Partial Public Class FrmMP
                         sqlParams.Add(New MySqlParameter("@p_1Alpa", IIf(TBoxA1.Text.Trim = "", 0, TBoxA1.Text)))
                     End If
 
-                    If TBoxI2.Text <> OldIntI2 Then
+                    If TBoxS2.Text <> OldIntS2 Then
                         If mySQL.Trim = "" Then
                             mySQL = "`2Sakit`=@p_2Sakit"
                         Else
                             mySQL = mySQL & ",`2Sakit`=@p_2Sakit"
                         End If
-                        sqlParams.Add(New MySqlParameter("@p_2Sakit", IIf(TBoxI2.Text.Trim = "", 0, TBoxI2.Text)))
+                        sqlParams.Add(New MySqlParameter("@p_2Sakit", IIf(TBoxS2.Text.Trim = "", 0, TBoxS2.Text)))
                     End If
                     If TBoxI2.Text <> OldIntI2 Then
                         If mySQL.Trim = "" Then
@@ -302,13 +303,13 @@ Partial Public Class FrmMP
                         sqlParams.Add(New MySqlParameter("@p_2Alpa", IIf(TBoxA2.Text.Trim = "", 0, TBoxA2.Text)))
                     End If
 
-                    If TBoxI3.Text <> OldIntI3 Then
+                    If TBoxS3.Text <> OldIntS3 Then
                         If mySQL.Trim = "" Then
                             mySQL = "`3Sakit`=@p_3Sakit"
                         Else
                             mySQL = mySQL & ",`3Sakit`=@p_3Sakit"
                         End If
-                        sqlParams.Add(New MySqlParameter("@p_3Sakit", IIf(TBoxI3.Text.Trim = "", 0, TBoxI3.Text)))
+                        sqlParams.Add(New MySqlParameter("@p_3Sakit", IIf(TBoxS3.Text.Trim = "", 0, TBoxS3.Text)))
                     End If
                     If TBoxI3.Text <> OldIntI3 Then
                         If mySQL.Trim = "" Then
