@@ -22,6 +22,7 @@ Partial Public Class FrmMain
         ' The busy cursor is set on the main window before the child form is built. That way it
         ' covers the form's constructor and Load, which can take time on data-heavy screens.
         Me.Cursor = Cursors.WaitCursor
+        Try
 
         ' Keys are lowered before matching, so every Case label must be all lowercase. A key like
         ' "LapPjlRekap" arrives as "lappjlrekap", and a label written in mixed case without
@@ -607,10 +608,12 @@ Partial Public Class FrmMain
                 MForm.Show()
 
         End Select
-        ' This runs only after the chosen branch's Show has returned. Show is modeless, so by then
+        Finally
+        ' This runs after the chosen branch's Show has returned, or when building the screen throws. Show is modeless, so by then
         ' the child has loaded and is on screen. The busy cursor therefore covers opening the
         ' screen but not the user's work in it.
         Me.Cursor = Cursors.Default
+        End Try
     End Sub
 
 
