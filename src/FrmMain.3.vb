@@ -41,8 +41,8 @@ Partial Public Class FrmMain
                     DSTokTmptLain = 0
                     While dr.Read
                         nm = IIf(IsDBNull(dr.Item("desc")), "", dr.Item("desc"))
-                        DSTok = IIf(IsDBNull(dr.GetDecimal("qty")), 0, dr.GetDecimal("qty"))
-                        DSTokTmptLain = IIf(IsDBNull(dr.GetDecimal("qop")), 0, dr.GetDecimal("qop"))
+                        DSTok = IIf(IsDBNull(dr.Item("qty")), 0, dr.Item("qty"))
+                        DSTokTmptLain = IIf(IsDBNull(dr.Item("qop")), 0, dr.Item("qop"))
                         pesan = ""
                         ' Only one of these three branches can match a row. A row where neither
                         ' quantity is positive leaves pesan empty, and the check below skips it.
