@@ -184,7 +184,7 @@ Partial Public Class FrmMasuk
 
                             ' Only rows whose column 9 reads 1 open the serial-number dialog.
                             ' Other rows go straight to the next-row step below.
-                            If GridMasuk.ActiveRow.Cells(9).Text.Trim = 1 Then
+                            If Val(GridMasuk.ActiveRow.Cells(9).Text.Trim) = 1 Then
 
 
                                 ' The location is required because it is mapped to the location
@@ -334,7 +334,7 @@ Partial Public Class FrmMasuk
                             If e.KeyCode = Keys.Return Then
                                 ' This mirrors the noref block, but the dialog opens only on
                                 ' Return while Right just moves on. Keep both copies in step.
-                                If GridMasuk.ActiveRow.Cells(9).Text.Trim = 1 Then
+                                If Val(GridMasuk.ActiveRow.Cells(9).Text.Trim) = 1 Then
 
 
                                     If CboKe.Text.Trim = "" Then
@@ -521,6 +521,7 @@ Partial Public Class FrmMasuk
                         Case "produk"
                             ' mybrw2, mybrw3 and mybrw4 are read after FBrw returns, so they must
                             ' be set by the browse that just ran.
+                            Dim flagBrw As Boolean = True
                             Select Case StrTipe
                                 Case "001"
                                     GridMasuk.ActiveCell.Value = FBrw("podetail", GridMasuk.ActiveCell.Text)
@@ -539,6 +540,7 @@ Partial Public Class FrmMasuk
                                 ' only type 003 browses products, and the other types browse
                                 ' nothing.
                                 Case "003", "005", "008", "009", "010", "011"
+                                    flagBrw = RBtnJnsSrn1.Checked = True Or (StrTipe = "003" And RBtnJnsSrn2.Checked = True)
 
                                     If RBtnJnsSrn1.Checked = True Then
                                         GridMasuk.ActiveCell.Value = FBrw("sindetail", GridMasuk.ActiveCell.Text)
@@ -561,9 +563,11 @@ Partial Public Class FrmMasuk
                                     GridMasuk.ActiveCell.Value = FBrw("produk", GridMasuk.ActiveCell.Text)
                             End Select
 
-                            ' Column 8 is set from mybrw2 after every F1 on the product column,
-                            ' including the branches where no browse ran.
-                            GridMasuk.ActiveRow.Cells(8).Value = mybrw2
+                            ' Column 8 is set from mybrw2 after an F1 on the product column
+                            ' that ran a browse.
+                            If flagBrw = True Then
+                                GridMasuk.ActiveRow.Cells(8).Value = mybrw2
+                            End If
                     End Select
 
             End Select
