@@ -45,6 +45,8 @@ Partial Public Class FrmMasuk
                         mySQL &= "`code`='POF'"
                     Case "002", "003" 'Retur Pelanggan, Penjualan,
                         mySQL &= "`code`='WKS'"
+                    Case Else
+                        mySQL &= "`code`='MMM'"
                 End Select
             End If
 
@@ -181,7 +183,9 @@ Partial Public Class FrmMasuk
             End While
             dr1.Close()
         Catch myerror As Exception
-
+            MessageBox.Show("Error Code " & myerror.Message)
+            new_con.Close()
+            Return stok
         End Try
         new_con.Close()
 
@@ -189,7 +193,8 @@ Partial Public Class FrmMasuk
             P_masuk(strgbra)
             P_keluar(strgbra)
         Catch myerror As Exception
-
+            MessageBox.Show("Error Code " & myerror.Message)
+            Return stok
         End Try
 
 
