@@ -110,8 +110,6 @@ Partial Public Class FrmMasuk
                     mrow.Item(4) = dsc
                     mrow.Item(5) += (bbq)
                     mrow.Item(6) += (CDbl(bbq * stckakhir) / 1.1)
-                    mrow.Item(9) += (bbq)
-                    mrow.Item(10) += (CDbl(bbq * stckakhir) / 1.1)
                     mrow(15) = mrow(5) + mrow(7) + mrow(9) - (mrow(11) + mrow(13))
                     mrow(16) = mrow(6) + mrow(8) + mrow(10) - (mrow(12) + mrow(14))
                     DSLapInventory1.Tables("DtPersediaanGlobal").Rows.Add(mrow)
@@ -143,10 +141,9 @@ Partial Public Class FrmMasuk
                 For Each row As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If row.Item(3).ToString.Trim = product.Trim Then
                         cek = True
-                        ' DTPTgl.Value includes the time of day, so a return dated midnight on the
-                        ' picker's day counts as opening stock whenever the picker's time is later
-                        ' than midnight.
-                        If tggl < DTPTgl.Value Then
+                        ' DTPTgl.Value includes the time of day, so only its date part is compared
+                        ' and a return dated on the picker's day counts as incoming.
+                        If tggl < DTPTgl.Value.Date Then
                             row.Item(5) += (bbq)
                             row.Item(6) += (CDbl(bbq * stckakhir) / 1.1)
                         Else
@@ -173,7 +170,7 @@ Partial Public Class FrmMasuk
                     mrow.Item(18) = 0
                     mrow.Item(3) = product
                     mrow.Item(4) = dsc
-                    If tggl < DTPTgl.Value Then
+                    If tggl < DTPTgl.Value.Date Then
                         mrow.Item(5) += (bbq)
                         mrow.Item(6) += (CDbl(bbq * stckakhir) / 1.1)
                     Else
