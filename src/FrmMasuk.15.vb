@@ -47,7 +47,7 @@ Partial Public Class FrmMasuk
                 Strsts = IIf(IsDBNull(myReader7("type")), "", myReader7("type"))
                 strbarang = IIf(IsDBNull(myReader7("product")), "", myReader7("product"))
                 strdesc = IIf(IsDBNull(myReader7("desc")), "", myReader7("desc"))
-                dqty = IIf(IsDBNull(myReader7.GetDecimal("qty")) = True, 0, myReader7.GetDecimal("qty"))
+                dqty = IIf(IsDBNull(myReader7("qty")) = True, 0, myReader7("qty"))
 
                 dpromosi = 0
 
@@ -60,11 +60,10 @@ Partial Public Class FrmMasuk
                         For Each drow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                             If drow(3).ToString.Trim = strbarang.Trim Then
                                 edit1 = True
-                                ' This compares against the picker's full value, including its
-                                ' time of day. A transaction stamped at midnight on the picked day
-                                ' therefore lands in the earlier branch whenever the picker holds
-                                ' a later time.
-                                If dtgltrn < Me.DTPTgl.Value Then
+                                ' This compares against the picked date at midnight, so a
+                                ' transaction on the picked day goes to the outgoing columns
+                                ' whatever time of day the picker holds.
+                                If dtgltrn < Me.DTPTgl.Value.Date Then
                                     drow(5) -= dqty
                                     drow(6) -= (dqty * dpromosi) / 1.1
                                 Else
@@ -92,7 +91,7 @@ Partial Public Class FrmMasuk
                             drownew(3) = strbarang
                             drownew(4) = strdesc
 
-                            If dtgltrn < Me.DTPTgl.Value Then
+                            If dtgltrn < Me.DTPTgl.Value.Date Then
                                 drownew(5) -= dqty
                                 drownew(6) -= (dqty * dpromosi) / 1.1
                             Else
@@ -124,17 +123,17 @@ Partial Public Class FrmMasuk
 
                 strbarang = IIf(IsDBNull(myReader8("product")), "", myReader8("product"))
                 strdesc = IIf(IsDBNull(myReader8("desc")), "", myReader8("desc"))
-                dqty = IIf(IsDBNull(myReader8.GetDecimal("qty")) = True, 0, myReader8.GetDecimal("qty"))
-                diskon = IIf(IsDBNull(myReader8.GetDecimal("disc")) = True, 0, myReader8.GetDecimal("disc"))
-                dpromosi = IIf(IsDBNull(myReader8.GetDecimal("disca")) = True, 0, myReader8.GetDecimal("disca"))
-                dharga = IIf(IsDBNull(myReader8.GetDecimal("price")) = True, 0, myReader8.GetDecimal("price"))
+                dqty = IIf(IsDBNull(myReader8("qty")) = True, 0, myReader8("qty"))
+                diskon = IIf(IsDBNull(myReader8("disc")) = True, 0, myReader8("disc"))
+                dpromosi = IIf(IsDBNull(myReader8("disca")) = True, 0, myReader8("disca"))
+                dharga = IIf(IsDBNull(myReader8("price")) = True, 0, myReader8("price"))
                 dpromosi = 0
                 dbayart = (dqty * dpromosi) / 1.1
                 Dim edit1 As Boolean = False
                 For Each drow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If drow(3).ToString.Trim = strbarang.ToString.Trim Then
                         edit1 = True
-                        If dtgltrn < Me.DTPTgl.Value Then
+                        If dtgltrn < Me.DTPTgl.Value.Date Then
                             drow(5) -= dqty
                             drow(6) -= dbayart
                         Else
@@ -159,7 +158,7 @@ Partial Public Class FrmMasuk
                     drownew(3) = strbarang
                     drownew(4) = strdesc
 
-                    If dtgltrn < Me.DTPTgl.Value Then
+                    If dtgltrn < Me.DTPTgl.Value.Date Then
                         drownew(5) -= dqty
                         drownew(6) -= dbayart
                     Else
@@ -301,7 +300,9 @@ Partial Public Class FrmMasuk
             myReader1.Close()
 
         Catch ex As Exception
-
+            MessageBox.Show("Error Code " & ex.Message)
+            Dbcon.Close()
+            Return
         End Try
         Dbcon.Close()
 
