@@ -50,9 +50,11 @@ Partial Public Class FrmMasuk
             myDataReaderCamp.Close()
         Catch ex As Exception
             MessageBox.Show("Error Code " + ex.Message)
+            mySQLCamp.Close()
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
-        ' Reached after success or a caught error. On error the table holds only the rows read so
-        ' far, possibly none, and the loop below still runs.
+        ' Reached only after success; a caught error closes the connection and ends the run above.
         mySQLCamp.Close()
 
         Dim branch As String
