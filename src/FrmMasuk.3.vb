@@ -384,9 +384,9 @@ Partial Public Class FrmMasuk
             Dim myConn As New MySqlConnection
             ' The number is parsed and written back with CStr, so the delete matches the unpadded
             ' form. For example, "00012" becomes 12 and then "12".
-            intDt1 = Integer.Parse(TBoxNo.Text)
             myConn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
             Try
+                intDt1 = Integer.Parse(TBoxNo.Text)
                 myConn.Open()
                 ' The delete is scoped to branch, form code and number, so it never touches serial
                 ' rows of other forms or branches that share the same number.
@@ -422,6 +422,7 @@ Partial Public Class FrmMasuk
         TBoxPO.Text = ""
         RBtnJnsSrn1.Checked = True
         OldDTPTgl = Now
+        OldStrdst = ""
         OldStrTipe = "" : OldStrCons = "" : OldStrRefno = "" : OldStrSJ = "" : OldStrke = ""
         OldStrdari = "" : OldStrdarinm = "" : OldStrKet = "" : OldStrNo = ""
         StrTipe = ""
