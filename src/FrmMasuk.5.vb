@@ -110,9 +110,9 @@ Partial Public Class FrmMasuk
                         End If
                     Next
                 End If
-                DiscHead = IIf(IsDBNull(RdR.GetDecimal("disch")) = True, 0, RdR.GetDecimal("disch"))
-                DiscDet = IIf(IsDBNull(RdR.GetDecimal("disc")) = True, 0, RdR.GetDecimal("disc"))
-                BeliH = IIf(IsDBNull(RdR.GetDecimal("price")) = True, 0, RdR.GetDecimal("price"))
+                DiscHead = IIf(IsDBNull(RdR("disch")) = True, 0, RdR("disch"))
+                DiscDet = IIf(IsDBNull(RdR("disc")) = True, 0, RdR("disc"))
+                BeliH = IIf(IsDBNull(RdR("price")) = True, 0, RdR("price"))
                 ' Discounts compound: the line discount applies first, then the header discount on
                 ' the reduced price. For example, a price of 100000 with disc 10 and disch 5 gives
                 ' 90000 and then 85500, not 85000.
@@ -127,7 +127,7 @@ Partial Public Class FrmMasuk
                 DtRw.Item(8) = IIf(IsDBNull(RdR("product")) = True, "", RdR("product"))
                 DtRw.Item(9) = IIf(IsDBNull(RdR("seri")) = True, "", RdR("seri"))
                 DtRw.Item(11) = 1
-                DtRw.Item(14) = IIf(IsDBNull(RdR.GetDecimal("jumlah")) = True, 0, RdR.GetDecimal("jumlah"))
+                DtRw.Item(14) = IIf(IsDBNull(RdR("jumlah")) = True, 0, RdR("jumlah"))
                 ' Column 18 keeps the quantity exactly as loaded from the order, next to column
                 ' 14.
                 DtRw.Item(18) = DtRw.Item(14)
@@ -202,9 +202,9 @@ Partial Public Class FrmMasuk
                         End If
                     Next
                 End If
-                DiscHead = IIf(IsDBNull(RdR.GetDecimal("disch")) = True, 0, RdR.GetDecimal("disch"))
-                DiscDet = IIf(IsDBNull(RdR.GetDecimal("disc")) = True, 0, RdR.GetDecimal("disc"))
-                BeliH = IIf(IsDBNull(RdR.GetDecimal("price")) = True, 0, RdR.GetDecimal("price"))
+                DiscHead = IIf(IsDBNull(RdR("disch")) = True, 0, RdR("disch"))
+                DiscDet = IIf(IsDBNull(RdR("disc")) = True, 0, RdR("disc"))
+                BeliH = IIf(IsDBNull(RdR("price")) = True, 0, RdR("price"))
                 If DiscDet > 0 Then BeliH = BeliH - (BeliH * (DiscDet / 100))
                 If DiscHead > 0 Then BeliH = BeliH - (BeliH * (DiscHead / 100))
                 DtRw = DTMasuk.NewRow
