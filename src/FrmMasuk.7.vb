@@ -37,6 +37,7 @@ Partial Public Class FrmMasuk
                 ' strformcode and reads the pick back.
                 mybw.strtransaksi = strformcode
                 mybw.ShowDialog()
+                mybw.Dispose()
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
@@ -69,7 +70,7 @@ Partial Public Class FrmMasuk
                             strColName = "No. Ref."
                         Case "cd_from"
                             strColName = "Dari"
-                        Case "remarks"
+                        Case "Remarks"
                             strColName = "Keterangan"
                     End Select
                     myds.Tables("MyTable").Columns(cIA).ColumnName = strColName
@@ -161,6 +162,7 @@ Partial Public Class FrmMasuk
                     Next
                 End If
                 mybw.ShowDialog()
+                mybw.Dispose()
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
@@ -228,6 +230,7 @@ Partial Public Class FrmMasuk
                     Next
                 End If
                 mybw.ShowDialog()
+                mybw.Dispose()
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
@@ -290,6 +293,7 @@ Partial Public Class FrmMasuk
                     Next
                 End If
                 mybw.ShowDialog()
+                mybw.Dispose()
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
@@ -346,6 +350,7 @@ Partial Public Class FrmMasuk
                     Next
                 End If
                 mybw.ShowDialog()
+                mybw.Dispose()
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
@@ -414,6 +419,7 @@ Partial Public Class FrmMasuk
                     Next
                 End If
                 mybw.ShowDialog()
+                mybw.Dispose()
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
@@ -515,6 +521,7 @@ Partial Public Class FrmMasuk
                     Next
                 End If
                 mybw.ShowDialog()
+                mybw.Dispose()
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
@@ -586,6 +593,7 @@ Partial Public Class FrmMasuk
                     Next
                 End If
                 mybw.ShowDialog()
+                mybw.Dispose()
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
@@ -645,6 +653,7 @@ Partial Public Class FrmMasuk
                     Next
                 End If
                 mybw.ShowDialog()
+                mybw.Dispose()
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
