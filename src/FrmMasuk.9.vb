@@ -162,7 +162,9 @@ Partial Public Class FrmMasuk
             Case Keys.Enter
                 TboxRef.Focus()
             Case Else
-                If CboCons.Text <> OldStrCons Then
+                If CboCons.Text <> OldStrCons And boobaru = False Then
+                    CboCons.Text = OldStrCons
+                ElseIf CboCons.Text <> OldStrCons Then
                     If CboCons.Rows.Count > 0 Then
                         For I = 0 To CboCons.Rows.Count - 1
 
@@ -179,8 +181,8 @@ Partial Public Class FrmMasuk
                     If (intCreate = 1 And boobaru = True) Or (intEdit = 1 And boobaru = False And OldStrdst <> "006") Then
                         TBarM.Tools.Item(1).SharedProps.Enabled = True
                     End If
-                    ' StrTra and the save button have already taken the new row. Only the visible
-                    ' unit text goes back to OldStrCons on a loaded record.
+                    ' A loaded record has its unit text put back to OldStrCons above, so StrTra
+                    ' and the save button are left as they were.
                     If boobaru = False Then
                         CboCons.Text = OldStrCons
                     End If
@@ -194,7 +196,9 @@ Partial Public Class FrmMasuk
     ''' </summary>
     Private Sub CboCons_RowSelected(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowSelectedEventArgs) Handles CboCons.RowSelected
 
-        If CboCons.Text <> OldStrCons Then
+        If CboCons.Text <> OldStrCons And boobaru = False Then
+            CboCons.Text = OldStrCons
+        ElseIf CboCons.Text <> OldStrCons Then
             If CboCons.Rows.Count > 0 Then
                 For I = 0 To CboCons.Rows.Count - 1
 
