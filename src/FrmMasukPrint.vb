@@ -389,7 +389,7 @@ Public Class FrmMasukPrint
                             strcap = "No. Ref."
                         Case "cd_from"
                             strcap = "Dari"
-                        Case "remarks"
+                        Case "Remarks"
                             strcap = "Keterangan"
                     End Select
                     ' Columns are renamed by position, so intcoll must stay in step with the For
@@ -835,7 +835,7 @@ Rollback1:
                                     Exit For
                                 End If
                             Else
-                                s = i
+                                s = i - 1
                                 Exit For
                             End If
                             If i = DsSumTheBrgsn.Tables("MyTable").Rows.Count - 1 Then
@@ -864,12 +864,16 @@ Rollback1:
                     End If
                     intcodee = 0
                     ' Each pass writes its text into column 13 of the first dtmasuk row with the
-                    ' same receipt, product code and colli. This replaces whatever an earlier pass
-                    ' wrote there. Serial rows with no matching receipt row are dropped.
+                    ' same receipt, product code and colli. Text from a later pass is appended
+                    ' after a comma. Serial rows with no matching receipt row are dropped.
                     If strref <> "" Then
                         For Each dtTheDrSJ8 In DsSumTheBrgWHMsk.Tables("dtmasuk").Rows
                             If intno = dtTheDrSJ8(0) And strprod = dtTheDrSJ8(16) And strColli = dtTheDrSJ8(8) Then
-                                dtTheDrSJ8(13) = "SN : " & strString
+                                If dtTheDrSJ8(13).ToString = "" Then
+                                    dtTheDrSJ8(13) = "SN : " & strString
+                                ElseIf strString <> "" Then
+                                    dtTheDrSJ8(13) = dtTheDrSJ8(13).ToString & ", " & strString
+                                End If
                                 GoTo yudo
                             End If
                         Next
