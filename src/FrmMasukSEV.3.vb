@@ -97,8 +97,8 @@ Partial Public Class FrmMasukSEV
         DtCons.Columns.Add(DCCons)
         DtCons.Columns.Add(DscodeCons)
         DsCons.Tables.Add(DtCons)
-        DtTipe.Columns.Add(DrTcode)
         DtTipe.Columns.Add(DrTnama)
+        DtTipe.Columns.Add(DrTcode)
         DsCons.Tables.Add(DtTipe)
         DtSup.Columns.Add(DCsupNm)
         DtSup.Columns.Add(DCsup)
@@ -265,8 +265,8 @@ Partial Public Class FrmMasukSEV
         CboCons.DisplayLayout.Bands(0).Columns(1).Width = 200
 
         CBoTipe.DataSource = DtTipe
-        CBoTipe.DisplayLayout.Bands(0).Columns(0).Width = 60
-        CBoTipe.DisplayLayout.Bands(0).Columns(1).Width = 200
+        CBoTipe.DisplayLayout.Bands(0).Columns(0).Width = 200
+        CBoTipe.DisplayLayout.Bands(0).Columns(1).Width = 60
 
         ' The first row is the default. With no rows, the combo stays blank.
         If DtCons.Rows.Count > 0 Then
