@@ -21,6 +21,7 @@ Partial Public Class FrmMasukSEV
                 FrmBrowse1.strtransaksi = strformcode
                 FrmBrowse1.ShowDialog()
                 If mybrw1 <> "" Then myvar2 = mybrw1
+                FrmBrowse1.Dispose()
             Case "trnoxx"
                 Dim FrmBrowse As New FrmBrowse
                 Dim cn As New MySqlConnection
@@ -113,6 +114,7 @@ Partial Public Class FrmMasukSEV
                 End If
                 FrmBrowse.ShowDialog()
                 If mybrw1 <> "" Then myvar2 = mybrw1
+                FrmBrowse.Dispose()
             Case "trno2"
                 Dim FrmBrowse As New FrmBrowse
                 Dim cn As New MySqlConnection
@@ -171,6 +173,7 @@ Partial Public Class FrmMasukSEV
                 End If
                 FrmBrowse.ShowDialog()
                 If mybrw1 <> "" Then myvar2 = mybrw1
+                FrmBrowse.Dispose()
 
         End Select
         Return myvar2
