@@ -48,13 +48,13 @@ Partial Public Class FrmMasukSEV
                 OldstrDari = IIf(IsDBNull(ds.Item("cd_from")), "", ds.Item("cd_from"))
                 OldstrKet = IIf(IsDBNull(ds.Item("remarks")), "", ds.Item("remarks"))
 
-                OldDecJlh = IIf(IsDBNull(ds.GetDecimal("qty")), 0, ds.GetDecimal("qty"))
-                OldDecModal = IIf(IsDBNull(ds.GetDecimal("modal")), 0, ds.GetDecimal("modal"))
+                OldDecJlh = IIf(IsDBNull(ds.Item("qty")), 0, ds.Item("qty"))
+                OldDecModal = IIf(IsDBNull(ds.Item("modal")), 0, ds.Item("modal"))
                 OldStrMSISDNDari = IIf(IsDBNull(ds.Item("from")), "", ds.Item("from"))
                 OldStrMSISDNDariNo = IIf(IsDBNull(ds.Item("from_MSISDN")), "", ds.Item("from_MSISDN"))
                 OldStrMSISDNKe = IIf(IsDBNull(ds.Item("to")), "", ds.Item("to"))
                 OldStrMSISDNKeNo = IIf(IsDBNull(ds.Item("to_MSISDN")), "", ds.Item("to_MSISDN"))
-                OldDTPTopUp = IIf(IsDBNull(ds.GetDateTime("dt_topup")), Now, ds.GetDateTime("dt_topup"))
+                OldDTPTopUp = IIf(IsDBNull(ds.Item("dt_topup")), Now, ds.Item("dt_topup"))
                 OldTupNoRef = IIf(IsDBNull(ds.Item("Refno1")), "", ds.Item("Refno1"))
                 OldJam = IIf(IsDBNull(ds.Item("hour_topup")), "", ds.Item("hour_topup"))
 
@@ -80,6 +80,7 @@ Partial Public Class FrmMasukSEV
                 ' Type 001 looks up the source in the supplier table and types 002/003 in the
                 ' branch table. In both, column 1 holds the code and column 0 holds the displayed
                 ' name.
+                CboDari.Text = ""
                 If strkodetipe = "001" Then
                     For d = 0 To DtSup.Rows.Count - 1
                         If OldstrDari = DtSup.Rows(d).Item(1) Then
@@ -186,7 +187,7 @@ Partial Public Class FrmMasukSEV
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 ds = myCommand.ExecuteReader
                 Do While ds.Read
-                    DecJlh = IIf(IsDBNull(ds.GetDecimal("jumlah")), 0, ds.GetDecimal("jumlah"))
+                    DecJlh = IIf(IsDBNull(ds.Item("jumlah")), 0, ds.Item("jumlah"))
                 Loop
                 ds.Close()
             End If
@@ -253,8 +254,8 @@ Partial Public Class FrmMasukSEV
                 ' the code does not have to be looked up again from the text.
                 OldstrDari = IIf(IsDBNull(ds.Item("cd_sup")), "", ds.Item("cd_sup"))
                 CboDari.Text = IIf(IsDBNull(ds.Item("name")), "", ds.Item("name"))
-                CEdtJlh.Value = IIf(IsDBNull(ds.GetDecimal("jumlah")), 0, ds.GetDecimal("jumlah"))
-                CEdtModal.Value = IIf(IsDBNull(ds.GetDecimal("price")), 0, ds.GetDecimal("price"))
+                CEdtJlh.Value = IIf(IsDBNull(ds.Item("jumlah")), 0, ds.Item("jumlah"))
+                CEdtModal.Value = IIf(IsDBNull(ds.Item("price")), 0, ds.Item("price"))
                 ' DecJlh and OldDecJlh both start at the remaining quantity, e.g. ordered 100 with
                 ' 30 delivered gives 70 for both.
                 DecJlh = CEdtJlh.Value
