@@ -115,6 +115,8 @@ Partial Public Class FrmMasukSEV
                 intNoTrans = loC.F_Generate(strgbra, strformcode)
                 If intNoTrans = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    Myconn.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
@@ -158,6 +160,13 @@ Partial Public Class FrmMasukSEV
                             mySQL = "`remarks`=@remarks"
                         Else
                             mySQL = mySQL & ",`remarks`=@remarks"
+                        End If
+                    End If
+                    If strkdDari <> OldstrDari Then
+                        If mySQL.Trim = "" Then
+                            mySQL = "`cd_from`=@cdfrom"
+                        Else
+                            mySQL = mySQL & ",`cd_from`=@cdfrom"
                         End If
                     End If
                     If strMSISDNDari <> OldStrMSISDNDari Then
