@@ -348,7 +348,7 @@ Partial Public Class FrmMasukSEV
             myRead = myCommand.ExecuteReader
             Do While myRead.Read()
                 ' Only the first matching row is used.
-                Fmodal = IIf(IsDBNull(myRead.Item("hrg_modal")) = True, "", myRead.Item("hrg_modal"))
+                Fmodal = IIf(IsDBNull(myRead.Item("hrg_modal")) = True, 0, myRead.Item("hrg_modal"))
                 Exit Do
             Loop
             myRead.Close()
