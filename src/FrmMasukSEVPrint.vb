@@ -302,6 +302,7 @@ Public Class FrmMasukSEVPrint
                 End If
 
                 ' Copying the number to the second box makes a single entry the default range.
+                ErrProv.SetError(TBoxNo1, "")
                 TBoxNo2.Text = TBoxNo1.Text
             End If
             TBoxNo2.Focus()
@@ -328,6 +329,7 @@ Exitsub:
                     TBoxNo2.Focus()
                     GoTo Exitsub
                 End If
+                ErrProv.SetError(TBoxNo2, "")
             End If
             BtnPreview.Focus()
         End If
@@ -464,7 +466,7 @@ Exitsub:
                 strto = IIf(IsDBNull(myReader("to")), "", myReader("to"))
                 strto_ms = IIf(IsDBNull(myReader("to_MSISDN")), "", myReader("to_MSISDN"))
                 strhour_topup = IIf(IsDBNull(myReader("hour_topup")), "", myReader("hour_topup"))
-                myHarga = IIf(IsDBNull(myReader.GetDecimal("qty")), 0, myReader.GetDecimal("qty"))
+                myHarga = IIf(IsDBNull(myReader("qty")), 0, myReader("qty"))
                 strrefno1 = IIf(IsDBNull(myReader("Refno1")), "", myReader("Refno1"))
 
                 ' Source code 1 is TLD and 2 is SDe; 3 (RS) is a valid destination only. Any other
