@@ -106,15 +106,14 @@ Public Class FrmNoSeri
     Private Sub Btn3_Click(sender As System.Object, e As System.EventArgs) Handles Btn3.Click
         Dim i As Integer  'untuk simpan isi box2 ke DtSerial
 
-        ' With LBox2 empty, the marks stay as PCheckSeri loaded them (all N), so no stored serial
-        ' is deleted.
-        If LBox2.Items.Count > 0 Then
+        ' Every row starts as dropped. The loop below re-marks each serial still in LBox2 as
+        ' kept, so only serials moved out of LBox2 stay Y. With LBox2 empty, every stored serial
+        ' stays Y and is deleted.
+        For i = 0 To DtSerial.Rows.Count - 1
+            DtSerial.Rows(i).Item(4) = "Y"
+        Next
 
-            ' Every row starts as dropped. The loop below re-marks each serial still in LBox2 as
-            ' kept, so only serials moved out of LBox2 stay Y.
-            For i = 0 To DtSerial.Rows.Count - 1
-                DtSerial.Rows(i).Item(4) = "Y"
-            Next
+        If LBox2.Items.Count > 0 Then
 
             'kalau tambahan no. sn
             Dim fDup As Boolean
@@ -122,7 +121,7 @@ Public Class FrmNoSeri
 
             For i = 0 To LBox2.Items.Count - 1
                 fDup = False
-                Dim dr As DataRow() = DtSerial.Select("sn='" & LBox2.Items(i).ToString.Trim & "'", "sn")
+                Dim dr As DataRow() = DtSerial.Select("sn='" & LBox2.Items(i).ToString.Trim.Replace("'", "''") & "'", "sn")
                 For Each r As DataRow In dr
                     fDup = True
                     r(4) = "N"
@@ -246,8 +245,8 @@ Public Class FrmNoSeri
                         If strDeleteHdb.Text <> "" Then
                             Try
                                 ' Each batch opens and closes the connection itself. An error in
-                                ' the DELETE is caught here without a message, while the flag
-                                ' update below reports its own error.
+                                ' the DELETE is reported here, and the flag update below reports
+                                ' its own error.
                                 dsShpHdb.Open()
 
                                 'delete serial number
@@ -264,7 +263,7 @@ Public Class FrmNoSeri
                                 If strformcode = "INV" And (strtipe = "006" Or strtipe = "007" Or strtipe = "008" Or _
                                                     strtipe = "009" Or strtipe = "010" Or strtipe = "011" Or strtipe = "013") Then
                                     'update stock 
-                                    strDeleteHdb1.AppendText("UPDATE `trdserfa` SET flag='N' WHERE `branch`=@branch AND `form_code`=@oformcode AND `trno`=@noref AND `location`=@loc AND `product`=@prod AND `colli`=@col AND (" & strDeleteHdb.Text & ")")
+                                    strDeleteHdb1.AppendText("UPDATE `trdserfa` SET flag='N' WHERE `branch`=@branch AND `form_code`=@oformcode AND `trno`=@noref AND `location`=@oloc AND `product`=@oprod AND `colli`=@ocol AND (" & strDeleteHdb.Text & ")")
 
                                     If strtipe = "006" Then
                                         ' Type 006 leaves reference rows of type 002 untouched.
@@ -287,7 +286,7 @@ Public Class FrmNoSeri
 
 
                             Catch ex As Exception
-
+                                MessageBox.Show("Error Code " + ex.Message)
                             End Try
                             dsShpHdb.Close()
                             strDeleteHdb.Text = ""
@@ -309,7 +308,7 @@ Public Class FrmNoSeri
                                 If strformcode = "INV" And (strtipe = "006" Or strtipe = "007" Or strtipe = "008" Or _
                                                     strtipe = "009" Or strtipe = "010" Or strtipe = "011" Or strtipe = "013") And Not strInsHdb2.Text = "" Then
                                     'update stock 
-                                    strInsHdb3.AppendText("UPDATE `trdserfa` SET flag='Y' WHERE `branch`=@branch AND `form_code`=@oformcode AND `trno`=@noref AND `location`=@loc AND `product`=@prod AND `colli`=@col AND (" & strInsHdb2.Text & ")")
+                                    strInsHdb3.AppendText("UPDATE `trdserfa` SET flag='Y' WHERE `branch`=@branch AND `form_code`=@oformcode AND `trno`=@noref AND `location`=@oloc AND `product`=@oprod AND `colli`=@ocol AND (" & strInsHdb2.Text & ")")
 
                                     If strtipe = "006" Then
                                         strInsHdb3.AppendText(" AND type<>'002' ")
@@ -328,7 +327,7 @@ Public Class FrmNoSeri
 
 
                             Catch ex As Exception
-
+                                MessageBox.Show("Error Code " + ex.Message)
                             End Try
                             dsShpHdb.Close()
                             strInsHdb1.Text = ""
@@ -362,7 +361,7 @@ Public Class FrmNoSeri
                             If strformcode = "INV" And (strtipe = "006" Or strtipe = "007" Or strtipe = "008" Or _
                                                    strtipe = "009" Or strtipe = "010" Or strtipe = "011" Or strtipe = "013") Then
                                 'update stock 
-                                strDeleteHdb2.AppendText("UPDATE `trdserfa` SET flag='N' WHERE `branch`=@branch AND `form_code`=@oformcode AND `trno`=@noref AND `location`=@loc AND `product`=@prod AND `colli`=@col AND (" & strDeleteHdb.Text & ")")
+                                strDeleteHdb2.AppendText("UPDATE `trdserfa` SET flag='N' WHERE `branch`=@branch AND `form_code`=@oformcode AND `trno`=@noref AND `location`=@oloc AND `product`=@oprod AND `colli`=@ocol AND (" & strDeleteHdb.Text & ")")
 
                                 If strtipe = "006" Then
                                     strDeleteHdb2.AppendText(" AND type<>'002' ")
@@ -382,7 +381,7 @@ Public Class FrmNoSeri
 
 
                         Catch ex As Exception
-
+                            MessageBox.Show("Error Code " + ex.Message)
                         End Try
                         dsShpHdb.Close()
 
@@ -403,7 +402,7 @@ Public Class FrmNoSeri
                             If strformcode = "INV" And (strtipe = "006" Or strtipe = "007" Or strtipe = "008" Or _
                                                    strtipe = "009" Or strtipe = "010" Or strtipe = "011" Or strtipe = "013") And Not strInsHdb2.Text = "" Then
                                 'update stock 
-                                strInsHdb4.AppendText("UPDATE `trdserfa` SET flag='Y' WHERE `branch`=@branch AND `form_code`=@oformcode AND `trno`=@noref AND `location`=@loc AND `product`=@prod AND `colli`=@col AND (" & strInsHdb2.Text & ")")
+                                strInsHdb4.AppendText("UPDATE `trdserfa` SET flag='Y' WHERE `branch`=@branch AND `form_code`=@oformcode AND `trno`=@noref AND `location`=@oloc AND `product`=@oprod AND `colli`=@ocol AND (" & strInsHdb2.Text & ")")
 
                                 If strtipe = "006" Then
                                     strInsHdb4.AppendText(" AND type<>'002' ")
@@ -423,7 +422,7 @@ Public Class FrmNoSeri
 
 
                         Catch ex As Exception
-
+                            MessageBox.Show("Error Code " + ex.Message)
                         End Try
                         dsShpHdb.Close()
                     End If
@@ -461,6 +460,9 @@ Public Class FrmNoSeri
         cmd.Parameters.AddWithValue("@po", If(strpo, ""))
         cmd.Parameters.AddWithValue("@oformcode", If(stroformcode, ""))
         cmd.Parameters.AddWithValue("@noref", CStr(intnoref))
+        cmd.Parameters.AddWithValue("@oloc", If(stroloc, ""))
+        cmd.Parameters.AddWithValue("@oprod", If(stroprod, ""))
+        cmd.Parameters.AddWithValue("@ocol", If(strocol, ""))
     End Sub
 
     ''' <summary>
@@ -494,7 +496,7 @@ Public Class FrmNoSeri
 
         End If
 
-        ' Any failure while reading ends the load silently, keeping whatever was listed so far.
+        ' Any failure while reading ends the load with a message, keeping whatever was listed so far.
         Try
             dsShp.Open()
 
@@ -537,7 +539,7 @@ Public Class FrmNoSeri
 
                     Dim fDup As Boolean
                     fDup = False
-                    Dim dr As DataRow() = Dtsn.Select("sn='" & sn.Trim & "'", "sn")
+                    Dim dr As DataRow() = Dtsn.Select("sn='" & sn.Trim.Replace("'", "''") & "'", "sn")
                     For Each r As DataRow In dr
                         fDup = True
                         Exit For
@@ -573,7 +575,7 @@ Public Class FrmNoSeri
                     Dim fDup As Boolean
                     fDup = False
 
-                    Dim dr As DataRow() = Dtsn.Select("sn='" & sn.Trim & "'", "sn")
+                    Dim dr As DataRow() = Dtsn.Select("sn='" & sn.Trim.Replace("'", "''") & "'", "sn")
                     For Each r As DataRow In dr
                         fDup = True
                         Exit For
@@ -644,7 +646,7 @@ Public Class FrmNoSeri
 
                         ' A stored serial that is also available is taken off LBox1 and out of
                         ' Dtsn, so no serial shows in both lists.
-                        Dim dr As DataRow() = Dtsn.Select("sn='" & row(3).ToString.Trim & "'", "sn")
+                        Dim dr As DataRow() = Dtsn.Select("sn='" & row(3).ToString.Trim.Replace("'", "''") & "'", "sn")
                         For Each r As DataRow In dr
                             LBox1.Items.Remove(row(3).ToString.Trim)
                             r.Delete()
@@ -669,7 +671,7 @@ Public Class FrmNoSeri
             LBox2.Sorted = True
 
         Catch ex As Exception
-
+            MessageBox.Show("Error Code " + ex.Message)
         End Try
         dsShp.Close()
 
@@ -734,7 +736,7 @@ Public Class FrmNoSeri
                 ' numeric check. A token with a dash is a range, and only its first two parts
                 ' count, so 1-2-3 is read as 1-2.
                 If strtp.Length = 1 Then   '1 sn
-                    Dim dr As DataRow() = Dtsn.Select("sn='" & strtp(0).Trim & "'", "sn")
+                    Dim dr As DataRow() = Dtsn.Select("sn='" & strtp(0).Trim.Replace("'", "''") & "'", "sn")
                     For Each r As DataRow In dr
                         fdup = True
                         Exit For
@@ -1235,7 +1237,7 @@ Public Class FrmNoSeri
                         Iname = LBox2.Items(i).ToString.Trim
 
                         fdup = False
-                        Dim dr As DataRow() = Dtsn.Select("sn='" & Iname.Trim & "'", "sn")
+                        Dim dr As DataRow() = Dtsn.Select("sn='" & Iname.Trim.Replace("'", "''") & "'", "sn")
                         For Each r As DataRow In dr
                             fdup = True
                             Exit For
@@ -1379,7 +1381,7 @@ Public Class FrmNoSeri
                         Iname = LBox1.Items(i).ToString.Trim
 
                         fdup = False
-                        Dim dr As DataRow() = Dtsn.Select("sn='" & Iname.Trim & "'", "sn")
+                        Dim dr As DataRow() = Dtsn.Select("sn='" & Iname.Trim.Replace("'", "''") & "'", "sn")
                         For Each r As DataRow In dr
                             fdup = True
                             Exit For
