@@ -331,17 +331,17 @@ Partial Public Class FrmPJEvaluasiPrint
     End Sub
 
     Private Sub CboBra_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CboBra.KeyUp
-        ' KeyUp fires for every key, not just Enter, so releasing any key moves focus to the next
+        ' KeyUp fires for every key, not just Enter, so only releasing Enter moves focus to the next
         ' field.
-        DTPTgl1.Focus()
+        If e.KeyCode = System.Windows.Forms.Keys.Enter Then DTPTgl1.Focus()
     End Sub
 
     Private Sub DTPTgl1_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DTPTgl1.KeyUp
-        DTPTgl2.Focus()
+        If e.KeyCode = System.Windows.Forms.Keys.Enter Then DTPTgl2.Focus()
     End Sub
 
     Private Sub DTPTgl2_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DTPTgl2.KeyUp
-        BtnPreview.Focus()
+        If e.KeyCode = System.Windows.Forms.Keys.Enter Then BtnPreview.Focus()
     End Sub
 
     Private Sub Btnexit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btnexit.Click
