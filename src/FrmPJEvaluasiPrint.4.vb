@@ -127,8 +127,18 @@ Partial Public Class FrmPJEvaluasiPrint
             myCommand = New MySqlCommand(mySQL, cn)
             myCommand.Parameters.AddWithValue("@branch", strbranchcode)
             MyReader = myCommand.ExecuteReader()
-            ' These maximums are assigned only when a row is returned. With several rows, the last
+            ' These maximums are cleared first so a branch with no master_setup row yields zeros
+            ' rather than the ones from the branch chosen before. With several rows, the last
             ' one wins.
+            DecDs1 = 0
+            DecNs1 = 0
+            DecDm1 = 0
+            DecNm1 = 0
+            DecVf1 = 0
+            DecNv1 = 0
+            DecSp1 = 0
+            DecNsp1 = 0
+            DecHdr1 = 0
             While MyReader.Read()
                 DecDs1 = IIf(IsDBNull(MyReader("Max_bobot_DE")) = True, 0, MyReader("Max_bobot_DE"))
                 DecNs1 = IIf(IsDBNull(MyReader("Max_bobot_NE")) = True, 0, MyReader("Max_bobot_NE"))
