@@ -72,18 +72,20 @@ Partial Public Class FrmPJEvaluasiPrint
                 _type_sales = IIf(IsDBNull(Dr("type_sales")), "", Dr("type_sales"))
                 _sales = IIf(IsDBNull(Dr("cd_sales")), "", Dr("cd_sales"))
                 _Nbarang = IIf(IsDBNull(Dr("product")), "", Dr("product"))
-                _nilai = IIf(IsDBNull(Dr.GetDecimal("jlh")), 0, Dr.GetDecimal("jlh"))
+                _nilai = IIf(IsDBNull(Dr("jlh")), 0, Dr("jlh"))
                 _kategori = IIf(IsDBNull(Dr("category")), 0, Dr("category"))
                 '*********
                 _Nama = ""
                 _Nsales = ""
+                _Ref = ""
+                _dates = Nothing
 
                 ' Type 1 codes resolve through DtBra to the column 0 key with ref OWN OUTLET.
                 ' Type 4 codes resolve through DtSales to the column 0 key, ref from column 2,
                 ' name from column 3 and date from column 22. Only the first match is used.
-                ' With no match, _sales keeps the raw cd_sales code. In the main-database
-                ' blocks _Ref and _dates are not reset per reader row, so a type 1 row or an
-                ' unmatched code keeps the values set by an earlier row.
+                ' With no match, _sales keeps the raw cd_sales code. _Ref and _dates are
+                ' reset per reader row, so a type 1 row gets no date and an unmatched code
+                ' gets an empty ref and no date.
                 Select Case _type_sales
                     Case Is = "1"
                         For Each DRow As DataRow In DtBra.Rows
@@ -167,10 +169,12 @@ Partial Public Class FrmPJEvaluasiPrint
 
                 _type_sales = IIf(IsDBNull(Dr("type_sales")), "", Dr("type_sales"))
                 _sales = IIf(IsDBNull(Dr("cd_sales")), "", Dr("cd_sales"))
-                _nilai = IIf(IsDBNull(Dr.GetDecimal("jlh")), 0, Dr.GetDecimal("jlh"))
+                _nilai = IIf(IsDBNull(Dr("jlh")), 0, Dr("jlh"))
                 '*********
                 _Nama = ""
                 _Nsales = ""
+                _Ref = ""
+                _dates = Nothing
 
                 Select Case _type_sales
                     Case Is = "1"
@@ -234,10 +238,12 @@ Partial Public Class FrmPJEvaluasiPrint
 
                 _type_sales = IIf(IsDBNull(Dr("type_sales")), "", Dr("type_sales"))
                 _sales = IIf(IsDBNull(Dr("cd_sales")), "", Dr("cd_sales"))
-                _nilai = IIf(IsDBNull(Dr.GetDecimal("jlh")), 0, Dr.GetDecimal("jlh"))
+                _nilai = IIf(IsDBNull(Dr("jlh")), 0, Dr("jlh"))
                 '*********
                 _Nama = ""
                 _Nsales = ""
+                _Ref = ""
+                _dates = Nothing
 
                 Select Case _type_sales
                     Case Is = "1"
@@ -566,7 +572,7 @@ Partial Public Class FrmPJEvaluasiPrint
         '*************
         ConA = F_con(StrBCSvr, StrBCUser, StrBCPass, StrBCDb)
 
-        ' An error anywhere in the second database is caught with no message, so scoring uses
+        ' An error anywhere in the second database is caught and shown, and scoring still uses
         ' whatever was added before the failure.
         Try
             ConA.Open()
@@ -588,15 +594,16 @@ Partial Public Class FrmPJEvaluasiPrint
             Dr = Cm.ExecuteReader
             While Dr.Read
 
-                ' _Ref is reset here, so an unmatched code in the second database gets an
-                ' empty ref rather than an earlier row's; _dates is still carried over.
+                ' _Ref and _dates are reset here, so an unmatched code in the second database
+                ' gets an empty ref and no date rather than an earlier row's.
                 _type_sales = IIf(IsDBNull(Dr("type_sales")), "", Dr("type_sales"))
                 _sales = IIf(IsDBNull(Dr("cd_sales")), "", Dr("cd_sales"))
-                _nilai = IIf(IsDBNull(Dr.GetDecimal("jlh")), 0, Dr.GetDecimal("jlh"))
+                _nilai = IIf(IsDBNull(Dr("jlh")), 0, Dr("jlh"))
                 '*********
                 _Nama = ""
                 _Nsales = ""
                 _Ref = ""
+                _dates = Nothing
 
                 Select Case _type_sales
                     Case Is = "1"
@@ -692,7 +699,7 @@ Partial Public Class FrmPJEvaluasiPrint
             Dr.Close()
             '************
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         ConA.Close()
 
