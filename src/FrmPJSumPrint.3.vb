@@ -383,7 +383,7 @@ Partial Public Class FrmPJSumPrint
 
             mySQL = "SELECT `name`,`product` FROM  `master_product_tree` where `branch`=@bra and `group`=0 order by `name`,`line`"
             myCommand = New MySqlCommand(mySQL, con)
-            myCommand.Parameters.AddWithValue("@bra", strgbra)
+            myCommand.Parameters.AddWithValue("@bra", strbraxx)
             Dim myReader As MySqlDataReader = myCommand.ExecuteReader
             Dim Ittl As Integer = 0
             Dim Ncat As String = ""
@@ -463,7 +463,7 @@ Partial Public Class FrmPJSumPrint
             Dim rijnkSEV As New RichTextBox
             mySQL = "SELECT `product` FROM  `master_product_tree` where `branch`=@bra and `group`=1 order by `line`"
             myCommand = New MySqlCommand(mySQL, con)
-            myCommand.Parameters.AddWithValue("@bra", strgbra)
+            myCommand.Parameters.AddWithValue("@bra", strbraxx)
             myReader = myCommand.ExecuteReader
             While myReader.Read
                 rijnkSEV.AppendText(IIf(IsDBNull(myReader.Item("product")), "", myReader.Item("product")) & ";")
@@ -550,6 +550,7 @@ Partial Public Class FrmPJSumPrint
                 End If
 
             End If
+            rijnkSEV.Dispose()
         Catch ex As Exception
             MessageBox.Show("Error Code " + ex.Message)
         End Try
