@@ -150,11 +150,11 @@ Partial Public Class FrmPJSumPrint
                 ' number from both months lands in the same column.
                 tgl = myData.GetDateTime("trdate")
                 NamaBrg = IIf(IsDBNull(myData("product")) = True, "", myData("product"))
-                Qty = IIf(IsDBNull(myData.GetDecimal("qty")) = True, 0, myData.GetDecimal("qty"))
-                DiscP = IIf(IsDBNull(myData.GetDecimal("disc")) = True, 0, myData.GetDecimal("disc"))
-                disca = IIf(IsDBNull(myData.GetDecimal("disca")) = True, 0, myData.GetDecimal("disca"))
-                price = IIf(IsDBNull(myData.GetDecimal("price")) = True, 0, myData.GetDecimal("price"))
-                modal = IIf(IsDBNull(myData.GetDecimal("harga_modal")) = True, 0, myData.GetDecimal("harga_modal"))
+                Qty = IIf(IsDBNull(myData("qty")) = True, 0, myData("qty"))
+                DiscP = IIf(IsDBNull(myData("disc")) = True, 0, myData("disc"))
+                disca = IIf(IsDBNull(myData("disca")) = True, 0, myData("disca"))
+                price = IIf(IsDBNull(myData("price")) = True, 0, myData("price"))
+                modal = IIf(IsDBNull(myData("harga_modal")) = True, 0, myData("harga_modal"))
                 kategory = IIf(IsDBNull(myData("categori")) = True, "", myData("categori"))
                 Tipe = IIf(IsDBNull(myData("tipe")) = True, "", myData("tipe"))
                 ' Net line value: (Qty * price) - disca, then the header percentage discount, then
@@ -228,7 +228,7 @@ Partial Public Class FrmPJSumPrint
                         " AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) "
                 StrSQL = StrSQL & " union select a.`trdate`,a.`jenis`,a.`produk`,a.`produk1`,a.`rp`,b.tipe,b.categori" & _
                         " from trhsinefb a,master_product b where a.`produk1`=b.`produk` and a.`jns_cus`='1' AND a.tipe<>'1' AND a.`branch`=@branch " & _
-                        " AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) order by `trdate`,`trno`"
+                        " AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) order by `trdate`"
             End If
             If RbtnJenis2.Checked = True Then
                 StrSQL = "select a.`trdate`,a.`jenis`,a.`produk`,a.`produk1`,a.`rp`,b.tipe,b.categori" & _
@@ -243,7 +243,7 @@ Partial Public Class FrmPJSumPrint
                 ' without the join, with blank tipe and categori.
                 StrSQL = StrSQL & " union select a.`trdate`,a.`jenis`,a.`produk`,a.`produk1`,a.`rp`,'' as tipe,'' as categori" & _
                         " from trhsinefb a where a.`produk1`='' and a.`jns_cus`='2' AND a.`branch`=@branch " & _
-                        " AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) order by `trdate`,`trno`"
+                        " AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) order by `trdate`"
             End If
             MysqlComm = New MySql.Data.MySqlClient.MySqlCommand(StrSQL, Cn)
             MysqlComm.Parameters.AddWithValue("@branch", strbranch)
