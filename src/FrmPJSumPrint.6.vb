@@ -91,11 +91,11 @@ Partial Public Class FrmPJSumPrint
                 strtype = IIf(IsDBNull(Rd.Item("type")), "", Rd.Item("type"))
                 str_product = IIf(IsDBNull(Rd.Item("product")), "", Rd.Item("product"))
                 strIdprd = str_product
-                qty = IIf(IsDBNull(Rd.GetDecimal("qty")), 0, Rd.GetDecimal("qty"))
-                disc = IIf(IsDBNull(Rd.GetDecimal("disc")), 0, Rd.GetDecimal("disc"))
-                disca = IIf(IsDBNull(Rd.GetDecimal("disca")), 0, Rd.GetDecimal("disca"))
-                price = IIf(IsDBNull(Rd.GetDecimal("price")), 0, Rd.GetDecimal("price"))
-                haga_modal = IIf(IsDBNull(Rd.GetDecimal("harga_modal")), 0, Rd.GetDecimal("harga_modal"))
+                qty = If(IsDBNull(Rd.Item("qty")), 0D, Rd.GetDecimal("qty"))
+                disc = If(IsDBNull(Rd.Item("disc")), 0D, Rd.GetDecimal("disc"))
+                disca = If(IsDBNull(Rd.Item("disca")), 0D, Rd.GetDecimal("disca"))
+                price = If(IsDBNull(Rd.Item("price")), 0D, Rd.GetDecimal("price"))
+                haga_modal = If(IsDBNull(Rd.Item("harga_modal")), 0D, Rd.GetDecimal("harga_modal"))
                 ' For type 014 lines, a line with zero qty but a price counts the price once, as a
                 ' whole line amount.
                 If strtype = "014" Then
@@ -103,6 +103,8 @@ Partial Public Class FrmPJSumPrint
                         Pricex = (qty * price) - disca
                     ElseIf price <> 0 Then
                         Pricex = price - disca
+                    Else
+                        Pricex = 0
                     End If
                 Else
                     Pricex = (qty * price) - disca
@@ -168,7 +170,7 @@ Partial Public Class FrmPJSumPrint
                 doplus = False
                 Dim DRsS() As DataRow
                 Dim SearchT As String
-                SearchT = "product='" & str_product.Trim & "'"
+                SearchT = "product='" & str_product.Trim.Replace("'", "''") & "'"
                 ' Only one summary row per product key is expected. The first match is added to
                 ' and the loop exits, and a new row is created only when nothing matched.
                 DRsS = DSLapPenjualan1.Tables("DtSumJualN").Select(SearchT, "product")
