@@ -85,17 +85,17 @@ Partial Public Class FrmPJSumPrint
                 type = IIf(IsDBNull(Reader.Item("type")), "", Reader.Item("type"))
                 Product1 = IIf(IsDBNull(Reader.Item("product")), "", Reader.Item("product"))
                 Product = Product1
-                qty = IIf(IsDBNull(Reader.GetDecimal("qty")), 0, Reader.GetDecimal("qty"))
-                diskon = IIf(IsDBNull(Reader.GetDecimal("disc")), 0, Reader.GetDecimal("disc"))
-                disca = IIf(IsDBNull(Reader.GetDecimal("disca")), 0, Reader.GetDecimal("disca"))
-                hrg = IIf(IsDBNull(Reader.GetDecimal("price")), 0, Reader.GetDecimal("price"))
-                hrg_modal = IIf(IsDBNull(Reader.GetDecimal("harga_modal")), 0, Reader.GetDecimal("harga_modal"))
+                qty = IIf(IsDBNull(Reader.Item("qty")), 0, Reader.Item("qty"))
+                diskon = IIf(IsDBNull(Reader.Item("disc")), 0, Reader.Item("disc"))
+                disca = IIf(IsDBNull(Reader.Item("disca")), 0, Reader.Item("disca"))
+                hrg = IIf(IsDBNull(Reader.Item("price")), 0, Reader.Item("price"))
+                hrg_modal = IIf(IsDBNull(Reader.Item("harga_modal")), 0, Reader.Item("harga_modal"))
                 ' For type 014 with a zero qty, the price is taken as the whole line amount
                 ' instead of being multiplied.
                 If type = "014" Then
                     If qty <> 0 And hrg <> 0 Then
                         total = (qty * hrg) - disca
-                    ElseIf hrg <> 0 Then
+                    Else
                         total = hrg - disca
                     End If
                 Else
@@ -221,10 +221,10 @@ Partial Public Class FrmPJSumPrint
                 ' from_MSISDN is used only to look up the cost.
                 Product1 = "S E V"
                 Product = Product1
-                qty = IIf(IsDBNull(Reader.GetDecimal("qty")), 0, Reader.GetDecimal("qty"))
-                diskon = IIf(IsDBNull(Reader.GetDecimal("disc")), 0, Reader.GetDecimal("disc"))
+                qty = IIf(IsDBNull(Reader.Item("qty")), 0, Reader.Item("qty"))
+                diskon = IIf(IsDBNull(Reader.Item("disc")), 0, Reader.Item("disc"))
                 ' bayar is already the line amount, so qty is not multiplied into the sale here.
-                total = IIf(IsDBNull(Reader.GetDecimal("bayar")), 0, Reader.GetDecimal("bayar"))
+                total = IIf(IsDBNull(Reader.Item("bayar")), 0, Reader.Item("bayar"))
                 If diskon > 0 Then
                     total = total - ((diskon / 100) * total)
 
@@ -234,7 +234,7 @@ Partial Public Class FrmPJSumPrint
 
 
                 'Cari Harga Modal yang terdekat
-                harga_modal = IIf(IsDBNull(Reader.GetDecimal("harga_modal")), 0, Reader.GetDecimal("harga_modal"))
+                harga_modal = IIf(IsDBNull(Reader.Item("harga_modal")), 0, Reader.Item("harga_modal"))
                 'cari Berdasarkan Master Product
                 If tgl.ToString("yyyy") < "2013" Then
 
@@ -316,15 +316,15 @@ Partial Public Class FrmPJSumPrint
                 type = IIf(IsDBNull(Reader.Item("type")), "", Reader.Item("type"))
                 Product1 = IIf(IsDBNull(Reader.Item("product")), "", Reader.Item("product"))
                 Product = Product1
-                qty = IIf(IsDBNull(Reader.GetDecimal("qty")), 0, Reader.GetDecimal("qty"))
-                diskon = IIf(IsDBNull(Reader.GetDecimal("disc")), 0, Reader.GetDecimal("disc"))
-                disca = IIf(IsDBNull(Reader.GetDecimal("disca")), 0, Reader.GetDecimal("disca"))
-                hrg = IIf(IsDBNull(Reader.GetDecimal("price")), 0, Reader.GetDecimal("price"))
-                hrg_modal = IIf(IsDBNull(Reader.GetDecimal("harga_modal")), 0, Reader.GetDecimal("harga_modal"))
+                qty = IIf(IsDBNull(Reader.Item("qty")), 0, Reader.Item("qty"))
+                diskon = IIf(IsDBNull(Reader.Item("disc")), 0, Reader.Item("disc"))
+                disca = IIf(IsDBNull(Reader.Item("disca")), 0, Reader.Item("disca"))
+                hrg = IIf(IsDBNull(Reader.Item("price")), 0, Reader.Item("price"))
+                hrg_modal = IIf(IsDBNull(Reader.Item("harga_modal")), 0, Reader.Item("harga_modal"))
                 If type = "014" Then
                     If qty <> 0 And hrg <> 0 Then
                         total = (qty * hrg) - disca
-                    ElseIf hrg <> 0 Then
+                    Else
                         total = hrg - disca
                     End If
                 Else
