@@ -57,14 +57,15 @@ Partial Public Class FrmPJSumPrint
                     Dim product As String = IIf(IsDBNull(DR("product")) = True, "", DR("product"))
                     ' A NULL cost becomes 0 and the row is still added.
                     hrg_modal = IIf(IsDBNull(DR("hrg_modal")) = True, 0, DR("hrg_modal"))
-                    ' A NULL date makes GetDateTime throw, which ends all loading through the
-                    ' outer Catch.
-                    Dim dateprd As Date = DR.GetDateTime("date")
+                    ' A NULL or unreadable date leaves the date text empty, and the row is still
+                    ' added.
+                    Dim dateprd As Date
 
                     Dim myDate As String = ""
                     Try
                         ' Dates are stored as fixed-width yyyyMMdd text, so comparing the strings
                         ' gives the same order as comparing the dates.
+                        dateprd = DR.GetDateTime("date")
                         myDate = dateprd.ToString("yyyyMMdd")
                     Catch ex As Exception
                     End Try
