@@ -60,6 +60,7 @@ Partial Public Class FrmPO
                 ' grid here.
                 form.strtransaksi = "pof"
                 form.ShowDialog()
+                form.Dispose()
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
@@ -191,6 +192,7 @@ Partial Public Class FrmPO
                     Next
                 End If
                 form.ShowDialog()
+                form.Dispose()
 
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
@@ -264,6 +266,7 @@ Partial Public Class FrmPO
                     Next
                 End If
                 form.ShowDialog()
+                form.Dispose()
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
