@@ -31,12 +31,14 @@ Partial Public Class FrmPO
         ' edit and delete alike.
         If NorneMexX.F_Period(DTPTgl.Value) <> "O" Then
             MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         ' Only a user with none of the three rights is stopped here. The right for the specific
         ' action is not checked at this point.
         If intCreate = 0 And intEdit = 0 And intDelete = 0 Then
             MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
@@ -55,6 +57,7 @@ Partial Public Class FrmPO
             If BooPOSEdit = True Then
                 BooPOSEdit = False
             Else
+                Me.Cursor = Cursors.Default
                 Exit Sub
 
             End If
@@ -81,7 +84,7 @@ Partial Public Class FrmPO
                 If korek = True Then MessageBox.Show("Tidak ada data Produk yang dipesan") : blferror = True
             End If
         End If
-        If blferror = True Then Exit Sub
+        If blferror = True Then Me.Cursor = Cursors.Default : Exit Sub
         '----->>> proses simpan
         Dim prod As String
         Dim decqty, decutuh, dechrg, decS_A As Decimal
@@ -117,6 +120,7 @@ Partial Public Class FrmPO
         For Each myRow In DtCab.Rows
             If myRow(0).ToString.Trim = CboAlm.Text.Trim Then stralm_kode = myRow(1) : Exit For
         Next
+        Dim trans As MySqlTransaction = Nothing
         Try
             mycn.Open()
 
@@ -124,23 +128,24 @@ Partial Public Class FrmPO
                 ' New orders take the next running number for this branch and form code. A result
                 ' of 0 means no number series is set up.
                 intnomor = NorneMexX.F_Generate(strgbra, strformcode)
-                If intnomor = 0 Then MessageBox.Show("Master Running Number belum dikonfiguransi") : Exit Sub
+                If intnomor = 0 Then MessageBox.Show("Master Running Number belum dikonfiguransi") : mycn.Close() : Me.Cursor = Cursors.Default : Exit Sub
             Else
                 ' Existing orders reuse the typed number. Non-numeric text throws here and is
                 ' reported by the Catch below.
                 intnomor = Integer.Parse(MTBoxNo.Text)
             End If
+            trans = mycn.BeginTransaction()
             mySQL = ""
             'UPDATE---------
             If strstat = "D" Then
                 ' Removes both the header and all detail lines for this branch and number.
                 mySQL = "DELETE FROM trhpofa WHERE `branch`=@branch AND `trno`=@trno" 'master
-                myCommand = New MySqlCommand(mySQL, mycn)
+                myCommand = New MySqlCommand(mySQL, mycn, trans)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 myCommand.Parameters.AddWithValue("@trno", intnomor)
                 myCommand.ExecuteNonQuery()
                 mySQL = "DELETE FROM trdpofa WHERE `branch`=@branch AND `trno`=@trno" 'detil
-                myCommand = New MySqlCommand(mySQL, mycn)
+                myCommand = New MySqlCommand(mySQL, mycn, trans)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 myCommand.Parameters.AddWithValue("@trno", intnomor)
                 myCommand.ExecuteNonQuery()
@@ -148,7 +153,7 @@ Partial Public Class FrmPO
                 mySQL = ""
                 ' One command gathers parameters while the SET clause is built. A parameter is
                 ' added only for a field that is also added to the SQL, so the two stay matched.
-                myCommand = New MySqlCommand("", mycn)
+                myCommand = New MySqlCommand("", mycn, trans)
                 If boobaru = True Then
                     mySQL = "INSERT INTO trhpofa(`user_edit`,`grpe`,`branch`,`trno`,`trdate`,`jenis_po`,`po_no`,`cd_sup`,`cd_addr`,`Remarks`,`dt_del`,`ppn_type`,`pay_type`,`pay_term`,`disc`,`disca`,`tagihan`)"
                     mySQL += " VALUES(@user_edit,@grpe,@branch,@trno,@trdate,@jenis_po,@po_no,@cd_sup,@cd_addr,@remarks,@dt_del,@ppn_type,@pay_type,@pay_term,@disc,@disca,@tagihan)"
@@ -259,7 +264,7 @@ Partial Public Class FrmPO
                     ' Rows without a product or with a quantity of zero or less are never written.
                     If prod.Trim <> "" And decqty > 0 Then
                         mySQL = ""
-                        myCommand = New MySqlCommand("", mycn)
+                        myCommand = New MySqlCommand("", mycn, trans)
                         ' Cell 8 = 1 marks a line that is not yet in the database, so it is
                         ' inserted. Cell 9 = 1 marks an existing line that was changed. Rows with
                         ' neither flag are left untouched.
@@ -305,6 +310,7 @@ Partial Public Class FrmPO
 
 
             End If
+            trans.Commit()
             strpesan = ""
             If strstat = "D" Then
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intnomor & " telah dihapus ")
@@ -315,14 +321,16 @@ Partial Public Class FrmPO
 
         Catch ex As Exception
             ' Any database or conversion error in the save ends up here. Statements already
-            ' executed before the error are not rolled back.
+            ' executed before the error are rolled back.
+            PRollback(trans)
+            blferror = True
             MessageBox.Show("Error code: " & ex.Message.ToString)
         End Try
         ' Runs after both success and a caught error.
         mycn.Close()
         Me.Cursor = Cursors.Default
-        ' The form is cleared after an error as well, so the entered data is not kept for a retry.
-        PClear()
+        ' The form is cleared only after a successful save, so the entered data is kept for a retry.
+        If blferror = False Then PClear()
 
     End Sub
 
@@ -422,7 +430,7 @@ Partial Public Class FrmPO
      ''' Cash and advance payment ("bayar dimuka") force the pay term to 0 and lock the field.
      ''' "hutang (a/p)" unlocks it. The text is compared in lowercase.
      ''' </summary>
-     Private Sub CBoJenis_TabIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBoJenis.TabIndexChanged
+     Private Sub CBoJenis_TabIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBoJenis.SelectedIndexChanged
          If CBoJenis.Text <> OldstrJenis Then
              Select Case CBoJenis.Text.ToLower
                  Case "bayar dimuka"
