@@ -258,6 +258,7 @@ Partial Public Class FrmPO
                 ' the menu simply opens without a lookup.
                 If GrdPO.ActiveCell.Column.Index = 1 Then
                     GrdPO.ActiveCell.Value = FBrw("produk", GrdPO.ActiveCell.Text)
+                    GrdPO.ActiveRow.Cells(10).Value = NorneMexMod.mybrw2
                 End If
             Catch ex As Exception
             End Try
