@@ -240,8 +240,8 @@ Partial Public Class FrmPO
                 ' in between therefore leaves delete disabled.
                 OldStrdst = "006"
                 OldStrNo = strtrno
-                OldDTPTgl = IIf(IsDBNull(myreader.GetDateTime("trdate")) = True, Now(), myreader.GetDateTime("trdate"))
-                OldDTPDel = IIf(IsDBNull(myreader.GetDateTime("dt_del")) = True, Now(), myreader.GetDateTime("dt_del"))
+                OldDTPTgl = If(IsDBNull(myreader.Item("trdate")) = True, Now(), myreader.GetDateTime("trdate"))
+                OldDTPDel = If(IsDBNull(myreader.Item("dt_del")) = True, Now(), myreader.GetDateTime("dt_del"))
                 OldstrPO = IIf(IsDBNull(myreader.Item("po_no")) = True, "", myreader.Item("po_no"))
                 OldstrSup = IIf(IsDBNull(myreader.Item("cd_sup")) = True, "", myreader.Item("cd_sup"))
                 OldstrAlm = IIf(IsDBNull(myreader.Item("cd_addr")) = True, "", myreader.Item("cd_addr"))
@@ -249,9 +249,9 @@ Partial Public Class FrmPO
                 OldStrJnsPO = IIf(IsDBNull(myreader.Item("jenis_po")) = True, "", myreader.Item("jenis_po"))
                 OldStrPPNTipe = IIf(IsDBNull(myreader.Item("ppn_type")) = True, "", myreader.Item("ppn_type"))
                 OldstrJenis = IIf(IsDBNull(myreader.Item("pay_type")) = True, "", myreader.Item("pay_type"))
-                Oldintlama = IIf(IsDBNull(myreader.GetInt16("pay_term")) = True, 0, myreader.GetInt16("pay_term"))
-                OldDecDis = IIf(IsDBNull(myreader.GetDecimal("disc")) = True, 0, myreader.GetDecimal("disc"))
-                OldDecDisA = IIf(IsDBNull(myreader.GetDecimal("disca")) = True, 0, myreader.GetDecimal("disca"))
+                Oldintlama = If(IsDBNull(myreader.Item("pay_term")) = True, 0, myreader.GetInt16("pay_term"))
+                OldDecDis = If(IsDBNull(myreader.Item("disc")) = True, 0, myreader.GetDecimal("disc"))
+                OldDecDisA = If(IsDBNull(myreader.Item("disca")) = True, 0, myreader.GetDecimal("disca"))
                 Select Case OldStrPPNTipe
                     Case "1"
                         RBtn1.Checked = True
@@ -324,11 +324,11 @@ Partial Public Class FrmPO
                     Dim strNama As String = ""
                     strkode = IIf(IsDBNull(myreader.Item("product")) = True, "", myreader.Item("product"))
                     strNama = IIf(IsDBNull(myreader.Item("desc")) = True, "", myreader.Item("desc"))
-                    Dim decqty As Decimal = IIf(IsDBNull(myreader.GetDecimal("qty")) = True, 0, myreader.GetDecimal("qty"))
-                    Dim decPrice As Decimal = IIf(IsDBNull(myreader.GetDecimal("price")) = True, 0, myreader.GetDecimal("price"))
-                    Dim decdis As Decimal = IIf(IsDBNull(myreader.GetDecimal("disc")) = True, 0, myreader.GetDecimal("disc"))
-                    Dim decdisr As Decimal = IIf(IsDBNull(myreader.GetDecimal("disca")) = True, 0, myreader.GetDecimal("disca"))
-                    Dim intline As Integer = IIf(IsDBNull(myreader.GetInt16("line")) = True, 0, myreader.GetInt16("line"))
+                    Dim decqty As Decimal = If(IsDBNull(myreader.Item("qty")) = True, 0, myreader.GetDecimal("qty"))
+                    Dim decPrice As Decimal = If(IsDBNull(myreader.Item("price")) = True, 0, myreader.GetDecimal("price"))
+                    Dim decdis As Decimal = If(IsDBNull(myreader.Item("disc")) = True, 0, myreader.GetDecimal("disc"))
+                    Dim decdisr As Decimal = If(IsDBNull(myreader.Item("disca")) = True, 0, myreader.GetDecimal("disca"))
+                    Dim intline As Integer = If(IsDBNull(myreader.Item("line")) = True, 0, myreader.GetInt16("line"))
                     urutan = urutan + 1
                     Dim rowdt1 As DataRow = DTPO.NewRow
                     ' Row numbers start at 1 in read order. They are not the stored line number,
