@@ -67,6 +67,7 @@ Public Class FrmPOPrint
                     TBoxPONo1.Focus()
                     Exit Sub
                 Else
+                    ErrProv.SetError(TBoxPONo1, "")
                     TBoxPONo2.Text = TBoxPONo1.Text
                 End If
             End If
@@ -93,6 +94,8 @@ Public Class FrmPOPrint
                     TBoxPONo2.Text = ""
                     TBoxPONo2.Focus()
                     Exit Sub
+                Else
+                    ErrProv.SetError(TBoxPONo2, "")
                 End If
             End If
             BtnPreview.Focus()
@@ -312,12 +315,12 @@ Public Class FrmPOPrint
                 sqlpaytype = IIf(IsDBNull(Dbcokpt1!pay_type), "", Dbcokpt1!pay_type)
                 sqlterm = IIf(IsDBNull(Dbcokpt1!pay_term), 0, Dbcokpt1!pay_term)
                 sqlrems1 = IIf(IsDBNull(Dbcokpt1!desc), "", Dbcokpt1!desc)
-                sqlqty = IIf(IsDBNull(Dbcokpt1.GetDecimal("qty")), 0, Dbcokpt1.GetDecimal("qty"))
-                sqlharga = IIf(IsDBNull(Dbcokpt1.GetDecimal("price")), 0, Dbcokpt1.GetDecimal("price"))
-                sqldishe = IIf(IsDBNull(Dbcokpt1.GetDecimal("hdisc")), 0, Dbcokpt1.GetDecimal("hdisc"))
-                sqldisbe = IIf(IsDBNull(Dbcokpt1.GetDecimal("hdisca")), 0, Dbcokpt1.GetDecimal("hdisca"))
-                sqldibhe = IIf(IsDBNull(Dbcokpt1.GetDecimal("ddisc")), 0, Dbcokpt1.GetDecimal("ddisc"))
-                sqldibbe = IIf(IsDBNull(Dbcokpt1.GetDecimal("ddisca")), 0, Dbcokpt1.GetDecimal("ddisca"))
+                sqlqty = IIf(IsDBNull(Dbcokpt1!qty), 0, Dbcokpt1!qty)
+                sqlharga = IIf(IsDBNull(Dbcokpt1!price), 0, Dbcokpt1!price)
+                sqldishe = IIf(IsDBNull(Dbcokpt1!hdisc), 0, Dbcokpt1!hdisc)
+                sqldisbe = IIf(IsDBNull(Dbcokpt1!hdisca), 0, Dbcokpt1!hdisca)
+                sqldibhe = IIf(IsDBNull(Dbcokpt1!ddisc), 0, Dbcokpt1!ddisc)
+                sqldibbe = IIf(IsDBNull(Dbcokpt1!ddisca), 0, Dbcokpt1!ddisca)
 
 
                 sqlname = IIf(IsDBNull(Dbcokpt1!names), "", Dbcokpt1!names)
