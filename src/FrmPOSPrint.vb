@@ -229,10 +229,10 @@ Public Class FrmPOSPrint
                 ' The printed number is strcons, a dot, then trno. For example "AB" and
                 ' "0000000012" give "AB.0000000012".
                 strtrno = strcons & "." & IIf(IsDBNull(MyReader.Item("trno")) = True, "", MyReader.Item("trno"))
-                ' trdate and dt_topup are read without a DBNull check. A null ends the loop in the
-                ' catch, and the report shows only the rows added before it.
-                dtatrdate = MyReader.Item("trdate")
-                dtptopup = MyReader.Item("dt_topup")
+                ' A null trdate or dt_topup is read as an empty date, and a null dt_topup prints
+                ' as blank.
+                dtatrdate = IIf(IsDBNull(MyReader.Item("trdate")) = True, Nothing, MyReader.Item("trdate"))
+                dtptopup = IIf(IsDBNull(MyReader.Item("dt_topup")) = True, Nothing, MyReader.Item("dt_topup"))
                 strpo_no = IIf(IsDBNull(MyReader.Item("po_no")) = True, "", MyReader.Item("po_no"))
                 strcd_sup = IIf(IsDBNull(MyReader.Item("cd_sup")) = True, "", MyReader.Item("cd_sup"))
                 strcd_addr = IIf(IsDBNull(MyReader.Item("cd_addr")) = True, "", MyReader.Item("cd_addr"))
@@ -281,7 +281,7 @@ Public Class FrmPOSPrint
                 drdsp(17) = strcoa4
                 drdsp(18) = strcoa5
                 drdsp(19) = strpo_no
-                drdsp(20) = dtptopup
+                drdsp(20) = IIf(IsDBNull(MyReader.Item("dt_topup")) = True, DBNull.Value, dtptopup)
                 drdsp(21) = strremark
                 dsp.Tables(0).Rows.Add(drdsp)
             End While
