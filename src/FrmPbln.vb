@@ -680,7 +680,7 @@ Public Class FrmPbln
                                 End If
                             Next k
                         Case "3"
-                            objrow.Cells(5).Value = DtDari.Rows(1)(0)
+                            objrow.Cells(5).Value = DtDari.Rows(2)(0)
                             For l = 0 To DtLoc.Rows.Count - 1
                                 If objrow.Cells(6).Value = DtLoc.Rows(l)(1) Then
                                     objrow.Cells(6).Value = DtLoc.Rows(l)(0)
