@@ -611,6 +611,7 @@ Public Class FrmPblnRekap
             Kelprods = CBoProd.Text.Replace("Voucher", "").Trim
         End If
 
+        Try
         MyConn.Open()
         Forms2 = NorneMexTra1.F_formcode("WPB")
         strvquery = ""
@@ -747,11 +748,12 @@ Public Class FrmPblnRekap
                     ' matches this line gets its quantity and net value. Later lines of the same
                     ' receipt can then merge into the slots already laid out.
                     For Each row10 As DataRow In DtSetItem.Rows
-                        If CntData > 7 Then
-                            DRow(3) = GroupP & "(1)"
-                            Exit For
-                        End If
                         If GroupP.Trim = row10(0).ToString.Trim Then
+                            If CntData > 7 Then
+                                DRow(3) = GroupP & "(1)"
+                                CntData = CntData + 1
+                                Exit For
+                            End If
                             DRow(9 + (CntData * 3)) = row10(2).ToString
                             If rowproduct = row10(2).ToString.Trim Then
                                 DRow(10 + (CntData * 3)) = DecQty
@@ -765,7 +767,7 @@ Public Class FrmPblnRekap
                     ' keys and a "(2)" suffix. The first row has been relabelled "(1)". The second
                     ' row counts matching products again from 0 and places the 9th onward from
                     ' cell 9, so the 9th product lands at 9 + (8 - 8) * 3.
-                    If CntData > 7 Then
+                    If CntData > 8 Then
                         CntData = 0
                         DRow = DSLapPembelian1.Tables("DtRekapBeli").NewRow
                         DRow(0) = strcompany
@@ -847,8 +849,8 @@ Public Class FrmPblnRekap
                 GroupP = "SEV"
                 ' The airtime net is the receipt quantity scaled by the ratio (qty_po - disca) /
                 ' qty_po. Example: qty_po 100000 and disca 2000 give 0.98, so a quantity of 50000
-                ' gives 49000. A qty_po of zero raises DivideByZeroException. P_PO has no Try
-                ' block, so that exception goes to the caller.
+                ' gives 49000. A qty_po of zero raises DivideByZeroException. P_PO does not
+                ' catch it, so that exception goes to the caller.
                 DecQtySev = ((netPOSev - PPnBSEV) / netPOSev)
                 netPOSKPB = DecQty * DecQtySev
                 If rowtipe = "2" Then    'netPO exclude
@@ -860,8 +862,8 @@ Public Class FrmPblnRekap
                 For Each myrow2 As DataRow In DSLapPembelian1.Tables("DtRekapBeli").Select("group='" & GroupP & "' and nopo='" & rownopo.Trim.Replace("'", "''") & "' and " & _
                                                           "nosj='" & rownosj.Trim & "' and nosrn='" & Forms1.Trim & "'", "group,nopo,nosj,nosrn")
                     Blnx = True
-                    myrow2(12) += netPOSKPB
-                    myrow2(15) += DecQty
+                    myrow2(11) += netPOSKPB
+                    myrow2(14) += DecQty
                     Exit For
                 Next
                 If Not (Blnx) Then
@@ -994,11 +996,12 @@ Public Class FrmPblnRekap
                     DRow(7) = datFTr2
                     DRow(8) = datFTr1
                     For Each row10 As DataRow In DtSetItem.Rows
-                        If CntData > 7 Then
-                            DRow(3) = GroupP & "(1)"
-                            Exit For
-                        End If
                         If GroupP.Trim = row10(0).ToString.Trim Then
+                            If CntData > 7 Then
+                                DRow(3) = GroupP & "(1)"
+                                CntData = CntData + 1
+                                Exit For
+                            End If
                             DRow(9 + (CntData * 3)) = row10(2).ToString
                             If rowproduct = row10(2).ToString.Trim Then
                                 DRow(10 + (CntData * 3)) = DecQty
@@ -1009,7 +1012,7 @@ Public Class FrmPblnRekap
                         End If
                     Next
                     DSLapPembelian1.Tables("DtRekapBeli").Rows.Add(DRow)
-                    If CntData > 7 Then
+                    If CntData > 8 Then
                         CntData = 0
                         DRow = DSLapPembelian1.Tables("DtRekapBeli").NewRow
                         DRow(0) = strcompany
@@ -1041,7 +1044,9 @@ Public Class FrmPblnRekap
             Loop
             Drsv.Close()
         End If
-        MyConn.Close()
+        Finally
+            MyConn.Close()
+        End Try
     End Sub
 
 End Class
