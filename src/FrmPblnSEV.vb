@@ -218,7 +218,7 @@ Public Class FrmPblnSEV
             End While
             MyRdr.Close()
 
-            DtSDe.Rows.Clear()
+            DtRS.Rows.Clear()
             mySQL = "select `name`,`msisdn` from `master_sev_rs` where `branch`=@branch order by `name`"
             myCommand = New MySqlCommand(mySQL, mycn)
             myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -425,6 +425,7 @@ Public Class FrmPblnSEV
 
         StrKd = NorneMexTra1.F_formcode("WPS")
         'tampil Supplier
+        StrSup = ""
         For i = 0 To DtSup.Rows.Count - 1
             ' CboPlg.Text is the supplier name. The code in column 1 of the matching row becomes
             ' @sup.
@@ -680,6 +681,7 @@ Public Class FrmPblnSEV
         tgl31 = DTpTglB.Value.ToString("yyyy-MM-dd")
 
         'tampil Supplier
+        StrSup = ""
         For i = 0 To DtSup.Rows.Count - 1
             If CboPlg.Text = DtSup.Rows(i).Item(0) Then
                 StrSup = DtSup.Rows(i).Item(1)
