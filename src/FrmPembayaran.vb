@@ -441,7 +441,7 @@ Public Class FrmPembayaran
                 TBoxPOSup.Text = OldstrCPO
                 CEdtBayar.Value = OldDecBayar
                 TBoxRem.Text = OldstrRem
-                DTPdue.Value = IIf(IsDBNull(oReader.GetDateTime("dt_due_pay")) = True, Now, oReader.GetDateTime("dt_due_pay"))
+                DTPdue.Value = IIf(IsDBNull(oReader("dt_due_pay")) = True, Now, oReader("dt_due_pay"))
             End While
             oReader.Close()
 
@@ -522,7 +522,7 @@ Public Class FrmPembayaran
                 OldStrSup = IIf(IsDBNull(oReader("cd_sup")) = True, "", oReader("cd_sup"))
                 TBoxPOSup.Text = IIf(IsDBNull(oReader("po_no")) = True, "", oReader("po_no"))
                 CEdtTagih.Value = IIf(IsDBNull(oReader.GetDecimal("tagihan")) = True, 0, oReader.GetDecimal("tagihan"))
-                DTPdue.Value = IIf(IsDBNull(oReader.GetDateTime("dt_due_pay")) = True, Now, oReader.GetDateTime("dt_due_pay"))
+                DTPdue.Value = IIf(IsDBNull(oReader("dt_due_pay")) = True, Now, oReader("dt_due_pay"))
             End While
             oReader.Close()
         Catch myerror As Exception
@@ -543,6 +543,7 @@ Public Class FrmPembayaran
         ' The posting date must fall in a period F_Period reports as "O".
         If ObteNiaTra.F_Period(DTPTgl.Value) <> "O" Then
             MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         ' The closing-date lock is skipped when BooPOSEdit is set or the user has intspecial.
@@ -551,12 +552,14 @@ Public Class FrmPembayaran
             Edit = ObteNiaTra.F_edit(DTPTgl.Value)
             If BooPOSEdit = False And Edit = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTPTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
             BooPOSEdit = False
         End If
         If intCreate = 0 And intEdit = 0 And intDelete = 0 Then
             MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         If CboCons.Text.Trim = "" Then
@@ -580,6 +583,7 @@ Public Class FrmPembayaran
         End If
         '------------------------------------------------------------------------------------------
         If boolerror = True Then
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         myCommand = New MySqlCommand(mySQL, mycn)
@@ -600,6 +604,9 @@ Public Class FrmPembayaran
                 strTrNo = ObteNiaTra.F_Generate(strgbra, strformcode)
                 If strTrNo = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    mycn.Close()
+                    Me.Cursor = Cursors.Default
+                    Pclear()
                     Exit Sub
                 End If
             Else
@@ -707,8 +714,8 @@ Public Class FrmPembayaran
         If e.KeyCode = Keys.Enter Then
             If TBoxNo.Text.Trim <> "" Then
                 If FTampil0(TBoxNo.Text) = False Then
-                    ErrProv.SetError(TBoxNo, "No. Bayar tidak ketemu")
                     Pclear()
+                    ErrProv.SetError(TBoxNo, "No. Bayar tidak ketemu")
                     TBoxNo.Focus()
                     Exit Sub
                 End If
@@ -790,8 +797,8 @@ Public Class FrmPembayaran
             ' Enter loads PO details only for a new payment. An existing payment keeps its PO.
             If TboxPO.Text.Trim <> "" And boobaru = True Then
                 If FTampil1(TboxPO.Text) = False Then
-                    ErrProv.SetError(TboxPO, "No. PO tidak ketemu")
                     Pclear()
+                    ErrProv.SetError(TboxPO, "No. PO tidak ketemu")
                     TboxPO.Focus()
                     Exit Sub
                 End If
