@@ -166,6 +166,19 @@ Public Class FrmPembayaranPrint
         Me.Close()
     End Sub
 
+    Private Sub FrmPembayaranPrint_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ReleaseReport()
+    End Sub
+
+    Private Sub ReleaseReport()
+        Dim oldRpt As ReportDocument = TryCast(CRptV.ReportSource, ReportDocument)
+        CRptV.ReportSource = Nothing
+        If oldRpt IsNot Nothing Then
+            oldRpt.Close()
+            oldRpt.Dispose()
+        End If
+    End Sub
+
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
         ' Compared as text, not as numbers, so "10" sorts before "9". An empty No. 2 with a filled
         ' No. 1 is rejected here. The full-branch query below is reached only when No. 1 is empty.
@@ -242,6 +255,7 @@ Public Class FrmPembayaranPrint
         End Try
         cn.Close()
 
+        ReleaseReport()
         rptCreditNote1 = New RptFrmPembayaran
         ' The date and time parts are zero-padded. Month 3, day 7 gives "0307", and 9:05:07
         ' gives "090507".
