@@ -216,10 +216,10 @@ Partial Public Class FrmPenerimaan
 
                 OldStrdst = "006"
                 OldStrNo = strtrno
-                OldDTPTgl = IIf(IsDBNull(MyReader.GetDateTime("trdate")), Now, MyReader.GetDateTime("trdate"))
-                OldDecTunai = IIf(IsDBNull(MyReader.GetDecimal("cash")), 0, MyReader.GetDecimal("cash"))
-                OldDecEBanking = IIf(IsDBNull(MyReader.GetDecimal("ebank")), 0, MyReader.GetDecimal("ebank"))
-                OldDecBayar = IIf(IsDBNull(MyReader.GetDecimal("penerimaan")), 0, MyReader.GetDecimal("penerimaan"))
+                OldDTPTgl = If(IsDBNull(MyReader.Item("trdate")), Now, MyReader.GetDateTime("trdate"))
+                OldDecTunai = If(IsDBNull(MyReader.Item("cash")), 0D, MyReader.GetDecimal("cash"))
+                OldDecEBanking = If(IsDBNull(MyReader.Item("ebank")), 0D, MyReader.GetDecimal("ebank"))
+                OldDecBayar = If(IsDBNull(MyReader.Item("penerimaan")), 0D, MyReader.GetDecimal("penerimaan"))
                 OldstrRem = IIf(IsDBNull(MyReader.Item("remarks")), "", MyReader.Item("remarks"))
                 OldStrSales = IIf(IsDBNull(MyReader.Item("cd_sales")), "", MyReader.Item("cd_sales"))
 
@@ -274,12 +274,12 @@ Partial Public Class FrmPenerimaan
                 detcodecust = IIf(IsDBNull(MyReader.Item("type_cust")), "", MyReader.Item("type_cust"))
                 detcd_cust = IIf(IsDBNull(MyReader.Item("cd_cust")), "", MyReader.Item("cd_cust"))
                 detinv_cons = IIf(IsDBNull(MyReader.Item("inv_cons")), "", MyReader.Item("inv_cons"))
-                detinv_no = IIf(IsDBNull(MyReader.GetInt32("inv_no")), 0, MyReader.GetInt32("inv_no"))
-                detdt_due_pay = IIf(IsDBNull(MyReader.GetDateTime("dt_due_pay")), Now, MyReader.GetDateTime("dt_due_pay"))
-                detcash = IIf(IsDBNull(MyReader.GetDecimal("cash")), 0, MyReader.GetDecimal("cash"))
-                detebank = IIf(IsDBNull(MyReader.GetDecimal("ebank")), 0, MyReader.GetDecimal("ebank"))
-                detpem = IIf(IsDBNull(MyReader.GetDecimal("pembayaran")), 0, MyReader.GetDecimal("pembayaran"))
-                detline = IIf(IsDBNull(MyReader.GetInt32("line")), 0, MyReader.GetInt32("line"))
+                detinv_no = If(IsDBNull(MyReader.Item("inv_no")), 0, MyReader.GetInt32("inv_no"))
+                detdt_due_pay = If(IsDBNull(MyReader.Item("dt_due_pay")), Now, MyReader.GetDateTime("dt_due_pay"))
+                detcash = If(IsDBNull(MyReader.Item("cash")), 0D, MyReader.GetDecimal("cash"))
+                detebank = If(IsDBNull(MyReader.Item("ebank")), 0D, MyReader.GetDecimal("ebank"))
+                detpem = If(IsDBNull(MyReader.Item("pembayaran")), 0D, MyReader.GetDecimal("pembayaran"))
+                detline = If(IsDBNull(MyReader.Item("line")), 0, MyReader.GetInt32("line"))
                 decbayars = decbayars + detpem
                 decpayments = decpayments + detcash
                 decebanks = decebanks + detebank
@@ -330,9 +330,9 @@ Partial Public Class FrmPenerimaan
             myCommand.Parameters.AddWithValue("@sales", OldStrSales)
             MyReader = myCommand.ExecuteReader()
             While MyReader.Read
-                detinv_no = IIf(IsDBNull(MyReader.GetInt32("trno")), 0, MyReader.GetInt32("trno"))
+                detinv_no = If(IsDBNull(MyReader.Item("trno")), 0, MyReader.GetInt32("trno"))
                 detnoref = IIf(IsDBNull(MyReader.Item("no_faktur")), "", MyReader.Item("no_faktur"))
-                detpem = IIf(IsDBNull(MyReader.GetDecimal("tagihan")), 0, MyReader.GetDecimal("tagihan"))
+                detpem = If(IsDBNull(MyReader.Item("tagihan")), 0D, MyReader.GetDecimal("tagihan"))
                 For Each dtProsesrow As DataRow In DTAR.Rows
                     ' A detail line gets the invoice's open balance only when its reference, its
                     ' INV form code and its invoice number all match. Exit For means only the
