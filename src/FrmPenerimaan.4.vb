@@ -70,16 +70,16 @@ Partial Public Class FrmPenerimaan
 
                 Dim CustC As String = IIf(IsDBNull(myData.Item("cd_cust")), "", myData.Item("cd_cust"))
                 Dim CustT As String = IIf(IsDBNull(myData.Item("type_cust")), "", myData.Item("type_cust"))
-                DueDate = IIf(IsDBNull(myData.GetDateTime("dt_due_pay")), Now, myData.GetDateTime("dt_due_pay"))
+                DueDate = If(IsDBNull(myData.Item("dt_due_pay")), Now, myData.GetDateTime("dt_due_pay"))
                 Dim FakNo As String = IIf(IsDBNull(myData.Item("no_faktur")), "", myData.Item("no_faktur"))
                 NoTrans = IIf(IsDBNull(myData.GetInt32("trno")), 0, myData.GetInt32("trno"))
-                PayAmt = IIf(IsDBNull(myData.GetDecimal("penerimaan")), 0, myData.GetDecimal("penerimaan"))
-                TagihAmt = IIf(IsDBNull(myData.GetDecimal("tagihan")), 0, myData.GetDecimal("tagihan"))
+                PayAmt = If(IsDBNull(myData.Item("penerimaan")), 0D, myData.GetDecimal("penerimaan"))
+                TagihAmt = If(IsDBNull(myData.Item("tagihan")), 0D, myData.GetDecimal("tagihan"))
 
-                PayCsh = IIf(IsDBNull(myData.GetDecimal("pay_cash")), 0, myData.GetDecimal("pay_cash"))
-                PayEByank = IIf(IsDBNull(myData.GetDecimal("pay_ebank")), 0, myData.GetDecimal("pay_ebank"))
-                PayCredit = IIf(IsDBNull(myData.GetDecimal("pay_credit")), 0, myData.GetDecimal("pay_credit"))
-                PayCek = IIf(IsDBNull(myData.GetDecimal("pay_cek")), 0, myData.GetDecimal("pay_cek"))
+                PayCsh = If(IsDBNull(myData.Item("pay_cash")), 0D, myData.GetDecimal("pay_cash"))
+                PayEByank = If(IsDBNull(myData.Item("pay_ebank")), 0D, myData.GetDecimal("pay_ebank"))
+                PayCredit = If(IsDBNull(myData.Item("pay_credit")), 0D, myData.GetDecimal("pay_credit"))
+                PayCek = If(IsDBNull(myData.Item("pay_cek")), 0D, myData.GetDecimal("pay_cek"))
 
                 ' Outstanding balance, e.g. billed 500000 less received 200000 gives 300000. The
                 ' query keeps any non-zero balance, so negative balances also appear and reduce
@@ -178,6 +178,7 @@ Partial Public Class FrmPenerimaan
             ' On error, rows already added stay in the grid. The totals keep their old values if
             ' the failure came before they were set.
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            bol = False
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
