@@ -21,7 +21,8 @@ Partial Public Class FrmPenerimaan
         Dim strcrcode, StrIN As String
         Dim ICnt As Integer
         Dim CekSave As Boolean = False
-        Me.Cursor = Cursors.WaitCursor
+        Dim strOldSales As String = OldStrSales
+        Dim trans As MySqlTransaction = Nothing
         Dim clspro As New ObteNiaTra
         ' Only a period status of "O" lets the save go ahead. This applies to deletes as well.
         Dim Period As String = clspro.F_Period(DTPTgl.Value)
@@ -47,11 +48,14 @@ Partial Public Class FrmPenerimaan
             Exit Sub
         End If
         If CboSales.Text = "" Then
-            ErrProv.SetError(Me.CEdtBayar, "Salesman tidak boleh kosong")
+            ErrProv.SetError(Me.CboSales, "Salesman tidak boleh kosong")
+            CekSave = True
+        ElseIf CboSales.ActiveRow Is Nothing Then
+            ErrProv.SetError(Me.CboSales, "Salesman tidak boleh kosong")
             CekSave = True
         Else
             ' The salesman code from cell 1 of the selected row becomes the cd_sales value on
-            ' insert. The UPDATE never changes cd_sales.
+            ' insert, and on update when it differs from the loaded salesman.
             OldStrSales = CboSales.ActiveRow.Cells(1).Text
         End If
 
@@ -72,6 +76,7 @@ Partial Public Class FrmPenerimaan
         If CekSave Then
             Exit Sub
         End If
+        Me.Cursor = Cursors.WaitCursor
         myCommand = New MySqlCommand(mySQL, mycn)
         mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         mySQL = ""
@@ -81,12 +86,15 @@ Partial Public Class FrmPenerimaan
         ICnt = 0
         Try
             mycn.Open()
+            trans = mycn.BeginTransaction()
             If boobaru = True Then
                 ' A new number comes from F_Generate. A result of 0 means no running number is
                 ' configured for this branch and form code.
                 intArNo = clspro.F_Generate(strgbra, strformcode)
                 If intArNo = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    mycn.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
@@ -97,7 +105,7 @@ Partial Public Class FrmPenerimaan
             mySQL = ""
             If strstat = "D" Then 'delete
                 mySQL = "DELETE FROM trharfa WHERE `branch`=@branch AND `trno`=@trno"
-                myCommand = New MySqlCommand(mySQL, mycn)
+                myCommand = New MySqlCommand(mySQL, mycn, trans)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 myCommand.Parameters.AddWithValue("@trno", intArNo)
                 myCommand.ExecuteNonQuery()
@@ -147,6 +155,13 @@ Partial Public Class FrmPenerimaan
                             mySQL = mySQL & ",`penerimaan`=@penerimaan"
                         End If
                     End If
+                    If Not OldStrSales = strOldSales Then
+                        If mySQL.Trim = "" Then
+                            mySQL = "`cd_sales`=@sales"
+                        Else
+                            mySQL = mySQL & ",`cd_sales`=@sales"
+                        End If
+                    End If
                     ' The user and group stamps are added only when at least one field changed.
                     ' With no changes, no UPDATE is sent for the header, but the lines are still
                     ' processed.
@@ -160,7 +175,7 @@ Partial Public Class FrmPenerimaan
                 ' mySQL stays empty on an edit with no header changes, and then the header write
                 ' is skipped.
                 If mySQL <> "" Then
-                    myCommand = New MySqlCommand(mySQL, mycn)
+                    myCommand = New MySqlCommand(mySQL, mycn, trans)
                     myCommand.Parameters.AddWithValue("@user", strusr)
                     myCommand.Parameters.AddWithValue("@grp", strgrp)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -265,7 +280,7 @@ Partial Public Class FrmPenerimaan
                     ' All line UPDATEs and the single multi-row INSERT are sent as one command.
                     ' The updates run before the insert.
                     StrSQL0 = StrSQL2 & " " & StrSQL0
-                    myCommand = New MySqlCommand(StrSQL0, mycn)
+                    myCommand = New MySqlCommand(StrSQL0, mycn, trans)
                     myCommand.Parameters.AddWithValue("@user", strusr)
                     myCommand.Parameters.AddWithValue("@grp", strgrp)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -278,6 +293,7 @@ Partial Public Class FrmPenerimaan
 
 
             End If
+            trans.Commit()
             strTgl = ""
             If strstat = "D" Then
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intArNo & " telah dihapus ")
@@ -285,6 +301,7 @@ Partial Public Class FrmPenerimaan
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intArNo & " telah disimpan ")
             End If
         Catch ex As Exception
+            PRollback(trans)
             MessageBox.Show("Error code: " & ex.Message.ToString)
         End Try
         mycn.Close()
