@@ -296,7 +296,7 @@ Public Class FrmPenerimaanPrint
         ' This compares strings, not numbers, so "9" sorts after "10". An empty end number with a
         ' filled start number always stops the preview here.
         If TBoxByrNo2.Text.Trim < TBoxByrNo1.Text Then
-            ErrProv.SetError(TBoxByrNo1, strpes)
+            ErrProv.SetError(TBoxByrNo1, "No. Terima akhir lebih kecil dari No. Terima awal")
             TBoxByrNo1.Focus()
             Exit Sub
         End If
@@ -371,9 +371,9 @@ Public Class FrmPenerimaanPrint
                 diskripsi = IIf(IsDBNull(mydr("remarks")), "", mydr("remarks"))
                 ' The header's penerimaan goes to column 7 and its cash goes to column 12 through
                 ' tunai. The variable names do not match the columns.
-                cash = IIf(IsDBNull(mydr.GetDecimal("penerimaan")), 0, mydr.GetDecimal("penerimaan"))
-                tunai = IIf(IsDBNull(mydr.GetDecimal("cash")), 0, mydr.GetDecimal("cash"))
-                ebank = IIf(IsDBNull(mydr.GetDecimal("ebank")), 0, mydr.GetDecimal("ebank"))
+                cash = IIf(IsDBNull(mydr("penerimaan")), 0, mydr("penerimaan"))
+                tunai = IIf(IsDBNull(mydr("cash")), 0, mydr("cash"))
+                ebank = IIf(IsDBNull(mydr("ebank")), 0, mydr("ebank"))
                 noref = ""
                 pembayaran = 0
                 If RBtn2.Checked = True Then
@@ -381,7 +381,7 @@ Public Class FrmPenerimaanPrint
                     CD = IIf(IsDBNull(mydr("cd_cust")), "", mydr("cd_cust"))
                     typec = IIf(IsDBNull(mydr("type_cust")), "", mydr("type_cust"))
                     noref = IIf(IsDBNull(mydr("noref")), "", mydr("noref"))
-                    pembayaran = IIf(IsDBNull(mydr.GetDecimal("pembayaran")), 0, mydr.GetDecimal("pembayaran"))
+                    pembayaran = IIf(IsDBNull(mydr("pembayaran")), 0, mydr("pembayaran"))
                     Invc = IIf(IsDBNull(mydr("inv_cons")), "", mydr("inv_cons"))
                     nournt = IIf(IsDBNull(mydr("inv_no")), "", mydr("inv_no"))
                 End If
