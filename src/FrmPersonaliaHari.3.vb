@@ -349,7 +349,7 @@ Partial Public Class FrmPersonaliaHari
             Case Keys.Enter
 
             Case Else
-                If Strings.Left(TBoxIn1.Text.Replace(":", "").Trim, 1) <> OldStrjam1 Then
+                If TBoxIn1.Text.Replace(":", "").Trim <> OldStrjam1 Then
                     If boobaru = True Then
                         If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                     Else
@@ -363,7 +363,7 @@ Partial Public Class FrmPersonaliaHari
             Case Keys.Enter
 
             Case Else
-                If Strings.Left(TBoxOut1.Text.Replace(":", "").Trim, 1) <> OldStrjam2 Then
+                If TBoxOut1.Text.Replace(":", "").Trim <> OldStrjam2 Then
                     If boobaru = True Then
                         If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                     Else
