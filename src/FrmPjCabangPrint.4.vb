@@ -69,6 +69,7 @@ Partial Public Class FrmPjCabangPrint
         ' end and runs no query.
         If CboTampilan.Text = "GLOBAL" Then
             'Global
+            Try
             MyCon.Open()
             ' The four branches cover the combinations of invoice range and customer filter. The
             ' invoice range applies only when both boxes are filled. If either is blank, the range
@@ -179,8 +180,8 @@ Partial Public Class FrmPjCabangPrint
                 ' A null trno becomes 0. The invoice number shown is strnmcode, a dot, then trno.
                 vTrNo = IIf(IsDBNull(dr.Item("trno")), 0, dr.Item("trno"))
                 vInvNo = strnmcode & "." & vTrNo
-                ' trdate has no DBNull check. A null date throws here, and in GLOBAL no Try
-                ' surrounds this loop.
+                ' trdate has no DBNull check. A null date throws here and is reported by the
+                ' Catch below.
                 vDate = dr.Item("trdate")
                 Stitle = IIf(IsDBNull(dr.Item("cd_sales")), "", dr.Item("cd_sales"))
                 ' vkdcust receives the branch column. It goes to column 22.
@@ -243,6 +244,9 @@ Partial Public Class FrmPjCabangPrint
 
             End While
             dr.Close()
+            Catch ex As Exception
+                MessageBox.Show("Error code " & ex.Message)
+            End Try
             MyCon.Close()
             Dim Rpt As New RPTPjCabangGl
             Dim strUsername, InvA, InvB As String
@@ -294,8 +298,8 @@ Partial Public Class FrmPjCabangPrint
                 ' so every part must keep the same count and order.
                 If (TBoxInvA.Text.Trim = "" Or TBoxInvB.Text.Trim = "") And W_strKdPlg.Trim = "" Then
                     If ChkFisik.Checked = True And ChkSev.Checked = True Then
-                        ' UNION, unlike UNION ALL, merges fully identical result rows. Two
-                        ' identical lines on one invoice appear once.
+                        ' UNION ALL, unlike UNION, keeps fully identical result rows. Two
+                        ' identical lines on one invoice both appear.
                         StrSQLDt = "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -305,13 +309,13 @@ Partial Public Class FrmPjCabangPrint
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
                         ' master_branch is matched on both branch and code equal to @Branch, so
                         ' only the user's own branch row joins.
-                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION "
+                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                         StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfb c, master_customer d"
-                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION "
+                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                         StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -337,7 +341,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                             StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                             StrSQLDt += "from trhinvfa a, master_branch b, trdinvfb c, master_customer d"
-                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION "
+                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                             StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrSQLDt += "b.`code`,b.`name`,"
                             StrSQLDt += "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -354,13 +358,13 @@ Partial Public Class FrmPjCabangPrint
                         StrSQLDt += "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
-                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION "
+                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                         StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfb c, master_customer d"
-                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION "
+                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                         StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -382,7 +386,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                             StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                             StrSQLDt += "from trhinvfa a, master_branch b, trdinvfb c, master_customer d"
-                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION "
+                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                             StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrSQLDt += "b.`code`,b.`name`,"
                             StrSQLDt += "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -400,13 +404,13 @@ Partial Public Class FrmPjCabangPrint
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
                         StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trdate` BETWEEN @DateA AND @DateB) "
-                        StrSQLDt += " UNION  select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
+                        StrSQLDt += " UNION ALL  select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfb c, master_customer d"
                         StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trdate` BETWEEN @DateA AND @DateB) "
-                        StrSQLDt += " UNION  select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
+                        StrSQLDt += " UNION ALL  select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
@@ -427,7 +431,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                             StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                             StrSQLDt += "from trhinvfa a, master_branch b, trdinvfb c, master_customer d"
-                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION "
+                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                             StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrSQLDt += "b.`code`,b.`name`,"
                             StrSQLDt += "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -444,13 +448,13 @@ Partial Public Class FrmPjCabangPrint
                         StrSQLDt += "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
-                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION "
+                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                         StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfb c, master_customer d"
-                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION "
+                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                         StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -472,7 +476,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                             StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                             StrSQLDt += "from trhinvfa a, master_branch b, trdinvfb c, master_customer d"
-                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION "
+                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                             StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrSQLDt += "b.`code`,b.`name`,"
                             StrSQLDt += "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -489,13 +493,13 @@ Partial Public Class FrmPjCabangPrint
                         StrSQLDt += "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
-                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION "
+                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                         StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfb c, master_customer d"
-                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION "
+                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                         StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -517,7 +521,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                             StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                             StrSQLDt += "from trhinvfa a, master_branch b, trdinvfb c, master_customer d"
-                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION "
+                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                             StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrSQLDt += "b.`code`,b.`name`,"
                             StrSQLDt += "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
