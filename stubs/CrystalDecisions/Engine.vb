@@ -43,6 +43,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Public Sub PrintToPrinter(ByVal nCopies As Integer, ByVal collated As Boolean, ByVal startPageN As Integer, ByVal endPageN As Integer)
         End Sub
 
+        ' Releases the report: the stand-in drops the data it holds.
+        Public Sub Close()
+            m_data = New DataSet
+        End Sub
+
         Private Sub OnChanged()
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
