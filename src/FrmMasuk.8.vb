@@ -213,7 +213,7 @@ Partial Public Class FrmMasuk
                     ' Keeps the price of the latest tgl on or before the receipt date and
                     ' stops at the first later tgl. An exact date match wins at once. With
                     ' rows at A < B < C and a receipt date between B and C, the price of B is
-                    ' used. If no row qualifies, or the lookup throws, HRG stays 0.
+                    ' used. If no row qualifies, HRG stays 0. If the lookup throws, the save stops.
                     For Each baris In DrPrdPrc
                         Dim strTglPrc As String = DTPTgl.Value.Date.ToString("yyyyMMdd")
                         ' Both sides are yyyyMMdd text, so string order here is the same as
@@ -228,7 +228,9 @@ Partial Public Class FrmMasuk
                         End If
                     Next
                 Catch ex As Exception
-
+                    MessageBox.Show("Error code: " & ex.Message.ToString)
+                    Me.Cursor = Cursors.Default
+                    Exit Sub
                 End Try
 
                 row.Cells(21).Value = HRG
