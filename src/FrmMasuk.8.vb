@@ -247,6 +247,8 @@ Partial Public Class FrmMasuk
                 intNewNo = oTra.F_Generate(strgbra, strformcode)
                 If intNewNo = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    con.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
