@@ -520,7 +520,7 @@ Partial Public Class FrmMasuk
                         ' Cost comes from cells 21 and 22, filled above. hrg_modal is that
                         ' price and total_pembayaran_po is quantity times price, so 10 units
                         ' at 2500 give 25000. This runs only on a new receipt of type 001.
-                        sqlbrandelete = sqlbrandelete & vbCrLf & " UPDATE `master_product_modal` SET `user_update`=@usr,`grpu`=@grp,`hrg_modal`=" & price_mod & ",`total_pembayaran_po`=" & qty_mod * price_mod & ",`qty_po`=" & qty_mod & " WHERE `branch`=@branch AND `product`=@prd" & intRow & " ;"
+                        sqlbrandelete = sqlbrandelete & vbCrLf & " UPDATE `master_product_modal` SET `user_update`=@usr,`grpu`=@grp,`hrg_modal`=" & price_mod.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",`total_pembayaran_po`=" & (qty_mod * price_mod).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",`qty_po`=" & qty_mod.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE `branch`=@branch AND `product`=@prd" & intRow & " ;"
                     End If
                     If DtPr.Trim <> "" And qty > 0 Then
                         mySQL = ""
@@ -532,27 +532,27 @@ Partial Public Class FrmMasuk
                                     ' the one at 481 must match 528. In the second branch
                                     ' sqlBerlaku is always empty, because it is set only for
                                     ' the first type, so dt_berlaku is stored as null.
-                                    SqlTRA = " VALUES(@usr,@grp,@branch,@ke," & intNewNo & ",@prd" & intRow & ",@colli" & intRow & "," & qty & "," & price & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & "," & IIf(sqlBorn = "", "null", sqlBorn) & "," & Line_trdcj & ") "
+                                    SqlTRA = " VALUES(@usr,@grp,@branch,@ke," & intNewNo & ",@prd" & intRow & ",@colli" & intRow & "," & qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & price.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & "," & IIf(sqlBorn = "", "null", sqlBorn) & "," & Line_trdcj & ") "
                                 End If
                                 If RBtnJnsSrn2.Checked Then
-                                    SqlTRA = " VALUES(@usr,@grp,@branch," & intNewNo & ",@prd" & intRow & "," & qty & "," & price & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & ",@paket" & intRow & ",@deno" & intRow & "," & Line_trdcj & ") "
+                                    SqlTRA = " VALUES(@usr,@grp,@branch," & intNewNo & ",@prd" & intRow & "," & qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & price.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & ",@paket" & intRow & ",@deno" & intRow & "," & Line_trdcj & ") "
                                 End If
                             Else
                                 If RBtnJnsSrn1.Checked Then
-                                    SqlTRA = SqlTRA & " ,(@usr,@grp,@branch,@ke," & intNewNo & ",@prd" & intRow & ",@colli" & intRow & "," & qty & "," & price & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & "," & IIf(sqlBorn = "", "null", sqlBorn) & "," & Line_trdcj & ") "
+                                    SqlTRA = SqlTRA & " ,(@usr,@grp,@branch,@ke," & intNewNo & ",@prd" & intRow & ",@colli" & intRow & "," & qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & price.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & "," & IIf(sqlBorn = "", "null", sqlBorn) & "," & Line_trdcj & ") "
                                 End If
                                 If RBtnJnsSrn2.Checked Then
-                                    SqlTRA = SqlTRA & " ,(@usr,@grp,@branch," & intNewNo & ",@prd" & intRow & "," & qty & "," & price & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & ",@paket" & intRow & ",@deno" & intRow & "," & Line_trdcj & ") "
+                                    SqlTRA = SqlTRA & " ,(@usr,@grp,@branch," & intNewNo & ",@prd" & intRow & "," & qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & price.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & ",@paket" & intRow & ",@deno" & intRow & "," & Line_trdcj & ") "
                                 End If
                             End If
                         Else
                             If Line_ref = 1 Then
                                 If RBtnJnsSrn1.Checked Then
-                                    mySQL = "`user_update`=@usr,`grpu`=@grp,`location`=@ke,`product`=@prd" & intRow & ",`qty`=" & qty & ",`colli`=@colli" & intRow & ",`price`=" & price
+                                    mySQL = "`user_update`=@usr,`grpu`=@grp,`location`=@ke,`product`=@prd" & intRow & ",`qty`=" & qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",`colli`=@colli" & intRow & ",`price`=" & price.ToString(System.Globalization.CultureInfo.InvariantCulture)
                                     mySQL = mySQL & ",`dt_born`=" & IIf(SqlNow = "", "null", SqlNow) & ",`dt_berlaku`=" & IIf(sqlBerlaku = "", "null", sqlBerlaku) & ",`dt_aktif`=" & IIf(sqlBorn = "", "null", sqlBorn)
                                 End If
                                 If RBtnJnsSrn2.Checked Then
-                                    mySQL = "`user_update`=@usr,`grpu`=@grp,`product`=@prd" & intRow & ",`qty`=" & qty & ",`price`=" & price
+                                    mySQL = "`user_update`=@usr,`grpu`=@grp,`product`=@prd" & intRow & ",`qty`=" & qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",`price`=" & price.ToString(System.Globalization.CultureInfo.InvariantCulture)
                                     mySQL = mySQL & ",`dt_born`=" & IIf(SqlNow = "", "null", SqlNow) & ",`hour_topup`=@paket" & intRow & ",`refno`=@deno" & intRow
                                 End If
                                 mySQL = "UPDATE `trdsrnfa` SET " & mySQL & " WHERE `branch`=@branch AND `trno`=" & intNewNo & " AND `line`=" & LineD & " AND `line_ref`=" & Line_trdcj & "; "
