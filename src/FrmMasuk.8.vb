@@ -237,6 +237,7 @@ Partial Public Class FrmMasuk
                 row.Cells(22).Value = stock
             Next
         End If
+        Dim tx As MySqlTransaction = Nothing
         Try
             con.Open()
 
@@ -256,19 +257,20 @@ Partial Public Class FrmMasuk
                 ' reports it.
                 intNewNo = Integer.Parse(TBoxNo.Text)
             End If
+            tx = con.BeginTransaction()
             mySQL = ""
             '''---------------------------''
             If strstat = "D" Then
                 ' The header row is removed first, then its detail lines with form_code 'WPB',
                 ' both by branch and trno.
                 mySQL = "DELETE FROM trhsrnfa WHERE `branch`=@branch AND `trno`=@trno"
-                myCommand = New MySqlCommand(mySQL, con)
+                myCommand = New MySqlCommand(mySQL, con, tx)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 myCommand.Parameters.AddWithValue("@trno", CStr(intNewNo))
                 myCommand.ExecuteNonQuery()
                 ''==========================
                 mySQL = "DELETE FROM trdserfa WHERE `branch`=@branch AND `trno`=" & intNewNo & " and form_code='WPB'"
-                myCommand = New MySqlCommand(mySQL, con)
+                myCommand = New MySqlCommand(mySQL, con, tx)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 myCommand.CommandTimeout = 100000
                 myCommand.ExecuteNonQuery()
@@ -277,7 +279,7 @@ Partial Public Class FrmMasuk
                 ' other dst are left alone.
                 If StrTipe = "001" Then
                     mySQL = "select count(`product`) as `jlhreco` from `trdpofa` where qty_del>0 and `branch`=@branch AND `trno`=@refno"
-                    myCommand = New MySqlCommand(mySQL, con)
+                    myCommand = New MySqlCommand(mySQL, con, tx)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
                     myCommand.Parameters.AddWithValue("@refno", TboxRef.Text)
                     Dim Reader As MySqlDataReader
@@ -292,12 +294,12 @@ Partial Public Class FrmMasuk
                     If connreco = 0 Then
                         mySQL = "`user_update`=@usr,`grpu`=@grp,`dst`='000'"
                         mySQL = "UPDATE `trhpofa` SET " & mySQL & " WHERE `dst`='006' and `branch`=@branch AND `trno`=@refno"
-                        myCommand = New MySqlCommand(mySQL, con)
+                        myCommand = New MySqlCommand(mySQL, con, tx)
                         myCommand.Parameters.AddWithValue("@usr", strusr)
                         myCommand.Parameters.AddWithValue("@grp", strgrp)
                         myCommand.Parameters.AddWithValue("@branch", strgbra)
                         myCommand.Parameters.AddWithValue("@refno", TboxRef.Text)
-                        Reader = myCommand.ExecuteReader
+                        myCommand.ExecuteNonQuery()
                     End If
                 End If
             Else
@@ -424,7 +426,7 @@ Partial Public Class FrmMasuk
                 If mySQL <> "" Then
                     ' One parameter set serves both the INSERT and the UPDATE, whichever text
                     ' was built.
-                    myCommand = New MySqlCommand(mySQL, con)
+                    myCommand = New MySqlCommand(mySQL, con, tx)
                     myCommand.Parameters.AddWithValue("@usr", strusr)
                     myCommand.Parameters.AddWithValue("@grp", strgrp)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -568,7 +570,7 @@ Partial Public Class FrmMasuk
                     End If
                 Next
                 If sqlbrandelete.Trim <> "" Then
-                    myCommand = New MySqlCommand(sqlbrandelete, con)
+                    myCommand = New MySqlCommand(sqlbrandelete, con, tx)
                     myCommand.Parameters.AddWithValue("@usr", strusr)
                     myCommand.Parameters.AddWithValue("@grp", strgrp)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -589,7 +591,7 @@ Partial Public Class FrmMasuk
                     ' The updates to existing lines come first and the multi-row insert
                     ' follows, all sent as one multi-statement command.
                     SqlTRA = sqltrandelete & vbCrLf & SqlTRA
-                    myCommand = New MySqlCommand(SqlTRA, con)
+                    myCommand = New MySqlCommand(SqlTRA, con, tx)
                     myCommand.Parameters.AddWithValue("@usr", strusr)
                     myCommand.Parameters.AddWithValue("@grp", strgrp)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -601,6 +603,7 @@ Partial Public Class FrmMasuk
                 End If
             End If
             strSql = ""
+            tx.Commit()
 
             If strstat = "D" Then
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intNewNo & " telah dihapus ")
@@ -609,10 +612,14 @@ Partial Public Class FrmMasuk
             End If
         Catch ex As Exception
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            PRollback(tx)
+            con.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
-        ' This runs after success and after a caught error alike, so the form is cleared and
-        ' boobaru is reset either way.
+        ' This runs after success, so the form is cleared and
+        ' boobaru is reset.
         con.Close()
         Me.Cursor = Cursors.Default
         boobaru = False
