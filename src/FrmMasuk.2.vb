@@ -37,12 +37,10 @@ Partial Public Class FrmMasuk
 
                 Dim Mymod As ObteNiaTra = New ObteNiaTra()
 
-                ' Integer.Parse runs outside the Try, so non-numeric text throws here.
-                trno = Integer.Parse(TBoxNo.Text)
-
                 MySqlConn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
 
                 Try
+                    trno = Integer.Parse(TBoxNo.Text)
                     MySqlConn.Open()
                     ' Every serial row matching this branch, form code and number is removed, not
                     ' a single row.
