@@ -478,6 +478,7 @@ Rollback1:
                     Next
                 End If
                 MyBroKas.ShowDialog()
+                MyBroKas.Dispose()
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
