@@ -463,4 +463,29 @@ Public Class G2JobsTests
             Exec("DELETE FROM master_product WHERE product LIKE 'T2P_'")
         End Try
     End Sub
+
+    ''' <summary>The goods in print shows each line's serials: A100, A101 and A103 of T2P1 (a gap), then
+    ''' B200 of T2P2.</summary>
+    <Test>
+    Public Sub GoodsInPrintShowsEveryLinesSerials()
+        Exec("INSERT INTO master_product (product, `desc`, seri) VALUES ('T2P1', 'T2 Satu', '1'), ('T2P2', 'T2 Dua', '1')")
+        Exec("INSERT INTO trhsrnfa (branch, trno, trdate, jenis_srn, type, type_from, cd_from, location, Remarks) VALUES ('01', 9211, CURDATE(), '1', '002', '1', '01', 'G1', 'T2 serial')")
+        Exec("INSERT INTO trdsrnfa (branch, trno, product, colli, location, qty) VALUES ('01', 9211, 'T2P1', 'PCS', 'G1', 3), ('01', 9211, 'T2P2', 'PCS', 'G1', 1)")
+        Exec("INSERT INTO trdserfa (branch, form_code, trno, product, colli, location, sn) VALUES ('01', 'WPB', '9211', 'T2P1', 'PCS', 'G1', 'A100'), ('01', 'WPB', '9211', 'T2P1', 'PCS', 'G1', 'A101'), ('01', 'WPB', '9211', 'T2P1', 'PCS', 'G1', 'A103'), ('01', 'WPB', '9211', 'T2P2', 'PCS', 'G1', 'B200')")
+        Try
+            Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
+            Dim before As Form() = MainWindow().MdiChildren
+            Assert.IsEmpty(ClickTool(frm, "print"))
+            Dim print As FrmMasukPrint = MainWindow().MdiChildren.Except(before).OfType(Of FrmMasukPrint).Single
+            print.TBoxNo1.Text = "9211" : print.TBoxNo2.Text = "9211"
+            Assert.IsEmpty(Messages(Sub() print.BtnPreview.PerformClick()))
+            Dim table As DataTable = ReportData(print.CRptV).Tables("dtmasuk")
+            Assert.AreEqual({"T2P1 SN : A100-1, A103", "T2P2 SN : B200"}, table.Rows.Cast(Of DataRow).Select(Function(r) r(16) & " " & r(13).ToString).OrderBy(Function(s) s).ToArray)
+        Finally
+            Exec("DELETE FROM trdserfa WHERE trno='9211'")
+            Exec("DELETE FROM trhsrnfa WHERE trno=9211")
+            Exec("DELETE FROM master_stock_detail WHERE product LIKE 'T2P_'")
+            Exec("DELETE FROM master_product WHERE product LIKE 'T2P_'")
+        End Try
+    End Sub
 End Class

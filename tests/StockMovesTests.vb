@@ -319,4 +319,21 @@ Public Class StockMovesTests
         Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
         Assert.AreEqual({": Rekon Stok selesai"}, Messages(Sub() frm.BtnRekon.PerformClick()))
     End Sub
+
+    ''' <summary>Goods in WPB.1 of P001 2.5 at 900.5 saved where a comma is the decimal separator
+    ''' (Indonesian) stores its line as typed and moves the stock.</summary>
+    <Test>
+    Public Sub GoodsInSavesOnACommaDecimalCulture()
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("id-ID")
+        Try
+            Dim frm As FrmMasuk = NewGoodsIn("Gudang L01")
+            AddLine(frm.DTMasuk, "P001", 2.5D, "Harga", 900.5D)
+            ClickDone(frm, "save", "telah disimpan")
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.AreEqual("2.50 900.50", Exec("SELECT CONCAT(qty, ' ', price) FROM trdsrnfa WHERE branch='01' AND product='P001'"))
+        Assert.AreEqual(2.5D, Stock("P001"))
+    End Sub
 End Class
