@@ -62,7 +62,7 @@ Partial Public Class FrmMasuk
                     myCommand.Parameters.AddWithValue("@branch", If(strgbra, ""))
                     myCommand.Parameters.AddWithValue("@formcode", If(strformcode, ""))
                     myCommand.Parameters.AddWithValue("@trno", CStr(mTrNo))
-                    myCommand.Parameters.AddWithValue("@product", dr.Cells(9).Text.Trim)
+                    myCommand.Parameters.AddWithValue("@product", dr.Cells(15).Text.Trim)
                     myCommand.Parameters.AddWithValue("@colli", dr.Cells(16).Text.Trim)
                     rw = myCommand.ExecuteNonQuery()
                 End If
@@ -169,6 +169,9 @@ Partial Public Class FrmMasuk
                             End If
                             If StrTipe = "003" And RBtnJnsSrn2.Checked Then
                                 GridMasuk.ActiveCell.Value = FBrw("produk", GridMasuk.ActiveCell.Text)
+                            End If
+                            If Not RBtnJnsSrn1.Checked And Not (StrTipe = "003" And RBtnJnsSrn2.Checked) Then
+                                Exit Sub
                             End If
                         Case Else
                             GridMasuk.ActiveCell.Value = FBrw("produk", GridMasuk.ActiveCell.Text)
