@@ -336,4 +336,27 @@ Public Class StockMovesTests
         Assert.AreEqual("2.50 900.50", Exec("SELECT CONCAT(qty, ' ', price) FROM trdsrnfa WHERE branch='01' AND product='P001'"))
         Assert.AreEqual(2.5D, Stock("P001"))
     End Sub
+
+    ''' <summary>A saved goods-in line of P001, serialized, with its serials 93001 and 93002 chosen,
+    ''' deleted with the Delete key takes its serials with it.</summary>
+    <Test>
+    Public Sub GoodsInLineDeletedTakesItsSerials()
+        Exec("UPDATE master_product SET seri='1' WHERE product='P001'")
+        ' a branch that asks no head-office code (notrxpass 1), as pof's save sets it
+        Dim boopass As Boolean = BooPOSPass
+        BooPOSPass = False
+        Try
+            Dim frm As FrmMasuk = NewGoodsIn("Gudang L01")
+            AddLine(frm.DTMasuk, "P001", 2D, "Harga", 900D, "seri", "1")
+            ClickDone(frm, "save", "telah disimpan")
+            frm.TBoxNo.Text = Exec("SELECT MAX(trno) FROM trhsrnfa WHERE branch='01'").ToString
+            Exec("INSERT INTO trdserfa (branch, form_code, trno, location, product, colli, sn) VALUES ('01', 'WPB', @p0, 'L01', 'P001', 'PCS', '93001'), ('01', 'WPB', @p0, 'L01', 'P001', 'PCS', '93002')", frm.TBoxNo.Text)
+            Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
+            Assert.IsEmpty(DeleteRows(frm.GridMasuk, 0))
+            Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdserfa WHERE sn IN ('93001', '93002')"))
+        Finally
+            BooPOSPass = boopass
+            Exec("DELETE FROM trdserfa WHERE sn IN ('93001', '93002')")
+        End Try
+    End Sub
 End Class
