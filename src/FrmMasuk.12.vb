@@ -56,7 +56,7 @@ Partial Public Class FrmMasuk
                 myCommand.Parameters.AddWithValue("@trno", CStr(mTrNo))
                 myCommand.Parameters.AddWithValue("@line", CStr(ln))
                 rw = myCommand.ExecuteNonQuery()
-                If dr.Cells(9).Value = 1 Then
+                If Val(dr.Cells(9).Text.Trim) = 1 Then
                     mySQL = "DELETE FROM `trdserfa` WHERE `branch`=@branch AND `form_code`=@formcode AND `trno`=@trno AND `product`=@product AND `colli`=@colli"
                     myCommand = New MySqlCommand(mySQL, dbscon)
                     myCommand.Parameters.AddWithValue("@branch", If(strgbra, ""))
