@@ -147,7 +147,7 @@ Partial Public Class FrmMasuk
     Private Sub GridMasuk_ClickCellButton(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles GridMasuk.ClickCellButton
         If Not IsNothing(GridMasuk.ActiveRow) And GridMasuk.Rows.Count > 0 Then
             ' The serial-number dialog opens only for rows whose column 9 is 1.
-            If GridMasuk.ActiveRow.Cells(9).Text.Trim = 1 Then
+            If Val(GridMasuk.ActiveRow.Cells(9).Text.Trim) = 1 Then
                 If CboKe.Text.Trim = "" Then
                     MessageBox.Show("Lokasi tidak boleh kosong")
                     Exit Sub
