@@ -258,6 +258,7 @@ Public Class FrmMasukSEVPrint
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
+                MyF1.Dispose()
         End Select
         FBrw = myvar2
     End Function
