@@ -35,6 +35,7 @@ Partial Public Class FrmMP
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
+                frm1.Dispose()
             Case "nik"
                 mybrwcol1 = "2"
                 Dim frm1 As New FrmBrowse
@@ -109,6 +110,7 @@ Partial Public Class FrmMP
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
+                frm1.Dispose()
 
         End Select
         Return myvar2
