@@ -44,7 +44,7 @@ Partial Public Class FrmMP
                 StrBag = IIf(IsDBNull(myReader("cd_jab")), "", myReader("cd_jab"))
                 StrJab = IIf(IsDBNull(myReader("cd_bagian")), "", myReader("cd_bagian"))
 
-                Dim dtGabung As Date = IIf(IsDBNull(myReader.GetDateTime("tgl_mskkrj")), Now, myReader.GetDateTime("tgl_mskkrj"))
+                Dim dtGabung As Date = If(IsDBNull(myReader("tgl_mskkrj")), Now, myReader.GetDateTime("tgl_mskkrj"))
                 Dim StrMsPercb As String = IIf(IsDBNull(myReader.Item("ms_percb")), "", myReader.Item("ms_percb"))
 
 
