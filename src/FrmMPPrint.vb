@@ -337,10 +337,9 @@ Public Class FrmMPPrint
             Dim strIc1s, strIc2s, strIc3s, strIc4s, strIc5s, stsasaran, sttotalQty As String, dblIc1s, dblIc2s, dblIc3s, dblIc4s, dblIc5s, dbltott As Decimal, dbltots, dbltotk As Decimal
             Dim stTs1k, stTs1s, stTs1ijn, stTs1lm, stTs2k, stTs2s, stTs2ijn, stTs2lm, stTs3k, stTs3s, stTs3ijn, stTs3lm As String
             While myTRHSH.Read
-                ' These three values are assigned directly, without a DBNull check. A null here
-                ' throws, which ends the read loop through the Catch block. Rows already added
-                ' stay in dtmpp, and the report is still shown.
-                dtmsprocb = myTRHSH.Item("dt_nilai") : dtmspercob = myTRHSH.Item("dt_berhenti") : dtmskeluar = myTRHSH.Item("tgl_mskkrj")
+                ' The appraisal screen always writes both of its dates. An employee with no start
+                ' date gets today's, as the appraisal screen shows it.
+                dtmsprocb = myTRHSH.Item("dt_nilai") : dtmspercob = myTRHSH.Item("dt_berhenti") : dtmskeluar = IIf(IsDBNull(myTRHSH.Item("tgl_mskkrj")), Now, myTRHSH.Item("tgl_mskkrj"))
                 strdtmprokb = IIf(IsDBNull(myTRHSH.Item("ms_percb")), "", myTRHSH.Item("ms_percb"))
                 stnik = IIf(IsDBNull(myTRHSH.Item("nik")), "", myTRHSH.Item("nik"))
                 stnamak = IIf(IsDBNull(myTRHSH.Item("namek")), "", myTRHSH.Item("namek"))
