@@ -582,4 +582,40 @@ Public Class G6JobsTests
             ClearApplicant()
         End Try
     End Sub
+
+    ''' <summary>An appraisal corrected after it was saved: the sick count changed is written.</summary>
+    <Test>
+    Public Sub AppraisalCorrectionSavesTheChangedSickCount()
+        MainWindow()
+        Employee96004()
+        Try
+            Dim frm As FrmMP = OpenScreen(Of FrmMP)("ppmp")
+            Dim texts As List(Of String) = Messages(Sub()
+                                                        frm.TBoxNik.Text = "96004"
+                                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                                        ' Every count is typed: a blank one is stored empty, which the correction cannot read back.
+                                                        For Each strbox As String In "S1 S2 S3 I1 I2 I3 A1 A2 A3 L1 L2 L3".Split(" "c).Concat(From a In "1234567" From p In "123" Select a & p)
+                                                            frm.Controls.Find("TBox" & strbox, True)(0).Text = "0"
+                                                        Next
+                                                        frm.TBoxS1.Text = "2"
+                                                        PressKey(frm.TBoxS1, Keys.A)
+                                                        frm.RBtn1.PerformClick()
+                                                        frm.TBoxGaji.Value = 3000000D
+                                                    End Sub)
+            texts.AddRange(ClickTool(frm, "Save"))
+            texts.AddRange(Messages(Sub()
+                                        frm.TBoxNik.Text = "96004"
+                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                        frm.TBoxS1.Text = "3"
+                                        PressKey(frm.TBoxS1, Keys.A)
+                                    End Sub))
+            texts.AddRange(ClickTool(frm, "Save"))
+            Assert.AreEqual(2, texts.Count, String.Join("|", texts))
+            Assert.AreEqual("3 0", ExecIn(StrdbPersonalia, "select concat_ws(' ', `1Sakit`, `1Ijin`) from trhsmpfa where branch=@p0 and nik='96004'", strgbra))
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trhsmpfa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
 End Class
