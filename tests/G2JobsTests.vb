@@ -488,4 +488,32 @@ Public Class G2JobsTests
             Exec("DELETE FROM master_product WHERE product LIKE 'T2P_'")
         End Try
     End Sub
+
+    ''' <summary>Electric in from branch Pusat corrected to come from another branch: the new
+    ''' source is written.</summary>
+    <Test>
+    Public Sub ElectricInCorrectionSavesTheChangedSource()
+        Exec("INSERT INTO master_branch (branch, code, name) VALUES ('01', 'T2B', 'T2 Cabang')")
+        Try
+            Dim frm As FrmMasukSEV = OpenScreen(Of FrmMasukSEV)("srnsev")
+            PressKey(frm.TBoxNo, Keys.Enter)
+            frm.CBoTipe.Text = "Branch"
+            frm.CboDari.Text = "Pusat"
+            frm.TboxRef.Text = "9204"
+            frm.RBtnKe1.Checked = True
+            frm.CBOMSIDNKe.Text = "0811"
+            frm.TboxKet.Text = "T2 masuk sev"
+            frm.CEdtJlh.Value = 50000
+            StockMovesTests.ClickDone(frm, "save", "telah disimpan")
+            frm.TBoxNo.Text = Exec("SELECT MAX(trno) FROM trhsrnefa WHERE branch='01'").ToString
+            Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
+            frm.CboDari.Text = "T2 Cabang"
+            PressKey(frm.CboDari, Keys.A)
+            StockMovesTests.ClickDone(frm, "save", "telah disimpan")
+            Assert.AreEqual("T2B", Exec("SELECT cd_from FROM trhsrnefa WHERE branch='01' AND Remarks='T2 masuk sev'"))
+        Finally
+            Exec("DELETE FROM trhsrnefa WHERE Remarks LIKE 'T2%'")
+            Exec("DELETE FROM master_branch WHERE code='T2B'")
+        End Try
+    End Sub
 End Class
