@@ -303,7 +303,7 @@ Public Class FrmPOPrint
                 ' before Preview is used.
                 sqltrno = strcons & "." & IIf(IsDBNull(Dbcokpt1!trno), "", Dbcokpt1!trno)
                 sqltrdate = Dbcokpt1!trdate
-                sqldevdate = Dbcokpt1!dt_del
+                sqldevdate = IIf(IsDBNull(Dbcokpt1!dt_del), Nothing, Dbcokpt1!dt_del)
                 sqlpono = IIf(IsDBNull(Dbcokpt1!po_no), "", Dbcokpt1!po_no)
                 sqljnpo = IIf(IsDBNull(Dbcokpt1!jenis_po), "", Dbcokpt1!jenis_po)
 
@@ -371,7 +371,7 @@ Public Class FrmPOPrint
                 drow(14) = sqlfaxb
                 drow(15) = sqlpersonb
                 drow(16) = sqlpono
-                drow(17) = sqldevdate
+                drow(17) = IIf(IsDBNull(Dbcokpt1!dt_del), DBNull.Value, sqldevdate)
                 drow(18) = sqlpaytype
                 drow(19) = sqlterm
                 drow(20) = sqlrems
