@@ -70,6 +70,7 @@ Public Class FrmPOSPrint
                     Me.TBoxPOSNo1.Focus()
                     Exit Sub
                 Else
+                    Me.ErrProv.SetError(Me.TBoxPOSNo1, "")
                     ' After a valid start number the end is copied from it, so by default a single
                     ' PO prints.
                     Me.TBoxPOSNo2.Text = Me.TBoxPOSNo1.Text
@@ -94,6 +95,8 @@ Public Class FrmPOSPrint
                     Me.TBoxPOSNo2.Text = ""
                     Me.TBoxPOSNo2.Focus()
                     Exit Sub
+                Else
+                    Me.ErrProv.SetError(Me.TBoxPOSNo2, "")
                 End If
             End If
             Me.BtnPreview.Focus()
