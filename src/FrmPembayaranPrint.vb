@@ -67,6 +67,7 @@ Public Class FrmPembayaranPrint
                     TBoxByrNo1.Focus()
                     Exit Sub
                 End If
+                ErrProv.SetError(TBoxByrNo1, "")
                 ' After a valid start number, the end number defaults to the same value, so Enter
                 ' then Preview prints one voucher.
                 TBoxByrNo2.Text = TBoxByrNo1.Text
@@ -93,6 +94,7 @@ Public Class FrmPembayaranPrint
                     TBoxByrNo2.Focus()
                     Exit Sub
                 End If
+                ErrProv.SetError(TBoxByrNo2, "")
             End If
             BtnPreview.Focus()
 
