@@ -226,10 +226,9 @@ Public Class FrmPembayaranPrint
                 ' The voucher number is prefixed with strcons, e.g. "X" and "0000000012" give
                 ' "X.0000000012".
                 _Trno = strcons & "." & IIf(IsDBNull(dr!trno) = True, "", dr!trno)
-                ' trdate and dt_due_pay are not checked for DBNull. A NULL throws, ends the loop,
-                ' shows the message, and the preview still shows the rows read so far.
+                ' A null dt_due_pay is read as an empty date and prints as blank.
                 tgl = dr!trdate
-                duedt = dr.Item("dt_due_pay")
+                duedt = IIf(IsDBNull(dr.Item("dt_due_pay")), Nothing, dr.Item("dt_due_pay"))
                 _PoNo = IIf(IsDBNull(dr!po_no) = True, "", dr!po_no)
                 _nmsup = IIf(IsDBNull(dr!name) = True, "", dr!name)
                 _PoCons = IIf(IsDBNull(dr!po_cons) = True, "", dr!po_cons)
@@ -247,7 +246,7 @@ Public Class FrmPembayaranPrint
                 ' The dot is always added, so an empty po_cons and po_no print as ".".
                 drow.Item(4) = _PoCons & "." & _PoNo
                 drow.Item(5) = _remarks
-                drow.Item(6) = duedt
+                drow.Item(6) = IIf(IsDBNull(dr.Item("dt_due_pay")), DBNull.Value, duedt)
                 drow.Item(7) = rph
                 ds.Tables(0).Rows.Add(drow)
             Loop
