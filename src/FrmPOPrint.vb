@@ -140,6 +140,10 @@ Public Class FrmPOPrint
         Me.Close()
     End Sub
 
+    Private Sub FrmPOPrint_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        If TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
+    End Sub
+
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
         ' Compares the two PO numbers as text, not as numbers, so "100" sorts before "99". A blank
         ' second box with a filled first box is always rejected. With both boxes blank the check
