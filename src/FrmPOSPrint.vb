@@ -146,6 +146,10 @@ Public Class FrmPOSPrint
     Private Sub Btnexit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btnexit.Click
         Me.Close()
     End Sub
+
+    Private Sub FrmPOSPrint_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        If TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
+    End Sub
     Private Sub BtnPreview_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnPreview.Click
         ' This compares text, not numbers. An empty end box sorts before any start, so a start
         ' with no end is rejected here. Only an empty start box gets past this with the end left
