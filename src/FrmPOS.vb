@@ -268,7 +268,7 @@ Partial Public Class FrmPOS
             mycn.Open()
             If boobaru = True Then
                 intnomor = NorneMexX.F_Generate(strgbra, strformcode)
-                If intnomor = 0 Then MessageBox.Show("Master Running Number belum dikonfiguransi") : Me.Cursor = Cursors.Default : Exit Sub
+                If intnomor = 0 Then MessageBox.Show("Master Running Number belum dikonfiguransi") : mycn.Close() : Me.Cursor = Cursors.Default : Exit Sub
             Else
                 intnomor = Integer.Parse(MTBoxNo.Text)
             End If
