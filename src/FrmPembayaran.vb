@@ -209,6 +209,7 @@ Public Class FrmPembayaran
                 Dim dialog1 As New FrmBrowse1
                 dialog1.strtransaksi = strformcode
                 dialog1.ShowDialog()
+                dialog1.Dispose()
                 If mybrw1 <> "" Then
                     FBrw = mybrw1
                 Else
@@ -296,6 +297,7 @@ Public Class FrmPembayaran
                     Next
                 End If
                 dialog1.ShowDialog()
+                dialog1.Dispose()
                 If mybrw1 <> "" Then
                     FBrw = mybrw1
                 Else
@@ -387,6 +389,7 @@ Public Class FrmPembayaran
                     Next
                 End If
                 dialog1.ShowDialog()
+                dialog1.Dispose()
                 If mybrw1 <> "" Then
                     FBrw = mybrw1
                 Else
