@@ -158,6 +158,7 @@ Public Class FrmPembayaranPrint
                 Dim FrmBrowse1 As New FrmBrowse1
                 FrmBrowse1.strtransaksi = "APB"
                 FrmBrowse1.ShowDialog()
+                FrmBrowse1.Dispose()
                 If mybrw1 <> "" Then myvar2 = mybrw1
         End Select
         Return myvar2
