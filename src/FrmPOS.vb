@@ -325,6 +325,7 @@ Partial Public Class FrmPOS
                 Dim form As New FrmBrowse1
                 form.strtransaksi = "pos"
                 form.ShowDialog()
+                form.Dispose()
                 If mybrw1 <> "" Then myvar2 = mybrw1
         End Select
         Return myvar2
