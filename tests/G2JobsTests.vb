@@ -516,4 +516,20 @@ Public Class G2JobsTests
             Exec("DELETE FROM master_branch WHERE code='T2B'")
         End Try
     End Sub
+
+    ''' <summary>A pay type picked from the list on a loaded purchase order zeroes and locks the
+    ''' pay term and offers Save (issue 48).</summary>
+    <Test>
+    Public Sub PurchaseOrderPayTypePickedFromTheListLocksTheTerm()
+        Exec("INSERT INTO trhpofa (branch, trno, trdate, dt_del, pay_type, pay_term) VALUES ('01', 9248, @p0, @p0, 'Hutang (A/P)', 30)", Now.Date)
+        Try
+            Dim frm As FrmPO = OpenScreen(Of FrmPO)("pof")
+            frm.MTBoxNo.Text = "9248"
+            Assert.IsEmpty(Messages(Sub() PressKey(frm.MTBoxNo, Keys.Enter)))
+            frm.CBoJenis.SelectedIndex = 1
+            Assert.AreEqual({"0", False, True}, {frm.MTBoxLama.Text.Trim, frm.MTBoxLama.Enabled, ToolItem(frm, "Save").Enabled})
+        Finally
+            Exec("DELETE FROM trhpofa WHERE trno=9248")
+        End Try
+    End Sub
 End Class

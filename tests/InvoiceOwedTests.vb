@@ -406,4 +406,12 @@ Public Class InvoiceOwedTests
         Dim total As DataRow = rows.Single(Function(r) r(8).ToString = "TTL T14")
         Assert.AreEqual({5D, 4D}, {total(17), total(18)})
     End Sub
+
+    ''' <summary>A PO as the PO screen saves it, with no due date, is paid (issue 48).</summary>
+    <Test>
+    Public Sub PaymentOfAPoWithNoDueDate()
+        Exec("INSERT INTO trhpofa (branch, trno, trdate, po_no, cd_sup, dt_del, tagihan) VALUES ('01', 940481, @p0, 'T14PO', 'T14U', @p0, 5000)", Now.Date)
+        Pay(OpenScreen(Of FrmPembayaran)("bayar"), "POF", "940481", 5000D)
+        Assert.AreEqual(5000D, Header("trhpofa", "pembayaran", 940481))
+    End Sub
 End Class
