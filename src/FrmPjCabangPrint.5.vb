@@ -275,8 +275,8 @@ lanj:
                 ' list in the same order. trdinvfb maps to_MSISDN to product and Bayar to price,
                 ' and the trdinvfb and trdinvfc parts fill colli and location with empty text.
                 ' UNION matches columns by position, so any column change must be made in every
-                ' part. UNION also drops rows that are identical in every selected column, so two
-                ' identical item lines on one invoice come back as one row. Only the trdinvfb and
+                ' part. UNION ALL keeps rows that are identical in every selected column, so two
+                ' identical item lines on one invoice both appear. Only the trdinvfb and
                 ' trdinvfc parts filter on type_cust = '1'.
                 If (TBoxInvA.Text.Trim = "" Or TBoxInvB.Text.Trim = "") And CboPlg.Text.Trim = "" Then
                     If ChkFisik.Checked = True And ChkSev.Checked = True Then
@@ -284,13 +284,13 @@ lanj:
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB)  UNION "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB)  UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfb c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
@@ -317,7 +317,7 @@ lanj:
                             StrQry1 &= "b.`code`,b.`name`,"
                             StrQry1 &= "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                             StrQry1 &= "from trhinvfa a, master_branch b, trdinvfb c"
-                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                             StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrQry1 &= "b.`code`,b.`name`,"
@@ -334,13 +334,13 @@ lanj:
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfb c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
@@ -364,7 +364,7 @@ lanj:
                             StrQry1 &= "b.`code`,b.`name`,"
                             StrQry1 &= "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                             StrQry1 &= "from trhinvfa a, master_branch b, trdinvfb c"
-                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                             StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrQry1 &= "b.`code`,b.`name`,"
@@ -380,13 +380,13 @@ lanj:
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfb c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
@@ -410,7 +410,7 @@ lanj:
                             StrQry1 &= "b.`code`,b.`name`,"
                             StrQry1 &= "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                             StrQry1 &= "from trhinvfa a, master_branch b, trdinvfb c"
-                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                             StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrQry1 &= "b.`code`,b.`name`,"
@@ -426,13 +426,13 @@ lanj:
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfb c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
@@ -456,7 +456,7 @@ lanj:
                             StrQry1 &= "b.`code`,b.`name`,"
                             StrQry1 &= "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                             StrQry1 &= "from trhinvfa a, master_branch b, trdinvfb c"
-                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                             StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrQry1 &= "b.`code`,b.`name`,"
@@ -472,13 +472,13 @@ lanj:
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfb c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
@@ -502,7 +502,7 @@ lanj:
                             StrQry1 &= "b.`code`,b.`name`,"
                             StrQry1 &= "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                             StrQry1 &= "from trhinvfa a, master_branch b, trdinvfb c"
-                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                             StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrQry1 &= "b.`code`,b.`name`,"
