@@ -311,7 +311,7 @@ Partial Public Class FrmPjCabangPrint
                     ' Every SELECT in the UNION must keep the same column count and order.
                     ' trdinvfb and trdinvfC have no colli or location, so empty strings fill those
                     ' places, and trdinvfb supplies to_MSISDN and Bayar as product and price.
-                    ' UNION drops rows that are equal in every selected column.
+                    ' UNION ALL keeps rows that are equal in every selected column.
                     If ChkFisik.Checked = True And ChkSev.Checked = True Then
                         StrSql4 = "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
@@ -319,14 +319,14 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
                         StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfa c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
-                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                         StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
                         StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfb c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
-                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                         StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
@@ -355,7 +355,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
                             StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfb c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
-                            " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                            " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                             StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
@@ -373,14 +373,14 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
                         StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfa c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
-                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                         StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
                         StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfb c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
-                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                         StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
@@ -405,7 +405,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
                             StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfb c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
-                            " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                            " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                             StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
@@ -425,14 +425,14 @@ Partial Public Class FrmPjCabangPrint
                         ' The supplier filter is repeated in each SELECT because a WHERE applies
                         ' only to its own part of a UNION.
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
-                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                         StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
                         StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfb c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
-                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                         StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
@@ -457,7 +457,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
                             StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfb c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
-                            " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                            " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                             StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
@@ -478,7 +478,7 @@ Partial Public Class FrmPjCabangPrint
                         ' WHERE covers only its own part of the UNION.
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                         " (a.`trno` BETWEEN @inva AND @invb) AND" & _
-                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                         StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
@@ -486,7 +486,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfb c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                         " (a.`trno` BETWEEN @inva AND @invb) AND" & _
-                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                        " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                         StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
@@ -514,7 +514,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfb c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                             " (a.`trno` BETWEEN @inva AND @invb) AND" & _
-                            " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                            " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                             StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
@@ -534,7 +534,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfa c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
                        " (a.`trno` BETWEEN @inva AND @invb) AND" & _
-                       " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                       " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                         StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
@@ -542,7 +542,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfb c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
                        " (a.`trno` BETWEEN @inva AND @invb) AND" & _
-                       " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                       " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                         StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
@@ -570,7 +570,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfb c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
                            " (a.`trno` BETWEEN @inva AND @invb) AND" & _
-                           " (a.`trdate` BETWEEN @tga AND @tgb) UNION "
+                           " (a.`trdate` BETWEEN @tga AND @tgb) UNION ALL "
                             StrSql4 = StrSql4 & "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
