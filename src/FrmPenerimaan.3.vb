@@ -355,8 +355,8 @@ Partial Public Class FrmPenerimaan
             MyReader = myCommand.ExecuteReader()
 
             While MyReader.Read
-                detinv_no = IIf(IsDBNull(MyReader.GetInt32("trno")), 0, MyReader.GetInt32("trno"))
-                detpem = IIf(IsDBNull(MyReader.GetDecimal("tagihan")), 0, MyReader.GetDecimal("tagihan"))
+                detinv_no = If(IsDBNull(MyReader.Item("trno")), 0, MyReader.GetInt32("trno"))
+                detpem = If(IsDBNull(MyReader.Item("tagihan")), 0D, MyReader.GetDecimal("tagihan"))
                 For Each dtProsesrow As DataRow In DTAR.Rows
                     ' Lines of this kind are matched on form code and number only, because this
                     ' query returns no reference.
