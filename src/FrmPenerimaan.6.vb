@@ -35,7 +35,13 @@ Partial Public Class FrmPenerimaan
             Exit Sub
         End If
         ' Cells(5) = 0 marks a line that is already saved. Only saved lines touch the database; a
-        ' new line just leaves the grid.
+        ' new line just leaves the grid. All saved lines go in one transaction, so an error leaves
+        ' the database, the grid and the totals as they were.
+        Dim decTunai As Decimal = CEdtTunai.Value
+        Dim decEBank As Decimal = CEdtEBanking.Value
+        Dim decBayar As Decimal = CEdtBayar.Value
+        Dim mycon As MySqlConnection = Nothing
+        Dim trans As MySqlTransaction = Nothing
         For Each drow As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
         If drow.Cells(5).Value = 0 Then
             Dim strprd As String = NorneMex.F_Period(DTPTgl.Value)
@@ -44,18 +50,20 @@ Partial Public Class FrmPenerimaan
                 MessageBox.Show("Periode tgl " & DTPTgl.Value & _
                                       " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
                 e.Cancel = True
-                Exit Sub
+                Exit For
             End If
-            Dim mycon As New MySqlConnection
             Dim intreks As Integer
             Dim NUm As Integer = Integer.Parse(TBoxNo.Text)
             intreks = drow.Cells(7).Value
-            mycon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
             Try
-                mycon.Open()
+                If mycon Is Nothing Then
+                    mycon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
+                    mycon.Open()
+                    trans = mycon.BeginTransaction()
+                End If
                 mySQL = "DELETE FROM trdarfa WHERE `branch`=@branch AND `trno`=@trno AND `line`=@line"
 
-                myCommand = New MySqlCommand(mySQL, mycon)
+                myCommand = New MySqlCommand(mySQL, mycon, trans)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 ' trno is stored as text. Parsing and CStr drop leading zeros from the masked box,
                 ' so "0012" is sent as "12".
@@ -83,7 +91,7 @@ Partial Public Class FrmPenerimaan
                     mySQL = mySQL & ",`penerimaan`=@penerimaan"
                     mySQL = "UPDATE `trharfa` SET `user_update`=@user,`grpu`=@grp" & _
                                             mySQL & " WHERE `branch`=@branch AND `trno`=@trno"
-                    myCommand = New MySqlCommand(mySQL, mycon)
+                    myCommand = New MySqlCommand(mySQL, mycon, trans)
                     myCommand.Parameters.AddWithValue("@user", strusr)
                     myCommand.Parameters.AddWithValue("@grp", strgrp)
                     myCommand.Parameters.AddWithValue("@cash", CEdtTunai.Value)
@@ -99,10 +107,20 @@ Partial Public Class FrmPenerimaan
                 e.Cancel = True
 
             End Try
-            mycon.Close()
             If e.Cancel Then Exit For
         End If
         Next
+        If mycon IsNot Nothing Then
+            If e.Cancel Then
+                PRollback(trans)
+                CEdtTunai.Value = decTunai
+                CEdtEBanking.Value = decEBank
+                CEdtBayar.Value = decBayar
+            Else
+                trans.Commit()
+            End If
+            mycon.Close()
+        End If
 
 
     End Sub
