@@ -414,4 +414,37 @@ Public Class InvoiceOwedTests
         Pay(OpenScreen(Of FrmPembayaran)("bayar"), "POF", "940481", 5000D)
         Assert.AreEqual(5000D, Header("trhpofa", "pembayaran", 940481))
     End Sub
+
+    <Test>
+    Public Sub SalesDetailReportOfAnInvoiceNumberKeepsItsTwoLikeLines()
+        Exec("INSERT INTO trhinvfa (branch, trno, trdate, type, type_cust, cd_cust, cd_sales, tagihan) VALUES ('01', 940149, @p0, '001', '3', 'T14C', 'T14S', 2000)", Now.Date)
+        Exec("INSERT INTO trdinvfa (branch, trno, product, location, qty, price) VALUES ('01', 940149, 'T14A', 'T14L', 1, 1000), ('01', 940149, 'T14A', 'T14L', 1, 1000)")
+        Dim frm As FrmPjCabangPrint = OpenScreen(Of FrmPjCabangPrint)("LapPjlPenjualanCabang")
+        frm.DTpTglA.Value = Now.Date
+        frm.TBoxInvA.Text = "940149"
+        frm.CboTampilan.Text = "DETAIL"
+        frm.ChkFisik.Checked = True
+        frm.ChkSev.Checked = True
+        frm.ChkLPlg.SetItemChecked(frm.ChkLPlg.Items.IndexOf("All"), True)
+        Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+        Assert.AreEqual(2, ReportData(frm.CRptV).Tables("DTPenjualan").Select("no_inv1='940149'").Length)
+    End Sub
+
+    <Test>
+    Public Sub ReceiptEditedToAnotherSalesmanSavesTheSalesman()
+        Exec("INSERT INTO master_sales (branch, code, name, status, level, hp) VALUES ('01', 'T14T', 'T14 Sales Dua', 1, 'T3', '0814002')")
+        Dim frm As FrmPenerimaan = NewReceipt()
+        StringAssert.Contains("telah disimpan", String.Join(vbLf, ClickTool(frm, "save")))
+        Dim trno As Object = Exec("SELECT trno FROM trharfa WHERE branch='01' AND cd_sales='T14S'")
+        Try
+            frm.TBoxNo.Text = trno.ToString
+            Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+            Assert.IsEmpty(Messages(Sub() frm.CboSales.Text = "T14 Sales Dua"))
+            StringAssert.Contains("telah disimpan", String.Join(vbLf, ClickTool(frm, "save")))
+            Assert.AreEqual("T14T", Header("trharfa", "cd_sales", trno))
+        Finally
+            Exec("DELETE FROM trharfa WHERE branch='01' AND trno=@p0", trno)
+            Exec("DELETE FROM master_sales WHERE code='T14T'")
+        End Try
+    End Sub
 End Class
