@@ -2,10 +2,10 @@ Partial Public Class FrmPenerimaan
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Runs on every activation, so coming back to this window always moves the cursor to the
-    ''' number field, even if the user was in another field.
+    ''' Runs only when the form is first shown, so coming back to this window leaves the cursor
+    ''' where the user left it, in a field or in the grid.
     ''' </summary>
-    Private Sub FrmPenerimaan_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
+    Private Sub FrmPenerimaan_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
         TBoxNo.Select()
     End Sub
 
