@@ -17,20 +17,26 @@ Partial Public Class FrmPJSumPrint
     End Sub
 
     ''' <summary>
-    ''' Every key release moves focus on, not only Enter, so each field takes one keystroke before
-    ''' the next one gets focus.
+    ''' Only an Enter key release moves focus on, so each field takes its full value before the
+    ''' next one gets focus.
     ''' </summary>
     Private Sub CboBra_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CboBra.KeyUp
-        DTPTgl1.Focus()
+        If e.KeyCode = Keys.Enter Then
+            DTPTgl1.Focus()
+        End If
     End Sub
 
 
     Private Sub DTPTgl1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DTPTgl1.KeyUp
-        DTPTgl2.Focus()
+        If e.KeyCode = Keys.Enter Then
+            DTPTgl2.Focus()
+        End If
     End Sub
 
     Private Sub DTPTgl2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DTPTgl2.KeyUp
-        BtnPreview.Focus()
+        If e.KeyCode = Keys.Enter Then
+            BtnPreview.Focus()
+        End If
     End Sub
 
     Private Sub Btnexit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btnexit.Click
