@@ -243,6 +243,8 @@ Partial Public Class FrmPJEvaluasiPrint
                     'daftar lebih dari x
                 Catch ex As Exception
                     MessageBox.Show("Error Code " & ex.Message)
+                    Me.Cursor = Cursors.Default
+                    Exit Sub
                 End Try
                 Dim strprinted1 As String
                 strprinted1 = "Printed by: " & strusr.ToUpper.Trim & "\" & Microsoft.VisualBasic.DateAndTime.Now.Year & Microsoft.VisualBasic.Right("00" & Microsoft.VisualBasic.DateAndTime.Now.Month, 2) & Microsoft.VisualBasic.Right("00" & Microsoft.VisualBasic.DateAndTime.Now.Day, 2) & "\" & Microsoft.VisualBasic.Right("00" & Microsoft.VisualBasic.DateAndTime.Now.TimeOfDay.Hours, 2) & Microsoft.VisualBasic.Right("00" & Microsoft.VisualBasic.DateAndTime.Now.TimeOfDay.Minutes, 2) & Microsoft.VisualBasic.Right("00" & Microsoft.VisualBasic.DateAndTime.Now.TimeOfDay.Seconds, 2)
