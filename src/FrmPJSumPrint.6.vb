@@ -425,6 +425,8 @@ Partial Public Class FrmPJSumPrint
                         Pricex = (qty * price) - disca
                     ElseIf price <> 0 Then
                         Pricex = price - disca
+                    Else
+                        Pricex = 0
                     End If
                 Else
                     Pricex = (qty * price) - disca
