@@ -131,7 +131,7 @@ Partial Public Class FrmPJSumPrint
                     Try
                         Dim Rows() As DataRow
                         Dim searchtext As String
-                        searchtext = "product='" & str_product & "'"
+                        searchtext = "product='" & str_product.Replace("'", "''") & "'"
                         ' Price list rows come back sorted by product and then date. The loop
                         ' keeps the last entry dated on or before the sale and stops at an exact
                         ' date or at the first later one. For example, with entries 20230101 at
@@ -444,7 +444,7 @@ Partial Public Class FrmPJSumPrint
                     Try
                         Dim Rows() As DataRow
                         Dim searchtext As String
-                        searchtext = "product='" & str_product & "'"
+                        searchtext = "product='" & str_product.Replace("'", "''") & "'"
                         Rows = DtProductPrc.Select(searchtext, "product,tgl")
                         For Each DR In Rows
                             'Daftar Harga Product
@@ -477,7 +477,7 @@ Partial Public Class FrmPJSumPrint
                 End If
                 Dim DRsS() As DataRow
                 Dim SearchT As String
-                SearchT = "product='" & str_product.Trim & "'"
+                SearchT = "product='" & str_product.Trim.Replace("'", "''") & "'"
                 DRsS = DSLapPenjualan1.Tables("DtSumJualN").Select(SearchT, "product")
                 For Each DR In DRsS
                     doplus = True
