@@ -276,9 +276,9 @@ Partial Public Class FrmPJSumPrint
                 ' the price comes from bayar rather than qty times price.
                 str_product = "SALDO"
                 strIdprd = str_product
-                qty = IIf(IsDBNull(Rd.GetDecimal("qty")), 0, Rd.GetDecimal("qty"))
-                disc = IIf(IsDBNull(Rd.GetDecimal("disc")), 0, Rd.GetDecimal("disc"))
-                Pricex = IIf(IsDBNull(Rd.GetDecimal("bayar")), 0, Rd.GetDecimal("bayar"))
+                qty = If(IsDBNull(Rd.Item("qty")), 0D, Rd.GetDecimal("qty"))
+                disc = If(IsDBNull(Rd.Item("disc")), 0D, Rd.GetDecimal("disc"))
+                Pricex = If(IsDBNull(Rd.Item("bayar")), 0D, Rd.GetDecimal("bayar"))
 
                 If disc > 0 Then
                     Pricex = Pricex - ((disc / 100) * Pricex)
@@ -287,7 +287,7 @@ Partial Public Class FrmPJSumPrint
                 DisRp = Pricex                                      'total harga
 
                 Pricex = Pricex / 1.1
-                price_berlaku = IIf(IsDBNull(Rd.GetDecimal("harga_modal")), 0, Rd.GetDecimal("harga_modal"))
+                price_berlaku = If(IsDBNull(Rd.Item("harga_modal")), 0D, Rd.GetDecimal("harga_modal"))
                 ' Sales dated before 2013 take their cost from DtProduk by selling number instead
                 ' of the stored cost. Comparing the year as text works because it is always four
                 ' digits.
@@ -414,11 +414,11 @@ Partial Public Class FrmPJSumPrint
                 str_from = IIf(IsDBNull(Rd.Item("from_MSISDN")), "", Rd.Item("from_MSISDN"))
                 str_product = IIf(IsDBNull(Rd.Item("product")), "", Rd.Item("product"))
                 strIdprd = str_product
-                qty = IIf(IsDBNull(Rd.GetDecimal("qty")), 0, Rd.GetDecimal("qty"))
-                disc = IIf(IsDBNull(Rd.GetDecimal("disc")), 0, Rd.GetDecimal("disc"))
-                disca = IIf(IsDBNull(Rd.GetDecimal("disca")), 0, Rd.GetDecimal("disca"))
-                price = IIf(IsDBNull(Rd.GetDecimal("price")), 0, Rd.GetDecimal("price"))
-                haga_modal = IIf(IsDBNull(Rd.GetDecimal("harga_modal")), 0, Rd.GetDecimal("harga_modal"))
+                qty = If(IsDBNull(Rd.Item("qty")), 0D, Rd.GetDecimal("qty"))
+                disc = If(IsDBNull(Rd.Item("disc")), 0D, Rd.GetDecimal("disc"))
+                disca = If(IsDBNull(Rd.Item("disca")), 0D, Rd.GetDecimal("disca"))
+                price = If(IsDBNull(Rd.Item("price")), 0D, Rd.GetDecimal("price"))
+                haga_modal = If(IsDBNull(Rd.Item("harga_modal")), 0D, Rd.GetDecimal("harga_modal"))
 
                 If strtype = "014" Then
                     If qty <> 0 And price <> 0 Then
