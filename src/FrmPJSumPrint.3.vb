@@ -136,13 +136,12 @@ Partial Public Class FrmPJSumPrint
             While myReader.Read
                 cnam = IIf(IsDBNull(myReader.Item("product")), "", myReader.Item("product"))
                 m_modal = IIf(IsDBNull(myReader.Item("hrg_modal")), 0, myReader.Item("hrg_modal"))
-                ' A NULL date throws here. The outer handler then shows the error, and every query
-                ' after this one is skipped.
-                Dim m_tgl As Date = myReader.GetDateTime("date")
+                Dim m_tgl As Date
                 Dim m_tgl2 As String = ""
                 Try
                     ' The date is stored as a yyyyMMdd string, so text order matches date order.
-                    ' If formatting fails, the tgl cell is left empty.
+                    ' If the date is NULL or unreadable, the tgl cell is left empty.
+                    m_tgl = myReader.GetDateTime("date")
                     m_tgl2 = m_tgl.ToString("yyyyMMdd")
                 Catch ex As Exception
 
