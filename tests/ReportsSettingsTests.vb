@@ -234,8 +234,10 @@ Public Class ReportsSettingsTests
         Exec("insert into trdinvfa (`branch`,`trno`,`product`,`qty`) values ('01',95160,'T15P',5)")
         Try
             Dim msgs As List(Of String) = Nothing
+            ' The multi-brand server, as its menu item sets it, is this machine's, which holds no such user: the report says so.
+            StrBCSvr = "127.0.0.1"
             Dim rpt As ReportDocument = Preview(Of FrmPJEvaluasiPrint)("lappjlslsep", msgs, Sub(frm) Today2(frm, "DTPTgl1", "DTPTgl2"))
-            Assert.IsEmpty(msgs)
+            StringAssert.Contains("Access denied for user 'reportuser'", msgs.Single)
             Assert.IsInstanceOf(Of RptPjEvaluasiPrint)(rpt)
             Dim row As DataRow = Table(rpt, "DtEvaluasi").Single(Function(r) r(0).ToString = "OWN OUTLET")
             Assert.AreEqual(5D, row("dep_vch_real"))
