@@ -390,4 +390,21 @@ Public Class ReportsSettingsTests
             Exec("delete from master_sales where branch='01' and code='T15S'")
         End Try
     End Sub
+
+    <Test>
+    Public Sub SalesSummaryAddsNothingForAFreeLineOfAManualPriceInvoice()
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type`,`type_cust`) values ('01',95480,@p0,'014','3'),('01',95481,@p0,'014','3')", Today)
+        Exec("insert into trdinvfa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95480,'T48A',2,1100),('01',95481,'T48B',1,0)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim rpt As ReportDocument = Preview(Of FrmPJSumPrint)("LapPjlSum", msgs, Sub(frm) Today2(frm, "DTPTgl1", "DTPTgl2"))
+            Assert.IsEmpty(msgs)
+            Dim rows As DataRow() = Table(rpt, "DtSumJualN")
+            ' 2 at 1,100 is 2,000 net of VAT; the free line of the next invoice adds nothing.
+            Assert.AreEqual({2000D, 0D}, {CDec(rows.Single(Function(r) r(3).ToString = "T48A")(10)), CDec(rows.Single(Function(r) r(3).ToString = "T48B")(10))})
+        Finally
+            Exec("delete from trdinvfa where branch='01' and trno in (95480,95481)")
+            Exec("delete from trhinvfa where branch='01' and trno in (95480,95481)")
+        End Try
+    End Sub
 End Class
