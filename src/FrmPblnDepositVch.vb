@@ -271,8 +271,8 @@ Public Class FrmPblnDepositVch
                         CRow(9) = noref
                         CRow(10) = DtTable.Item("trdate")
                         CRow(11) = grtot
+                        Exit For
                     End If
-                    Exit For
                 Next
 
                 If cp = False Then
