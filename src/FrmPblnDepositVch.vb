@@ -213,7 +213,7 @@ Public Class FrmPblnDepositVch
 
             rpath = rpath & " a.`branch`=@bra AND (c.`trdate` BETWEEN @tgl1 AND @tgl2) "
 
-            rpath = rpath + " UNION select 'AAS' as `refcons`,a.`refno` AS `ref_no`,a.`trno`,a.`trdate`,a.`qty`,b.`ppn_type`," & _
+            rpath = rpath + " UNION ALL select 'AAS' as `refcons`,a.`refno` AS `ref_no`,a.`trno`,a.`trdate`,a.`qty`,b.`ppn_type`," & _
             "b.`disc` as `disch`,0 as `price`,0 as `disc` from `trhsrnefa` a,`trhposfa` b where a.`branch`=b.`branch` and a.`type`='001'"
 
             rpath = rpath & " and a.`refno`=b.`trno` and a.`branch`=@bra AND (b.`trdate` BETWEEN @tgl1 AND @tgl2)  order by `trno`,`trdate` "
