@@ -395,4 +395,26 @@ Public Class G5JobsTests
             frm.Close()
         End Try
     End Sub
+
+    <Test>
+    Public Sub GoodsInReportKeepsTwoLinesThatDifferOnlyInTheirColli()
+        Exec("insert into master_product (`product`,`desc`) values ('T48P','T48 Product')")
+        Exec("insert into master_supplier (`branch`,`code`,`name`) values ('01','T48SUP','T48 Supplier')")
+        Exec("insert into trhsrnfa (`branch`,`trno`,`trdate`,`jenis_srn`,`type`,`type_from`,`cd_from`) values ('01',95485,@p0,'1','001','2','T48SUP')", Today)
+        Exec("insert into trdsrnfa (`branch`,`trno`,`product`,`colli`,`qty`) values ('01',95485,'T48P','BOX',4),('01',95485,'T48P','PCS',4)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapInventory1", "DtMasuk", msgs, Sub(frm)
+                                                                               CType(frm, FrmLapPemasukkanPrint).Dtp1.Value = Today
+                                                                               CType(frm, FrmLapPemasukkanPrint).Dtp2.Value = Today
+                                                                           End Sub)
+            Assert.IsEmpty(msgs)
+            Assert.AreEqual({4D, 4D}, dt.Rows.Cast(Of DataRow).Where(Function(r) r(5).ToString = "WPB.95485").Select(Function(r) CDec(r(14))).ToArray)
+        Finally
+            Exec("delete from trdsrnfa where branch='01' and trno=95485")
+            Exec("delete from trhsrnfa where branch='01' and trno=95485")
+            Exec("delete from master_supplier where branch='01' and code='T48SUP'")
+            Exec("delete from master_product where product='T48P'")
+        End Try
+    End Sub
 End Class

@@ -407,4 +407,60 @@ Public Class ReportsSettingsTests
             Exec("delete from trhinvfa where branch='01' and trno in (95480,95481)")
         End Try
     End Sub
+
+    <Test>
+    Public Sub DepositVoucherSumsEveryLineOfEachReceiptOfTheOrderIntoItsRow()
+        Exec("insert into master_product (`product`,`desc`) values ('T48P','T48 Product')")
+        Exec("insert into trhpofa (`branch`,`trno`,`trdate`,`tagihan`) values ('01',95480,@p0,500000)", Today)
+        Exec("insert into trdpofa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95480,'T48P',9,1000)")
+        Exec("insert into trhsrnfa (`branch`,`trno`,`trdate`,`jenis_srn`,`type`,`ref_cons`,`ref_no`) values ('01',95481,@p0,'1','001',@p1,'95480'),('01',95482,@p0,'1','001',@p1,'95480')", Today, Constanta("POF"))
+        ' Two receipts of the order, each with two lines; the first's lines differ only in their colli.
+        Exec("insert into trdsrnfa (`branch`,`trno`,`product`,`colli`,`qty`) values ('01',95481,'T48P','BOX',2),('01',95481,'T48P','PCS',2),('01',95482,'T48P','BOX',1),('01',95482,'T48P','PCS',3)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim rpt As ReportDocument = Preview(Of FrmPblnDepositVch)("LapPblPembelianDepositV", msgs, Sub(frm) Today2(frm, "DTpTgl1", "DTpTgl2"))
+            Assert.IsEmpty(msgs)
+            Dim rows As String() = Table(rpt, "DtDepositVch").Where(Function(r) r(3).ToString = "AAF.95480").Select(Function(r) r(9).ToString & " " & CDec(r(11)).ToString("0")).ToArray
+            Assert.AreEqual({"CAA.95481 4000", "CAA.95482 4000"}, rows)
+        Finally
+            Exec("delete from trdsrnfa where branch='01' and trno in (95481,95482)")
+            Exec("delete from trhsrnfa where branch='01' and trno in (95481,95482)")
+            Exec("delete from trdpofa where branch='01' and trno=95480")
+            Exec("delete from trhpofa where branch='01' and trno=95480")
+            Exec("delete from master_product where product='T48P'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub PurchaseRecapKeepsAGroupOfEightProductsInOneRow()
+        Dim intcat As Object = Exec("insert into master_product_category (`name`) values ('T48 Cat'); select last_insert_id()")
+        Dim inttipe As Object = Exec("insert into master_product_tipe (`name`) values ('T48 Tipe'); select last_insert_id()")
+        For intp As Integer = 1 To 8
+            Exec("insert into master_product (`product`,`desc`,`category`,`tipe`) values (@p0,'T48 Product',@p1,@p2)", "T48P" & intp, intcat, inttipe)
+        Next
+        Exec("insert into master_supplier (`branch`,`code`,`name`,`category`) values ('01','T48SUP','T48 Cabang',1)")
+        Exec("insert into trhpofa (`branch`,`trno`,`trdate`,`po_no`) values ('01',95483,@p0,'T48PO')", Today)
+        Exec("insert into trdpofa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95483,'T48P1',5,1000)")
+        Exec("insert into trhsrnfa (`branch`,`trno`,`trdate`,`jenis_srn`,`type`,`ref_cons`,`ref_no`,`sjno`,`cd_from`) values ('01',95484,@p0,'1','001',@p1,'95483','T48SJ','T48SUP')", Today, Constanta("POF"))
+        Exec("insert into trdsrnfa (`branch`,`trno`,`product`,`qty`) values ('01',95484,'T48P1',3)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim rpt As ReportDocument = Preview(Of FrmPblnRekap)("LapPblRekap", msgs, Sub(frm)
+                                                                                      Today2(frm, "DTPTgl1", "DTPTgl2")
+                                                                                      frm.RbtnJenis2.Checked = True
+                                                                                  End Sub)
+            Assert.IsEmpty(msgs)
+            Dim row As DataRow = Table(rpt, "DtRekapBeli").Single(Function(r) r(4).ToString = "T48PO")
+            Assert.AreEqual({"T48 Cat", "T48P1", "T48P8"}, {row(3), row(9), row(30)})
+        Finally
+            Exec("delete from trdsrnfa where branch='01' and trno=95484")
+            Exec("delete from trhsrnfa where branch='01' and trno=95484")
+            Exec("delete from trdpofa where branch='01' and trno=95483")
+            Exec("delete from trhpofa where branch='01' and trno=95483")
+            Exec("delete from master_supplier where branch='01' and code='T48SUP'")
+            Exec("delete from master_product where product like 'T48P_'")
+            Exec("delete from master_product_tipe where name='T48 Tipe'")
+            Exec("delete from master_product_category where name='T48 Cat'")
+        End Try
+    End Sub
 End Class
