@@ -68,4 +68,22 @@ Public Class StartTests
             Assert.AreEqual("Kartu Perdana ( stok = 1,235.50 )  ***  Voucher 10K ( stok di tmpt lain = 3.00 )", FMain.StBarMess.Panels(0).Text)
         End Using
     End Sub
+
+    ''' <summary>Changing the password: a wrong old password is marked, the right one on a retry
+    ''' clears the mark, and a blank new password is refused.</summary>
+    <Test>
+    Public Sub PasswordChangeRefusesABlankNewPassword()
+        Using FPass As New FrmLoginC
+            FPass.LblUser.Text = TestUser
+            FPass.Show()
+            FPass.TBoxOPass.Text = "wrong" & TestPass
+            PressKey(FPass.TBoxOPass, Keys.Enter)
+            Assert.AreNotEqual("", FPass.ErrProv.GetError(FPass.TBoxOPass))
+            FPass.TBoxOPass.Text = TestPass
+            PressKey(FPass.TBoxOPass, Keys.Enter)
+            Assert.AreEqual("", FPass.ErrProv.GetError(FPass.TBoxOPass))
+            Assert.IsEmpty(Messages(Sub() FPass.BtnOk.PerformClick()))
+            Assert.AreNotEqual("", FPass.ErrProv.GetError(FPass.TBoxNPass))
+        End Using
+    End Sub
 End Class
