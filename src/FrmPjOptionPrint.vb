@@ -980,8 +980,8 @@ Public Class FrmPjOptionPrint
                     ' The detail query joins two line tables, trdinvfa and trdinvfb, with UNION.
                     ' Both halves must select the same number of columns in the same order, which
                     ' is why the trdinvfb half aliases to_MSISDN, disc_type and Bayar as product,
-                    ' colli and price. UNION also drops rows that are identical in every selected
-                    ' column, so two identical lines on one invoice show once. There is no ORDER
+                    ' colli and price. UNION ALL keeps rows that are identical in every selected
+                    ' column, so two identical lines on one invoice both show. There is no ORDER
                     ' BY, so row order is whatever the server returns.
                     sqlstr = "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     sqlstr += "b.`code`,b.`name` as `nmsales`,"
@@ -989,7 +989,7 @@ Public Class FrmPjOptionPrint
                     sqlstr += "d.`product`,d.`colli`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     sqlstr += "from trhinvfa a, master_sales b, master_transaction_tipe c, trdinvfa d"
                     sqlstr += " where a.`branch`=b.`branch` and a.`branch` = @branch AND a.`cd_sales`= b.`code` AND a.`type`= c.`code` AND a.`trno` = d.`trno` AND c.`form_code` = 'INV' AND (a.`type` = @op or a.`type` = @ga or a.`type` = @pa) AND (a.`trdate` BETWEEN @tglAwal AND @tglAkhir)" _
-                    & " UNION "
+                    & " UNION ALL "
                     sqlstr += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     sqlstr += "b.`code`,b.`name` as `nmsales`,"
                     sqlstr += "c.`form_code`,c.`code`,c.`name` as `nmtp`,"
@@ -1006,7 +1006,7 @@ Public Class FrmPjOptionPrint
                     sqlstr += "d.`product`,d.`colli`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     sqlstr += "from trhinvfa a, master_sales b, master_transaction_tipe c, trdinvfa d"
                     sqlstr += " where a.`branch`=b.`branch` and a.`branch` = @branch AND a.`cd_sales`= b.`code` AND a.`type`= c.`code` AND a.`trno` = d.`trno` AND (a.`trno` BETWEEN @invA AND @invB) AND c.`form_code` = 'INV' AND (a.`type` = @op or a.`type` = @ga or a.`type` = @pa) AND (a.`trdate` BETWEEN @tglAwal AND @tglAkhir)" _
-                        & " UNION "
+                        & " UNION ALL "
                     sqlstr += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     sqlstr += "b.`code`,b.`name` as `nmsales`,"
                     sqlstr += "c.`form_code`,c.`code`,c.`name` as `nmtp`,"
