@@ -237,9 +237,9 @@ Partial Public Class FrmPjTunaiPrint
                     ' A header with no matching line in trdinvfa or trdinvfb does not appear in
                     ' the item-level view.
                     strSqlB += "from trhinvfa a, master_sales b, master_sales_team c, trdinvfa d"
-                    ' UNION removes rows that are identical in every selected column, so two
-                    ' identical item lines on one invoice appear only once.
-                    strSqlB += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND b.`team`= c.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                    ' UNION ALL keeps rows that are identical in every selected column, so two
+                    ' identical item lines on one invoice both appear.
+                    strSqlB += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND b.`team`= c.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     strSqlB += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`," +
                                                "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`," +
                                                "c.`code` AS `code_team`,c.`name` as `nama_Team`," +
@@ -252,7 +252,7 @@ Partial Public Class FrmPjTunaiPrint
                                          "c.`code` AS `code_team`,c.`name` as `nama_Team`," +
                                          "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     strSqlB += "from trhinvfa a, master_sales b, master_sales_team c, trdinvfa d"
-                    strSqlB += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND b.`team`= @team AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                    strSqlB += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND b.`team`= @team AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     strSqlB += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`," +
                                                "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`," +
                                                "c.`code` AS `code_team`,c.`name` as `nama_Team`," +
@@ -265,7 +265,7 @@ Partial Public Class FrmPjTunaiPrint
                                          "c.`code` AS `code_team`,c.`name` as `nama_Team`," +
                                           "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     strSqlB += "from trhinvfa a, master_sales b, master_sales_team c, trdinvfa d"
-                    strSqlB += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                    strSqlB += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     strSqlB += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`," +
                                                "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`," +
                                                "c.`code` AS `code_team`,c.`name` as `nama_Team`," +
@@ -278,7 +278,7 @@ Partial Public Class FrmPjTunaiPrint
                                          "c.`code` AS `code_team`,c.`name` as `nama_Team`," +
                                          "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     strSqlB += "from trhinvfa a, master_sales b, master_sales_team c, trdinvfa d"
-                    strSqlB += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND b.`team`= @team AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                    strSqlB += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND b.`team`= @team AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     strSqlB += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`," +
                                                "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`," +
                                                "c.`code` AS `code_team`,c.`name` as `nama_Team`," +
