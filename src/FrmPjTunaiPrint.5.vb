@@ -246,14 +246,14 @@ Partial Public Class FrmPjTunaiPrint
                 If (TBoxInvA.Text.Trim = "" Or TBoxInvB.Text.Trim = "") And CboTeam.Text.Trim = "" Then
                     ' The two halves of the UNION read item lines from trdinvfa and from trdinvfb.
                     ' The trdinvfb columns are aliased to the trdinvfa names so both halves share
-                    ' one column list. UNION drops rows that are identical in every column, and
+                    ' one column list. UNION ALL keeps rows that are identical in every column, and
                     ' with no ORDER BY the row order is left to the server.
                     strsqlDtl = "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     strsqlDtl &= "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     strsqlDtl &= "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
                     strsqlDtl &= "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     strsqlDtl &= "from trhinvfa a, master_sales b, master_sales_team c, trdinvfa d"
-                    strsqlDtl &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND b.`team`= c.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                    strsqlDtl &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND b.`team`= c.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     strsqlDtl &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     strsqlDtl &= "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     strsqlDtl &= "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
@@ -267,7 +267,7 @@ Partial Public Class FrmPjTunaiPrint
                     strsqlDtl &= "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
                     strsqlDtl &= "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     strsqlDtl &= "from trhinvfa a, master_sales b, master_sales_team c, trdinvfa d"
-                    strsqlDtl &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND b.`team`= @team AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                    strsqlDtl &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND b.`team`= @team AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     strsqlDtl &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     strsqlDtl &= "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     strsqlDtl &= "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
@@ -281,7 +281,7 @@ Partial Public Class FrmPjTunaiPrint
                     strsqlDtl &= "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
                     strsqlDtl &= "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     strsqlDtl &= "from trhinvfa a, master_sales b, master_sales_team c, trdinvfa d"
-                    strsqlDtl &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                    strsqlDtl &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     strsqlDtl &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     strsqlDtl &= "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     strsqlDtl &= "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
@@ -295,7 +295,7 @@ Partial Public Class FrmPjTunaiPrint
                     strsqlDtl &= "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
                     strsqlDtl &= "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     strsqlDtl &= "from trhinvfa a, master_sales b, master_sales_team c, trdinvfa d"
-                    strsqlDtl &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND b.`team`= @team AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                    strsqlDtl &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND b.`team`= @team AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     strsqlDtl &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     strsqlDtl &= "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     strsqlDtl &= "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
