@@ -241,9 +241,9 @@ Partial Public Class FrmPjTunaiPrint
                     sqlst = sqlst & "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     sqlst = sqlst & "from trhinvfa a, master_sales b, master_sales_team c, trdinvfa d"
                     ' UNION joins line items from trdinvfa and trdinvfb under one column list.
-                    ' Plain UNION drops rows that are identical across every selected column, so
-                    ' two matching item lines of one invoice come out once.
-                    sqlst = sqlst & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND b.`team`= c.`code` AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION "
+                    ' UNION ALL keeps rows that are identical across every selected column, so
+                    ' two matching item lines of one invoice both come out.
+                    sqlst = sqlst & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND b.`team`= c.`code` AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION ALL "
                     sqlst = sqlst & "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     sqlst = sqlst & "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     sqlst = sqlst & "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
@@ -264,7 +264,7 @@ Partial Public Class FrmPjTunaiPrint
                     sqlst = sqlst & "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
                     sqlst = sqlst & "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     sqlst = sqlst & "from trhinvfa a, master_sales b, master_sales_team c, trdinvfa d"
-                    sqlst = sqlst & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND b.`team`= @team AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION "
+                    sqlst = sqlst & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND b.`team`= @team AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION ALL "
                     sqlst = sqlst & "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     sqlst = sqlst & "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     sqlst = sqlst & "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
@@ -278,7 +278,7 @@ Partial Public Class FrmPjTunaiPrint
                     sqlst = sqlst & "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
                     sqlst = sqlst & "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     sqlst = sqlst & "from trhinvfa a, master_sales b, master_sales_team c, trdinvfa d"
-                    sqlst = sqlst & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION "
+                    sqlst = sqlst & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION ALL "
                     sqlst = sqlst & "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     sqlst = sqlst & "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     sqlst = sqlst & "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
@@ -292,7 +292,7 @@ Partial Public Class FrmPjTunaiPrint
                     sqlst = sqlst & "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
                     sqlst = sqlst & "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     sqlst = sqlst & "from trhinvfa a, master_sales b, master_sales_team c, trdinvfa d"
-                    sqlst = sqlst & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND b.`team`= @team AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION "
+                    sqlst = sqlst & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND b.`team`= c.`code` AND a.`trno` = d.`trno` AND b.`team`= @team AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION ALL "
                     sqlst = sqlst & "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     sqlst = sqlst & "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     sqlst = sqlst & "c.`code` AS `code_team`,c.`name` as `nama_Team`,"
