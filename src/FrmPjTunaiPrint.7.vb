@@ -249,11 +249,11 @@ Partial Public Class FrmPjTunaiPrint
                     stradd1 &= "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     stradd1 &= "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     stradd1 &= "from trhinvfa a, master_sales b, trdinvfa d"
-                    ' UNION, not UNION ALL, so two detail lines identical in every selected column
-                    ' collapse into one. The trdinvfb half renames its columns to match the first
+                    ' UNION ALL, not UNION, so two detail lines identical in every selected column
+                    ' both stay. The trdinvfb half renames its columns to match the first
                     ' SELECT, whose names the reader uses. There is no ORDER BY, so row order is
                     ' not fixed.
-                    stradd1 &= " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                    stradd1 &= " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     stradd1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     stradd1 &= "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     stradd1 &= "d.to_MSISDN AS product,d.`disc_type` AS `colli`,d.`noref1` AS `location`,d.`qty`,d.Bayar AS `price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
@@ -264,7 +264,7 @@ Partial Public Class FrmPjTunaiPrint
                     stradd1 &= "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     stradd1 &= "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     stradd1 &= "from trhinvfa a, master_sales b, trdinvfa d"
-                    stradd1 &= " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND a.`cd_sales` = @sales AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                    stradd1 &= " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND a.`cd_sales` = @sales AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     stradd1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     stradd1 &= "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     stradd1 &= "d.to_MSISDN AS product,d.`disc_type` AS `colli`,d.`noref1` AS `location`,d.`qty`,d.Bayar AS `price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
@@ -275,7 +275,7 @@ Partial Public Class FrmPjTunaiPrint
                     stradd1 &= "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     stradd1 &= "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     stradd1 &= "from trhinvfa a, master_sales b, trdinvfa d"
-                    stradd1 &= " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                    stradd1 &= " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     stradd1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     stradd1 &= "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     stradd1 &= "d.to_MSISDN AS product,d.`disc_type` AS `colli`,d.`noref1` AS `location`,d.`qty`,d.Bayar AS `price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
@@ -286,7 +286,7 @@ Partial Public Class FrmPjTunaiPrint
                     stradd1 &= "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     stradd1 &= "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     stradd1 &= "from trhinvfa a, master_sales b, trdinvfa d"
-                    stradd1 &= " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND a.`cd_sales` = @sales AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                    stradd1 &= " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND a.`cd_sales` = @sales AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     stradd1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     stradd1 &= "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     stradd1 &= "d.to_MSISDN AS product,d.`disc_type` AS `colli`,d.`noref1` AS `location`,d.`qty`,d.Bayar AS `price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
