@@ -258,15 +258,15 @@ Partial Public Class FrmPjTunaiPrint
                 Dim Rd As MySqlDataReader
                 Acon.Open() 'Open DB
                 ' DETAIL joins each header to its items in two detail tables and merges them with
-                ' UNION. The second half renames to_MSISDN, disc_type, noref1 and Bayar to
+                ' UNION ALL. The second half renames to_MSISDN, disc_type, noref1 and Bayar to
                 ' product, colli, location and price so that the loop reads both halves under the
-                ' same names. UNION rather than UNION ALL means fully identical rows appear once.
+                ' same names. UNION ALL rather than UNION keeps fully identical rows.
                 If (TBoxInvA.Text.Trim = "" Or TBoxInvB.Text.Trim = "") And CboSales.Text.Trim = "" Then
                     brkd = "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     brkd += "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     brkd += "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     brkd += "from trhinvfa a, master_sales b, trdinvfa d"
-                    brkd += " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION "
+                    brkd += " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION ALL "
                     brkd += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     brkd += "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     brkd += "d.to_MSISDN AS product,d.`disc_type` AS `colli`,d.`noref1` AS `location`,d.`qty`,d.Bayar AS `price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
@@ -277,7 +277,7 @@ Partial Public Class FrmPjTunaiPrint
                     brkd += "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     brkd += "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     brkd += "from trhinvfa a, master_sales b, trdinvfa d"
-                    brkd += " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND a.`cd_sales` = @sls AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION "
+                    brkd += " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND a.`cd_sales` = @sls AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION ALL "
                     brkd += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     brkd += "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     brkd += "d.to_MSISDN AS product,d.`disc_type` AS `colli`,d.`noref1` AS `location`,d.`qty`,d.Bayar AS `price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
@@ -288,7 +288,7 @@ Partial Public Class FrmPjTunaiPrint
                     brkd += "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     brkd += "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     brkd += "from trhinvfa a, master_sales b, trdinvfa d"
-                    brkd += " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION "
+                    brkd += " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION ALL "
                     brkd += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     brkd += "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     brkd += "d.to_MSISDN AS product,d.`disc_type` AS `colli`,d.`noref1` AS `location`,d.`qty`,d.Bayar AS `price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
@@ -299,7 +299,7 @@ Partial Public Class FrmPjTunaiPrint
                     brkd += "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     brkd += "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     brkd += "from trhinvfa a, master_sales b, trdinvfa d"
-                    brkd += " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND a.`cd_sales` = @sls AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION "
+                    brkd += " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND a.`cd_sales` = @sls AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tgl1 AND @tgl2) UNION ALL "
                     brkd += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     brkd += "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     brkd += "d.to_MSISDN AS product,d.`disc_type` AS `colli`,d.`noref1` AS `location`,d.`qty`,d.Bayar AS `price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
