@@ -253,19 +253,19 @@ Partial Public Class FrmPjTunaiPrint
                     StrQry = "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     StrQry += "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     StrQry += "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
-                    ' DETAIL joins the lines of trdinvfa and trdinvfb with UNION. The second half
+                    ' DETAIL joins the lines of trdinvfa and trdinvfb with UNION ALL. The second half
                     ' aliases to_MSISDN, disc_type, noref1 and Bayar to product, colli, location
                     ' and price, so both halves have the same column count and order, which UNION
-                    ' needs. UNION also drops rows that match in every column. Unlike GLOBAL, this
+                    ' needs. UNION ALL also keeps rows that match in every column. Unlike GLOBAL, this
                     ' query has no ORDER BY.
                     StrQry += "from trhinvfa a, master_sales b, trdinvfa d"
                     StrQry += " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch" &
-                                " AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                                " AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     StrQry += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     StrQry += "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     StrQry += "d.to_MSISDN AS `product`,d.`disc_type` AS `colli`,d.`noref1` AS `location`,d.`qty`,d.Bayar AS `price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
-                    StrQry += "from trhinvfa a, master_sales b, master_sales_team c, trdinvfb d"
-                    StrQry += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch" &
+                    StrQry += "from trhinvfa a, master_sales b, trdinvfb d"
+                    StrQry += " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch" &
                                 " AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND (a.`trdate` BETWEEN @tglA AND @tglB)"
                 ElseIf TBoxInvA.Text.Trim = "" Or TBoxInvB.Text.Trim = "" Then
                     StrQry = "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
@@ -273,7 +273,7 @@ Partial Public Class FrmPjTunaiPrint
                     StrQry += "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     StrQry += "from trhinvfa a, master_sales b, trdinvfa d"
                     StrQry += " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch" &
-                                " AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND a.`cd_sales` = @sales AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                                " AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND a.`cd_sales` = @sales AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     StrQry += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     StrQry += "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     StrQry += "d.to_MSISDN AS `product`,d.`disc_type` AS `colli`,d.`noref1` AS `location`,d.`qty`,d.Bayar AS `price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
@@ -286,7 +286,7 @@ Partial Public Class FrmPjTunaiPrint
                     StrQry += "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     StrQry += "from trhinvfa a, master_sales b, trdinvfa d"
                     StrQry += " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch" &
-                                " AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                                " AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     StrQry += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     StrQry += "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     StrQry += "d.to_MSISDN AS `product`,d.`disc_type` AS `colli`,d.`noref1` AS `location`,d.`qty`,d.Bayar AS `price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
@@ -299,7 +299,7 @@ Partial Public Class FrmPjTunaiPrint
                     StrQry += "d.`product`,d.`colli`,d.`location`,d.`qty`,d.`price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
                     StrQry += "from trhinvfa a, master_sales b, trdinvfa d"
                     StrQry += " where a.`branch`=b.`branch` and a.`branch`=d.`branch` and a.`branch` = @branch" &
-                                " AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND a.`cd_sales` = @sales AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION "
+                                " AND  a.`cd_sales`= b.`code` AND a.`trno` = d.`trno` AND a.`cd_sales` = @sales AND (a.`trno` BETWEEN @invA AND @invB)AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
                     StrQry += "select  a.`branch`,a.`trno`,a.`trdate`,a.`type`,a.`ref_cons`,a.`ref_no`,a.`Remarks`,a.`type_cust`,a.`cd_cust`,a.`cd_sales`,a.`cd_wil`,a.`top` as `disc`,a.`disca` as `hdisca`,a.`pay_cash`,a.`pay_ebank`,a.`pay_cek`,a.`pay_credit`,a.`tagihan`,a.`penerimaan`,"
                     StrQry += "b.`code`AS `code_sales`, b.`name` as `nmsales`, b.`team`,"
                     StrQry += "d.to_MSISDN AS `product`,d.`disc_type` AS `colli`,d.`noref1` AS `location`,d.`qty`,d.Bayar AS `price`,d.`disc`,d.`disca`,d.`tagihan` as tagihanItem "
