@@ -56,13 +56,13 @@ Partial Public Class FrmMasuk
                 myCommand.Parameters.AddWithValue("@trno", CStr(mTrNo))
                 myCommand.Parameters.AddWithValue("@line", CStr(ln))
                 rw = myCommand.ExecuteNonQuery()
-                If dr.Cells(9).Value = 1 Then
+                If Val(dr.Cells(9).Text.Trim) = 1 Then
                     mySQL = "DELETE FROM `trdserfa` WHERE `branch`=@branch AND `form_code`=@formcode AND `trno`=@trno AND `product`=@product AND `colli`=@colli"
                     myCommand = New MySqlCommand(mySQL, dbscon)
                     myCommand.Parameters.AddWithValue("@branch", If(strgbra, ""))
                     myCommand.Parameters.AddWithValue("@formcode", If(strformcode, ""))
                     myCommand.Parameters.AddWithValue("@trno", CStr(mTrNo))
-                    myCommand.Parameters.AddWithValue("@product", dr.Cells(9).Text.Trim)
+                    myCommand.Parameters.AddWithValue("@product", dr.Cells(15).Text.Trim)
                     myCommand.Parameters.AddWithValue("@colli", dr.Cells(16).Text.Trim)
                     rw = myCommand.ExecuteNonQuery()
                 End If
@@ -169,6 +169,9 @@ Partial Public Class FrmMasuk
                             End If
                             If StrTipe = "003" And RBtnJnsSrn2.Checked Then
                                 GridMasuk.ActiveCell.Value = FBrw("produk", GridMasuk.ActiveCell.Text)
+                            End If
+                            If Not RBtnJnsSrn1.Checked And Not (StrTipe = "003" And RBtnJnsSrn2.Checked) Then
+                                Exit Sub
                             End If
                         Case Else
                             GridMasuk.ActiveCell.Value = FBrw("produk", GridMasuk.ActiveCell.Text)

@@ -213,7 +213,7 @@ Partial Public Class FrmMasuk
                     ' Keeps the price of the latest tgl on or before the receipt date and
                     ' stops at the first later tgl. An exact date match wins at once. With
                     ' rows at A < B < C and a receipt date between B and C, the price of B is
-                    ' used. If no row qualifies, or the lookup throws, HRG stays 0.
+                    ' used. If no row qualifies, HRG stays 0. If the lookup throws, the save stops.
                     For Each baris In DrPrdPrc
                         Dim strTglPrc As String = DTPTgl.Value.Date.ToString("yyyyMMdd")
                         ' Both sides are yyyyMMdd text, so string order here is the same as
@@ -228,13 +228,16 @@ Partial Public Class FrmMasuk
                         End If
                     Next
                 Catch ex As Exception
-
+                    MessageBox.Show("Error code: " & ex.Message.ToString)
+                    Me.Cursor = Cursors.Default
+                    Exit Sub
                 End Try
 
                 row.Cells(21).Value = HRG
                 row.Cells(22).Value = stock
             Next
         End If
+        Dim tx As MySqlTransaction = Nothing
         Try
             con.Open()
 
@@ -245,6 +248,8 @@ Partial Public Class FrmMasuk
                 intNewNo = oTra.F_Generate(strgbra, strformcode)
                 If intNewNo = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    con.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
@@ -252,19 +257,20 @@ Partial Public Class FrmMasuk
                 ' reports it.
                 intNewNo = Integer.Parse(TBoxNo.Text)
             End If
+            tx = con.BeginTransaction()
             mySQL = ""
             '''---------------------------''
             If strstat = "D" Then
                 ' The header row is removed first, then its detail lines with form_code 'WPB',
                 ' both by branch and trno.
                 mySQL = "DELETE FROM trhsrnfa WHERE `branch`=@branch AND `trno`=@trno"
-                myCommand = New MySqlCommand(mySQL, con)
+                myCommand = New MySqlCommand(mySQL, con, tx)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 myCommand.Parameters.AddWithValue("@trno", CStr(intNewNo))
                 myCommand.ExecuteNonQuery()
                 ''==========================
                 mySQL = "DELETE FROM trdserfa WHERE `branch`=@branch AND `trno`=" & intNewNo & " and form_code='WPB'"
-                myCommand = New MySqlCommand(mySQL, con)
+                myCommand = New MySqlCommand(mySQL, con, tx)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 myCommand.CommandTimeout = 100000
                 myCommand.ExecuteNonQuery()
@@ -273,7 +279,7 @@ Partial Public Class FrmMasuk
                 ' other dst are left alone.
                 If StrTipe = "001" Then
                     mySQL = "select count(`product`) as `jlhreco` from `trdpofa` where qty_del>0 and `branch`=@branch AND `trno`=@refno"
-                    myCommand = New MySqlCommand(mySQL, con)
+                    myCommand = New MySqlCommand(mySQL, con, tx)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
                     myCommand.Parameters.AddWithValue("@refno", TboxRef.Text)
                     Dim Reader As MySqlDataReader
@@ -288,12 +294,12 @@ Partial Public Class FrmMasuk
                     If connreco = 0 Then
                         mySQL = "`user_update`=@usr,`grpu`=@grp,`dst`='000'"
                         mySQL = "UPDATE `trhpofa` SET " & mySQL & " WHERE `dst`='006' and `branch`=@branch AND `trno`=@refno"
-                        myCommand = New MySqlCommand(mySQL, con)
+                        myCommand = New MySqlCommand(mySQL, con, tx)
                         myCommand.Parameters.AddWithValue("@usr", strusr)
                         myCommand.Parameters.AddWithValue("@grp", strgrp)
                         myCommand.Parameters.AddWithValue("@branch", strgbra)
                         myCommand.Parameters.AddWithValue("@refno", TboxRef.Text)
-                        Reader = myCommand.ExecuteReader
+                        myCommand.ExecuteNonQuery()
                     End If
                 End If
             Else
@@ -420,7 +426,7 @@ Partial Public Class FrmMasuk
                 If mySQL <> "" Then
                     ' One parameter set serves both the INSERT and the UPDATE, whichever text
                     ' was built.
-                    myCommand = New MySqlCommand(mySQL, con)
+                    myCommand = New MySqlCommand(mySQL, con, tx)
                     myCommand.Parameters.AddWithValue("@usr", strusr)
                     myCommand.Parameters.AddWithValue("@grp", strgrp)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -516,7 +522,7 @@ Partial Public Class FrmMasuk
                         ' Cost comes from cells 21 and 22, filled above. hrg_modal is that
                         ' price and total_pembayaran_po is quantity times price, so 10 units
                         ' at 2500 give 25000. This runs only on a new receipt of type 001.
-                        sqlbrandelete = sqlbrandelete & vbCrLf & " UPDATE `master_product_modal` SET `user_update`=@usr,`grpu`=@grp,`hrg_modal`=" & price_mod & ",`total_pembayaran_po`=" & qty_mod * price_mod & ",`qty_po`=" & qty_mod & " WHERE `branch`=@branch AND `product`=@prd" & intRow & " ;"
+                        sqlbrandelete = sqlbrandelete & vbCrLf & " UPDATE `master_product_modal` SET `user_update`=@usr,`grpu`=@grp,`hrg_modal`=" & price_mod.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",`total_pembayaran_po`=" & (qty_mod * price_mod).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",`qty_po`=" & qty_mod.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE `branch`=@branch AND `product`=@prd" & intRow & " ;"
                     End If
                     If DtPr.Trim <> "" And qty > 0 Then
                         mySQL = ""
@@ -528,27 +534,27 @@ Partial Public Class FrmMasuk
                                     ' the one at 481 must match 528. In the second branch
                                     ' sqlBerlaku is always empty, because it is set only for
                                     ' the first type, so dt_berlaku is stored as null.
-                                    SqlTRA = " VALUES(@usr,@grp,@branch,@ke," & intNewNo & ",@prd" & intRow & ",@colli" & intRow & "," & qty & "," & price & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & "," & IIf(sqlBorn = "", "null", sqlBorn) & "," & Line_trdcj & ") "
+                                    SqlTRA = " VALUES(@usr,@grp,@branch,@ke," & intNewNo & ",@prd" & intRow & ",@colli" & intRow & "," & qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & price.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & "," & IIf(sqlBorn = "", "null", sqlBorn) & "," & Line_trdcj & ") "
                                 End If
                                 If RBtnJnsSrn2.Checked Then
-                                    SqlTRA = " VALUES(@usr,@grp,@branch," & intNewNo & ",@prd" & intRow & "," & qty & "," & price & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & ",@paket" & intRow & ",@deno" & intRow & "," & Line_trdcj & ") "
+                                    SqlTRA = " VALUES(@usr,@grp,@branch," & intNewNo & ",@prd" & intRow & "," & qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & price.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & ",@paket" & intRow & ",@deno" & intRow & "," & Line_trdcj & ") "
                                 End If
                             Else
                                 If RBtnJnsSrn1.Checked Then
-                                    SqlTRA = SqlTRA & " ,(@usr,@grp,@branch,@ke," & intNewNo & ",@prd" & intRow & ",@colli" & intRow & "," & qty & "," & price & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & "," & IIf(sqlBorn = "", "null", sqlBorn) & "," & Line_trdcj & ") "
+                                    SqlTRA = SqlTRA & " ,(@usr,@grp,@branch,@ke," & intNewNo & ",@prd" & intRow & ",@colli" & intRow & "," & qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & price.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & "," & IIf(sqlBorn = "", "null", sqlBorn) & "," & Line_trdcj & ") "
                                 End If
                                 If RBtnJnsSrn2.Checked Then
-                                    SqlTRA = SqlTRA & " ,(@usr,@grp,@branch," & intNewNo & ",@prd" & intRow & "," & qty & "," & price & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & ",@paket" & intRow & ",@deno" & intRow & "," & Line_trdcj & ") "
+                                    SqlTRA = SqlTRA & " ,(@usr,@grp,@branch," & intNewNo & ",@prd" & intRow & "," & qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & price.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & IIf(SqlNow = "", "null", SqlNow) & "," & IIf(sqlBerlaku = "", "null", sqlBerlaku) & ",@paket" & intRow & ",@deno" & intRow & "," & Line_trdcj & ") "
                                 End If
                             End If
                         Else
                             If Line_ref = 1 Then
                                 If RBtnJnsSrn1.Checked Then
-                                    mySQL = "`user_update`=@usr,`grpu`=@grp,`location`=@ke,`product`=@prd" & intRow & ",`qty`=" & qty & ",`colli`=@colli" & intRow & ",`price`=" & price
+                                    mySQL = "`user_update`=@usr,`grpu`=@grp,`location`=@ke,`product`=@prd" & intRow & ",`qty`=" & qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",`colli`=@colli" & intRow & ",`price`=" & price.ToString(System.Globalization.CultureInfo.InvariantCulture)
                                     mySQL = mySQL & ",`dt_born`=" & IIf(SqlNow = "", "null", SqlNow) & ",`dt_berlaku`=" & IIf(sqlBerlaku = "", "null", sqlBerlaku) & ",`dt_aktif`=" & IIf(sqlBorn = "", "null", sqlBorn)
                                 End If
                                 If RBtnJnsSrn2.Checked Then
-                                    mySQL = "`user_update`=@usr,`grpu`=@grp,`product`=@prd" & intRow & ",`qty`=" & qty & ",`price`=" & price
+                                    mySQL = "`user_update`=@usr,`grpu`=@grp,`product`=@prd" & intRow & ",`qty`=" & qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",`price`=" & price.ToString(System.Globalization.CultureInfo.InvariantCulture)
                                     mySQL = mySQL & ",`dt_born`=" & IIf(SqlNow = "", "null", SqlNow) & ",`hour_topup`=@paket" & intRow & ",`refno`=@deno" & intRow
                                 End If
                                 mySQL = "UPDATE `trdsrnfa` SET " & mySQL & " WHERE `branch`=@branch AND `trno`=" & intNewNo & " AND `line`=" & LineD & " AND `line_ref`=" & Line_trdcj & "; "
@@ -564,7 +570,7 @@ Partial Public Class FrmMasuk
                     End If
                 Next
                 If sqlbrandelete.Trim <> "" Then
-                    myCommand = New MySqlCommand(sqlbrandelete, con)
+                    myCommand = New MySqlCommand(sqlbrandelete, con, tx)
                     myCommand.Parameters.AddWithValue("@usr", strusr)
                     myCommand.Parameters.AddWithValue("@grp", strgrp)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -585,7 +591,7 @@ Partial Public Class FrmMasuk
                     ' The updates to existing lines come first and the multi-row insert
                     ' follows, all sent as one multi-statement command.
                     SqlTRA = sqltrandelete & vbCrLf & SqlTRA
-                    myCommand = New MySqlCommand(SqlTRA, con)
+                    myCommand = New MySqlCommand(SqlTRA, con, tx)
                     myCommand.Parameters.AddWithValue("@usr", strusr)
                     myCommand.Parameters.AddWithValue("@grp", strgrp)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -597,6 +603,7 @@ Partial Public Class FrmMasuk
                 End If
             End If
             strSql = ""
+            tx.Commit()
 
             If strstat = "D" Then
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intNewNo & " telah dihapus ")
@@ -605,10 +612,14 @@ Partial Public Class FrmMasuk
             End If
         Catch ex As Exception
             MessageBox.Show("Error code: " & ex.Message.ToString)
+            PRollback(tx)
+            con.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
-        ' This runs after success and after a caught error alike, so the form is cleared and
-        ' boobaru is reset either way.
+        ' This runs after success, so the form is cleared and
+        ' boobaru is reset.
         con.Close()
         Me.Cursor = Cursors.Default
         boobaru = False

@@ -136,13 +136,12 @@ Partial Public Class FrmPJSumPrint
             While myReader.Read
                 cnam = IIf(IsDBNull(myReader.Item("product")), "", myReader.Item("product"))
                 m_modal = IIf(IsDBNull(myReader.Item("hrg_modal")), 0, myReader.Item("hrg_modal"))
-                ' A NULL date throws here. The outer handler then shows the error, and every query
-                ' after this one is skipped.
-                Dim m_tgl As Date = myReader.GetDateTime("date")
+                Dim m_tgl As Date
                 Dim m_tgl2 As String = ""
                 Try
                     ' The date is stored as a yyyyMMdd string, so text order matches date order.
-                    ' If formatting fails, the tgl cell is left empty.
+                    ' If the date is NULL or unreadable, the tgl cell is left empty.
+                    m_tgl = myReader.GetDateTime("date")
                     m_tgl2 = m_tgl.ToString("yyyyMMdd")
                 Catch ex As Exception
 
@@ -383,7 +382,7 @@ Partial Public Class FrmPJSumPrint
 
             mySQL = "SELECT `name`,`product` FROM  `master_product_tree` where `branch`=@bra and `group`=0 order by `name`,`line`"
             myCommand = New MySqlCommand(mySQL, con)
-            myCommand.Parameters.AddWithValue("@bra", strgbra)
+            myCommand.Parameters.AddWithValue("@bra", strbraxx)
             Dim myReader As MySqlDataReader = myCommand.ExecuteReader
             Dim Ittl As Integer = 0
             Dim Ncat As String = ""
@@ -463,7 +462,7 @@ Partial Public Class FrmPJSumPrint
             Dim rijnkSEV As New RichTextBox
             mySQL = "SELECT `product` FROM  `master_product_tree` where `branch`=@bra and `group`=1 order by `line`"
             myCommand = New MySqlCommand(mySQL, con)
-            myCommand.Parameters.AddWithValue("@bra", strgbra)
+            myCommand.Parameters.AddWithValue("@bra", strbraxx)
             myReader = myCommand.ExecuteReader
             While myReader.Read
                 rijnkSEV.AppendText(IIf(IsDBNull(myReader.Item("product")), "", myReader.Item("product")) & ";")
@@ -550,6 +549,7 @@ Partial Public Class FrmPJSumPrint
                 End If
 
             End If
+            rijnkSEV.Dispose()
         Catch ex As Exception
             MessageBox.Show("Error Code " + ex.Message)
         End Try

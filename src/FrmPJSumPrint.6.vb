@@ -91,11 +91,11 @@ Partial Public Class FrmPJSumPrint
                 strtype = IIf(IsDBNull(Rd.Item("type")), "", Rd.Item("type"))
                 str_product = IIf(IsDBNull(Rd.Item("product")), "", Rd.Item("product"))
                 strIdprd = str_product
-                qty = IIf(IsDBNull(Rd.GetDecimal("qty")), 0, Rd.GetDecimal("qty"))
-                disc = IIf(IsDBNull(Rd.GetDecimal("disc")), 0, Rd.GetDecimal("disc"))
-                disca = IIf(IsDBNull(Rd.GetDecimal("disca")), 0, Rd.GetDecimal("disca"))
-                price = IIf(IsDBNull(Rd.GetDecimal("price")), 0, Rd.GetDecimal("price"))
-                haga_modal = IIf(IsDBNull(Rd.GetDecimal("harga_modal")), 0, Rd.GetDecimal("harga_modal"))
+                qty = If(IsDBNull(Rd.Item("qty")), 0D, Rd.GetDecimal("qty"))
+                disc = If(IsDBNull(Rd.Item("disc")), 0D, Rd.GetDecimal("disc"))
+                disca = If(IsDBNull(Rd.Item("disca")), 0D, Rd.GetDecimal("disca"))
+                price = If(IsDBNull(Rd.Item("price")), 0D, Rd.GetDecimal("price"))
+                haga_modal = If(IsDBNull(Rd.Item("harga_modal")), 0D, Rd.GetDecimal("harga_modal"))
                 ' For type 014 lines, a line with zero qty but a price counts the price once, as a
                 ' whole line amount.
                 If strtype = "014" Then
@@ -103,6 +103,8 @@ Partial Public Class FrmPJSumPrint
                         Pricex = (qty * price) - disca
                     ElseIf price <> 0 Then
                         Pricex = price - disca
+                    Else
+                        Pricex = 0
                     End If
                 Else
                     Pricex = (qty * price) - disca
@@ -129,7 +131,7 @@ Partial Public Class FrmPJSumPrint
                     Try
                         Dim Rows() As DataRow
                         Dim searchtext As String
-                        searchtext = "product='" & str_product & "'"
+                        searchtext = "product='" & str_product.Replace("'", "''") & "'"
                         ' Price list rows come back sorted by product and then date. The loop
                         ' keeps the last entry dated on or before the sale and stops at an exact
                         ' date or at the first later one. For example, with entries 20230101 at
@@ -168,7 +170,7 @@ Partial Public Class FrmPJSumPrint
                 doplus = False
                 Dim DRsS() As DataRow
                 Dim SearchT As String
-                SearchT = "product='" & str_product.Trim & "'"
+                SearchT = "product='" & str_product.Trim.Replace("'", "''") & "'"
                 ' Only one summary row per product key is expected. The first match is added to
                 ' and the loop exits, and a new row is created only when nothing matched.
                 DRsS = DSLapPenjualan1.Tables("DtSumJualN").Select(SearchT, "product")
@@ -274,9 +276,9 @@ Partial Public Class FrmPJSumPrint
                 ' the price comes from bayar rather than qty times price.
                 str_product = "SALDO"
                 strIdprd = str_product
-                qty = IIf(IsDBNull(Rd.GetDecimal("qty")), 0, Rd.GetDecimal("qty"))
-                disc = IIf(IsDBNull(Rd.GetDecimal("disc")), 0, Rd.GetDecimal("disc"))
-                Pricex = IIf(IsDBNull(Rd.GetDecimal("bayar")), 0, Rd.GetDecimal("bayar"))
+                qty = If(IsDBNull(Rd.Item("qty")), 0D, Rd.GetDecimal("qty"))
+                disc = If(IsDBNull(Rd.Item("disc")), 0D, Rd.GetDecimal("disc"))
+                Pricex = If(IsDBNull(Rd.Item("bayar")), 0D, Rd.GetDecimal("bayar"))
 
                 If disc > 0 Then
                     Pricex = Pricex - ((disc / 100) * Pricex)
@@ -285,7 +287,7 @@ Partial Public Class FrmPJSumPrint
                 DisRp = Pricex                                      'total harga
 
                 Pricex = Pricex / 1.1
-                price_berlaku = IIf(IsDBNull(Rd.GetDecimal("harga_modal")), 0, Rd.GetDecimal("harga_modal"))
+                price_berlaku = If(IsDBNull(Rd.Item("harga_modal")), 0D, Rd.GetDecimal("harga_modal"))
                 ' Sales dated before 2013 take their cost from DtProduk by selling number instead
                 ' of the stored cost. Comparing the year as text works because it is always four
                 ' digits.
@@ -412,17 +414,19 @@ Partial Public Class FrmPJSumPrint
                 str_from = IIf(IsDBNull(Rd.Item("from_MSISDN")), "", Rd.Item("from_MSISDN"))
                 str_product = IIf(IsDBNull(Rd.Item("product")), "", Rd.Item("product"))
                 strIdprd = str_product
-                qty = IIf(IsDBNull(Rd.GetDecimal("qty")), 0, Rd.GetDecimal("qty"))
-                disc = IIf(IsDBNull(Rd.GetDecimal("disc")), 0, Rd.GetDecimal("disc"))
-                disca = IIf(IsDBNull(Rd.GetDecimal("disca")), 0, Rd.GetDecimal("disca"))
-                price = IIf(IsDBNull(Rd.GetDecimal("price")), 0, Rd.GetDecimal("price"))
-                haga_modal = IIf(IsDBNull(Rd.GetDecimal("harga_modal")), 0, Rd.GetDecimal("harga_modal"))
+                qty = If(IsDBNull(Rd.Item("qty")), 0D, Rd.GetDecimal("qty"))
+                disc = If(IsDBNull(Rd.Item("disc")), 0D, Rd.GetDecimal("disc"))
+                disca = If(IsDBNull(Rd.Item("disca")), 0D, Rd.GetDecimal("disca"))
+                price = If(IsDBNull(Rd.Item("price")), 0D, Rd.GetDecimal("price"))
+                haga_modal = If(IsDBNull(Rd.Item("harga_modal")), 0D, Rd.GetDecimal("harga_modal"))
 
                 If strtype = "014" Then
                     If qty <> 0 And price <> 0 Then
                         Pricex = (qty * price) - disca
                     ElseIf price <> 0 Then
                         Pricex = price - disca
+                    Else
+                        Pricex = 0
                     End If
                 Else
                     Pricex = (qty * price) - disca
@@ -440,7 +444,7 @@ Partial Public Class FrmPJSumPrint
                     Try
                         Dim Rows() As DataRow
                         Dim searchtext As String
-                        searchtext = "product='" & str_product & "'"
+                        searchtext = "product='" & str_product.Replace("'", "''") & "'"
                         Rows = DtProductPrc.Select(searchtext, "product,tgl")
                         For Each DR In Rows
                             'Daftar Harga Product
@@ -473,7 +477,7 @@ Partial Public Class FrmPJSumPrint
                 End If
                 Dim DRsS() As DataRow
                 Dim SearchT As String
-                SearchT = "product='" & str_product.Trim & "'"
+                SearchT = "product='" & str_product.Trim.Replace("'", "''") & "'"
                 DRsS = DSLapPenjualan1.Tables("DtSumJualN").Select(SearchT, "product")
                 For Each DR In DRsS
                     doplus = True

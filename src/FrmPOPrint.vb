@@ -67,6 +67,7 @@ Public Class FrmPOPrint
                     TBoxPONo1.Focus()
                     Exit Sub
                 Else
+                    ErrProv.SetError(TBoxPONo1, "")
                     TBoxPONo2.Text = TBoxPONo1.Text
                 End If
             End If
@@ -93,6 +94,8 @@ Public Class FrmPOPrint
                     TBoxPONo2.Text = ""
                     TBoxPONo2.Focus()
                     Exit Sub
+                Else
+                    ErrProv.SetError(TBoxPONo2, "")
                 End If
             End If
             BtnPreview.Focus()
@@ -135,6 +138,10 @@ Public Class FrmPOPrint
     End Function
     Private Sub Btnexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnexit.Click
         Me.Close()
+    End Sub
+
+    Private Sub FrmPOPrint_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        If TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
     End Sub
 
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
@@ -300,7 +307,7 @@ Public Class FrmPOPrint
                 ' before Preview is used.
                 sqltrno = strcons & "." & IIf(IsDBNull(Dbcokpt1!trno), "", Dbcokpt1!trno)
                 sqltrdate = Dbcokpt1!trdate
-                sqldevdate = Dbcokpt1!dt_del
+                sqldevdate = IIf(IsDBNull(Dbcokpt1!dt_del), Nothing, Dbcokpt1!dt_del)
                 sqlpono = IIf(IsDBNull(Dbcokpt1!po_no), "", Dbcokpt1!po_no)
                 sqljnpo = IIf(IsDBNull(Dbcokpt1!jenis_po), "", Dbcokpt1!jenis_po)
 
@@ -312,12 +319,12 @@ Public Class FrmPOPrint
                 sqlpaytype = IIf(IsDBNull(Dbcokpt1!pay_type), "", Dbcokpt1!pay_type)
                 sqlterm = IIf(IsDBNull(Dbcokpt1!pay_term), 0, Dbcokpt1!pay_term)
                 sqlrems1 = IIf(IsDBNull(Dbcokpt1!desc), "", Dbcokpt1!desc)
-                sqlqty = IIf(IsDBNull(Dbcokpt1.GetDecimal("qty")), 0, Dbcokpt1.GetDecimal("qty"))
-                sqlharga = IIf(IsDBNull(Dbcokpt1.GetDecimal("price")), 0, Dbcokpt1.GetDecimal("price"))
-                sqldishe = IIf(IsDBNull(Dbcokpt1.GetDecimal("hdisc")), 0, Dbcokpt1.GetDecimal("hdisc"))
-                sqldisbe = IIf(IsDBNull(Dbcokpt1.GetDecimal("hdisca")), 0, Dbcokpt1.GetDecimal("hdisca"))
-                sqldibhe = IIf(IsDBNull(Dbcokpt1.GetDecimal("ddisc")), 0, Dbcokpt1.GetDecimal("ddisc"))
-                sqldibbe = IIf(IsDBNull(Dbcokpt1.GetDecimal("ddisca")), 0, Dbcokpt1.GetDecimal("ddisca"))
+                sqlqty = IIf(IsDBNull(Dbcokpt1!qty), 0, Dbcokpt1!qty)
+                sqlharga = IIf(IsDBNull(Dbcokpt1!price), 0, Dbcokpt1!price)
+                sqldishe = IIf(IsDBNull(Dbcokpt1!hdisc), 0, Dbcokpt1!hdisc)
+                sqldisbe = IIf(IsDBNull(Dbcokpt1!hdisca), 0, Dbcokpt1!hdisca)
+                sqldibhe = IIf(IsDBNull(Dbcokpt1!ddisc), 0, Dbcokpt1!ddisc)
+                sqldibbe = IIf(IsDBNull(Dbcokpt1!ddisca), 0, Dbcokpt1!ddisca)
 
 
                 sqlname = IIf(IsDBNull(Dbcokpt1!names), "", Dbcokpt1!names)
@@ -368,7 +375,7 @@ Public Class FrmPOPrint
                 drow(14) = sqlfaxb
                 drow(15) = sqlpersonb
                 drow(16) = sqlpono
-                drow(17) = sqldevdate
+                drow(17) = IIf(IsDBNull(Dbcokpt1!dt_del), DBNull.Value, sqldevdate)
                 drow(18) = sqlpaytype
                 drow(19) = sqlterm
                 drow(20) = sqlrems

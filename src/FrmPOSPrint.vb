@@ -70,6 +70,7 @@ Public Class FrmPOSPrint
                     Me.TBoxPOSNo1.Focus()
                     Exit Sub
                 Else
+                    Me.ErrProv.SetError(Me.TBoxPOSNo1, "")
                     ' After a valid start number the end is copied from it, so by default a single
                     ' PO prints.
                     Me.TBoxPOSNo2.Text = Me.TBoxPOSNo1.Text
@@ -94,6 +95,8 @@ Public Class FrmPOSPrint
                     Me.TBoxPOSNo2.Text = ""
                     Me.TBoxPOSNo2.Focus()
                     Exit Sub
+                Else
+                    Me.ErrProv.SetError(Me.TBoxPOSNo2, "")
                 End If
             End If
             Me.BtnPreview.Focus()
@@ -142,6 +145,10 @@ Public Class FrmPOSPrint
 #Region "Button"
     Private Sub Btnexit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Btnexit.Click
         Me.Close()
+    End Sub
+
+    Private Sub FrmPOSPrint_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        If TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
     End Sub
     Private Sub BtnPreview_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnPreview.Click
         ' This compares text, not numbers. An empty end box sorts before any start, so a start
@@ -229,10 +236,10 @@ Public Class FrmPOSPrint
                 ' The printed number is strcons, a dot, then trno. For example "AB" and
                 ' "0000000012" give "AB.0000000012".
                 strtrno = strcons & "." & IIf(IsDBNull(MyReader.Item("trno")) = True, "", MyReader.Item("trno"))
-                ' trdate and dt_topup are read without a DBNull check. A null ends the loop in the
-                ' catch, and the report shows only the rows added before it.
-                dtatrdate = MyReader.Item("trdate")
-                dtptopup = MyReader.Item("dt_topup")
+                ' A null trdate or dt_topup is read as an empty date, and a null dt_topup prints
+                ' as blank.
+                dtatrdate = IIf(IsDBNull(MyReader.Item("trdate")) = True, Nothing, MyReader.Item("trdate"))
+                dtptopup = IIf(IsDBNull(MyReader.Item("dt_topup")) = True, Nothing, MyReader.Item("dt_topup"))
                 strpo_no = IIf(IsDBNull(MyReader.Item("po_no")) = True, "", MyReader.Item("po_no"))
                 strcd_sup = IIf(IsDBNull(MyReader.Item("cd_sup")) = True, "", MyReader.Item("cd_sup"))
                 strcd_addr = IIf(IsDBNull(MyReader.Item("cd_addr")) = True, "", MyReader.Item("cd_addr"))
@@ -281,7 +288,7 @@ Public Class FrmPOSPrint
                 drdsp(17) = strcoa4
                 drdsp(18) = strcoa5
                 drdsp(19) = strpo_no
-                drdsp(20) = dtptopup
+                drdsp(20) = IIf(IsDBNull(MyReader.Item("dt_topup")) = True, DBNull.Value, dtptopup)
                 drdsp(21) = strremark
                 dsp.Tables(0).Rows.Add(drdsp)
             End While

@@ -67,6 +67,7 @@ Public Class FrmPembayaranPrint
                     TBoxByrNo1.Focus()
                     Exit Sub
                 End If
+                ErrProv.SetError(TBoxByrNo1, "")
                 ' After a valid start number, the end number defaults to the same value, so Enter
                 ' then Preview prints one voucher.
                 TBoxByrNo2.Text = TBoxByrNo1.Text
@@ -93,6 +94,7 @@ Public Class FrmPembayaranPrint
                     TBoxByrNo2.Focus()
                     Exit Sub
                 End If
+                ErrProv.SetError(TBoxByrNo2, "")
             End If
             BtnPreview.Focus()
 
@@ -156,6 +158,7 @@ Public Class FrmPembayaranPrint
                 Dim FrmBrowse1 As New FrmBrowse1
                 FrmBrowse1.strtransaksi = "APB"
                 FrmBrowse1.ShowDialog()
+                FrmBrowse1.Dispose()
                 If mybrw1 <> "" Then myvar2 = mybrw1
         End Select
         Return myvar2
@@ -164,6 +167,19 @@ Public Class FrmPembayaranPrint
 
     Private Sub Btnexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnexit.Click
         Me.Close()
+    End Sub
+
+    Private Sub FrmPembayaranPrint_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ReleaseReport()
+    End Sub
+
+    Private Sub ReleaseReport()
+        Dim oldRpt As ReportDocument = TryCast(CRptV.ReportSource, ReportDocument)
+        CRptV.ReportSource = Nothing
+        If oldRpt IsNot Nothing Then
+            oldRpt.Close()
+            oldRpt.Dispose()
+        End If
     End Sub
 
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
@@ -211,10 +227,9 @@ Public Class FrmPembayaranPrint
                 ' The voucher number is prefixed with strcons, e.g. "X" and "0000000012" give
                 ' "X.0000000012".
                 _Trno = strcons & "." & IIf(IsDBNull(dr!trno) = True, "", dr!trno)
-                ' trdate and dt_due_pay are not checked for DBNull. A NULL throws, ends the loop,
-                ' shows the message, and the preview still shows the rows read so far.
+                ' A null dt_due_pay is read as an empty date and prints as blank.
                 tgl = dr!trdate
-                duedt = dr.Item("dt_due_pay")
+                duedt = IIf(IsDBNull(dr.Item("dt_due_pay")), Nothing, dr.Item("dt_due_pay"))
                 _PoNo = IIf(IsDBNull(dr!po_no) = True, "", dr!po_no)
                 _nmsup = IIf(IsDBNull(dr!name) = True, "", dr!name)
                 _PoCons = IIf(IsDBNull(dr!po_cons) = True, "", dr!po_cons)
@@ -232,7 +247,7 @@ Public Class FrmPembayaranPrint
                 ' The dot is always added, so an empty po_cons and po_no print as ".".
                 drow.Item(4) = _PoCons & "." & _PoNo
                 drow.Item(5) = _remarks
-                drow.Item(6) = duedt
+                drow.Item(6) = IIf(IsDBNull(dr.Item("dt_due_pay")), DBNull.Value, duedt)
                 drow.Item(7) = rph
                 ds.Tables(0).Rows.Add(drow)
             Loop
@@ -242,6 +257,7 @@ Public Class FrmPembayaranPrint
         End Try
         cn.Close()
 
+        ReleaseReport()
         rptCreditNote1 = New RptFrmPembayaran
         ' The date and time parts are zero-padded. Month 3, day 7 gives "0307", and 9:05:07
         ' gives "090507".

@@ -463,4 +463,101 @@ Public Class G2JobsTests
             Exec("DELETE FROM master_product WHERE product LIKE 'T2P_'")
         End Try
     End Sub
+
+    ''' <summary>The goods in print shows each line's serials: A100, A101 and A103 of T2P1 (a gap), then
+    ''' B200 of T2P2.</summary>
+    <Test>
+    Public Sub GoodsInPrintShowsEveryLinesSerials()
+        Exec("INSERT INTO master_product (product, `desc`, seri) VALUES ('T2P1', 'T2 Satu', '1'), ('T2P2', 'T2 Dua', '1')")
+        Exec("INSERT INTO trhsrnfa (branch, trno, trdate, jenis_srn, type, type_from, cd_from, location, Remarks) VALUES ('01', 9211, CURDATE(), '1', '002', '1', '01', 'G1', 'T2 serial')")
+        Exec("INSERT INTO trdsrnfa (branch, trno, product, colli, location, qty) VALUES ('01', 9211, 'T2P1', 'PCS', 'G1', 3), ('01', 9211, 'T2P2', 'PCS', 'G1', 1)")
+        Exec("INSERT INTO trdserfa (branch, form_code, trno, product, colli, location, sn) VALUES ('01', 'WPB', '9211', 'T2P1', 'PCS', 'G1', 'A100'), ('01', 'WPB', '9211', 'T2P1', 'PCS', 'G1', 'A101'), ('01', 'WPB', '9211', 'T2P1', 'PCS', 'G1', 'A103'), ('01', 'WPB', '9211', 'T2P2', 'PCS', 'G1', 'B200')")
+        Try
+            Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
+            Dim before As Form() = MainWindow().MdiChildren
+            Assert.IsEmpty(ClickTool(frm, "print"))
+            Dim print As FrmMasukPrint = MainWindow().MdiChildren.Except(before).OfType(Of FrmMasukPrint).Single
+            print.TBoxNo1.Text = "9211" : print.TBoxNo2.Text = "9211"
+            Assert.IsEmpty(Messages(Sub() print.BtnPreview.PerformClick()))
+            Dim table As DataTable = ReportData(print.CRptV).Tables("dtmasuk")
+            Assert.AreEqual({"T2P1 SN : A100-1, A103", "T2P2 SN : B200"}, table.Rows.Cast(Of DataRow).Select(Function(r) r(16) & " " & r(13).ToString).OrderBy(Function(s) s).ToArray)
+        Finally
+            Exec("DELETE FROM trdserfa WHERE trno='9211'")
+            Exec("DELETE FROM trhsrnfa WHERE trno=9211")
+            Exec("DELETE FROM master_stock_detail WHERE product LIKE 'T2P_'")
+            Exec("DELETE FROM master_product WHERE product LIKE 'T2P_'")
+        End Try
+    End Sub
+
+    ''' <summary>Electric in from branch Pusat corrected to come from another branch: the new
+    ''' source is written.</summary>
+    <Test>
+    Public Sub ElectricInCorrectionSavesTheChangedSource()
+        Exec("INSERT INTO master_branch (branch, code, name) VALUES ('01', 'T2B', 'T2 Cabang')")
+        Try
+            Dim frm As FrmMasukSEV = OpenScreen(Of FrmMasukSEV)("srnsev")
+            PressKey(frm.TBoxNo, Keys.Enter)
+            frm.CBoTipe.Text = "Branch"
+            frm.CboDari.Text = "Pusat"
+            frm.TboxRef.Text = "9204"
+            frm.RBtnKe1.Checked = True
+            frm.CBOMSIDNKe.Text = "0811"
+            frm.TboxKet.Text = "T2 masuk sev"
+            frm.CEdtJlh.Value = 50000
+            StockMovesTests.ClickDone(frm, "save", "telah disimpan")
+            frm.TBoxNo.Text = Exec("SELECT MAX(trno) FROM trhsrnefa WHERE branch='01'").ToString
+            Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
+            frm.CboDari.Text = "T2 Cabang"
+            PressKey(frm.CboDari, Keys.A)
+            StockMovesTests.ClickDone(frm, "save", "telah disimpan")
+            Assert.AreEqual("T2B", Exec("SELECT cd_from FROM trhsrnefa WHERE branch='01' AND Remarks='T2 masuk sev'"))
+        Finally
+            Exec("DELETE FROM trhsrnefa WHERE Remarks LIKE 'T2%'")
+            Exec("DELETE FROM master_branch WHERE code='T2B'")
+        End Try
+    End Sub
+
+    ''' <summary>A pay type picked from the list on a loaded purchase order zeroes and locks the
+    ''' pay term and offers Save (issue 48).</summary>
+    <Test>
+    Public Sub PurchaseOrderPayTypePickedFromTheListLocksTheTerm()
+        Exec("INSERT INTO trhpofa (branch, trno, trdate, dt_del, pay_type, pay_term) VALUES ('01', 9248, @p0, @p0, 'Hutang (A/P)', 30)", Now.Date)
+        Try
+            Dim frm As FrmPO = OpenScreen(Of FrmPO)("pof")
+            frm.MTBoxNo.Text = "9248"
+            Assert.IsEmpty(Messages(Sub() PressKey(frm.MTBoxNo, Keys.Enter)))
+            frm.CBoJenis.SelectedIndex = 1
+            Assert.AreEqual({"0", False, True}, {frm.MTBoxLama.Text.Trim, frm.MTBoxLama.Enabled, ToolItem(frm, "Save").Enabled})
+        Finally
+            Exec("DELETE FROM trhpofa WHERE trno=9248")
+        End Try
+    End Sub
+
+    ''' <summary>Serials all taken back out of the chosen list of the goods-in line's serial dialog
+    ''' are no longer stored for the document.</summary>
+    <Test>
+    Public Sub GoodsInSerialsAllTakenBackAreDeleted()
+        Exec("INSERT INTO master_location (branch, code, name) VALUES ('01', 'T2L', 'T2 Gudang')")
+        Try
+            Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
+            PressKey(frm.TBoxNo, Keys.Enter)
+            frm.CboTipe.Text = "Terima Pinjaman"
+            PressKey(frm.CboTipe, Keys.Space)
+            frm.CboKe.Text = "T2 Gudang"
+            Dim row As DataRow = frm.DTMasuk.NewRow
+            row("No") = 1 : row("Produk") = "T2 Produk" : row("Colli") = "PCS" : row("Quantity") = 1D : row("produk1") = "T2P1" : row("new") = 1 : row("seri") = 1
+            frm.DTMasuk.Rows.Add(row)
+            Assert.IsEmpty(SerialDialog(frm, Sub(dlg)
+                                                 dlg.TBoxSeri.Text = "92003"
+                                                 dlg.BtnGenerate.PerformClick()
+                                                 dlg.Btn22.PerformClick()
+                                             End Sub))
+            Assert.AreEqual(1L, Exec("SELECT COUNT(*) FROM trdserfa WHERE sn='92003'"))
+            Assert.IsEmpty(SerialDialog(frm, Sub(dlg) dlg.Btn21.PerformClick()))
+            Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdserfa WHERE sn='92003'"))
+        Finally
+            Exec("DELETE FROM trdserfa WHERE sn='92003'")
+            Exec("DELETE FROM master_location WHERE code='T2L'")
+        End Try
+    End Sub
 End Class
