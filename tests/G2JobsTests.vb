@@ -331,7 +331,8 @@ Public Class G2JobsTests
     End Function
 
     ''' <summary>Serials generated and chosen in the goods-in line's serial dialog are stored for the
-    ''' document (trdserfa, not yet taken: flag N) and listed as chosen when the dialog opens again.</summary>
+    ''' document (trdserfa, not yet taken: flag N), listed as chosen when the dialog opens again, and
+    ''' deleted when all are taken back.</summary>
     <Test>
     Public Sub GoodsInSerialsAreSavedAndReadBack()
         Exec("INSERT INTO master_location (branch, code, name) VALUES ('01', 'T2L', 'T2 Gudang')")
@@ -353,6 +354,9 @@ Public Class G2JobsTests
             Dim chosen As String() = Nothing
             Assert.IsEmpty(SerialDialog(frm, Sub(dlg) chosen = dlg.LBox2.Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray))
             Assert.AreEqual({"92001", "92002"}, chosen)
+            ' All taken back out of the chosen list, they are no longer stored.
+            Assert.IsEmpty(SerialDialog(frm, Sub(dlg) dlg.Btn21.PerformClick()))
+            Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdserfa WHERE sn IN ('92001', '92002')"))
         Finally
             Exec("DELETE FROM trdserfa WHERE sn IN ('92001', '92002')")
             Exec("DELETE FROM master_location WHERE code='T2L'")
@@ -530,34 +534,6 @@ Public Class G2JobsTests
             Assert.AreEqual({"0", False, True}, {frm.MTBoxLama.Text.Trim, frm.MTBoxLama.Enabled, ToolItem(frm, "Save").Enabled})
         Finally
             Exec("DELETE FROM trhpofa WHERE trno=9248")
-        End Try
-    End Sub
-
-    ''' <summary>Serials all taken back out of the chosen list of the goods-in line's serial dialog
-    ''' are no longer stored for the document.</summary>
-    <Test>
-    Public Sub GoodsInSerialsAllTakenBackAreDeleted()
-        Exec("INSERT INTO master_location (branch, code, name) VALUES ('01', 'T2L', 'T2 Gudang')")
-        Try
-            Dim frm As FrmMasuk = OpenScreen(Of FrmMasuk)("srn")
-            PressKey(frm.TBoxNo, Keys.Enter)
-            frm.CboTipe.Text = "Terima Pinjaman"
-            PressKey(frm.CboTipe, Keys.Space)
-            frm.CboKe.Text = "T2 Gudang"
-            Dim row As DataRow = frm.DTMasuk.NewRow
-            row("No") = 1 : row("Produk") = "T2 Produk" : row("Colli") = "PCS" : row("Quantity") = 1D : row("produk1") = "T2P1" : row("new") = 1 : row("seri") = 1
-            frm.DTMasuk.Rows.Add(row)
-            Assert.IsEmpty(SerialDialog(frm, Sub(dlg)
-                                                 dlg.TBoxSeri.Text = "92003"
-                                                 dlg.BtnGenerate.PerformClick()
-                                                 dlg.Btn22.PerformClick()
-                                             End Sub))
-            Assert.AreEqual(1L, Exec("SELECT COUNT(*) FROM trdserfa WHERE sn='92003'"))
-            Assert.IsEmpty(SerialDialog(frm, Sub(dlg) dlg.Btn21.PerformClick()))
-            Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdserfa WHERE sn='92003'"))
-        Finally
-            Exec("DELETE FROM trdserfa WHERE sn='92003'")
-            Exec("DELETE FROM master_location WHERE code='T2L'")
         End Try
     End Sub
 End Class

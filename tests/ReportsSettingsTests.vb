@@ -151,6 +151,10 @@ Public Class ReportsSettingsTests
         Dim intcat As Object = Exec("insert into master_product_category (`name`) values ('T15 Cat'); select last_insert_id()")
         Dim inttipe As Object = Exec("insert into master_product_tipe (`name`) values ('T15 Tipe'); select last_insert_id()")
         Exec("insert into master_product (`product`,`desc`,`category`,`tipe`) values ('T15P','T15 Product',@p0,@p1)", intcat, inttipe)
+        ' Seven more products of the type make a group of eight, which fits one row.
+        For intp As Integer = 2 To 8
+            Exec("insert into master_product (`product`,`desc`,`category`,`tipe`) values (@p0,'T15 Product',@p1,@p2)", "T15P" & intp, intcat, inttipe)
+        Next
         ' A supplier of the branch suppliers' category, which the branch's setup row holds (1).
         Exec("insert into master_supplier (`branch`,`code`,`name`,`category`) values ('01','T15SUP','T15 Cabang',1)")
         Exec("insert into trhpofa (`branch`,`trno`,`trdate`,`po_no`) values ('01',95170,@p0,'T15PO')", Today)
@@ -165,7 +169,7 @@ Public Class ReportsSettingsTests
                                                                                   End Sub)
             Assert.IsEmpty(msgs)
             Dim row As DataRow = Table(rpt, "DtRekapBeli").Single(Function(r) r(4).ToString = "T15PO")
-            Assert.AreEqual({"T15 Cat", "T15SJ", "WPB.95171", "T15P"}, {row(3), row(5), row(6), row(9)})
+            Assert.AreEqual({"T15 Cat", "T15SJ", "WPB.95171", "T15P", "T15P8"}, {row(3), row(5), row(6), row(9), row(30)})
             ' 3 received at the order's 1000.
             Assert.AreEqual({3D, 3000D}, {CDec(row(10)), CDec(row(11))})
         Finally
@@ -174,7 +178,7 @@ Public Class ReportsSettingsTests
             Exec("delete from trdpofa where branch='01' and trno=95170")
             Exec("delete from trhpofa where branch='01' and trno=95170")
             Exec("delete from master_supplier where branch='01' and code='T15SUP'")
-            Exec("delete from master_product where product='T15P'")
+            Exec("delete from master_product where product like 'T15P%'")
             Exec("delete from master_product_tipe where name='T15 Tipe'")
             Exec("delete from master_product_category where name='T15 Cat'")
         End Try
@@ -428,39 +432,6 @@ Public Class ReportsSettingsTests
             Exec("delete from trdpofa where branch='01' and trno=95480")
             Exec("delete from trhpofa where branch='01' and trno=95480")
             Exec("delete from master_product where product='T48P'")
-        End Try
-    End Sub
-
-    <Test>
-    Public Sub PurchaseRecapKeepsAGroupOfEightProductsInOneRow()
-        Dim intcat As Object = Exec("insert into master_product_category (`name`) values ('T48 Cat'); select last_insert_id()")
-        Dim inttipe As Object = Exec("insert into master_product_tipe (`name`) values ('T48 Tipe'); select last_insert_id()")
-        For intp As Integer = 1 To 8
-            Exec("insert into master_product (`product`,`desc`,`category`,`tipe`) values (@p0,'T48 Product',@p1,@p2)", "T48P" & intp, intcat, inttipe)
-        Next
-        Exec("insert into master_supplier (`branch`,`code`,`name`,`category`) values ('01','T48SUP','T48 Cabang',1)")
-        Exec("insert into trhpofa (`branch`,`trno`,`trdate`,`po_no`) values ('01',95483,@p0,'T48PO')", Today)
-        Exec("insert into trdpofa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95483,'T48P1',5,1000)")
-        Exec("insert into trhsrnfa (`branch`,`trno`,`trdate`,`jenis_srn`,`type`,`ref_cons`,`ref_no`,`sjno`,`cd_from`) values ('01',95484,@p0,'1','001',@p1,'95483','T48SJ','T48SUP')", Today, Constanta("POF"))
-        Exec("insert into trdsrnfa (`branch`,`trno`,`product`,`qty`) values ('01',95484,'T48P1',3)")
-        Try
-            Dim msgs As List(Of String) = Nothing
-            Dim rpt As ReportDocument = Preview(Of FrmPblnRekap)("LapPblRekap", msgs, Sub(frm)
-                                                                                      Today2(frm, "DTPTgl1", "DTPTgl2")
-                                                                                      frm.RbtnJenis2.Checked = True
-                                                                                  End Sub)
-            Assert.IsEmpty(msgs)
-            Dim row As DataRow = Table(rpt, "DtRekapBeli").Single(Function(r) r(4).ToString = "T48PO")
-            Assert.AreEqual({"T48 Cat", "T48P1", "T48P8"}, {row(3), row(9), row(30)})
-        Finally
-            Exec("delete from trdsrnfa where branch='01' and trno=95484")
-            Exec("delete from trhsrnfa where branch='01' and trno=95484")
-            Exec("delete from trdpofa where branch='01' and trno=95483")
-            Exec("delete from trhpofa where branch='01' and trno=95483")
-            Exec("delete from master_supplier where branch='01' and code='T48SUP'")
-            Exec("delete from master_product where product like 'T48P_'")
-            Exec("delete from master_product_tipe where name='T48 Tipe'")
-            Exec("delete from master_product_category where name='T48 Cat'")
         End Try
     End Sub
 End Class
