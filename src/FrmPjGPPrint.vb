@@ -217,7 +217,7 @@ Public Class FrmPjGPPrint
 
             While myReader.Read()
                 rproduct2 = IIf(IsDBNull(myReader.Item("product")) = True, "", myReader.Item("product"))
-                rprice2 = IIf(IsDBNull(myReader.GetDecimal("hrg_modal")) = True, 0, myReader.GetDecimal("hrg_modal"))
+                rprice2 = IIf(IsDBNull(myReader.Item("hrg_modal")) = True, 0, myReader.Item("hrg_modal"))
                 rdate = myReader.GetDateTime("date")
                 rproduct3 = ""
                 Try
@@ -519,7 +519,7 @@ Public Class FrmPjGPPrint
 
                 While myReader.Read()
                     rproduct2 = IIf(IsDBNull(myReader.Item("product")) = True, "", myReader.Item("product"))
-                    rprice2 = IIf(IsDBNull(myReader.GetDecimal("hrg_modal")) = True, 0, myReader.GetDecimal("hrg_modal"))
+                    rprice2 = IIf(IsDBNull(myReader.Item("hrg_modal")) = True, 0, myReader.Item("hrg_modal"))
                     rdate = myReader.GetDateTime("date")
                     rproduct3 = ""
                     Try
@@ -691,6 +691,12 @@ Public Class FrmPjGPPrint
 
         ' A period row must be active in CboPeriod. The dates come from that row, not from the
         ' values preselected in Load or RowSelected.
+        If CboPeriod.ActiveRow Is Nothing Then
+            ErrProv.SetError(CboPeriod, "Periode Tidak Boleh Kosong")
+            CboPeriod.Focus()
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
         Dttgl1 = CDate(CboPeriod.ActiveRow.Cells(1).Value)
         Dttgl2 = CDate(CboPeriod.ActiveRow.Cells(2).Value)
 
@@ -1423,6 +1429,8 @@ Public Class FrmPjGPPrint
                         TotalView = (rqty * rprice) - ralok
                     ElseIf rprice <> 0 Then
                         TotalView = rprice - ralok
+                    Else
+                        TotalView = 0
                     End If
                 Else
                     TotalView = (rqty * rprice) - ralok
@@ -1618,6 +1626,8 @@ Public Class FrmPjGPPrint
                         TotalView = (rqty * rprice) - ralok
                     ElseIf rprice <> 0 Then
                         TotalView = rprice - ralok
+                    Else
+                        TotalView = 0
                     End If
                 Else
                     TotalView = (rqty * rprice) - ralok
