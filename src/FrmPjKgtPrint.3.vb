@@ -344,6 +344,7 @@ Partial Public Class FrmPjKgtPrint
                     ' A valid start number is copied to the end box, so the default range is that
                     ' single invoice.
                     TBoxInvB.Text = TBoxInvA.Text
+                    ErrProv.SetError(TBoxInvA, "")
                 End If
 
             End If
