@@ -534,11 +534,9 @@ Partial Public Class FrmPjKgtPrint
                     CdK = IIf(IsDBNull(ReadFactD!cd_cust), "", ReadFactD!cd_cust)
                     Namacb = IIf(IsDBNull(ReadFactD!branch), "", ReadFactD!branch)
                     Namatp = IIf(IsDBNull(ReadFactD!nmtp), "", ReadFactD!nmtp)
-                    ' A NULL tagihan or hdisca becomes "", which cannot convert to Decimal. The
-                    ' exception ends the loop in the Catch below, and the report is shown with
-                    ' only the rows added before it.
-                    Ttl = IIf(IsDBNull(ReadFactD!tagihan), "", ReadFactD!tagihan)
-                    hda = IIf(IsDBNull(ReadFactD!hdisca), "", ReadFactD!hdisca)
+                    ' A NULL tagihan or hdisca is read as zero.
+                    Ttl = IIf(IsDBNull(ReadFactD!tagihan), 0, ReadFactD!tagihan)
+                    hda = IIf(IsDBNull(ReadFactD!hdisca), 0, ReadFactD!hdisca)
                     ' Column 14 gets tagihan plus the header discount. For example, tagihan
                     ' 950,000 and hdisca 50,000 give 1,000,000.
                     Gt = Ttl + hda
@@ -1124,6 +1122,7 @@ Partial Public Class FrmPjKgtPrint
         Else
             ' Reached when CboTampilan holds neither GLOBAL nor DETAIL. No query runs and no
             ' report is shown.
+            Me.Cursor = Cursors.Default
             MsgBox("Pilih Menu Laporan Global Atau Detail")
         End If
     End Sub
