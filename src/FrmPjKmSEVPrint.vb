@@ -236,7 +236,7 @@ Public Class FrmPjKmSEVPrint
                         StringMyvar2 = "Tgl Top Up"
                     Case "hour_topup"
                         StringMyvar2 = "Jam Top Up"
-                    Case "qty"
+                    Case "qty", "Qty"
                         StringMyvar2 = "Jumlah Top Up"
                 End Select
                 'Tampilkan Kolom grid Gabungan
