@@ -622,9 +622,9 @@ Public Class FrmPjRekapPrint
                     Dim strnotransi As String = strnotrans & "." & IIf(IsDBNull(myListReader.Item("trno")) = True, "", myListReader.Item("trno"))
                     valdate = myListReader.GetDateTime("trdate")
                     Dim strprd As String = IIf(IsDBNull(myListReader.Item("product")) = True, "", myListReader.Item("product"))
-                    qty = IIf(IsDBNull(myListReader.GetDecimal("qty")) = True, 0, myListReader.GetDecimal("qty"))
-                    discprice = IIf(IsDBNull(myListReader.GetDecimal("disc")) = True, 0, myListReader.GetDecimal("disc"))
-                    disctagihan = IIf(IsDBNull(myListReader.GetDecimal("tagihan")) = True, 0, myListReader.GetDecimal("tagihan"))
+                    qty = If(IsDBNull(myListReader.Item("qty")) = True, 0D, myListReader.GetDecimal("qty"))
+                    discprice = If(IsDBNull(myListReader.Item("disc")) = True, 0D, myListReader.GetDecimal("disc"))
+                    disctagihan = If(IsDBNull(myListReader.Item("tagihan")) = True, 0D, myListReader.GetDecimal("tagihan"))
                     Dim noInvoice As String = IIf(IsDBNull(myListReader.Item("no_faktur")) = True, "", myListReader.Item("no_faktur"))
                     Dim sipe As String = IIf(IsDBNull(myListReader.Item("type_sales")) = True, "", myListReader.Item("type_sales"))
                     Dim sales As String = IIf(IsDBNull(myListReader.Item("cd_sales")) = True, "", myListReader.Item("cd_sales"))
@@ -715,12 +715,12 @@ Public Class FrmPjRekapPrint
                         Select Case Stcus
                             Case "2"
                                 For Each sr As DataRow In DtSup.Select("kode='" & idCust & "'", "kode")
-                                    NamaCust = sr(0)
+                                    NamaCust = sr(1)
                                     Exit For
                                 Next
                             Case "3"
                                 For Each sr As DataRow In DtCust.Select("kode='" & idCust & "'", "kode")
-                                    NamaCust = sr(0)
+                                    NamaCust = sr(1)
                                     Exit For
                                 Next
                         End Select
@@ -729,13 +729,13 @@ Public Class FrmPjRekapPrint
                         ' type keeps the raw cd_sales code.
                         Select Case sipe
                             Case "1"
-                                For Each sr As DataRow In DtBra1.Select("kode='" & sales & "'", "kode")
+                                For Each sr As DataRow In DtBra1.Select("nama='" & sales & "'", "kode")
                                     sales = sr(0)
                                     Exit For
                                 Next
                             Case "4"
                                 For Each sr As DataRow In DtSales.Select("kode='" & sales & "'", "kode")
-                                    sales = sr(0)
+                                    sales = sr(1)
                                     Exit For
                                 Next
                         End Select
@@ -757,10 +757,10 @@ Public Class FrmPjRekapPrint
                         newcstrowPR(9) = NamaCust
                         For Each sr As DataRow In DtSetItem.Rows
                             ' Each row holds at most ten product slots (c1 0 to 9, columns 10 to
-                            ' 39). Once ten products of the group have been placed, the group
+                            ' 39). When the group has an eleventh product, the group
                             ' label gets "(1)". The remaining products go into a second row
                             ' labelled "(2)".
-                            If c1 > 9 Then
+                            If c1 > 9 And Ketsort.Trim = sr(0).ToString.Trim Then
                                 newcstrowPR(3) = Ketsort + "(1)"
                                 Exit For
                             Else
@@ -783,7 +783,7 @@ Public Class FrmPjRekapPrint
                         ' The second row counts the group's products again from zero. It writes
                         ' only the eleventh product onward, shifted back to slot 0, so its columns
                         ' line up with the first row's layout.
-                        If c1 > 9 Then
+                        If c1 > 9 And newcstrowPR(3).ToString <> Ketsort Then
                             c1 = 0
                             newcstrowPR = DSLapPenjualan1.Tables("DtRekapJual").NewRow()
                             newcstrowPR(0) = strcompany
@@ -953,7 +953,7 @@ Public Class FrmPjRekapPrint
             End If
 
             'penjualan voucher
-            If namePrd = "SEV" Or namePrd.Trim = "" Then
+            If Not namePrd = "SEV" Or namePrd.Trim = "" Then
                 If RbtnJenis1.Checked = True Then
                     mySQL = " select a.`trno`,a.`trdate`,a.`disc` as `disc`,a.`type_sales`,a.`cd_sales`,a.`type_cust`,a.`cd_cust`,a.`cd_cust` AS `name`,b.`from_MSISDN`,b.`product`,b.`qty`,a.`no_faktur`,b.`tagihan` " & _
                     "from trhinvfa a,trdinvfc b where  a.`branch`=b.`branch` AND  a.`trno`=b.`trno` AND (a.`type_cust`='2' OR a.`type_cust`='3') AND a.`branch`=@branch  AND " & _
