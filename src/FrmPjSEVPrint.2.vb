@@ -26,6 +26,7 @@ Partial Public Class FrmPjSEVPrint
             CBRSE.Checked = False
             CBEU.Checked = False
             CBSDC1.Checked = False
+            CBSDE1.Checked = False
         End If
     End Sub
 
@@ -43,6 +44,7 @@ Partial Public Class FrmPjSEVPrint
             CBSDC.Checked = False
             CBSDE.Checked = False
             CBEU.Checked = False
+            CBTLD.Checked = False
         End If
     End Sub
 
