@@ -71,10 +71,10 @@ Partial Public Class FrmPjSEVPrint
         TopupType5 = ""
 
         If RBTLD.Checked = True Then
-            If CBSDC.Checked = True And CBSDE.Checked = False Then
+            If CBSDC.Checked = True Then
                 TopupType1 = "1"
             End If
-            If CBSDE.Checked = True And CBSDC.Checked = False Then
+            If CBSDE.Checked = True Then
                 TopupType2 = "2"
             End If
             If CBTLD.Checked = True Then
@@ -91,10 +91,10 @@ Partial Public Class FrmPjSEVPrint
 
         End If
         If RBSD.Checked = True Then
-            If CBRSC.Checked = True And CBRSE.Checked = False Then
+            If CBRSC.Checked = True Then
                 TopupType3 = "3"
             End If
-            If CBRSE.Checked = True And CBRSC.Checked = False Then
+            If CBRSE.Checked = True Then
                 TopupType4 = "4"
             End If
             If CBSDC1.Checked = True Then
@@ -175,8 +175,8 @@ Partial Public Class FrmPjSEVPrint
                 NmCab = IIf(IsDBNull(Reader("NmCab")), "", Reader("NmCab"))
                 TypeCust = IIf(IsDBNull(Reader("type_cust")), "", Reader("type_cust"))
                 CdCust = IIf(IsDBNull(Reader("cd_cust")), "", Reader("cd_cust"))
-                Tagihan = IIf(IsDBNull(Reader("tagihan")), "", Reader("tagihan"))
-                Top = IIf(IsDBNull(Reader("hdisca")), "", Reader("hdisca"))
+                Tagihan = IIf(IsDBNull(Reader("tagihan")), 0D, Reader("tagihan"))
+                Top = IIf(IsDBNull(Reader("hdisca")), 0D, Reader("hdisca"))
                 ' The receipt shown is the bill plus the header's disca, for example 100000 + 5000
                 ' = 105000.
                 Penerimaan = Tagihan + Top
@@ -185,9 +185,9 @@ Partial Public Class FrmPjSEVPrint
                 FromMSISDN = IIf(IsDBNull(Reader("from_MSISDN")), "", Reader("from_MSISDN"))
                 ToMSISDN = IIf(IsDBNull(Reader("to_MSISDN")), "", Reader("to_MSISDN"))
                 DiscType = IIf(IsDBNull(Reader("disc_type")), "", Reader("disc_type"))
-                TopUp = IIf(IsDBNull(Reader("TopUp")), "", Reader("TopUp"))
-                DiscA1 = IIf(IsDBNull(Reader("disca")), "", Reader("disca"))
-                Bayar = IIf(IsDBNull(Reader("bayar")), "", Reader("bayar"))
+                TopUp = IIf(IsDBNull(Reader("TopUp")), 0D, Reader("TopUp"))
+                DiscA1 = IIf(IsDBNull(Reader("disca")), 0D, Reader("disca"))
+                Bayar = IIf(IsDBNull(Reader("bayar")), 0D, Reader("bayar"))
                 KdTeam = ""
 
                 ' Column 1 of DtSales holds the salesperson code, column 0 the display name and
