@@ -77,12 +77,12 @@ Partial Public Class FrmPjSEVPrint
         CbRSeENDU = ""
         '----------------------------------------------------------
         If RBTLD.Checked = True Then
-            ' Checking only one of SDc and SDe selects that code alone, while TLD is added on its
-            ' own checkbox. Any variable left "" adds a topup_type = '' term to the OR list.
-            If CBSDC.Checked = True And CBSDE.Checked = False Then
+            ' Each checked box of SDc, SDe and TLD selects its own code. Any variable left ""
+            ' adds a topup_type = '' term to the OR list.
+            If CBSDC.Checked = True Then
                 CbTLDSDc = 1
             End If
-            If CBSDE.Checked = True And CBSDC.Checked = False Then
+            If CBSDE.Checked = True Then
                 CbTLDSDe = 2
             End If
             If CBTLD.Checked = True Then
@@ -98,10 +98,10 @@ Partial Public Class FrmPjSEVPrint
         'jika RSc dan RSe atau tidak keduanyA
 
         If RBSD.Checked = True Then
-            If CBRSC.Checked = True And CBRSE.Checked = False Then
+            If CBRSC.Checked = True Then
                 CbSDeRSc = 3
             End If
-            If CBRSE.Checked = True And CBRSC.Checked = False Then
+            If CBRSE.Checked = True Then
                 CbSDEeRSe = 4
             End If
             If CBSDC1.Checked = True Then
@@ -187,10 +187,10 @@ Partial Public Class FrmPjSEVPrint
                 KodeBraCus = IIf(IsDBNull(RCb!cd_cust), "", RCb!cd_cust)
                 NmBra = IIf(IsDBNull(RCb!from_MSISDN), "", RCb!from_MSISDN)
                 NmSup = IIf(IsDBNull(RCb!product), "", RCb!product)
-                Qty = IIf(IsDBNull(RCb.GetDecimal("qty")), 0, RCb.GetDecimal("qty"))
-                DscPer1 = IIf(IsDBNull(RCb.GetDecimal("disc")), 0, RCb.GetDecimal("disc"))
-                DscRp = IIf(IsDBNull(RCb.GetDecimal("disca")), 0, RCb.GetDecimal("disca"))
-                Hrg = IIf(IsDBNull(RCb.GetDecimal("price")), 0, RCb.GetDecimal("price"))
+                Qty = If(IsDBNull(RCb("qty")), 0D, RCb.GetDecimal("qty"))
+                DscPer1 = If(IsDBNull(RCb("disc")), 0D, RCb.GetDecimal("disc"))
+                DscRp = If(IsDBNull(RCb("disca")), 0D, RCb.GetDecimal("disca"))
+                Hrg = If(IsDBNull(RCb("price")), 0D, RCb.GetDecimal("price"))
                 ' This is the gross amount minus the line's amount discount. For example, Qty 10
                 ' at price 5000 with disca 2000 gives 48000.
                 TotDA = Qty * Hrg - DscRp
