@@ -33,6 +33,12 @@ Partial Public Class FrmPjSalesRekap
         If CboBra.Visible = True Then
             ' The branch code comes from the second cell of the selected row, not from the text
             ' shown in the combo.
+            If CboBra.ActiveRow Is Nothing Then
+                ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
+                CboBra.Focus()
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             StrBra = CboBra.ActiveRow.Cells(1).Text
         End If
 
