@@ -91,7 +91,7 @@ Partial Public Class FrmPjSalesRekap
             ' the loaded salespeople.
             mySQL = "select `code`, `name`,`leader` from `master_sales_team` where branch=@branch order by `code`"
             myCommand = New MySqlCommand(mySQL, myConn)
-            myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
+            myCommand.Parameters.AddWithValue("@branch", cek)
             myReader = myCommand.ExecuteReader()
             While myReader.Read
                 Dim code, team As String
