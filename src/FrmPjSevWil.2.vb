@@ -116,8 +116,10 @@ Partial Public Class FrmPjSevWil
     End Sub
 
     Private Sub CboBra_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CboBra.KeyUp
-        ' Releasing any key in the picker moves focus to the date.
-        DtpTgl.Focus()
+        ' Releasing Enter in the picker moves focus to the date.
+        If e.KeyCode = System.Windows.Forms.Keys.Enter Then
+            DtpTgl.Focus()
+        End If
     End Sub
 
     Private Sub Btnexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnexit.Click
