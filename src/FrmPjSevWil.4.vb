@@ -31,6 +31,7 @@ Partial Public Class FrmPjSevWil
         If CboBra.Visible = True And CboBra.Text = "" Then
             ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong")
             CboBra.Focus()
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         If CboBra.Visible = True Then
@@ -170,7 +171,7 @@ Partial Public Class FrmPjSevWil
             SQLquery = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
             SQLquery += " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
             SQLquery += " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between 1 and 7) "
-            SQLquery += " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
+            SQLquery += " and a.trno in (select x.trno from trdinvfc x,master_product y where x.branch=@branch and x.product=y.product and y.category='3') group by a.cd_cust order  by a.cd_cust "
             CMD = New MySqlCommand(SQLquery, MyConn)
             CMD.Parameters.AddWithValue("@branch", strbranch.Trim)
             ' CommandTimeout is in seconds, so 100000 lets the query run for nearly 28 hours
@@ -194,7 +195,7 @@ Partial Public Class FrmPjSevWil
             SQLquery = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
             SQLquery += " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
             SQLquery += " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between 8 and 14) "
-            SQLquery += " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
+            SQLquery += " and a.trno in (select x.trno from trdinvfc x,master_product y where x.branch=@branch and x.product=y.product and y.category='3') group by a.cd_cust order  by a.cd_cust "
             CMD = New MySqlCommand(SQLquery, MyConn)
             CMD.Parameters.AddWithValue("@branch", strbranch.Trim)
             CMD.CommandTimeout = 100000
@@ -217,7 +218,7 @@ Partial Public Class FrmPjSevWil
             SQLquery = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
             SQLquery += " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
             SQLquery += " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between 15 and 21) "
-            SQLquery += " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
+            SQLquery += " and a.trno in (select x.trno from trdinvfc x,master_product y where x.branch=@branch and x.product=y.product and y.category='3') group by a.cd_cust order  by a.cd_cust "
             CMD = New MySqlCommand(SQLquery, MyConn)
             CMD.Parameters.AddWithValue("@branch", strbranch.Trim)
             CMD.CommandTimeout = 100000
@@ -239,7 +240,7 @@ Partial Public Class FrmPjSevWil
             SQLquery = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
             SQLquery += " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
             SQLquery += " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between 22 and 28) "
-            SQLquery += " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
+            SQLquery += " and a.trno in (select x.trno from trdinvfc x,master_product y where x.branch=@branch and x.product=y.product and y.category='3') group by a.cd_cust order  by a.cd_cust "
             CMD = New MySqlCommand(SQLquery, MyConn)
             CMD.Parameters.AddWithValue("@branch", strbranch.Trim)
             CMD.CommandTimeout = 100000
@@ -263,7 +264,7 @@ Partial Public Class FrmPjSevWil
             ' therefore be lower than the sum of the weekly counts: a customer served in weeks 1
             ' and 3 adds 1 to column 9 and 1 to column 13, but only 1 to column 17.
             SQLquery += " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between 1 and 28) "
-            SQLquery += " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
+            SQLquery += " and a.trno in (select x.trno from trdinvfc x,master_product y where x.branch=@branch and x.product=y.product and y.category='3') group by a.cd_cust order  by a.cd_cust "
             CMD = New MySqlCommand(SQLquery, MyConn)
             CMD.Parameters.AddWithValue("@branch", strbranch.Trim)
             CMD.CommandTimeout = 100000
@@ -285,6 +286,9 @@ Partial Public Class FrmPjSevWil
 
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)
+            MyConn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         MyConn.Close()
 
