@@ -21,7 +21,7 @@ Partial Public Class FrmPjSevWil
         ' matches no row in DtBra.
         cbg = NorneMexMod.strgbra
 
-        If CboBra.Visible = True And CboBra.Text = "" Then ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong") : CboBra.Focus() : Return
+        If CboBra.Visible = True And CboBra.Text = "" Then ErrProv.SetError(CboBra, "Cabang Tidak Boleh Kosong") : CboBra.Focus() : Me.Cursor = Cursors.Default : Return
         If CboBra.Visible = True Then
             ' DtBra holds the displayed branch name in column 0 and the branch code in column 1.
             ' The first matching name wins.
@@ -93,7 +93,7 @@ lanjuti:
                 ' A customer is counted only if its area, sales area, cluster, subcluster and
                 ' region code match a row loaded by the first query. Otherwise it adds to no row.
                 ' Exit For makes sure at most one row is incremented.
-                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim & "' and sales_area='" & str5.Trim & "' and cluster='" & str4.Trim & "' and subcluster='" & str6.Trim & "' and wilayah_kd='" & str2.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim.Replace("'", "''") & "' and sales_area='" & str5.Trim.Replace("'", "''") & "' and cluster='" & str4.Trim.Replace("'", "''") & "' and subcluster='" & str6.Trim.Replace("'", "''") & "' and wilayah_kd='" & str2.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     DRX(7) += 1 'jum pelanggan sms
                     Exit For
                 Next
@@ -111,7 +111,7 @@ lanjuti:
                 str4 = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                 str6 = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 str2 = IIf(IsDBNull(MyReader("wilayah")), "", MyReader("wilayah"))
-                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim & "' and sales_area='" & str5.Trim & "' and cluster='" & str4.Trim & "' and subcluster='" & str6.Trim & "' and wilayah_kd='" & str2.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim.Replace("'", "''") & "' and sales_area='" & str5.Trim.Replace("'", "''") & "' and cluster='" & str4.Trim.Replace("'", "''") & "' and subcluster='" & str6.Trim.Replace("'", "''") & "' and wilayah_kd='" & str2.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     DRX(18) += 1 'jum pel
                     Exit For
                 Next
@@ -145,7 +145,7 @@ lanjuti:
                     D2 = D2 - D3
                 End If
 
-                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim & "' and sales_area='" & str5.Trim & "' and cluster='" & str4.Trim & "' and subcluster='" & str6.Trim & "' and wilayah_kd='" & str2.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim.Replace("'", "''") & "' and sales_area='" & str5.Trim.Replace("'", "''") & "' and cluster='" & str4.Trim.Replace("'", "''") & "' and subcluster='" & str6.Trim.Replace("'", "''") & "' and wilayah_kd='" & str2.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     ' Only days 1 to 28 fall into a week; sales on days 29 to 31 are added to no
                     ' weekly column, and so are missing from the monthly total too.
                     Select Case DT1.Day
@@ -172,7 +172,7 @@ lanjuti:
             Query = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
             Query = Query & " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
             Query = Query & " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between 1 and 7) "
-            Query = Query & " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
+            Query = Query & " and a.trno in (select trno from trdinvfc where branch=@branch and product=d.product) group by a.cd_cust order  by a.cd_cust "
             Cmd = New MySqlCommand(Query, Con)
             Cmd.Parameters.AddWithValue("@branch", cbg.Trim)
             ' The timeout is in seconds. These grouped queries with subqueries can run far past
@@ -186,7 +186,7 @@ lanjuti:
                 str6 = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 str2 = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
 
-                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim & "' and sales_area='" & str5.Trim & "' and cluster='" & str4.Trim & "' and subcluster='" & str6.Trim & "' and wilayah_kd='" & str2.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim.Replace("'", "''") & "' and sales_area='" & str5.Trim.Replace("'", "''") & "' and cluster='" & str4.Trim.Replace("'", "''") & "' and subcluster='" & str6.Trim.Replace("'", "''") & "' and wilayah_kd='" & str2.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     DRX(9) += 1
                     Exit For
                 Next
@@ -197,7 +197,7 @@ lanjuti:
             Query = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
             Query = Query & " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
             Query = Query & " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between 8 and 14) "
-            Query = Query & " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
+            Query = Query & " and a.trno in (select trno from trdinvfc where branch=@branch and product=d.product) group by a.cd_cust order  by a.cd_cust "
             Cmd = New MySqlCommand(Query, Con)
             Cmd.Parameters.AddWithValue("@branch", cbg.Trim)
             Cmd.CommandTimeout = 100000
@@ -209,7 +209,7 @@ lanjuti:
                 str6 = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 str2 = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
 
-                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim & "' and sales_area='" & str5.Trim & "' and cluster='" & str4.Trim & "' and subcluster='" & str6.Trim & "' and wilayah_kd='" & str2.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim.Replace("'", "''") & "' and sales_area='" & str5.Trim.Replace("'", "''") & "' and cluster='" & str4.Trim.Replace("'", "''") & "' and subcluster='" & str6.Trim.Replace("'", "''") & "' and wilayah_kd='" & str2.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     DRX(11) += 1
                     Exit For
                 Next
@@ -220,7 +220,7 @@ lanjuti:
             Query = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
             Query = Query & " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
             Query = Query & " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between 15 and 21) "
-            Query = Query & " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
+            Query = Query & " and a.trno in (select trno from trdinvfc where branch=@branch and product=d.product) group by a.cd_cust order  by a.cd_cust "
             Cmd = New MySqlCommand(Query, Con)
             Cmd.Parameters.AddWithValue("@branch", cbg.Trim)
             Cmd.CommandTimeout = 100000
@@ -232,7 +232,7 @@ lanjuti:
                 str6 = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 str2 = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
 
-                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim & "' and sales_area='" & str5.Trim & "' and cluster='" & str4.Trim & "' and subcluster='" & str6.Trim & "' and wilayah_kd='" & str2.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim.Replace("'", "''") & "' and sales_area='" & str5.Trim.Replace("'", "''") & "' and cluster='" & str4.Trim.Replace("'", "''") & "' and subcluster='" & str6.Trim.Replace("'", "''") & "' and wilayah_kd='" & str2.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     DRX(13) += 1
                     Exit For
                 Next
@@ -243,7 +243,7 @@ lanjuti:
             Query = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
             Query = Query & " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
             Query = Query & " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between 22 and 28) "
-            Query = Query & " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
+            Query = Query & " and a.trno in (select trno from trdinvfc where branch=@branch and product=d.product) group by a.cd_cust order  by a.cd_cust "
             Cmd = New MySqlCommand(Query, Con)
             Cmd.Parameters.AddWithValue("@branch", cbg.Trim)
             Cmd.CommandTimeout = 100000
@@ -255,7 +255,7 @@ lanjuti:
                 str6 = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 str2 = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
 
-                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim & "' and sales_area='" & str5.Trim & "' and cluster='" & str4.Trim & "' and subcluster='" & str6.Trim & "' and wilayah_kd='" & str2.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim.Replace("'", "''") & "' and sales_area='" & str5.Trim.Replace("'", "''") & "' and cluster='" & str4.Trim.Replace("'", "''") & "' and subcluster='" & str6.Trim.Replace("'", "''") & "' and wilayah_kd='" & str2.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     DRX(15) += 1
                     Exit For
                 Next
@@ -268,7 +268,7 @@ lanjuti:
             ' weekly ranges. A customer who buys in several weeks counts in each weekly column but
             ' only once here.
             Query = Query & " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between 1 and 28) "
-            Query = Query & " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
+            Query = Query & " and a.trno in (select trno from trdinvfc where branch=@branch and product=d.product) group by a.cd_cust order  by a.cd_cust "
             Cmd = New MySqlCommand(Query, Con)
             Cmd.Parameters.AddWithValue("@branch", cbg.Trim)
             Cmd.CommandTimeout = 100000
@@ -280,7 +280,7 @@ lanjuti:
                 str6 = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 str2 = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
 
-                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim & "' and sales_area='" & str5.Trim & "' and cluster='" & str4.Trim & "' and subcluster='" & str6.Trim & "' and wilayah_kd='" & str2.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each DRX As DataRow In DSImp.Tables("DtSevCluster").Select("area='" & str3.Trim.Replace("'", "''") & "' and sales_area='" & str5.Trim.Replace("'", "''") & "' and cluster='" & str4.Trim.Replace("'", "''") & "' and subcluster='" & str6.Trim.Replace("'", "''") & "' and wilayah_kd='" & str2.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     DRX(17) += 1
                     Exit For
                 Next
