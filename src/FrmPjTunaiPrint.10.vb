@@ -140,16 +140,16 @@ Partial Public Class FrmPjTunaiPrint
                     strsales = IIf(IsDBNull(sReader!nmsales), "", sReader!nmsales)
 
                     strcabang = IIf(IsDBNull(sReader!branch), "", sReader!branch)
-                    vTagihan = IIf(IsDBNull(sReader!tagihan), "", sReader!tagihan)
-                    vHdiscrp = IIf(IsDBNull(sReader!hdisca), "", sReader!hdisca)
+                    vTagihan = IIf(IsDBNull(sReader!tagihan), 0, sReader!tagihan)
+                    vHdiscrp = IIf(IsDBNull(sReader!hdisca), 0, sReader!hdisca)
                     ' vsisa_Tagihan adds the header discount back onto the billed amount. For
                     ' example, tagihan 950,000 with hdisca 50,000 gives 1,000,000.
                     vsisa_Tagihan = vTagihan + vHdiscrp
 
-                    vPay_cash = IIf(IsDBNull(sReader!pay_cash), "", sReader!pay_cash)
-                    vPay_ebank = IIf(IsDBNull(sReader!pay_ebank), "", sReader!pay_ebank)
-                    vPay_cek = IIf(IsDBNull(sReader!pay_Cek), "", sReader!pay_Cek)
-                    vPay_credit = IIf(IsDBNull(sReader!pay_credit), "", sReader!pay_credit)
+                    vPay_cash = IIf(IsDBNull(sReader!pay_cash), 0, sReader!pay_cash)
+                    vPay_ebank = IIf(IsDBNull(sReader!pay_ebank), 0, sReader!pay_ebank)
+                    vPay_cek = IIf(IsDBNull(sReader!pay_Cek), 0, sReader!pay_Cek)
+                    vPay_credit = IIf(IsDBNull(sReader!pay_credit), 0, sReader!pay_credit)
 
                     NmTeam = IIf(IsDBNull(sReader!nama_Team), "", sReader!nama_Team)
 
@@ -348,23 +348,23 @@ Partial Public Class FrmPjTunaiPrint
                     strsales = IIf(IsDBNull(sReader2!nmsales), "", sReader2!nmsales)
 
                     strcabang = IIf(IsDBNull(sReader2!branch), "", sReader2!branch)
-                    vTagihan = IIf(IsDBNull(sReader2!tagihan), "", sReader2!tagihan)
-                    vHdiscrp = IIf(IsDBNull(sReader2!hdisca), "", sReader2!hdisca)
+                    vTagihan = IIf(IsDBNull(sReader2!tagihan), 0, sReader2!tagihan)
+                    vHdiscrp = IIf(IsDBNull(sReader2!hdisca), 0, sReader2!hdisca)
                     ' For example, tagihan 950,000 with hdisca 50,000 gives 1,000,000. This value
                     ' is copied onto each item row of the invoice.
                     vsisa_Tagihan = vTagihan + vHdiscrp
 
-                    vPay_cash = IIf(IsDBNull(sReader2!pay_cash), "", sReader2!pay_cash)
-                    vPay_ebank = IIf(IsDBNull(sReader2!pay_ebank), "", sReader2!pay_ebank)
-                    vPay_cek = IIf(IsDBNull(sReader2!pay_Cek), "", sReader2!pay_Cek)
-                    vPay_credit = IIf(IsDBNull(sReader2!pay_credit), "", sReader2!pay_credit)
+                    vPay_cash = IIf(IsDBNull(sReader2!pay_cash), 0, sReader2!pay_cash)
+                    vPay_ebank = IIf(IsDBNull(sReader2!pay_ebank), 0, sReader2!pay_ebank)
+                    vPay_cek = IIf(IsDBNull(sReader2!pay_Cek), 0, sReader2!pay_Cek)
+                    vPay_credit = IIf(IsDBNull(sReader2!pay_credit), 0, sReader2!pay_credit)
 
                     NmTeam = IIf(IsDBNull(sReader2!nama_Team), "", sReader2!nama_Team)
                     Desc = IIf(IsDBNull(sReader2!product), "", sReader2!product)
                     strunit = IIf(IsDBNull(sReader2!Colli), "", sReader2!Colli)
-                    Qty_FakS = IIf(IsDBNull(sReader2!qty), "", sReader2!qty)
-                    vRpp = IIf(IsDBNull(sReader2!price), "", sReader2!price)
-                    vHdiscp = IIf(IsDBNull(sReader2!disca), "", sReader2!disca)
+                    Qty_FakS = IIf(IsDBNull(sReader2!qty), 0, sReader2!qty)
+                    vRpp = IIf(IsDBNull(sReader2!price), 0, sReader2!price)
+                    vHdiscp = IIf(IsDBNull(sReader2!disca), 0, sReader2!disca)
                     ' The line amount is quantity times price minus the item discount. For
                     ' example, qty 3, price 10,000 and disca 2,000 give 28,000.
                     vOpKs = (Qty_FakS * vRpp) - vHdiscp
@@ -449,6 +449,7 @@ Partial Public Class FrmPjTunaiPrint
             ' The layout must be exactly "GLOBAL" or "DETAIL". Any other text only shows this
             ' prompt.
             MsgBox("Pilih Menu Laporan Global Atau Detail")
+            Me.Cursor = Cursors.Default
         End If
     End Sub
 
