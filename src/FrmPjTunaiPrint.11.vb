@@ -28,8 +28,8 @@ Partial Public Class FrmPjTunaiPrint
         dari = DTpTglA.Value.ToString("yyyy-MM-dd")
         ke = DTpTglB.Value.ToString("yyyy-MM-dd")
         ' Maps the team shown in CboTeam (column 0 of DtTeam) to the code in column 2, which is
-        ' bound as @team. strTeam is not reset here, so when nothing matches it keeps whatever
-        ' value it held before this call.
+        ' bound as @team. strTeam is cleared first, so when nothing matches it stays empty.
+        strTeam = ""
         For x = 0 To DtTeam.Rows.Count - 1
             If CboTeam.Text = DtTeam.Rows(x).Item(0) Then
                 strTeam = DtTeam.Rows(x).Item(2)
@@ -37,7 +37,8 @@ Partial Public Class FrmPjTunaiPrint
             End If
         Next
         ' Same lookup for the salesperson: display text in column 0, code in column 1 bound as
-        ' @sales. With no match strSls keeps its earlier value.
+        ' @sales. With no match strSls stays empty.
+        strSls = ""
         For xy = 0 To DtSales.Rows.Count - 1
             If CboSales.Text = DtSales.Rows(xy).Item(0) Then
                 strSls = DtSales.Rows(xy).Item(1)
@@ -174,15 +175,15 @@ Partial Public Class FrmPjTunaiPrint
                     trdate = dr2!trdate
                     asales = IIf(IsDBNull(dr2!nmsales) = True, "", dr2!nmsales)
                     branch = IIf(IsDBNull(dr2!branch) = True, "", dr2!branch)
-                    tagihan = IIf(IsDBNull(dr2!tagihan) = True, "", dr2!tagihan)
-                    Disc_h = IIf(IsDBNull(dr2!hdisca) = True, "", dr2!hdisca)
+                    tagihan = IIf(IsDBNull(dr2!tagihan) = True, 0, dr2!tagihan)
+                    Disc_h = IIf(IsDBNull(dr2!hdisca) = True, 0, dr2!hdisca)
                     ' Column 14 gets the bill plus the header discount: tagihan 900 and hdisca 100
                     ' give 1000, while column 15 keeps the 900.
                     tot_tagihan = tagihan + Disc_h
-                    CashPay = IIf(IsDBNull(dr2!pay_cash) = True, "", dr2!pay_cash)
-                    EBnkPay = IIf(IsDBNull(dr2!pay_ebank) = True, "", dr2!pay_ebank)
-                    ChekPay = IIf(IsDBNull(dr2!pay_Cek) = True, "", dr2!pay_Cek)
-                    credPay = IIf(IsDBNull(dr2!pay_credit) = True, "", dr2!pay_credit)
+                    CashPay = IIf(IsDBNull(dr2!pay_cash) = True, 0, dr2!pay_cash)
+                    EBnkPay = IIf(IsDBNull(dr2!pay_ebank) = True, 0, dr2!pay_ebank)
+                    ChekPay = IIf(IsDBNull(dr2!pay_Cek) = True, 0, dr2!pay_Cek)
+                    credPay = IIf(IsDBNull(dr2!pay_credit) = True, 0, dr2!pay_credit)
                     tnama = IIf(IsDBNull(dr2!nama_Team) = True, "", dr2!nama_Team)
 
                     ' Columns are written by position, so their order must match the DTPenjualan
@@ -225,8 +226,11 @@ Partial Public Class FrmPjTunaiPrint
                 dr2.Close()
             Catch myerror As Exception
                 MessageBox.Show("Error code " & myerror.Message)
+                b.Close()
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
-            ' This sits outside the Try, so the connection is closed after an error too.
+            ' This sits outside the Try; after an error the Catch closes the connection and returns.
             b.Close()
 
             Dim rptV As New RPTPjTunaiTmGl
@@ -388,19 +392,19 @@ Partial Public Class FrmPjTunaiPrint
                     trdate = dr2!trdate
                     asales = IIf(IsDBNull(dr2!nmsales) = True, "", dr2!nmsales)
                     branch = IIf(IsDBNull(dr2!branch) = True, "", dr2!branch)
-                    tagihan = IIf(IsDBNull(dr2!tagihan) = True, "", dr2!tagihan)
-                    Disc_h = IIf(IsDBNull(dr2!hdisca) = True, "", dr2!hdisca)
+                    tagihan = IIf(IsDBNull(dr2!tagihan) = True, 0, dr2!tagihan)
+                    Disc_h = IIf(IsDBNull(dr2!hdisca) = True, 0, dr2!hdisca)
                     tot_tagihan = tagihan + Disc_h
-                    CashPay = IIf(IsDBNull(dr2!pay_cash) = True, "", dr2!pay_cash)
-                    EBnkPay = IIf(IsDBNull(dr2!pay_ebank) = True, "", dr2!pay_ebank)
-                    ChekPay = IIf(IsDBNull(dr2!pay_Cek) = True, "", dr2!pay_Cek)
-                    credPay = IIf(IsDBNull(dr2!pay_credit) = True, "", dr2!pay_credit)
+                    CashPay = IIf(IsDBNull(dr2!pay_cash) = True, 0, dr2!pay_cash)
+                    EBnkPay = IIf(IsDBNull(dr2!pay_ebank) = True, 0, dr2!pay_ebank)
+                    ChekPay = IIf(IsDBNull(dr2!pay_Cek) = True, 0, dr2!pay_Cek)
+                    credPay = IIf(IsDBNull(dr2!pay_credit) = True, 0, dr2!pay_credit)
                     tnama = IIf(IsDBNull(dr2!nama_Team) = True, "", dr2!nama_Team)
                     DGood = IIf(IsDBNull(dr2!product) = True, "", dr2!product)
                     CSatuan = IIf(IsDBNull(dr2!Colli) = True, "", dr2!Colli)
-                    qTy = IIf(IsDBNull(dr2!qty) = True, "", dr2!qty)
-                    pRice = IIf(IsDBNull(dr2!price) = True, "", dr2!price)
-                    total_DiscP = IIf(IsDBNull(dr2!disca) = True, "", dr2!disca)
+                    qTy = IIf(IsDBNull(dr2!qty) = True, 0, dr2!qty)
+                    pRice = IIf(IsDBNull(dr2!price) = True, 0, dr2!price)
+                    total_DiscP = IIf(IsDBNull(dr2!disca) = True, 0, dr2!disca)
                     ' Net line value: qty 3 at price 50 with line discount disca 15 gives 3 × 50 −
                     ' 15 = 135.
                     nprice = (qTy * pRice) - total_DiscP
@@ -477,6 +481,7 @@ Partial Public Class FrmPjTunaiPrint
         Else
             ' Shown when CboTampilan holds neither "GLOBAL" nor "DETAIL", and no query runs.
             MsgBox("Pilih Menu Laporan Global Atau Detail")
+            Me.Cursor = Cursors.Default
 
 
         End If
