@@ -220,6 +220,7 @@ Partial Public Class FrmPjUangTPrint
                     TBoxInvA.Focus()
                     Exit Sub
                 Else
+                    ErrProv.SetError(TBoxInvA, "")
                     TBoxInvB.Text = TBoxInvA.Text
                 End If
             End If
@@ -255,6 +256,7 @@ Partial Public Class FrmPjUangTPrint
                 Dim FBrw1 As New FrmBrowse1
                 FBrw1.strtransaksi = "APN"
                 FBrw1.ShowDialog()
+                FBrw1.Dispose()
 
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
