@@ -118,11 +118,11 @@ Partial Public Class FrmPjUangTPrint
                     End If
                     ' Column 5 holds the invoice bill. In GLOBAL it is later reduced by payments
                     ' made before the start date.
-                    ttotal = IIf(IsDBNull(MyDR!tagihan), "", MyDR!tagihan)
-                    penerimaan = IIf(IsDBNull(MyDR!Penerimaan), "", MyDR!Penerimaan)
+                    ttotal = IIf(IsDBNull(MyDR!tagihan), 0, MyDR!tagihan)
+                    penerimaan = IIf(IsDBNull(MyDR!Penerimaan), 0, MyDR!Penerimaan)
                     KetSals = IIf(IsDBNull(MyDR!nmsales), "", MyDR!nmsales)
-                    cashx = IIf(IsDBNull(MyDR.GetDecimal("cash")), 0, MyDR.GetDecimal("cash"))
-                    ebankx = IIf(IsDBNull(MyDR.GetDecimal("ebank")), 0, MyDR.GetDecimal("ebank"))
+                    cashx = IIf(IsDBNull(MyDR!cash), 0, MyDR!cash)
+                    ebankx = IIf(IsDBNull(MyDR!ebank), 0, MyDR!ebank)
                     Dim DRow As DataRow = Ds.Tables("DTUangTerima").NewRow
                     DRow.Item(0) = TRNo
                     DRow.Item(1) = TglAP
@@ -171,7 +171,7 @@ Partial Public Class FrmPjUangTPrint
                     Dim NoInv As String
                     Dim penerimaan As Decimal
                     NoInv = IIf(IsDBNull(MyDR!inv_cons), "", MyDR!inv_cons) & "." & IIf(IsDBNull(MyDR!Inv_No), "", MyDR!Inv_No)
-                    penerimaan = IIf(IsDBNull(MyDR!Penerimaan), "", MyDR!Penerimaan)
+                    penerimaan = IIf(IsDBNull(MyDR!Penerimaan), 0, MyDR!Penerimaan)
                     ' Single quotes are doubled so the invoice key stays a literal in the
                     ' DataTable filter. Every row of that invoice is reduced, not only the first.
                     For Each DRow As DataRow In Ds.Tables("DTUangTerima").Select("NoInv='" & NoInv.Replace("'", "''") & "'", "NoInv,Tanggal")
@@ -287,16 +287,16 @@ Partial Public Class FrmPjUangTPrint
                     If Pelanggan.Trim <> "" Then
                         KetB = strnmcodeAAF & "." & IIf(IsDBNull(MyDR!ref_no), "", MyDR!ref_no)
                     End If
-                    ttotal = IIf(IsDBNull(MyDR!tagihan), "", MyDR!tagihan)
-                    penerimaan = IIf(IsDBNull(MyDR!Penerimaan), "", MyDR!Penerimaan)
+                    ttotal = IIf(IsDBNull(MyDR!tagihan), 0, MyDR!tagihan)
+                    penerimaan = IIf(IsDBNull(MyDR!Penerimaan), 0, MyDR!Penerimaan)
                     KetSals = IIf(IsDBNull(MyDR!nmsales), "", MyDR!nmsales)
                     ' The reference is stored as text, whatever type the column has.
                     noref = IIf(IsDBNull(MyDR!norefItem), "", MyDR!norefItem).ToString
                     ' The payment goes into column 11 as a string. The same amount also goes into
                     ' column 6 as a Decimal.
                     pembayaran = IIf(IsDBNull(MyDR!pembayaran), "", MyDR!pembayaran)
-                    cashx = IIf(IsDBNull(MyDR.GetDecimal("cash")), 0, MyDR.GetDecimal("cash"))
-                    ebankx = IIf(IsDBNull(MyDR.GetDecimal("ebank")), 0, MyDR.GetDecimal("ebank"))
+                    cashx = IIf(IsDBNull(MyDR!cash), 0, MyDR!cash)
+                    ebankx = IIf(IsDBNull(MyDR!ebank), 0, MyDR!ebank)
                     Dim DRow As DataRow = Ds.Tables("DTUangTerima").NewRow
                     DRow.Item(0) = TRNo
                     DRow.Item(1) = TglAP
@@ -360,6 +360,7 @@ Partial Public Class FrmPjUangTPrint
         Else
             ' Any other choice shows only this prompt: no query runs and no report is shown.
             MsgBox("Pilih Menu Laporan Global Atau Detail")
+            Me.Cursor = Cursors.Default
         End If
     End Sub
 
