@@ -49,6 +49,7 @@ Partial Public Class FrmPjUangTPrint
             ' as no range. With neither a range nor a salesperson, the report is left to
             ' cetakKosongAll_tm and this method returns.
             If (TBoxInvA.Text.Trim = "" Or TBoxInvB.Text.Trim = "") And CboSales.Text.Trim = "" Then
+                mysqlConn.Close()
                 cetakKosongAll_tm()
                 Exit Sub
             End If
@@ -218,14 +219,14 @@ Partial Public Class FrmPjUangTPrint
                     ArfaNo = strnmcodeAAF & "." & IIf(IsDBNull(rd.Item("ref_no")), "", rd.Item("ref_no"))
                 End If
 
-                tagihanAR = IIf(IsDBNull(rd.Item("tagihan")), "", rd.Item("tagihan"))
-                penerimaan = IIf(IsDBNull(rd.Item("Penerimaan")), "", rd.Item("Penerimaan"))
+                tagihanAR = IIf(IsDBNull(rd.Item("tagihan")), 0, rd.Item("tagihan"))
+                penerimaan = IIf(IsDBNull(rd.Item("Penerimaan")), 0, rd.Item("Penerimaan"))
                 nmSales = IIf(IsDBNull(rd.Item("nmsales")), "", rd.Item("nmsales"))
                 nmTeam = IIf(IsDBNull(rd.Item("team")), "", rd.Item("team"))
 
                 ' The receipt's cash and e-bank parts go to columns 13 and 14.
-                cash = IIf(IsDBNull(rd.GetDecimal("cash")), 0, rd.GetDecimal("cash"))
-                ebank = IIf(IsDBNull(rd.GetDecimal("ebank")), 0, rd.GetDecimal("ebank"))
+                cash = IIf(IsDBNull(rd.Item("cash")), 0, rd.Item("cash"))
+                ebank = IIf(IsDBNull(rd.Item("ebank")), 0, rd.Item("ebank"))
 
                 ' Turns the team value stored on the salesperson back into the display text from
                 ' DtTeam, the reverse of the lookup at the top. With no match, the raw value is
@@ -369,6 +370,7 @@ Partial Public Class FrmPjUangTPrint
             mysqlConn.Open()
             Dim filterDtl As String = ""
             If (TBoxInvA.Text.Trim = "" Or TBoxInvB.Text.Trim = "") And CboSales.Text.Trim = "" Then
+                mysqlConn.Close()
                 cetakKosongAll_tm()
                 Exit Sub
             End If
@@ -535,13 +537,13 @@ Partial Public Class FrmPjUangTPrint
                     noArfaDtl = strnmcodeAAF & "." & IIf(IsDBNull(rdDtl.Item("ref_no")), "", rdDtl.Item("ref_no"))
                 End If
 
-                tagihanDtl = IIf(IsDBNull(rdDtl.Item("tagihan")), "", rdDtl.Item("tagihan"))
-                penerimaanDtl = IIf(IsDBNull(rdDtl.Item("Penerimaan")), "", rdDtl.Item("Penerimaan"))
+                tagihanDtl = IIf(IsDBNull(rdDtl.Item("tagihan")), 0, rdDtl.Item("tagihan"))
+                penerimaanDtl = IIf(IsDBNull(rdDtl.Item("Penerimaan")), 0, rdDtl.Item("Penerimaan"))
                 nmSalesDtl = IIf(IsDBNull(rdDtl.Item("nmsales")), "", rdDtl.Item("nmsales"))
                 nmTeamDtl = IIf(IsDBNull(rdDtl.Item("team")), "", rdDtl.Item("team"))
 
-                cashDtl = IIf(IsDBNull(rdDtl.GetDecimal("cash")), 0, rdDtl.GetDecimal("cash"))
-                ebankDtl = IIf(IsDBNull(rdDtl.GetDecimal("ebank")), 0, rdDtl.GetDecimal("ebank"))
+                cashDtl = IIf(IsDBNull(rdDtl.Item("cash")), 0, rdDtl.Item("cash"))
+                ebankDtl = IIf(IsDBNull(rdDtl.Item("ebank")), 0, rdDtl.Item("ebank"))
 
                 'CARI TEAM
                 For iTmDtl = 0 To DtTeam.Rows.Count - 1
@@ -618,6 +620,7 @@ Partial Public Class FrmPjUangTPrint
         Else
             ' Shown when the combo text is neither GLOBAL nor DETAIL. No report is built in that
             ' case.
+            Cursor = Cursors.Default
             MsgBox("Pilih Menu Laporan Global Atau Detail")
         End If
     End Sub
