@@ -29,8 +29,8 @@ Partial Public Class FrmPjUangTPrint
         Dim i, [iS] As Integer
 
         ' Maps the team name shown in the combo (column 0) to its code (column 2). If nothing
-        ' matches, strTeam keeps its value from the previous print, or stays Nothing on the first
-        ' one.
+        ' matches, strTeam stays Nothing.
+        strTeam = Nothing
         For i = 0 To DtTeam.Rows.Count - 1
             If CboTeam.Text = DtTeam.Rows(i).Item(0) Then
                 strTeam = CStr(DtTeam.Rows(i).Item(2))
@@ -259,7 +259,7 @@ Partial Public Class FrmPjUangTPrint
                 strnmcsf = IIf(IsDBNull(DR("Pelanggan")) = True, "", DR("Pelanggan"))
                 invBFaktur = strnmcodeINV & "." & IIf(IsDBNull(DR("Inv_No")) = True, "", DR("Inv_No"))
                 strnmNo = strnmcodeAAF & "." & IIf(IsDBNull(DR("ref_no")) = True, "", DR("ref_no"))
-                NilaiSisa = IIf(IsDBNull(DR("tagihan")) = True, "", DR("tagihan"))
+                NilaiSisa = IIf(IsDBNull(DR("tagihan")) = True, 0D, DR("tagihan"))
                 nilaiBayar = IIf(IsDBNull(DR("Penerimaan")) = True, "", DR("Penerimaan"))
                 strnmSales = IIf(IsDBNull(DR("nmsales")) = True, "", DR("nmsales"))
                 strnmTeam = IIf(IsDBNull(DR("nmteam")) = True, "", DR("nmteam"))
@@ -283,8 +283,9 @@ Partial Public Class FrmPjUangTPrint
         Catch myerror As Exception
             ' After an error the report is still built and shown with whatever rows were filled.
             MessageBox.Show("Error code " & myerror.Message)
+        Finally
+            CB.Close()
         End Try
-        CB.Close()
 
         RPT = New RPTUangTerimaFilter
 
