@@ -367,8 +367,8 @@ Public Class FrmPjWilPrint
                 jenis_cluster = IIf(IsDBNull(dr1.Item("jenis_cluster")), "", dr1.Item("jenis_cluster"))
                 vcst = IIf(IsDBNull(dr1.Item("cd_cust")), "", dr1.Item("cd_cust"))
                 custnm = IIf(IsDBNull(dr1.Item("name")), "", dr1.Item("name"))
-                Dim tagihan As Decimal = IIf(IsDBNull(dr1.GetDecimal("tagihan")), 0, dr1.GetDecimal("tagihan"))
-                Dim tg_sev As Decimal = IIf(IsDBNull(dr1.GetDecimal("tagihan_sev")), 0, dr1.GetDecimal("tagihan_sev"))
+                Dim tagihan As Decimal = If(IsDBNull(dr1.Item("tagihan")), 0D, dr1.GetDecimal("tagihan"))
+                Dim tg_sev As Decimal = If(IsDBNull(dr1.Item("tagihan_sev")), 0D, dr1.GetDecimal("tagihan_sev"))
                 custnm = custnm & " - " & vcst
                 kel = False
                 ' A row passes when its grouping value equals one ticked entry, compared without
@@ -974,9 +974,9 @@ Public Class FrmPjWilPrint
             Loop
             dr1.Close()
             ' Reads every sev number of the branch, with no date filter. Each customer's msisdn2
-            ' values are appended to its customer text. Rows of one cd_cust are joined into one
-            ' list only while they arrive one after another.
-            strsql1 = "select `cd_cust`,`msisdn2` from master_customer_sev where branch=@branch "
+            ' values are appended to its customer text. The rows come ordered by cd_cust, so each
+            ' customer's numbers arrive one after another and are joined into one list.
+            strsql1 = "select `cd_cust`,`msisdn2` from master_customer_sev where branch=@branch order by `cd_cust`"
             cmd = New MySqlCommand(strsql1, cnr)
             cmd.CommandTimeout = 10000
             cmd.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
@@ -1169,7 +1169,7 @@ Public Class FrmPjWilPrint
                 jenis_cluster = IIf(IsDBNull(dr1.Item("jenis_cluster")), "", dr1.Item("jenis_cluster"))
                 vcst = IIf(IsDBNull(dr1.Item("cd_cust")), "", dr1.Item("cd_cust"))
                 custnm = IIf(IsDBNull(dr1.Item("name")), "", dr1.Item("name"))
-                Dim tagihan As Decimal = IIf(IsDBNull(dr1.GetDecimal("bayar")), 0, dr1.GetDecimal("bayar"))
+                Dim tagihan As Decimal = If(IsDBNull(dr1.Item("bayar")), 0D, dr1.GetDecimal("bayar"))
                 custnm = custnm & " - " & vcst
                 kel = False
                 If RBtnK1.Checked Then
