@@ -151,14 +151,15 @@ Partial Public Class FrmProduk
         End If
     End Sub
     ''' <summary>
-    ''' Adds a first row on any click into an empty grid. Unlike the keyboard version, column 0 is
-    ''' left unset and column 1 starts at 1.
+    ''' Adds a first row on any click into an empty grid, with the same defaults as the keyboard
+    ''' version.
     ''' </summary>
     Private Sub GridHJual_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GridHJual.MouseClick
         If GridHJual.Rows.Count = 0 Then
             Dim DRow As DataRow
             DRow = DTHargaJual.NewRow
-            DRow.Item(1) = 1
+            DRow.Item(0) = 1
+            DRow.Item(1) = 0
             DRow.Item(2) = 0
             DRow.Item(3) = 0
             DRow.Item(4) = 1
