@@ -261,6 +261,7 @@ Partial Public Class FrmProduk
         codebrg = GrdProduk.ActiveRow.Cells(1).Text
         If codebrg = "" Then
             ErrProv.SetError(TBoxkode, "Tidak Ada Produk yang dipilih ")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         Dim dtm As Date
@@ -282,7 +283,7 @@ Partial Public Class FrmProduk
             Dim x1x As Integer
 
             While baca4.Read
-                hrgm = IIf(IsDBNull(baca4.GetDecimal("hrg_modal")) = True, 0, baca4.GetDecimal("hrg_modal"))
+                hrgm = IIf(IsDBNull(baca4("hrg_modal")) = True, 0, baca4("hrg_modal"))
                 dtm = baca4.GetDateTime("date")
                 r = DTHarga.NewRow
                 ' Numbering follows the ORDER BY, so row 1 is always the earliest date.
@@ -355,7 +356,7 @@ Partial Public Class FrmProduk
                 r.Item(3) = IIf(IsDBNull(baca4("tgl_transaksi")) = True, "", baca4("tgl_transaksi"))
                 ' Only the calendar date is kept; the time of day is dropped from this column.
                 r.Item(4) = dtm.Date
-                r.Item(5) = IIf(IsDBNull(baca4.GetDecimal("hrg_modal")) = True, 0, baca4.GetDecimal("hrg_modal"))
+                r.Item(5) = IIf(IsDBNull(baca4("hrg_modal")) = True, 0, baca4("hrg_modal"))
                 r.Item(6) = IIf(IsDBNull(baca4("status_transaksi")) = True, "", baca4("status_transaksi"))
                 DtHistHargaMod.Rows.Add(r)
             End While
@@ -419,12 +420,12 @@ Partial Public Class FrmProduk
             dtp = New DateTimePicker
             While baca4.Read
                 strcabang = IIf(IsDBNull(baca4("name")) = True, "", baca4("name"))
-                dtp.Value = IIf(IsDBNull(baca4.GetDateTime("date")) = True, Now, baca4.GetDateTime("date"))
+                dtp.Value = IIf(IsDBNull(baca4("date")) = True, Now, baca4("date"))
                 ' jumlah1 ends up in column 6 and jumlah2 in column 7, despite the crossed
                 ' variable names. A count above 2147483647 does not fit Integer, and the
                 ' conversion throws into the catch.
-                stock2 = IIf(IsDBNull(baca4.GetInt64("jumlah1")) = True, 0, baca4.GetUInt64("jumlah1"))
-                stock1 = IIf(IsDBNull(baca4.GetInt64("jumlah2")) = True, 0, baca4.GetUInt64("jumlah2"))
+                stock2 = IIf(IsDBNull(baca4("jumlah1")) = True, 0, baca4("jumlah1"))
+                stock1 = IIf(IsDBNull(baca4("jumlah2")) = True, 0, baca4("jumlah2"))
                 hrgm = IIf(IsDBNull(baca4.GetDecimal("hrg_modal")) = True, 0, baca4.GetDecimal("hrg_modal"))
                 hrgj = IIf(IsDBNull(baca4.GetDecimal("hrg_jual")) = True, 0, baca4.GetDecimal("hrg_jual"))
                 r = DTHarga.NewRow
