@@ -31,10 +31,10 @@ Partial Public Class FrmProduk
             myCommand.Parameters.AddWithValue("@product", strkey)
             Dim MyReader As MySqlDataReader = myCommand.ExecuteReader()
             While MyReader.Read
-                KodeGroup = IIf(IsDBNull(MyReader.GetInt64("jumlah1")), 0, MyReader.GetUInt64("jumlah1"))
-                i = IIf(IsDBNull(MyReader.GetInt64("jumlah2")), 0, MyReader.GetUInt64("jumlah2"))
-                Modal = IIf(IsDBNull(MyReader.GetDecimal("hrg_jual")), 0, MyReader.GetDecimal("hrg_jual"))
-                RowA = IIf(IsDBNull(MyReader.GetInt32("line")), 0, MyReader.GetInt32("line"))
+                KodeGroup = IIf(IsDBNull(MyReader("jumlah1")), 0, MyReader("jumlah1"))
+                i = IIf(IsDBNull(MyReader("jumlah2")), 0, MyReader("jumlah2"))
+                Modal = IIf(IsDBNull(MyReader("hrg_jual")), 0, MyReader("hrg_jual"))
+                RowA = IIf(IsDBNull(MyReader("line")), 0, MyReader("line"))
                 Dim Kelompok As DataRow
                 Kelompok = DTHargaJual.NewRow
                 ' Rows are numbered 1, 2, 3... in `jumlah1` order.
@@ -107,7 +107,11 @@ Partial Public Class FrmProduk
                 Dim NodeSI As New UltraWinTree.UltraTreeNode
                 Dim alReadyEx1 As Boolean = False
                 '----------------------------------------------------------------------------------------
-                NodeSI.Key = TreeSIKelompok.Nodes.Count + 1
+                Dim keyBaru As Integer = TreeSIKelompok.Nodes.Count + 1
+                Do While Not IsNothing(TreeSIKelompok.GetNodeByKey(keyBaru.ToString))
+                    keyBaru = keyBaru + 1
+                Loop
+                NodeSI.Key = keyBaru
                 NodeSI.Text = TBoxSIKelompok.Text
                 For z As Integer = 0 To TreeSIKelompok.Nodes.Count - 1
                     ' Duplicate group names are refused, ignoring case, because saved products
@@ -432,8 +436,8 @@ Partial Public Class FrmProduk
     Private Sub GrdProduk_CellChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles GrdProduk.CellChange
         If e.Cell.DataChanged = True Then
             Dim kolom As String = e.Cell.Column.Key.ToLower
-            ' Only an edit in the "act" column reaches the database, on its own connection. Any
-            ' exception is dropped, so the grid keeps the new value whether or not the update ran.
+            ' Only an edit in the "act" column reaches the database, on its own connection. If the
+            ' update fails, the error is shown and the cell edit is cancelled.
             If kolom = "act" Then
 
                 Dim myConnection As New MySqlConnection  'decaration konfigurasi database
@@ -450,6 +454,8 @@ Partial Public Class FrmProduk
                     myCommand.ExecuteNonQuery()
 
                 Catch ex As Exception
+                    MessageBox.Show("Error Code " & ex.Message)
+                    e.Cell.CancelUpdate()
                 End Try
                 myConnection.Close()
                 myConnection.Dispose()
