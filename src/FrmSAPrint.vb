@@ -67,6 +67,7 @@ Public Class FrmSAPrint
                     TBoxSANo1.Focus()
                     Exit Sub
                 Else
+                    ErrProv.SetError(TBoxSANo1, "")
                     TBoxSANo2.Text = TBoxSANo1.Text
                 End If
             End If
@@ -146,18 +147,17 @@ Public Class FrmSAPrint
 
     ''' <summary>
     ''' Empty number boxes count as 0 here. Both empty passes the check, and so does only the second
-    ''' filled. Only the first filled fails, because 0 is less than any number. CInt throws for
-    ''' values above Int32.MaxValue, which the 10-digit mask allows, and this happens before the
-    ''' Try.
+    ''' filled. Only the first filled fails, because 0 is less than any number. The values are read
+    ''' as Long, so every number the 10-digit mask allows fits.
     ''' </summary>
     Private Sub BtnPreview_Click(sender As System.Object, e As System.EventArgs) Handles BtnPreview.Click
-        Dim intsa1, intsa2 As Integer
+        Dim intsa1, intsa2 As Long
         intsa1 = 0 : intsa2 = 0
         If Not TBoxSANo1.Text.Trim = "" Then
-            intsa1 = CInt(TBoxSANo1.Text.Trim)
+            intsa1 = CLng(TBoxSANo1.Text.Trim)
         End If
         If Not TBoxSANo2.Text.Trim = "" Then
-            intsa2 = CInt(TBoxSANo2.Text.Trim)
+            intsa2 = CLng(TBoxSANo2.Text.Trim)
         End If
         If intsa2 < intsa1 Then
             ErrProv.SetError(TBoxSANo1, "No. Saldo Awal Sampai tidak boleh " & _
@@ -267,7 +267,7 @@ Public Class FrmSAPrint
                     decsample = 0
                     ' decsample counts the trailing digits of the group's first serial. For
                     ' example "AB0107" has length 6 and 4 trailing digits. A serial with no
-                    ' trailing digits skips merging, which leaves strsqlDR empty.
+                    ' trailing digits skips merging and is listed as it is.
                     decCountSampleSN = Len(strsjp)
                     If decCountSampleSN > 0 Then
                         For decpos = decCountSampleSN To 1 Step -1
@@ -278,7 +278,7 @@ Public Class FrmSAPrint
                             End If
                         Next
                     End If
-                    strsqlDR = ""
+                    If x = 0 OrElse Not (int1 = CInt(DS.Tables("MyTable").Rows(x - 1).Item(0)) AndAlso stritm = CStr(DS.Tables("MyTable").Rows(x - 1).Item(1)) AndAlso strcoll = CStr(DS.Tables("MyTable").Rows(x - 1).Item(2)) AndAlso strlocatr = CStr(DS.Tables("MyTable").Rows(x - 1).Item(3))) Then strsqlDR = ""
                     If decsample > 0 Then
                         bolSamplePCode = False
                         dec2 = 0 : deccount = 0
@@ -298,7 +298,7 @@ Public Class FrmSAPrint
                                         dec2 = dec2 + 1
                                         strSNNext = DS.Tables("MyTable").Rows(dec1).Item(4).ToString.Trim
                                         i = 0
-                                    ElseIf (Decimal.Parse(Mid(CStr(DS.Tables("MyTable").Rows(dec1).Item(4)), decCountSampleSN - decsample + 1, decsample + 1)) - Decimal.Parse(Mid(strSNNext, decCountSampleSN - decsample + 1, decsample))) = 1 And _
+                                    ElseIf FSnUrut(CStr(DS.Tables("MyTable").Rows(dec1).Item(4)), strSNNext, decCountSampleSN - decsample + 1, decsample) And _
                                        int1 = DS.Tables("MyTable").Rows(dec1).Item(0) Then
                                         bolSamplePCode = False
                                         ' deccount is how many trailing characters to show after
@@ -352,7 +352,7 @@ Public Class FrmSAPrint
                                     Exit For
                                 End If
                             Else
-                                x = CInt(dec1)
+                                x = CInt(dec1 - 1)
                                 Exit For
                             End If
                             ' On the last row, x is moved so the outer loop ends after this group.
@@ -378,6 +378,8 @@ Public Class FrmSAPrint
                             End If
                             dec2 = 0 : i = 0
                         End If
+                    Else
+                        If strsqlDR = "" Then strsqlDR = strsjp Else strsqlDR = strsqlDR & ", " & strsjp
                     End If
                     i = 0
                     If Not strsjp = "" Then
@@ -428,4 +430,11 @@ Public Class FrmSAPrint
         End If
         Me.Cursor = Cursors.Default
     End Sub
+
+    Private Function FSnUrut(ByVal strSN As String, ByVal strSNPrev As String, ByVal intStart As Integer, ByVal intLen As Integer) As Boolean
+        Dim decSN, decPrev As Decimal
+        If Not Decimal.TryParse(Mid(strSN, intStart, intLen + 1), decSN) Then Return False
+        If Not Decimal.TryParse(Mid(strSNPrev, intStart, intLen), decPrev) Then Return False
+        Return decSN - decPrev = 1
+    End Function
 End Class
