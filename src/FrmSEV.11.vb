@@ -128,6 +128,7 @@ Partial Public Class FrmSEV
             End If
 
             frmBrowse.ShowDialog()
+            frmBrowse.Dispose()
 
             ' If nothing was picked, the caller gets its original text back, untrimmed.
             If mybrw1 <> "" Then
