@@ -182,10 +182,10 @@ Partial Public Class FrmSEV
 
                 While MyRd.Read
                     If TabCtrl.ActiveTab.Key = 3 Then
-                        dendenom = IIf(IsDBNull(MyRd.GetDecimal("denom")), 0, MyRd.GetDecimal("denom"))
-                        dechrg = IIf(IsDBNull(MyRd.GetDecimal("topup")), 0, MyRd.GetDecimal("topup"))
-                        decdncode = IIf(IsDBNull(MyRd.GetDecimal("hrg_jual")), 0, MyRd.GetDecimal("hrg_jual"))
-                        j = IIf(IsDBNull(MyRd.GetInt16("line")), 0, MyRd.GetInt16("line"))
+                        dendenom = If(IsDBNull(MyRd.Item("denom")), 0D, MyRd.GetDecimal("denom"))
+                        dechrg = If(IsDBNull(MyRd.Item("topup")), 0D, MyRd.GetDecimal("topup"))
+                        decdncode = If(IsDBNull(MyRd.Item("hrg_jual")), 0D, MyRd.GetDecimal("hrg_jual"))
+                        j = If(IsDBNull(MyRd.Item("line")), 0, CInt(MyRd.GetInt16("line")))
                     Else
                         strbra = IIf(IsDBNull(MyRd.Item("branch")) = True, "", MyRd.Item("branch"))
                         strnmebra = IIf(IsDBNull(MyRd.Item("nameb")) = True, "", MyRd.Item("nameb"))
@@ -193,11 +193,11 @@ Partial Public Class FrmSEV
                         strname = IIf(IsDBNull(MyRd.Item("name")) = True, "", MyRd.Item("name"))
                         stream = IIf(IsDBNull(MyRd.Item("addr")) = True, "", MyRd.Item("addr"))
                         strph = IIf(IsDBNull(MyRd.Item("phone")) = True, "", MyRd.Item("phone"))
-                        decsal = IIf(IsDBNull(MyRd.GetDecimal("saldo")) = True, 0, MyRd.GetDecimal("saldo"))
-                        dechrgmod = IIf(IsDBNull(MyRd.GetDecimal("hrg_modal")) = True, 0, MyRd.GetDecimal("hrg_modal"))
+                        decsal = If(IsDBNull(MyRd.Item("saldo")) = True, 0D, MyRd.GetDecimal("saldo"))
+                        dechrgmod = If(IsDBNull(MyRd.Item("hrg_modal")) = True, 0D, MyRd.GetDecimal("hrg_modal"))
 
-                        bbq = IIf(IsDBNull(MyRd.GetDecimal("bbq")) = True, 0, MyRd.GetDecimal("bbq"))
-                        bbqrp = IIf(IsDBNull(MyRd.GetDecimal("bbq_rp")) = True, 0, MyRd.GetDecimal("bbq_rp"))
+                        bbq = If(IsDBNull(MyRd.Item("bbq")) = True, 0D, MyRd.GetDecimal("bbq"))
+                        bbqrp = If(IsDBNull(MyRd.Item("bbq_rp")) = True, 0D, MyRd.GetDecimal("bbq_rp"))
                     End If
                     strmsisan = ""
                     Select Case TabCtrl.ActiveTab.Key
