@@ -206,6 +206,11 @@ Namespace Infragistics.Win.UltraWinTree
             End Set
         End Property
 
+        Public Function GetNodeByKey(key As String) As UltraTreeNode
+            Dim found As TreeNode() = MyBase.Nodes.Find(key, True)
+            Return If(found.Length = 0, Nothing, TryCast(found(0), UltraTreeNode))
+        End Function
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
