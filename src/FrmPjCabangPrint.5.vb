@@ -276,15 +276,15 @@ lanj:
                 ' and the trdinvfb and trdinvfc parts fill colli and location with empty text.
                 ' UNION matches columns by position, so any column change must be made in every
                 ' part. UNION ALL keeps rows that are identical in every selected column, so two
-                ' identical item lines on one invoice both appear. Only the trdinvfb and
-                ' trdinvfc parts filter on type_cust = '1'.
+                ' identical item lines on one invoice both appear. Every part filters on
+                ' type_cust = '1'.
                 If (TBoxInvA.Text.Trim = "" Or TBoxInvB.Text.Trim = "") And CboPlg.Text.Trim = "" Then
                     If ChkFisik.Checked = True And ChkSev.Checked = True Then
                         StrQry1 = "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB)  UNION ALL "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB)  UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
@@ -302,13 +302,13 @@ lanj:
                         ' In this Else exactly one type is checked, so only one of the two blocks
                         ' below runs. The goods select ends with no UNION. The service text starts
                         ' from the empty StrQry1 set above, and its first part is joined to the
-                        ' second by UNION.
+                        ' second by UNION ALL.
                         If ChkFisik.Checked = True Then
                             StrQry1 = "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrQry1 &= "b.`code`,b.`name`,"
                             StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                             StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) "
+                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) "
 
                         End If
                         If ChkSev.Checked = True Then
@@ -334,7 +334,7 @@ lanj:
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
@@ -355,7 +355,7 @@ lanj:
                             StrQry1 &= "b.`code`,b.`name`,"
                             StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                             StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) "
+                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trdate` BETWEEN @tglA AND @tglB) "
 
                         End If
                         If ChkSev.Checked = True Then
@@ -380,7 +380,7 @@ lanj:
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
@@ -401,7 +401,7 @@ lanj:
                             StrQry1 &= "b.`code`,b.`name`,"
                             StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                             StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trdate` BETWEEN @tglA AND @tglB) "
+                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trdate` BETWEEN @tglA AND @tglB) "
 
                         End If
                         If ChkSev.Checked = True Then
@@ -426,7 +426,7 @@ lanj:
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
@@ -437,7 +437,7 @@ lanj:
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
-                        StrQry1 &= "from trhinvfa a, master_branch b, trdinvfC c"
+                        StrQry1 &= "from trhinvfa a, master_branch b, trdinvfc c"
                         StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB)"
 
                     Else
@@ -447,7 +447,7 @@ lanj:
                             StrQry1 &= "b.`code`,b.`name`,"
                             StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                             StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) "
+                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) "
 
                         End If
                         If ChkSev.Checked = True Then
@@ -461,7 +461,7 @@ lanj:
                             StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrQry1 &= "b.`code`,b.`name`,"
                             StrQry1 &= "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
-                            StrQry1 &= "from trhinvfa a, master_branch b, trdinvfC c"
+                            StrQry1 &= "from trhinvfa a, master_branch b, trdinvfc c"
                             StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and  a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB)"
 
                         End If
@@ -472,7 +472,7 @@ lanj:
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                         StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
+                        StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) UNION ALL "
 
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
@@ -483,7 +483,7 @@ lanj:
                         StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrQry1 &= "b.`code`,b.`name`,"
                         StrQry1 &= "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
-                        StrQry1 &= "from trhinvfa a, master_branch b, trdinvfC c"
+                        StrQry1 &= "from trhinvfa a, master_branch b, trdinvfc c"
                         StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB)"
 
                     Else
@@ -493,7 +493,7 @@ lanj:
                             StrQry1 &= "b.`code`,b.`name`,"
                             StrQry1 &= "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
                             StrQry1 &= "from trhinvfa a, master_branch b, trdinvfa c"
-                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) "
+                            StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB) "
 
                         End If
                         If ChkSev.Checked = True Then
@@ -507,7 +507,7 @@ lanj:
                             StrQry1 &= "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrQry1 &= "b.`code`,b.`name`,"
                             StrQry1 &= "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem "
-                            StrQry1 &= "from trhinvfa a, master_branch b, trdinvfC c"
+                            StrQry1 &= "from trhinvfa a, master_branch b, trdinvfc c"
                             StrQry1 &= " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`= @branch AND a.`type_cust` = '1' AND a.`trno` = c.`trno` AND a.`cd_cust` = b.`code` AND a.`cd_cust`= @cabang AND (a.`trno` BETWEEN @invA AND @invB) AND (a.`trdate` BETWEEN @tglA AND @tglB)"
 
                         End If
@@ -627,6 +627,7 @@ lanj:
         Else
             ' Any CboTampilan text other than GLOBAL or DETAIL runs no query and shows no report.
             MsgBox("Pilih Menu Laporan Global Atau Detail")
+            Cursor = Cursors.Default
         End If
     End Sub
 
