@@ -37,8 +37,9 @@ Partial Public Class FrmPjCabangPrint
         End If
 
         ' Maps the combo text in column 0 of DtSup to the code in column 1 that is sent as @sup.
-        ' The first match wins. With no match, StrSup keeps whatever value it held before this
-        ' call. A blank combo chooses a query that does not use it.
+        ' The first match wins. With no match, StrSup stays empty. A blank combo chooses a
+        ' query that does not use it.
+        StrSup = ""
         For Jk As Integer = 0 To DtSup.Rows.Count - 1
             If CboPlg.Text = DtSup.Rows(Jk).Item(0) Then
                 StrSup = DtSup.Rows(Jk).Item(1)
@@ -723,6 +724,7 @@ Partial Public Class FrmPjCabangPrint
 
         Else
             MsgBox("Pilih Menu Laporan Global Atau Detail")
+            Cursor = Cursors.Default
         End If
     End Sub
 End Class
