@@ -308,9 +308,9 @@ Partial Public Class FrmPjCabangPrint
                 ' Same four filter combinations as the summary, but here master_branch is alias b
                 ' and master_supplier is d, the reverse of the summary query.
                 If (TBoxInvA.Text.Trim = "" Or TBoxInvB.Text.Trim = "") And CboPlg.Text.Trim = "" Then
-                    ' Both boxes read line items from trdinvfa, trdinvfb and trdinvfC together.
+                    ' Both boxes read line items from trdinvfa, trdinvfb and trdinvfc together.
                     ' Every SELECT in the UNION must keep the same column count and order.
-                    ' trdinvfb and trdinvfC have no colli or location, so empty strings fill those
+                    ' trdinvfb and trdinvfc have no colli or location, so empty strings fill those
                     ' places, and trdinvfb supplies to_MSISDN and Bayar as product and price.
                     ' UNION ALL keeps rows that are equal in every selected column.
                     If ChkFisik.Checked = True And ChkSev.Checked = True Then
@@ -332,12 +332,12 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                         " (a.`trdate` BETWEEN @tga AND @tgb)"
                     Else
                         ' Exactly one box is checked here. ChkFisik reads trdinvfa alone, and
-                        ' ChkSev reads trdinvfb and trdinvfC.
+                        ' ChkSev reads trdinvfb and trdinvfc.
                         If ChkFisik.Checked = True Then
                             StrSql4 = "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
@@ -361,7 +361,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                             StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                             " (a.`trdate` BETWEEN @tga AND @tgb)"
                         End If
@@ -386,7 +386,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                         " (a.`trdate` BETWEEN @tga AND @tgb)"
                     Else
@@ -411,7 +411,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                             StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                             " (a.`trdate` BETWEEN @tga AND @tgb)"
                         End If
@@ -438,7 +438,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
                         " (a.`trdate` BETWEEN @tga AND @tgb)"
                     Else
@@ -463,7 +463,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                             StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
                             " (a.`trdate` BETWEEN @tga AND @tgb)"
                         End If
@@ -492,7 +492,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                         " (a.`trno` BETWEEN @inva AND @invb) AND" & _
                         " (a.`trdate` BETWEEN @tga AND @tgb)"
@@ -520,7 +520,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                             StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                             " (a.`trno` BETWEEN @inva AND @invb) AND" & _
                             " (a.`trdate` BETWEEN @tga AND @tgb)"
@@ -548,7 +548,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
                        " (a.`trno` BETWEEN @inva AND @invb) AND" & _
                        " (a.`trdate` BETWEEN @tga AND @tgb)"
@@ -576,7 +576,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                             StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
                            " (a.`trno` BETWEEN @inva AND @invb) AND" & _
                            " (a.`trdate` BETWEEN @tga AND @tgb)"
