@@ -33,7 +33,8 @@ Partial Public Class FrmPjCabangPrint
             Exit Sub
         End If
         ' Finds the code (column 1) for the customer name shown in CboPlg (column 0), and this
-        ' code becomes @cabang. If no row matches, StrCabang keeps whatever value it already had.
+        ' code becomes @cabang. If no row matches, StrCabang stays empty.
+        StrCabang = ""
         For n = 0 To DtCbg.Rows.Count - 1
             If CboPlg.Text = DtCbg.Rows(n).Item(0) Then
                 StrCabang = DtCbg.Rows(n).Item(1)
