@@ -309,7 +309,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
                         ' master_branch is matched on both branch and code equal to @Branch, so
                         ' only the user's own branch row joins.
-                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
+                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                         StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -320,7 +320,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
-                        StrSQLDt += "from trhinvfa a, master_branch b, trdinvfC c, master_customer d"
+                        StrSQLDt += "from trhinvfa a, master_branch b, trdinvfc c, master_customer d"
                         StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) "
                     Else
                         ' In this else-branch exactly one box is checked. Either the goods part or
@@ -331,7 +331,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSQLDt += "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                             StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                             StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
-                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) "
+                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) "
                         End If
                         ' The += works when goods is unchecked because StrSQLDt was reset to empty
                         ' just before this block.
@@ -346,7 +346,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSQLDt += "b.`code`,b.`name`,"
                             StrSQLDt += "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                             StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
-                            StrSQLDt += "from trhinvfa a, master_branch b, trdinvfC c, master_customer d"
+                            StrSQLDt += "from trhinvfa a, master_branch b, trdinvfc c, master_customer d"
                             StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) "
                         End If
                     End If
@@ -358,7 +358,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSQLDt += "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
-                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
+                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                         StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -378,7 +378,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSQLDt += "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                             StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                             StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
-                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) "
+                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trdate` BETWEEN @DateA AND @DateB) "
                         End If
                         If ChkSev.Checked = True Then
                             StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
@@ -403,7 +403,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSQLDt += "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
-                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trdate` BETWEEN @DateA AND @DateB) "
+                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trdate` BETWEEN @DateA AND @DateB) "
                         StrSQLDt += " UNION ALL  select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -423,7 +423,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSQLDt += "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                             StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                             StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
-                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trdate` BETWEEN @DateA AND @DateB) "
+                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trdate` BETWEEN @DateA AND @DateB) "
                         End If
                         If ChkSev.Checked = True Then
                             StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
@@ -448,7 +448,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSQLDt += "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
-                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
+                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                         StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -468,7 +468,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSQLDt += "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                             StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                             StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
-                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) "
+                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) "
                         End If
                         If ChkSev.Checked = True Then
                             StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
@@ -493,7 +493,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSQLDt += "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                         StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                         StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
-                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
+                        StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) UNION ALL "
                         StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                         StrSQLDt += "b.`code`,b.`name`,"
                         StrSQLDt += "c.to_MSISDN AS product, '' AS colli,'' AS location,c.`qty`,c.Bayar AS price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
@@ -513,7 +513,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSQLDt += "c.`product`,c.`colli`,c.`location`,c.`qty`,c.`price`,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem,"
                             StrSQLDt += "d.`code`,d.`name` as `NmPlg`"
                             StrSQLDt += "from trhinvfa a, master_branch b, trdinvfa c, master_customer d"
-                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) "
+                            StrSQLDt += " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and  a.`branch`= @Branch AND a.`type_cust` = '3' AND a.`trno` = c.`trno` AND b.`code` = @Branch AND a.`cd_cust` = d.`code` AND " + W_strKdPlg + " AND (a.`trno` BETWEEN @InvA AND @InvB) AND (a.`trdate` BETWEEN @DateA AND @DateB) "
                         End If
                         If ChkSev.Checked = True Then
                             StrSQLDt += "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
@@ -651,6 +651,7 @@ Partial Public Class FrmPjCabangPrint
         Else
             ' Neither GLOBAL nor DETAIL was chosen, so only this prompt is shown.
             MsgBox("Pilih Menu Laporan Global Atau Detail")
+            Me.Cursor = Cursors.Default
         End If
 
     End Sub
