@@ -431,6 +431,50 @@ Public Class InvoiceOwedTests
     End Sub
 
     <Test>
+    Public Sub BranchDetailReportOfGoodsKeepsToBranchInvoices()
+        Exec("INSERT INTO master_customer (branch, code, name, status, category) VALUES ('01', '01', 'T14 Pelanggan 01', 1, 1)")
+        Exec("INSERT INTO trhinvfa (branch, trno, trdate, type, type_cust, cd_cust, cd_sales, tagihan) VALUES ('01', 940501, @p0, '001', '1', '01', 'T14S', 1000), ('01', 940502, @p0, '001', '3', '01', 'T14S', 2000)", Now.Date)
+        Exec("INSERT INTO trdinvfa (branch, trno, product, location, qty, price, tagihan) VALUES ('01', 940501, 'T14A', 'T14L', 1, 1000, 1000), ('01', 940502, 'T14B', 'T14L', 4, 500, 2000)")
+        Try
+            Dim frm As FrmPjCabangPrint = OpenScreen(Of FrmPjCabangPrint)("LapPjlPenjualanCabang")
+            frm.RBtnCab.Checked = True
+            frm.DTpTglA.Value = Now.Date
+            frm.CboTampilan.Text = "DETAIL"
+            frm.ChkFisik.Checked = True
+            frm.ChkSev.Checked = False
+            Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+            Dim rows As DataRow() = ReportData(frm.CRptV).Tables("DTPenjualan").Select("no_inv1 IN ('940501', '940502')")
+            Assert.AreEqual({"T14A"}, rows.Select(Function(r) r(7)).ToArray)
+        Finally
+            Exec("DELETE FROM trdinvfa WHERE branch='01' AND trno IN (940501, 940502)")
+            Exec("DELETE FROM trhinvfa WHERE branch='01' AND trno IN (940501, 940502)")
+            Exec("DELETE FROM master_customer WHERE code='01' AND name='T14 Pelanggan 01'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub SupplierReportOfANameMatchingNoSupplierLeavesOutTheLastSuppliersInvoices()
+        Exec("INSERT INTO trhinvfa (branch, trno, trdate, type, type_cust, cd_cust, cd_sales, tagihan) VALUES ('01', 940503, @p0, '001', '2', 'T14U', 'T14S', 1000)", Now.Date)
+        Try
+            Dim frm As FrmPjCabangPrint = OpenScreen(Of FrmPjCabangPrint)("LapPjlPenjualanCabang")
+            frm.RBtnSupp.Checked = True
+            frm.DTpTglA.Value = Now.Date
+            frm.CboTampilan.Text = "GLOBAL"
+            frm.ChkFisik.Checked = True
+            frm.ChkSev.Checked = True
+            frm.CboPlg.Text = "T14 Supplier"
+            Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+            Assert.AreEqual(1, ReportData(frm.CRptV).Tables("DTPenjualan").Select("no_inv1='940503'").Length)
+            ' Then a typed name that is no supplier's.
+            frm.CboPlg.Text = "T14 Supplier Lain"
+            Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+            Assert.AreEqual(0, ReportData(frm.CRptV).Tables("DTPenjualan").Select("no_inv1='940503'").Length)
+        Finally
+            Exec("DELETE FROM trhinvfa WHERE branch='01' AND trno=940503")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub ReceiptEditedToAnotherSalesmanSavesTheSalesman()
         Exec("INSERT INTO master_sales (branch, code, name, status, level, hp) VALUES ('01', 'T14T', 'T14 Sales Dua', 1, 'T3', '0814002')")
         Dim frm As FrmPenerimaan = NewReceipt()
