@@ -66,7 +66,7 @@ Partial Public Class FrmPjSevWil
         st_tgl(3) = tgl1.Day
         tgl1 = tgl1.AddDays(6 - tgl1.DayOfWeek)
         end_tgl(3) = tgl1.Day
-        If tgl1.Month = DtpTgl.Value.Month Then
+        If tgl1.AddDays(1).Month = DtpTgl.Value.Month Then
             tgl1 = tgl1.AddDays(1)
             st_tgl(4) = tgl1.Day
             tgl1 = tgl1.AddDays(6 - tgl1.DayOfWeek)
@@ -132,7 +132,7 @@ Partial Public Class FrmPjSevWil
                 wilayah_kd = IIf(IsDBNull(MyReader("wilayah")), "", MyReader("wilayah"))
                 ' Values are trimmed before matching. Exit For adds the outlet to only the first
                 ' matching row, so a duplicated key is not counted twice.
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     ' Adding to the column needs it to start at a number; a DBNull start would
                     ' throw on the first increment. The same holds for every counter and sum
                     ' column below.
@@ -155,7 +155,7 @@ Partial Public Class FrmPjSevWil
                 cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                 subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 wilayah_kd = IIf(IsDBNull(MyReader("wilayah")), "", MyReader("wilayah"))
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     R.Item(20) += 1
                     Exit For
                 Next
@@ -192,7 +192,7 @@ Partial Public Class FrmPjSevWil
                     totaltrs = totaltrs - jumdisch
                 End If
 
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     ' Cases are tried in order and the first matching range wins, so the week
                     ' ranges must not overlap.
                     Select Case tgltrs.Day
@@ -216,7 +216,7 @@ Partial Public Class FrmPjSevWil
             MyReader.Close()
 
             ''------- JML KUNJ ---------
-            StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
+            StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a inner join trdinvfc b on a.branch=b.branch and a.trno=b.trno inner join master_product d on b.product=d.product,`master_wilayah` e,`master_wilayah_cluster` f "
             StrSql = StrSql & " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
             ' Each weekly visit query counts distinct customers (grouped by cd_cust) with an
             ' invoice of type 001, 002 or 006 in that week's day range. A customer is counted once
@@ -235,7 +235,7 @@ Partial Public Class FrmPjSevWil
                 cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                 subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     R.Item(9) += 1
                     Exit For
                 Next
@@ -243,7 +243,7 @@ Partial Public Class FrmPjSevWil
             MyReader.Close()
 
 
-            StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
+            StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a inner join trdinvfc b on a.branch=b.branch and a.trno=b.trno inner join master_product d on b.product=d.product,`master_wilayah` e,`master_wilayah_cluster` f "
             StrSql = StrSql & " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
             StrSql = StrSql & " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between " & st_tgl(1) & " and " & end_tgl(1) & ") "
             StrSql = StrSql & " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
@@ -257,7 +257,7 @@ Partial Public Class FrmPjSevWil
                 cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                 subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     R.Item(11) += 1
                     Exit For
                 Next
@@ -265,7 +265,7 @@ Partial Public Class FrmPjSevWil
             MyReader.Close()
 
 
-            StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
+            StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a inner join trdinvfc b on a.branch=b.branch and a.trno=b.trno inner join master_product d on b.product=d.product,`master_wilayah` e,`master_wilayah_cluster` f "
             StrSql = StrSql & " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
             StrSql = StrSql & " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between " & st_tgl(2) & " and " & end_tgl(2) & ") "
             StrSql = StrSql & " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
@@ -279,7 +279,7 @@ Partial Public Class FrmPjSevWil
                 cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                 subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     R.Item(13) += 1
                     Exit For
                 Next
@@ -287,7 +287,7 @@ Partial Public Class FrmPjSevWil
             MyReader.Close()
 
 
-            StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
+            StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a inner join trdinvfc b on a.branch=b.branch and a.trno=b.trno inner join master_product d on b.product=d.product,`master_wilayah` e,`master_wilayah_cluster` f "
             StrSql = StrSql & " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
             StrSql = StrSql & " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between " & st_tgl(3) & " and " & end_tgl(3) & ") "
             StrSql = StrSql & " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
@@ -301,7 +301,7 @@ Partial Public Class FrmPjSevWil
                 cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                 subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                 wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                     R.Item(15) += 1
                     Exit For
                 Next
@@ -312,7 +312,7 @@ Partial Public Class FrmPjSevWil
             ' With a fifth week, week 5 is counted and the month-wide count covers day 1 to the
             ' last day. Without one, the month-wide count ends at the end of week 4.
             If st_tgl(4) > 0 Then
-                StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
+                StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a inner join trdinvfc b on a.branch=b.branch and a.trno=b.trno inner join master_product d on b.product=d.product,`master_wilayah` e,`master_wilayah_cluster` f "
                 StrSql = StrSql & " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
                 StrSql = StrSql & " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between " & st_tgl(4) & " and " & end_tgl(4) & ") "
                 StrSql = StrSql & " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
@@ -326,7 +326,7 @@ Partial Public Class FrmPjSevWil
                     cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                     subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                     wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                    For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                    For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                         R.Item(17) += 1
                         Exit For
                     Next
@@ -334,7 +334,7 @@ Partial Public Class FrmPjSevWil
                 MyReader.Close()
 
 
-                StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
+                StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a inner join trdinvfc b on a.branch=b.branch and a.trno=b.trno inner join master_product d on b.product=d.product,`master_wilayah` e,`master_wilayah_cluster` f "
                 StrSql = StrSql & " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
                 ' Column 19 counts distinct customers over the whole range, so a customer invoiced
                 ' in several weeks adds 1 here, not one per week. It is not the sum of the weekly
@@ -351,14 +351,14 @@ Partial Public Class FrmPjSevWil
                     cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                     subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                     wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                    For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                    For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                         R.Item(19) += 1
                         Exit For
                     Next
                 Loop
                 MyReader.Close()
             Else
-                StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a,master_product d,`master_wilayah` e,`master_wilayah_cluster` f "
+                StrSql = "select a.cd_cust,f.`area`,f.`sales_area`,f.cluster,e.subcluster,a.cd_wil from trhinvfa a inner join trdinvfc b on a.branch=b.branch and a.trno=b.trno inner join master_product d on b.product=d.product,`master_wilayah` e,`master_wilayah_cluster` f "
                 StrSql = StrSql & " where a.`type` IN ('001','002','006') and d.category='3' and a.branch=e.branch and a.cd_wil=e.code and e.branch=f.branch and "
                 StrSql = StrSql & " e.subcluster=f.subcluster and f.`jenis_cluster`=1 and a.branch=@branch and year(a.`trdate`)=" & DtpTgl.Value.Year & " and month(a.`trdate`)=" & DtpTgl.Value.Month & " and (DAY(a.`trdate`) between " & st_tgl(0) & " and " & end_tgl(3) & ") "
                 StrSql = StrSql & " and a.trno in (select trno from trdinvfc where branch=@branch) group by a.cd_cust order  by a.cd_cust "
@@ -372,7 +372,7 @@ Partial Public Class FrmPjSevWil
                     cluster = IIf(IsDBNull(MyReader("cluster")), "", MyReader("cluster"))
                     subcluster = IIf(IsDBNull(MyReader("subcluster")), "", MyReader("subcluster"))
                     wilayah_kd = IIf(IsDBNull(MyReader("cd_wil")), "", MyReader("cd_wil"))
-                    For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
+                    For Each R As DataRow In DtSet.Tables("DtSevCluster").Select("area='" & area.Trim.Replace("'", "''") & "' and sales_area='" & sales_area.Trim.Replace("'", "''") & "' and cluster='" & cluster.Trim.Replace("'", "''") & "' and subcluster='" & subcluster.Trim.Replace("'", "''") & "' and wilayah_kd='" & wilayah_kd.Trim.Replace("'", "''") & "'", "area,sales_area,cluster,subcluster,wilayah_kd")
                         R.Item(19) += 1
                         Exit For
                     Next
