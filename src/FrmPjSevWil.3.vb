@@ -383,6 +383,9 @@ Partial Public Class FrmPjSevWil
 
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)
+            MyConn.Close()
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
         MyConn.Close()
 
