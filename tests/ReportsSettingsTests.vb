@@ -434,4 +434,29 @@ Public Class ReportsSettingsTests
             Exec("delete from master_product where product='T48P'")
         End Try
     End Sub
+
+    <Test>
+    Public Sub TerritorySalesCountsTheCategory3BuyersAndGivesAFourWeekFebruaryNoFifthWeek()
+        Exec("insert into master_product (`product`,`desc`,`category`) values ('T50A','T50 Other',1),('T50C','T50 Voucher',3)")
+        Exec("insert into master_wilayah (`branch`,`code`,`name`,`subcluster`) values ('01','T50W','T50 Wil','T50SC')")
+        Exec("insert into master_wilayah_cluster (`branch`,`subcluster`,`cluster`,`area`,`sales_area`,`jenis_cluster`) values ('01','T50SC','T50CL','T50A','T50SA','1')")
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type`,`cd_cust`,`cd_wil`) values ('01',95500,@p0,'001','T50X','T50W'),('01',95501,@p0,'001','T50Y','T50W')", Today)
+        Exec("insert into trdinvfc (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95500,'T50A',1,1000),('01',95501,'T50C',1,1000)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim rpt As ReportDocument = Preview(Of FrmPjSevWil)("lappjlslter", msgs, Sub(frm) frm.DtpTgl.Value = Today)
+            Assert.IsEmpty(msgs)
+            ' Of the two customers invoiced in the month, only the one whose invoice holds a category 3 line bought.
+            Assert.AreEqual(1, Table(rpt, "DtSevCluster").Single(Function(r) r("wilayah_kd").ToString = "T50W")("T_outlet"))
+            ' February 2026 starts on a Sunday: its fourth week ends on the 28th, and there is no fifth.
+            rpt = Preview(Of FrmPjSevWil)("lappjlslter", msgs, Sub(frm) frm.DtpTgl.Value = New Date(2026, 2, 1))
+            Assert.AreEqual({"W4 - 22 / 28", "W5 - 0 / 0"}, {Param(rpt, "w4"), Param(rpt, "w5")})
+        Finally
+            Exec("delete from trdinvfc where branch='01' and trno in (95500,95501)")
+            Exec("delete from trhinvfa where branch='01' and trno in (95500,95501)")
+            Exec("delete from master_wilayah_cluster where branch='01' and subcluster='T50SC'")
+            Exec("delete from master_wilayah where branch='01' and code='T50W'")
+            Exec("delete from master_product where product in ('T50A','T50C')")
+        End Try
+    End Sub
 End Class
