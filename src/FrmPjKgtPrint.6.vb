@@ -998,18 +998,17 @@ Partial Public Class FrmPjKgtPrint
                     ' The names are swapped compared with the GLOBAL loop. Here hda holds tagihan,
                     ' gt holds hdisca, and Ttl is their sum. Columns 13, 14 and 15 still receive
                     ' the header discount, the sum and tagihan, exactly as in GLOBAL.
-                    hda = IIf(IsDBNull(ReadFactD!tagihan), "", ReadFactD!tagihan)
-                    gt = IIf(IsDBNull(ReadFactD!hdisca), "", ReadFactD!hdisca)
+                    hda = IIf(IsDBNull(ReadFactD!tagihan), 0, ReadFactD!tagihan)
+                    gt = IIf(IsDBNull(ReadFactD!hdisca), 0, ReadFactD!hdisca)
                     Ttl = hda + gt
                     ' Despite their names, NmSlsF holds the product description and Team holds
                     ' colli. They go to columns 7 and 8.
                     NmSlsF = IIf(IsDBNull(ReadFactD!desc), "", ReadFactD!desc)
                     Team = IIf(IsDBNull(ReadFactD!Colli), "", ReadFactD!Colli)
-                    ' As with the header amounts, a NULL qty, price or disca becomes "", which
-                    ' cannot convert to Decimal and ends the loop in the Catch.
-                    Qty = IIf(IsDBNull(ReadFactD!qty), "", ReadFactD!qty)
-                    Hrg = IIf(IsDBNull(ReadFactD!price), "", ReadFactD!price)
-                    DisR = IIf(IsDBNull(ReadFactD!disca), "", ReadFactD!disca)
+                    ' As with the header amounts, a NULL qty, price or disca is read as zero.
+                    Qty = IIf(IsDBNull(ReadFactD!qty), 0, ReadFactD!qty)
+                    Hrg = IIf(IsDBNull(ReadFactD!price), 0, ReadFactD!price)
+                    DisR = IIf(IsDBNull(ReadFactD!disca), 0, ReadFactD!disca)
                     ' Line amount after the line discount. For example, qty 10 at price 12,500
                     ' less disca 5,000 gives 120,000.
                     DisR1 = (Qty * Hrg) - DisR
