@@ -410,6 +410,8 @@ Partial Public Class FrmPjKgtPrint
                     TBoxInvB.Text = ""
                     TBoxInvB.Focus()
                     Exit Sub
+                Else
+                    ErrProv.SetError(TBoxInvB, "")
                 End If
             End If
             BtnPreview.Focus()
