@@ -144,6 +144,7 @@ Public Class FrmPjKmSEVPrint
                     Exit Sub
                 Else
                     TBoxInvB.Text = TBoxInvA.Text
+                    ErrProv.SetError(TBoxInvA, "")
                 End If
             End If
             ' An empty start box skips the existence check and moves on.
@@ -309,6 +310,8 @@ Public Class FrmPjKmSEVPrint
                     TBoxInvB.Text = ""
                     TBoxInvB.Focus()
                     Exit Sub
+                Else
+                    ErrProv.SetError(TBoxInvB, "")
                 End If
             End If
             BtnPreview.Focus()
