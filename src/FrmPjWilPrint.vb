@@ -1316,7 +1316,7 @@ Public Class FrmPjWilPrint
                 jenis_cluster = IIf(IsDBNull(dr1.Item("jenis_cluster")), "", dr1.Item("jenis_cluster"))
                 vcst = IIf(IsDBNull(dr1.Item("cd_cust")), "", dr1.Item("cd_cust"))
                 custnm = IIf(IsDBNull(dr1.Item("name")), "", dr1.Item("name"))
-                Dim tagihan As Decimal = IIf(IsDBNull(dr1.GetDecimal("bayar")), 0, dr1.GetDecimal("bayar"))
+                Dim tagihan As Decimal = If(IsDBNull(dr1.Item("bayar")), 0D, dr1.GetDecimal("bayar"))
                 custnm = custnm & " - " & vcst
                 kel = False
                 If RBtnK1.Checked Then
