@@ -120,10 +120,10 @@ Public Class FrmPjNoFaktur
         Dim lstKat As New List(Of String)
         For i As Integer = 0 To Me.ChkLKat.CheckedItems.Count - 1
             Dim strKt As String = ChkLKat.CheckedItems(i).ToString
-            ' Only items that split into exactly two parts on "-" are used, so a category name
-            ' that itself contains a hyphen yields more parts and that category is silently left
-            ' out of the filter.
-            Dim splKat() As String = strKt.Split("-")
+            ' The item is split at its last " - ", so the code is the text after it and a hyphen
+            ' inside the category name stays with the name.
+            Dim intSep As Integer = strKt.LastIndexOf(" - ")
+            Dim splKat() As String = If(intSep < 0, New String() {strKt}, New String() {strKt.Substring(0, intSep), strKt.Substring(intSep + 3)})
             If splKat.Length = 2 Then
                 If strfilter.Trim = "" Then
                     ' The parameter index is taken from lstKat.Count before the Add below, so
