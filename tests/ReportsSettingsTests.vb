@@ -459,4 +459,45 @@ Public Class ReportsSettingsTests
             Exec("delete from master_product where product in ('T50A','T50C')")
         End Try
     End Sub
+
+    <Test>
+    Public Sub GrossProfitAddsNothingForAFreeLineOfAManualPriceInvoice()
+        Exec("insert into master_product (`product`,`desc`) values ('T50GA','T50 GP A'),('T50GB','T50 GP B')")
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type`,`type_cust`) values ('01',95531,@p0,'014','3'),('01',95532,@p0,'014','3')", Today)
+        Exec("insert into trdinvfa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95531,'T50GA',2,1100),('01',95532,'T50GB',1,0)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim rpt As ReportDocument = Preview(Of FrmPjGPPrint)("LapPjlPenjualanGP", msgs)
+            Assert.IsEmpty(msgs)
+            Dim rows As DataRow() = Table(rpt, "DtGP")
+            ' Today's profit column: 2 at 1,100 at no cost is 2,000 net of VAT; the free line of the next invoice adds nothing.
+            Dim intcol As Integer = 2 * Today.Day + 4
+            Assert.AreEqual({2000D, 0D}, {CDec(rows.Single(Function(r) r(4).ToString = "T50GA")(intcol)), CDec(rows.Single(Function(r) r(4).ToString = "T50GB")(intcol))})
+        Finally
+            Exec("delete from trdinvfa where branch='01' and trno in (95531,95532)")
+            Exec("delete from trhinvfa where branch='01' and trno in (95531,95532)")
+            Exec("delete from master_product where product in ('T50GA','T50GB')")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub InvoiceSerialReportKeepsACheckedCategoryWithAHyphenInItsName()
+        Exec("insert into master_product_category (`name`) values ('T50-Kartu')")
+        Dim strkat As String = Exec("select `code` from master_product_category where `name`='T50-Kartu'").ToString
+        Exec("insert into master_product (`product`,`desc`,`category`) values ('T50NF','T50 NoFaktur',@p0)", strkat)
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type_cust`) values ('01',95533,@p0,'3')", Today)
+        Exec("insert into trdinvfa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95533,'T50NF',3,5000)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim rpt As ReportDocument = Preview(Of FrmPjNoFaktur)("LapPjlNoSeriFaktur", msgs, Sub(frm) Today2(frm, "DTpTglA", "DTpTglB"))
+            Assert.IsEmpty(msgs)
+            Dim row As DataRow = Table(rpt, "DtPenj").Single(Function(r) r(6).ToString = "T50NF")
+            Assert.AreEqual(3D, CDec(row(8)))
+        Finally
+            Exec("delete from trdinvfa where branch='01' and trno=95533")
+            Exec("delete from trhinvfa where branch='01' and trno=95533")
+            Exec("delete from master_product where product='T50NF'")
+            Exec("delete from master_product_category where `name`='T50-Kartu'")
+        End Try
+    End Sub
 End Class
