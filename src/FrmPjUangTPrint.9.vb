@@ -109,7 +109,7 @@ Partial Public Class FrmPjUangTPrint
                 ' the dot.
                 strrefs = strnmcode & "." & IIf(IsDBNull(drpribadi.Item("trno")) = True, "", drpribadi.Item("trno"))
                 ' trdate and dt_due_pay have no DBNull check. A NULL in either ends the loop
-                ' through the Catch, and the rows already added are kept.
+                ' through the Catch, and no report is shown.
                 dttrans = drpribadi.Item("trdate")
                 dtdue = drpribadi.Item("dt_due_pay")
 
@@ -118,8 +118,8 @@ Partial Public Class FrmPjUangTPrint
                 strview1 = strnmcodeINV & "." & IIf(IsDBNull(drpribadi.Item("Inv_No")) = True, "", drpribadi.Item("Inv_No"))
                 strview2 = strnmcodeAAF & "." & IIf(IsDBNull(drpribadi.Item("ref_no")) = True, "", drpribadi.Item("ref_no"))
 
-                strptgih = IIf(IsDBNull(drpribadi.Item("tagihan")) = True, "", drpribadi.Item("tagihan"))
-                strpnrm = IIf(IsDBNull(drpribadi.Item("Penerimaan")) = True, "", drpribadi.Item("Penerimaan"))
+                strptgih = IIf(IsDBNull(drpribadi.Item("tagihan")) = True, 0D, drpribadi.Item("tagihan"))
+                strpnrm = IIf(IsDBNull(drpribadi.Item("Penerimaan")) = True, 0D, drpribadi.Item("Penerimaan"))
 
                 ' Column positions must match the DTUangTerima layout the report reads: receipt,
                 ' date, invoice, reference, customer, billed, received, due. Columns 8 and 9 are
@@ -140,9 +140,11 @@ Partial Public Class FrmPjUangTPrint
 
             drpribadi.Close()
         Catch ex As Exception
-            ' After an error the message is shown and the report below still renders with whatever
-            ' rows were loaded.
+            ' After an error the message is shown and no report is rendered.
             MessageBox.Show("Error code " & ex.Message)
+            cn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         cn.Close()
 
