@@ -303,7 +303,7 @@ Partial Public Class FrmPjUangTPrint
 
             While RDAR.Read
                 NoInv = IIf(IsDBNull(RDAR.Item("inv_cons")), "", RDAR.Item("inv_cons")) & "." & IIf(IsDBNull(RDAR.Item("Inv_No")), "", RDAR.Item("Inv_No"))
-                penerimaan = IIf(IsDBNull(RDAR.Item("Penerimaan")), "", RDAR.Item("Penerimaan"))
+                penerimaan = IIf(IsDBNull(RDAR.Item("Penerimaan")), 0, RDAR.Item("Penerimaan"))
 
                 Dim dataAR() As DataRow
                 ' Every table row whose NoInv matches is reduced, so an invoice that appears in
