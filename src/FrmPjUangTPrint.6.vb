@@ -34,6 +34,7 @@ Partial Public Class FrmPjUangTPrint
             End If
         Next
 
+        strSls = Nothing
         For iSales = 0 To DtSales.Rows.Count - 1
             If CboSales.Text.Trim = DtSales.Rows(iSales).Item(0).ToString.Trim Then
                 strSls = DtSales.Rows(iSales).Item(1)
