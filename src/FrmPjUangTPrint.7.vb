@@ -39,6 +39,7 @@ Partial Public Class FrmPjUangTPrint
         Next
 
         ' Same lookup for the salesperson, but here the code is in column 1.
+        strSls = Nothing
         For [iS] = 0 To DtSales.Rows.Count - 1
             If CboSales.Text = DtSales.Rows([iS]).Item(0) Then
                 strSls = CStr(DtSales.Rows([iS]).Item(1))
@@ -253,14 +254,14 @@ Partial Public Class FrmPjUangTPrint
                 ' gives "P.0012".
                 invAFaktur = strnmcode & "." & IIf(IsDBNull(DR("trno")) = True, "", DR("trno"))
                 ' trdate and dt_due_pay are read without a DBNull check. A null in either raises
-                ' inside the loop, and control jumps to the Catch with the rows added so far kept.
+                ' inside the loop, and control jumps to the Catch; no report is shown.
                 tglFaktur = DR("trdate")
                 DtlDueDate = DR("dt_due_pay")
                 strnmcsf = IIf(IsDBNull(DR("Pelanggan")) = True, "", DR("Pelanggan"))
                 invBFaktur = strnmcodeINV & "." & IIf(IsDBNull(DR("Inv_No")) = True, "", DR("Inv_No"))
                 strnmNo = strnmcodeAAF & "." & IIf(IsDBNull(DR("ref_no")) = True, "", DR("ref_no"))
                 NilaiSisa = IIf(IsDBNull(DR("tagihan")) = True, 0D, DR("tagihan"))
-                nilaiBayar = IIf(IsDBNull(DR("Penerimaan")) = True, "", DR("Penerimaan"))
+                nilaiBayar = IIf(IsDBNull(DR("Penerimaan")) = True, 0D, DR("Penerimaan"))
                 strnmSales = IIf(IsDBNull(DR("nmsales")) = True, "", DR("nmsales"))
                 strnmTeam = IIf(IsDBNull(DR("nmteam")) = True, "", DR("nmteam"))
                 ' Positions 0 to 9 must match the column order of DTUangTerima in DSKas, which the
@@ -281,8 +282,10 @@ Partial Public Class FrmPjUangTPrint
             ' The reader is closed before the connection so the connection is free to close.
             DR.Close()
         Catch myerror As Exception
-            ' After an error the report is still built and shown with whatever rows were filled.
+            ' After an error no report is built.
             MessageBox.Show("Error code " & myerror.Message)
+            Me.Cursor = Cursors.Default
+            Exit Sub
         Finally
             CB.Close()
         End Try
