@@ -182,9 +182,12 @@ Partial Public Class FrmPjUangTPrint
                 End While
                 MyDR.Close()
             Catch ex As Exception
+                ' After an error no report is shown.
                 MessageBox.Show("Error code " + ex.Message)
+                msCon.Close()
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
-            ' This runs whether or not the Try block failed.
             msCon.Close()
             Dim rptV As New RPTUangTerima
             Dim strPrinted, InvA, InvB As String
@@ -323,7 +326,11 @@ Partial Public Class FrmPjUangTPrint
                 MyDR.Close()
 
             Catch ex As Exception
+                ' After an error no report is shown.
                 MessageBox.Show("Error code " + ex.Message)
+                msCon.Close()
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
             msCon.Close()
             Dim rptV As New RPTUangTerimaFilter
