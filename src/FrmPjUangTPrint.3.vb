@@ -16,6 +16,7 @@ Partial Public Class FrmPjUangTPrint
                     TBoxInvB.Focus()
                     Return
                 End If
+                ErrProv.SetError(TBoxInvB, "")
             Else
                 ' Enter on a blank box skips the lookup and moves on to preview.
                 BtnPreview.Focus()
