@@ -35,8 +35,8 @@ Partial Public Class FrmPjUangTPrint
         Dim TgAkhir As String = Me.DTpTglB.Value.ToString("yyyy-MM-dd")
 
         ' Column 0 of DtTeam holds the text shown in CboTeam, and column 2 holds the code bound as
-        ' @team. The loop stops at the first match. When nothing matches, strTeam keeps whatever
-        ' value it already held.
+        ' @team. The loop stops at the first match. When nothing matches, strTeam stays Nothing.
+        strTeam = Nothing
         For intI = 0 To DtTeam.Rows.Count - 1
             If CboTeam.Text = DtTeam.Rows(intI).Item(0) Then
                 strTeam = DtTeam.Rows(intI).Item(2)
