@@ -102,6 +102,27 @@ Public Class ReportsSettingsTests
             Assert.AreEqual("APN", Param(rpt, "Jcode"))
             Dim row As DataRow = Table(rpt, "DTUangTerima").Single(Function(r) r(4).ToString = "T15 Customer")
             Assert.AreEqual({"APN.95155", "INV.95154", "AAF.95150"}, {row(0), row(2), row(3)})
+            ' A salesperson text that matches no row lists none of the previous print's
+            ' salesperson; a receipt number found after one not found loses the error mark.
+            Dim scr As FrmPjUangTPrint = OpenScreen(Of FrmPjUangTPrint)("LapPiutangPenerimaan")
+            Try
+                Today2(scr, "DTpTglA", "DTpTglB")
+                Dim customers = Function(strsales As String)
+                                    scr.CboSales.Text = strsales
+                                    scr.BtnPreview.PerformClick()
+                                    Return Table(CType(scr.CRptV.ReportSource, ReportDocument), "DTUangTerima").Select(Function(r) r(4).ToString).ToArray
+                                End Function
+                Assert.AreEqual({"T15 Customer"}, customers("T15 Sales"))
+                Assert.IsEmpty(customers("T15 Nobody"))
+                scr.TBoxInvA.Text = "95999"
+                PressKey(scr.TBoxInvA, Keys.Enter)
+                Assert.AreEqual("No. Terima tidak ketemu", scr.ErrProv.GetError(scr.TBoxInvA))
+                scr.TBoxInvA.Text = "95155"
+                PressKey(scr.TBoxInvA, Keys.Enter)
+                Assert.AreEqual({"", "95155"}, {scr.ErrProv.GetError(scr.TBoxInvA), scr.TBoxInvB.Text})
+            Finally
+                scr.Close()
+            End Try
         Finally
             Exec("delete from trdarfa where branch='01' and trno=95155")
             Exec("delete from trharfa where branch='01' and trno=95155")
