@@ -45,9 +45,9 @@ Partial Public Class FrmProduk
                 zn = IIf(IsDBNull(READr.Item("product")), "", READr.Item("product"))
                 NAMAGUDANG = IIf(IsDBNull(READr.Item("desc")), "", READr.Item("desc"))
                 ' A stored code of "0" means none and is shown as empty, the same as NULL.
-                Dim nk As String = IIf(IsDBNull(READr.Item("category")), "", IIf(READr.Item("category") = "0", "", READr.Item("category")))
-                Dim nm As String = IIf(IsDBNull(READr.Item("merk")), "", IIf(READr.Item("merk") = "0", "", READr.Item("merk")))
-                Dim nj As String = IIf(IsDBNull(READr.Item("jenis")), "", IIf(READr.Item("jenis") = "0", "", READr.Item("jenis")))
+                Dim nk As String = If(IsDBNull(READr.Item("category")), "", IIf(READr.Item("category") = "0", "", READr.Item("category")))
+                Dim nm As String = If(IsDBNull(READr.Item("merk")), "", IIf(READr.Item("merk") = "0", "", READr.Item("merk")))
+                Dim nj As String = If(IsDBNull(READr.Item("jenis")), "", IIf(READr.Item("jenis") = "0", "", READr.Item("jenis")))
                 For ix As Int16 = 0 To CBoxKat.Items.Count - 1
                     ' A combo item matches when its last ten characters, trimmed, equal the stored
                     ' code, and the cell then shows the full item text. When nothing matches, the
@@ -98,8 +98,8 @@ Partial Public Class FrmProduk
                 sa = 0
                 qty = 0
                 zn = IIf(IsDBNull(READr.Item("product")), "", READr.Item("product"))
-                sa = IIf(IsDBNull(READr.GetDecimal("qty")), 0, READr.GetDecimal("qty"))
-                qty = IIf(IsDBNull(READr.GetDecimal("qop")), 0, READr.GetDecimal("qop"))
+                sa = If(IsDBNull(READr.Item("qty")), 0D, READr.GetDecimal("qty"))
+                qty = If(IsDBNull(READr.Item("qop")), 0D, READr.GetDecimal("qop"))
                 ' There is no Exit For, so every row carrying this product code gets the stock,
                 ' including duplicates that DISTINCT on several columns can leave in the first
                 ' query.
@@ -193,8 +193,8 @@ Partial Public Class FrmProduk
                 row.Item(3) = IIf(IsDBNull(READr.Item("colli")), "", READr.Item("colli"))
                 row.Item(4) = IIf(IsDBNull(READr.Item("location")), "", READr.Item("location"))
 
-                row.Item(5) = IIf(IsDBNull(READr.GetDecimal("bbq")), 0, READr.GetDecimal("bbq"))
-                row.Item(6) = IIf(IsDBNull(READr.GetDecimal("bbq_rp")), 0, READr.GetDecimal("bbq_rp"))
+                row.Item(5) = If(IsDBNull(READr.Item("bbq")), 0D, READr.GetDecimal("bbq"))
+                row.Item(6) = If(IsDBNull(READr.Item("bbq_rp")), 0D, READr.GetDecimal("bbq_rp"))
                 row.Item(8) = ""
 
                 DTSA.Rows.Add(row)
@@ -219,8 +219,8 @@ Partial Public Class FrmProduk
                 row.Item(3) = ""
                 row.Item(4) = ""
 
-                row.Item(5) = IIf(IsDBNull(READr.GetDecimal("bbq")), 0, READr.GetDecimal("bbq"))
-                row.Item(6) = IIf(IsDBNull(READr.GetDecimal("bbq_rp")), 0, READr.GetDecimal("bbq_rp"))
+                row.Item(5) = If(IsDBNull(READr.Item("bbq")), 0D, READr.GetDecimal("bbq"))
+                row.Item(6) = If(IsDBNull(READr.Item("bbq_rp")), 0D, READr.GetDecimal("bbq_rp"))
                 row.Item(8) = IIf(IsDBNull(READr.Item("msisdn")), "", READr.Item("msisdn"))
 
                 DTSA.Rows.Add(row)
