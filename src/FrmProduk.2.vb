@@ -120,7 +120,7 @@ Partial Public Class FrmProduk
             READr = Cmd.ExecuteReader()
             While READr.Read
                 zn = IIf(IsDBNull(READr.Item("product")), "", READr.Item("product"))
-                tmodal = IIf(IsDBNull(READr.GetDecimal("hrg_modal")), 0, READr.GetDecimal("hrg_modal"))
+                tmodal = If(IsDBNull(READr.Item("hrg_modal")), 0D, READr.GetDecimal("hrg_modal"))
 
                 ' Only the first row with the code gets the cost price. If the branch has several
                 ' distinct prices for one product, the one read last overwrites the others.
