@@ -81,9 +81,9 @@ Partial Public Class FrmProduk
         Try
             mycon.Open()
             If strstat = "D" Then
-                ' Only invoices of the current branch (strgbra) are counted, while the DELETE
-                ' below removes the product by code alone.
-                stropr = "select distinct count(`trno`) as jlh from `trdinvfa` where `product`=@kode and `branch`=@branch order by `trno`"
+                ' Invoices of every branch are counted, because the DELETE below removes the
+                ' product by code alone.
+                stropr = "select distinct count(`trno`) as jlh from `trdinvfa` where `product`=@kode order by `trno`"
                 myCommand = New MySqlCommand(stropr, mycon)
                 myCommand.Parameters.AddWithValue("@kode", TBoxkode.Text)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
