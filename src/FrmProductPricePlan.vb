@@ -358,6 +358,7 @@ Public Class FrmProductPricePlan
                     intcd = NorneMexTra1.F_Generate(NorneMexMod.strgbra, "PRC")
                     If intcd = 0 Then
                         MessageBox.Show("Master Running Number belum dikonfiguransi")
+                        mycn.Close()
                         Me.Cursor = Cursors.Default
                         Exit Sub
                     End If
@@ -397,7 +398,7 @@ Public Class FrmProductPricePlan
                         ' Only rows flagged in upd (column 4) with a product and a price above
                         ' zero reach the database. A row priced 0 or with a blank product is
                         ' skipped without a message.
-                        If Rowprd.Cells(4).Value = 1 And Rowprd.Cells(1).Text.Trim <> "" And Rowprd.Cells(2).Value > 0 Then
+                        If Rowprd.Cells(4).Value = 1 AndAlso Rowprd.Cells(1).Text.Trim <> "" AndAlso Rowprd.Cells(2).Value > 0 Then
                             StrPrd = ""
                             ' Column 3 marks rows added in the grid since loading. Those rows are
                             ' inserted, while loaded rows are updated by their stored line.
@@ -427,6 +428,7 @@ Public Class FrmProductPricePlan
                 Else
                     MessageBox.Show(TBoxNama.Text & " telah disimpan")
                 End If
+                Pclear()
             Catch myerror As Exception
                 MessageBox.Show("Error Code " & myerror.Message)
             End Try
@@ -552,6 +554,8 @@ Public Class FrmProductPricePlan
                             mySQLcmd.Parameters.AddWithValue("@code", GrdHarga.ActiveRow.Cells(1).Value)
                             mySQLcmd.ExecuteNonQuery()
                         Catch myerror As Exception
+                            MessageBox.Show("Error Code " & myerror.Message)
+                            e.Cell.CancelUpdate()
                         End Try
                         mycn.Close()
                     End If
