@@ -112,7 +112,7 @@ Partial Public Class FrmProduk
         Dim cmd As New MySqlCommand
         Dim StrSql As String
 
-        Dim strkode As String = GrdProduk.ActiveRow.Cells(1).Text
+        Dim strkode As String = If(GrdProduk.ActiveRow Is Nothing, "", GrdProduk.ActiveRow.Cells(1).Text)
         If strkode = "" Then
             ErrProv.SetError(TBoxkode, "Tidak Ada Produk yang dipilih ")
             BoolAda = True
