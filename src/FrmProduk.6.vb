@@ -326,6 +326,7 @@ Partial Public Class FrmProduk
         codebrg = GrdProduk.ActiveRow.Cells(1).Text
         If codebrg = "" Then
             ErrProv.SetError(TBoxkode, "Tidak Ada Produk yang dipilih ")
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         Dim dtm As Date
