@@ -602,6 +602,9 @@ Public Class G1JobsTests
             Assert.IsTrue(Saved(texts), String.Join("|", texts))
             Dim intplan As Integer = Exec("select code from master_product_price_plan where branch=@p0 and name='T1 Plan' and status=1", strgbra)
             Assert.AreEqual(5000D, Exec("select hrg_jual from master_product_price_plan_detail where branch=@p0 and cd_plan=@p1 and product='T1P'", strgbra, intplan))
+            ' Save pressed again with no plan picked saves no second plan or line.
+            Messages(Sub() ToolItem(frm, "save").PerformClick())
+            Assert.AreEqual(1L, Exec("select count(*) from master_product_price_plan_detail where branch=@p0 and product='T1P'", strgbra))
         Finally
             frm.Close()
             Exec("delete from master_product_price_plan_detail where cd_plan in (select code from master_product_price_plan where name='T1 Plan')")
