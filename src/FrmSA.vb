@@ -51,8 +51,8 @@ Public Class FrmSA
         MenUtma.StBar.Panels(0).Text = ""
         ' An entry that was never saved can still own serial rows, because the serial dialog
         ' generates a number before the first save. Closing while the flag is set discards those
-        ' rows for this branch, form code and number.
-        If boobaru = True And TBoxNo.Text.Trim <> "" Then
+        ' rows for this branch, form code and number, unless a header is saved under that number.
+        If boobaru = True And TBoxNo.Text.Trim <> "" And Integer.TryParse(TBoxNo.Text, New Integer) Then
             Dim objTra As New ObteNiaTra
             Dim CnHps As New MySql.Data.MySqlClient.MySqlConnection
             Dim trno As Integer
@@ -60,7 +60,7 @@ Public Class FrmSA
             CnHps = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
             Try
                 CnHps.Open()
-                mySQL = "DELETE FROM `trdserfa` WHERE `branch`=@branch AND `form_code`=@formcode AND `trno`=@trno"
+                mySQL = "DELETE FROM `trdserfa` WHERE `branch`=@branch AND `form_code`=@formcode AND `trno`=@trno AND NOT EXISTS (SELECT 1 FROM `trhsafa` WHERE `branch`=@branch AND `trno`=@trno)"
                 myCommand = New MySql.Data.MySqlClient.MySqlCommand(mySQL, CnHps)
                 myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
                 myCommand.Parameters.AddWithValue("@formcode", strformcode)
@@ -130,6 +130,7 @@ Public Class FrmSA
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)
         End Try
+        mycn.Close()
         ' The dropdown is bound after the read, so a failed query leaves an empty list and new
         ' rows without a default location.
         DDownLoc.DataSource = DtLoc
@@ -180,7 +181,7 @@ Public Class FrmSA
         DTsa.Rows.Clear()
         ' This is the same cleanup as on closing: serial rows entered for an unsaved number are
         ' removed before the screen is reset. The flag is set back to True only afterwards.
-        If boobaru = True And TBoxNo.Text.Trim <> "" Then
+        If boobaru = True And TBoxNo.Text.Trim <> "" And Integer.TryParse(TBoxNo.Text, New Integer) Then
             Dim objTra As New ObteNiaTra
             Dim CnHps As New MySql.Data.MySqlClient.MySqlConnection
             Dim trno As Integer
@@ -188,7 +189,7 @@ Public Class FrmSA
             CnHps = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
             Try
                 CnHps.Open()
-                mySQL = "DELETE FROM `trdserfa` WHERE `branch`=@branch AND `form_code`=@formcode AND `trno`=@trno"
+                mySQL = "DELETE FROM `trdserfa` WHERE `branch`=@branch AND `form_code`=@formcode AND `trno`=@trno AND NOT EXISTS (SELECT 1 FROM `trhsafa` WHERE `branch`=@branch AND `trno`=@trno)"
                 myCommand = New MySql.Data.MySqlClient.MySqlCommand(mySQL, CnHps)
                 myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
                 myCommand.Parameters.AddWithValue("@formcode", strformcode)
@@ -242,7 +243,7 @@ Public Class FrmSA
                 OldStrNo = strtrno
                 ' A null trdate falls back to the current time. If several header rows match, the
                 ' last one's values remain.
-                OldDTPTgl = IIf(IsDBNull(DaReadr1.GetDateTime("trdate")) = True, Now(), DaReadr1.GetDateTime("trdate"))
+                OldDTPTgl = IIf(IsDBNull(DaReadr1.Item("trdate")) = True, Now(), DaReadr1.Item("trdate"))
                 OldStrRem = IIf(IsDBNull(DaReadr1.Item("remarks")) = True, "", DaReadr1.Item("remarks"))
                 OldStrPO = IIf(IsDBNull(DaReadr1.Item("po_no")) = True, "", DaReadr1.Item("po_no"))
                 TBoxPO.Text = OldStrPO
@@ -270,8 +271,8 @@ Public Class FrmSA
                     strnm = IIf(IsDBNull(DaReadr1.Item("desc")) = True, "", DaReadr1.Item("desc"))
                     strclo = IIf(IsDBNull(DaReadr1.Item("colli")) = True, "", DaReadr1.Item("colli"))
                     strloc = IIf(IsDBNull(DaReadr1.Item("location")) = True, "", DaReadr1.Item("location"))
-                    decqt = IIf(IsDBNull(DaReadr1.GetDecimal("qty")) = True, 0, DaReadr1.GetDecimal("qty"))
-                    decpr = IIf(IsDBNull(DaReadr1.GetDecimal("price")) = True, 0, DaReadr1.GetDecimal("price"))
+                    decqt = IIf(IsDBNull(DaReadr1.Item("qty")) = True, 0, DaReadr1.Item("qty"))
+                    decpr = IIf(IsDBNull(DaReadr1.Item("price")) = True, 0, DaReadr1.Item("price"))
                     ' The stored line number goes to hidden cell 11, which updates and row deletes
                     ' use as the key. Because new stays at its default of 0, the row is marked as
                     ' already stored.
@@ -583,6 +584,8 @@ Public Class FrmSA
                 intTrno = objTra.F_Generate(NorneMexMod.strgbra, strformcode)
                 If intTrno = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    mycn.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
@@ -884,7 +887,7 @@ Public Class FrmSA
             Exit Sub
         End If
         Dim objTra As New ObteNiaTra()
-        If NorneMexMod.BooPOSEdit = False Or NorneMexMod.intspecial = 0 Then
+        If NorneMexMod.BooPOSEdit = False And NorneMexMod.intspecial = 0 Then
             Dim inted As Integer
             inted = objTra.F_edit(DTPTgl.Value)
             If NorneMexMod.BooPOSEdit = False And inted = 1 Then
@@ -930,7 +933,7 @@ Public Class FrmSA
                         myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
                         myCommand.Parameters.AddWithValue("@formcode", strformcode)
                         myCommand.Parameters.AddWithValue("@trno", CStr(trno))
-                        myCommand.Parameters.AddWithValue("@product", dr.Cells(1).Text.Trim)
+                        myCommand.Parameters.AddWithValue("@product", dr.Cells(7).Text.Trim)
                         myCommand.Parameters.AddWithValue("@colli", dr.Cells(2).Text.Trim)
                         myCommand.Parameters.AddWithValue("@location", dr.Cells(4).Text.Trim)
                         myCommand.ExecuteNonQuery()
@@ -948,7 +951,7 @@ Public Class FrmSA
             Dim myRow As UltraWinGrid.UltraGridRow
             Dim decqty2 As Decimal
             For Each myRow In GrdSA.Rows
-                If myRow.Cells(7).Value <> "" Then
+                If myRow.Cells(7).Value <> "" And (e.Cancel Or Array.IndexOf(e.Rows, myRow) < 0) Then
                     decqty2 = decqty2 + myRow.Cells(6).Value
 
                 End If
