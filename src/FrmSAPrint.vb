@@ -95,6 +95,8 @@ Public Class FrmSAPrint
                     TBoxSANo2.Text = ""
                     TBoxSANo2.Focus()
                     Exit Sub
+                Else
+                    ErrProv.SetError(TBoxSANo2, "")
                 End If
             End If
             BtnPreview.Focus()
