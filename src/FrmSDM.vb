@@ -157,6 +157,7 @@ Public Class FrmSDM
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
+        ErrProv.SetError(CboBra, "")
 
         If CboBra.Visible = True Then
             ' Maps the shown name back to a code. With duplicate names the first one wins, and
