@@ -27,6 +27,7 @@ Public Class StockMovesTests
         For Each strtable As String In {"trhsrnfa", "trhsafa", "trhsinfa", "trhsrnefa", "trhsinefa", "trdpofa", "trhpofa", "trhposfa", "trhsrnefb", "trhinvfa"}
             Exec("DELETE FROM " & strtable & " WHERE branch='01'")
         Next
+        Exec("DELETE FROM trdserfa WHERE branch='01' AND form_code='WSA'")
         Exec("DELETE FROM master_stock_detail WHERE product IN ('P001', 'P002')")
         Exec("DELETE FROM master_location WHERE code='L01'")
         Exec("DELETE FROM master_product WHERE product IN ('P001', 'P002')")
@@ -134,6 +135,27 @@ Public Class StockMovesTests
         Assert.AreEqual({0D, 0D}, {Stock("P001"), Stock("P002")})
     End Sub
 
+    ''' <summary>The serial A01 of a saved opening balance's line (P001 serialized) stays when the
+    ''' number is typed on a new screen that is then closed, and goes when the line is deleted.</summary>
+    <Test>
+    Public Sub OpeningBalanceSerialsGoOnlyWithTheirLine()
+        Exec("UPDATE master_product SET seri='1' WHERE product='P001'")
+        Dim frm As FrmSA = OpenScreen(Of FrmSA)("srnsa")
+        PressKey(frm.TBoxNo, Keys.Enter)
+        AddLine(frm.DTsa, "P001", 1D, "Lokasi", "L01", "Harga", 700D)
+        ClickDone(frm, "save", "telah disimpan")
+        Dim strtrno As String = Exec("SELECT MAX(trno) FROM trhsafa WHERE branch='01'").ToString
+        Exec("INSERT INTO trdserfa (branch, form_code, trno, product, colli, location, sn) VALUES ('01', 'WSA', @p0, 'P001', 'PCS', 'L01', 'A01')", strtrno)
+        frm.TBoxNo.Text = strtrno
+        Assert.IsEmpty(Messages(Sub() frm.Close()))
+        Assert.AreEqual(1L, Exec("SELECT COUNT(*) FROM trdserfa WHERE branch='01' AND form_code='WSA'"), "closed")
+        frm = OpenScreen(Of FrmSA)("srnsa")
+        frm.TBoxNo.Text = strtrno
+        Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
+        Assert.IsEmpty(DeleteRows(frm.GrdSA, 0))
+        Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trdserfa WHERE branch='01' AND form_code='WSA'"), "line deleted")
+    End Sub
+
     ''' <summary>Cetak of an opening balance hands the report its line with the product's name and
     ''' code.</summary>
     <Test>
@@ -148,6 +170,11 @@ Public Class StockMovesTests
         Assert.IsEmpty(Messages(Sub() print.BtnPreview.PerformClick()))
         Dim row As DataRow = ReportData(print.CRptV).Tables("DtSA").Rows.Cast(Of DataRow).Single
         Assert.AreEqual({"Produk Satu", "L01", 100D, "P001"}, {row("product"), row("location"), row("qty"), row("product1")})
+        ' Serials print per line as runs, whatever their shape: P001 A01-A02 and A04, P002 BX, B01 and BC1.
+        Exec("INSERT INTO trdsafa (branch, trno, product, colli, location, qty, price) VALUES ('01', 1, 'P002', 'PCS', 'L01', 3, 700)")
+        Exec("INSERT INTO trdserfa (branch, form_code, trno, product, colli, location, sn) VALUES ('01', 'WSA', '1', 'P001', 'PCS', 'L01', 'A01'), ('01', 'WSA', '1', 'P001', 'PCS', 'L01', 'A02'), ('01', 'WSA', '1', 'P001', 'PCS', 'L01', 'A04'), ('01', 'WSA', '1', 'P002', 'PCS', 'L01', 'BX'), ('01', 'WSA', '1', 'P002', 'PCS', 'L01', 'B01'), ('01', 'WSA', '1', 'P002', 'PCS', 'L01', 'BC1')")
+        Assert.IsEmpty(Messages(Sub() print.BtnPreview.PerformClick()))
+        Assert.AreEqual({"P001 SN : A01-2, A04", "P002 SN : BX, B01, BC1"}, ReportData(print.CRptV).Tables("DtSA").Rows.Cast(Of DataRow).Select(Function(r) r("product1").ToString & " " & r(11).ToString).OrderBy(Function(t) t).ToArray)
     End Sub
 
     ''' <summary>Goods out WKB.1 of P001 from an opening balance of 10: its Jenis Referensi is MMM,
