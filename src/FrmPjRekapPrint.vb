@@ -857,9 +857,9 @@ Public Class FrmPjRekapPrint
 
                     Dim strnotransi As String = strnotrans & "." & IIf(IsDBNull(myListReader.Item("trno")) = True, "", myListReader.Item("trno"))
                     valdate = myListReader.GetDateTime("trdate")
-                    qty = IIf(IsDBNull(myListReader.GetDecimal("qty")) = True, 0, myListReader.GetDecimal("qty"))
-                    discprice = IIf(IsDBNull(myListReader.GetDecimal("disc")) = True, 0, myListReader.GetDecimal("disc"))
-                    disctagihan = IIf(IsDBNull(myListReader.GetDecimal("bayar")) = True, 0, myListReader.GetDecimal("bayar"))
+                    qty = If(IsDBNull(myListReader.Item("qty")) = True, 0D, myListReader.GetDecimal("qty"))
+                    discprice = If(IsDBNull(myListReader.Item("disc")) = True, 0D, myListReader.GetDecimal("disc"))
+                    disctagihan = If(IsDBNull(myListReader.Item("bayar")) = True, 0D, myListReader.GetDecimal("bayar"))
                     Dim noInvoice As String = IIf(IsDBNull(myListReader.Item("no_faktur")) = True, "", myListReader.Item("no_faktur"))
                     Dim sipe As String = IIf(IsDBNull(myListReader.Item("type_sales")) = True, "", myListReader.Item("type_sales"))
                     Dim sales As String = IIf(IsDBNull(myListReader.Item("cd_sales")) = True, "", myListReader.Item("cd_sales"))
@@ -903,25 +903,25 @@ Public Class FrmPjRekapPrint
                         Select Case Stcus
                             Case "2"
                                 For Each sr As DataRow In DtSup.Select("kode='" & idCust & "'", "kode")
-                                    NamaCust = sr(0)
+                                    NamaCust = sr(1)
                                     Exit For
                                 Next
                             Case "3"
                                 For Each sr As DataRow In DtCust.Select("kode='" & idCust & "'", "kode")
-                                    NamaCust = sr(0)
+                                    NamaCust = sr(1)
                                     Exit For
                                 Next
                         End Select
 
                         Select Case sipe
                             Case "1"
-                                For Each sr As DataRow In DtBra1.Select("kode='" & sales & "'", "kode")
+                                For Each sr As DataRow In DtBra1.Select("nama='" & sales & "'", "kode")
                                     sales = sr(0)
                                     Exit For
                                 Next
                             Case "4"
                                 For Each sr As DataRow In DtSales.Select("kode='" & sales & "'", "kode")
-                                    sales = sr(0)
+                                    sales = sr(1)
                                     Exit For
                                 Next
                         End Select
@@ -981,9 +981,9 @@ Public Class FrmPjRekapPrint
                     Dim strnotransi As String = strnotrans & "." & IIf(IsDBNull(myListReader.Item("trno")) = True, "", myListReader.Item("trno"))
                     valdate = myListReader.GetDateTime("trdate")
                     Dim strprd As String = IIf(IsDBNull(myListReader.Item("product")) = True, "", myListReader.Item("product"))
-                    qty = IIf(IsDBNull(myListReader.GetDecimal("qty")) = True, 0, myListReader.GetDecimal("qty"))
-                    discprice = IIf(IsDBNull(myListReader.GetDecimal("disc")) = True, 0, myListReader.GetDecimal("disc"))
-                    disctagihan = IIf(IsDBNull(myListReader.GetDecimal("tagihan")) = True, 0, myListReader.GetDecimal("tagihan"))
+                    qty = If(IsDBNull(myListReader.Item("qty")) = True, 0D, myListReader.GetDecimal("qty"))
+                    discprice = If(IsDBNull(myListReader.Item("disc")) = True, 0D, myListReader.GetDecimal("disc"))
+                    disctagihan = If(IsDBNull(myListReader.Item("tagihan")) = True, 0D, myListReader.GetDecimal("tagihan"))
                     Dim noInvoice As String = IIf(IsDBNull(myListReader.Item("no_faktur")) = True, "", myListReader.Item("no_faktur"))
                     Dim sipe As String = IIf(IsDBNull(myListReader.Item("type_sales")) = True, "", myListReader.Item("type_sales"))
                     Dim sales As String = IIf(IsDBNull(myListReader.Item("cd_sales")) = True, "", myListReader.Item("cd_sales"))
@@ -1048,25 +1048,25 @@ Public Class FrmPjRekapPrint
                         Select Case Stcus
                             Case "2"
                                 For Each sr As DataRow In DtSup.Select("kode='" & idCust & "'", "kode")
-                                    NamaCust = sr(0)
+                                    NamaCust = sr(1)
                                     Exit For
                                 Next
                             Case "3"
                                 For Each sr As DataRow In DtCust.Select("kode='" & idCust & "'", "kode")
-                                    NamaCust = sr(0)
+                                    NamaCust = sr(1)
                                     Exit For
                                 Next
                         End Select
 
                         Select Case sipe
                             Case "1"
-                                For Each sr As DataRow In DtBra1.Select("kode='" & sales & "'", "kode")
+                                For Each sr As DataRow In DtBra1.Select("nama='" & sales & "'", "kode")
                                     sales = sr(0)
                                     Exit For
                                 Next
                             Case "4"
                                 For Each sr As DataRow In DtSales.Select("kode='" & sales & "'", "kode")
-                                    sales = sr(0)
+                                    sales = sr(1)
                                     Exit For
                                 Next
                         End Select
@@ -1084,7 +1084,7 @@ Public Class FrmPjRekapPrint
                         newcstrowPR(8) = sales
                         newcstrowPR(9) = NamaCust
                         For Each sr As DataRow In DtSetItem.Rows
-                            If c1 > 9 Then
+                            If c1 > 9 And Ketsort.Trim = sr(0).ToString.Trim Then
                                 newcstrowPR(3) = Ketsort + "(1)"
                                 Exit For
                             Else
@@ -1106,7 +1106,7 @@ Public Class FrmPjRekapPrint
                         Next
                         DSLapPenjualan1.Tables("DtRekapJual").Rows.Add(newcstrowPR)
 
-                        If c1 > 9 Then
+                        If c1 > 9 And newcstrowPR(3).ToString <> Ketsort Then
                             c1 = 0
                             newcstrowPR = DSLapPenjualan1.Tables("DtRekapJual").NewRow()
                             newcstrowPR(0) = strcompany
