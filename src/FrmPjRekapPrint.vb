@@ -694,7 +694,7 @@ Public Class FrmPjRekapPrint
                         ' qty to the next column and the amount to the one after. This relies on
                         ' the slot layout written below: product at 10+3k, qty at 11+3k, amount at
                         ' 12+3k.
-                        For Each srx As DataRow In DSLapPenjualan1.Tables("DtRekapJual").Select("noinv='" & strnotransi.Trim & "' and nofaktur='" & invoice2.Trim & "'", "noinv,nofaktur")
+                        For Each srx As DataRow In DSLapPenjualan1.Tables("DtRekapJual").Select("noinv='" & strnotransi.Trim & "' and nofaktur='" & invoice2.Trim.Replace("'", "''") & "'", "noinv,nofaktur")
                             For zy As Int32 = 9 To DSLapPenjualan1.Tables("DtRekapJual").Columns.Count - 1
                                 If srx(zy).ToString.Trim = strprd Then
                                     srx(zy + 1) = srx(zy + 1) + qty
@@ -893,7 +893,7 @@ Public Class FrmPjRekapPrint
                     ' Service lines go into a single row per invoice and faktur, with group "SEV".
                     ' Later lines add their amount to column 12 and their qty to column 15. Column
                     ' 10 holds the fixed label "Rp" and column 13 holds "Pulsa".
-                    For Each sr As DataRow In DSLapPenjualan1.Tables("DtRekapJual").Select("noinv='" & strnotransi.Trim & "' and nofaktur='" & invoice2.Trim & "' and group='" & Ketsort & "'", "noinv,nofaktur,group")
+                    For Each sr As DataRow In DSLapPenjualan1.Tables("DtRekapJual").Select("noinv='" & strnotransi.Trim & "' and nofaktur='" & invoice2.Trim.Replace("'", "''") & "' and group='" & Ketsort & "'", "noinv,nofaktur,group")
                         fillcek = True
                         sr(12) = sr(12) + tagihan
                         sr(15) = sr(15) + qty
@@ -1028,7 +1028,7 @@ Public Class FrmPjRekapPrint
                         End If
                     End If
                     If haveFill = False Then
-                        For Each srx As DataRow In DSLapPenjualan1.Tables("DtRekapJual").Select("noinv='" & strnotransi.Trim & "' and nofaktur='" & invoice2.Trim & "'", "noinv,nofaktur")
+                        For Each srx As DataRow In DSLapPenjualan1.Tables("DtRekapJual").Select("noinv='" & strnotransi.Trim & "' and nofaktur='" & invoice2.Trim.Replace("'", "''") & "'", "noinv,nofaktur")
 
                             For zy As Int32 = 9 To DSLapPenjualan1.Tables("DtRekapJual").Columns.Count - 1
                                 If srx(zy).ToString.Trim = strprd Then
