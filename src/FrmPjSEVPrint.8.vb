@@ -193,11 +193,11 @@ Partial Public Class FrmPjSEVPrint
                 toMsisdn = IIf(IsDBNull(RdPrn("to_MSISDN")) = True, "", RdPrn("to_MSISDN"))
                 custname = IIf(IsDBNull(RdPrn("name")) = True, "", RdPrn("name"))
                 product = IIf(IsDBNull(RdPrn("product")) = True, "", RdPrn("product"))
-                qty = IIf(IsDBNull(RdPrn.GetDecimal("qty")) = True, 0, RdPrn.GetDecimal("qty"))
-                disc = IIf(IsDBNull(RdPrn.GetDecimal("disc")) = True, 0, RdPrn.GetDecimal("disc"))
+                qty = IIf(IsDBNull(RdPrn("qty")) = True, 0, RdPrn("qty"))
+                disc = IIf(IsDBNull(RdPrn("disc")) = True, 0, RdPrn("disc"))
                 faktur = IIf(IsDBNull(RdPrn("no_faktur")) = True, "", RdPrn("no_faktur"))
-                disca = IIf(IsDBNull(RdPrn.GetDecimal("disca")) = True, 0, RdPrn.GetDecimal("disca"))
-                price = IIf(IsDBNull(RdPrn.GetDecimal("price")) = True, 0, RdPrn.GetDecimal("price"))
+                disca = IIf(IsDBNull(RdPrn("disca")) = True, 0, RdPrn("disca"))
+                price = IIf(IsDBNull(RdPrn("price")) = True, 0, RdPrn("price"))
 
                 ' Example: qty 10, price 5000 and line discount disca 2000 give a total of 48000.
                 total = (qty * price) - disca
@@ -232,7 +232,7 @@ Partial Public Class FrmPjSEVPrint
                     Dim arrClaim2() As DataRow
                     ' Only the first matching row is used. It accumulates qty and disca, and its
                     ' price and other fields stay as they were when it was first added.
-                    arrClaim2 = DS.Tables("DtSevUnit").Select("noinv='" + trno.Trim + "' AND nofaktur='" + nosc2.Trim + "' AND group='" + fromto.Trim.Replace("'", "''") + "' AND produk='" + product + "'", "group,nofaktur,noinv,produk")
+                    arrClaim2 = DS.Tables("DtSevUnit").Select("noinv='" + trno.Trim.Replace("'", "''") + "' AND nofaktur='" + nosc2.Trim.Replace("'", "''") + "' AND group='" + fromto.Trim.Replace("'", "''") + "' AND produk='" + product.Replace("'", "''") + "'", "group,nofaktur,noinv,produk")
                     For Each DRow In arrClaim2
                         Posting = True
                         DRow.Item(10) += qty
