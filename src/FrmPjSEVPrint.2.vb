@@ -64,6 +64,8 @@ Partial Public Class FrmPjSEVPrint
             CBRSC.Checked = False
             CBRSE.Checked = False
             CBSDC1.Checked = False
+            CBSDE1.Checked = False
+            CBTLD.Checked = False
             ' CBEU is the only option shown for this report type, so it is checked here and not
             ' left to the user.
             CBEU.Checked = True
