@@ -270,9 +270,48 @@ Public Class G5JobsTests
             Assert.AreEqual({"INV.95005"}, rows.Select(Function(r) r(0).ToString).ToArray)
             Assert.AreEqual({"0815", "0816", "T5 Sales"}, {rows(0)(3), rows(0)(4), rows(0)(14)})
             Assert.AreEqual({5000D, 4900D}, {CDec(rows(0)(7)), CDec(rows(0)(9))})
+            ' Ticking both SDc and SDe keeps the SDc top-up.
+            dt = Preview("LapPjlPenjualanSEV", "DTSEV", msgs, Sub(frm)
+                                                               CType(frm, FrmPjSEVPrint).CBSDC.Checked = True
+                                                               CType(frm, FrmPjSEVPrint).CBSDE.Checked = True
+                                                           End Sub)
+            Assert.AreEqual({"INV.95005"}, dt.Rows.Cast(Of DataRow).Where(Function(r) r(15).ToString = "T5 Customer").Select(Function(r) r(0).ToString).ToArray)
         Finally
             Exec("delete from trdinvfb where branch='01' and trno in (95005,95006)")
             Exec("delete from trhinvfa where branch='01' and trno in (95005,95006)")
+            Exec("delete from master_customer where branch='01' and code='T5C'")
+            Exec("delete from master_sales where branch='01' and code='T5S'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub SalesRecapListsTheVouchersOfTheChosenTypeWithTheCustomerAndSalesNames()
+        AddSales()
+        Exec("insert into master_customer (`branch`,`code`,`name`) values ('01','T5C','T5 Customer')")
+        Exec("insert into master_product_category (`code`,`name`) values (9501,'Voucher')")
+        Exec("insert into master_product_tipe (`code`,`name`) values (9501,'T5 Tipe')")
+        Exec("insert into master_product (`product`,`desc`,`category`,`tipe`) values ('T5V','T5 Voucher','9501','9501')")
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type_sales`,`cd_sales`,`type_cust`,`cd_cust`) values ('01',95007,@p0,'4','T5S','3','T5C')", Today)
+        Exec("insert into trdinvfc (`branch`,`trno`,`product`,`qty`,`tagihan`) values ('01',95007,'T5V',2,22000)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapPjlRekap", "DtRekapJual", msgs, Sub(frm)
+                                                                                  Dim f As FrmPjRekapPrint = frm
+                                                                                  f.DTPTgl1.Value = Today
+                                                                                  f.DTPTgl2.Value = Today
+                                                                                  f.CBoProd.Text = "Voucher T5 Tipe"
+                                                                              End Sub)
+            Assert.IsEmpty(msgs)
+            Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) r(4).ToString.EndsWith(".95007"))
+            Assert.AreEqual({"T5 Tipe", "T5 Sales", "T5 Customer", "T5V"}, {row(3), row(8), row(9), row(10)})
+            ' The bill without its 10% tax.
+            Assert.AreEqual({2D, 20000D}, {CDec(row(11)), Math.Round(CDec(row(12)))})
+        Finally
+            Exec("delete from trdinvfc where branch='01' and trno=95007")
+            Exec("delete from trhinvfa where branch='01' and trno=95007")
+            Exec("delete from master_product where product='T5V'")
+            Exec("delete from master_product_tipe where code=9501")
+            Exec("delete from master_product_category where code=9501")
             Exec("delete from master_customer where branch='01' and code='T5C'")
             Exec("delete from master_sales where branch='01' and code='T5S'")
         End Try
