@@ -108,6 +108,36 @@ Public Class G5JobsTests
     End Sub
 
     <Test>
+    Public Sub SalesRecapOfASalespersonListsASupplierInvoicePaidInThePeriod()
+        AddSales()
+        Exec("insert into master_supplier (`branch`,`code`,`name`) values ('01','T5P','T5 Supplier')")
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type`,`type_cust`,`cd_cust`,`cd_sales`,`tagihan`) values ('01',95005,@p0,'004','2','T5P','T5S',50000)", Today.AddDays(-1))
+        Exec("insert into trdinvfa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95005,'I10',5,10000)")
+        Exec("insert into trharfa (`branch`,`trno`,`trdate`,`cd_sales`,`penerimaan`) values ('01',95005,@p0,'T5S',30000)", Today)
+        Exec("insert into trdarfa (`branch`,`trno`,`inv_cons`,`inv_no`,`type_cust`,`cd_cust`,`pembayaran`,`cash`) values ('01',95005,'INV',95005,'2','T5P',30000,30000)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapPjlRekapSales", "DtRekapTerimaUang", msgs, Sub(frm)
+                                                                                          CType(frm, FrmPjSalesRekap).DTPTgl1.Value = Today
+                                                                                          CType(frm, FrmPjSalesRekap).DTPTgl2.Value = Today
+                                                                                          CType(frm, FrmPjSalesRekap).CboSales.Text = "T5 Sales"
+                                                                                      End Sub)
+            Assert.IsEmpty(msgs)
+            ' Yesterday's invoice shows on the day it was paid, as a collection of the payment.
+            Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) r("no_inv").ToString = "INV.95005")
+            Assert.AreEqual(Today, CDate(row("tgl")))
+            Assert.AreEqual(30000D, CDec(row("Lunas1_ar_tunai")))
+        Finally
+            Exec("delete from trdarfa where branch='01' and trno=95005")
+            Exec("delete from trharfa where branch='01' and trno=95005")
+            Exec("delete from trdinvfa where branch='01' and trno=95005")
+            Exec("delete from trhinvfa where branch='01' and trno=95005")
+            Exec("delete from master_supplier where branch='01' and code='T5P'")
+            Exec("delete from master_sales where branch='01' and code='T5S'")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub IsatOutletReportListsTheActiveOutletsOfTheCluster()
         Exec("insert into master_customer (`branch`,`code`,`name`,`wilayah`,`category`,`status`,`addr`,`city`,`zip`,`phone`,`owner_name`,`Operator_Id`,`isat_server`) values ('01','T5D','T5 Outlet','T5W',2,1,'Jl T5','Kota','123','456','T5 Owner','OP5','1')")
         Exec("insert into master_customer_sev (`branch`,`cd_cust`,`msisdn2`,`jenis`) values ('01','T5D','0815','2')")
