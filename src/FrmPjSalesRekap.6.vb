@@ -727,9 +727,9 @@ Partial Public Class FrmPjSalesRekap
                     Try
                         trddate = CDate(dataRow2.Item(1))
                         ' yyyyMMdd strings sort in date order, so this string comparison means the
-                        ' row date is later than the invoice date. Only then is the receipt taken
-                        ' off byr_ar.
-                        If trddate.ToString("yyyyMMdd") > wadah.ToString("yyyyMMdd") Then
+                        ' receipt date is later than the invoice date. Only then is the receipt
+                        ' taken off byr_ar.
+                        If trdate.ToString("yyyyMMdd") > wadah.ToString("yyyyMMdd") Then
                             dataRow2.Item("byr_ar") -= tunai + e_bank
                         End If
                     Catch ex As Exception
