@@ -30,7 +30,8 @@ Partial Public Class FrmPjTunaiPrint
 
         Dim x As Integer
         ' Only the first row whose column 0 equals the combo text is used, and its column 2
-        ' supplies the team code. When nothing matches, strTeam is not changed here.
+        ' supplies the team code. When nothing matches, strTeam stays empty.
+        strTeam = ""
         For x = 0 To DtTeam.Rows.Count - 1
             If CboTeam.Text = DtTeam.Rows(x).Item(0) Then
                 strTeam = DtTeam.Rows(x).Item(2)
@@ -40,7 +41,8 @@ Partial Public Class FrmPjTunaiPrint
 
         Dim n As Integer
         ' Only the first row whose column 0 equals the combo text is used, and its column 1
-        ' supplies the salesperson code. When nothing matches, strSls is not changed here.
+        ' supplies the salesperson code. When nothing matches, strSls stays empty.
+        strSls = ""
         For n = 0 To DtSales.Rows.Count - 1
             If CboSales.Text = DtSales.Rows(n).Item(0) Then
                 strSls = DtSales.Rows(n).Item(1)
@@ -198,12 +200,13 @@ Partial Public Class FrmPjTunaiPrint
 
 
             Catch myerror As Exception
-                ' After an error the message is shown and the report is still built from whatever
-                ' rows were loaded, which may be none.
+                ' After an error the message is shown and no report is built.
                 MessageBox.Show("Error code " & myerror.Message)
+                myConn.Close()
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
-            ' The connection is closed after the Try, so it is closed whether the query succeeded
-            ' or failed.
+            ' The connection is closed after the Try; after an error the Catch closes it and returns.
             myConn.Close()
 
             Dim MyRpt As New RPTPjTunaiARTmGl
@@ -409,9 +412,11 @@ Partial Public Class FrmPjTunaiPrint
                 End While
                 sReader2.Close()
             Catch myerror As Exception
-                ' As in the summary branch, the report is still built after an error, from any
-                ' rows read so far.
+                ' As in the summary branch, no report is built after an error.
                 MessageBox.Show("Error code " & myerror.Message)
+                myConn.Close()
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
             myConn.Close()
 
