@@ -448,6 +448,9 @@ Partial Public Class FrmPjTunaiPrint
                 dr2.Close()
             Catch myerror As Exception
                 MessageBox.Show("Error code " & myerror.Message)
+                b.Close()
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
             b.Close()
 
