@@ -28,12 +28,14 @@ Partial Public Class FrmPjTunaiPrint
         Sqlout = DTpTglB.Value.ToString("yyyy-MM-dd")
         ' Matches the selected team by its display text in column 0 and keeps the code from column
         ' 2. That code is what @team is compared with against b.team.
+        strTeam = ""
         For n = 0 To DtTeam.Rows.Count - 1
             If CboTeam.Text = DtTeam.Rows(n)(0) Then
                 strTeam = DtTeam.Rows(n)(2)
                 Exit For
             End If
         Next
+        strSls = ""
         For m = 0 To DtSales.Rows.Count - 1
             If CboSales.Text = DtSales.Rows(m)(0) Then
                 strSls = DtSales.Rows(m)(1)
