@@ -23,8 +23,8 @@ Partial Public Class FrmPjTunaiPrint
         tglA = DTpTglA.Value.ToString("yyyy-MM-dd")
         tglB = DTpTglB.Value.ToString("yyyy-MM-dd")
         ' Maps the team name shown in CboTeam (column 0) to its code (column 2) for @team. With no
-        ' match, strTeam keeps whatever it held before this call, so @team can carry an earlier
-        ' selection.
+        ' match, strTeam stays empty.
+        strTeam = ""
         For a As Integer = 0 To DtTeam.Rows.Count - 1 Step 1
             If CboTeam.Text = DtTeam.Rows(a).Item(0) Then
                 strTeam = DtTeam.Rows(a).Item(2)
@@ -34,7 +34,8 @@ Partial Public Class FrmPjTunaiPrint
         Next
 
         ' Same lookup for the salesperson: column 0 is matched and column 1 is stored in strSls.
-        ' No match leaves strSls unchanged.
+        ' No match leaves strSls empty.
+        strSls = ""
         For a As Integer = 0 To DtSales.Rows.Count - 1 Step 1
             If CboSales.Text = DtSales.Rows(a).Item(0) Then
                 strSls = DtSales.Rows(a).Item(1)
