@@ -23,7 +23,8 @@ Partial Public Class FrmPjTunaiPrint
         kdb = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         Dim SrcLap As DSLapPenjualan = New DSLapPenjualan()
         ' The displayed team text is matched against column 0, and column 2 of that row becomes
-        ' strTeam. If no row matches, strTeam keeps whatever value it already held.
+        ' strTeam. If no row matches, strTeam stays empty.
+        strTeam = ""
         For x = 0 To DtTeam.Rows.Count - 1
             If CboTeam.Text = DtTeam.Rows(x).Item(0) Then
                 strTeam = DtTeam.Rows(x).Item(2)
@@ -31,7 +32,8 @@ Partial Public Class FrmPjTunaiPrint
             End If
         Next
         ' The displayed sales text is matched against column 0, and column 1 of that row is stored
-        ' in strSls. If no row matches, strSls keeps its earlier value.
+        ' in strSls. If no row matches, strSls stays empty.
+        strSls = ""
         For Y = 0 To DtSales.Rows.Count - 1
             If CboSales.Text = DtSales.Rows(Y).Item(0) Then
                 strSls = DtSales.Rows(Y).Item(1)
