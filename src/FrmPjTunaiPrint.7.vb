@@ -25,8 +25,9 @@ Partial Public Class FrmPjTunaiPrint
         tglA = DTpTglA.Value.ToString("yyyy-MM-dd")
         tglB = DTpTglB.Value.ToString("yyyy-MM-dd")
         ' Finds the team by its display text in column 0 and keeps the code from column 2. The
-        ' first match wins. With no match, strTeam keeps whatever value it held before this call.
+        ' first match wins. With no match, strTeam stays empty.
         ' None of the queries below filter by team.
+        strTeam = ""
         For x = 0 To DtTeam.Rows.Count - 1
             If CboTeam.Text = DtTeam.Rows(x).Item(0) Then
                 strTeam = DtTeam.Rows(x).Item(2)
@@ -34,7 +35,8 @@ Partial Public Class FrmPjTunaiPrint
             End If
         Next
         ' Same lookup for the salesperson: column 0 is matched and column 1 becomes @sales. With
-        ' no match, strSls is left unchanged from an earlier run.
+        ' no match, strSls stays empty.
+        strSls = ""
         For a = 0 To DtSales.Rows.Count - 1
             If CboSales.Text = DtSales.Rows(a).Item(0) Then
                 strSls = DtSales.Rows(a).Item(1)
