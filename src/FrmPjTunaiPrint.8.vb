@@ -30,7 +30,8 @@ Partial Public Class FrmPjTunaiPrint
         td1 = DTpTglA.Value.ToString("yyyy-MM-dd")
         td2 = DTpTglB.Value.ToString("yyyy-MM-dd")
         ' Maps the chosen team text (column 0) to its code (column 2). When nothing matches,
-        ' strTeam keeps whatever value it held before.
+        ' strTeam stays empty.
+        strTeam = ""
         For i = 0 To DtTeam.Rows.Count - 1
             If CboTeam.Text = DtTeam.Rows(i).Item(0) Then
                 strTeam = DtTeam.Rows(i).Item(2)
@@ -38,8 +39,9 @@ Partial Public Class FrmPjTunaiPrint
             End If
         Next
         ' Maps the chosen salesperson name (column 0) to its code (column 1). When the combo is
-        ' blank or nothing matches, strSls keeps its earlier value, though the blank case never
+        ' blank or nothing matches, strSls stays empty, though the blank case never
         ' uses @sls.
+        strSls = ""
         For imteam = 0 To DtSales.Rows.Count - 1
             If CboSales.Text = DtSales.Rows(imteam).Item(0) Then
                 strSls = DtSales.Rows(imteam).Item(1)
