@@ -29,7 +29,8 @@ Partial Public Class FrmPjTunaiPrint
         Dscmd = F_con(Strsvr, strusr, strpass, StrdbMain)
         DS = New DSLapPenjualan
         ' Maps the team text shown in CboTeam to DtTeam column 2. If nothing matches, strTeam
-        ' keeps its earlier value.
+        ' stays empty.
+        strTeam = ""
         For i = 0 To DtTeam.Rows.Count - 1
             If CboTeam.Text = DtTeam.Rows(i)(0) Then
                 strTeam = DtTeam.Rows(i)(2)
@@ -37,7 +38,8 @@ Partial Public Class FrmPjTunaiPrint
             End If
         Next
         ' The text chosen in CboSales is matched against DtSales column 0, and column 1 becomes
-        ' strSls, which is bound to @sales. If nothing matches, strSls is left as it was.
+        ' strSls, which is bound to @sales. If nothing matches, strSls stays empty.
+        strSls = ""
         For a = 0 To DtSales.Rows.Count - 1
             If CboSales.Text = DtSales.Rows(a)(0) Then
                 strSls = DtSales.Rows(a)(1)
