@@ -23,7 +23,8 @@ Partial Public Class FrmPjTunaiPrint
         PerkTgl1 = DTpTglA.Value.ToString("yyyy-MM-dd")
         PerkTgl2 = DTpTglB.Value.ToString("yyyy-MM-dd")
         ' The first row whose column 0 equals the combo text supplies the team code from column 2.
-        ' When no row matches, strTeam keeps the value it already held.
+        ' When no row matches, strTeam stays empty.
+        strTeam = ""
         For i = 0 To DtTeam.Rows.Count - 1
             If CboTeam.Text = DtTeam.Rows(i).Item(0) Then
                 strTeam = DtTeam.Rows(i).Item(2)
@@ -32,6 +33,7 @@ Partial Public Class FrmPjTunaiPrint
         Next
         ' Same lookup for the salesperson: column 0 is matched against the combo text and column 1
         ' supplies the code.
+        strSls = ""
         For j = 0 To DtSales.Rows.Count - 1
             If CboSales.Text = DtSales.Rows(j).Item(0) Then
                 strSls = DtSales.Rows(j).Item(1)
