@@ -81,6 +81,26 @@ Public Class G5JobsTests
     End Sub
 
     <Test>
+    Public Sub CashSalesReportOfATypedSalespersonListedNowhereShowsNoEarlierSalesperson()
+        WithInvoices(Sub()
+                         Dim texts As List(Of String) = Nothing
+                         Dim frm As FrmPjTunaiPrint = CType(OpenScreens("LapPjlPenjualanTunaiAR", texts).Single, FrmPjTunaiPrint)
+                         Try
+                             FromToday(frm)
+                             For Each pick In {New With {.name = "T5 Sales", .count = 1}, New With {.name = "T5 Nobody", .count = 0}}
+                                 frm.CboSales.Text = pick.name
+                                 Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+                                 Dim viewer As CrystalReportViewer = frm.Controls.Find("CRptV", True).Single
+                                 Dim dt As DataTable = viewer.Controls.OfType(Of TabControl).Single.TabPages.Cast(Of TabPage).Where(Function(p) p.Text = "DTPenjualan").Select(Function(p) CType(p.Controls.OfType(Of DataGridView).Single.DataSource, DataTable)).Single
+                                 Assert.AreEqual(pick.count, dt.Rows.Cast(Of DataRow).Count(Function(r) r(5).ToString.EndsWith(".95001")), pick.name)
+                             Next
+                         Finally
+                             frm.Close()
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Test>
     Public Sub ReceiptReportListsThePaymentsOfThePeriodLessThoseBefore()
         AddSales()
         Exec("insert into master_customer (`branch`,`code`,`name`) values ('01','T5C','T5 Customer')")
