@@ -41,6 +41,13 @@ Partial Public Class FrmPjSalesRekap
             End If
             StrBra = CboBra.ActiveRow.Cells(1).Text
         End If
+        ' A salesperson typed but not picked from the list has no code to filter by.
+        If CboSales.Text.Trim <> "" And CboSales.ActiveRow Is Nothing Then
+            ErrProv.SetError(CboSales, "Kode Sales tidak ketemu, tolong cek lagi")
+            CboSales.Focus()
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         StrQFilter = ""
         Conn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
