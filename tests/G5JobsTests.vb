@@ -158,6 +158,19 @@ Public Class G5JobsTests
     End Sub
 
     <Test>
+    Public Sub SalesRecapAsksForTheSalespersonWhenTheTypedNameMatchesNone()
+        Dim frm As FrmPjSalesRekap = OpenScreen(Of FrmPjSalesRekap)("LapPjlRekapSales")
+        Try
+            frm.CboSales.Text = "T5 Nobody"
+            Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+            Assert.AreEqual("Kode Sales tidak ketemu, tolong cek lagi", frm.ErrProv.GetError(frm.CboSales))
+            Assert.AreEqual(Cursors.Default, frm.Cursor)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Test>
     Public Sub IsatOutletReportListsTheActiveOutletsOfTheCluster()
         Exec("insert into master_customer (`branch`,`code`,`name`,`wilayah`,`category`,`status`,`addr`,`city`,`zip`,`phone`,`owner_name`,`Operator_Id`,`isat_server`) values ('01','T5D','T5 Outlet','T5W',2,1,'Jl T5','Kota','123','456','T5 Owner','OP5','1')")
         Exec("insert into master_customer_sev (`branch`,`cd_cust`,`msisdn2`,`jenis`) values ('01','T5D','0815','2')")
