@@ -37,8 +37,9 @@ Partial Public Class FrmPjCabangPrint
         End If
 
         ' Maps the combo text in column 0 of DtSup to the code in column 1 that is sent as @sup.
-        ' The first match wins. With no match, StrSup keeps whatever value it held before this
-        ' call. A blank combo chooses a query that does not use it.
+        ' The first match wins. With no match, StrSup stays empty. A blank combo chooses a
+        ' query that does not use it.
+        StrSup = ""
         For Jk As Integer = 0 To DtSup.Rows.Count - 1
             If CboPlg.Text = DtSup.Rows(Jk).Item(0) Then
                 StrSup = DtSup.Rows(Jk).Item(1)
@@ -307,9 +308,9 @@ Partial Public Class FrmPjCabangPrint
                 ' Same four filter combinations as the summary, but here master_branch is alias b
                 ' and master_supplier is d, the reverse of the summary query.
                 If (TBoxInvA.Text.Trim = "" Or TBoxInvB.Text.Trim = "") And CboPlg.Text.Trim = "" Then
-                    ' Both boxes read line items from trdinvfa, trdinvfb and trdinvfC together.
+                    ' Both boxes read line items from trdinvfa, trdinvfb and trdinvfc together.
                     ' Every SELECT in the UNION must keep the same column count and order.
-                    ' trdinvfb and trdinvfC have no colli or location, so empty strings fill those
+                    ' trdinvfb and trdinvfc have no colli or location, so empty strings fill those
                     ' places, and trdinvfb supplies to_MSISDN and Bayar as product and price.
                     ' UNION ALL keeps rows that are equal in every selected column.
                     If ChkFisik.Checked = True And ChkSev.Checked = True Then
@@ -331,12 +332,12 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                         " (a.`trdate` BETWEEN @tga AND @tgb)"
                     Else
                         ' Exactly one box is checked here. ChkFisik reads trdinvfa alone, and
-                        ' ChkSev reads trdinvfb and trdinvfC.
+                        ' ChkSev reads trdinvfb and trdinvfc.
                         If ChkFisik.Checked = True Then
                             StrSql4 = "select  a.`branch`,a.`trno`,a.`trdate`,a.`cd_cust`,a.`cd_sales`,a.`disca` as `hdisca`,a.`tagihan`,a.`penerimaan`,"
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
@@ -360,7 +361,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                             StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                             " (a.`trdate` BETWEEN @tga AND @tgb)"
                         End If
@@ -385,7 +386,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                         " (a.`trdate` BETWEEN @tga AND @tgb)"
                     Else
@@ -410,7 +411,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                             StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                             " (a.`trdate` BETWEEN @tga AND @tgb)"
                         End If
@@ -437,7 +438,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
                         " (a.`trdate` BETWEEN @tga AND @tgb)"
                     Else
@@ -462,7 +463,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                             StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
                             " (a.`trdate` BETWEEN @tga AND @tgb)"
                         End If
@@ -491,7 +492,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                         " (a.`trno` BETWEEN @inva AND @invb) AND" & _
                         " (a.`trdate` BETWEEN @tga AND @tgb)"
@@ -519,7 +520,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                             StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND" & _
                             " (a.`trno` BETWEEN @inva AND @invb) AND" & _
                             " (a.`trdate` BETWEEN @tga AND @tgb)"
@@ -547,7 +548,7 @@ Partial Public Class FrmPjCabangPrint
                         StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                         StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                         StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                        StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                         StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
                        " (a.`trno` BETWEEN @inva AND @invb) AND" & _
                        " (a.`trdate` BETWEEN @tga AND @tgb)"
@@ -575,7 +576,7 @@ Partial Public Class FrmPjCabangPrint
                             StrSql4 = StrSql4 & "b.`code`,b.`name`,"
                             StrSql4 = StrSql4 & "c.product, '' AS colli,'' AS location,c.`qty`,c.price,c.`disc`,c.`disca`,c.`tagihan` as tagihanItem, "
                             StrSql4 = StrSql4 & "d.`code`,d.`name` as `NmPlg` "
-                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfC c, master_supplier d"
+                            StrSql4 = StrSql4 & "from trhinvfa a, master_branch b, trdinvfc c, master_supplier d"
                             StrSql4 = StrSql4 & " where a.`branch`=b.`branch` and a.`branch`=c.`branch` and a.`branch`=d.`branch` and a.`branch`= @branch AND a.`type_cust` = '2' AND a.`trno` = c.`trno` AND b.`code` = @branch AND a.`cd_cust` = d.`code` AND a.`cd_cust`= @sup AND" & _
                            " (a.`trno` BETWEEN @inva AND @invb) AND" & _
                            " (a.`trdate` BETWEEN @tga AND @tgb)"
@@ -723,6 +724,7 @@ Partial Public Class FrmPjCabangPrint
 
         Else
             MsgBox("Pilih Menu Laporan Global Atau Detail")
+            Cursor = Cursors.Default
         End If
     End Sub
 End Class

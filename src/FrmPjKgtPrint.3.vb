@@ -344,6 +344,7 @@ Partial Public Class FrmPjKgtPrint
                     ' A valid start number is copied to the end box, so the default range is that
                     ' single invoice.
                     TBoxInvB.Text = TBoxInvA.Text
+                    ErrProv.SetError(TBoxInvA, "")
                 End If
 
             End If
@@ -409,6 +410,8 @@ Partial Public Class FrmPjKgtPrint
                     TBoxInvB.Text = ""
                     TBoxInvB.Focus()
                     Exit Sub
+                Else
+                    ErrProv.SetError(TBoxInvB, "")
                 End If
             End If
             BtnPreview.Focus()

@@ -81,6 +81,26 @@ Public Class G5JobsTests
     End Sub
 
     <Test>
+    Public Sub CashSalesReportOfATypedSalespersonListedNowhereShowsNoEarlierSalesperson()
+        WithInvoices(Sub()
+                         Dim texts As List(Of String) = Nothing
+                         Dim frm As FrmPjTunaiPrint = CType(OpenScreens("LapPjlPenjualanTunaiAR", texts).Single, FrmPjTunaiPrint)
+                         Try
+                             FromToday(frm)
+                             For Each pick In {New With {.name = "T5 Sales", .count = 1}, New With {.name = "T5 Nobody", .count = 0}}
+                                 frm.CboSales.Text = pick.name
+                                 Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+                                 Dim viewer As CrystalReportViewer = frm.Controls.Find("CRptV", True).Single
+                                 Dim dt As DataTable = viewer.Controls.OfType(Of TabControl).Single.TabPages.Cast(Of TabPage).Where(Function(p) p.Text = "DTPenjualan").Select(Function(p) CType(p.Controls.OfType(Of DataGridView).Single.DataSource, DataTable)).Single
+                                 Assert.AreEqual(pick.count, dt.Rows.Cast(Of DataRow).Count(Function(r) r(5).ToString.EndsWith(".95001")), pick.name)
+                             Next
+                         Finally
+                             frm.Close()
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Test>
     Public Sub ReceiptReportListsThePaymentsOfThePeriodLessThoseBefore()
         AddSales()
         Exec("insert into master_customer (`branch`,`code`,`name`) values ('01','T5C','T5 Customer')")
@@ -104,6 +124,49 @@ Public Class G5JobsTests
             Exec("delete from trhinvfa where branch='01' and trno=95002")
             Exec("delete from master_customer where branch='01' and code='T5C'")
             Exec("delete from master_sales where branch='01' and code='T5S'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub SalesRecapOfASalespersonListsASupplierInvoicePaidInThePeriod()
+        AddSales()
+        Exec("insert into master_supplier (`branch`,`code`,`name`) values ('01','T5P','T5 Supplier')")
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type`,`type_cust`,`cd_cust`,`cd_sales`,`tagihan`) values ('01',95005,@p0,'004','2','T5P','T5S',50000)", Today.AddDays(-1))
+        Exec("insert into trdinvfa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95005,'I10',5,10000)")
+        Exec("insert into trharfa (`branch`,`trno`,`trdate`,`cd_sales`,`penerimaan`) values ('01',95005,@p0,'T5S',30000)", Today)
+        Exec("insert into trdarfa (`branch`,`trno`,`inv_cons`,`inv_no`,`type_cust`,`cd_cust`,`pembayaran`,`cash`) values ('01',95005,'INV',95005,'2','T5P',30000,30000)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapPjlRekapSales", "DtRekapTerimaUang", msgs, Sub(frm)
+                                                                                          CType(frm, FrmPjSalesRekap).DTPTgl1.Value = Today
+                                                                                          CType(frm, FrmPjSalesRekap).DTPTgl2.Value = Today
+                                                                                          CType(frm, FrmPjSalesRekap).CboSales.Text = "T5 Sales"
+                                                                                      End Sub)
+            Assert.IsEmpty(msgs)
+            ' Yesterday's invoice shows on the day it was paid, as a collection of the payment.
+            Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) r("no_inv").ToString = "INV.95005")
+            Assert.AreEqual(Today, CDate(row("tgl")))
+            Assert.AreEqual(30000D, CDec(row("Lunas1_ar_tunai")))
+        Finally
+            Exec("delete from trdarfa where branch='01' and trno=95005")
+            Exec("delete from trharfa where branch='01' and trno=95005")
+            Exec("delete from trdinvfa where branch='01' and trno=95005")
+            Exec("delete from trhinvfa where branch='01' and trno=95005")
+            Exec("delete from master_supplier where branch='01' and code='T5P'")
+            Exec("delete from master_sales where branch='01' and code='T5S'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub SalesRecapAsksForTheSalespersonWhenTheTypedNameMatchesNone()
+        Dim frm As FrmPjSalesRekap = OpenScreen(Of FrmPjSalesRekap)("LapPjlRekapSales")
+        Try
+            frm.CboSales.Text = "T5 Nobody"
+            Assert.IsEmpty(Messages(Sub() frm.BtnPreview.PerformClick()))
+            Assert.AreEqual("Kode Sales tidak ketemu, tolong cek lagi", frm.ErrProv.GetError(frm.CboSales))
+            Assert.AreEqual(Cursors.Default, frm.Cursor)
+        Finally
+            frm.Close()
         End Try
     End Sub
 
@@ -270,9 +333,48 @@ Public Class G5JobsTests
             Assert.AreEqual({"INV.95005"}, rows.Select(Function(r) r(0).ToString).ToArray)
             Assert.AreEqual({"0815", "0816", "T5 Sales"}, {rows(0)(3), rows(0)(4), rows(0)(14)})
             Assert.AreEqual({5000D, 4900D}, {CDec(rows(0)(7)), CDec(rows(0)(9))})
+            ' Ticking both SDc and SDe keeps the SDc top-up.
+            dt = Preview("LapPjlPenjualanSEV", "DTSEV", msgs, Sub(frm)
+                                                               CType(frm, FrmPjSEVPrint).CBSDC.Checked = True
+                                                               CType(frm, FrmPjSEVPrint).CBSDE.Checked = True
+                                                           End Sub)
+            Assert.AreEqual({"INV.95005"}, dt.Rows.Cast(Of DataRow).Where(Function(r) r(15).ToString = "T5 Customer").Select(Function(r) r(0).ToString).ToArray)
         Finally
             Exec("delete from trdinvfb where branch='01' and trno in (95005,95006)")
             Exec("delete from trhinvfa where branch='01' and trno in (95005,95006)")
+            Exec("delete from master_customer where branch='01' and code='T5C'")
+            Exec("delete from master_sales where branch='01' and code='T5S'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub SalesRecapListsTheVouchersOfTheChosenTypeWithTheCustomerAndSalesNames()
+        AddSales()
+        Exec("insert into master_customer (`branch`,`code`,`name`) values ('01','T5C','T5 Customer')")
+        Exec("insert into master_product_category (`code`,`name`) values (9501,'Voucher')")
+        Exec("insert into master_product_tipe (`code`,`name`) values (9501,'T5 Tipe')")
+        Exec("insert into master_product (`product`,`desc`,`category`,`tipe`) values ('T5V','T5 Voucher','9501','9501')")
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type_sales`,`cd_sales`,`type_cust`,`cd_cust`) values ('01',95007,@p0,'4','T5S','3','T5C')", Today)
+        Exec("insert into trdinvfc (`branch`,`trno`,`product`,`qty`,`tagihan`) values ('01',95007,'T5V',2,22000)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapPjlRekap", "DtRekapJual", msgs, Sub(frm)
+                                                                                  Dim f As FrmPjRekapPrint = frm
+                                                                                  f.DTPTgl1.Value = Today
+                                                                                  f.DTPTgl2.Value = Today
+                                                                                  f.CBoProd.Text = "Voucher T5 Tipe"
+                                                                              End Sub)
+            Assert.IsEmpty(msgs)
+            Dim row As DataRow = dt.Rows.Cast(Of DataRow).Single(Function(r) r(4).ToString.EndsWith(".95007"))
+            Assert.AreEqual({"T5 Tipe", "T5 Sales", "T5 Customer", "T5V"}, {row(3), row(8), row(9), row(10)})
+            ' The bill without its 10% tax.
+            Assert.AreEqual({2D, 20000D}, {CDec(row(11)), Math.Round(CDec(row(12)))})
+        Finally
+            Exec("delete from trdinvfc where branch='01' and trno=95007")
+            Exec("delete from trhinvfa where branch='01' and trno=95007")
+            Exec("delete from master_product where product='T5V'")
+            Exec("delete from master_product_tipe where code=9501")
+            Exec("delete from master_product_category where code=9501")
             Exec("delete from master_customer where branch='01' and code='T5C'")
             Exec("delete from master_sales where branch='01' and code='T5S'")
         End Try

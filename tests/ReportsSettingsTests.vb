@@ -102,6 +102,27 @@ Public Class ReportsSettingsTests
             Assert.AreEqual("APN", Param(rpt, "Jcode"))
             Dim row As DataRow = Table(rpt, "DTUangTerima").Single(Function(r) r(4).ToString = "T15 Customer")
             Assert.AreEqual({"APN.95155", "INV.95154", "AAF.95150"}, {row(0), row(2), row(3)})
+            ' A salesperson text that matches no row lists none of the previous print's
+            ' salesperson; a receipt number found after one not found loses the error mark.
+            Dim scr As FrmPjUangTPrint = OpenScreen(Of FrmPjUangTPrint)("LapPiutangPenerimaan")
+            Try
+                Today2(scr, "DTpTglA", "DTpTglB")
+                Dim customers = Function(strsales As String)
+                                    scr.CboSales.Text = strsales
+                                    scr.BtnPreview.PerformClick()
+                                    Return Table(CType(scr.CRptV.ReportSource, ReportDocument), "DTUangTerima").Select(Function(r) r(4).ToString).ToArray
+                                End Function
+                Assert.AreEqual({"T15 Customer"}, customers("T15 Sales"))
+                Assert.IsEmpty(customers("T15 Nobody"))
+                scr.TBoxInvA.Text = "95999"
+                PressKey(scr.TBoxInvA, Keys.Enter)
+                Assert.AreEqual("No. Terima tidak ketemu", scr.ErrProv.GetError(scr.TBoxInvA))
+                scr.TBoxInvA.Text = "95155"
+                PressKey(scr.TBoxInvA, Keys.Enter)
+                Assert.AreEqual({"", "95155"}, {scr.ErrProv.GetError(scr.TBoxInvA), scr.TBoxInvB.Text})
+            Finally
+                scr.Close()
+            End Try
         Finally
             Exec("delete from trdarfa where branch='01' and trno=95155")
             Exec("delete from trharfa where branch='01' and trno=95155")
@@ -432,6 +453,72 @@ Public Class ReportsSettingsTests
             Exec("delete from trdpofa where branch='01' and trno=95480")
             Exec("delete from trhpofa where branch='01' and trno=95480")
             Exec("delete from master_product where product='T48P'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub TerritorySalesCountsTheCategory3BuyersAndGivesAFourWeekFebruaryNoFifthWeek()
+        Exec("insert into master_product (`product`,`desc`,`category`) values ('T50A','T50 Other',1),('T50C','T50 Voucher',3)")
+        Exec("insert into master_wilayah (`branch`,`code`,`name`,`subcluster`) values ('01','T50W','T50 Wil','T50SC')")
+        Exec("insert into master_wilayah_cluster (`branch`,`subcluster`,`cluster`,`area`,`sales_area`,`jenis_cluster`) values ('01','T50SC','T50CL','T50A','T50SA','1')")
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type`,`cd_cust`,`cd_wil`) values ('01',95500,@p0,'001','T50X','T50W'),('01',95501,@p0,'001','T50Y','T50W')", Today)
+        Exec("insert into trdinvfc (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95500,'T50A',1,1000),('01',95501,'T50C',1,1000)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim rpt As ReportDocument = Preview(Of FrmPjSevWil)("lappjlslter", msgs, Sub(frm) frm.DtpTgl.Value = Today)
+            Assert.IsEmpty(msgs)
+            ' Of the two customers invoiced in the month, only the one whose invoice holds a category 3 line bought.
+            Assert.AreEqual(1, Table(rpt, "DtSevCluster").Single(Function(r) r("wilayah_kd").ToString = "T50W")("T_outlet"))
+            ' February 2026 starts on a Sunday: its fourth week ends on the 28th, and there is no fifth.
+            rpt = Preview(Of FrmPjSevWil)("lappjlslter", msgs, Sub(frm) frm.DtpTgl.Value = New Date(2026, 2, 1))
+            Assert.AreEqual({"W4 - 22 / 28", "W5 - 0 / 0"}, {Param(rpt, "w4"), Param(rpt, "w5")})
+        Finally
+            Exec("delete from trdinvfc where branch='01' and trno in (95500,95501)")
+            Exec("delete from trhinvfa where branch='01' and trno in (95500,95501)")
+            Exec("delete from master_wilayah_cluster where branch='01' and subcluster='T50SC'")
+            Exec("delete from master_wilayah where branch='01' and code='T50W'")
+            Exec("delete from master_product where product in ('T50A','T50C')")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub GrossProfitAddsNothingForAFreeLineOfAManualPriceInvoice()
+        Exec("insert into master_product (`product`,`desc`) values ('T50GA','T50 GP A'),('T50GB','T50 GP B')")
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type`,`type_cust`) values ('01',95531,@p0,'014','3'),('01',95532,@p0,'014','3')", Today)
+        Exec("insert into trdinvfa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95531,'T50GA',2,1100),('01',95532,'T50GB',1,0)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim rpt As ReportDocument = Preview(Of FrmPjGPPrint)("LapPjlPenjualanGP", msgs)
+            Assert.IsEmpty(msgs)
+            Dim rows As DataRow() = Table(rpt, "DtGP")
+            ' Today's profit column: 2 at 1,100 at no cost is 2,000 net of VAT; the free line of the next invoice adds nothing.
+            Dim intcol As Integer = 2 * Today.Day + 4
+            Assert.AreEqual({2000D, 0D}, {CDec(rows.Single(Function(r) r(4).ToString = "T50GA")(intcol)), CDec(rows.Single(Function(r) r(4).ToString = "T50GB")(intcol))})
+        Finally
+            Exec("delete from trdinvfa where branch='01' and trno in (95531,95532)")
+            Exec("delete from trhinvfa where branch='01' and trno in (95531,95532)")
+            Exec("delete from master_product where product in ('T50GA','T50GB')")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub InvoiceSerialReportKeepsACheckedCategoryWithAHyphenInItsName()
+        Exec("insert into master_product_category (`name`) values ('T50-Kartu')")
+        Dim strkat As String = Exec("select `code` from master_product_category where `name`='T50-Kartu'").ToString
+        Exec("insert into master_product (`product`,`desc`,`category`) values ('T50NF','T50 NoFaktur',@p0)", strkat)
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type_cust`) values ('01',95533,@p0,'3')", Today)
+        Exec("insert into trdinvfa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95533,'T50NF',3,5000)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim rpt As ReportDocument = Preview(Of FrmPjNoFaktur)("LapPjlNoSeriFaktur", msgs, Sub(frm) Today2(frm, "DTpTglA", "DTpTglB"))
+            Assert.IsEmpty(msgs)
+            Dim row As DataRow = Table(rpt, "DtPenj").Single(Function(r) r(6).ToString = "T50NF")
+            Assert.AreEqual(3D, CDec(row(8)))
+        Finally
+            Exec("delete from trdinvfa where branch='01' and trno=95533")
+            Exec("delete from trhinvfa where branch='01' and trno=95533")
+            Exec("delete from master_product where product='T50NF'")
+            Exec("delete from master_product_category where `name`='T50-Kartu'")
         End Try
     End Sub
 End Class
