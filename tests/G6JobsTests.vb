@@ -82,21 +82,10 @@ Public Class G6JobsTests
     ''' <summary>Clicks the button and answers OK to the screen's OK/Cancel question (title starting
     ''' with strtitle); returns the texts of the other message boxes it showed.</summary>
     Friend Shared Function ClickConfirmed(ByVal btn As Control, ByVal strtitle As String) As List(Of String)
-        Dim answer As New Timer With {.Interval = 30}
-        AddHandler answer.Tick, Sub()
-                                    For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.Text.StartsWith(strtitle)).ToList
-                                        box.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
-                                    Next
-                                End Sub
-        answer.Start()
-        Try
-            Return Messages(Sub()
-                                btn.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(btn, {EventArgs.Empty})
-                                Application.DoEvents()
-                            End Sub)
-        Finally
-            answer.Stop()
-        End Try
+        Return Confirming(Sub()
+                              btn.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(btn, {EventArgs.Empty})
+                              Application.DoEvents()
+                          End Sub, strtitle)
     End Function
 
     ''' <summary>An employee 96002 of the branch paid component 1 (fixed; its newest value by the period's

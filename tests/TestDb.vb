@@ -45,13 +45,23 @@ Public Module TestDb
         Return Watching(action, New Queue(Of String)(answers))
     End Function
 
-    Private Function Watching(ByVal action As Action, ByVal answers As Queue(Of String)) As List(Of String)
+    ''' <summary>Runs the action as a user who presses OK on each box whose title starts with strtitle;
+    ''' returns the texts of the other boxes, as Messages does.</summary>
+    Public Function Confirming(ByVal action As Action, ByVal strtitle As String) As List(Of String)
+        Return Watching(action, Nothing, strtitle)
+    End Function
+
+    Private Function Watching(ByVal action As Action, ByVal answers As Queue(Of String), Optional ByVal strtitle As String = Nothing) As List(Of String)
         Dim texts As New List(Of String)
         Dim known As New List(Of Form)(Application.OpenForms.Cast(Of Form))
         Dim watcher As New Timer With {.Interval = 100}
         AddHandler watcher.Tick, Sub()
                                      For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
                                          If Not known.Contains(frm) AndAlso frm.Modal Then
+                                             If strtitle IsNot Nothing AndAlso frm.Text.StartsWith(strtitle) Then
+                                                 frm.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                                                 Continue For
+                                             End If
                                              If answers IsNot Nothing Then
                                                  Dim input As TextBox = frm.Controls.OfType(Of TextBox).FirstOrDefault
                                                  Dim btn As Button = frm.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = If(input Is Nothing, "Yes", "OK"))
