@@ -49,9 +49,15 @@ Public Class FrmSA
         Dim MenUtma As FrmMain
         MenUtma = Me.MdiParent
         MenUtma.StBar.Panels(0).Text = ""
-        ' An entry that was never saved can still own serial rows, because the serial dialog
-        ' generates a number before the first save. Closing while the flag is set discards those
-        ' rows for this branch, form code and number, unless a header is saved under that number.
+        PHapusSeri()
+    End Sub
+
+    ''' <summary>
+    ''' An entry that was never saved can still own serial rows, because the serial dialog
+    ''' generates a number before the first save. While the flag is set this discards those rows
+    ''' for this branch, form code and number, unless a header is saved under that number.
+    ''' </summary>
+    Private Sub PHapusSeri()
         If boobaru = True And TBoxNo.Text.Trim <> "" And Integer.TryParse(TBoxNo.Text, New Integer) Then
             Dim objTra As New ObteNiaTra
             Dim CnHps As New MySql.Data.MySqlClient.MySqlConnection
@@ -181,26 +187,7 @@ Public Class FrmSA
         DTsa.Rows.Clear()
         ' This is the same cleanup as on closing: serial rows entered for an unsaved number are
         ' removed before the screen is reset. The flag is set back to True only afterwards.
-        If boobaru = True And TBoxNo.Text.Trim <> "" And Integer.TryParse(TBoxNo.Text, New Integer) Then
-            Dim objTra As New ObteNiaTra
-            Dim CnHps As New MySql.Data.MySqlClient.MySqlConnection
-            Dim trno As Integer
-            trno = Integer.Parse(TBoxNo.Text)
-            CnHps = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
-            Try
-                CnHps.Open()
-                mySQL = "DELETE FROM `trdserfa` WHERE `branch`=@branch AND `form_code`=@formcode AND `trno`=@trno AND NOT EXISTS (SELECT 1 FROM `trhsafa` WHERE `branch`=@branch AND `trno`=@trno)"
-                myCommand = New MySql.Data.MySqlClient.MySqlCommand(mySQL, CnHps)
-                myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
-                myCommand.Parameters.AddWithValue("@formcode", strformcode)
-                myCommand.Parameters.AddWithValue("@trno", CStr(trno))
-                myCommand.ExecuteNonQuery()
-
-            Catch ex As Exception
-                MessageBox.Show("Error Code " & ex.Message)
-            End Try
-            CnHps.Close()
-        End If
+        PHapusSeri()
         boobaru = True
         TBoxNo.Text = ""
         DTPTgl.Value = Now()
