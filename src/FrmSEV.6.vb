@@ -47,7 +47,7 @@ Partial Public Class FrmSEV
                     Select Case TabCtrl.ActiveTab.Key
                         Case 0
                             OldStrTkode = strhphone
-                            OldDTPTBerdiri = IIf(IsDBNull(myReader.GetDateTime("dt_born")), Now(), myReader.GetDateTime("dt_born"))
+                            OldDTPTBerdiri = If(IsDBNull(myReader("dt_born")), Now(), myReader.GetDateTime("dt_born"))
                             ' A NULL text column becomes an empty string, so the box and the
                             ' remembered value both hold "".
                             TBoxTNama.Text = IIf(IsDBNull(myReader("name")), "", myReader("name"))
@@ -61,11 +61,11 @@ Partial Public Class FrmSEV
                             TBoxTEmail.Text = IIf(IsDBNull(myReader("email")), "", myReader("email"))
                             TBoxTPerson.Text = IIf(IsDBNull(myReader("person")), "", myReader("person"))
                             TBoxTHP.Text = IIf(IsDBNull(myReader("hp")), "", myReader("hp"))
-                            OldDecModal = IIf(IsDBNull(myReader.GetDecimal("hrg_modal")), 0, myReader.GetDecimal("hrg_modal"))
+                            OldDecModal = If(IsDBNull(myReader("hrg_modal")), 0D, myReader.GetDecimal("hrg_modal"))
                             TBoxTModal.Text = OldDecModal
-                            TBoxTSaldo.Text = IIf(IsDBNull(myReader.GetDecimal("saldo")), 0, myReader.GetDecimal("saldo"))
-                            OldDecSAP = IIf(IsDBNull(myReader.GetDecimal("bbq")), 0, myReader.GetDecimal("bbq"))
-                            OldDecSAR = IIf(IsDBNull(myReader.GetDecimal("bbq_rp")), 0, myReader.GetDecimal("bbq_rp"))
+                            TBoxTSaldo.Text = If(IsDBNull(myReader("saldo")), 0D, myReader.GetDecimal("saldo"))
+                            OldDecSAP = If(IsDBNull(myReader("bbq")), 0D, myReader.GetDecimal("bbq"))
+                            OldDecSAR = If(IsDBNull(myReader("bbq_rp")), 0D, myReader.GetDecimal("bbq_rp"))
                             TBoxTSAP.Text = OldDecSAP
                             TBoxTSAR.Text = OldDecSAR
 
@@ -91,7 +91,7 @@ Partial Public Class FrmSEV
                             OldStrSkode = strhphone
                             ' A NULL jenis is remembered as "1".
                             OldStrSJenis = IIf(IsDBNull(myReader("jenis")), "1", myReader("jenis"))
-                            OldDTPSBerdiri = IIf(IsDBNull(myReader.GetDateTime("dt_born")), Now(), myReader.GetDateTime("dt_born"))
+                            OldDTPSBerdiri = If(IsDBNull(myReader("dt_born")), Now(), myReader.GetDateTime("dt_born"))
                             TBoxSNama.Text = IIf(IsDBNull(myReader("name")), "", myReader("name"))
                             TBoxSPemilik.Text = IIf(IsDBNull(myReader("owner")), "", myReader("owner"))
                             TBoxSAlamat.Text = IIf(IsDBNull(myReader("addr")), "", myReader("addr"))
@@ -103,11 +103,11 @@ Partial Public Class FrmSEV
                             TBoxSEmail.Text = IIf(IsDBNull(myReader("email")), "", myReader("email"))
                             TBoxSPerson.Text = IIf(IsDBNull(myReader("person")), "", myReader("person"))
                             TBoxSHP.Text = IIf(IsDBNull(myReader("hp")), "", myReader("hp"))
-                            OldDecModal = IIf(IsDBNull(myReader.GetDecimal("hrg_modal")), 0, myReader.GetDecimal("hrg_modal"))
+                            OldDecModal = If(IsDBNull(myReader("hrg_modal")), 0D, myReader.GetDecimal("hrg_modal"))
                             TBoxSModal.Text = OldDecModal
-                            TBoxSSaldo.Text = IIf(IsDBNull(myReader.GetDecimal("saldo")), 0, myReader.GetDecimal("saldo"))
-                            OldDecSAP = IIf(IsDBNull(myReader.GetDecimal("bbq")), 0, myReader.GetDecimal("bbq"))
-                            OldDecSAR = IIf(IsDBNull(myReader.GetDecimal("bbq_rp")), 0, myReader.GetDecimal("bbq_rp"))
+                            TBoxSSaldo.Text = If(IsDBNull(myReader("saldo")), 0D, myReader.GetDecimal("saldo"))
+                            OldDecSAP = If(IsDBNull(myReader("bbq")), 0D, myReader.GetDecimal("bbq"))
+                            OldDecSAR = If(IsDBNull(myReader("bbq_rp")), 0D, myReader.GetDecimal("bbq_rp"))
 
                             TBoxSSap.Text = OldDecSAP
                             TBoxSSar.Text = OldDecSAR
@@ -141,7 +141,7 @@ Partial Public Class FrmSEV
                             OldStrRkode1 = strhphone1
                             OldStrRkode = strhphone
                             OldStrRJenis = IIf(IsDBNull(myReader("jenis")), "1", myReader("jenis"))
-                            OldDTPRBerdiri = IIf(IsDBNull(myReader.GetDateTime("dt_born")), Now(), myReader.GetDateTime("dt_born"))
+                            OldDTPRBerdiri = If(IsDBNull(myReader("dt_born")), Now(), myReader.GetDateTime("dt_born"))
                             TBoxRNama.Text = IIf(IsDBNull(myReader("name")), "", myReader("name"))
                             TBoxRPemilik.Text = IIf(IsDBNull(myReader("owner")), "", myReader("owner"))
                             TBoxRAlamat.Text = IIf(IsDBNull(myReader("addr")), "", myReader("addr"))
@@ -153,11 +153,11 @@ Partial Public Class FrmSEV
                             TBoxREmail.Text = IIf(IsDBNull(myReader("email")), "", myReader("email"))
                             TBoxRPerson.Text = IIf(IsDBNull(myReader("person")), "", myReader("person"))
                             TBoxRHP.Text = IIf(IsDBNull(myReader("hp")), "", myReader("hp"))
-                            OldDecModal = IIf(IsDBNull(myReader.GetDecimal("hrg_modal")), 0, myReader.GetDecimal("hrg_modal"))
+                            OldDecModal = If(IsDBNull(myReader("hrg_modal")), 0D, myReader.GetDecimal("hrg_modal"))
                             TBoxRModal.Text = OldDecModal
-                            TBoxRSaldo.Text = IIf(IsDBNull(myReader.GetDecimal("saldo")), 0, myReader.GetDecimal("saldo"))
-                            OldDecSAP = IIf(IsDBNull(myReader.GetDecimal("bbq")), 0, myReader.GetDecimal("bbq"))
-                            OldDecSAR = IIf(IsDBNull(myReader.GetDecimal("bbq_rp")), 0, myReader.GetDecimal("bbq_rp"))
+                            TBoxRSaldo.Text = If(IsDBNull(myReader("saldo")), 0D, myReader.GetDecimal("saldo"))
+                            OldDecSAP = If(IsDBNull(myReader("bbq")), 0D, myReader.GetDecimal("bbq"))
+                            OldDecSAR = If(IsDBNull(myReader("bbq_rp")), 0D, myReader.GetDecimal("bbq_rp"))
 
                             TBoxRSap.Text = OldDecSAP
                             TBoxRSar.Text = OldDecSAR
