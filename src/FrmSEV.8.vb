@@ -190,9 +190,8 @@ Partial Public Class FrmSEV
             Case Keys.Enter
                 TBoxRKode.Focus()
             Case Else
-                ' Here the whole combo text is compared with OldStrRkode1, not just the last five
-                ' characters.
-                If CBoxRSD.Text = OldStrRkode1 Then
+                ' Only the number in the last 15 characters, trimmed, is compared with OldStrRkode1.
+                If Microsoft.VisualBasic.Right(CBoxRSD.Text, 15).Trim = OldStrRkode1 Then
                 Else
                     If boobaru = True Then
                         If intCreate = 1 Then
@@ -464,10 +463,10 @@ Partial Public Class FrmSEV
                     ' stay and OldIntRsHargLine keeps its last value, which is 0 after Add.
                     For Each row As DataRow In DTHargaRs.Rows
                         If row(4) = CEdtRSDenom.Value Then
-                            CEdtRSDenom.Value = row(4).Value
-                            CEdtRSTopUp.Value = row(1).Value
-                            CEdtRSHarga.Value = row(2).Value
-                            OldIntRsHargLine = row(3).Value
+                            CEdtRSDenom.Value = row(4)
+                            CEdtRSTopUp.Value = row(1)
+                            CEdtRSHarga.Value = row(2)
+                            OldIntRsHargLine = row(3)
                             Exit For
                         End If
                     Next
@@ -556,8 +555,8 @@ Partial Public Class FrmSEV
             tampconn.Open()
             mySQL = "UPDATE `master_sev_tld` SET `hrg_modal`=@hrg_modal WHERE `branch`=@branch and `msisdn`=@msisdn"
             myCommand = New MySqlCommand(mySQL, tampconn)
-            ' The price is sent as a string produced by CStr.
-            myCommand.Parameters.AddWithValue("@hrg_modal", CStr(TBoxTModal.Value))
+            ' The price is sent as the editor's numeric value.
+            myCommand.Parameters.AddWithValue("@hrg_modal", TBoxTModal.Value)
             myCommand.Parameters.AddWithValue("@branch", strgbra)
             myCommand.Parameters.AddWithValue("@msisdn", TBoxTKode.Text)
             ' The affected-row count is not read, so the confirmation shows even when no row has
@@ -587,7 +586,7 @@ Partial Public Class FrmSEV
             tampconn.Open()
             mySQL = "UPDATE `master_sev_tld` SET `bbq`=@bbq WHERE `branch`=@branch and `msisdn`=@msisdn"
             myCommand = New MySqlCommand(mySQL, tampconn)
-            myCommand.Parameters.AddWithValue("@bbq", CStr(TBoxTSAP.Value))
+            myCommand.Parameters.AddWithValue("@bbq", TBoxTSAP.Value)
             myCommand.Parameters.AddWithValue("@branch", strgbra)
             myCommand.Parameters.AddWithValue("@msisdn", TBoxTKode.Text)
             ' As above, the confirmation does not depend on whether a row matched.
