@@ -230,18 +230,18 @@ Partial Public Class FrmSEV
                            " diganti menjadi " & " " & TBoxGKode.Text & " , " & _
                            " Prosess mau dilanjutkan ?", "Proses Replacement", _
                          MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
-            ' Any exception here stops the remaining steps and is dropped without a message. The
+            ' Any exception here stops the remaining steps and its message is shown. The
             ' fields are still cleared and the list is still reloaded.
             Try
                 ' Order matters: FTransferTriggers runs before the batch, and PUpdate_koreksi runs
                 ' after it.
                 Do Until FTransferTriggers()
                 Loop
-                Do Until Ganti_SD()
-                Loop
+                Dim blnSukses As Boolean = Ganti_SD()
                 PUpdate_koreksi()
-                MessageBox.Show("Proses Replacement Berhasil")
+                If blnSukses Then MessageBox.Show("Proses Replacement Berhasil")
             Catch MyEx As Exception
+                MessageBox.Show("Error code: " & MyEx.Message)
             End Try
 
             CBoxGSD.Text = ""
@@ -292,6 +292,7 @@ Partial Public Class FrmSEV
         ' "0812345678".
         Dim StrSDold As String = Microsoft.VisualBasic.Right(CBoxGSD.Text, 15).Trim
         Dim StrSqltrg As String
+        Dim blnSukses As Boolean = False
         ' Dropping these update triggers first means the renames below run without firing them.
         ' Each DROP commits on its own, so the drops stay in effect even if a later statement
         ' fails.
@@ -337,15 +338,16 @@ Partial Public Class FrmSEV
             mysqlquery2.CommandTimeout = 100000
             ' Statements that ran before a failing one stay applied.
             mysqlquery2.ExecuteNonQuery()
+            blnSukses = True
         Catch MyError As Exception
             MessageBox.Show("Error code " + MyError.Message)
         End Try
         ' The close and cursor reset sit outside the Try, so they also run after an error.
         mycn2.Close()
         Me.Cursor = Cursors.Default
-        ' Returns True on every path, including after an error is shown, so the Do Until loop that
-        ' calls it runs it once.
-        Return True
+        ' Returns True only when the batch ran without error, so the caller reports success only
+        ' then; it restores the dropped triggers either way.
+        Return blnSukses
     End Function
 
 End Class
