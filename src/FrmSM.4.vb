@@ -47,7 +47,7 @@ Partial Public Class FrmSM
                 ' assignment from the dst column at the end of the loop.
                 OldStrdst = "006"
                 OldStrno = strtrno
-                OldDttgl = IIf(IsDBNull(myReader.GetDateTime("trdate")), Now, myReader.GetDateTime("trdate"))
+                OldDttgl = IIf(IsDBNull(myReader("trdate")), Now, myReader("trdate"))
                 OldStrJenis = IIf(IsDBNull(myReader("jenis")), "", myReader("jenis"))
                 Oldstrnik = IIf(IsDBNull(myReader("nik")), "", myReader("nik"))
                 Oldstrbra = IIf(IsDBNull(myReader("ncd_bra")), "", myReader("ncd_bra"))
