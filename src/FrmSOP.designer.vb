@@ -205,7 +205,7 @@ Partial Class FrmSOP
         Appearance17.Image = My.Resources.Resources.generate
         ButtonTool11.SharedProps.AppearancesLarge.Appearance = Appearance17
         ButtonTool11.SharedProps.Caption = "Hitung"
-        ButtonTool11.SharedProps.Shortcut = System.Windows.Forms.Shortcut.CtrlH
+        ButtonTool11.SharedProps.Shortcut = System.Windows.Forms.Shortcut.CtrlT
         Me.TBarM.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {ButtonTool3, ButtonTool4, ButtonTool8, ButtonTool9, ButtonTool10, ButtonTool11})
         Me.TBarM.UseLargeImagesOnToolbar = True
         '
@@ -515,7 +515,8 @@ Partial Class FrmSOP
         '
         Me.DataColumn9.Caption = "Penjualan Hari Ini"
         Me.DataColumn9.ColumnName = "qty_jual"
-        Me.DataColumn9.DefaultValue = "0"
+        Me.DataColumn9.DataType = GetType(Decimal)
+        Me.DataColumn9.DefaultValue = CType(0, Decimal)
         '
         'DataColumn10
         '
