@@ -294,15 +294,15 @@ Public Class FrmSOP
                     strproduct = IIf(IsDBNull(rdr("product")), "", rdr("product"))
                     stremp = IIf(IsDBNull(rdr("desc")), "", rdr("desc"))
                     strcolli = IIf(IsDBNull(rdr("colli")), "", rdr("colli"))
-                    decHarga = IIf(IsDBNull(rdr.GetDecimal("hpp_price")), 0, rdr.GetDecimal("hpp_price"))
-                    decqty_pos = IIf(IsDBNull(rdr.GetDecimal("qty_pos")), 0, rdr.GetDecimal("qty_pos"))
-                    decQty_wh = IIf(IsDBNull(rdr.GetDecimal("qty_wh")), 0, rdr.GetDecimal("qty_wh"))
-                    decQty_sales = IIf(IsDBNull(rdr.GetDecimal("qty_sales")), 0, rdr.GetDecimal("qty_sales"))
-                    decQty_outlet = IIf(IsDBNull(rdr.GetDecimal("qty_outlet")), 0, rdr.GetDecimal("qty_outlet"))
-                    decQty_jual = IIf(IsDBNull(rdr.GetDecimal("qty_jual")), 0, rdr.GetDecimal("qty_jual"))
-                    decQty_pameran = IIf(IsDBNull(rdr.GetDecimal("qty_pameran")), 0, rdr.GetDecimal("qty_pameran"))
-                    decQty_lain = IIf(IsDBNull(rdr.GetDecimal("qty_lain")), 0, rdr.GetDecimal("qty_lain"))
-                    decTotal = IIf(IsDBNull(rdr.GetDecimal("qty2")), 0, rdr.GetDecimal("qty2"))
+                    decHarga = IIf(IsDBNull(rdr("hpp_price")), 0, rdr("hpp_price"))
+                    decqty_pos = IIf(IsDBNull(rdr("qty_pos")), 0, rdr("qty_pos"))
+                    decQty_wh = IIf(IsDBNull(rdr("qty_wh")), 0, rdr("qty_wh"))
+                    decQty_sales = IIf(IsDBNull(rdr("qty_sales")), 0, rdr("qty_sales"))
+                    decQty_outlet = IIf(IsDBNull(rdr("qty_outlet")), 0, rdr("qty_outlet"))
+                    decQty_jual = IIf(IsDBNull(rdr("qty_jual")), 0, rdr("qty_jual"))
+                    decQty_pameran = IIf(IsDBNull(rdr("qty_pameran")), 0, rdr("qty_pameran"))
+                    decQty_lain = IIf(IsDBNull(rdr("qty_lain")), 0, rdr("qty_lain"))
+                    decTotal = IIf(IsDBNull(rdr("qty2")), 0, rdr("qty2"))
 
                     ' Line, not product, is the key that the save uses to write each detail row
                     ' back.
@@ -443,6 +443,8 @@ Public Class FrmSOP
                 ' Zero means no running number is set up for this branch and form code.
                 If intNomor = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    myConnz.Close()
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
@@ -532,9 +534,8 @@ Public Class FrmSOP
                     intupd = RowH.Cells(14).Value
                     intline = RowH.Cells(23).Value
 
-                    ' A row is skipped if no positive count appears in pos, wh, outlet, jual,
-                    ' pameran or lain. qty_sales is not part of this test.
-                    If strupd.Trim <> "" And (decqty_pos > 0 Or decQty_wh > 0 Or decQty_outlet > 0 Or decQty_jual > 0 Or decQty_pameran > 0 Or decQty_lain > 0) Then
+                    ' A row is skipped if it has no product code.
+                    If strupd.Trim <> "" Then
 
                         mySQL = ""
                         ' Only lines marked upd = 1 by CellChange are written. No new detail rows
@@ -892,9 +893,9 @@ Public Class FrmSOP
         ' entry.
         Me.GridSOP.UpdateData()
         With Me.GridSOP.ActiveRow
-            ' The totals are recomputed only while at least one location differs from its loaded
-            ' value in columns 15 to 20.
-            If .Cells(5).Value <> .Cells(15).Value Or .Cells(6).Value <> .Cells(16).Value Or .Cells(7).Value <> .Cells(17).Value Or .Cells(8).Value <> .Cells(18).Value Or .Cells(9).Value <> .Cells(19).Value Or .Cells(10).Value <> .Cells(20).Value Then
+            ' The totals are recomputed while at least one location differs from its loaded
+            ' value in columns 15 to 20, or while Total no longer matches the locations.
+            If .Cells(5).Value <> .Cells(15).Value Or .Cells(6).Value <> .Cells(16).Value Or .Cells(7).Value <> .Cells(17).Value Or .Cells(8).Value <> .Cells(18).Value Or .Cells(9).Value <> .Cells(19).Value Or .Cells(10).Value <> .Cells(20).Value Or .Cells(11).Value <> .Cells(5).Value + .Cells(6).Value + .Cells(7).Value + .Cells(8).Value + .Cells(9).Value + .Cells(10).Value Then
                 .Cells(11).Value = .Cells(5).Value + .Cells(6).Value + .Cells(7).Value + .Cells(8).Value + .Cells(9).Value + .Cells(10).Value
                 .Cells(22).Value = .Cells(11).Value * .Cells(3).Value
 
