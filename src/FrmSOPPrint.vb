@@ -244,16 +244,16 @@ Public Class FrmSOPPrint
                 rtdtval = IIf(IsDBNull(readerx("product")), "", readerx("product"))
                 rxstamp = IIf(IsDBNull(readerx("colli")), "", readerx("colli"))
 
-                n = IIf(IsDBNull(readerx.GetDecimal("qty_pos")), 0, readerx.GetDecimal("qty_pos"))
-                q = IIf(IsDBNull(readerx.GetDecimal("qty_wh")), 0, readerx.GetDecimal("qty_wh"))
-                o = IIf(IsDBNull(readerx.GetDecimal("qty_sales")), 0, readerx.GetDecimal("qty_sales"))
-                l = IIf(IsDBNull(readerx.GetDecimal("qty_outlet")), 0, readerx.GetDecimal("qty_outlet"))
-                j = IIf(IsDBNull(readerx.GetDecimal("qty_jual")), 0, readerx.GetDecimal("qty_jual"))
-                m = IIf(IsDBNull(readerx.GetDecimal("qty_pameran")), 0, readerx.GetDecimal("qty_pameran"))
-                m = IIf(IsDBNull(readerx.GetDecimal("qty_pameran")), 0, readerx.GetDecimal("qty_pameran"))
-                k = IIf(IsDBNull(readerx.GetDecimal("qty_lain")), 0, readerx.GetDecimal("qty_lain"))
-                p = IIf(IsDBNull(readerx.GetDecimal("qty_selisih")), 0, readerx.GetDecimal("qty_selisih"))
-                i = IIf(IsDBNull(readerx.GetDecimal("hpp_price")), 0, readerx.GetDecimal("hpp_price"))
+                n = IIf(IsDBNull(readerx("qty_pos")), 0, readerx("qty_pos"))
+                q = IIf(IsDBNull(readerx("qty_wh")), 0, readerx("qty_wh"))
+                o = IIf(IsDBNull(readerx("qty_sales")), 0, readerx("qty_sales"))
+                l = IIf(IsDBNull(readerx("qty_outlet")), 0, readerx("qty_outlet"))
+                j = IIf(IsDBNull(readerx("qty_jual")), 0, readerx("qty_jual"))
+                m = IIf(IsDBNull(readerx("qty_pameran")), 0, readerx("qty_pameran"))
+                m = IIf(IsDBNull(readerx("qty_pameran")), 0, readerx("qty_pameran"))
+                k = IIf(IsDBNull(readerx("qty_lain")), 0, readerx("qty_lain"))
+                p = IIf(IsDBNull(readerx("qty_selisih")), 0, readerx("qty_selisih"))
+                i = IIf(IsDBNull(readerx("hpp_price")), 0, readerx("hpp_price"))
                 ' Column indexes must match the layout of the dtsop table in DSWH: branch, count
                 ' label, date, remarks, product, colli, hpp price, then the quantities.
                 drow = Dx.Tables("dtsop").NewRow
