@@ -435,6 +435,17 @@ Public Class FrmSP
         TBarM.Tools(2).SharedProps.Enabled = False
         ErrProv.Clear()
         boobaru = True
+        OldDTPTgl = Now
+        OldstrNoSp = ""
+        Oldstrnik = ""
+        Oldstrnama = ""
+        Oldisip = ""
+        Oldbrkslm = ""
+
+        Oldtgl_kesalahan = Now
+        Oldtglsp_sblm = Now
+        oldtglmulai = Now
+        oldtglakhir = Now
         MTBoxNo.Text = ""
         DTPTgl.Value = Now
         CMBSP.Text = ""
@@ -446,15 +457,6 @@ Public Class FrmSP
         tglSp.Value = Now
         tglmulai.Value = Now
         tglakhir.Value = Now
-        OldDTPTgl = Now
-        OldstrNoSp = ""
-        Oldstrnik = ""
-        Oldstrnama = ""
-        Oldisip = ""
-        Oldbrkslm = ""
-
-        Oldtgl_kesalahan = Now
-        Oldtglsp_sblm = Now
         MTBoxNo.Focus()
         ' Re-enables the previous-letter date, which FTampil1 and CMBSP_KeyUp disable for "SP I".
         tglSp.Enabled = True
@@ -590,6 +592,8 @@ Public Class FrmSP
     ''' only when a matching employee is found.
     ''' </summary>
     Function FTampilnik(ByVal strnik As String)
+        Dim booSave As Boolean = TBarM.Tools(1).SharedProps.Enabled
+        Dim booDel As Boolean = TBarM.Tools(2).SharedProps.Enabled
         TBarM.Tools(1).SharedProps.Enabled = False
         TBarM.Tools(2).SharedProps.Enabled = False
         Me.Cursor = Cursors.WaitCursor
@@ -621,6 +625,15 @@ Public Class FrmSP
         End Try
 
         mycn.Close()
+        TBarM.Tools(1).SharedProps.Enabled = booSave
+        TBarM.Tools(2).SharedProps.Enabled = booDel
+        If myexec = True And strnik.Trim <> Oldstrnik Then
+            If boobaru = True Then
+                If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
+            Else
+                If intEdit = 1 And OldStrdst <> "006" Then TBarM.Tools(1).SharedProps.Enabled = True
+            End If
+        End If
         Me.Cursor = Cursors.Default
         Return myexec
     End Function
@@ -634,7 +647,7 @@ Public Class FrmSP
 
                 TBoxNik.Focus()
             Case Else
-                If strstssp <> OldstrNoSp Then
+                If CMBSP.Text <> OldstrNoSp Then
                     If boobaru = True Then
                         If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                     Else
@@ -776,7 +789,7 @@ Public Class FrmSP
 
     End Sub
     Private Sub CMBSP_SelectedValueChanged(sender As Object, e As System.EventArgs) Handles CMBSP.SelectedValueChanged
-        If CMBSP.Text <> OldStrNo Then
+        If CMBSP.Text <> OldstrNoSp Then
             If boobaru = True Then
                 If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
             Else
