@@ -546,6 +546,7 @@ Public Class FrmSPD
         ' Both the NIK and the branch errors are flagged before leaving, so every missing field
         ' shows at once.
         If blrecsaved = True Then
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
         mySQL = ""
@@ -568,12 +569,13 @@ Public Class FrmSPD
                 inttrno = EMcorptra1.F_Generate(strgbra, strformcode)
                 If inttrno = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
-                ' For a loaded order the number comes from TBoxNo. A non-numeric value throws and
-                ' is reported by the Catch below.
-                inttrno = Integer.Parse(TBoxNo.Text)
+                ' For a loaded order the number comes from OldStrno, as loaded by FTampil1. A
+                ' non-numeric value throws and is reported by the Catch below.
+                inttrno = Integer.Parse(OldStrno)
             End If
             mySQL = ""
 
@@ -701,8 +703,8 @@ Public Class FrmSPD
         If e.KeyCode = Keys.Enter Then
             If TBoxNo.Text.Trim <> "" Then
                 If FTampil1(TBoxNo.Text) = False Then
-                    ErrProv.SetError(TBoxNo, "No. SPD tidak ketemu")
                     PClear()
+                    ErrProv.SetError(TBoxNo, "No. SPD tidak ketemu")
                     TBoxNo.Focus()
                     Exit Sub
                 End If
