@@ -209,6 +209,7 @@ Public Class FrmSPIK
         Strdep = ""
         StrBag = ""
         StrJab = ""
+        boobaru = True
         ' Setting the pickers above raises their ValueChanged handlers against the previous Old*
         ' dates, which can enable Save. These two lines switch it off again, so they must stay
         ' after the resets.
@@ -509,9 +510,9 @@ Public Class FrmSPIK
     End Function
 
     ''' <summary>
-    ''' Saves the form (strstat "") or deletes the loaded record (strstat "D"). Only a blank NIK is
-    ''' rejected before the database is touched. The form is always cleared at the end, including
-    ''' after an error.
+    ''' Saves the form (strstat "") or deletes the loaded record (strstat "D"). A blank NIK, or on
+    ''' save a changed NIK that no employee matches, is rejected before writing. The form is always
+    ''' cleared at the end, including after an error.
     ''' </summary>
     Private Sub PSaved(ByVal strstat As String)
         Me.Cursor = Cursors.WaitCursor
@@ -525,6 +526,12 @@ Public Class FrmSPIK
                 ErrProv.SetError(TBoxNik, "NIK tidak boleh kosong")
                 mfound = True
         End Select
+        If mfound = False And strstat <> "D" And valbu <> OldStrNik Then
+            If FTampilnik(valbu) = False Then
+                ErrProv.SetError(TBoxNik, "NIK tidak ketemu")
+                mfound = True
+            End If
+        End If
         If mfound = True Then
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -564,9 +571,9 @@ Public Class FrmSPIK
                     Exit Sub
                 End If
             Else
-                ' Existing records reuse the number typed in TBoxNo. A non-numeric value throws
-                ' and is reported by the Catch below.
-                intr = Integer.Parse(TBoxNo.Text)
+                ' Existing records reuse the number last loaded into OldStrno. A non-numeric value
+                ' throws and is reported by the Catch below.
+                intr = Integer.Parse(OldStrno)
             End If
 
 
