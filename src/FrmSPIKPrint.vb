@@ -249,9 +249,9 @@ Public Class FrmSPIKPrint
     ''' then shows it in the viewer with the printed-by stamp.
     ''' </summary>
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
-        ' Compares the two numbers as text. The message shown comes from strpes, which is set
-        ' outside this form.
-        If TBoxSPIKNo2.Text.Trim < TBoxSPIKNo1.Text Then
+        ' Compares the two numbers by value when both are filled. The message shown comes from
+        ' strpes, which is set outside this form.
+        If TBoxSPIKNo1.Text.Trim <> "" AndAlso TBoxSPIKNo2.Text.Trim <> "" AndAlso Val(TBoxSPIKNo2.Text.Trim) < Val(TBoxSPIKNo1.Text.Trim) Then
             ErrProv.SetError(TBoxSPIKNo1, strpes)
             TBoxSPIKNo1.Focus()
             Exit Sub
@@ -370,6 +370,9 @@ Public Class FrmSPIKPrint
 
         Catch ex As Exception
             MessageBox.Show("Error code " & ex.Message)
+            ConMain.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         ConMain.Close()
 
