@@ -668,9 +668,9 @@ Public Class FrmSPP
                     Exit Sub
                 End If
             Else
-                ' A loaded request keeps the number typed in TBoxNo. Text that is not a whole
+                ' A loaded request keeps the number it was loaded with. Text that is not a whole
                 ' number throws here and lands in the Catch.
-                INumb = Integer.Parse(TBoxNo.Text)
+                INumb = Integer.Parse(OldStrno)
             End If
             mycn.Open()
             mySQL = ""
@@ -918,6 +918,9 @@ Public Class FrmSPP
     Private Sub TBoxNik_Keyup(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxNik.KeyUp
         If e.KeyCode = Keys.F1 Then
             TBoxNik.Text = FBrw("nik", TBoxNik.Text.Trim)
+            If TBoxNik.Text.Trim <> "" Then
+                FTampilnik(TBoxNik.Text.Trim)
+            End If
         End If
         If e.KeyCode = Keys.Enter Then
             If TBoxNik.Text.Trim <> "" Then
@@ -939,6 +942,9 @@ Public Class FrmSPP
     Private Sub TBoxNik_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TBoxNik.MouseDown
         If e.Button = MouseButtons.Right Then
             TBoxNik.Text = FBrw("nik", TBoxNik.Text.Trim)
+            If TBoxNik.Text.Trim <> "" Then
+                FTampilnik(TBoxNik.Text.Trim)
+            End If
         End If
     End Sub
     Private Sub TBoxKeperluan_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxKeperluan.KeyUp
@@ -1095,8 +1101,10 @@ Public Class FrmSPP
             ' leaves into the remainder box. For example, 1,000,000 over 4 months gives 250,000 a
             ' month and a remainder of 0. This runs only when the month count differs from the
             ' loaded one.
-            TBoxCicil1.Value = TBoxPinjam.Value / NUDCicil.Value
-            TBoxCicil2.Value = TBoxPinjam.Value - (TBoxCicil1.Value * NUDCicil.Value)
+            If NUDCicil.Value <> 0 Then
+                TBoxCicil1.Value = TBoxPinjam.Value / NUDCicil.Value
+                TBoxCicil2.Value = TBoxPinjam.Value - (TBoxCicil1.Value * NUDCicil.Value)
+            End If
             If boobaru = True Then
                 If NorneMexMod.intCreate = 1 Then
                     TBarM.Tools.Item(1).SharedProps.Enabled = True
@@ -1115,7 +1123,7 @@ Public Class FrmSPP
                 ' 1,000,000 over 3 months at 300,000 with a remainder of 0 leaves 100,000, which
                 ' becomes the remainder.
                 If TBoxPinjam.Value - ((TBoxCicil1.Value * NUDCicil.Value) + TBoxCicil2.Value) > 0 Then
-                    TBoxCicil2.Value = TBoxPinjam.Value - ((TBoxCicil1.Value * NUDCicil.Value) + TBoxCicil2.Value)
+                    TBoxCicil2.Value = TBoxPinjam.Value - (TBoxCicil1.Value * NUDCicil.Value)
                 End If
                 ' If months times instalment plus remainder still differs from the loan, the
                 ' instalment falls back to the even split with no remainder and the field gets an
@@ -1142,7 +1150,7 @@ Public Class FrmSPP
         If e.KeyCode = Keys.Enter Then
             If TBoxCicil2.Value <> OldIntSisaCicil Then
                 If TBoxPinjam.Value - ((TBoxCicil1.Value * NUDCicil.Value) + TBoxCicil2.Value) > 0 Then
-                    TBoxCicil2.Value = TBoxPinjam.Value - ((TBoxCicil1.Value * NUDCicil.Value) + TBoxCicil2.Value)
+                    TBoxCicil2.Value = TBoxPinjam.Value - (TBoxCicil1.Value * NUDCicil.Value)
                 End If
                 ' A mismatch here zeroes both the instalment and the remainder. A zero instalment
                 ' then fails the instalment check on save.
@@ -1183,7 +1191,7 @@ Public Class FrmSPP
         Label12.Visible = False
         DtpBayar1.Visible = False
         GBox2.Visible = True
-        GBox3.Visible = True
+        GBox3.Visible = RBtnCP3.Checked
     End Sub
     Private Sub RBtnT2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBtnT2.Click
         ' For a deferral, DtpBayar is saved as dt_byr_tunda and the shown DtpBayar1 as dt_byr,
