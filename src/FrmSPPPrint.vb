@@ -253,10 +253,10 @@ Public Class FrmSPPPrint
     End Sub
 
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
-        ' The range check compares text, not numbers, so "9" counts as greater than "10". An empty
+        ' The range check compares the numeric values of the two boxes. An empty
         ' upper box with a filled lower box is rejected here. A filled upper box with an empty
         ' lower box passes, and the query below then prints every letter.
-        If TBoxSPPNo2.Text.Trim < TBoxSPPNo1.Text Then
+        If Val(TBoxSPPNo2.Text.Trim) < Val(TBoxSPPNo1.Text.Trim) Then
             Me.ErrProv.SetError(Me.TBoxSPPNo1, strpes)
             TBoxSPPNo1.Focus()
             Exit Sub
@@ -312,12 +312,12 @@ Public Class FrmSPPPrint
                 strbag = IIf(IsDBNull(rd("cd_bagian")), "", rd("cd_bagian"))
                 strjb = IIf(IsDBNull(rd("cd_jab")), "", rd("cd_jab"))
                 strkpdn = IIf(IsDBNull(rd("keperluan")), "", rd("keperluan"))
-                intjlhpj = IIf(IsDBNull(rd.GetInt32("jlh_pinjaman")), 0, rd.GetInt32("jlh_pinjaman"))
+                intjlhpj = IIf(IsDBNull(rd("jlh_pinjaman")), 0, rd("jlh_pinjaman"))
                 strcrbyr = IIf(IsDBNull(rd("cara_byr")), "", rd("cara_byr"))
                 strbyar = IIf(IsDBNull(rd("pembayran")), "", rd("pembayran"))
-                intlaccl = IIf(IsDBNull(rd.GetInt32("lama_cicil")), 0, rd.GetInt32("lama_cicil"))
-                intjlhcl = IIf(IsDBNull(rd.GetInt32("jlh_cicil")), 0, rd.GetInt32("jlh_cicil"))
-                intscl = IIf(IsDBNull(rd.GetInt32("sisa_cicil")), 0, rd.GetInt32("sisa_cicil"))
+                intlaccl = IIf(IsDBNull(rd("lama_cicil")), 0, rd("lama_cicil"))
+                intjlhcl = IIf(IsDBNull(rd("jlh_cicil")), 0, rd("jlh_cicil"))
+                intscl = IIf(IsDBNull(rd("sisa_cicil")), 0, rd("sisa_cicil"))
                 ' The NIK is split before its last four characters, so "1234567890" prints as
                 ' "123456-7890". A NIK shorter than four characters makes Left raise, which ends
                 ' the whole read loop in the outer Catch.
