@@ -223,6 +223,10 @@ Public Class FrmSPPrint
         End If
         Dim Tstr As String = "", cn As MySqlConnection, Str As String,
             DsP As DSPersonalia
+        txts.Text = ""
+        txts2.Text = ""
+        txts3.Text = ""
+        txts4.Text = ""
         ' Each type sets txts to the nosp text matched in trhspfa and txts2 to the short code the
         ' report choice checks. Clearing the number forces the by-type query.
         If rbtnsp1.Checked = True Then
@@ -421,8 +425,8 @@ Public Class FrmSPPrint
         cn.Close()
         Dim strPrinted As String
         ' The report is chosen from the nosp of the last row read (txts3 and txts4), which is the
-        ' only signal when printing by number. With no rows read, txts3 keeps its value from the
-        ' previous preview. When a type is chosen, the second selection block below also runs and
+        ' only signal when printing by number. With no rows read, txts3 is empty and no report
+        ' here runs. When a type is chosen, the second selection block below also runs and
         ' assigns the viewer last.
         If txts3.Text = "SP I" And txts4.Text = "SP1" Then
             Dim RptS As New RptFrmSp1
@@ -563,5 +567,6 @@ Public Class FrmSPPrint
             End If
             Me.Cursor = Cursors.Default
         End If
+        Me.Cursor = Cursors.Default
     End Sub
 End Class
