@@ -135,9 +135,9 @@ Public Class FrmSaAr
         TBoxRem.Text = ""
         CEdtTagih.Value = 0
         CboSales.Text = ""
+        OldStrjenis = "1"
         Rbtn1.Checked = True
         OldStrdst = ""
-        OldStrjenis = "1"
         OldStrNo = ""
         OldstrRem = ""
         OldDTPTgl = Now
@@ -203,9 +203,9 @@ Public Class FrmSaAr
                 ' After the loop it holds whatever the table stores.
                 OldStrdst = "006"
                 OldStrNo = strtrno
-                OldDTPTgl = IIf(IsDBNull(myreader.GetDateTime("trdate")), Now, myreader.GetDateTime("trdate"))
-                OldDTPTgl1 = IIf(IsDBNull(myreader.GetDateTime("dt_setoran_bank")), Now, myreader.GetDateTime("dt_setoran_bank"))
-                OldDecTagihan = IIf(IsDBNull(myreader.GetDecimal("tagihan")), 0, myreader.GetDecimal("tagihan"))
+                OldDTPTgl = If(IsDBNull(myreader.Item("trdate")), Now, myreader.GetDateTime("trdate"))
+                OldDTPTgl1 = If(IsDBNull(myreader.Item("dt_setoran_bank")), Now, myreader.GetDateTime("dt_setoran_bank"))
+                OldDecTagihan = If(IsDBNull(myreader.Item("tagihan")), 0D, myreader.GetDecimal("tagihan"))
                 OldstrRem = IIf(IsDBNull(myreader.Item("remarks")), "", myreader.Item("remarks"))
                 OldStrSales = IIf(IsDBNull(myreader.Item("cd_sales")), "", myreader.Item("cd_sales"))
                 OldStrjenis = IIf(IsDBNull(myreader.Item("jenis")), "", myreader.Item("jenis"))
@@ -262,14 +262,16 @@ Public Class FrmSaAr
         ' The trdate must fall in a period that F_Period reports as "O".
         If Not myemcctra.F_Period(DTPTgl.Value) = "O" Then
             MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
+            Cursor = Cursors.Default
             Exit Sub
         End If
         ' BooPOSEdit allows one pass through the closing check and is reset to False afterwards.
         ' Users with intspecial set skip the check entirely.
-        If Not NorneMexMod.BooPOSEdit And NorneMexMod.intspecial = 0 Then
+        If NorneMexMod.intspecial = 0 Then
             Dim edit As Integer = myemcctra.F_edit(DTPTgl.Value)
             If Not NorneMexMod.BooPOSEdit And edit = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTPTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
+                Cursor = Cursors.Default
                 Exit Sub
             Else
                 NorneMexMod.BooPOSEdit = False
@@ -278,6 +280,7 @@ Public Class FrmSaAr
         ' This blocks only users who have none of the create, edit and delete rights.
         If NorneMexMod.intCreate = 0 And NorneMexMod.intEdit = 0 And NorneMexMod.intDelete = 0 Then
             MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
+            Cursor = Cursors.Default
             Exit Sub
         End If
         ' Bool1 collects all validation errors, so every failing field is marked before the
@@ -296,11 +299,14 @@ Public Class FrmSaAr
         ' A loaded record cannot be saved under a different number than the one it was loaded
         ' with.
         If Not boobaru And Not TBoxNo.Text.Trim = OldStrNo.Trim Then
-            ErrProv.SetError(DTPTgl, "NO. AR tidak boleh diganti")
+            ErrProv.SetError(TBoxNo, "NO. AR tidak boleh diganti")
             Bool1 = True
         End If
 
-        If Bool1 = True Then Exit Sub
+        If Bool1 = True Then
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         myCommand = New MySqlCommand(mySQL, mycn)
         mycn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
@@ -330,6 +336,8 @@ Public Class FrmSaAr
                 Int_1 = myemcctra.F_Generate(NorneMexMod.strgbra, strformcode)
                 If Int_1 = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    mycn.Close()
+                    Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
@@ -413,7 +421,7 @@ Public Class FrmSaAr
                     myCommand.Parameters.AddWithValue("@trno", CStr(Int_1))
                     myCommand.Parameters.AddWithValue("@trdate", StrTgl)
                     myCommand.Parameters.AddWithValue("@jenis", StrStats1)
-                    myCommand.Parameters.AddWithValue("@tagihan", CStr(CEdtTagih.Value))
+                    myCommand.Parameters.AddWithValue("@tagihan", CDec(CEdtTagih.Value))
                     myCommand.Parameters.AddWithValue("@remarks", TBoxRem.Text)
                     myCommand.Parameters.AddWithValue("@sales", strNocus)
                     myCommand.Parameters.AddWithValue("@setoran", StrTgl1)
