@@ -150,6 +150,7 @@ Public Class FrmSaArPrint
                 If mybrw1 <> "" Then
                     myvar2 = mybrw1
                 End If
+                myfrmbro.Dispose()
         End Select
         Return myvar2
     End Function
@@ -195,6 +196,7 @@ Public Class FrmSaArPrint
         ' and the query below lists every entry of the branch. With only box 1 blank, "123" < ""
         ' is false, so it also passes. With only box 2 blank, "" < "123" is true, so it stops
         ' here.
+        ErrProv.Clear()
         If TBoxByrNo2.Text.Trim < TBoxByrNo1.Text Then
             ErrProv.SetError(TBoxByrNo1, "Salah Memasukkan No. AR")
             TBoxByrNo1.Focus()
@@ -240,7 +242,7 @@ Public Class FrmSaArPrint
                 curtgl = CDate(Drd.Item("trdate"))
                 strfrom = IIf(IsDBNull(Drd.Item("name")) = True, "", Drd.Item("name"))
                 strket = IIf(IsDBNull(Drd.Item("remarks")) = True, "", Drd.Item("remarks"))
-                curtgh = IIf(IsDBNull(Drd.GetDecimal("tagihan")) = True, 0, Drd.GetDecimal("tagihan"))
+                curtgh = If(IsDBNull(Drd.Item("tagihan")) = True, 0D, Drd.GetDecimal("tagihan"))
                 strjns = IIf(IsDBNull((Drd.Item("jenis"))) = True, "", Drd.Item("jenis"))
                 Dtr = myDs.Tables("dtsaar").NewRow
                 Dtr(0) = strtrno
