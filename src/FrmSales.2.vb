@@ -119,8 +119,10 @@ Partial Public Class FrmSales
                     Case 5
                         ' This needs an active grid row, because cell 1 holds the sales code
                         ' written in Ptampil.
-                        PSavedUnit(GrdSales.ActiveRow.Cells(1).Text)
-                        ptampilUnit(GrdSales.ActiveRow.Cells(1).Text)
+                        If GrdSales.ActiveRow IsNot Nothing Then
+                            PSavedUnit(GrdSales.ActiveRow.Cells(1).Text)
+                            ptampilUnit(GrdSales.ActiveRow.Cells(1).Text)
+                        End If
                 End Select
             Case 2
                 Dim activetab As String = TabCtrl.ActiveTab.Key
@@ -177,7 +179,7 @@ Partial Public Class FrmSales
             myReader = myCommand.ExecuteReader
             While myReader.Read
                 ' A null level or the level "0" both mean no level, and either one shows as empty.
-                Lvl = IIf(IsDBNull(myReader.Item("level")), "", IIf(myReader.Item("level") = "0", "", myReader.Item("level")))
+                Lvl = If(IsDBNull(myReader.Item("level")), "", If(myReader.Item("level") = "0", "", myReader.Item("level")))
                 SLvl1 = IIf(IsDBNull(myReader.Item("status")), "0", myReader.Item("status"))
                 ' An Int16 counter limits the level list to 32767 items.
                 For i As Int16 = 0 To CBoxLevel.Items.Count - 1
@@ -254,7 +256,7 @@ Partial Public Class FrmSales
             prea = pcom.ExecuteReader
             While prea.Read
                 Dim node As New Infragistics.Win.UltraWinTree.UltraTreeNode
-                code = IIf(IsDBNull(prea.GetInt32("code")), 0, prea.GetInt32("code"))
+                code = If(IsDBNull(prea.Item("code")), 0, prea.GetInt32("code"))
                 levelName = IIf(IsDBNull(prea.Item("name")), "", prea.Item("name"))
                 node.Key = code
                 node.Text = levelName
