@@ -27,6 +27,7 @@ Partial Public Class FrmSales
         Maxbbt_Hadir = 0.0
         If intCreate = 0 And intEdit = 0 And intDelete = 0 Then
             MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
+            Cursor = Cursors.Default
             Exit Sub
         End If
         ' A maximum weight that is empty, zero or negative is stored as 0.
@@ -138,6 +139,7 @@ Partial Public Class FrmSales
         GrdUnit.UpdateData()
         If intspecial = 0 Then
             MessageBox.Show("Anda tidak boleh bikin Tambah Deposit Unit, Hubungin dep Finance")
+            Cursor = Cursors.Default
             Exit Sub
         End If
         Dim Rtxt As New RichTextBox
