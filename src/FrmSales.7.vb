@@ -132,6 +132,7 @@ Partial Public Class FrmSales
                 ' The input value is replaced only when the dialog filled mybrw1. Cancelling, or
                 ' any myvar1 other than "nik", returns myvar2 unchanged.
                 If mybrw1 <> "" Then myvar2 = mybrw1
+                dgrid1.Dispose() : dscmd1.Dispose()
         End Select
         Return myvar2
     End Function
@@ -232,7 +233,7 @@ Partial Public Class FrmSales
                 name = IIf(IsDBNull(reader("name")) = True, "", reader("name"))
 
                 For Each mywork As System.Data.DataRow In DTHistory.Rows
-                    If mywork(5) = code Then mywork(5) = name : Exit For
+                    If mywork(5) = code Then mywork(5) = name
                 Next
             End While
             reader.Close()
@@ -328,7 +329,8 @@ Partial Public Class FrmSales
                         myCommand.ExecuteNonQuery()
 
                     Catch ex As Exception
-
+                        MessageBox.Show("Error Code " & ex.Message)
+                        e.Cell.CancelUpdate() : GrdSales.Refresh()
                     End Try
                     mycn.Close()
                 End If
