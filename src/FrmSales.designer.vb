@@ -1287,6 +1287,8 @@ Partial Class FrmSales
         '
         Me.DataColumn30.Caption = "Bobot Nota Voucher"
         Me.DataColumn30.ColumnName = "Vch_bobot_nota"
+        Me.DataColumn30.DataType = GetType(Decimal)
+        Me.DataColumn30.DefaultValue = New Decimal(New Integer() {0, 0, 0, 0})
         '
         'DataColumn31
         '
