@@ -182,7 +182,7 @@ Partial Public Class FrmSalesJP
             Exit For
         Next
 
-        If ErrCek = True And strstat = "D" Then
+        If ErrCek = True Then
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
