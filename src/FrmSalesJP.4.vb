@@ -48,7 +48,14 @@ Partial Public Class FrmSalesJP
                 UnzipProses.WaitForExit()
             Catch ex As Exception
                 MessageBox.Show("Error code " + ex.Message)
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
+            If Not File.Exists(BaseFilename) Then
+                MessageBox.Show("Update Gagal File tidak ketemu")
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
 
             Application.DoEvents()
             Me.Cursor = Cursors.WaitCursor
@@ -57,6 +64,7 @@ Partial Public Class FrmSalesJP
             ' The file has no header, is pipe-delimited and is read with a 14000-character buffer.
             ' The field count comes from the first record.
             Dim csv As New CsvReader(New StreamReader(BaseFilename), False, "|", 14000)
+            Try
             Dim total As Integer
             total = csv.FieldCount
 
@@ -71,6 +79,7 @@ Partial Public Class FrmSalesJP
                     Try
                         strtempDt = csv(i).Trim
                     Catch ex As Exception
+                        strtempDt = ""
 
                     End Try
                     Select Case i
@@ -144,7 +153,9 @@ Partial Public Class FrmSalesJP
                     End If
                 End If
             End While
-            csv.Dispose()
+            Finally
+                csv.Dispose()
+            End Try
 
             Try
                 If File.Exists(BaseFilename) = True Then
@@ -154,13 +165,16 @@ Partial Public Class FrmSalesJP
 
             End Try
 
+            Dim gagal As Boolean = False
             If DtTxt.Rows.Count > 0 Then
                 Dim rch As New RichTextBox
                 Dim strdate As String = ""
                 Dim jumdata As Integer = 0
                 mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
+                Dim trans As MySqlTransaction = Nothing
                 Try
                     mycn.Open()
+                    trans = mycn.BeginTransaction()
                     rch.Text = ""
                     For Each dr As DataRow In DtTxt.Rows
                         ' The delete runs once, using the first row's date only. Every earlier row
@@ -169,7 +183,7 @@ Partial Public Class FrmSalesJP
                             strdate = dr(0)
                             rch.Text = "DELETE FROM `saldo_awal_rs` WHERE branch='" + SqlEscape(strgbra) + "' and tgl='" + SqlEscape(strdate) + "'"
 
-                            myCommand = New MySqlCommand(rch.Text, mycn)
+                            myCommand = New MySqlCommand(rch.Text, mycn, trans)
                             myCommand.ExecuteNonQuery()
                             rch.Text = ""
                         End If
@@ -187,10 +201,10 @@ Partial Public Class FrmSalesJP
                         If jumdata = 500 Then
                             rch.Text = "INSERT INTO `saldo_awal_rs`(`user_edit`,`grpe`,`branch`,`tgl`,`jam`,`rs`,`product`,`bbq`,`sd_name`) " + rch.Text + "; "
                             Try
-                                myCommand = New MySqlCommand(rch.Text, mycn)
+                                myCommand = New MySqlCommand(rch.Text, mycn, trans)
                                 myCommand.ExecuteNonQuery()
                             Catch ex As Exception
-                                MessageBox.Show("Error Code " + ex.Message)
+                                Throw
                             End Try
                             jumdata = 0
                             rch.Text = ""
@@ -200,20 +214,26 @@ Partial Public Class FrmSalesJP
                     If rch.Text.Trim <> "" Then
                         rch.Text = "INSERT INTO `saldo_awal_rs`(`user_edit`,`grpe`,`branch`,`tgl`,`jam`,`rs`,`product`,`bbq`,`sd_name`) " + rch.Text + "; "
                         Try
-                            myCommand = New MySqlCommand(rch.Text, mycn)
+                            myCommand = New MySqlCommand(rch.Text, mycn, trans)
                             myCommand.ExecuteNonQuery()
                         Catch ex As Exception
-                            MessageBox.Show("Error Code " + ex.Message)
+                            Throw
                         End Try
                     End If
+                    trans.Commit()
                 Catch ex As Exception
+                    gagal = True
                     MessageBox.Show("Error Code " + ex.Message)
+                    Try
+                        If trans IsNot Nothing Then trans.Rollback()
+                    Catch
+                    End Try
                 End Try
                 mycn.Close()
 
             End If
 
-            MessageBox.Show("Data telah disimpan")
+            If Not gagal Then MessageBox.Show("Data telah disimpan")
             Me.Cursor = Cursors.Default
 
         End If
@@ -298,14 +318,17 @@ Partial Public Class FrmSalesJP
                     Next
                     If rch.Text.Trim <> "" Then
                         ' The delete and the insert go as one command. All server rows of this
-                        ' branch are replaced by the sheet's rows in a single statement, with no
+                        ' branch are replaced by the sheet's rows in one transaction, with no
                         ' batching.
                         rch.Text = "DELETE FROM `master_server` WHERE branch='" + SqlEscape(strgbra) + "'; INSERT INTO `master_server`(`user_edit`,`grpe`,`branch`,`rs`,`sd_bayangan`) " + rch.Text + "; "
+                        Dim trans As MySqlTransaction = mycn1.BeginTransaction()
                         Try
-                            myCommand = New MySqlCommand(rch.Text, mycn1)
+                            myCommand = New MySqlCommand(rch.Text, mycn1, trans)
                             myCommand.ExecuteNonQuery()
+                            trans.Commit()
                         Catch ex As Exception
                             MessageBox.Show("Error Code " + ex.Message)
+                            trans.Rollback()
                         End Try
                     End If
                 Catch ex As Exception
