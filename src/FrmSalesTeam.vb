@@ -166,7 +166,7 @@ Public Class FrmSalesTeam
                 dtcreate = IIf(IsDBNull(mydatareader.Item("dt_born")), Now, mydatareader.Item("dt_born"))
 
                 For intX = 0 To CBoxSales.Items.Count - 1
-                    If strleader = Microsoft.VisualBasic.Right(CBoxSales.Items.Item(intX), 5).Trim Then
+                    If strleader = Microsoft.VisualBasic.Left(CBoxSales.Items.Item(intX), 5).Trim Then
                         strleader = CBoxSales.Items.Item(intX)
                         Exit For
                     End If
@@ -458,6 +458,7 @@ Public Class FrmSalesTeam
         Dim strkode As String = GrdTeam.ActiveRow.Cells(1).Text.Trim
         ' A team code of "0" means no team, the same value P_Sales uses for a null team column.
         If strkode = "0" Then
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
