@@ -560,7 +560,7 @@ Partial Class FrmSekolah
         Appearance35.Image = My.Resources.Resources.gbrdelete
         ButtonTool8.SharedProps.AppearancesSmall.Appearance = Appearance35
         ButtonTool8.SharedProps.Caption = "Hapus"
-        ButtonTool8.SharedProps.Shortcut = System.Windows.Forms.Shortcut.CtrlS
+        ButtonTool8.SharedProps.Shortcut = System.Windows.Forms.Shortcut.CtrlH
         ButtonTool8.SharedProps.ToolTipText = "Hapus"
         Appearance36.Image = My.Resources.Resources.gbrPrint
         ButtonTool9.SharedProps.AppearancesSmall.Appearance = Appearance36
