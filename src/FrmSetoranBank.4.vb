@@ -41,13 +41,13 @@ Partial Public Class FrmSetoranBank
 
                 OldStrdst = "006"
                 OldStrNo = strtrno
-                OldDTPTgl = IIf(IsDBNull(myReader.GetDateTime("trdate")) = True, Now, myReader.GetDateTime("trdate"))
+                OldDTPTgl = If(IsDBNull(myReader.Item("trdate")) = True, Now, myReader.GetDateTime("trdate"))
                 OldstrSales = IIf(IsDBNull(myReader.Item("penyetor")) = True, "", myReader.Item("penyetor"))
-                OldDTPTglStr = IIf(IsDBNull(myReader.GetDateTime("tgl_setor")) = True, Now, myReader.GetDateTime("tgl_setor"))
+                OldDTPTglStr = If(IsDBNull(myReader.Item("tgl_setor")) = True, Now, myReader.GetDateTime("tgl_setor"))
                 ' A null bank code becomes "0" before the bank lookup below.
                 OldstrBank = IIf(IsDBNull(myReader.Item("cd_bank")) = True, "0", myReader.Item("cd_bank"))
                 OldstrNoRek = IIf(IsDBNull(myReader.Item("no_rek")) = True, "", myReader.Item("no_rek"))
-                OldDecSetor = IIf(IsDBNull(myReader.GetDecimal("setoran")) = True, 0, myReader.GetDecimal("setoran"))
+                OldDecSetor = If(IsDBNull(myReader.Item("setoran")) = True, 0D, myReader.GetDecimal("setoran"))
                 OldstrRem = IIf(IsDBNull(myReader.Item("remarks")) = True, "", myReader.Item("remarks"))
 
                 TBoxNo.Text = strtrno
@@ -101,9 +101,9 @@ Partial Public Class FrmSetoranBank
                 StrNmcust = (IIf(IsDBNull(myReader.Item("name")) = True, "", myReader.Item("name")))
                 strtrsales = (IIf(IsDBNull(myReader.Item("cd_sales")) = True, "", myReader.Item("cd_sales")))
                 strnoref = (IIf(IsDBNull(myReader.Item("noref")) = True, "", myReader.Item("noref")))
-                dtTgl1 = IIf(IsDBNull(myReader.GetDateTime("trdate")) = True, Now, myReader.GetDateTime("trdate"))
-                decSetoran = IIf(IsDBNull(myReader.GetDecimal("setoran")) = True, 0, myReader.GetDecimal("setoran"))
-                ln = IIf(IsDBNull(myReader.GetInt32("line")) = True, 0, myReader.GetInt32("line"))
+                dtTgl1 = If(IsDBNull(myReader.Item("trdate")) = True, Now, myReader.GetDateTime("trdate"))
+                decSetoran = If(IsDBNull(myReader.Item("setoran")) = True, 0D, myReader.GetDecimal("setoran"))
+                ln = If(IsDBNull(myReader.Item("line")) = True, 0, myReader.GetInt32("line"))
                 i = i + 1
                 For j = 0 To DtSales.Rows.Count - 1
                     ' Only the table side is trimmed here. An unmatched code stays in the grid as
