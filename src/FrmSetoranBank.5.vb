@@ -124,6 +124,8 @@ Partial Public Class FrmSetoranBank
                 ' code.
                 If intnext = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
+                    mycn.Close()
+                    Cursor = Cursors.Default
                     Exit Sub
                 End If
             Else
