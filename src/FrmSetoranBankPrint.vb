@@ -103,6 +103,7 @@ Public Class FrmSetoranBankPrint
                     TBoxNo1.Focus()
                     Exit Sub
                 Else
+                    ErrProv.SetError(TBoxNo1, "")
                     TBoxNo2.Text = TBoxNo1.Text
                 End If
             End If
@@ -210,9 +211,9 @@ Public Class FrmSetoranBankPrint
 
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
 
-        ' The preview is refused only when the second number is both smaller as text and shorter
-        ' than the first. For example, 500 then 40 is refused, but 500 then 400 passes this check.
-        If (TBoxNo2.Text.Trim < TBoxNo1.Text.Trim) And (TBoxNo2.Text.Trim.Length < TBoxNo1.Text.Trim.Length) Then
+        ' The preview is refused only when the second number is both smaller as text and not longer
+        ' than the first. For example, 500 then 40 and 500 then 400 are both refused.
+        If (TBoxNo2.Text.Trim < TBoxNo1.Text.Trim) And (TBoxNo2.Text.Trim.Length <= TBoxNo1.Text.Trim.Length) Then
             ErrProv.SetError(TBoxNo1, "Salah Masukkan No Setoran")
             TBoxNo1.Focus()
             Exit Sub
@@ -243,6 +244,7 @@ Public Class FrmSetoranBankPrint
         mycn1 = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
 
         dsQ1 = New DSAR
+        Try
         mycn1.Open()
         ' If either box is blank, every deposit of the branch is listed. @no1 and @no2 are still
         ' added below, but this SQL does not use them.
@@ -290,7 +292,7 @@ Public Class FrmSetoranBankPrint
             nstr8 = IIf(IsDBNull(MyReader("no_rek")), "", MyReader("no_rek"))
             ndt3 = CDate(MyReader("trdated"))
             nstr6 = IIf(IsDBNull(MyReader("remarks")), "", MyReader("remarks"))
-            nhrg = IIf(IsDBNull(MyReader.GetDecimal("setoran")), 0, MyReader.GetDecimal("setoran"))
+            nhrg = IIf(IsDBNull(MyReader("setoran")), 0, MyReader("setoran"))
             nstr1 = IIf(IsDBNull(MyReader("inv_cons")), "", MyReader("inv_cons"))
             nstr2 = IIf(IsDBNull(MyReader("inv_no")), "", MyReader("inv_no"))
             nstr4 = IIf(IsDBNull(MyReader("noref")), "", MyReader("noref"))
@@ -343,6 +345,12 @@ Public Class FrmSetoranBankPrint
         Else
             CRptV.ShowPrintButton = False
         End If
-        Me.Cursor = Cursors.Default
+        Finally
+            If MyReader IsNot Nothing Then
+                MyReader.Close()
+            End If
+            mycn1.Close()
+            Me.Cursor = Cursors.Default
+        End Try
     End Sub
 End Class
