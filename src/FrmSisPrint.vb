@@ -57,9 +57,7 @@ Public Class FrmSisPrint
         DtPeriod.Columns.Add(coldsdtgl)
         DtPeriod.Columns.Add(colper)
 
-        ' Rows in DtSis are keyed on tgl plus nik. Adding a second row with the same pair makes
-        ' Rows.Add throw, so the reading loops stop and jump to their Catch with only the earlier
-        ' rows kept.
+        ' Rows in DtSis are keyed on tgl plus nik. The daily report keeps the first row of a pair.
         Dim key(2) As DataColumn
         key(0) = DSPenjualan1.Tables("DtSis").Columns("tgl")
         key(1) = DSPenjualan1.Tables("DtSis").Columns("nik")
@@ -343,11 +341,11 @@ Public Class FrmSisPrint
             Dim perio As String = DTPTgl1.Value.ToString("dd-MM-yyyy") & "   s/d   " & DTPTgl2.Value.ToString("dd-MM-yyyy")
 
             ' Distinct works over all selected columns, so two records for one nik on one trdate
-            ' that differ elsewhere both come back and collide on the DtSis key.
+            ' that differ elsewhere both come back; only the first is added to DtSis.
             strSQL = "select distinct a.`nik`,a.trdate,a.cd_sls,b.`name`,a.`visit`,a.`crc`,a.`survey`,a.`sell` from `mu_sis` a left join `master_sales` b on (a.`branch`=b.`branch` and a.`cd_sls`=b.`code` ) where a.`branch`=@branch and (a.`trdate` between " & DTPTgl1.Value.ToString("yyyyMMdd") & " and " & DTPTgl2.Value.ToString("yyyyMMdd") & ")"
             Dim dr As DataRow
             command = New MySqlCommand(strSQL, connabsen)
-            command.Parameters.AddWithValue("@branch", strgbra)
+            command.Parameters.AddWithValue("@branch", If(Strbra = "", strgbra, Strbra))
             myreader = command.ExecuteReader
             While myreader.Read
                 dr = DSPenjualan1.Tables("DtSis").NewRow
@@ -359,7 +357,9 @@ Public Class FrmSisPrint
                 dr(5) = IIf(IsDBNull(myreader.Item("crc")), 0, myreader.Item("crc"))
                 dr(6) = IIf(IsDBNull(myreader.Item("survey")), 0, myreader.Item("survey"))
                 dr(7) = IIf(IsDBNull(myreader.Item("sell")), 0, myreader.Item("sell"))
-                DSPenjualan1.Tables("DtSis").Rows.Add(dr)
+                If DSPenjualan1.Tables("DtSis").Rows.Find(New Object() {dr("tgl"), dr("nik")}) Is Nothing Then
+                    DSPenjualan1.Tables("DtSis").Rows.Add(dr)
+                End If
 
             End While
             myreader.Close()
@@ -390,11 +390,11 @@ Public Class FrmSisPrint
         Try
             connabsen1.Open()
             ' Dates are inserted as numeric yyyyMMdd literals, and between includes both end
-            ' dates. The branch filter uses strgbra.
+            ' dates. The branch filter uses the selected branch, or strgbra when none is selected.
             strSQL = "select distinct a.`nik`,a.cd_sls,b.`name`,count(a.nik) as jlh,sum(a.`visit`) as visit,sum(a.`crc`) as crc,sum(a.`survey`) as survey,sum(a.`sell`) as sell from `mu_sis` a left join `master_sales` b on (a.`branch`=b.`branch` and a.`cd_sls`=b.`code` ) where a.`branch`=@branch" & " and (a.`trdate` between " & DTPTgl1.Value.ToString("yyyyMMdd") & " and " & DTPTgl2.Value.ToString("yyyyMMdd") & ") " & "group by a.`nik` order by a.`nik`"
             Dim dr As DataRow
             command = New MySqlCommand(strSQL, connabsen1)
-            command.Parameters.AddWithValue("@branch", strgbra)
+            command.Parameters.AddWithValue("@branch", If(Strbra = "", strgbra, Strbra))
             myreader1 = command.ExecuteReader
             While myreader1.Read
                 ' jlh is the number of mu_sis rows for that nik in the date range. Zero skips the
