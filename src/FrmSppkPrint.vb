@@ -218,9 +218,9 @@ Public Class FrmSppkPrint
     End Sub
 
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
-        ' The values are compared as text. Both boxes empty passes, but an empty end with a filled
+        ' The values are compared as numbers. Both boxes empty passes, but an empty end with a filled
         ' start is rejected.
-        If TBoxSPPKNo2.Text.Trim < TBoxSPPKNo1.Text Then
+        If Val(TBoxSPPKNo2.Text.Trim) < Val(TBoxSPPKNo1.Text.Trim) Then
             ErrProv.SetError(TBoxSPPKNo1, strpes)
             TBoxSPPKNo1.Focus()
             Exit Sub
