@@ -61,6 +61,7 @@ Public Class FrmTransaksi
         Me.TBoxNama.Text = ""
         OldStrkode = ""
         OldStrnama = ""
+        boobaru = True
         Me.TBoxKode.Focus()
     End Sub
     Sub Ptampil()
@@ -146,7 +147,7 @@ Public Class FrmTransaksi
                 myCommand2.Parameters.AddWithValue("@code", GrdTransaksi.ActiveRow.Cells(1).Text)
                 myCommand2.ExecuteNonQuery()
 
-            ElseIf TBoxKode.Text <> OldStrkode Then
+            ElseIf Not boobaru AndAlso TBoxKode.Text <> OldStrkode Then
                 mystr = "`user_update`=@user_update" & _
                         ",`grpu`=@grpu" & _
                         ",`constanta`=@constanta"
@@ -191,6 +192,7 @@ Public Class FrmTransaksi
         TBoxNama.Text = GrdTransaksi.ActiveRow.Cells(2).Text
         TBoxKode.Text = OldStrkode
         OldStrnama = TBoxNama.Text
+        boobaru = False
 
         Me.ErrProv.Clear()
 
