@@ -72,6 +72,7 @@ Partial Public Class FrmTrxImport
                                 RwsTrx.Item(9) = IIf(IsDBNull(myReader.Item("BANK")) = True, "", myReader.Item("BANK")).ToString.Replace("-", "")
                                 Dttrx.Rows.Add(RwsTrx)
                             Catch ex As Exception
+                                Throw
                             End Try
 
                         End If
@@ -91,6 +92,7 @@ Partial Public Class FrmTrxImport
                             DtTrxd.Rows.Add(RwsTrxd)
 
                         Catch ex As Exception
+                            Throw
                         End Try
 
                     End If
@@ -123,6 +125,9 @@ Partial Public Class FrmTrxImport
                 ElseIf JenisTrx = "umum" Then
 
                     PSaveUMUM()
+                Else
+                    MessageBox.Show("Pilih Jenis Transaksi: Bank atau Umum")
+                    Exit Sub
                 End If
 
                 ' The tables are cleared whichever branch ran, so posting again needs a fresh
