@@ -107,8 +107,9 @@ Partial Public Class FrmTrxImport
             sqlsel = sqlsel & " WHERE a.`branch`=@branch"
             cmd = New MySqlCommand(sqlsel, mycon)
             cmd.Parameters.AddWithValue("@branch", strgbra)
-            ' Rows are appended to whatever DtNorek already holds; only DtProductPrc is cleared at
-            ' the start of this method.
+            ' Cleared here rather than at the start: setting the picker above reruns this method,
+            ' whose rows would otherwise stay beside these.
+            DtNorek.Rows.Clear()
             drh = cmd.ExecuteReader
             While drh.Read
                 Dim a As DataRow = DtNorek.NewRow
@@ -124,7 +125,9 @@ Partial Public Class FrmTrxImport
             End While
             drh.Close()
         Catch ex As Exception
-
+            ' The calls that the designer's kind and period raise, before Load gives the tables
+            ' their columns, fail here and in the price read below; those are not shown.
+            If DtNorek.Columns.Count > 0 Then MessageBox.Show(ex.Message)
         End Try
         mycon.Close()
         ' Cost prices are read from the main database, not the GL database used above.
@@ -150,12 +153,12 @@ Partial Public Class FrmTrxImport
                 Dim b As DataRow = DtProductPrc.NewRow
                 b.Item(0) = IIf(IsDBNull(drh.Item("product")) = True, "", drh.Item("product"))
                 b.Item(1) = tgldt
-                b.Item(2) = IIf(IsDBNull(drh.GetDecimal("hrg_modal")) = True, 0, drh.GetDecimal("hrg_modal"))
+                b.Item(2) = IIf(IsDBNull(drh.Item("hrg_modal")) = True, 0, drh.Item("hrg_modal"))
                 DtProductPrc.Rows.Add(b)
             End While
             drh.Close()
         Catch ex As Exception
-
+            If DtNorek.Columns.Count > 0 Then MessageBox.Show(ex.Message)
         End Try
         mycon.Close()
 
