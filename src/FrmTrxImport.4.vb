@@ -33,7 +33,7 @@ Partial Public Class FrmTrxImport
         Try
             cn.Open()
             'transaksi penjualan
-            strsql = " select a.trno,a.`trdate`,b.name,a.`tagihan`,replace(b.`rek_piutang_dagang`,'-','') as `rek_piutang_dagang`,b1.`name` as `nm_piutang_dagang`,a1.`jenis`,replace(a1.`rek_deposit`,'-','') as `rek_deposit`,a2.`name` as `nm_deposit` from `trhinvfa` a,master_sales a1 left join " & StrdbGL & ".`master_rek_sub2` a2 on (replace(a1.`rek_deposit`,'-','')=a2.account),master_customer b left join " & StrdbGL & ".`master_rek_sub2` b1 on (replace(b.`rek_piutang_dagang`,'-','')=b1.account) where a.`branch`=b.`branch` and a.`branch`=a1.`branch` and a.cd_sales=a1.code AND a.`type_cust`='3' AND a.`cd_cust`=b.`code`  and a.`branch`=@branch AND a.`trdate`=@tgl and (a.type<>'005' or a.type<>'014') "
+            strsql = " select a.trno,a.`trdate`,b.name,a.`tagihan`,replace(b.`rek_piutang_dagang`,'-','') as `rek_piutang_dagang`,b1.`name` as `nm_piutang_dagang`,a1.`jenis`,replace(a1.`rek_deposit`,'-','') as `rek_deposit`,a2.`name` as `nm_deposit` from `trhinvfa` a,master_sales a1 left join " & StrdbGL & ".`master_rek_sub2` a2 on (replace(a1.`rek_deposit`,'-','')=a2.account),master_customer b left join " & StrdbGL & ".`master_rek_sub2` b1 on (replace(b.`rek_piutang_dagang`,'-','')=b1.account) where a.`branch`=b.`branch` and a.`branch`=a1.`branch` and a.cd_sales=a1.code AND a.`type_cust`='3' AND a.`cd_cust`=b.`code`  and a.`branch`=@branch AND a.`trdate`=@tgl and (a.type<>'005' and a.type<>'014') "
             strsql = strsql & " order by a.`trdate`,a.trno"
             cm = New MySqlCommand(strsql, cn)
             cm.Parameters.AddWithValue("@branch", strgbra)
