@@ -206,7 +206,7 @@ Partial Public Class FrmTrxImport
             MyCon.Open()
 
             strSQL = "select a.trno,a.trdate,b.product,b.qty,a1.name,replace(a1.`rek_hutang_dagang`,'-','') as `rek_hutang_dagang`,a2.`name` as nm_hutang_dagang from trhsrnfa a left join master_branch a1 on (a.branch=a1.branch and a.cd_from=a1.code) "
-            strSQL = strSQL & " left join gl.`master_rek_sub2` a2 on (replace(a1.`rek_hutang_dagang`,'-','')=a2.account),trdsrnfa b "
+            strSQL = strSQL & " left join " & StrdbGL & ".`master_rek_sub2` a2 on (replace(a1.`rek_hutang_dagang`,'-','')=a2.account),trdsrnfa b "
             ' Only two kinds of receipt are imported: jenis_srn 1 with type 006, or jenis_srn 2
             ' with type 003.
             strSQL = strSQL & " where a.branch=b.branch and a.trno=b.trno and ((a.jenis_srn='1' and a.`type`='006') or (a.jenis_srn='2' and a.`type`='003')) "
@@ -221,7 +221,7 @@ Partial Public Class FrmTrxImport
                 strprd = IIf(IsDBNull(MySqlDR.Item("product")) = True, "", MySqlDR.Item("product"))
                 strrk = IIf(IsDBNull(MySqlDR.Item("rek_hutang_dagang")) = True, "", MySqlDR.Item("rek_hutang_dagang"))
                 trdate = MySqlDR.GetDateTime("trdate")
-                dheader = IIf(IsDBNull(MySqlDR.GetDecimal("qty")) = True, 0, MySqlDR.GetDecimal("qty"))
+                dheader = IIf(IsDBNull(MySqlDR.Item("qty")) = True, 0, MySqlDR.Item("qty"))
                 nprc = 0
                 Try
                     ' Price rows come sorted by product then tgl, so the loop keeps the last price
