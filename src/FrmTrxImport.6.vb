@@ -46,7 +46,7 @@ Partial Public Class FrmTrxImport
                 nvNorek_PiutangDagang = IIf(IsDBNull(vdr.Item("rek_piutang_dagang")) = True, "", vdr.Item("rek_piutang_dagang"))
                 normltgl = vdr.GetDateTime("trdate")
 
-                Vdb = IIf(IsDBNull(vdr.GetDecimal("qty")) = True, 0, vdr.GetDecimal("qty"))
+                Vdb = IIf(IsDBNull(vdr.Item("qty")) = True, 0, vdr.Item("qty"))
                 Vhrg = 0
                 ' Any error during the lookup leaves the price at 0, so the line is valued at 0
                 ' instead of stopping the load.
@@ -313,7 +313,10 @@ Partial Public Class FrmTrxImport
             End If
 
         Catch myerror As Exception
-
+            MessageBox.Show(myerror.Message)
+            trsdb.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         trsdb.Close()
 
@@ -337,9 +340,9 @@ Partial Public Class FrmTrxImport
                 If SqlStr = "" Then
                     ' Text values pass through FSqlStr. Debit and credit are written as plain
                     ' numbers.
-                    SqlStr = " VALUES('" & FSqlStr(strusr) & "','" & FSqlStr(strgrp) & "','" & FSqlStr(Strgbra) & "','" & FSqlStr(nvrow(8)) & "','" & FSqlStr(nvdrdk1(0).ToString.Replace("-", "")) & "',''," & nvdrdk1(2) & "," & nvdrdk1(3) & ",'" & FSqlStr(nvdrdk1(7)) & "','" & FSqlStr(nvdrdk1(4)) & "')"
+                    SqlStr = " VALUES('" & FSqlStr(strusr) & "','" & FSqlStr(strgrp) & "','" & FSqlStr(Strgbra) & "','" & FSqlStr(nvrow(8)) & "','" & FSqlStr(nvdrdk1(0).ToString.Replace("-", "")) & "',''," & Convert.ToDecimal(nvdrdk1(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToDecimal(nvdrdk1(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & FSqlStr(nvdrdk1(7)) & "','" & FSqlStr(nvdrdk1(4)) & "')"
                 Else
-                    SqlStr += " ,('" & FSqlStr(strusr) & "','" & FSqlStr(strgrp) & "','" & FSqlStr(Strgbra) & "','" & FSqlStr(nvrow(8)) & "','" & FSqlStr(nvdrdk1(0).ToString.Replace("-", "")) & "','',"  & nvdrdk1(2) & "," & nvdrdk1(3) & ",'" & FSqlStr(nvdrdk1(7)) & "','" & FSqlStr(nvdrdk1(4)) & "')"
+                    SqlStr += " ,('" & FSqlStr(strusr) & "','" & FSqlStr(strgrp) & "','" & FSqlStr(Strgbra) & "','" & FSqlStr(nvrow(8)) & "','" & FSqlStr(nvdrdk1(0).ToString.Replace("-", "")) & "','',"  & Convert.ToDecimal(nvdrdk1(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToDecimal(nvdrdk1(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & FSqlStr(nvdrdk1(7)) & "','" & FSqlStr(nvdrdk1(4)) & "')"
                 End If
                 Vdb = Vdb + nvdrdk1(2)
                 Vcr = Vcr + nvdrdk1(3)
@@ -348,7 +351,7 @@ Partial Public Class FrmTrxImport
                 nitm = nitm + 1
                 SqlStr = "INSERT INTO `trdjvfa`(`user_edit`,`grpe`,`branch`,`trno`,`norek`,`kd_dep`,`debet`,`kredit`,`noref`,`Remarks`) " & SqlStr & "; "
                 SqlStr += " INSERT INTO trhjvfa(`user_edit`,`grpe`,`branch`,`trno`,`trdate`,`jenis_jurnal`,`no_bukti`,`kd_jurnal`,`Remarks`,`debet`,`kredit`)"
-                SqlStr += " VALUES('" & FSqlStr(strusr) & "','" & FSqlStr(strgrp) & "','" & FSqlStr(Strgbra) & "','" & FSqlStr(nvrow(8)) & "','" & xmonth.ToString("yyyyMMdd") & "','3','" & FSqlStr(nvrow(3)) & "','','" & FSqlStr(nvrow(5)) & "'," & Vdb & "," & Vcr & ");"
+                SqlStr += " VALUES('" & FSqlStr(strusr) & "','" & FSqlStr(strgrp) & "','" & FSqlStr(Strgbra) & "','" & FSqlStr(nvrow(8)) & "','" & xmonth.ToString("yyyyMMdd") & "','3','" & FSqlStr(nvrow(3)) & "','','" & FSqlStr(nvrow(5)) & "'," & Vdb.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Vcr.ToString(System.Globalization.CultureInfo.InvariantCulture) & ");"
                 rsgl.AppendText(SqlStr & vbCrLf)
             End If
             ' Sends the script in batches of 100 journals. Whatever is left after the loop is sent
