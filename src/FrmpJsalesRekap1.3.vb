@@ -67,6 +67,7 @@ Partial Public Class FrmpJsalesRekap1
                     aqty = IIf(IsDBNull(reader.GetDecimal("jlh2")), 0, reader.GetDecimal("jlh2"))
                 End If
                 com = ""
+                strsales = ""
                 ' This maps the raw cd_sales to the report key and labels. Type 1 matches DtBra
                 ' column 1 and becomes "OWN OUTLET". Type 4 matches DtSales column 1 and takes its
                 ' name from column 2. With no match, the raw code stays the key, and com, reset
@@ -429,6 +430,7 @@ Partial Public Class FrmpJsalesRekap1
                 strcabang = IIf(IsDBNull(reader.Item("cd_sales")), "", reader.Item("cd_sales"))
                 aqty = IIf(IsDBNull(reader.GetDecimal("jlh")), 0, reader.GetDecimal("jlh"))
                 com = ""
+                strsales = ""
                 Select Case StrType_Sales
                     Case "1"
                         For Each rowx In DtBra.Rows
@@ -481,7 +483,7 @@ Partial Public Class FrmpJsalesRekap1
             ' Service-line amounts from trdinvfC also go into sev_deposit. They use the same "014"
             ' fallback as the first pass: when the amount is 0, the sum of price - disca is used
             ' instead.
-            Sqlstring = "select a.`trno`,a.`type`,a.`type_sales`,a.`cd_sales`,sum((b.`qty`*b.`price`)-b.`disca`) as `jlh`,sum(b.`price`-b.`disca`) as `jlh1` from trhinvfa a,trdinvfC b where a.`branch`=b.`branch` AND a.`trno`=b.`trno` AND a.`branch`=@branch AND (a.`type_sales`=1 OR a.`type_sales`=4) AND (a.`trdate` BETWEEN '" & strTgl01 & "' AND '" & strTgl02 & "') group by a.`type_sales`,a.`cd_sales` order by a.`type_sales`,a.`cd_sales`"
+            Sqlstring = "select a.`trno`,a.`type`,a.`type_sales`,a.`cd_sales`,sum((b.`qty`*b.`price`)-b.`disca`) as `jlh`,sum(b.`price`-b.`disca`) as `jlh1` from trhinvfa a,trdinvfC b where a.`branch`=b.`branch` AND a.`trno`=b.`trno` AND a.`branch`=@branch AND (a.`type_sales`=1 OR a.`type_sales`=4) AND (a.`trdate` BETWEEN '" & strTgl01 & "' AND '" & strTgl02 & "') group by a.`type_sales`,a.`cd_sales`,a.`type` order by a.`type_sales`,a.`cd_sales`"
             cmd = New MySql.Data.MySqlClient.MySqlCommand(Sqlstring, conn)
             cmd.CommandTimeout = 1000
             cmd.Parameters.AddWithValue("@branch", strbranch)
@@ -495,6 +497,7 @@ Partial Public Class FrmpJsalesRekap1
                     aqty = IIf(IsDBNull(reader.GetDecimal("jlh1")), 0, reader.GetDecimal("jlh1"))
                 End If
                 com = ""
+                strsales = ""
                 Select Case StrType_Sales
                     Case "1"
                         For Each rowx In DtBra.Rows
