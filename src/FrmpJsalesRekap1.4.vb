@@ -53,6 +53,7 @@ Partial Public Class FrmpJsalesRekap1
         produk = IIf(IsDBNull(dr.Item("product")) = True, "", dr.Item("product")) 'product
         ttlharga = IIf(IsDBNull(dr.GetDecimal("jlh")) = True, 0, dr.GetDecimal("jlh"))
         jdltem = ""
+        bra = ""
         ' Type 1 codes resolve through DtBra and type 4 codes through DtSales. Column 1 is matched
         ' after trimming, and column 0 replaces the code as the row key. Codes that resolve to the
         ' same column 0 value merge into one table row.
@@ -397,7 +398,7 @@ Partial Public Class FrmpJsalesRekap1
       While dr.Read
         ty = IIf(IsDBNull(dr.Item("type_sales")) = True, "", dr.Item("type_sales")) 'type sales
         sales = IIf(IsDBNull(dr.Item("cd_sales")) = True, "", dr.Item("cd_sales")) 'cd_sales
-        ttlharga = IIf(IsDBNull(dr.GetDecimal("jlh")) = True, 0, dr.GetDecimal("jlh"))
+        ttlharga = IIf(IsDBNull(dr.Item("jlh")) = True, 0, dr.Item("jlh"))
         jdltem = ""
         Select Case ty
           Case "1"
