@@ -32,7 +32,7 @@ Public Class NorneMex
                         dr1(0)(LCase(frm_property)) = frm_pro_val
                         dsxml.WriteXml(configFile)
                     Catch ex As Exception
-
+                        MessageBox.Show("Error Code " & ex.Message)
                     End Try
                 Else
                     Try
@@ -240,7 +240,7 @@ Public Class NorneMex
 
 
         Catch ex As Exception
-            Return ex.Message
+            Return String.Empty
         End Try
     End Function
 
