@@ -202,9 +202,9 @@ Public Class ObteNiaTra
         End If
 
         If stringval = "" Then
-            sDesimal = Int(strval)
+            sDesimal = Fix(strval)
         Else
-            sDesimal = Int(strval) & "." & stringval
+            sDesimal = Fix(strval) & "." & stringval
         End If
 
         Return sDesimal
@@ -240,7 +240,7 @@ Public Class ObteNiaTra
             strdr = objcmd.ExecuteReader
             ' If several rows match, the last one read wins. No row, or an error, returns 0.
             Do While strdr.Read
-                decval = IIf(IsDBNull(strdr.GetDecimal("qty")) = True, 0, strdr.GetDecimal("qty"))
+                decval = If(IsDBNull(strdr("qty")), 0D, strdr.GetDecimal("qty"))
             Loop
             strdr.Close()
         Catch ex As Exception
@@ -276,9 +276,9 @@ Public Class ObteNiaTra
                     objcmd.Parameters.AddWithValue("?pitem", stritem)
                     strdr = objcmd.ExecuteReader
                     Do While strdr.Read
-                        decVal = IIf(IsDBNull(strdr.GetDecimal("hrg_jual")) = True, 0, strdr.GetDecimal("hrg_jual"))
-                        lngbtsam = IIf(IsDBNull(strdr.GetInt64("jumlah1")) = True, 0, strdr.GetInt64("jumlah1"))
-                        lngbtsatas = IIf(IsDBNull(strdr.GetInt64("jumlah2")) = True, 0, strdr.GetInt64("jumlah2"))
+                        decVal = If(IsDBNull(strdr("hrg_jual")), 0D, strdr.GetDecimal("hrg_jual"))
+                        lngbtsam = If(IsDBNull(strdr("jumlah1")), 0L, strdr.GetInt64("jumlah1"))
+                        lngbtsatas = If(IsDBNull(strdr("jumlah2")), 0L, strdr.GetInt64("jumlah2"))
 
                         ' Tiers are tried in `line` order, and the first whose jumlah1..jumlah2
                         ' range holds decqty wins, both ends inclusive. With tiers 1–9 at 1000 and
