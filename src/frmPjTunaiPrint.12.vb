@@ -125,17 +125,17 @@ Partial Public Class FrmPjTunaiPrint
                     tglinv = CDate(RS!trdate)
                     nmsls = IIf(IsDBNull(RS!nmsales), "", RS!nmsales)
                     klbrg = IIf(IsDBNull(RS!branch), "", RS!branch)
-                    tagih = IIf(IsDBNull(RS!tagihan), "", RS!tagihan)
-                    hdisc = IIf(IsDBNull(RS!hdisca), "", RS!hdisca)
+                    tagih = IIf(IsDBNull(RS!tagihan), 0, RS!tagihan)
+                    hdisc = IIf(IsDBNull(RS!hdisca), 0, RS!hdisca)
 
                     ' tagihan plus the header discount gives the amount before that discount. For
                     ' example, tagihan 950 and disca 50 give 1000 in column 14, with 950 in column
                     ' 15.
                     totjum = tagih + hdisc
-                    pyCash = IIf(IsDBNull(RS!pay_cash), "", RS!pay_cash)
-                    pyEbang = IIf(IsDBNull(RS!pay_ebank), "", RS!pay_ebank)
-                    pyCek = IIf(IsDBNull(RS!pay_Cek), "", RS!pay_Cek)
-                    pyKredit = IIf(IsDBNull(RS!pay_credit), "", RS!pay_credit)
+                    pyCash = IIf(IsDBNull(RS!pay_cash), 0, RS!pay_cash)
+                    pyEbang = IIf(IsDBNull(RS!pay_ebank), 0, RS!pay_ebank)
+                    pyCek = IIf(IsDBNull(RS!pay_Cek), 0, RS!pay_Cek)
+                    pyKredit = IIf(IsDBNull(RS!pay_credit), 0, RS!pay_credit)
                     ' nmcust receives the team name, which goes to column 30.
                     nmcust = IIf(IsDBNull(RS!nama_Team), "", RS!nama_Team)
 
@@ -302,22 +302,22 @@ Partial Public Class FrmPjTunaiPrint
                     tglinv = CDate(RS!trdate)
                     nmsls = IIf(IsDBNull(RS!nmsales), "", RS!nmsales)
                     klbrg = IIf(IsDBNull(RS!branch), "", RS!branch)
-                    tagih = IIf(IsDBNull(RS!tagihan), "", RS!tagihan)
-                    hdisc = IIf(IsDBNull(RS!hdisca), "", RS!hdisca)
+                    tagih = IIf(IsDBNull(RS!tagihan), 0, RS!tagihan)
+                    hdisc = IIf(IsDBNull(RS!hdisca), 0, RS!hdisca)
                     totjum = tagih + hdisc
                     ' harga carries pay_cash and lands in column 25, the same place pyCash takes
                     ' in the GLOBAL layout.
-                    harga = IIf(IsDBNull(RS!pay_cash), "", RS!pay_cash)
-                    pyEbang = IIf(IsDBNull(RS!pay_ebank), "", RS!pay_ebank)
-                    pyCek = IIf(IsDBNull(RS!pay_Cek), "", RS!pay_Cek)
-                    pyKredit = IIf(IsDBNull(RS!pay_credit), "", RS!pay_credit)
+                    harga = IIf(IsDBNull(RS!pay_cash), 0, RS!pay_cash)
+                    pyEbang = IIf(IsDBNull(RS!pay_ebank), 0, RS!pay_ebank)
+                    pyCek = IIf(IsDBNull(RS!pay_Cek), 0, RS!pay_Cek)
+                    pyKredit = IIf(IsDBNull(RS!pay_credit), 0, RS!pay_credit)
                     nmcust = IIf(IsDBNull(RS!nama_Team), "", RS!nama_Team)
                     nmbrg = IIf(IsDBNull(RS!product), "", RS!product)
                     Nmbrg2 = IIf(IsDBNull(RS!Colli), "", RS!Colli)
                     ' Item quantity, unit price and line discount fill columns 9, 10 and 11.
-                    QtyMtr = IIf(IsDBNull(RS!qty), "", RS!qty)
-                    DPP1 = IIf(IsDBNull(RS!price), "", RS!price)
-                    dp2 = IIf(IsDBNull(RS!disca), "", RS!disca)
+                    QtyMtr = IIf(IsDBNull(RS!qty), 0, RS!qty)
+                    DPP1 = IIf(IsDBNull(RS!price), 0, RS!price)
+                    dp2 = IIf(IsDBNull(RS!disca), 0, RS!disca)
                     ' Line total is quantity times price less the line discount. For example, 3 ×
                     ' 10000 − 1500 = 28500.
                     Pjmy = (QtyMtr * DPP1) - dp2
@@ -390,6 +390,7 @@ Partial Public Class FrmPjTunaiPrint
             ' Shown when CboTampilan holds neither "GLOBAL" nor "DETAIL". No connection is opened
             ' and the viewer is left as it was.
             MsgBox("Pilih Menu Laporan Global Atau Detail")
+            Cursor = Cursors.Default
         End If
 
 
