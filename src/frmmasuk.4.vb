@@ -56,7 +56,7 @@ Partial Public Class FrmMasuk
                 boobaru = False
                 OldStrdst = "006"
                 OldStrNo = strtrno
-                OldDTPTgl = IIf(IsDBNull(thisReader.GetDateTime("trdate")), Now, thisReader.GetDateTime("trdate"))
+                OldDTPTgl = If(IsDBNull(thisReader("trdate")), Now, thisReader.GetDateTime("trdate"))
                 OldStrTipe = IIf(IsDBNull(thisReader("type")), "", thisReader("type"))
                 OldStrCons = IIf(IsDBNull(thisReader("ref_cons")), "", thisReader("ref_cons"))
                 OldStrRefno = IIf(IsDBNull(thisReader("ref_no")), "", thisReader("ref_no"))
@@ -177,11 +177,11 @@ Partial Public Class FrmMasuk
                     End Select
                 Next
 
-                ' OldStrTipeSrn is a string compared with a number here. Header fields are locked
+                ' OldStrTipeSrn is compared as a string here. Header fields are locked
                 ' for types 001, 008, 009 and 012 in kind 1, and for 001 in kind 2. Every other
                 ' combination leaves them editable.
-                If ((StrTipe = "001" Or StrTipe = "008" Or StrTipe = "009" Or StrTipe = "012") And OldStrTipeSrn = 1) _
-                    Or (StrTipe = "001" And OldStrTipeSrn = 2) Then
+                If ((StrTipe = "001" Or StrTipe = "008" Or StrTipe = "009" Or StrTipe = "012") And OldStrTipeSrn = "1") _
+                    Or (StrTipe = "001" And OldStrTipeSrn = "2") Then
                     CboTipe.Enabled = False
                     CboCons.Enabled = False
                     TboxRef.Enabled = False
@@ -241,10 +241,10 @@ Partial Public Class FrmMasuk
                     strRef = ""
                     strItem = IIf(IsDBNull(thisReader("product")), "", thisReader("product"))
                     strPdct = IIf(IsDBNull(thisReader("desc")), "", thisReader("desc"))
-                    decQty = IIf(IsDBNull(thisReader.GetDecimal("qty")), 0, thisReader.GetDecimal("qty"))
-                    decPrice = IIf(IsDBNull(thisReader.GetDecimal("price")), 0, thisReader.GetDecimal("price"))
-                    intLine = IIf(IsDBNull(thisReader.GetInt16("line")), 0, thisReader.GetInt16("line"))
-                    inlref = IIf(IsDBNull(thisReader.GetInt16("line_ref")), 0, thisReader.GetInt16("line_ref"))
+                    decQty = If(IsDBNull(thisReader("qty")), 0, thisReader.GetDecimal("qty"))
+                    decPrice = If(IsDBNull(thisReader("price")), 0, thisReader.GetDecimal("price"))
+                    intLine = If(IsDBNull(thisReader("line")), 0, thisReader.GetInt16("line"))
+                    inlref = If(IsDBNull(thisReader("line_ref")), 0, thisReader.GetInt16("line_ref"))
                     stokSvr = IIf(IsDBNull(thisReader("seri")), "", thisReader("seri"))
 
                     Select Case OldStrTipeSrn
@@ -310,7 +310,7 @@ Partial Public Class FrmMasuk
                             thisReader = myCommand.ExecuteReader
                             Do While thisReader.Read
                                 strItem = IIf(IsDBNull(thisReader("product")), "", thisReader("product"))
-                                decQty = IIf(IsDBNull(thisReader.GetDecimal("jumlah")), 0, thisReader.GetDecimal("jumlah"))
+                                decQty = If(IsDBNull(thisReader("jumlah")), 0, thisReader.GetDecimal("jumlah"))
                                 decPrice = IIf(IsDBNull(thisReader.GetDecimal("price")), 0, thisReader.GetDecimal("price"))
                                 ' Matching here is by product only. Every grid row with that
                                 ' product gets the same outstanding quantity, and its price in
@@ -356,7 +356,7 @@ Partial Public Class FrmMasuk
                         thisReader = myCommand.ExecuteReader
                         Do While thisReader.Read
                             strItem = IIf(IsDBNull(thisReader("product")), "", thisReader("product"))
-                            decQty = IIf(IsDBNull(thisReader.GetDecimal("jumlah")), 0, thisReader.GetDecimal("jumlah"))
+                            decQty = If(IsDBNull(thisReader("jumlah")), 0, thisReader.GetDecimal("jumlah"))
                             intLine = IIf(IsDBNull(thisReader.GetInt16("line")), 0, thisReader.GetInt16("line"))
 
                             For intRr = 0 To DTMasuk.Rows.Count - 1
