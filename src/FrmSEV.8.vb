@@ -171,10 +171,9 @@ Partial Public Class FrmSEV
     End Sub
     ''---------------------------------------------SECOND
     Private Sub CBoxRSD_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBoxRSD.SelectedIndexChanged
-        ' The combo's key is the last five characters, trimmed; for a text ending in "   12345"
-        ' the compared value is "12345". Unlike the text boxes, this path does not check boobra
-        ' before enabling Save.
-        If Microsoft.VisualBasic.Right(CBoxRSD.Text, 5).Trim = OldStrRkode1 Then
+        ' The combo's key is the number in the last 15 characters, trimmed. Unlike the text boxes,
+        ' this path does not check boobra before enabling Save.
+        If Microsoft.VisualBasic.Right(CBoxRSD.Text, 15).Trim = OldStrRkode1 Then
         Else
             If boobaru = True Then
                 If intCreate = 1 Then
