@@ -466,9 +466,9 @@ Partial Public Class FrmSEV
 
     Private Sub CBoxSTLD_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBoxSTLD.SelectedIndexChanged
         ' Relies on the padding done when the list was filled: the item text always ends with the
-        ' MSISDN, so only its last 5 characters are compared. Unlike the field handlers, this does
+        ' MSISDN, so only its last 15 characters are compared. Unlike the field handlers, this does
         ' not also require boobra.
-        If Strings.Right(CBoxSTLD.Text, 5).Trim <> OldStrSkode1.Trim Then
+        If Strings.Right(CBoxSTLD.Text, 15).Trim <> OldStrSkode1.Trim Then
             If boobaru Then
                 ' Create or edit rights alone enable save here; boobra is not checked.
                 If intCreate = 1 Then
@@ -487,9 +487,8 @@ Partial Public Class FrmSEV
             Case Keys.Enter
                 TBoxSKode.Focus()
             Case Else
-                ' This compares the whole combo text, not only its last 5 characters as the
-                ' selection handler does.
-                If CBoxSTLD.Text <> OldStrSkode1 Then
+                ' As in the selection handler, only the number in the last 15 characters is compared.
+                If Strings.Right(CBoxSTLD.Text, 15).Trim <> OldStrSkode1.Trim Then
                     If boobaru Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
