@@ -14,8 +14,8 @@ Partial Public Class FrmSEV
             ' success message still appears, because the affected count is not checked.
             mySQL = "UPDATE `master_sev_tld` SET `bbq_rp`=@nilai WHERE `branch`=@branch and `msisdn`=@msisdn"
             myCommand = New MySqlCommand(mySQL, mycn)
-            ' The value is sent as a string.
-            myCommand.Parameters.AddWithValue("@nilai", CStr(TBoxTSAR.Value))
+            ' The value is sent as the editor's numeric value.
+            myCommand.Parameters.AddWithValue("@nilai", TBoxTSAR.Value)
             myCommand.Parameters.AddWithValue("@branch", strgbra)
             myCommand.Parameters.AddWithValue("@msisdn", TBoxTKode.Text)
             myCommand.ExecuteNonQuery()
@@ -50,7 +50,7 @@ Partial Public Class FrmSEV
             ' number, keyed by branch and msisdn.
             mySQL = "UPDATE `master_sev_sd` SET `hrg_modal`=@nilai WHERE `branch`=@branch and `msisdn`=@msisdn"
             myCommand = New MySqlCommand(mySQL, mycn)
-            myCommand.Parameters.AddWithValue("@nilai", CStr(TBoxSModal.Value))
+            myCommand.Parameters.AddWithValue("@nilai", TBoxSModal.Value)
             myCommand.Parameters.AddWithValue("@branch", strgbra)
             myCommand.Parameters.AddWithValue("@msisdn", TBoxSKode.Text)
             myCommand.ExecuteNonQuery()
@@ -77,7 +77,7 @@ Partial Public Class FrmSEV
             ' holds the Rp opening balance.
             mySQL = "UPDATE `master_sev_sd` SET `bbq`=@nilai WHERE `branch`=@branch and `msisdn`=@msisdn"
             myCommand = New MySqlCommand(mySQL, mycn)
-            myCommand.Parameters.AddWithValue("@nilai", CStr(TBoxSSap.Value))
+            myCommand.Parameters.AddWithValue("@nilai", TBoxSSap.Value)
             myCommand.Parameters.AddWithValue("@branch", strgbra)
             myCommand.Parameters.AddWithValue("@msisdn", TBoxSKode.Text)
             myCommand.ExecuteNonQuery()
@@ -102,7 +102,7 @@ Partial Public Class FrmSEV
             mycn.Open()
             mySQL = "UPDATE `master_sev_sd` SET `bbq_rp`=@nilai WHERE `branch`=@branch and `msisdn`=@msisdn"
             myCommand = New MySqlCommand(mySQL, mycn)
-            myCommand.Parameters.AddWithValue("@nilai", CStr(TBoxSSar.Value))
+            myCommand.Parameters.AddWithValue("@nilai", TBoxSSar.Value)
             myCommand.Parameters.AddWithValue("@branch", strgbra)
             myCommand.Parameters.AddWithValue("@msisdn", TBoxSKode.Text)
             myCommand.ExecuteNonQuery()
@@ -134,7 +134,7 @@ Partial Public Class FrmSEV
             ' Same branch and msisdn key as the master_sev_sd saves, applied to master_sev_rs.
             mySQL = "UPDATE `master_sev_rs` SET `hrg_modal`=@nilai WHERE `branch`=@branch and `msisdn`=@msisdn"
             myCommand = New MySqlCommand(mySQL, mycn)
-            myCommand.Parameters.AddWithValue("@nilai", CStr(TBoxRModal.Value))
+            myCommand.Parameters.AddWithValue("@nilai", TBoxRModal.Value)
             myCommand.Parameters.AddWithValue("@branch", strgbra)
             myCommand.Parameters.AddWithValue("@msisdn", TBoxRKode.Text)
             myCommand.ExecuteNonQuery()
@@ -159,7 +159,7 @@ Partial Public Class FrmSEV
             mycn.Open()
             mySQL = "UPDATE `master_sev_rs` SET `bbq`=@nilai WHERE `branch`=@branch and `msisdn`=@msisdn"
             myCommand = New MySqlCommand(mySQL, mycn)
-            myCommand.Parameters.AddWithValue("@nilai", CStr(TBoxRSap.Value))
+            myCommand.Parameters.AddWithValue("@nilai", TBoxRSap.Value)
             myCommand.Parameters.AddWithValue("@branch", strgbra)
             myCommand.Parameters.AddWithValue("@msisdn", TBoxRKode.Text)
             myCommand.ExecuteNonQuery()
@@ -184,7 +184,7 @@ Partial Public Class FrmSEV
             mycn.Open()
             mySQL = "UPDATE `master_sev_rs` SET `bbq_rp`=@nilai WHERE `branch`=@branch and `msisdn`=@msisdn"
             myCommand = New MySqlCommand(mySQL, mycn)
-            myCommand.Parameters.AddWithValue("@nilai", CStr(TBoxRSar.Value))
+            myCommand.Parameters.AddWithValue("@nilai", TBoxRSar.Value)
             myCommand.Parameters.AddWithValue("@branch", strgbra)
             myCommand.Parameters.AddWithValue("@msisdn", TBoxRKode.Text)
             myCommand.ExecuteNonQuery()
