@@ -592,6 +592,26 @@ Public Class G1JobsTests
         End Try
     End Sub
     <Test>
+    Public Sub SevLoadsAStoredRsPriceLineByItsDenomination()
+        Dim frm As FrmSEV = OpenScreen(Of FrmSEV)("msev")
+        Try
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("3")
+            frm.BtnAddHarga.PerformClick()
+            frm.CEdtRSDenom.Value = 91000D
+            frm.CEdtRSTopUp.Value = 90000D
+            frm.CEdtRSHarga.Value = 92500D
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            frm.BtnAddHarga.PerformClick()
+            frm.CEdtRSDenom.Value = 91000D
+            Assert.IsEmpty(Messages(Sub() PressKey(frm.CEdtRSDenom, Keys.Enter)))
+            Assert.AreEqual({90000D, 92500D}, {frm.CEdtRSTopUp.Value, frm.CEdtRSHarga.Value})
+        Finally
+            frm.Close()
+            Exec("delete from master_sev_rs_price where branch=@p0 and denom=91000", strgbra)
+        End Try
+    End Sub
+    <Test>
     Public Sub PriceplanSavesANewPlanWithItsProductPrices()
         Dim frm As FrmProductPricePlan = OpenScreen(Of FrmProductPricePlan)("npelangganprice")
         Try
