@@ -161,6 +161,20 @@ Public Class SevNumberTests
         Assert.AreEqual(triggersBefore, Triggers())
     End Sub
 
+    ''' <summary>"Ganti No SDe" of 0812001 to 0812002, a number the branch already has: the renames
+    ''' fail, no success is reported, and the triggers they dropped are back.</summary>
+    <Test>
+    Public Sub ReplacementOntoAnExistingSdReportsNoSuccessAndRestoresTheTriggers()
+        Dim triggersBefore As List(Of String) = Triggers()
+        Dim frm As FrmSEV = OpenScreen(Of FrmSEV)("msev")
+        frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("4")
+        frm.CBoxGSD.Text = frm.CBoxGSD.Items.Cast(Of String).Single(Function(s) s.EndsWith("0812001"))
+        frm.TBoxGKode.Text = "0812002"
+        Dim texts As List(Of String) = AnsweringYes(Sub() frm.BtnGProcess.PerformClick())
+        Assert.IsFalse(texts.Any(Function(s) s.Contains("Berhasil")), String.Join("|", texts))
+        Assert.AreEqual(triggersBefore, Triggers())
+    End Sub
+
     ''' <summary>Ticks SD 0812001 on msev's "Gabung" tab and merges it into 0812002.</summary>
     Private Sub MergeIntoSecondSd()
         Dim frm As FrmSEV = OpenScreen(Of FrmSEV)("msev")
