@@ -402,6 +402,30 @@ Public Class G2JobsTests
             Exec("DELETE FROM trhsopfa WHERE trno=9206")
         End Try
     End Sub
+    ''' <summary>A loaded sheet's line with no stock on record (POS 0) whose only count is a sales
+    ''' count of 2 is saved.</summary>
+    <Test>
+    Public Sub StockOpnameSavesASalesCountWherePosIsZero()
+        Exec("INSERT INTO master_product (product, `desc`) VALUES ('T2P1', 'T2 Produk')")
+        Exec("INSERT INTO trhsopfa (branch, trno, trdate, Remarks, grpe) VALUES ('01', 9211, @p0, 'T2 sop', 'ADM')", Now.Date)
+        Exec("INSERT INTO trdsopfa (branch, trno, product, colli) VALUES ('01', 9211, 'T2P1', 'PCS')")
+        Try
+            Dim frm As FrmSOP = OpenScreen(Of FrmSOP)("so")
+            frm.TBoxNo.Text = "9211"
+            PressKey(frm.TBoxNo, Keys.Enter)
+            Dim dgv As DataGridView = Grids(frm.GridSOP).First
+            dgv.CurrentCell = dgv.Rows(0).Cells(6)
+            dgv.BeginEdit(True)
+            dgv.EditingControl.Text = "2"
+            dgv.EndEdit()
+            StringAssert.Contains("telah disimpan", ClickTool(frm, "save").Single)
+            Assert.AreEqual(2D, Exec("SELECT qty_sales FROM trdsopfa WHERE trno=9211"))
+        Finally
+            Exec("DELETE FROM trdsopfa WHERE trno=9211")
+            Exec("DELETE FROM trhsopfa WHERE trno=9211")
+            Exec("DELETE FROM master_product WHERE product='T2P1'")
+        End Try
+    End Sub
     ''' <summary>A saved transfer of type 3 (SDe to SDe), loaded by its number: checking the first type
     ''' leaves it checked instead of the type buttons handing Checked back and forth for good.</summary>
     <Test>
