@@ -423,7 +423,7 @@ Public Class FrmSalesJPPrint
                             dr1(23) = dr1(23) + IIf(IsDBNull(Sqlrd("bbq")), 0, Sqlrd("bbq"))
                             id1 = id1 + (dr1(23) * 100000)
                     End Select
-                    dr1(24) = id1
+                    dr1(24) = dr1(24) + dr99(24)
                     x = 1
                     Exit For
                 Next
