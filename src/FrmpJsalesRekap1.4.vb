@@ -332,6 +332,7 @@ Partial Public Class FrmpJsalesRekap1
         sales = IIf(IsDBNull(dr.Item("cd_sales")) = True, "", dr.Item("cd_sales")) 'cd_sales
         ttlharga = IIf(IsDBNull(dr.GetDecimal("jlh")) = True, 0, dr.GetDecimal("jlh"))
         jdltem = ""
+        bra = ""
         Select Case ty
           Case "1"
             For Each dr1 In DtBra.Rows
@@ -400,6 +401,7 @@ Partial Public Class FrmpJsalesRekap1
         sales = IIf(IsDBNull(dr.Item("cd_sales")) = True, "", dr.Item("cd_sales")) 'cd_sales
         ttlharga = IIf(IsDBNull(dr.Item("jlh")) = True, 0, dr.Item("jlh"))
         jdltem = ""
+        bra = ""
         Select Case ty
           Case "1"
             For Each dr1 In DtBra.Rows
