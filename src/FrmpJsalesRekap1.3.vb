@@ -38,7 +38,7 @@ Partial Public Class FrmpJsalesRekap1
             ' would add onto the previous totals.
             DSLapPenjualan1.Tables("DTRekapSales").Rows.Clear()
             '============ CLEAR SALES PER PRODUK
-            Sqlstring = "select a.`trno`,a.type,a.`type_sales`,a.`cd_sales`,b.`product`,sum(b.`qty`) as jlh,sum((b.`qty`*b.`price`)-b.disca) jlh1,sum(b.`price`-b.disca) jlh2 from trhinvfa a,trdinvfa b where  a.`branch`=b.`branch` AND a.`trno`=b.`trno` AND a.`branch`=@branch AND (a.`type_sales`=1 OR a.`type_sales`=4) AND (a.`trdate` BETWEEN '" & strTgl01 & "' AND '" & strTgl02 & "')  group by a.`type_sales`,a.`cd_sales`,b.`product` " &
+            Sqlstring = "select a.`trno`,a.type,a.`type_sales`,a.`cd_sales`,b.`product`,sum(b.`qty`) as jlh,sum((b.`qty`*b.`price`)-b.disca) jlh1,sum(b.`price`-b.disca) jlh2 from trhinvfa a,trdinvfa b where  a.`branch`=b.`branch` AND a.`trno`=b.`trno` AND a.`branch`=@branch AND (a.`type_sales`=1 OR a.`type_sales`=4) AND (a.`trdate` BETWEEN '" & strTgl01 & "' AND '" & strTgl02 & "')  group by a.`type_sales`,a.`cd_sales`,b.`product`,a.`type` " &
             "order by a.`type_sales`,a.`cd_sales`,b.`product`"
 
             ' Per seller and product, jlh is total qty, jlh1 is the sum of qty*price - disca, and
