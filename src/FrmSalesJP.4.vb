@@ -326,6 +326,7 @@ Partial Public Class FrmSalesJP
                             myCommand = New MySqlCommand(rch.Text, mycn1, trans)
                             myCommand.ExecuteNonQuery()
                             trans.Commit()
+                            MessageBox.Show("Data telah disimpan")
                         Catch ex As Exception
                             MessageBox.Show("Error Code " + ex.Message)
                             trans.Rollback()
@@ -335,7 +336,6 @@ Partial Public Class FrmSalesJP
                     MessageBox.Show("Error Code " + ex.Message)
                 End Try
                 mycn1.Close()
-                MessageBox.Show("Data telah disimpan")
 
             End If
             Me.Cursor = Cursors.Default
