@@ -367,6 +367,9 @@ Public Class ReportsSettingsTests
         Exec("insert into master_customer (`branch`,`code`,`name`,`sales`) values ('01','T15C','T15 Outlet','T15S')")
         Exec("insert into master_customer_sev (`branch`,`cd_cust`,`msisdn2`) values ('01','T15C','0815163')")
         Exec("insert into saldo_awal_rs (`branch`,`tgl`,`jam`,`rs`,`product`,`bbq`,`sd_name`) values ('01',@p0,'080000','0815163','25',3,'T15 SD')", Today)
+        ' A second number of the outlet holds two denominations, merged into one report row.
+        Exec("insert into master_customer_sev (`branch`,`cd_cust`,`msisdn2`) values ('01','T15C','0815164')")
+        Exec("insert into saldo_awal_rs (`branch`,`tgl`,`jam`,`rs`,`product`,`bbq`,`sd_name`) values ('01',@p0,'080000','0815164','25',3,'T15 SD'),('01',@p0,'080000','0815164','5',2,'T15 SD')", Today)
         Dim frm As FrmSalesJP = OpenScreen(Of FrmSalesJP)("sales3")
         Dim before As Form() = MainWindow().MdiChildren
         Try
@@ -381,9 +384,12 @@ Public Class ReportsSettingsTests
             ' 3 of the 25 thousand denomination.
             Assert.AreEqual({"T15 Outlet", "T15 SD"}, {row(9), row(32)})
             Assert.AreEqual({3D, 75000D}, {CDec(row(21)), CDec(row(24))})
+            ' 3 of 25 thousand and 2 of 5 thousand.
+            row = Table(rpt, "dtjpsa").Single(Function(r) r(8).ToString = "0815164")
+            Assert.AreEqual({2D, 3D, 85000D}, {CDec(row(19)), CDec(row(21)), CDec(row(24))})
         Finally
             frm.Close()
-            Exec("delete from saldo_awal_rs where branch='01' and rs='0815163'")
+            Exec("delete from saldo_awal_rs where branch='01' and rs in ('0815163','0815164')")
             Exec("delete from master_customer_sev where branch='01' and cd_cust='T15C'")
             Exec("delete from master_customer where branch='01' and code='T15C'")
             Exec("delete from master_sales where branch='01' and code='T15S'")
