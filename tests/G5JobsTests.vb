@@ -171,6 +171,27 @@ Public Class G5JobsTests
     End Sub
 
     <Test>
+    Public Sub CanvasserRecapPricesTheLineOfNoQuantityOfA014InvoiceBesideAnotherType()
+        AddSales()
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type`,`type_sales`,`cd_sales`) values ('01',95006,@p0,'004','4','T5S'),('01',95007,@p0,'014','4','T5S')", Today)
+        Exec("insert into trdinvfa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95006,'I10',2,10000),('01',95007,'I10',0,10000)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapPiutangRekapHarianCanvasser", "DTRekapSales", msgs, Sub(frm)
+                                                                                                   CType(frm, FrmpJsalesRekap1).DTPTgl1.Value = Today
+                                                                                                   CType(frm, FrmpJsalesRekap1).DTPTgl2.Value = Today
+                                                                                               End Sub)
+            Assert.IsEmpty(msgs)
+            ' 2 at 10000 on the 004 invoice, and the 014 invoice's line of no quantity at its price.
+            Assert.AreEqual(30000D, CDec(dt.Rows.Cast(Of DataRow).Single(Function(r) r("sales").ToString = "T5 Sales")("totalvchrp")))
+        Finally
+            Exec("delete from trdinvfa where branch='01' and trno in (95006,95007)")
+            Exec("delete from trhinvfa where branch='01' and trno in (95006,95007)")
+            Exec("delete from master_sales where branch='01' and code='T5S'")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub IsatOutletReportListsTheActiveOutletsOfTheCluster()
         Exec("insert into master_customer (`branch`,`code`,`name`,`wilayah`,`category`,`status`,`addr`,`city`,`zip`,`phone`,`owner_name`,`Operator_Id`,`isat_server`) values ('01','T5D','T5 Outlet','T5W',2,1,'Jl T5','Kota','123','456','T5 Owner','OP5','1')")
         Exec("insert into master_customer_sev (`branch`,`cd_cust`,`msisdn2`,`jenis`) values ('01','T5D','0815','2')")
