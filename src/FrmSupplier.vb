@@ -324,7 +324,7 @@ Public Class FrmSupplier
                 ''generate code
                 intcek = NorneMexTra1.F_Generate(strgbra, "SUP")
                 ' A result of 0 stops the save before anything is written.
-                If intcek = 0 Then MessageBox.Show("Master Running Number belum dikonfiguransi") : Exit Sub
+                If intcek = 0 Then MessageBox.Show("Master Running Number belum dikonfiguransi") : mycomm.Close() : Me.Cursor = Cursors.Default : Exit Sub
                 ' Left-pads to five digits to match TBoxKode.MaxLength 5. For example, 37 gives
                 ' "0000" + "37" = "000037", and the right 5 characters are "00037". A number with
                 ' more than five digits keeps only its last five, so 123456 gives "23456".
@@ -593,6 +593,7 @@ kluar:
 
                 TBoxKode.Text = Oldstrkode
                 OldstrNama = TBoxNama.Text
+                OldStrPerson = TBoxPerson.Text
                 Oldstralamat = TBoxalamat.Text
                 OldStrKota = TBoxKota.Text
                 OldStrPos = TBoxPos.Text
@@ -602,6 +603,7 @@ kluar:
                 OldStrEmail = TBoxEmail.Text
                 OldStrRek = TBoxRek.Text
                 '' find bank
+                CBoxBank.Text = ""
                 If CBoxBank.Items.Count > 0 Then
                     Dim x As Integer = 0
                     For i = x To (CBoxBank.Items.Count - 1)
@@ -614,6 +616,7 @@ kluar:
                     Next
                 End If
                 '' Find KAT
+                CBoxKat.Text = ""
                 If CBoxKat.Items.Count > 0 Then
                     Dim x As Integer = 0
                     For sm = x To (CBoxKat.Items.Count - 1)
@@ -623,6 +626,8 @@ kluar:
                         End If
                     Next
                 End If
+
+                TBarM.Tools(1).SharedProps.Enabled = False '' save
 
                 ' Set last, after the code box has been filled. Only from this point does
                 ' TBoxKode_TextChanged block edits to the code.
