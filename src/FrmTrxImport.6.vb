@@ -25,7 +25,7 @@ Partial Public Class FrmTrxImport
             trOKB.Open()
 
             SqlStr = "select a.trno,a.trdate,b.product,b.qty,a1.name,replace(a1.`rek_piutang_dagang`,'-','') as `rek_piutang_dagang`,a2.`name` as nm_piutang_dagang from trhsinfa a left join master_branch a1 on (a.branch=a1.branch and a.cd_to=a1.code) "
-            SqlStr += " left join gl.`master_rek_sub2` a2 on (replace(a1.`rek_piutang_dagang`,'-','')=a2.account),trdsinfa b "
+            SqlStr += " left join " & StrdbGL & ".`master_rek_sub2` a2 on (replace(a1.`rek_piutang_dagang`,'-','')=a2.account),trdsinfa b "
             SqlStr += " where a.branch=b.branch and a.trno=b.trno and ((a.jenis_sin='1' and a.`type`='006') or (a.jenis_sin='2' and a.`type`='001')) "
             SqlStr += " and a.`branch`=@branch AND a.`trdate`=@trdate order by a.`trdate`,a.trno"
             vcmd = New MySqlCommand(SqlStr, trOKB)
