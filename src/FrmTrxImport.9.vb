@@ -76,10 +76,10 @@ Partial Public Class FrmTrxImport
             For Each r1 As DataRow In DtTrxd.Select("no=" & r(0), "no")
                 If strsql = "" Then
                     strsql = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & r(8) & "','" & MySqlHelper.EscapeString(r1(0).ToString.Replace("-", "")) &
-                        "',''," & CDec(r1(2)) & "," & CDec(r1(3)) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
+                        "',''," & CDec(r1(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & CDec(r1(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
                 Else
                     strsql = strsql & " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & r(8) & "','" & MySqlHelper.EscapeString(r1(0).ToString.Replace("-", "")) &
-                            "',''," & CDec(r1(2)) & "," & CDec(r1(3)) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
+                            "',''," & CDec(r1(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & CDec(r1(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
                 End If
                 deb = deb + r1(2)
                 kred = kred + r1(3)
@@ -91,7 +91,7 @@ Partial Public Class FrmTrxImport
 
                 strsql = strsql & " INSERT INTO trhjvfa(`user_edit`,`grpe`,`branch`,`trno`,`trdate`,`jenis_jurnal`,`no_bukti`,`kd_jurnal`,`Remarks`,`debet`,`kredit`)"
                 strsql = strsql & " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & r(8) & "','" & tgl.ToString("yyyyMMdd") _
-                    & "','2','" & MySqlHelper.EscapeString(r(3).ToString) & "','','" & MySqlHelper.EscapeString(r(5).ToString) & "'," & deb & "," & kred & ");"
+                    & "','2','" & MySqlHelper.EscapeString(r(3).ToString) & "','','" & MySqlHelper.EscapeString(r(5).ToString) & "'," & deb.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & kred.ToString(System.Globalization.CultureInfo.InvariantCulture) & ");"
                 rch.AppendText(strsql & vbCrLf)
             End If
             If Jmlrek = 100 Then
@@ -172,10 +172,10 @@ Partial Public Class FrmTrxImport
             For Each r1 As DataRow In DtTrxd.Select("no=" & r(0), "no")
                 If strsql = "" Then
                     strsql = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & r(8) & "','" & MySqlHelper.EscapeString(r1(0).ToString.Replace("-", "")) &
-                        "',''," & CDec(r1(2)) & "," & CDec(r1(3)) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
+                        "',''," & CDec(r1(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & CDec(r1(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
                 Else
                     strsql = strsql & " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & r(8) & "','" & MySqlHelper.EscapeString(r1(0).ToString.Replace("-", "")) &
-                            "',''," & CDec(r1(2)) & "," & CDec(r1(3)) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
+                            "',''," & CDec(r1(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & CDec(r1(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
                 End If
                 deb = deb + r1(2)
                 kred = kred + r1(3)
@@ -185,7 +185,7 @@ Partial Public Class FrmTrxImport
                 strsql = "INSERT INTO `trdjvfa`(`user_edit`,`grpe`,`branch`,`trno`,`norek`,`kd_dep`,`debet`,`kredit`,`noref`,`Remarks`) " & strsql & "; "
                 strsql = strsql & " INSERT INTO trhjvfa(`user_edit`,`grpe`,`branch`,`trno`,`trdate`,`jenis_jurnal`,`no_bukti`,`kd_jurnal`,`Remarks`,`debet`,`kredit`)"
                 strsql = strsql & " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & r(8) & "','" & tgl.ToString("yyyyMMdd") _
-                    & "','2','" & MySqlHelper.EscapeString(r(3).ToString) & "','','" & MySqlHelper.EscapeString(r(5).ToString) & "'," & deb & "," & kred & ");"
+                    & "','2','" & MySqlHelper.EscapeString(r(3).ToString) & "','','" & MySqlHelper.EscapeString(r(5).ToString) & "'," & deb.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & kred.ToString(System.Globalization.CultureInfo.InvariantCulture) & ");"
                 rch.AppendText(strsql & vbCrLf)
             End If
             If Jmlrek = 100 Then
