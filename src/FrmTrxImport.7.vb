@@ -48,6 +48,7 @@ Partial Public Class FrmTrxImport
         MyComm1.ExecuteNonQuery()
       End If
     Catch myerror As Exception
+      MessageBox.Show(myerror.Message) : MyConn1.Close() : Me.Cursor = Cursors.Default : Exit Sub
     End Try
     MyConn1.Close()
     For Each rwhdr In Dttrx.Rows
@@ -134,6 +135,7 @@ Partial Public Class FrmTrxImport
         MyComm1.ExecuteNonQuery()
       End If
     Catch myerror As Exception
+      MessageBox.Show(myerror.Message) : MyConn1.Close() : Me.Cursor = Cursors.Default : Exit Sub
     End Try
     MyConn1.Close()
     For Each rwhdr In Dttrx.Rows

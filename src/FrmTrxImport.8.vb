@@ -34,7 +34,7 @@ Partial Public Class FrmTrxImport
             Command.ExecuteNonQuery()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message) : Con.Close() : Me.Cursor = Cursors.Default : Exit Sub
         End Try
         Con.Close()
         For Each row As Object In Dttrx.Rows
@@ -111,7 +111,7 @@ Partial Public Class FrmTrxImport
             Command.ExecuteNonQuery()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message) : Con.Close() : Me.Cursor = Cursors.Default : Exit Sub
         End Try
         Con.Close()
         For Each row As Object In Dttrx.Rows

@@ -61,6 +61,7 @@ Partial Public Class FrmTrxImport
                 ad.ExecuteNonQuery()
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message) : cn.Close() : Me.Cursor = Cursors.Default : Exit Sub
         End Try
         cn.Close()
         For Each r1 In Dttrx.Rows
@@ -157,6 +158,7 @@ Partial Public Class FrmTrxImport
                 ad.ExecuteNonQuery()
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message) : cn.Close() : Me.Cursor = Cursors.Default : Exit Sub
         End Try
         cn.Close()
         For Each r1 In Dttrx.Rows
