@@ -296,6 +296,23 @@ Public Class G1JobsTests
     End Sub
 
     <Test>
+    Public Sub SupplierWithoutACategorySavedAfterOneWithACategoryKeepsNone()
+        MainWindow()
+        Exec("insert into master_supplier(branch,code,name,category) values(@p0,'T1SA','T1 Supplier A',3),(@p0,'T1SB','T1 Supplier B',0)", strgbra)
+        Dim frm As FrmSupplier = OpenScreen(Of FrmSupplier)("nsupplier")
+        Try
+            frm.GrdSup.ActiveRow = Row(frm.GrdSup, 1, "T1SA")
+            frm.GrdSup.ActiveRow = Row(frm.GrdSup, 1, "T1SB")
+            Typed(frm.TBoxNama, "T1 Supplier B Baru")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual(0, Exec("select category from master_supplier where branch=@p0 and code='T1SB'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_supplier where code in ('T1SA','T1SB')")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub PelangganSavesANewCustomerWithItsSalesAreaAndCategory()
         MainWindow()
         Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
