@@ -136,6 +136,10 @@ Public Class TrxImportTests
         frm.Dttrx.Rows.Add(1, 0, Day, "T26-X1", "", "T26 excel", 0D, "1")
         frm.DtTrxd.Rows.Add("126-000-01-0001", "T26 Kas Kecil", 500D, 0D, "kas", 0, 1, "R1")
         frm.DtTrxd.Rows.Add("126-000-01-0002", "T26 Piutang Dagang", 0D, 500D, "", 0, 1, "R1")
+        ' Issue 52: with no kind chosen nothing is posted, and the rows stay for the kind chosen next.
+        frm.CBoxEJenis.Text = ""
+        Assert.AreEqual({": Pilih Jenis Transaksi: Bank atau Umum"}, AnsweringYes(Sub() frm.BtnESave.PerformClick()).ToArray)
+        frm.CBoxEJenis.Text = "Umum"
         Dim texts As List(Of String) = AnsweringYes(Sub() frm.BtnESave.PerformClick())
         Assert.AreEqual({": Data telah selesai di Posting"}, texts.ToArray)
         Assert.AreEqual("500.00/500.00 = 126000010001 500.00/0.00,126000010002 0.00/500.00", Journals())
