@@ -7,6 +7,7 @@ Public Class FrmWilayah
     Dim NorneMex1 As New NorneMex
     Dim EMCorpuser1 As New NorneMexUser
     Dim boobaru As Boolean
+    Dim booCSaved As Boolean
     Dim mycn As New MySql.Data.MySqlClient.MySqlConnection
     Dim mySQL, strpes As String
     Dim myCommand As MySqlCommand
@@ -646,6 +647,7 @@ Public Class FrmWilayah
 
     Private Sub BtnCSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCSave.Click
         PSaved1()
+        If Not booCSaved Then Exit Sub
         Ptampil1()
         TBoxArea.Text = ""
         TBoxSArea.Text = ""
@@ -662,15 +664,13 @@ Public Class FrmWilayah
         OldStrSales = ""
         OldintLine = 0
         OldstrRJCluster = "1"
-        ' boobaru is shared with the region tab. Saving a cluster row therefore also puts the
-        ' region fields into new mode.
-        boobaru = True
         BtnCSave.Enabled = False
         ErrProv.Clear()
         TBoxSArea.Focus()
     End Sub
 
     Private Sub PSaved1()
+        booCSaved = False
         Cursor = Cursors.WaitCursor
         Dim booerror As Boolean = False
 
@@ -697,6 +697,11 @@ Public Class FrmWilayah
             booerror = True
         End If
         If booerror Then
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
+        If (OldintLine = 0 And intCreate = 0) Or (OldintLine <> 0 And intEdit = 0) Then
+            MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
             Cursor = Cursors.Default
             Exit Sub
         End If
@@ -799,6 +804,7 @@ Public Class FrmWilayah
                 mycom.ExecuteNonQuery()
             End If
             MessageBox.Show(TBoxSArea.Text + " telah disimpan")
+            booCSaved = True
         Catch ex As Exception
             MessageBox.Show("Error code: " + ex.Message.ToString())
         End Try
