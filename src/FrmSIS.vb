@@ -137,7 +137,7 @@ Public Class Frmsis
         strtgl = DTPTgl.Value.ToString("yyyyMMdd")
         mycn = NorneMex1.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
         ' distinct works across all selected columns. The same nik under two cd_sls values still
-        ' gives two rows and trips the nik key.
+        ' gives two rows, and only the first is shown.
         mySQL = "select distinct a.`nik`,a.cd_sls,b.`name`,a.`visit`,a.`crc`,a.`survey`,a.`sell`,a.`dst` from `mu_sis` a left join `master_sales` b on (a.`branch`=b.`branch` and a.`cd_sls`=b.`code` ) where a.`branch`=@bra" _
                 & " and a.`trdate`=@tgl"
         OldStrdst = ""
@@ -164,7 +164,7 @@ Public Class Frmsis
                 DRow(5) = IIf(IsDBNull(myReader.Item("survey")), 0, myReader.Item("survey"))
                 DRow(6) = IIf(IsDBNull(myReader.Item("sell")), 0, myReader.Item("sell"))
                 DRow(9) = IIf(IsDBNull(myReader.Item("cd_sls")), "", myReader.Item("cd_sls"))
-                DtAbsen.Rows.Add(DRow)
+                If DtAbsen.Rows.Find(DRow(1)) Is Nothing Then DtAbsen.Rows.Add(DRow)
                 ' Only the dst of the last row read is kept. It decides below whether saving and
                 ' deleting stay allowed.
                 OldStrdst = IIf(IsDBNull(myReader.Item("dst")), "", myReader.Item("dst"))
