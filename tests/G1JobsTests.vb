@@ -555,6 +555,36 @@ Public Class G1JobsTests
     End Sub
 
     <Test>
+    Public Sub WilayahSavesAnEditedAreaAfterACluster()
+        Dim frm As FrmWilayah = OpenScreen(Of FrmWilayah)("wilayah")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1W")
+            Typed(frm.TBoxNama, "T1 Wilayah")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdWilayah.ActiveRow = Row(frm.GrdWilayah, 1, "T1W")
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("1")
+            Typed(frm.TBoxArea, "T1A")
+            Typed(frm.TBoxSArea, "T1 Sales Area")
+            Typed(frm.TBoxCluster, "T1 Cluster")
+            ' Saved with the sub-cluster empty, the cluster keeps what was typed.
+            Assert.IsEmpty(Messages(Sub() frm.BtnCSave.PerformClick()))
+            Assert.AreEqual("T1 Cluster", frm.TBoxCluster.Text)
+            Typed(frm.TBoxSCluster, "T1 Sub")
+            Assert.IsTrue(Saved(Messages(Sub() frm.BtnCSave.PerformClick())))
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("0")
+            Typed(frm.TBoxNama, "T1 Wilayah Satu")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Wilayah Satu", Exec("select name from master_wilayah where branch=@p0 and code='T1W'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_wilayah where code='T1W'")
+            Exec("delete from master_wilayah_cluster where area='T1A'")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub TkodeSetsAndClearsTheConstantOfATransaction()
         Exec("insert into master_transaction(code,name) values('T1X','T1 Transaksi')")
         Dim frm As FrmTransaksi = OpenScreen(Of FrmTransaksi)("tkode")
