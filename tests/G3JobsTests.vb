@@ -556,6 +556,31 @@ Public Class G3JobsTests
         Exec("DELETE FROM `master_sales` WHERE `code`='T3K'")
     End Sub
 
+    ''' <summary>A nik with records under two salesperson codes on one day: the daily report still
+    ''' lists the niks read after it.</summary>
+    <Test>
+    Public Sub DailySisReportListsTheNiksAfterOneWithTwoRecordsOnADay()
+        MainWindow()
+        Dim dttgl As New Date(2031, 1, 16)
+        Exec("DELETE FROM `mu_sis` WHERE `trdate`=@p0", dttgl)
+        Exec("INSERT INTO `mu_sis` (`branch`,`trdate`,`cd_sls`,`nik`,`visit`) VALUES ('01',@p0,'T3K','T3N',1),('01',@p0,'T3L','T3N',2),('01',@p0,'T3M','T3O',3)", dttgl)
+        Try
+            Dim texts As List(Of String) = Nothing
+            Dim frm As Frmsis = CType(OpenScreens("penjualan51", texts).Single, Frmsis)
+            Assert.IsEmpty(ClickTool(frm, "Print"))
+            Dim frmp As FrmSisPrint = MainWindow().MdiChildren.OfType(Of FrmSisPrint).Single
+            frmp.DTPTgl1.Value = dttgl
+            frmp.DTPTgl2.Value = dttgl
+            frmp.RBtn1.Checked = True
+            texts = Messages(Sub() frmp.BtnPreview.PerformClick())
+            Assert.IsEmpty(texts, String.Join(vbLf, texts))
+            Assert.AreEqual({"T3N", "T3O"}, ReportData(frmp.CRptV).Tables("DtSis").Rows.Cast(Of DataRow).Select(Function(r) r("nik").ToString).OrderBy(Function(s) s).ToArray)
+        Finally
+            CloseOpenScreens()
+            Exec("DELETE FROM `mu_sis` WHERE `trdate`=@p0", dttgl)
+        End Try
+    End Sub
+
     ''' <summary>The invoice previewed in the print screen its print tool opens, with no message.</summary>
     Private Shared Function PrintPreview(ByVal frm As FrmInv, ByVal trno As Object) As DataSet
         Assert.IsEmpty(ClickTool(frm, "print"))
