@@ -340,7 +340,7 @@ keluar1:
                     strjab = IIf(IsDBNull(mytrdreader.Item("cd_jab")), "", mytrdreader.Item("cd_jab"))
                     strpes = IIf(IsDBNull(mytrdreader.Item("pangkat")), "", mytrdreader.Item("pangkat"))
                     strpend = IIf(IsDBNull(mytrdreader.Item("cd_pendidikan")), "", mytrdreader.Item("cd_pendidikan"))
-                    intqty = IIf(IsDBNull(mytrdreader.GetInt32("jlh")), 0, mytrdreader.GetInt32("jlh"))
+                    intqty = If(IsDBNull(mytrdreader.Item("jlh")), 0, mytrdreader.GetInt32("jlh"))
 
                     strKetLine = IIf(IsDBNull(mytrdreader.Item("remarks")), "", mytrdreader.Item("remarks"))
 
@@ -525,10 +525,12 @@ Keluar3:
         Dim strjab, strpes, strpend, strqty, strketLine As String
         Dim intline, intqty, intupd, intnew As Short
         Dim myCommand As MySqlCommand
-        ' Statements run one by one on the open connection with no transaction. An error partway
-        ' through leaves the earlier inserts and updates in place.
+        ' Statements run one by one inside a single transaction. An error partway through rolls
+        ' back the earlier inserts and updates.
+        Dim mytrans As MySqlTransaction = Nothing
         Try
             mycn.Open()
+            mytrans = mycn.BeginTransaction()
 
             mySQL = ""
             ' Deleting runs only this statement against trhsppkfa. Rows in trdsppkfa are not
@@ -536,7 +538,7 @@ Keluar3:
             If strstat = "D" Then
                 ' delete
                 mySQL = "DELETE FROM trhsppkfa WHERE `branch`=@branch AND `trno`=@trno"
-                myCommand = New MySqlCommand(mySQL, mycn)
+                myCommand = New MySqlCommand(mySQL, mycn, mytrans)
                 myCommand.Parameters.AddWithValue("@branch", strgbra)
                 myCommand.Parameters.AddWithValue("@trno", CStr(intno))
                 myCommand.ExecuteNonQuery()
@@ -589,7 +591,7 @@ Keluar3:
 
                 ' Every parameter is added even when the statement uses only some of them.
                 If mySQL <> "" Then
-                    myCommand = New MySqlCommand(mySQL, mycn)
+                    myCommand = New MySqlCommand(mySQL, mycn, mytrans)
                     myCommand.Parameters.AddWithValue("@user", strusr)
                     myCommand.Parameters.AddWithValue("@grp", strgrp)
                     myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -658,7 +660,7 @@ keluar4:
                             mySQL = mySQL & " WHERE `branch`=@branch AND `trno`=@trno AND `line`=@line"
                         End If
                         If Not mySQL = "" Then
-                            myCommand = New MySqlCommand(mySQL, mycn)
+                            myCommand = New MySqlCommand(mySQL, mycn, mytrans)
                             myCommand.Parameters.AddWithValue("@user", strusr)
                             myCommand.Parameters.AddWithValue("@grp", strgrp)
                             myCommand.Parameters.AddWithValue("@branch", strgbra)
@@ -676,7 +678,7 @@ keluar4:
                 Next
             End If
 
-
+            mytrans.Commit()
             Dim strtrno As String = ""
             If strstat = "D" Then
                 ' delete
@@ -687,13 +689,14 @@ keluar4:
             End If
 
         Catch myerror As Exception
+            If Not mytrans Is Nothing Then mytrans.Rollback()
+            isErr = True
             MessageBox.Show("Error code: " & myerror.Message.ToString)
         End Try
         mycn.Close()
         Cursor = Cursors.Default
-        ' PClear runs after a success and after a caught error alike, so the form is always reset
-        ' and unsaved entries are lost.
-        PClear()
+        ' PClear runs only after a success, so entries stay on the form when saving fails.
+        If Not isErr Then PClear()
     End Sub
 
     Private Sub TBoxNo_Keyup(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxNo.KeyUp
