@@ -250,9 +250,8 @@ Public Class FrmSPDPrint
     End Sub
 
     Private Sub BtnPreview_Click(sender As Object, e As EventArgs) Handles BtnPreview.Click
-        ' This compares the numbers as text, not as numbers, so numbers of different length sort
-        ' by character: "9" is greater than "10".
-        If TBoxSPDNo2.Text.Trim < TBoxSPDNo1.Text Then
+        ' This compares the numbers by their numeric value, so "9" is less than "10".
+        If Val(TBoxSPDNo2.Text.Trim) < Val(TBoxSPDNo1.Text) Then
             ErrProv.SetError(Me.TBoxSPDNo1, strpes)
             TBoxSPDNo1.Focus()
             Exit Sub
