@@ -119,9 +119,9 @@ Public Class FrmDepositSPPrint
     End Sub
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
         Dim Mysqlconn As New MySqlConnection
-        ' Deposit numbers are compared as text, not as numbers, so "10" sorts before "9". A filled
-        ' first box with an empty second box is rejected here, and two empty boxes pass.
-        If TBoxPONo2.Text.Trim < TBoxPONo1.Text Then
+        ' Deposit numbers are compared as numbers. A filled first box with an empty second box is
+        ' rejected here, and two empty boxes pass.
+        If Val(TBoxPONo2.Text.Trim) < Val(TBoxPONo1.Text) Then
             ErrProv.SetError(TBoxPONo1, strpes)
             TBoxPONo1.Focus()
             Exit Sub
