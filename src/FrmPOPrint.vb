@@ -145,10 +145,10 @@ Public Class FrmPOPrint
     End Sub
 
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
-        ' Compares the two PO numbers as text, not as numbers, so "100" sorts before "99". A blank
+        ' Compares the two PO numbers as numbers. A blank
         ' second box with a filled first box is always rejected. With both boxes blank the check
         ' passes and every PO in the branch is loaded.
-        If TBoxPONo2.Text.Trim < TBoxPONo1.Text Then
+        If Val(TBoxPONo2.Text.Trim) < Val(TBoxPONo1.Text) Then
             ErrProv.SetError(TBoxPONo1, strpes)
             TBoxPONo1.Focus()
             Exit Sub
