@@ -151,10 +151,10 @@ Public Class FrmPOSPrint
         If TypeOf CRptV.ReportSource Is IDisposable Then DirectCast(CRptV.ReportSource, IDisposable).Dispose()
     End Sub
     Private Sub BtnPreview_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnPreview.Click
-        ' This compares text, not numbers. An empty end box sorts before any start, so a start
+        ' This compares numbers. An empty end box counts as 0, so a start
         ' with no end is rejected here. Only an empty start box gets past this with the end left
         ' empty.
-        If Me.TBoxPOSNo2.Text.Trim < Me.TBoxPOSNo1.Text Then
+        If Val(Me.TBoxPOSNo2.Text.Trim) < Val(Me.TBoxPOSNo1.Text) Then
             Me.ErrProv.SetError(Me.TBoxPOSNo1, strpes)
             Me.TBoxPOSNo1.Focus()
             Exit Sub
