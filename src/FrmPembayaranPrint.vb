@@ -183,9 +183,9 @@ Public Class FrmPembayaranPrint
     End Sub
 
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
-        ' Compared as text, not as numbers, so "10" sorts before "9". An empty No. 2 with a filled
+        ' Compared as numbers. An empty No. 2 with a filled
         ' No. 1 is rejected here. The full-branch query below is reached only when No. 1 is empty.
-        If TBoxByrNo2.Text.Trim < TBoxByrNo1.Text Then
+        If Val(TBoxByrNo2.Text.Trim) < Val(TBoxByrNo1.Text) Then
             ErrProv.SetError(TBoxByrNo1, strpes)
             TBoxByrNo1.Focus()
             Exit Sub
