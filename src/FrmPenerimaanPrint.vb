@@ -293,9 +293,9 @@ Public Class FrmPenerimaanPrint
         Me.Close()
     End Sub
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
-        ' This compares strings, not numbers, so "9" sorts after "10". An empty end number with a
+        ' This compares numbers. An empty end number with a
         ' filled start number always stops the preview here.
-        If TBoxByrNo2.Text.Trim < TBoxByrNo1.Text Then
+        If Val(TBoxByrNo2.Text.Trim) < Val(TBoxByrNo1.Text) Then
             ErrProv.SetError(TBoxByrNo1, "No. Terima akhir lebih kecil dari No. Terima awal")
             TBoxByrNo1.Focus()
             Exit Sub
