@@ -278,9 +278,9 @@ Public Class FrmSMPrint
     End Sub
 
     Private Sub BtnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPreview.Click
-        ' An empty second box sorts before any filled first box, so a filled first box with an
-        ' empty second box stops here. If both are filled, the comparison is between strings.
-        If TBoxSMNo2.Text.Trim < TBoxSMNo1.Text Then
+        ' An empty second box counts as 0, so a filled first box with an
+        ' empty second box stops here. If both are filled, the numbers are compared.
+        If Val(TBoxSMNo2.Text.Trim) < Val(TBoxSMNo1.Text) Then
             ErrProv.SetError(TBoxSMNo1, strpes)
             TBoxSMNo1.Focus()
             Exit Sub
