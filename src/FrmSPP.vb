@@ -859,8 +859,8 @@ Public Class FrmSPP
             ' create.
             If TBoxNo.Text.Trim <> "" Then
                 If FTampil1(TBoxNo.Text) = False Then
-                    ErrProv.SetError(TBoxNo, "No. SPP tidak ketemu")
                     PClear()
+                    ErrProv.SetError(TBoxNo, "No. SPP tidak ketemu")
                     TBoxNo.Focus()
                     Exit Sub
                 End If
