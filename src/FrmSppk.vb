@@ -708,8 +708,8 @@ keluar4:
         If e.KeyCode = Keys.Enter Then
             If TBoxNo.Text.Trim <> "" Then
                 If FTampil1(TBoxNo.Text) = False Then
-                    ErrProv.SetError(TBoxNo, "No. SPPK tidak ketemu")
                     PClear()
+                    ErrProv.SetError(TBoxNo, "No. SPPK tidak ketemu")
                     TBoxNo.Focus()
                     Exit Sub
                 End If
