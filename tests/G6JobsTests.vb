@@ -183,6 +183,26 @@ Public Class G6JobsTests
             StringAssert.Contains("telah disimpan", texts(0))
             Dim intno As Object = Exec("select `no` from master_run_no where branch=@p0 and formcode='SPD'", strgbra)
             Assert.AreEqual("96004 D1 J1 " & strgbra & " T6 rapat", ExecIn(StrdbPersonalia, "select concat_ws(' ', nik, cd_dep, cd_jab, to_branch, Remarks) from trhspdfa where branch=@p0 and trno=@p1", strgbra, intno))
+            ' The order is loaded and edited; a number typed afterwards without Enter does not
+            ' move the change to another order.
+            frm.TBoxNo.Text = CStr(intno)
+            PressKey(frm.TBoxNo, Keys.Enter)
+            frm.TBoxKet.Text = "T6 rapat cabang"
+            PressKey(frm.TBoxKet, Keys.A)
+            frm.TBoxNo.Text = "999999"
+            texts = ClickTool(frm, "Save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            Assert.AreEqual("T6 rapat cabang", ExecIn(StrdbPersonalia, "select Remarks from trhspdfa where branch=@p0 and trno=@p1", strgbra, intno))
+            ' Letters 9999 to 10000 preview as a range of numbers.
+            ExecIn(StrdbPersonalia, "INSERT INTO trhspdfa (branch, trno, trdate, nik, to_branch, dt_from, dt_to) VALUES (@p0, 9999, '2025-03-04', '96004', @p0, '2025-03-04', '2025-03-05'), (@p0, 10000, '2025-03-04', '96004', @p0, '2025-03-04', '2025-03-05')", strgbra)
+            Dim before As Form() = MainWindow().MdiChildren
+            Assert.IsEmpty(ClickTool(frm, "Print"))
+            Dim prn As FrmSPDPrint = MainWindow().MdiChildren.Except(before).OfType(Of FrmSPDPrint).Single
+            prn.TBoxSPDNo1.Text = "9999"
+            prn.TBoxSPDNo2.Text = "10000"
+            Assert.IsEmpty(Messages(Sub() prn.BtnPreview.PerformClick()))
+            Assert.AreEqual(2, ReportData(prn.CRptV).Tables("dtspd").Rows.Count)
+            prn.Close()
             frm.Close()
         Finally
             ExecIn(StrdbPersonalia, "DELETE FROM trhspdfa WHERE nik='96004'")
@@ -221,6 +241,16 @@ Public Class G6JobsTests
             StringAssert.Contains("telah disimpan", texts(0))
             intno = Exec("select `no` from master_run_no where branch=@p0 and formcode='SPP'", strgbra)
             Assert.AreEqual("96004 T6 sekolah anak 1200000 12 100000", ExecIn(StrdbPersonalia, "select concat_ws(' ', nik, keperluan, round(jlh_pinjaman), Lama_cicil, round(jlh_cicil)) from trhsppfa where branch=@p0 and trno=@p1", strgbra, intno))
+            ' The request is loaded and its months spun through 0 to 6; a number typed afterwards
+            ' without Enter does not move the delete to another request.
+            spp.TBoxNo.Text = CStr(intno)
+            PressKey(spp.TBoxNo, Keys.Enter)
+            spp.NUDCicil.Value = 0
+            spp.NUDCicil.Value = 6
+            spp.TBoxNo.Text = "999999"
+            texts = ClickTool(spp, "Delete")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            Assert.AreEqual(0L, ExecIn(StrdbPersonalia, "select count(*) from trhsppfa where branch=@p0 and trno=@p1", strgbra, intno))
             spp.Close()
         Finally
             ExecIn(StrdbPersonalia, "DELETE FROM trhspikfa WHERE nik='96004'")
