@@ -5,7 +5,7 @@ Partial Public Class FrmSales
     ''' <summary>
     ''' Saves the salesperson on the form. A strstat of "D" deletes the record. Any other value
     ''' inserts when boobaru is True and updates otherwise. Afterwards it shows a message, restores
-    ''' the cursor and calls Pclear, on success and on a caught error alike.
+    ''' the cursor and calls Pclear on success; after a caught error the form is left as it is.
     ''' </summary>
     Private Sub PSaved(ByVal strstat As String)
         Me.Cursor = Cursors.WaitCursor
