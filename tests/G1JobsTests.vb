@@ -517,6 +517,27 @@ Public Class G1JobsTests
         End Try
     End Sub
     <Test>
+    Public Sub SalesHistoryNamesTheTeamOnEachRow()
+        MainWindow()
+        Exec("insert into master_sales_level(branch,name) values(@p0,'T1 Level'),(@p0,'T1 Level2')", strgbra)
+        Exec("insert into master_sales_team(branch,name) values(@p0,'T1 Tim')", strgbra)
+        Exec("insert into master_sales(branch,code,name,level) select branch,'T1ST','T1 Sales',code from master_sales_level where name='T1 Level'")
+        Exec("update master_sales set team=(select code from master_sales_team where name='T1 Tim') where code='T1ST'")
+        Exec("update master_sales set level=(select code from master_sales_level where name='T1 Level2') where code='T1ST'")
+        Dim frm As FrmSales = OpenScreen(Of FrmSales)("nsales")
+        Try
+            frm.GrdSales.ActiveRow = Row(frm.GrdSales, 1, "T1ST")
+            Assert.IsEmpty(Messages(Sub() frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("2")))
+            Assert.AreEqual({"T1 Tim", "T1 Tim"}, frm.DTHistory.Rows.Cast(Of DataRow).Select(Function(r) r(5)).ToArray)
+        Finally
+            frm.Close()
+            Exec("delete from master_sales_log where sales='T1ST'")
+            Exec("delete from master_sales where code='T1ST'")
+            Exec("delete from master_sales_team where name='T1 Tim'")
+            Exec("delete from master_sales_level where name like 'T1 Level%'")
+        End Try
+    End Sub
+    <Test>
     Public Sub WilayahSavesANewArea()
         Dim frm As FrmWilayah = OpenScreen(Of FrmWilayah)("wilayah")
         Try

@@ -173,6 +173,18 @@ Public Class G4JobsTests
             Exec("DELETE FROM master_sales WHERE code='T4SL'")
         End Try
     End Sub
+    <Test>
+    Public Sub BankDepositPrintRefusesAReversedRange()
+        Dim frm As FrmSetoranBank = OpenScreen(Of FrmSetoranBank)("setorbank")
+        Dim before As Form() = MainWindow().MdiChildren
+        Assert.IsEmpty(ClickTool(frm, "print"))
+        Dim prn As FrmSetoranBankPrint = MainWindow().MdiChildren.Except(before).OfType(Of FrmSetoranBankPrint).Single
+        prn.TBoxNo1.Text = "940002"
+        prn.TBoxNo2.Text = "940001"
+        Assert.IsEmpty(Messages(Sub() prn.BtnPreview.PerformClick()))
+        Assert.AreEqual("Salah Masukkan No Setoran", prn.ErrProv.GetError(prn.TBoxNo1))
+        Assert.IsNull(prn.CRptV.ReportSource)
+    End Sub
     ''' <summary>The aging report puts each open invoice's balance in the column of its age in days
     ''' up to the chosen date: 0-1, 2, 3, 4-7, 8-30, over 30.</summary>
     <Test>
