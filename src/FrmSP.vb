@@ -134,6 +134,12 @@ Public Class FrmSP
             ErrProv.SetError(TBoxnama, "Nama tidak boleh kosong")
             myexec = True
         End If
+        If myexec = False And strstat <> "D" And strnik <> Oldstrnik Then
+            If FTampilnik(strnik) = False Then
+                ErrProv.SetError(TBoxNik, "NIK tidak ketemu")
+                myexec = True
+            End If
+        End If
         If myexec Then
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -175,9 +181,9 @@ Public Class FrmSP
                     Exit Sub
                 End If
             Else
-                ' An existing letter reuses the number typed in MTBoxNo. Integer.Parse throws on
-                ' empty or non-numeric text, which lands in the Catch below.
-                trno = Integer.Parse(MTBoxNo.Text)
+                ' An existing letter reuses the number last loaded into OldStrNo. Integer.Parse
+                ' throws on empty or non-numeric text, which lands in the Catch below.
+                trno = Integer.Parse(OldStrNo)
             End If
             mySQL = ""
             If strstat = "D" Then
