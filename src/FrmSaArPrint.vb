@@ -192,12 +192,10 @@ Public Class FrmSaArPrint
         Me.Close()
     End Sub
     Private Sub BtnPreview_Click(sender As Object, e As EventArgs) Handles BtnPreview.Click
-        ' This is a text comparison, and only box 2 is trimmed. With both boxes blank it passes
-        ' and the query below lists every entry of the branch. With only box 1 blank, "123" < ""
-        ' is false, so it also passes. With only box 2 blank, "" < "123" is true, so it stops
-        ' here.
+        ' Compares the two numbers by value when both are filled. With either box blank it
+        ' passes and the query below lists every entry of the branch.
         ErrProv.Clear()
-        If TBoxByrNo2.Text.Trim < TBoxByrNo1.Text Then
+        If TBoxByrNo1.Text.Trim <> "" AndAlso TBoxByrNo2.Text.Trim <> "" AndAlso Val(TBoxByrNo2.Text.Trim) < Val(TBoxByrNo1.Text.Trim) Then
             ErrProv.SetError(TBoxByrNo1, "Salah Memasukkan No. AR")
             TBoxByrNo1.Focus()
             Exit Sub
@@ -262,9 +260,10 @@ Public Class FrmSaArPrint
             Drd.Close()
         Catch ex As Exception
             MessageBox.Show("Error code " & ex.Message)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
-        ' This runs even after a query error, so the report shows whatever rows were added before
-        ' the failure, possibly none.
         mycn.Close()
         myRpt = New RptFrmSAAR
         ' Year, month, day, hours, minutes and seconds are zero-padded. For example, 9:05:07
