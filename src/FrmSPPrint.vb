@@ -331,8 +331,8 @@ Public Class FrmSPPrint
                 tempBra2 = IIf(IsDBNull(Dr1!cd_branch), "", Dr1!cd_branch)
                 ' Inserts a hyphen before the last four characters, so "1234567890" becomes
                 ' "123456-7890". A value shorter than four characters gives Left a negative
-                ' length, which raises and ends the loop through the Catch with only the earlier
-                ' rows kept.
+                ' length, which raises and ends the preview through the Catch with no report
+                ' shown.
                 nike = Microsoft.VisualBasic.Left(nike, nike.Length - 4) + "-" + Microsoft.VisualBasic.Right(nike, 4)
                 '-----data bag pada table master
                 If tempBra <> "" Then
@@ -421,6 +421,9 @@ Public Class FrmSPPrint
             Dr1.Close()
         Catch ex As Exception
             MessageBox.Show("Error code " & ex.Message)
+            cn.Close()
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
         cn.Close()
         Dim strPrinted As String
