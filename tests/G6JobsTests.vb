@@ -260,6 +260,35 @@ Public Class G6JobsTests
     End Sub
 
     <Test>
+    Public Sub LeaveLetterDeleteTakesTheLoadedRequestAndTheClearedFormSavesANewOne()
+        MainWindow()
+        Employee96004()
+        ExecIn(StrdbPersonalia, "INSERT INTO trhspikfa (branch, trno, trdate, nik, keperluan, dt_from, dt_to) VALUES (@p0, 960001, @p1, '96004', '1', @p1, @p1), (@p0, 960002, @p1, '96004', '1', @p1, @p1)", strgbra, Now.Date)
+        Try
+            Dim spik As FrmSPIK = OpenScreen(Of FrmSPIK)("paspithk")
+            spik.TBoxNo.Text = "960001"
+            PressKey(spik.TBoxNo, Keys.Enter)
+            ' Another number typed without Enter: Delete still takes the loaded request.
+            spik.TBoxNo.Text = "960002"
+            Dim texts As List(Of String) = ClickTool(spik, "Delete")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah dihapus", texts(0))
+            Assert.AreEqual("960002", ExecIn(StrdbPersonalia, "select group_concat(trno) from trhspikfa where nik='96004'"))
+            spik.TBoxNik.Text = "96004"
+            PressKey(spik.TBoxNik, Keys.Enter)
+            spik.RBtn2.PerformClick()
+            texts = ClickTool(spik, "Save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah disimpan", texts(0))
+            Assert.AreEqual(2L, ExecIn(StrdbPersonalia, "select count(*) from trhspikfa where nik='96004'"))
+            spik.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trhspikfa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub LoanCutFromPayInInstalmentsLowersTheNextSalaryRunByOneAndShowsAsDebt()
         MainWindow()
         ClearLoanPay()
@@ -323,6 +352,14 @@ Public Class G6JobsTests
             StringAssert.Contains("telah disimpan", texts(0))
             Dim intno As Object = Exec("select `no` from master_run_no where branch=@p0 and formcode='SP'", strgbra)
             Assert.AreEqual("96004 SP II T6 terlambat", ExecIn(StrdbPersonalia, "select concat_ws(' ', nik, NoSP, isip) from trhspfa where branch=@p0 and trno=@p1", strgbra, intno))
+            ' Loaded again and walked through with Enter, past the NIK: Delete stays on.
+            frm.MTBoxNo.Text = CStr(intno)
+            PressKey(frm.MTBoxNo, Keys.Enter)
+            PressKey(frm.TBoxNik, Keys.Enter)
+            texts = ClickTool(frm, "Delete")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            StringAssert.Contains("telah dihapus", texts(0))
+            Assert.AreEqual(0L, ExecIn(StrdbPersonalia, "select count(*) from trhspfa where nik='96004'"))
             frm.Close()
         Finally
             ExecIn(StrdbPersonalia, "DELETE FROM trhspfa WHERE nik='96004'")
