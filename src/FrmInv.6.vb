@@ -26,7 +26,7 @@ Partial Public Class FrmInv
             MessageBox.Show("Periode tgl " & DTpTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
             Exit Sub
         End If
-        If BooPOSEdit = False And BooPOSPass = True And intspecial = 0 Then
+        If BooPOSPass = True And intspecial = 0 Then
             Dim intClose As Integer = MyTra.F_edit(DTpTgl.Value)
             If BooPOSEdit = False And intClose = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTpTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")

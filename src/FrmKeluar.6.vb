@@ -21,9 +21,9 @@ Partial Public Class FrmKeluar
             Exit Sub
         End If
 
-        ' The closing check is skipped when BooPOSEdit is True or intspecial is nonzero. F_edit
-        ' returning 1 blocks the save.
-        If BooPOSEdit = False And intspecial = 0 Then
+        ' The closing check is skipped when intspecial is nonzero. F_edit returning 1 blocks the
+        ' save unless BooPOSEdit is set, which the check then resets for one pass.
+        If intspecial = 0 Then
             Dim bool As Integer
             bool = ss.F_edit(DTPTgl.Value)
             If BooPOSEdit = False And bool = 1 Then

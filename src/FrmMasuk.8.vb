@@ -14,8 +14,9 @@ Partial Public Class FrmMasuk
             MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
             Exit Sub
         End If
-        ' The closed-month check is skipped when BooPOSEdit is set or intspecial is non-zero.
-        If Not BooPOSEdit And intspecial = 0 Then
+        ' The closed-month check is skipped when intspecial is non-zero; a set BooPOSEdit lets one
+        ' save pass and is reset.
+        If intspecial = 0 Then
             Dim intEditBln As Integer
             intEditBln = oTra.F_edit(DTPTgl.Value)
             If Not BooPOSEdit And intEditBln = 1 Then
