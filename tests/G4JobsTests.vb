@@ -70,6 +70,30 @@ Public Class G4JobsTests
             Exec("DELETE FROM master_sales WHERE code='T4SL'")
         End Try
     End Sub
+    ''' <summary>An approval left set by another screen lets no save through a closed day: the day's
+    ''' check runs and asks for its own approval.</summary>
+    <Test>
+    Public Sub OpeningReceivableOnAClosedDayIsRefusedWithAnApprovalLeftSet()
+        Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
+        Exec("INSERT INTO master_closing_harian (branch, `date`) VALUES ('01', @p0)", Now.Date)
+        Dim shtspecial As Short = intspecial
+        Try
+            Dim frm As FrmSaAr = OpenScreen(Of FrmSaAr)("saar")
+            intspecial = 0
+            BooPOSEdit = True
+            Assert.IsEmpty(KeyUp(frm.TBoxNo, Keys.Enter))
+            frm.CboSales.Text = "T4 Sales"
+            frm.CEdtTagih.Value = 750000D
+            StringAssert.Contains("telah di closing", ClickTool(frm, "save").Last)
+            Assert.AreEqual(0L, Exec("SELECT COUNT(*) FROM trharsafa WHERE cd_sales='T4SL'"))
+        Finally
+            intspecial = shtspecial
+            BooPOSEdit = False
+            Exec("DELETE FROM master_closing_harian WHERE branch='01' AND `date`=@p0", Now.Date)
+            Exec("DELETE FROM trharsafa WHERE cd_sales='T4SL'")
+            Exec("DELETE FROM master_sales WHERE code='T4SL'")
+        End Try
+    End Sub
     <Test>
     Public Sub ReceiptOfOpeningReceivableIsSavedWithItsLine()
         Exec("INSERT INTO master_sales (branch, code, name, status) VALUES ('01', 'T4SL', 'T4 Sales', 1)")
