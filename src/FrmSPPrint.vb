@@ -223,6 +223,10 @@ Public Class FrmSPPrint
         End If
         Dim Tstr As String = "", cn As MySqlConnection, Str As String,
             DsP As DSPersonalia
+        txts.Text = ""
+        txts2.Text = ""
+        txts3.Text = ""
+        txts4.Text = ""
         ' Each type sets txts to the nosp text matched in trhspfa and txts2 to the short code the
         ' report choice checks. Clearing the number forces the by-type query.
         If rbtnsp1.Checked = True Then
@@ -327,8 +331,8 @@ Public Class FrmSPPrint
                 tempBra2 = IIf(IsDBNull(Dr1!cd_branch), "", Dr1!cd_branch)
                 ' Inserts a hyphen before the last four characters, so "1234567890" becomes
                 ' "123456-7890". A value shorter than four characters gives Left a negative
-                ' length, which raises and ends the loop through the Catch with only the earlier
-                ' rows kept.
+                ' length, which raises and ends the preview through the Catch with no report
+                ' shown.
                 nike = Microsoft.VisualBasic.Left(nike, nike.Length - 4) + "-" + Microsoft.VisualBasic.Right(nike, 4)
                 '-----data bag pada table master
                 If tempBra <> "" Then
@@ -417,12 +421,15 @@ Public Class FrmSPPrint
             Dr1.Close()
         Catch ex As Exception
             MessageBox.Show("Error code " & ex.Message)
+            cn.Close()
+            Cursor = Cursors.Default
+            Exit Sub
         End Try
         cn.Close()
         Dim strPrinted As String
         ' The report is chosen from the nosp of the last row read (txts3 and txts4), which is the
-        ' only signal when printing by number. With no rows read, txts3 keeps its value from the
-        ' previous preview. When a type is chosen, the second selection block below also runs and
+        ' only signal when printing by number. With no rows read, txts3 is empty and no report
+        ' here runs. When a type is chosen, the second selection block below also runs and
         ' assigns the viewer last.
         If txts3.Text = "SP I" And txts4.Text = "SP1" Then
             Dim RptS As New RptFrmSp1
@@ -563,5 +570,6 @@ Public Class FrmSPPrint
             End If
             Me.Cursor = Cursors.Default
         End If
+        Me.Cursor = Cursors.Default
     End Sub
 End Class

@@ -296,6 +296,23 @@ Public Class G1JobsTests
     End Sub
 
     <Test>
+    Public Sub SupplierWithoutACategorySavedAfterOneWithACategoryKeepsNone()
+        MainWindow()
+        Exec("insert into master_supplier(branch,code,name,category) values(@p0,'T1SA','T1 Supplier A',3),(@p0,'T1SB','T1 Supplier B',0)", strgbra)
+        Dim frm As FrmSupplier = OpenScreen(Of FrmSupplier)("nsupplier")
+        Try
+            frm.GrdSup.ActiveRow = Row(frm.GrdSup, 1, "T1SA")
+            frm.GrdSup.ActiveRow = Row(frm.GrdSup, 1, "T1SB")
+            Typed(frm.TBoxNama, "T1 Supplier B Baru")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            Assert.AreEqual(0, Exec("select category from master_supplier where branch=@p0 and code='T1SB'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_supplier where code in ('T1SA','T1SB')")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub PelangganSavesANewCustomerWithItsSalesAreaAndCategory()
         MainWindow()
         Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
@@ -500,6 +517,27 @@ Public Class G1JobsTests
         End Try
     End Sub
     <Test>
+    Public Sub SalesHistoryNamesTheTeamOnEachRow()
+        MainWindow()
+        Exec("insert into master_sales_level(branch,name) values(@p0,'T1 Level'),(@p0,'T1 Level2')", strgbra)
+        Exec("insert into master_sales_team(branch,name) values(@p0,'T1 Tim')", strgbra)
+        Exec("insert into master_sales(branch,code,name,level) select branch,'T1ST','T1 Sales',code from master_sales_level where name='T1 Level'")
+        Exec("update master_sales set team=(select code from master_sales_team where name='T1 Tim') where code='T1ST'")
+        Exec("update master_sales set level=(select code from master_sales_level where name='T1 Level2') where code='T1ST'")
+        Dim frm As FrmSales = OpenScreen(Of FrmSales)("nsales")
+        Try
+            frm.GrdSales.ActiveRow = Row(frm.GrdSales, 1, "T1ST")
+            Assert.IsEmpty(Messages(Sub() frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("2")))
+            Assert.AreEqual({"T1 Tim", "T1 Tim"}, frm.DTHistory.Rows.Cast(Of DataRow).Select(Function(r) r(5)).ToArray)
+        Finally
+            frm.Close()
+            Exec("delete from master_sales_log where sales='T1ST'")
+            Exec("delete from master_sales where code='T1ST'")
+            Exec("delete from master_sales_team where name='T1 Tim'")
+            Exec("delete from master_sales_level where name like 'T1 Level%'")
+        End Try
+    End Sub
+    <Test>
     Public Sub WilayahSavesANewArea()
         Dim frm As FrmWilayah = OpenScreen(Of FrmWilayah)("wilayah")
         Try
@@ -534,6 +572,36 @@ Public Class G1JobsTests
         Finally
             frm.Close()
             Exec("delete from master_wilayah where code in ('T1W','T1X')")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub WilayahSavesAnEditedAreaAfterACluster()
+        Dim frm As FrmWilayah = OpenScreen(Of FrmWilayah)("wilayah")
+        Try
+            frm.BtnUNew.PerformClick()
+            Typed(frm.TBoxKode, "T1W")
+            Typed(frm.TBoxNama, "T1 Wilayah")
+            Assert.IsTrue(Saved(ClickTool(frm, "save")))
+            frm.GrdWilayah.ActiveRow = Row(frm.GrdWilayah, 1, "T1W")
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("1")
+            Typed(frm.TBoxArea, "T1A")
+            Typed(frm.TBoxSArea, "T1 Sales Area")
+            Typed(frm.TBoxCluster, "T1 Cluster")
+            ' Saved with the sub-cluster empty, the cluster keeps what was typed.
+            Assert.IsEmpty(Messages(Sub() frm.BtnCSave.PerformClick()))
+            Assert.AreEqual("T1 Cluster", frm.TBoxCluster.Text)
+            Typed(frm.TBoxSCluster, "T1 Sub")
+            Assert.IsTrue(Saved(Messages(Sub() frm.BtnCSave.PerformClick())))
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("0")
+            Typed(frm.TBoxNama, "T1 Wilayah Satu")
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Wilayah Satu", Exec("select name from master_wilayah where branch=@p0 and code='T1W'", strgbra))
+        Finally
+            frm.Close()
+            Exec("delete from master_wilayah where code='T1W'")
+            Exec("delete from master_wilayah_cluster where area='T1A'")
         End Try
     End Sub
 
@@ -589,6 +657,26 @@ Public Class G1JobsTests
         Finally
             frm.Close()
             Exec("delete from master_sev_tld where msisdn='0819100001'")
+        End Try
+    End Sub
+    <Test>
+    Public Sub SevLoadsAStoredRsPriceLineByItsDenomination()
+        Dim frm As FrmSEV = OpenScreen(Of FrmSEV)("msev")
+        Try
+            frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("3")
+            frm.BtnAddHarga.PerformClick()
+            frm.CEdtRSDenom.Value = 91000D
+            frm.CEdtRSTopUp.Value = 90000D
+            frm.CEdtRSHarga.Value = 92500D
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.IsTrue(Saved(texts), String.Join("|", texts))
+            frm.BtnAddHarga.PerformClick()
+            frm.CEdtRSDenom.Value = 91000D
+            Assert.IsEmpty(Messages(Sub() PressKey(frm.CEdtRSDenom, Keys.Enter)))
+            Assert.AreEqual({90000D, 92500D}, {frm.CEdtRSTopUp.Value, frm.CEdtRSHarga.Value})
+        Finally
+            frm.Close()
+            Exec("delete from master_sev_rs_price where branch=@p0 and denom=91000", strgbra)
         End Try
     End Sub
     <Test>
