@@ -338,11 +338,10 @@ Partial Public Class FrmTrxImport
             vDRx = DtTrxd.Select("no=" & nvrow(0), "no")
             For Each nvdrdk1 In vDRx
                 If SqlStr = "" Then
-                    ' Text values pass through FSqlStr. Debit and credit are written as plain
-                    ' numbers.
-                    SqlStr = " VALUES('" & FSqlStr(strusr) & "','" & FSqlStr(strgrp) & "','" & FSqlStr(Strgbra) & "','" & FSqlStr(nvrow(8)) & "','" & FSqlStr(nvdrdk1(0).ToString.Replace("-", "")) & "',''," & Convert.ToDecimal(nvdrdk1(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToDecimal(nvdrdk1(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & FSqlStr(nvdrdk1(7)) & "','" & FSqlStr(nvdrdk1(4)) & "')"
+                    ' Text values pass through FSqlStr, debit and credit through FSqlNum.
+                    SqlStr = " VALUES('" & FSqlStr(strusr) & "','" & FSqlStr(strgrp) & "','" & FSqlStr(Strgbra) & "','" & FSqlStr(nvrow(8)) & "','" & FSqlStr(nvdrdk1(0).ToString.Replace("-", "")) & "',''," & FSqlNum(nvdrdk1(2)) & "," & FSqlNum(nvdrdk1(3)) & ",'" & FSqlStr(nvdrdk1(7)) & "','" & FSqlStr(nvdrdk1(4)) & "')"
                 Else
-                    SqlStr += " ,('" & FSqlStr(strusr) & "','" & FSqlStr(strgrp) & "','" & FSqlStr(Strgbra) & "','" & FSqlStr(nvrow(8)) & "','" & FSqlStr(nvdrdk1(0).ToString.Replace("-", "")) & "','',"  & Convert.ToDecimal(nvdrdk1(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToDecimal(nvdrdk1(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & FSqlStr(nvdrdk1(7)) & "','" & FSqlStr(nvdrdk1(4)) & "')"
+                    SqlStr += " ,('" & FSqlStr(strusr) & "','" & FSqlStr(strgrp) & "','" & FSqlStr(Strgbra) & "','" & FSqlStr(nvrow(8)) & "','" & FSqlStr(nvdrdk1(0).ToString.Replace("-", "")) & "','',"  & FSqlNum(nvdrdk1(2)) & "," & FSqlNum(nvdrdk1(3)) & ",'" & FSqlStr(nvdrdk1(7)) & "','" & FSqlStr(nvdrdk1(4)) & "')"
                 End If
                 Vdb = Vdb + nvdrdk1(2)
                 Vcr = Vcr + nvdrdk1(3)
@@ -351,7 +350,7 @@ Partial Public Class FrmTrxImport
                 nitm = nitm + 1
                 SqlStr = "INSERT INTO `trdjvfa`(`user_edit`,`grpe`,`branch`,`trno`,`norek`,`kd_dep`,`debet`,`kredit`,`noref`,`Remarks`) " & SqlStr & "; "
                 SqlStr += " INSERT INTO trhjvfa(`user_edit`,`grpe`,`branch`,`trno`,`trdate`,`jenis_jurnal`,`no_bukti`,`kd_jurnal`,`Remarks`,`debet`,`kredit`)"
-                SqlStr += " VALUES('" & FSqlStr(strusr) & "','" & FSqlStr(strgrp) & "','" & FSqlStr(Strgbra) & "','" & FSqlStr(nvrow(8)) & "','" & xmonth.ToString("yyyyMMdd") & "','3','" & FSqlStr(nvrow(3)) & "','','" & FSqlStr(nvrow(5)) & "'," & Vdb.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Vcr.ToString(System.Globalization.CultureInfo.InvariantCulture) & ");"
+                SqlStr += " VALUES('" & FSqlStr(strusr) & "','" & FSqlStr(strgrp) & "','" & FSqlStr(Strgbra) & "','" & FSqlStr(nvrow(8)) & "','" & xmonth.ToString("yyyyMMdd") & "','3','" & FSqlStr(nvrow(3)) & "','','" & FSqlStr(nvrow(5)) & "'," & FSqlNum(Vdb) & "," & FSqlNum(Vcr) & ");"
                 rsgl.AppendText(SqlStr & vbCrLf)
             End If
             ' Sends the script in batches of 100 journals. Whatever is left after the loop is sent
@@ -374,5 +373,12 @@ Partial Public Class FrmTrxImport
     ''' </summary>
     Private Function FSqlStr(ByVal v As Object) As String
         Return MySqlHelper.EscapeString(Convert.ToString(v))
+    End Function
+    ''' <summary>
+    ''' Writes a number for the SQL text with a point as the decimal separator, whatever the
+    ''' workstation's regional format.
+    ''' </summary>
+    Private Function FSqlNum(ByVal v As Object) As String
+        Return Convert.ToDecimal(v).ToString(System.Globalization.CultureInfo.InvariantCulture)
     End Function
 End Class

@@ -65,9 +65,9 @@ Partial Public Class FrmTrxImport
       Ldate = rwhdr(2)
       For Each rwDP As DataRow In DtTrxd.Select("no=" & rwhdr(0), "no")
         If Sqlstr1 = "" Then
-          Sqlstr1 = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "',''," & Convert.ToDecimal(rwDP.Item(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToDecimal(rwDP.Item(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
+          Sqlstr1 = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "',''," & FSqlNum(rwDP.Item(2)) & "," & FSqlNum(rwDP.Item(3)) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
         Else
-          Sqlstr1 = Sqlstr1 & " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "',''," & Convert.ToDecimal(rwDP.Item(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToDecimal(rwDP.Item(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
+          Sqlstr1 = Sqlstr1 & " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "',''," & FSqlNum(rwDP.Item(2)) & "," & FSqlNum(rwDP.Item(3)) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
         End If
         LDebit += rwDP(2)
         lkredit += rwDP(3)
@@ -76,7 +76,7 @@ Partial Public Class FrmTrxImport
         lnomor += 1
         Sqlstr1 = "INSERT INTO `trdjvfa`(`user_edit`,`grpe`,`branch`,`trno`,`norek`,`kd_dep`,`debet`,`kredit`,`noref`,`Remarks`) " & Sqlstr1 & "; "
         Sqlstr1 = Sqlstr1 & " INSERT INTO trhjvfa(`user_edit`,`grpe`,`branch`,`trno`,`trdate`,`jenis_jurnal`,`no_bukti`,`kd_jurnal`,`Remarks`,`debet`,`kredit`)"
-        Sqlstr1 = Sqlstr1 & " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & Ldate.ToString("yyyyMMdd") & "','3','" & MySqlHelper.EscapeString(rwhdr(3).ToString) & "','','" & MySqlHelper.EscapeString(rwhdr(5).ToString) & "'," & LDebit.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & lkredit.ToString(System.Globalization.CultureInfo.InvariantCulture) & ");"
+        Sqlstr1 = Sqlstr1 & " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & Ldate.ToString("yyyyMMdd") & "','3','" & MySqlHelper.EscapeString(rwhdr(3).ToString) & "','','" & MySqlHelper.EscapeString(rwhdr(5).ToString) & "'," & FSqlNum(LDebit) & "," & FSqlNum(lkredit) & ");"
         rchtxt1.AppendText(Sqlstr1 & vbNewLine)
       End If
       If lnomor = 100 Then
@@ -153,9 +153,9 @@ Partial Public Class FrmTrxImport
       Ldate = rwhdr(2)
       For Each rwDP As DataRow In DtTrxd.Select("no=" & rwhdr(0), "no")
         If Sqlstr1 = "" Then
-          Sqlstr1 = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "',''," & Convert.ToDecimal(rwDP.Item(2) + rwDP.Item(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
+          Sqlstr1 = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "',''," & FSqlNum(rwDP.Item(2) + rwDP.Item(3)) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
         Else
-          Sqlstr1 = Sqlstr1 & " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "',''," & Convert.ToDecimal(rwDP.Item(2) + rwDP.Item(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
+          Sqlstr1 = Sqlstr1 & " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & MySqlHelper.EscapeString(rwDP.Item(0).ToString.Replace("-", "")) & "',''," & FSqlNum(rwDP.Item(2) + rwDP.Item(3)) & ",'" & MySqlHelper.EscapeString(rwDP.Item(7).ToString) & "','" & MySqlHelper.EscapeString(rwDP.Item(4).ToString) & "')"
         End If
         LDebit += rwDP(2)
         lkredit += rwDP(3)
@@ -164,7 +164,7 @@ Partial Public Class FrmTrxImport
         lnomor += 1
         Sqlstr1 = "INSERT INTO `trdjbfa`(`user_edit`,`grpe`,`branch`,`trno`,`norek`,`kd_dep`,`jumlah`,`noref`,`Remarks`) " & Sqlstr1 & "; "
         Sqlstr1 = Sqlstr1 & " INSERT INTO trhjbfa(`user_edit`,`grpe`,`branch`,`trno`,`trdate`,`jenis_jurnal`,`no_bukti`,`norek`,`Remarks`,`total`)"
-        Sqlstr1 = Sqlstr1 & " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & Ldate.ToString("yyyyMMdd") & "','1','" & MySqlHelper.EscapeString(rwhdr(3).ToString) & "','" & MySqlHelper.EscapeString(rwhdr(9).ToString.Replace("-", "")) & "','" & MySqlHelper.EscapeString(rwhdr(5).ToString) & "'," & (LDebit + lkredit).ToString(System.Globalization.CultureInfo.InvariantCulture) & ");"
+        Sqlstr1 = Sqlstr1 & " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & rwhdr(8) & "','" & Ldate.ToString("yyyyMMdd") & "','1','" & MySqlHelper.EscapeString(rwhdr(3).ToString) & "','" & MySqlHelper.EscapeString(rwhdr(9).ToString.Replace("-", "")) & "','" & MySqlHelper.EscapeString(rwhdr(5).ToString) & "'," & FSqlNum(LDebit + lkredit) & ");"
         rchtxt1.AppendText(Sqlstr1 & vbNewLine)
       End If
       If lnomor = 100 Then

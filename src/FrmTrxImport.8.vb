@@ -51,9 +51,9 @@ Partial Public Class FrmTrxImport
             Trdate = CDate(row(2))
             For Each r As DataRow In DtTrxd.Select("no=" & row(0), "no")
                 If Query = "" Then
-                    Query = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "',''," & Convert.ToDecimal(r(2) + r(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
+                    Query = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "',''," & FSqlNum(r(2) + r(3)) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
                 Else
-                    Query += " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "',''," & Convert.ToDecimal(r(2) + r(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
+                    Query += " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "',''," & FSqlNum(r(2) + r(3)) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
                 End If
                 Jumlahd += r(2)
                 Jumlahk += r(3)
@@ -63,7 +63,7 @@ Partial Public Class FrmTrxImport
                 Query = "INSERT INTO `trdjbfa`(`user_edit`,`grpe`,`branch`,`trno`,`norek`,`kd_dep`,`jumlah`,`noref`,`Remarks`) " & Query & "; "
 
                 Query += " INSERT INTO trhjbfa(`user_edit`,`grpe`,`branch`,`trno`,`trdate`,`jenis_jurnal`,`no_bukti`,`norek`,`Remarks`,`total`)"
-                Query += " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & Trdate.ToString("yyyyMMdd") & "','" & MySqlHelper.EscapeString(row(7).ToString) & "','" & MySqlHelper.EscapeString(row(3).ToString) & "','" & MySqlHelper.EscapeString(row(9).ToString.Replace("-", "")) & "','" & MySqlHelper.EscapeString(row(5).ToString) & "'," & (Jumlahd + Jumlahk).ToString(System.Globalization.CultureInfo.InvariantCulture) & ");"
+                Query += " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & Trdate.ToString("yyyyMMdd") & "','" & MySqlHelper.EscapeString(row(7).ToString) & "','" & MySqlHelper.EscapeString(row(3).ToString) & "','" & MySqlHelper.EscapeString(row(9).ToString.Replace("-", "")) & "','" & MySqlHelper.EscapeString(row(5).ToString) & "'," & FSqlNum(Jumlahd + Jumlahk) & ");"
 
                 rs.AppendText(Query & vbCrLf)
             End If
@@ -128,9 +128,9 @@ Partial Public Class FrmTrxImport
             Trdate = CDate(row(2))
             For Each r As DataRow In DtTrxd.Select("no=" & row(0), "no")
                 If Query = "" Then
-                    Query = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "',''," & Convert.ToDecimal(r(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToDecimal(r(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
+                    Query = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "',''," & FSqlNum(r(2)) & "," & FSqlNum(r(3)) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
                 Else
-                    Query += " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "',''," & Convert.ToDecimal(r(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToDecimal(r(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
+                    Query += " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & MySqlHelper.EscapeString(r(0).ToString.Replace("-", "")) & "',''," & FSqlNum(r(2)) & "," & FSqlNum(r(3)) & ",'" & MySqlHelper.EscapeString(r(7).ToString) & "','" & MySqlHelper.EscapeString(r(4).ToString) & "')"
                 End If
                 Jumlahd += r(2)
                 Jumlahk += r(3)
@@ -140,7 +140,7 @@ Partial Public Class FrmTrxImport
                 Query = "INSERT INTO `trdjvfa`(`user_edit`,`grpe`,`branch`,`trno`,`norek`,`kd_dep`,`debet`,`kredit`,`noref`,`Remarks`) " & Query & "; "
 
                 Query += " INSERT INTO trhjvfa(`user_edit`,`grpe`,`branch`,`trno`,`trdate`,`jenis_jurnal`,`no_bukti`,`kd_jurnal`,`Remarks`,`debet`,`kredit`)"
-                Query += " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & Trdate.ToString("yyyyMMdd") & "','" & MySqlHelper.EscapeString(row(7).ToString) & "','" & MySqlHelper.EscapeString(row(3).ToString) & "','','" & MySqlHelper.EscapeString(row(5).ToString) & "'," & Jumlahd.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Jumlahk.ToString(System.Globalization.CultureInfo.InvariantCulture) & ");"
+                Query += " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & row(8) & "','" & Trdate.ToString("yyyyMMdd") & "','" & MySqlHelper.EscapeString(row(7).ToString) & "','" & MySqlHelper.EscapeString(row(3).ToString) & "','','" & MySqlHelper.EscapeString(row(5).ToString) & "'," & FSqlNum(Jumlahd) & "," & FSqlNum(Jumlahk) & ");"
 
                 rs.AppendText(Query & vbCrLf)
             End If

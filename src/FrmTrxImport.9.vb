@@ -77,10 +77,10 @@ Partial Public Class FrmTrxImport
             For Each r1 As DataRow In DtTrxd.Select("no=" & r(0), "no")
                 If strsql = "" Then
                     strsql = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & r(8) & "','" & MySqlHelper.EscapeString(r1(0).ToString.Replace("-", "")) &
-                        "',''," & CDec(r1(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & CDec(r1(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
+                        "',''," & FSqlNum(r1(2)) & "," & FSqlNum(r1(3)) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
                 Else
                     strsql = strsql & " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & r(8) & "','" & MySqlHelper.EscapeString(r1(0).ToString.Replace("-", "")) &
-                            "',''," & CDec(r1(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & CDec(r1(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
+                            "',''," & FSqlNum(r1(2)) & "," & FSqlNum(r1(3)) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
                 End If
                 deb = deb + r1(2)
                 kred = kred + r1(3)
@@ -92,7 +92,7 @@ Partial Public Class FrmTrxImport
 
                 strsql = strsql & " INSERT INTO trhjvfa(`user_edit`,`grpe`,`branch`,`trno`,`trdate`,`jenis_jurnal`,`no_bukti`,`kd_jurnal`,`Remarks`,`debet`,`kredit`)"
                 strsql = strsql & " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & r(8) & "','" & tgl.ToString("yyyyMMdd") _
-                    & "','2','" & MySqlHelper.EscapeString(r(3).ToString) & "','','" & MySqlHelper.EscapeString(r(5).ToString) & "'," & deb.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & kred.ToString(System.Globalization.CultureInfo.InvariantCulture) & ");"
+                    & "','2','" & MySqlHelper.EscapeString(r(3).ToString) & "','','" & MySqlHelper.EscapeString(r(5).ToString) & "'," & FSqlNum(deb) & "," & FSqlNum(kred) & ");"
                 rch.AppendText(strsql & vbCrLf)
             End If
             If Jmlrek = 100 Then
@@ -174,10 +174,10 @@ Partial Public Class FrmTrxImport
             For Each r1 As DataRow In DtTrxd.Select("no=" & r(0), "no")
                 If strsql = "" Then
                     strsql = " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & r(8) & "','" & MySqlHelper.EscapeString(r1(0).ToString.Replace("-", "")) &
-                        "',''," & CDec(r1(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & CDec(r1(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
+                        "',''," & FSqlNum(r1(2)) & "," & FSqlNum(r1(3)) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
                 Else
                     strsql = strsql & " ,('" & strusr & "','" & strgrp & "','" & strgbra & "','" & r(8) & "','" & MySqlHelper.EscapeString(r1(0).ToString.Replace("-", "")) &
-                            "',''," & CDec(r1(2)).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & CDec(r1(3)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
+                            "',''," & FSqlNum(r1(2)) & "," & FSqlNum(r1(3)) & ",'" & MySqlHelper.EscapeString(r1(7).ToString) & "','" & MySqlHelper.EscapeString(r1(4).ToString) & "')"
                 End If
                 deb = deb + r1(2)
                 kred = kred + r1(3)
@@ -187,7 +187,7 @@ Partial Public Class FrmTrxImport
                 strsql = "INSERT INTO `trdjvfa`(`user_edit`,`grpe`,`branch`,`trno`,`norek`,`kd_dep`,`debet`,`kredit`,`noref`,`Remarks`) " & strsql & "; "
                 strsql = strsql & " INSERT INTO trhjvfa(`user_edit`,`grpe`,`branch`,`trno`,`trdate`,`jenis_jurnal`,`no_bukti`,`kd_jurnal`,`Remarks`,`debet`,`kredit`)"
                 strsql = strsql & " VALUES('" & strusr & "','" & strgrp & "','" & strgbra & "','" & r(8) & "','" & tgl.ToString("yyyyMMdd") _
-                    & "','2','" & MySqlHelper.EscapeString(r(3).ToString) & "','','" & MySqlHelper.EscapeString(r(5).ToString) & "'," & deb.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & kred.ToString(System.Globalization.CultureInfo.InvariantCulture) & ");"
+                    & "','2','" & MySqlHelper.EscapeString(r(3).ToString) & "','','" & MySqlHelper.EscapeString(r(5).ToString) & "'," & FSqlNum(deb) & "," & FSqlNum(kred) & ");"
                 rch.AppendText(strsql & vbCrLf)
             End If
             If Jmlrek = 100 Then
