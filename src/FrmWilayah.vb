@@ -7,7 +7,6 @@ Public Class FrmWilayah
     Dim NorneMex1 As New NorneMex
     Dim EMCorpuser1 As New NorneMexUser
     Dim boobaru As Boolean
-    Dim booCSaved As Boolean
     Dim mycn As New MySql.Data.MySqlClient.MySqlConnection
     Dim mySQL, strpes As String
     Dim myCommand As MySqlCommand
@@ -646,8 +645,7 @@ Public Class FrmWilayah
     End Sub
 
     Private Sub BtnCSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCSave.Click
-        PSaved1()
-        If Not booCSaved Then Exit Sub
+        If Not PSaved1() Then Exit Sub
         Ptampil1()
         TBoxArea.Text = ""
         TBoxSArea.Text = ""
@@ -669,14 +667,15 @@ Public Class FrmWilayah
         TBoxSArea.Focus()
     End Sub
 
-    Private Sub PSaved1()
-        booCSaved = False
+    ''' <summary>Saves the cluster row; True when it was written.</summary>
+    Private Function PSaved1() As Boolean
+        Dim booSaved As Boolean = False
         Cursor = Cursors.WaitCursor
         Dim booerror As Boolean = False
 
         If intCreate = 0 And intEdit = 0 And intDelete = 0 Then
             MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
-            Exit Sub
+            Return False
         End If
 
         'validasi kosong
@@ -698,12 +697,12 @@ Public Class FrmWilayah
         End If
         If booerror Then
             Cursor = Cursors.Default
-            Exit Sub
+            Return False
         End If
         If (OldintLine = 0 And intCreate = 0) Or (OldintLine <> 0 And intEdit = 0) Then
             MessageBox.Show("Anda tidak boleh bikin Trx baru, Koreksi Trx dan Delete Trx atau hubungin dep Finance")
             Cursor = Cursors.Default
-            Exit Sub
+            Return False
         End If
         Dim mycn As New MySql.Data.MySqlClient.MySqlConnection
         Dim mycom As New MySql.Data.MySqlClient.MySqlCommand
@@ -804,13 +803,14 @@ Public Class FrmWilayah
                 mycom.ExecuteNonQuery()
             End If
             MessageBox.Show(TBoxSArea.Text + " telah disimpan")
-            booCSaved = True
+            booSaved = True
         Catch ex As Exception
             MessageBox.Show("Error code: " + ex.Message.ToString())
         End Try
         mycn.Close()
         Cursor = Cursors.Default
-    End Sub
+        Return booSaved
+    End Function
 
     Private Sub GrdReps_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles GrdReps.BeforeRowsDeleted
         Dim intstatus As Integer
