@@ -598,10 +598,6 @@ Public Class FrmSP
     ''' only when a matching employee is found.
     ''' </summary>
     Function FTampilnik(ByVal strnik As String)
-        Dim booSave As Boolean = TBarM.Tools(1).SharedProps.Enabled
-        Dim booDel As Boolean = TBarM.Tools(2).SharedProps.Enabled
-        TBarM.Tools(1).SharedProps.Enabled = False
-        TBarM.Tools(2).SharedProps.Enabled = False
         Me.Cursor = Cursors.WaitCursor
         'Open Connection
         mycn = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbPersonalia)
@@ -631,8 +627,6 @@ Public Class FrmSP
         End Try
 
         mycn.Close()
-        TBarM.Tools(1).SharedProps.Enabled = booSave
-        TBarM.Tools(2).SharedProps.Enabled = booDel
         If myexec = True And strnik.Trim <> Oldstrnik Then
             If boobaru = True Then
                 If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
