@@ -1,4 +1,4 @@
-' Stand-in members of the Infragistics library that the G6 screens call and the other stub files do not hold.
+' Stand-in for the Infragistics tab's Active property, which the personnel screens set; the rest of UltraTab is in UltraWinTabControl.vb.
 Namespace Infragistics.Win.UltraWinTabControl
     Partial Public Class UltraTab
         ''' <summary>Whether this is the active tab; setting True makes it the tab shown, as Selected does.</summary>
