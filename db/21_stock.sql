@@ -1,5 +1,5 @@
 -- The stock and electric balances that the goods and electric documents move, as the invoice
--- lines do (13_g3.sql): a saved line moves them, an edit undoes the old line and moves the new
+-- lines do (13_sales.sql): a saved line moves them, an edit undoes the old line and moves the new
 -- one, a delete undoes it; a deleted header takes its lines with it. What the month closing
 -- removes (eop 1, a header's flag passed to its lines) moves nothing: the carry-forward holds it.
 USE `nornemex`;

@@ -1,4 +1,4 @@
--- Group 6 screens: personnel letters and forms (pkei, pksppk, pkak, pkpromosi, pksp, ppmp, ppek),
+-- Personnel and payroll screens: personnel letters and forms (pkei, pksppk, pkak, pkpromosi, pksp, ppmp, ppek),
 -- attendance (paea, paea1), trips, leave and loan requests (paspd, paspithk, pspp), payroll
 -- (pgaji) and payroll tax (PayrollPajak1, PayrollPajak2). Tables hold the columns the screens'
 -- queries use.

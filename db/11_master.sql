@@ -1,4 +1,4 @@
--- Group 1 (master screens: users, groups, banks, suppliers, customers, products, sales, SEV,
+-- Master screens (users, groups, banks, suppliers, customers, products, sales, SEV,
 -- personnel masters): the tables their screens' Load and first lists read.
 USE `nornemex`;
 

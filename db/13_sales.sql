@@ -1,4 +1,4 @@
--- Group 3 (sales invoice, incentive, commission and daily sales screens): the tables their
+-- Sales (invoice, incentive, commission and daily sales screens): the tables their
 -- screens' Load reads.
 USE `nornemex`;
 

@@ -1,4 +1,4 @@
--- Group 4 screens: receipts (terima), bank book (bukubank), opening AR (saar), bank deposits
+-- Finance screens: receipts (terima), bank book (bukubank), opening AR (saar), bank deposits
 -- (setorbank) and the AR/AP reports. Tables hold the columns the screens' queries use.
 USE `nornemex`;
 

@@ -1,4 +1,4 @@
--- Group 5 (sales, purchase, receivable and stock reports): the tables their screens' Load reads.
+-- Sales, purchase, receivable and stock reports: the tables their screens' Load reads.
 USE `nornemex`;
 
 -- Accounting periods per branch; status 'O' open, 'C' closed.

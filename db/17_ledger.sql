@@ -1,4 +1,4 @@
--- Group 7 screens: daily closing (ClosingD), the price and inter-branch sales checks, and the
+-- Ledger and tools screens: daily closing (ClosingD), the price and inter-branch sales checks, and the
 -- ledger (GL) masters, entries and reports. Tables hold the columns the screens' queries use.
 USE `nornemex`;
 

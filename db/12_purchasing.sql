@@ -1,4 +1,4 @@
--- Group 2: tables and procedures read when the stock entry screens open (deposit, goods in/out,
+-- Purchasing and stock: tables and procedures read when the stock entry screens open (deposit, goods in/out,
 -- electric in/out, Rp. transfer, opening balance, stock opname).
 USE `nornemex`;
 
