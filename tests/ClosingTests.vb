@@ -287,7 +287,7 @@ Public Class ClosingTests
         Exec("INSERT INTO master_customer (branch,code,name,rek_piutang_dagang) VALUES ('01','T17C','T17 Toko','197-700-01-0002')")
         Exec("INSERT INTO trhinvfa (branch,trno,trdate,type,type_cust,cd_cust,cd_sales,tagihan) VALUES ('01',97018,@p0,'002','3','T17C','T17S',110)", dtsale)
         Exec("INSERT INTO trdinvfa (branch,trno,product,qty,harga_modal,tagihan) VALUES ('01',97018,'T17P',1,55,110)")
-        ' Issue 52: an invoice of type 014 (Harga Manual) of the day makes no journal.
+        ' An invoice of type 014 (Harga Manual) of the day makes no journal.
         Exec("INSERT INTO trhinvfa (branch,trno,trdate,type,type_cust,cd_cust,cd_sales,tagihan) VALUES ('01',97019,@p0,'014','3','T17C','T17S',220)", dtsale)
         Exec("INSERT INTO trdinvfa (branch,trno,product,qty,harga_modal,tagihan) VALUES ('01',97019,'T17P',2,55,220)")
         For Each strname As String In {"197700010001 T17 Persediaan", "197700010002 T17 Piutang", "297700010001 T17 PPN", "497700010001 T17 Penjualan", "597700010001 T17 HPP"}

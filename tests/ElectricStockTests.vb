@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Issue 31: an invoice's electric lines move what their number holds (its saldo, its vouchers) as
+''' An invoice's electric lines move what their number holds (its saldo, its vouchers) as
 ''' the month closing counts them, a deleted invoice takes them with it, and a transfer credits its
 ''' receiver only where the closing does.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' The jobs that rest on how the Infragistics stand-in's grid binds and edits (issue 16): a list bound to a
+''' The jobs that rest on how the Infragistics stand-in's grid binds and edits: a list bound to a
 ''' data set's table once its screen is shown, the active row after a grid is refilled, and journal lines
 ''' typed into a grid's new row with real key and mouse input on the test's X display (xdotool).
 ''' </summary>

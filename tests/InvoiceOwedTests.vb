@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Issue 14: an invoice's lines and their amounts, what a receipt or payment leaves owing, the
+''' An invoice's lines and their amounts, what a receipt or payment leaves owing, the
 ''' invoice screen's buttons and the screens they open, and editing a daily request; driven
 ''' through the screens as the main window opens them.
 ''' </summary>
@@ -407,7 +407,7 @@ Public Class InvoiceOwedTests
         Assert.AreEqual({5D, 4D}, {total(17), total(18)})
     End Sub
 
-    ''' <summary>A PO as the PO screen saves it, with no due date, is paid (issue 48).</summary>
+    ''' <summary>A PO as the PO screen saves it, with no due date, is paid.</summary>
     <Test>
     Public Sub PaymentOfAPoWithNoDueDate()
         Exec("INSERT INTO trhpofa (branch, trno, trdate, po_no, cd_sup, dt_del, tagihan) VALUES ('01', 940481, @p0, 'T14PO', 'T14U', @p0, 5000)", Now.Date)

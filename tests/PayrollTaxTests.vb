@@ -1,5 +1,5 @@
 ''' <summary>
-''' Payroll jobs of issue 20: salary components, THR after a salary run, the extra pay for tax and
+''' Payroll jobs: salary components, THR after a salary run, the extra pay for tax and
 ''' PPh 21 by PTKP status, on the seeded components, PTKP and brackets.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
@@ -54,12 +54,12 @@ Public Class PayrollTaxTests
         Try
             Dim frm As FrmGaji = OpenScreen(Of FrmGaji)("pgaji")
             frm.CBoHitGjPeriod.ActiveRow = frm.CBoHitGjPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = CStr(Now.Year) AndAlso r.Cells(2).Text = "1")
-            Dim texts As List(Of String) = G6JobsTests.ClickConfirmed(frm.BtnHitGjHitung, "Konfirmasi Hitung Gaji")
+            Dim texts As List(Of String) = PersonnelJobsTests.ClickConfirmed(frm.BtnHitGjHitung, "Konfirmasi Hitung Gaji")
             StringAssert.Contains("Perhitungan Gaji Selesai", String.Join("|", texts))
             frm.CBoxTHR.Text = "Lebaran"
             frm.DtpHitThr.Value = New Date(Now.Year, 1, 20)
             frm.DtpHitThrbyr.Value = New Date(Now.Year, 1, 25)
-            texts = G6JobsTests.ClickConfirmed(frm.BtnTHRHitGjHitung, "Konfirmasi Hitung THR")
+            texts = PersonnelJobsTests.ClickConfirmed(frm.BtnTHRHitGjHitung, "Konfirmasi Hitung THR")
             Assert.AreEqual(1, texts.Count, String.Join("|", texts))
             StringAssert.Contains("Perhitungan THR Selesai", texts(0))
             Assert.AreEqual(Now.Year & "/1 10000000", ExecIn(StrdbPersonalia, "select concat(`year`, '/', `month`, ' ', round(total)) from krwn_sal_byr where nik='20001' and cd_kom=11 and keterangan='Lebaran'"))
@@ -234,7 +234,7 @@ Public Class PayrollTaxTests
         Try
             Dim frm As FrmGaji = OpenScreen(Of FrmGaji)("pgaji")
             frm.CBoHitGjPeriod.ActiveRow = frm.CBoHitGjPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = CStr(Now.Year) AndAlso r.Cells(2).Text = "1")
-            StringAssert.Contains("Perhitungan Gaji Selesai", String.Join("|", G6JobsTests.ClickConfirmed(frm.BtnHitGjHitung, "Konfirmasi Hitung Gaji")))
+            StringAssert.Contains("Perhitungan Gaji Selesai", String.Join("|", PersonnelJobsTests.ClickConfirmed(frm.BtnHitGjHitung, "Konfirmasi Hitung Gaji")))
             Dim before As Form() = frm.MdiParent.MdiChildren
             Assert.IsEmpty(ClickTool(frm, "Print"))
             Dim frmprint As FrmGajiPrint = CType(frm.MdiParent.MdiChildren.Except(before).Single, FrmGajiPrint)
@@ -259,11 +259,11 @@ Public Class PayrollTaxTests
         Try
             Dim frm As FrmGaji = OpenScreen(Of FrmGaji)("pgaji")
             frm.CBoHitGjPeriod.ActiveRow = frm.CBoHitGjPeriod.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells(1).Text = CStr(Now.Year) AndAlso r.Cells(2).Text = "1")
-            StringAssert.Contains("Perhitungan Gaji Selesai", String.Join("|", G6JobsTests.ClickConfirmed(frm.BtnHitGjHitung, "Konfirmasi Hitung Gaji")))
+            StringAssert.Contains("Perhitungan Gaji Selesai", String.Join("|", PersonnelJobsTests.ClickConfirmed(frm.BtnHitGjHitung, "Konfirmasi Hitung Gaji")))
             frm.CBoxTHR.Text = "Lebaran"
             frm.DtpHitThr.Value = New Date(Now.Year, 1, 20)
             frm.DtpHitThrbyr.Value = New Date(Now.Year, 1, 25)
-            StringAssert.Contains("Perhitungan THR Selesai", String.Join("|", G6JobsTests.ClickConfirmed(frm.BtnTHRHitGjHitung, "Konfirmasi Hitung THR")))
+            StringAssert.Contains("Perhitungan THR Selesai", String.Join("|", PersonnelJobsTests.ClickConfirmed(frm.BtnTHRHitGjHitung, "Konfirmasi Hitung THR")))
             Dim before As Form() = frm.MdiParent.MdiChildren
             Assert.IsEmpty(ClickTool(frm, "Print"))
             Dim frmprint As FrmGajiPrint = CType(frm.MdiParent.MdiChildren.Except(before).Single, FrmGajiPrint)

@@ -3,7 +3,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Reports and settings screens (issue 15): each opened from its menu key on entered data, the
+''' Reports and settings screens: each opened from its menu key on entered data, the
 ''' rows, totals and parameters it hands its viewer, and the settings it saves.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 31 points 4 and 6, issue 34 point 3: the vouchers a number holds (master_stock_detail1)
+''' The vouchers a number holds (master_stock_detail1)
 ''' as goods in and out move them, the branch's product total the product screen shows, and the
 ''' SD replacement and merge of msev.
 ''' </summary>

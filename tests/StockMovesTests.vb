@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 13: the goods and electric documents move the stock and the electric balances when they
+''' The goods and electric documents move the stock and the electric balances when they
 ''' are saved, edited and deleted from their screens, and a saved document opens again.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 26: the GL import (menu key GL5) of receipts, goods in and out between branches and SDB
+''' The GL import (menu key GL5) of receipts, goods in and out between branches and SDB
 ''' deposits: the day's documents of the kind chosen become balanced journals on the ledger's
 ''' accounts, and the day is marked as posted. (Sales: ClosingTests.)
 ''' </summary>
@@ -115,7 +115,7 @@ Public Class TrxImportTests
         AssertPosted(Import("Deposit SDB", True), "DPU", "126000010005 50000.00 = 226000010002 50000.00; 126000010005 75000.00 = 226000010002 75000.00")
     End Sub
 
-    ''' <summary>Issue 33: on a fresh seed the second kind's journals follow the first's numbers.</summary>
+    ''' <summary>On a fresh seed the second kind's journals follow the first's numbers.</summary>
     <Test>
     Public Sub TwoKindsInARowTakeTheirOwnJournalNumbers()
         Exec("INSERT INTO trhsrnfa (branch,trno,trdate,jenis_srn,type,cd_from) VALUES ('01',926201,@p0,'1','006','T26B')", Day)
@@ -127,7 +127,7 @@ Public Class TrxImportTests
         Assert.AreEqual(2L, ExecIn(StrdbGL, "SELECT COUNT(DISTINCT trno) FROM trhjvfa WHERE branch='01' AND trdate=@p0", Day))
     End Sub
 
-    ''' <summary>Issue 34: the Excel tab's SAVE (Umum) posts the rows in its grid, as the sheet's reader puts them there.</summary>
+    ''' <summary>The Excel tab's SAVE (Umum) posts the rows in its grid, as the sheet's reader puts them there.</summary>
     <Test>
     Public Sub ExcelTabSavesABalancedJournalFromItsGridRows()
         Dim frm As FrmTrxImport = OpenScreen(Of FrmTrxImport)("GL5")
@@ -136,7 +136,7 @@ Public Class TrxImportTests
         frm.Dttrx.Rows.Add(1, 0, Day, "T26-X1", "", "T26 excel", 0D, "1")
         frm.DtTrxd.Rows.Add("126-000-01-0001", "T26 Kas Kecil", 500D, 0D, "kas", 0, 1, "R1")
         frm.DtTrxd.Rows.Add("126-000-01-0002", "T26 Piutang Dagang", 0D, 500D, "", 0, 1, "R1")
-        ' Issue 52: with no kind chosen nothing is posted, and the rows stay for the kind chosen next.
+        ' With no kind chosen nothing is posted, and the rows stay for the kind chosen next.
         frm.CBoxEJenis.Text = ""
         Assert.AreEqual({": Pilih Jenis Transaksi: Bank atau Umum"}, AnsweringYes(Sub() frm.BtnESave.PerformClick()).ToArray)
         frm.CBoxEJenis.Text = "Umum"

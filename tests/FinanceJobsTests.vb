@@ -1,10 +1,10 @@
 ''' <summary>
-''' Group 4 (receivables and payables): the payment, receipt, bank book, opening AR and bank
+''' Receivables and payables: the payment, receipt, bank book, opening AR and bank
 ''' deposit screens save their records, and the AR reports fill their data, driven through the
 ''' screen as the main window opens it.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
-Public Class G4JobsTests
+Public Class FinanceJobsTests
 
     <SetUp>
     Public Sub ShowMainWindow()

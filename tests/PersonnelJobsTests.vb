@@ -1,8 +1,8 @@
 ''' <summary>
-''' Group 6 jobs (personalia and payroll): the PPh 21 screen taxes income by its brackets.
+''' Personnel and payroll jobs: the PPh 21 screen taxes income by its brackets.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
-Public Class G6JobsTests
+Public Class PersonnelJobsTests
 
     <Test>
     Public Sub Pph21TaxesEachSliceOfIncomeAtItsBracketRate()

@@ -1,6 +1,6 @@
-''' <summary>The master-data screens (group 1) save, edit and delete their records as a user drives them.</summary>
+''' <summary>The master-data screens save, edit and delete their records as a user drives them.</summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
-Public Class G1JobsTests
+Public Class MasterJobsTests
 
     ''' <summary>Types into a box as a user does: the text, then the key up the screen listens to.</summary>
     Private Sub Typed(ByVal box As Control, ByVal strtext As String)

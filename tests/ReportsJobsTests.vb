@@ -5,7 +5,7 @@ Imports CrystalDecisions.Windows.Forms
 ''' preview fills the report's typed dataset and the viewer shows it.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
-Public Class G5JobsTests
+Public Class ReportsJobsTests
 
     <SetUp>
     Public Sub LogIn()

@@ -1,11 +1,11 @@
 Imports Infragistics.Win.UltraWinToolbars
 
 ''' <summary>
-''' The jobs of the ledger and tools screens (group 7), driven through the screens the menu opens:
+''' The jobs of the ledger and tools screens, driven through the screens the menu opens:
 ''' the chart of accounts, journal vouchers, opening balances, the ledger reports and the closings.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
-Public Class G7JobsTests
+Public Class LedgerJobsTests
 
     ''' <summary>Clicks the toolbar tool of that index the way a user does: its item on the form's tool strips.</summary>
     Private Shared Function ClickTool(ByVal frm As Form, ByVal mgr As UltraToolbarsManager, ByVal index As Integer) As List(Of String)

@@ -1,8 +1,8 @@
 Imports Infragistics.Win.UltraWinGrid
 
-''' <summary>The jobs of the sales screens (group 3): the invoice save and the rules it rests on.</summary>
+''' <summary>The jobs of the sales screens: the invoice save and the rules it rests on.</summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
-Public Class G3JobsTests
+Public Class SalesJobsTests
 
     ''' <summary>A customer, salesperson, area, location and product with 10 in stock, and the open
     ''' period of the current month (as seeded), for branch '01'.</summary>

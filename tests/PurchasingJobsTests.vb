@@ -1,9 +1,9 @@
 ''' <summary>
-''' Group 2 (purchasing and stock): each screen saves, deletes and prints the records it offers,
+''' Purchasing and stock: each screen saves, deletes and prints the records it offers,
 ''' driven through the screen as the main window opens it.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
-Public Class G2JobsTests
+Public Class PurchasingJobsTests
 
     ''' <summary>An open period of branch 01 for this month.</summary>
     <SetUp>
@@ -546,7 +546,7 @@ Public Class G2JobsTests
     End Sub
 
     ''' <summary>A pay type picked from the list on a loaded purchase order zeroes and locks the
-    ''' pay term and offers Save (issue 48).</summary>
+    ''' pay term and offers Save.</summary>
     <Test>
     Public Sub PurchaseOrderPayTypePickedFromTheListLocksTheTerm()
         Exec("INSERT INTO trhpofa (branch, trno, trdate, dt_del, pay_type, pay_term) VALUES ('01', 9248, @p0, @p0, 'Hutang (A/P)', 30)", Now.Date)
