@@ -32,12 +32,12 @@ Public Module NorneMexMod
         Application.Run(FrmMain)
     End Sub
 
-    ' Globals that the screens of the groups G1..G7 read and write follow.
-    ' G5
+    ' Globals that the screens read and write follow.
+    ' Reports
     ' The server, database and login that FrmPJEvaluasiPrint reads its report data from; kept
     ' between openings of the screen once set.
     Public StrBCSvr, StrBCDb, StrBCUser, StrBCPass As String
-    ' G3
+    ' Sales
     ' The logged-in user's branch code.
     Public strobra As String
 
@@ -65,7 +65,7 @@ Public Module NorneMexMod
             End Try
         End If
     End Sub
-    ' G2
+    ' Purchasing and stock
     ' What the browse lists (FrmBrowse, FrmBrowse1) hand back: the picked row's first cells, and
     ' the column numbers to read them from.
     Public mybrw1, mybrw2, mybrw3, mybrw4 As String
