@@ -1,4 +1,4 @@
--- What is owed (issue 14): receipt lines (trdarfa) lower what their invoice (trhinvfa) or, for
+-- What is owed: receipt lines (trdarfa) lower what their invoice (trhinvfa) or, for
 -- type_cust '4', their opening AR (trharsafa) owes; a payment (trhapfa) lowers what its PO owes
 -- (trhposfa when its po_cons is the POS constant, else trhpofa). Edits and deletes undo it (not
 -- what the month closing removes, eop 1), and a deleted receipt header takes its lines. Also the

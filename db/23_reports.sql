@@ -1,4 +1,4 @@
--- Reports and settings screens (issue 15): the rows that the settings screens only update, and
+-- Reports and settings screens: the rows that the settings screens only update, and
 -- the tables of the Transaksi List views and of the outlets' opening balances.
 USE `nornemex`;
 
