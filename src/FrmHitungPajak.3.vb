@@ -123,33 +123,33 @@ Partial Public Class FrmHitungPajak
                 End If
                 If pkp > 0 And n_ = 1 Then
                     If pkpsisa > strrow(2) Then
-                        hitung_pajak = hitung_pajak + ((strrow(2)) * CDec((tarif) / 100))
+                        hitung_pajak = hitung_pajak + ((strrow(2)) * (tarif / 100))
                         pkpsisa = pkpsisa - (strrow(2))
                     Else
-                        hitung_pajak = hitung_pajak + CDec(pkpsisa * CDec((tarif) / 100))
+                        hitung_pajak = hitung_pajak + pkpsisa * (tarif / 100)
                         Exit For
                     End If
                 End If
                 If pkp >= strrow(1) And n_ = 2 Then
                     If pkpsisa > (strrow(2) - strrow(1)) Then
-                        hitung_pajak = hitung_pajak + ((strrow(2) - strrow(1)) * CDec((tarif) / 100))
+                        hitung_pajak = hitung_pajak + ((strrow(2) - strrow(1)) * (tarif / 100))
                         pkpsisa = pkpsisa - ((strrow(2) - strrow(1)))
                     Else
-                        hitung_pajak = hitung_pajak + CDec(pkpsisa * CDec((tarif) / 100))
+                        hitung_pajak = hitung_pajak + pkpsisa * (tarif / 100)
                         Exit For
                     End If
                 End If
                 If pkp >= strrow(1) And n_ = 3 Then
                     If pkpsisa > (strrow(2) - strrow(1)) Then
-                        hitung_pajak = hitung_pajak + ((strrow(2) - strrow(1)) * CDec((tarif) / 100))
+                        hitung_pajak = hitung_pajak + ((strrow(2) - strrow(1)) * (tarif / 100))
                         pkpsisa = pkpsisa - ((strrow(2) - strrow(1)))
                     Else
-                        hitung_pajak = hitung_pajak + CDec(pkpsisa * CDec((tarif) / 100))
+                        hitung_pajak = hitung_pajak + pkpsisa * (tarif / 100)
                         Exit For
                     End If
                 End If
                 If pkp >= strrow(1) And n_ = 4 Then
-                    hitung_pajak = hitung_pajak + CDec(pkpsisa * CDec((tarif) / 100))
+                    hitung_pajak = hitung_pajak + pkpsisa * (tarif / 100)
                     Exit For
                 End If
                 n_ = n_ + 1
