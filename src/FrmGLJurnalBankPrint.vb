@@ -38,9 +38,9 @@ Public Class FrmGLJurnalBankPrint
             Me.Size = New Size(MDIWidth, 504)
         End If
 
-        TTips.SetToolTip(TBoxBankNo1, "<INPUT NO. Jurnal> untuk panggil Data yang sudah ada" & Chr(13) & Chr(10) & _
+        TTips.SetToolTip(TBoxBankNo1, "<INPUT NO. Jurnal> untuk panggil Data yang sudah ada" & vbCrLf & _
                                     "<RightMouse> OR <F1> Daftar No. Jurnal ")
-        TTips.SetToolTip(TBoxBankNo2, "<INPUT NO. Jurnal> untuk panggil Data yang sudah ada" & Chr(13) & Chr(10) & _
+        TTips.SetToolTip(TBoxBankNo2, "<INPUT NO. Jurnal> untuk panggil Data yang sudah ada" & vbCrLf & _
                                     "<RightMouse> OR <F1> Daftar No. Jurnal ")
 
         ' Dtdep is a code-to-name lookup for departments. Printmasuk uses it to print department
