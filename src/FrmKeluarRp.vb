@@ -51,8 +51,8 @@ Public Class FrmKeluarRp
             TBarM.Tools.Item(3).SharedProps.Enabled = False
         End If
 
-        TTips.SetToolTip(TBoxNo, "<ENTER> Kosongin untuk bikin transaksi baru " + Chr(13) + Chr(10) + _
-        "<INPUT NO. Mutasi> untuk panggil Transaksi Mutasi Voucher Elektronik yang sudah ada" + Chr(13) + Chr(10) + _
+        TTips.SetToolTip(TBoxNo, "<ENTER> Kosongin untuk bikin transaksi baru " + vbCrLf + _
+        "<INPUT NO. Mutasi> untuk panggil Transaksi Mutasi Voucher Elektronik yang sudah ada" + vbCrLf + _
         "<RightMouse> or <F1> Daftar No. Mutasi ")
 
         TTips.SetToolTip(CBoProduk, "Pilih Nama Produk atau MSISDN Electric")
