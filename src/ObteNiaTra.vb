@@ -517,7 +517,6 @@ Public Class ObteNiaTra
         'penulisan dalam Indonesia
         'Contoh Pemakaian dari Call KonvertInd(5000000) untuk mendapatkan String dari Lima Juta Rupiah
 
-        Dim hasil As String
         Dim IsiKoma As String, stSisa As String
         Dim SisaKoma As Decimal
         Dim stPecah As String, sSatuan As String, stringnilai As String
@@ -595,8 +594,7 @@ Public Class ObteNiaTra
 
         ' ProperCase capitalises each word. A zero amount has no words, so the result is only "
         ' Rp.". After a caught error, whatever text was built so far is still returned.
-        hasil = StrConv(Trim(stringnilai), VbStrConv.ProperCase) & " Rp."
-        Return hasil
+        Return StrConv(Trim(stringnilai), VbStrConv.ProperCase) & " Rp."
 
     End Function
 
@@ -667,7 +665,6 @@ Public Class ObteNiaTra
     ''' produced.
     ''' </summary>
     Public Function AmbilSblmKoma(ByVal NilaiNya As Decimal) As Decimal
-        Dim sNilai As Decimal
         Dim iPosKoma As Integer
         'untuk menghilangkan semua nilai dibelakang koma
         'penulisan dalam Indonesia
@@ -675,8 +672,7 @@ Public Class ObteNiaTra
         If iPosKoma = 0 Then iPosKoma = InStr(NilaiNya, ".")
         ' Callers must pass a value whose text holds a decimal separator. With none, iPosKoma is 0
         ' and Left gets a length of -1, which throws.
-        sNilai = Left(NilaiNya, iPosKoma - 1)
-        Return sNilai
+        Return Left(NilaiNya, iPosKoma - 1)
 
     End Function
 
