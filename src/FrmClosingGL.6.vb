@@ -8,11 +8,11 @@ Partial Public Class FrmClosingGL
     ''' of that branch is open, in one batch on one connection.
     ''' </summary>
     Sub PReOpend()
-        Dim J As New NorneMex
+        Dim NorneMex1 As New NorneMex
         Dim DbconGL As New MySqlConnection
         Dim DaperiodeGL As MySqlCommand
         Dim Strperiode As String
-        DbconGL = J.F_con(Strsvr, strusr, strpass, StrdbGL)
+        DbconGL = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbGL)
         Try
             DbconGL.Open()
             Strperiode = "UPDATE `master_periode` SET `user_update`=@usr,`grpu`=@grp,`status`='C' " & _
@@ -45,14 +45,14 @@ Partial Public Class FrmClosingGL
     ''' </summary>
     Sub Period()
 
-        Dim J As New NorneMex
+        Dim NorneMex1 As New NorneMex
         Dim DbconGL As New MySqlConnection
         Dim DaperiodeGL As MySqlCommand
         Dim DrperiodeGL As MySqlDataReader
         Dim Strperiode As String
         Dim DateFrom, DateTo As Date
         Dim DrPeriodeadd As DataRow
-        DbconGL = J.F_con(Strsvr, strusr, strpass, StrdbGL)
+        DbconGL = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbGL)
         ' Clears previous rows and selections so that switching tabs never leaves another tab's
         ' periods in the list.
         DtPeriod.Rows.Clear()
