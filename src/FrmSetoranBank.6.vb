@@ -183,9 +183,8 @@ Partial Public Class FrmSetoranBank
 
         Dim intColRow As Integer
         Dim colname As String
-        ' KeyData 46 is Delete and 8 is Backspace; these keys and a missing active cell are left
-        ' to the grid.
-        If e.KeyData = 46 Or e.KeyData = 8 Or IsNothing(GrdSetor.ActiveCell) Then
+        ' Delete, Backspace and a missing active cell are left to the grid.
+        If e.KeyData = Keys.Delete Or e.KeyData = Keys.Back Or IsNothing(GrdSetor.ActiveCell) Then
             Exit Sub
         End If
 
