@@ -31,8 +31,8 @@ Partial Public Class FrmSetoranBank
 
     End Sub
     Private Sub GrdSetor_BeforeRowsDeleted(sender As Object, e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles GrdSetor.BeforeRowsDeleted
-        Dim E1 As ObteNiaTra
-        Dim c As DialogResult
+        Dim NorneMexTra1 As ObteNiaTra
+        Dim MsgResult As DialogResult
         Dim CurConn As MySqlConnection
         Dim tblAlih As Integer
         Dim tbrno As Integer
@@ -47,11 +47,11 @@ Partial Public Class FrmSetoranBank
             e.Cancel = True
             Exit Sub
         End If
-        E1 = New ObteNiaTra
+        NorneMexTra1 = New ObteNiaTra
         ' BooPOSEdit is cleared at the end of this block, so it skips the closing-date refusal for
         ' at most one deletion.
         If BooPOSEdit = False Or intspecial = 0 Then
-            intClosed = E1.F_edit(DTPTgl.Value)
+            intClosed = NorneMexTra1.F_edit(DTPTgl.Value)
             If BooPOSEdit = False And intClosed = 1 Then
 
                 MessageBox.Show("Transaksi tanggal " & DTPTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
@@ -62,8 +62,8 @@ Partial Public Class FrmSetoranBank
             BooPOSEdit = False
         End If
 
-        c = MessageBox.Show("Hapus baris " & GrdSetor.ActiveRow.Cells(0).Value & ", Lanjut ?", "Hapus Baris?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        If DialogResult.No = c Then
+        MsgResult = MessageBox.Show("Hapus baris " & GrdSetor.ActiveRow.Cells(0).Value & ", Lanjut ?", "Hapus Baris?", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If DialogResult.No = MsgResult Then
             e.Cancel = True
             Exit Sub
         End If
@@ -71,7 +71,7 @@ Partial Public Class FrmSetoranBank
         ' the grid alone.
         For Each dr As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
         If dr.Cells(4).Value = 0 Then
-            If E1.F_Period(DTPTgl.Value) <> "O" Then
+            If NorneMexTra1.F_Period(DTPTgl.Value) <> "O" Then
                 MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
                 e.Cancel = True
                 Exit Sub
