@@ -38,8 +38,8 @@ Public Class FrmKomisiSEVPrint
         Else
             Me.Size = New System.Drawing.Size(Frm1.Width, 504)
         End If
-        TTips.SetToolTip(TBoxNo1, "<INPUT NO. Komisi> untuk panggil Transaksi Komisi Voucher Elektronik yang sudah ada" & Chr(13) & Chr(10) & "<RightMouse> or <F1> Daftar No. Komisi ")
-        TTips.SetToolTip(TBoxNo2, "<INPUT NO. Komisi> untuk panggil Transaksi Komisi Voucher Elektronik yang sudah ada" & Chr(13) & Chr(10) & "<RightMouse> or <F1> Daftar No. Komisi ")
+        TTips.SetToolTip(TBoxNo1, "<INPUT NO. Komisi> untuk panggil Transaksi Komisi Voucher Elektronik yang sudah ada" & vbCrLf & "<RightMouse> or <F1> Daftar No. Komisi ")
+        TTips.SetToolTip(TBoxNo2, "<INPUT NO. Komisi> untuk panggil Transaksi Komisi Voucher Elektronik yang sudah ada" & vbCrLf & "<RightMouse> or <F1> Daftar No. Komisi ")
 
         nmr1 = New DataColumn
         msdn1 = New DataColumn
