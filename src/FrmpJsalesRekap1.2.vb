@@ -3,8 +3,8 @@ Partial Public Class FrmpJsalesRekap1
 
     Private Sub FrmpJsalesRekap1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim f As FrmMain = CType(Me.MdiParent, FrmMain)
-        Dim G1 As New NorneMexUser
-        G1.F_frmrights(NorneMexMod.strgrp, "lappiutangrekaphariancanvasser")
+        Dim objUser As New NorneMexUser
+        objUser.F_frmrights(NorneMexMod.strgrp, "lappiutangrekaphariancanvasser")
         ' Width is capped at 818, or at the parent's width when that is narrower. Height stays
         ' 437.
         If f.Width >= 818 Then
