@@ -269,14 +269,14 @@ Partial Public Class FrmPjKgtPrint
             DRD = myCommand.ExecuteReader
             Do While DRD.Read()
 
-                Dim Nm126 As String = IIf(IsDBNull(DRD("name")) = True, "", DRD("name"))
+                Dim Nama As String = IIf(IsDBNull(DRD("name")) = True, "", DRD("name"))
                 ' Kode holds the constanta column here, not code, so column 1 of DtTransaction is
                 ' the constanta.
                 Dim Kode As String = IIf(IsDBNull(DRD("constanta")) = True, "", DRD("constanta"))
 
                 Dim nRow As DataRow
                 nRow = DtTransaction.NewRow
-                nRow(0) = Nm126
+                nRow(0) = Nama
                 nRow(1) = Kode
 
                 DtTransaction.Rows.Add(nRow)
