@@ -224,9 +224,9 @@ Public Class FrmGLSA
     Private Sub PSaved(ByVal strstat As String)
         Cursor = Cursors.WaitCursor
         Dim intcekRBtn As Boolean = False
-        Dim Nann As New ObteNiaTra
+        Dim NorneMexTra1 As New ObteNiaTra
         ' Saving and deleting are both refused unless F_PeriodGl reports "O" for the picked month.
-        If Nann.F_PeriodGl(DtpTgl.Value) <> "O" Then
+        If NorneMexTra1.F_PeriodGl(DtpTgl.Value) <> "O" Then
             MessageBox.Show("Periode tgl " & DtpTgl.Value & " telah di tutup atau belum tersedia")
             Exit Sub
         End If
