@@ -12,13 +12,13 @@ Partial Public Class FrmAkj
     ''' <summary>
     ''' The Enter chain runs txtboxshift1, Rbtrotasi1, txtboxrotasi, Rbtlembur1, txtboxlembur,
     ''' Rbtkerjamlm1, txtboxkerjamlm, Rbtperjalanan1, txtboxperjalanan, then Rbtditempatkan1. Adding
-    ''' a field means relinking the neighbouring Case 13 targets.
+    ''' a field means relinking the neighbouring Case Keys.Enter targets.
     ''' </summary>
     Private Sub txtboxshift1_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtboxshift1.KeyUp
         Select Case e.KeyCode
-            ' KeyCode 13 is Enter. It only moves focus and never marks anything, so a change is
+            ' Enter only moves focus and never marks anything, so a change is
             ' marked by the keystroke that made it, not by Enter.
-            Case 13
+            Case Keys.Enter
                 Rbtrotasi1.Focus()
             ' Keys that leave the text unchanged, such as arrows, Shift or Tab, also reach this
             ' branch. They mark only if the text already differs from the stored value.
@@ -118,7 +118,7 @@ Partial Public Class FrmAkj
     ''' </summary>
     Private Sub txtboxrotasi_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtboxrotasi.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 Rbtlembur1.Focus()
             Case Else
                 If Me.txtboxrotasi.Text <> oldsalasan_ganti Then
@@ -194,7 +194,7 @@ Partial Public Class FrmAkj
     ''' </summary>
     Private Sub txtboxlembur_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtboxlembur.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 Rbtkerjamlm1.Focus()
             Case Else
                 If Me.txtboxlembur.Text <> oldsalasan_lembur Then
@@ -272,7 +272,7 @@ Partial Public Class FrmAkj
     ''' </summary>
     Private Sub txtboxkerjamlm_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtboxkerjamlm.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 Rbtperjalanan1.Focus()
             Case Else
                 If Me.txtboxkerjamlm.Text <> oldsalasan_kerjamlm Then
@@ -350,7 +350,7 @@ Partial Public Class FrmAkj
     ''' </summary>
     Private Sub txtboxperjalanan_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtboxperjalanan.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 Rbtditempatkan1.Focus()
             Case Else
                 ' As with the other text boxes, only a difference from the stored text marks the
