@@ -109,7 +109,7 @@ Partial Public Class FrmGaji
     'posisi pada gaji tambahan --------------------------------------------------------------------------------
     Private Sub TreeGjTbh_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TreeGjTbh.KeyUp
         If TreeGjTbh.ActiveNode IsNot Nothing AndAlso TreeGjTbh.ActiveNode.Key <> Nothing Then
-            If e.KeyCode = 46 Then
+            If e.KeyCode = Keys.Delete Then
                 Dim stitle As String = "Konfirmasi Hapus"
                 Dim smsg As String = "Ingin menghapus data ini "
                 Dim buttons = MessageBoxButtons.YesNo
