@@ -298,8 +298,8 @@ Public Class FrmPblnSEV
     End Sub
 
     Private Sub TBoxSANo1_Keyup(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxInvA.KeyUp
-        ' Key code 112 is F1 and opens the same browser as the right click.
-        If e.KeyCode = 112 Then
+        ' F1 opens the same browser as the right click.
+        If e.KeyCode = Keys.F1 Then
             If RBtnJns1.Checked = True Then
                 TBoxInvA.Text = FrmMasukSEV.FBrw("trno", TBoxInvA.Text)
             End If
@@ -336,7 +336,7 @@ Public Class FrmPblnSEV
     End Sub
 
     Private Sub TBoxInvB_Keyup(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxInvB.KeyUp
-        If e.KeyCode = 112 Then
+        If e.KeyCode = Keys.F1 Then
             If RBtnJns1.Checked = True Then
                 TBoxInvB.Text = FrmMasukSEV.FBrw("trno", TBoxInvB.Text)
             End If
