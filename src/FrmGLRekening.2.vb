@@ -167,40 +167,40 @@ Partial Public Class FrmGLRekening
 
             Case 1
                 Select Case Me.TabCtrl.ActiveTab.Index
-                    Case CInt(0)
+                    Case 0
                         ' An empty flag saves and "D" deletes. The tab's list is reloaded
                         ' afterwards so the grid shows the stored state.
                         Call PSaved1("")
                         Call Ptampil1()
-                    Case CInt(1)
+                    Case 1
                         Call PSaved2("")
                         Call Ptampil2()
-                    Case CInt(2)
+                    Case 2
                         Call PSaved3("")
                         Call Ptampil3()
-                    Case CInt(3)
+                    Case 3
                         Call PSaved4("")
                         Call Ptampil4()
-                    Case CInt(4)
+                    Case 4
                         Call PSaved5("")
                         Call Ptampil5()
                 End Select
 
             Case 2
                 Select Case Me.TabCtrl.ActiveTab.Index
-                    Case CInt(0)
+                    Case 0
                         Call PSaved1("D")
                         Call Ptampil1()
-                    Case CInt(1)
+                    Case 1
                         Call PSaved2("D")
                         Call Ptampil2()
-                    Case CInt(2)
+                    Case 2
                         Call PSaved3("D")
                         Call Ptampil3()
-                    Case CInt(3)
+                    Case 3
                         Call PSaved4("D")
                         Call Ptampil4()
-                    Case CInt(4)
+                    Case 4
                         Call PSaved5("D")
                         Call Ptampil5()
                 End Select
