@@ -5,15 +5,15 @@ Partial Public Class FrmGLRekening
     Inherits System.Windows.Forms.Form
 
     Private Sub FrmGLRekening_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        Dim Strs As Integer
-        Strs = Me.TabCtrl.ActiveTab.Index
-        If Strs = CInt("0") Then
+        Dim intTab As Integer
+        intTab = Me.TabCtrl.ActiveTab.Index
+        If intTab = CInt("0") Then
             Me.TBoxTKode.Focus()
-        ElseIf Strs = CInt("1") Then
+        ElseIf intTab = CInt("1") Then
             Me.CBoRKode.Focus()
-        ElseIf Strs = CInt("2") Then
+        ElseIf intTab = CInt("2") Then
             Me.CBoSNoRek.Focus()
-        ElseIf Strs = CInt("3") Then
+        ElseIf intTab = CInt("3") Then
             Me.CBoSSNoRek.Focus()
         End If
     End Sub
@@ -269,15 +269,15 @@ Partial Public Class FrmGLRekening
         OldSSStrnama = ""
 
         ' Only tabs 0 to 3 have an entry field to focus; tab 4 gets no focus change.
-        Dim strreke1 As Integer
-        strreke1 = Me.TabCtrl.ActiveTab.Index
-        If strreke1 = CInt("0") Then
+        Dim intTab As Integer
+        intTab = Me.TabCtrl.ActiveTab.Index
+        If intTab = CInt("0") Then
             Me.TBoxTKode.Focus()
-        ElseIf strreke1 = CInt("1") Then
+        ElseIf intTab = CInt("1") Then
             Me.CBoRKode.Focus()
-        ElseIf strreke1 = CInt("2") Then
+        ElseIf intTab = CInt("2") Then
             Me.CBoSNoRek.Focus()
-        ElseIf strreke1 = CInt("3") Then
+        ElseIf intTab = CInt("3") Then
             Me.CBoSSNoRek.Focus()
         End If
 
