@@ -29,8 +29,8 @@ Public Class FrmARHpLrk
         ' The form has to be an MDI child of FrmMain, since MdiParent is read without a null
         ' check. The width is capped at 900 or the parent's width.
         Dim MainMDI As FrmMain = Me.MdiParent
-        Dim rs As New NorneMexUser()
-        rs.F_frmrights(strgrp, "lappiutanghplrk")
+        Dim EMCorpuser1 As New NorneMexUser()
+        EMCorpuser1.F_frmrights(strgrp, "lappiutanghplrk")
         If MainMDI.Width >= 900 Then
             Me.Size = New System.Drawing.Size(900, 504)
         Else
@@ -41,8 +41,8 @@ Public Class FrmARHpLrk
     Private Sub FrmARHpLrk_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This has the same MDI precondition and sizing as GotFocus.
         Dim MainMDI As FrmMain = Me.MdiParent
-        Dim rs As New NorneMexUser()
-        rs.F_frmrights(strgrp, "lappiutanghplrk")
+        Dim EMCorpuser1 As New NorneMexUser()
+        EMCorpuser1.F_frmrights(strgrp, "lappiutanghplrk")
         If MainMDI.Width >= 900 Then
             Me.Size = New System.Drawing.Size(900, 504)
         Else
