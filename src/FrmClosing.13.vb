@@ -62,15 +62,15 @@ Partial Public Class FrmClosing
         cln3.DataType = Type.GetType("System.Int32")
         tbos.Columns.Add(cln3)
 
-        Dim TeModel As New NorneMex
-        Dim GsClass As New ObteNiaTra
+        Dim NorneMex1 As New NorneMex
+        Dim NorneMexTra1 As New ObteNiaTra
         Dim Cmd As New MySqlCommand
         Dim Cmd1 As New MySqlCommand
         Dim ConnSa As New MySqlConnection
         ' All statements share this one connection, which can have only one open data reader. So
         ' every list of document numbers is first copied into a DataTable and its reader closed
         ' before any sp_eop call runs for those numbers.
-        ConnSa = TeModel.F_con(Strsvr, strusr, strpass, StrdbMain)
+        ConnSa = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         ConnSa.Open()
         ' The button stays disabled while the closing runs, so it cannot be started twice. It is
         ' enabled again when the method leaves.
@@ -182,13 +182,13 @@ Partial Public Class FrmClosing
         ' Each code is what F_formcode returns for that form. It is matched against the *_cons
         ' columns, which say what kind of document a ref_no, po_no or inv_no points to, so the
         ' same number can refer to different documents depending on the code.
-        ino = GsClass.F_formcode("WPB")
-        idi = GsClass.F_formcode("WKB")
-        idp = GsClass.F_formcode("POF")
-        idb = GsClass.F_formcode("INV")
-        sddel = GsClass.F_formcode("INP")
-        sdsrv = GsClass.F_formcode("WSO")
-        sdtr = GsClass.F_formcode("APA")
+        ino = NorneMexTra1.F_formcode("WPB")
+        idi = NorneMexTra1.F_formcode("WKB")
+        idp = NorneMexTra1.F_formcode("POF")
+        idb = NorneMexTra1.F_formcode("INV")
+        sddel = NorneMexTra1.F_formcode("INP")
+        sdsrv = NorneMexTra1.F_formcode("WSO")
+        sdtr = NorneMexTra1.F_formcode("APA")
 
         cln1.DataType = Type.GetType("System.Int32")
         cln2.DataType = Type.GetType("System.Decimal")
@@ -406,7 +406,7 @@ Partial Public Class FrmClosing
        
         Dtn.Rows.Clear()
         'POS
-        sdeksp = GsClass.F_formcode("POS")
+        sdeksp = NorneMexTra1.F_formcode("POS")
 
         ' Point-of-sale documents are single header rows, so there is no grouping. A document
         ' qualifies only when its unpaid amount and open quantity are both exactly zero.

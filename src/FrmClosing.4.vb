@@ -56,15 +56,15 @@ Partial Public Class FrmClosing
 
         Label3.Text = "Backup Data Selesai "
 
-        Dim dbpas As New NorneMex
-        Dim dbtra As New ObteNiaTra
+        Dim NorneMex1 As New NorneMex
+        Dim NorneMexTra1 As New ObteNiaTra
         Dim cmd As New MySqlCommand
         Dim cmd1 As New MySqlCommand
         Dim DR As MySqlDataReader
         Dim con As New MySqlConnection
         Dim sqlstr As String
         Dim yr, ms As Integer
-        con = dbpas.F_con(Strsvr, strusr, strpass, StrdbMain)
+        con = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         Try
             con.Open()
 
@@ -194,13 +194,13 @@ Partial Public Class FrmClosing
             bind3 = New DataColumn
             bind4 = New DataColumn
             bind5 = New DataColumn
-            Dim refwpb As String = dbtra.F_formcode("WPB")
-            Dim refwkb As String = dbtra.F_formcode("WKB")
-            Dim refpof As String = dbtra.F_formcode("POF")
-            Dim refinv As String = dbtra.F_formcode("INV")
-            Dim refinp As String = dbtra.F_formcode("INP")
-            Dim refwso As String = dbtra.F_formcode("WSO")
-            Dim refapa As String = dbtra.F_formcode("APA")
+            Dim refwpb As String = NorneMexTra1.F_formcode("WPB")
+            Dim refwkb As String = NorneMexTra1.F_formcode("WKB")
+            Dim refpof As String = NorneMexTra1.F_formcode("POF")
+            Dim refinv As String = NorneMexTra1.F_formcode("INV")
+            Dim refinp As String = NorneMexTra1.F_formcode("INP")
+            Dim refwso As String = NorneMexTra1.F_formcode("WSO")
+            Dim refapa As String = NorneMexTra1.F_formcode("APA")
             Dim nrurut As Integer
             Dim invook As Boolean
             Dim rw As DataRow

@@ -99,9 +99,9 @@ Partial Public Class FrmClosing
             End Try
         End If
         Dim mycon As New MySqlConnection
-        Dim o_key As New NorneMex
+        Dim NorneMex1 As New NorneMex
 
-        mycon = o_key.F_con(Strsvr, strusr, strpass, StrdbMain)
+        mycon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
 
         Dim objwrt As StreamWriter = Nothing
         Try
