@@ -93,8 +93,8 @@ Partial Public Class FrmKeluar
         ' strformcode must be set here, because the draft delete on clear and on close filters by
         ' form_code.
         strformcode = "WKB"
-        Dim Encod As New ObteNiaTra
-        TBoxCons.Text = Encod.F_formcode(strformcode)
+        Dim NorneMexTra1 As New ObteNiaTra
+        TBoxCons.Text = NorneMexTra1.F_formcode(strformcode)
 
         'dtTipe
         objcol = New DataColumn

@@ -8,14 +8,14 @@ Partial Public Class FrmKeluar
         Dim intres, intline As Integer
         Dim IBool, bFound As Boolean
         Dim decprice As Decimal
-        Dim ss As New ObteNiaTra
+        Dim NorneMexTra1 As New ObteNiaTra
         Dim myTrans As MySqlTransaction = Nothing
 
         Me.Cursor = Cursors.WaitCursor
         IBool = False
         ' The date must fall in a period that F_Period reports as "O". Anything else stops the
         ' save before any other check or write.
-        If ss.F_Period(DTPTgl.Value) <> "O" Then
+        If NorneMexTra1.F_Period(DTPTgl.Value) <> "O" Then
             MessageBox.Show("Periode tgl " & DTPTgl.Value & " telah di tutup atau belum tersedia,silahkan hub dep Finance atau IT")
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -25,7 +25,7 @@ Partial Public Class FrmKeluar
         ' save unless BooPOSEdit is set, which the check then resets for one pass.
         If intspecial = 0 Then
             Dim bool As Integer
-            bool = ss.F_edit(DTPTgl.Value)
+            bool = NorneMexTra1.F_edit(DTPTgl.Value)
             If BooPOSEdit = False And bool = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTPTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
                 Me.Cursor = Cursors.Default
@@ -175,7 +175,7 @@ Partial Public Class FrmKeluar
             ' means numbering is not set up. Otherwise the typed number is parsed, and non-numeric
             ' text raises an exception that is caught below.
             If boobaru = True And TBoxNo.Text.Trim = "" Then
-                intres = ss.F_Generate(strgbra, strformcode)
+                intres = NorneMexTra1.F_Generate(strgbra, strformcode)
                 If intres = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
                     myConn.Close()
