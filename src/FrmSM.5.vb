@@ -97,7 +97,7 @@ Partial Public Class FrmSM
         Me.Cursor = Cursors.WaitCursor
         Dim intError As Boolean = False
 
-        Dim F_Num As New ObteNiaTra
+        Dim NorneMexTra1 As New ObteNiaTra
         Dim intNum As Integer, strtgl As String
 
         Dim strnik As String, strbra As String = "", strNDep As String = ""
@@ -211,7 +211,7 @@ Partial Public Class FrmSM
                 ' A new record takes its number from the running-number master for this branch and
                 ' form. A result of 0 means it is not configured, and the save stops before
                 ' anything is written.
-                intNum = F_Num.F_Generate(strgbra, strformcode)
+                intNum = NorneMexTra1.F_Generate(strgbra, strformcode)
                 If intNum = 0 Then
                     MessageBox.Show("Master Running Number belum dikonfiguransi")
                     mycn.Close()
