@@ -61,12 +61,12 @@ Partial Public Class FrmMP
     End Sub
 
     ''' <summary>
-    ''' KeyUp repeats the ValueChanged check on every key except 13 (Enter), which only moves focus
+    ''' KeyUp repeats the ValueChanged check on every key except Enter, which only moves focus
     ''' to the first count.
     ''' </summary>
     Private Sub DTPTgl_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DTPTgl.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBoxA1.Focus()
             Case Else
                 ' Dates are compared as yyyyMMdd text, so a change only in the time of day does
@@ -112,7 +112,7 @@ Partial Public Class FrmMP
     ''' </summary>
     Private Sub TBoxA1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxA1.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBoxS1.Focus()
             Case Else
                 ' Compared as text against the loaded value, so "05" against 5, or a blank box
@@ -151,7 +151,7 @@ Partial Public Class FrmMP
     ''' </summary>
     Private Sub TBoxS1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxS1.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBoxI1.Focus()
             Case Else
                 If TBoxS1.Text <> OldIntS1.ToString Then
@@ -180,7 +180,7 @@ Partial Public Class FrmMP
     ''' </summary>
     Private Sub TBoxI1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxI1.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBoxL1.Focus()
             Case Else
                 If TBoxI1.Text <> OldIntI1.ToString Then
@@ -209,7 +209,7 @@ Partial Public Class FrmMP
     ''' </summary>
     Private Sub TBoxL1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxL1.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBoxA2.Focus()
             Case Else
                 If TBoxL1.Text <> OldIntL1.ToString Then
@@ -238,7 +238,7 @@ Partial Public Class FrmMP
     ''' </summary>
     Private Sub TBoxA2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxA2.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBoxS2.Focus()
             Case Else
                 If TBoxA2.Text <> OldIntA2.ToString Then
@@ -267,7 +267,7 @@ Partial Public Class FrmMP
     ''' </summary>
     Private Sub TBoxS2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxS2.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBoxI2.Focus()
             Case Else
                 If TBoxS2.Text <> OldIntS2.ToString Then
@@ -296,7 +296,7 @@ Partial Public Class FrmMP
     ''' </summary>
     Private Sub TBoxI2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxI2.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBoxL2.Focus()
             Case Else
                 If TBoxI2.Text <> OldIntI2.ToString Then
@@ -325,7 +325,7 @@ Partial Public Class FrmMP
     ''' </summary>
     Private Sub TBoxL2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxL2.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBoxA3.Focus()
             Case Else
                 If TBoxL2.Text <> OldIntL2.ToString Then
@@ -354,7 +354,7 @@ Partial Public Class FrmMP
     ''' </summary>
     Private Sub TBoxA3_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxA3.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBoxS3.Focus()
             Case Else
                 If TBoxA3.Text <> OldIntA3.ToString Then
@@ -383,7 +383,7 @@ Partial Public Class FrmMP
     ''' </summary>
     Private Sub TBoxS3_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxS3.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBoxI3.Focus()
             Case Else
                 If TBoxS3.Text <> OldIntS3.ToString Then
@@ -412,7 +412,7 @@ Partial Public Class FrmMP
     ''' </summary>
     Private Sub TBoxI3_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxI3.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBoxL3.Focus()
             Case Else
                 If TBoxI3.Text <> OldIntI3.ToString Then
@@ -441,7 +441,7 @@ Partial Public Class FrmMP
     ''' </summary>
     Private Sub TBoxL3_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxL3.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBox11.Focus()
             Case Else
                 If TBoxL3.Text <> OldIntL3.ToString Then
