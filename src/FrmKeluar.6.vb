@@ -450,7 +450,7 @@ Jump:
 
         ' Enter with a number loads that record, and a failed load clears the form. Enter on an
         ' empty number in new mode with the create right enables toolbar tool 1.
-        If e.KeyCode = 13 Then '13 is enter key
+        If e.KeyCode = Keys.Enter Then
             If TBoxNo.Text.Trim <> "" Then
                 If FTampil1(Me.TBoxNo.Text) = False Then
                     ErrProv.SetError(TBoxNo, "No. Masuk tidak ketemu")
