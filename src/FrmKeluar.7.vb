@@ -289,9 +289,9 @@ Partial Public Class FrmKeluar
                 If GridKeluar.Rows.Count = 0 Then
                     Dim dr As DataRow
                     dr = DTKeluar.NewRow
-                    dr(0) = CInt(1)
-                    dr(4) = CInt(0)
-                    dr(8) = CInt(1)
+                    dr(0) = 1
+                    dr(4) = 0
+                    dr(8) = 1
                     DTKeluar.Rows.Add(dr)
                     GridKeluar.Refresh()
                     GridKeluar.Rows(0).Activate()
