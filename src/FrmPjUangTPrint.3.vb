@@ -5,7 +5,7 @@ Partial Public Class FrmPjUangTPrint
 
     Private Sub TBoxInvB_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxInvB.KeyUp
         If e.KeyCode = Keys.F1 Then
-            TBoxInvB.Text = FBrw(CStr("trno"), TBoxInvB.Text)
+            TBoxInvB.Text = FBrw("trno", TBoxInvB.Text)
         ElseIf e.KeyCode = Keys.Enter Then
             If TBoxInvB.Text.Trim <> "" Then
                 ' On a failed lookup the number is cleared and focus stays here, so a bad number
@@ -28,17 +28,17 @@ Partial Public Class FrmPjUangTPrint
 
     Private Sub TBoxInvB_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TBoxInvB.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            TBoxInvB.Text = FBrw(CStr("trno"), TBoxInvB.Text)
+            TBoxInvB.Text = FBrw("trno", TBoxInvB.Text)
         End If
     End Sub
 
     Private Sub FrmPjUangTPrint_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         ' Rights are applied again each time the form regains focus, not only on load.
-        EMCorpuser1.F_frmrights(strgrp, CStr("LapPjlPenjualanTunaiAR"))
+        EMCorpuser1.F_frmrights(strgrp, "LapPjlPenjualanTunaiAR")
     End Sub
 
     Private Sub FrmPjTunaiPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        EMCorpuser1.F_frmrights(strgrp, CStr("LapPjlPenjualanTunaiAR"))
+        EMCorpuser1.F_frmrights(strgrp, "LapPjlPenjualanTunaiAR")
         ' The form must be opened as an MDI child of FrmMain, since the parent's width sets the
         ' size.
         Dim x As FrmMain = Me.MdiParent
