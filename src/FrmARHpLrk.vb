@@ -648,7 +648,7 @@ Public Class FrmARHpLrk
                 ' Adds to the first row whose column 6 equals the product code and then stops.
                 For Each Itm As DataRow In DSKas1.Tables("DtHpLrk").Rows
 
-                    If Itm(6).ToString.Trim = strproduct.ToString.Trim Then
+                    If Itm(6).ToString.Trim = strproduct.Trim Then
                         penanda = True
                         Itm(10) += qty * vjual
                         Itm(19) += qty
@@ -990,7 +990,7 @@ Public Class FrmARHpLrk
                 ' number with no row adds nothing. The unit cost is the value stored in column 20
                 ' from the master list, not a dated price.
                 For Each Itm As DataRow In DSKas1.Tables("DtHpLrk").Rows
-                    If Itm(6).ToString.Trim = strproduct.ToString.Trim Then
+                    If Itm(6).ToString.Trim = strproduct.Trim Then
                         penanda = True
                         Itm(10) += qty * Itm(20)
                         Itm(19) += qty
