@@ -13,7 +13,7 @@ Partial Public Class FrmMP
     'Moneda Local
 
 
-#Region "Moneda Funcional"
+#Region "Technical Skills"
 
     ''' <summary>
     ''' This runs only when a key is released in this field. A value changed without a key release
@@ -190,9 +190,9 @@ Partial Public Class FrmMP
 
 #End Region
 
-#Region "Moneda Local"
+#Region "Personal Qualities"
     ''' <summary>
-    ''' The local fields follow the same pattern, with four amounts totalled into Mtbox5.
+    ''' The personal quality fields follow the same pattern, with four amounts totalled into Mtbox5.
     ''' </summary>
     Private Sub Mtbox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Mtbox1.KeyUp
         Select Case e.KeyCode
