@@ -63,7 +63,7 @@ Partial Public Class FrmInvPersediaanPrint
                 ' A fixed-width yyyyMMdd string compares in date order, so this string test works
                 ' as a date test. Transactions before this date are priced from DtProductPrc
                 ' instead of the stored line price.
-                If CDate(tgltrans).ToString("yyyyMMdd") < "20140401" Then
+                If tgltrans.ToString("yyyyMMdd") < "20140401" Then
                     Try
                         Dim dimana() As System.Data.DataRow
                         ' The rows come sorted by tgl, so the loop keeps the price of the latest
@@ -73,12 +73,12 @@ Partial Public Class FrmInvPersediaanPrint
                         dimana = DtProductPrc.Select("product='" & prdcd.Replace("'", "''") & "'", "product,tgl")
 
                         For Each dr In dimana
-                            If CDate(tgltrans).ToString("yyyyMMdd") = dr(1) Then
+                            If tgltrans.ToString("yyyyMMdd") = dr(1) Then
                                 hrg = CDec(dr(2))
                                 Exit For
-                            ElseIf CDate(tgltrans).ToString("yyyyMMdd") > dr(1) Then
+                            ElseIf tgltrans.ToString("yyyyMMdd") > dr(1) Then
                                 hrg = CDec(dr(2))
-                            ElseIf CDate(tgltrans).ToString("yyyyMMdd") < dr(1) Then
+                            ElseIf tgltrans.ToString("yyyyMMdd") < dr(1) Then
                                 Exit For
                             End If
                         Next
@@ -101,7 +101,7 @@ Partial Public Class FrmInvPersediaanPrint
 
                                 ' Transactions before DTPTgl1 fall in the gap between the period
                                 ' date and the range start, so they reduce the opening columns.
-                                If CDate(tgltrans) < DTPTgl1.Value.Date Then
+                                If tgltrans < DTPTgl1.Value.Date Then
                                     dr(5) -= qty
                                     ' For example, qty 2 at hrg 110 gives 2 * 110 / 1.1 = 200.
                                     dr(6) -= qty * hrg / 1.1
@@ -136,7 +136,7 @@ Partial Public Class FrmInvPersediaanPrint
                             drinsert(18) = 0
                             drinsert(3) = prdcd
                             drinsert(4) = nmprd
-                            If CDate(tgltrans) < DTPTgl1.Value.Date Then
+                            If tgltrans < DTPTgl1.Value.Date Then
                                 drinsert(5) -= qty
                                 drinsert(6) -= qty * hrg / 1.1
                             Else
@@ -163,7 +163,7 @@ Partial Public Class FrmInvPersediaanPrint
                         For Each dr As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                             If dr(3).ToString.Trim = prdcd.Trim Then
                                 found = True
-                                If CDate(tgltrans) < DTPTgl1.Value.Date Then
+                                If tgltrans < DTPTgl1.Value.Date Then
                                     dr(5) -= qty
                                     dr(6) -= qty * hrg / 1.1
                                 Else
@@ -184,7 +184,7 @@ Partial Public Class FrmInvPersediaanPrint
                             drinsert(3) = prdcd
                             drinsert(4) = nmprd
 
-                            If CDate(tgltrans) < DTPTgl1.Value.Date Then
+                            If tgltrans < DTPTgl1.Value.Date Then
                                 drinsert(5) -= qty
                                 drinsert(6) -= qty * hrg / 1.1
                             Else
@@ -237,12 +237,12 @@ Partial Public Class FrmInvPersediaanPrint
                         dimana = DtProductPrc.Select("product='" & prdcd.Replace("'", "''") & "'", "product,tgl")
 
                         For Each dr In dimana
-                            If CDate(tgltrans).ToString("yyyyMMdd") = dr(1) Then
+                            If tgltrans.ToString("yyyyMMdd") = dr(1) Then
                                 hrg = CDec(dr(2))
                                 Exit For
-                            ElseIf CDate(tgltrans).ToString("yyyyMMdd") > dr(1) Then
+                            ElseIf tgltrans.ToString("yyyyMMdd") > dr(1) Then
                                 hrg = CDec(dr(2))
-                            ElseIf CDate(tgltrans).ToString("yyyyMMdd") < dr(1) Then
+                            ElseIf tgltrans.ToString("yyyyMMdd") < dr(1) Then
                                 Exit For
                             End If
                         Next
@@ -261,7 +261,7 @@ Partial Public Class FrmInvPersediaanPrint
                 For Each dr As DataRow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                     If dr(3).ToString.Trim = prdcd.ToString.Trim Then
                         found = True
-                        If CDate(tgltrans) < DTPTgl1.Value.Date Then
+                        If tgltrans < DTPTgl1.Value.Date Then
                             ' Invoice types 007 to 011 and 013 dated before DTPTgl1 leave the
                             ' opening unchanged. This string range relies on three-digit,
                             ' zero-padded type codes.
@@ -309,7 +309,7 @@ Partial Public Class FrmInvPersediaanPrint
                     drinsert(3) = prdcd
                     drinsert(4) = nmprd
 
-                    If CDate(tgltrans) < DTPTgl1.Value.Date Then
+                    If tgltrans < DTPTgl1.Value.Date Then
                         Select Case jenis
                             Case "007" To "011", "013"
 

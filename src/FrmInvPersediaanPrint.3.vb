@@ -232,8 +232,8 @@ Partial Public Class FrmInvPersediaanPrint
 
                 Dim DtRow As DataRow
                 DtRow = DtBra.NewRow
-                DtRow.Item(0) = CStr(Str1)
-                DtRow.Item(1) = CStr(Str)
+                DtRow.Item(0) = Str1
+                DtRow.Item(1) = Str
                 DtBra.Rows.Add(DtRow)
 
                 ada = ada + 1
