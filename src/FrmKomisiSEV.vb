@@ -52,7 +52,7 @@ Public Class FrmKomisiSEV
         Else
             TBarM.Tools.Item(3).SharedProps.Enabled = False
         End If
-        TTips.SetToolTip(TBoxNo, "<ENTER> Kosongin untuk bikin transaksi baru " + Chr(13) + Chr(10) + "<INPUT NO. Komisi> untuk panggil Transaksi Komisi Voucher Elektronik yang sudah ada" + Chr(13) + Chr(10) + "<RightMouse> or <F1> Daftar No. Komisi ")
+        TTips.SetToolTip(TBoxNo, "<ENTER> Kosongin untuk bikin transaksi baru " + vbCrLf + "<INPUT NO. Komisi> untuk panggil Transaksi Komisi Voucher Elektronik yang sudah ada" + vbCrLf + "<RightMouse> or <F1> Daftar No. Komisi ")
         TTips.SetToolTip(CboDari, "Pilih Nama Supplier ")
 
         ' The balance update always writes to the "nornemex" database, so the option is hidden
