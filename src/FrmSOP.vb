@@ -41,8 +41,8 @@ Public Class FrmSOP
             TBarM.Tools(3).SharedProps.Enabled = False
         End If
 
-        TTips.SetToolTip(Me.TBoxNo, "<ENTER> Kosongin untuk bikin transaksi baru " & Chr(13) + Chr(10) & _
-                      "<INPUT NO. SOP> untuk panggil No. Stok Opname yang sudah ada" & Chr(13) + Chr(10) & _
+        TTips.SetToolTip(Me.TBoxNo, "<ENTER> Kosongin untuk bikin transaksi baru " & vbCrLf & _
+                      "<INPUT NO. SOP> untuk panggil No. Stok Opname yang sudah ada" & vbCrLf & _
                       "<RightMouse> OR <F1> Daftar No. SOP ")
 
         If P_Check_generate() = True Then
