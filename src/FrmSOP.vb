@@ -130,7 +130,7 @@ Public Class FrmSOP
         Try
 
             myConnz.Open()
-            Dim vbapping As Char = Chr(39)
+            Dim ChrOpname As Char = Chr(39)
             ' membuat commond
             MyComme.Connection = myConnz
             MyComme.CommandText = "sp_stok_opname_check"
@@ -148,9 +148,9 @@ Public Class FrmSOP
 
             ' Only the first character of the output is kept, because it is assigned to a Char.
             ' Any output starting with "1" counts as found.
-            vbapping = MyComme.Parameters("?stropname").Value
+            ChrOpname = MyComme.Parameters("?stropname").Value
 
-            If vbapping = "1" Then
+            If ChrOpname = "1" Then
                 blnFound = True
 
             End If
