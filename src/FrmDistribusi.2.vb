@@ -44,8 +44,8 @@ Partial Public Class FrmDistribusi
         Con = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
         Dim Njum As Short = 0
 
-        Dim BlnDr As Integer = Now.Year
-        Dim BlnKe As Integer = BlnDr - 1
+        Dim ThnIni As Integer = Now.Year
+        Dim ThnLalu As Integer = ThnIni - 1
 
         Try
             Con.Open()
