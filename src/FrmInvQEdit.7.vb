@@ -9,7 +9,7 @@ Partial Public Class FrmInvQEdit
             Dim acon As New MySqlConnection
             Dim selisih As Decimal
             Dim dtp1, dtx As Date
-            Dim QAA As String
+            Dim strinvcons As String
             Dim trin As Integer
             Dim strtop As Integer
             Dim obteniaTra As New ObteNiaTra
@@ -21,7 +21,7 @@ Partial Public Class FrmInvQEdit
             Dim QSQL As String = ""
             ' This form code is used as inv_cons both in the trno lookup and in the trdarfa
             ' update.
-            QAA = obteniaTra.F_formcode("INV")
+            strinvcons = obteniaTra.F_formcode("INV")
             Try
                 acon.Open()
                 For Each dr As DataRow In DTSEV.Rows
@@ -37,7 +37,7 @@ Partial Public Class FrmInvQEdit
                         Dim Cmdtop2 As New MySqlCommand(MySql, acon)
                         Cmdtop2.Parameters.AddWithValue("@branch", strgbra)
                         Cmdtop2.Parameters.AddWithValue("@invno", dr(18).ToString)
-                        Cmdtop2.Parameters.AddWithValue("@invcons", QAA)
+                        Cmdtop2.Parameters.AddWithValue("@invcons", strinvcons)
                         Dim MyLOc2 As MySqlDataReader = Cmdtop2.ExecuteReader()
                         While MyLOc2.Read
                             ' Only the first trno is kept. If nothing matches, trin stays 0 and
@@ -190,7 +190,7 @@ Partial Public Class FrmInvQEdit
                                     cmdtmp.Parameters.AddWithValue("@trno", dr(15).ToString)
                                     cmdtmp.Parameters.AddWithValue("@line", dr(10).ToString)
                                     cmdtmp.Parameters.AddWithValue("@selisih", selisih)
-                                    cmdtmp.Parameters.AddWithValue("@invcons", QAA)
+                                    cmdtmp.Parameters.AddWithValue("@invcons", strinvcons)
                                     cmdtmp.Parameters.AddWithValue("@trin", trin.ToString)
                                     cmdtmp.Parameters.AddWithValue("@stdt", stdt)
                                     cmdtmp.Parameters.AddWithValue("@strtop", strtop.ToString)
@@ -258,7 +258,7 @@ Partial Public Class FrmInvQEdit
                                 cmdtmp2.Parameters.AddWithValue("@trno", dr(15).ToString)
                                 cmdtmp2.Parameters.AddWithValue("@line", dr(10).ToString)
                                 cmdtmp2.Parameters.AddWithValue("@selisih", selisih)
-                                cmdtmp2.Parameters.AddWithValue("@invcons", QAA)
+                                cmdtmp2.Parameters.AddWithValue("@invcons", strinvcons)
                                 cmdtmp2.Parameters.AddWithValue("@trin", trin.ToString)
                                 cmdtmp2.Parameters.AddWithValue("@stdt", stdt)
                                 cmdtmp2.Parameters.AddWithValue("@strtop", strtop.ToString)
