@@ -116,7 +116,7 @@ Partial Public Class FrmSales
     ''' such as arrows or Tab.
     ''' </summary>
     Private Sub TboxMDE_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TboxMDE.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TboxMNE.Focus()
             Case Else
@@ -131,7 +131,7 @@ Partial Public Class FrmSales
     End Sub
 
     Private Sub TboxMNE_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TboxMNE.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TboxMDM.Focus()
             Case Else
@@ -143,7 +143,7 @@ Partial Public Class FrmSales
 
     End Sub
     Private Sub TboxMDM_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TboxMDM.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TboxMNM.Focus()
             Case Else
@@ -155,7 +155,7 @@ Partial Public Class FrmSales
 
     End Sub
     Private Sub TboxMNM_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TboxMNM.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TboxMVF.Focus()
             Case Else
@@ -168,7 +168,7 @@ Partial Public Class FrmSales
     End Sub
 
     Private Sub TboxMVF_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TboxMVF.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TboxMNV.Focus()
             Case Else
@@ -180,7 +180,7 @@ Partial Public Class FrmSales
 
     End Sub
     Private Sub TboxMNV_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TboxMNV.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TboxMSP.Focus()
             Case Else
@@ -192,7 +192,7 @@ Partial Public Class FrmSales
 
     End Sub
     Private Sub TboxMSP_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TboxMSP.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TboxMNS.Focus()
             Case Else
@@ -204,7 +204,7 @@ Partial Public Class FrmSales
 
     End Sub
     Private Sub TboxMNS_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TboxMNS.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TboxMK.Focus()
             Case Else
@@ -220,7 +220,7 @@ Partial Public Class FrmSales
     ''' MK ends the chain; Enter here moves focus nowhere.
     ''' </summary>
     Private Sub TboxMK_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TboxMK.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
 
             Case Else
@@ -317,98 +317,98 @@ Partial Public Class FrmSales
     ''' click it.
     ''' </summary>
     Private Sub TBox1s_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox1s.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TBox1d.Focus()
 
         End Select
     End Sub
     Private Sub TBox1d_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox1d.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TBox2s.Focus()
 
         End Select
     End Sub
     Private Sub TBox2s_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox2s.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TBox2d.Focus()
 
         End Select
     End Sub
     Private Sub TBox2d_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox2d.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TBox3s.Focus()
 
         End Select
     End Sub
     Private Sub TBox3s_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox3s.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TBox3d.Focus()
 
         End Select
     End Sub
     Private Sub TBox3d_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox3d.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TBox4s.Focus()
 
         End Select
     End Sub
     Private Sub TBox4s_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox4s.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TBox4d.Focus()
 
         End Select
     End Sub
     Private Sub TBox4d_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox4d.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TBox5s.Focus()
 
         End Select
     End Sub
     Private Sub TBox5s_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox5s.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TBox5d.Focus()
 
         End Select
     End Sub
     Private Sub TBox5d_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox5d.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TBox6s.Focus()
 
         End Select
     End Sub
     Private Sub TBox6s_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox6s.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TBox6d.Focus()
 
         End Select
     End Sub
     Private Sub TBox6d_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox6d.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TBox7s.Focus()
 
         End Select
     End Sub
     Private Sub TBox7s_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox7s.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 TBox7d.Focus()
 
         End Select
     End Sub
     Private Sub TBox7d_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBox7d.KeyUp
-        Select Case CType(e.KeyCode, Keys)
+        Select Case e.KeyCode
             Case Keys.Enter
                 ' End of the chain. Pressing Enter again while the button has focus triggers
                 ' BtnSave_Click.
