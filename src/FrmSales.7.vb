@@ -16,7 +16,7 @@ Partial Public Class FrmSales
     Private Sub TBoxTSevB_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxTSevB.KeyUp
         Select Case e.KeyCode
             ' Enter moves focus in the order target B, then target I, then auto deposit.
-            Case 13
+            Case Keys.Enter
                 TBoxTSevI.Focus()
             Case Else
                 ' If the value still equals the saved target, nothing happens. Typing back to the
@@ -37,7 +37,7 @@ Partial Public Class FrmSales
     End Sub
     Private Sub TBoxTSevi_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxTSevI.KeyUp
         Select Case e.KeyCode
-            Case 13
+            Case Keys.Enter
                 TBoxAutoDep.Focus()
             Case Else
                 If TBoxTSevI.Value = OldDecTargetI Then Exit Sub
@@ -55,7 +55,7 @@ Partial Public Class FrmSales
     Private Sub TBoxAutoDep_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxAutoDep.KeyUp
         Select Case e.KeyCode
             ' Enter on the last field does nothing.
-            Case 13
+            Case Keys.Enter
             Case Else
                 If TBoxAutoDep.Value = OldDecAutoDep Then Exit Sub
                 If boobaru = True Then
