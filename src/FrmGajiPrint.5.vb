@@ -25,11 +25,11 @@ Partial Public Class FrmGajiPrint
         ' If no branch, department or period row is active, the empty strings and zeros set above
         ' stay. An empty department means all departments.
         Try
-            StrBra = CType(CboBra.ActiveRow.Cells(1).Text, String)
+            StrBra = CboBra.ActiveRow.Cells(1).Text
         Catch ex As Exception
         End Try
         Try
-            StrDep = CType(CBoDep.ActiveRow.Cells(1).Text, String)
+            StrDep = CBoDep.ActiveRow.Cells(1).Text
         Catch ex As Exception
         End Try
 
@@ -164,11 +164,11 @@ Partial Public Class FrmGajiPrint
         Dim dr As DataRow
         Cursor = Cursors.WaitCursor
         Try
-            StrBra = CType(CboBra.ActiveRow.Cells(1).Text, String)
+            StrBra = CboBra.ActiveRow.Cells(1).Text
         Catch ex As Exception
         End Try
         Try
-            StrDep = CType(CBoDep.ActiveRow.Cells(1).Text, String)
+            StrDep = CBoDep.ActiveRow.Cells(1).Text
         Catch ex As Exception
         End Try
 
