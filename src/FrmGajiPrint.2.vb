@@ -10,11 +10,11 @@ Partial Public Class FrmGajiPrint
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub FrmAbsensiPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmGajiPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         CboPeriod.Focus()
     End Sub
 
-    Private Sub FrmAbsensiPrint_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmGajiPrint_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim Frmu As FrmMain = Me.MdiParent
         ' The form is 900 wide, or as wide as the main window when that is narrower. This needs
         ' the MDI parent to be FrmMain.
