@@ -9,7 +9,7 @@ Public Class FrmKomisi
     Dim mycn As New MySql.Data.MySqlClient.MySqlConnection
     Dim mySQL, strpes As String
     Dim myCommand As MySqlCommand
-    Private Sub FrmInsentif_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub FrmKomisi_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         EMCorpuser1.F_frmrights(strgrp, "penjualan532")
         ' Tool indexes follow the designer order: 0 new, 1 save, 2 delete, 3 print, 4 exit. Delete
         ' is always disabled here; print is enabled only when intPreview or intPrint is 1 after
@@ -22,7 +22,7 @@ Public Class FrmKomisi
         End If
     End Sub
 
-    Private Sub FrmInsentif_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmKomisi_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         EMCorpuser1.F_frmrights(strgrp, "penjualan532")
         ' Same rights check as on GotFocus, run before the first load.
         TBarM.Tools(2).SharedProps.Enabled = False
