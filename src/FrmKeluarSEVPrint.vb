@@ -25,7 +25,7 @@ Public Class FrmKeluarSEVPrint
     Dim mySQL As String
     Dim myCommand As MySqlCommand
 
-    Private Sub FrmMasukSEVPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmKeluarSEVPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         TBoxNo1.Focus()
     End Sub
 
