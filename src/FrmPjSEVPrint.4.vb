@@ -23,8 +23,8 @@ Partial Public Class FrmPjSEVPrint
         Dim dtbtgl, dtstgl As String
 
         ' The bounds are formatted as dates only, and BETWEEN includes both ends.
-        dtbtgl = CType(DTpTglA.Value, Date).ToString("yyyy-MM-dd")
-        dtstgl = CType(DTpTglB.Value, Date).ToString("yyyy-MM-dd")
+        dtbtgl = DTpTglA.Value.ToString("yyyy-MM-dd")
+        dtstgl = DTpTglB.Value.ToString("yyyy-MM-dd")
 
         Dim TLD As String = ""
         Dim D2 As String = ""
