@@ -207,7 +207,7 @@ Partial Public Class FrmPOS
     ''' adds 10% on top, as in FrmPO. The bill (tagihan) is what payments are set against.
     ''' </summary>
     Sub phitung(ByVal strbaris As String)
-        CEdtTotal.Value = CDec(CEdtQty.Value) * CDec(CEdtPrice.Value)
+        CEdtTotal.Value = CEdtQty.Value * CEdtPrice.Value
         Select Case strbaris
             Case "total", "dis"
                 CEdtDiscA.Value = CEdtTotal.Value * (CEdtDisc.Value / 100)
