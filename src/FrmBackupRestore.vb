@@ -1049,16 +1049,16 @@ Public Class FrmBackupRestore
             Dim strtabel As String = ""
 
             If RBtnUD1.Checked = True Then
-                sw.Write("DROP DATABASE IF EXISTS `" & StrdbMain.Trim & "`;" & Chr(13) & Chr(10) & " commit;" & Chr(13) & Chr(10))
-                sw.Write("CREATE DATABASE `" & StrdbMain.Trim & "`;" & Chr(13) & Chr(10))
+                sw.Write("DROP DATABASE IF EXISTS `" & StrdbMain.Trim & "`;" & vbCrLf & " commit;" & vbCrLf)
+                sw.Write("CREATE DATABASE `" & StrdbMain.Trim & "`;" & vbCrLf)
                 sw.Write(vbCrLf)
-                sw.Write("USE `" & StrdbMain.Trim & "`;" & Chr(13) & Chr(10))
+                sw.Write("USE `" & StrdbMain.Trim & "`;" & vbCrLf)
             End If
             If RBtnUD2.Checked = True Then
-                sw.Write("DROP DATABASE IF EXISTS `" & StrdbPersonalia.Trim & "`;" & Chr(13) & Chr(10) & " commit;" & Chr(13) & Chr(10))
-                sw.Write("CREATE DATABASE `" & StrdbPersonalia.Trim & "`;" & Chr(13) & Chr(10))
+                sw.Write("DROP DATABASE IF EXISTS `" & StrdbPersonalia.Trim & "`;" & vbCrLf & " commit;" & vbCrLf)
+                sw.Write("CREATE DATABASE `" & StrdbPersonalia.Trim & "`;" & vbCrLf)
                 sw.Write(vbCrLf)
-                sw.Write("USE `" & StrdbPersonalia.Trim & "`;" & Chr(13) & Chr(10))
+                sw.Write("USE `" & StrdbPersonalia.Trim & "`;" & vbCrLf)
             End If
             sw.Write(vbCrLf)
             If RBtnUD1.Checked = True Then
@@ -1070,7 +1070,7 @@ Public Class FrmBackupRestore
                     myReader = myCommand.ExecuteReader()
                     Do While myReader.Read
                         field_val = CStr(IIf(IsDBNull(myReader.GetString(1)), "", myReader.GetString(1)))
-                        sw.Write(field_val & ";" & Chr(13) & Chr(10))
+                        sw.Write(field_val & ";" & vbCrLf)
                         sw.Write(vbCrLf)
                     Loop
                     myReader.Close()
@@ -1089,12 +1089,12 @@ Public Class FrmBackupRestore
                     Do While myReader.Read
                         mulai = True
                         field_val = CStr(IIf(IsDBNull(myReader.GetString(1)), "", myReader.GetString(1)))
-                        sw.Write(field_val & ";" & Chr(13) & Chr(10))
+                        sw.Write(field_val & ";" & vbCrLf)
                         sw.Write(vbCrLf)
                     Loop
                     myReader.Close()
                     If mulai = True Then
-                        sw.Write("commit;" & Chr(13) & Chr(10))
+                        sw.Write("commit;" & vbCrLf)
                         sw.Write(vbCrLf)
                     End If
                     Application.DoEvents()
@@ -1112,7 +1112,7 @@ Public Class FrmBackupRestore
                     myReader = myCommand.ExecuteReader()
                     Do While myReader.Read
                         field_val = CStr(IIf(IsDBNull(myReader.GetString(2)), "", myReader.GetString(2)))
-                        sw.Write(field_val & ";" & Chr(13) & Chr(10))
+                        sw.Write(field_val & ";" & vbCrLf)
                         sw.Write(vbCrLf)
                         Application.DoEvents()
                     Loop
@@ -1129,7 +1129,7 @@ Public Class FrmBackupRestore
                     myReader = myCommand.ExecuteReader()
                     Do While myReader.Read
                         field_val = CStr(IIf(IsDBNull(myReader.GetString(2)), "", myReader.GetString(2)))
-                        sw.Write(field_val & ";" & Chr(13) & Chr(10))
+                        sw.Write(field_val & ";" & vbCrLf)
                         sw.Write(vbCrLf)
                         Application.DoEvents()
                     Loop
@@ -1214,12 +1214,12 @@ Public Class FrmBackupRestore
             Dim strtabel As String = ""
 
             If RBtnUD1.Checked = True Then
-                sw.Write("USE `" & StrdbMain.Trim & "`;" & Chr(13) & Chr(10))
+                sw.Write("USE `" & StrdbMain.Trim & "`;" & vbCrLf)
                 sw.Write(vbCrLf)
             End If
 
             If RBtnUD2.Checked = True Then
-                sw.Write("USE `" & StrdbPersonalia.Trim & "`;" & Chr(13) & Chr(10))
+                sw.Write("USE `" & StrdbPersonalia.Trim & "`;" & vbCrLf)
                 sw.Write(vbCrLf)
             End If
 
@@ -1240,7 +1240,7 @@ Public Class FrmBackupRestore
                 strvalues = CStr(IIf(IsDBNull(myReader.Item("timing")), "", myReader.Item("timing")))
                 strsql = "CREATE TRIGGER " & strbefaf & " " & strvalues & " " & strtrg & " ON " & strtabel0 & " FOR EACH ROW " & strstatement
                 If strtabel0.Trim <> "" Then
-                    sw.Write(strsql & ";" & Chr(13) & Chr(10))
+                    sw.Write(strsql & ";" & vbCrLf)
                     sw.Write(vbCrLf)
                 End If
 
@@ -1323,9 +1323,9 @@ Public Class FrmBackupRestore
             Dim strtabel As String = ""
             Dim strdatafld, stringfromdb, strtanggal As String
             If RBtnUD2.Checked = True Then
-                sw.Write("USE `" & StrdbPersonalia.Trim & "`;" & Chr(13) & Chr(10))
+                sw.Write("USE `" & StrdbPersonalia.Trim & "`;" & vbCrLf)
             Else
-                sw.Write("USE `" & StrdbMain.Trim & "`;" & Chr(13) & Chr(10))
+                sw.Write("USE `" & StrdbMain.Trim & "`;" & vbCrLf)
             End If
             sw.Write(vbCrLf)
             field_val = ""
@@ -1357,16 +1357,16 @@ Public Class FrmBackupRestore
                     If field_val.Trim <> "" Then
                         If inirec Or I >= 100 Then
                             I = 0
-                            sw.Write("INSERT INTO `" & strtabel.Trim & "` (" & field_val & ") VALUES " & Chr(13) & Chr(10))
+                            sw.Write("INSERT INTO `" & strtabel.Trim & "` (" & field_val & ") VALUES " & vbCrLf)
                             inirec = False
                         End If
                         If strdatafld.Trim <> "" Then
                             I = I + 1
                             If I >= 100 Then
-                                sw.Write(" (" & strdatafld & " );" & Chr(13) & Chr(10) & " commit;" & Chr(13) & Chr(10))
+                                sw.Write(" (" & strdatafld & " );" & vbCrLf & " commit;" & vbCrLf)
                                 sw.Write(vbCrLf)
                             Else
-                                sw.Write(" (" & strdatafld & " )," & Chr(13) & Chr(10))
+                                sw.Write(" (" & strdatafld & " )," & vbCrLf)
                             End If
                         End If
                     End If
@@ -1420,11 +1420,11 @@ Public Class FrmBackupRestore
                 If field_val.Trim <> "" And strdatafld.Trim <> "" Then
                     If inirec Or I >= 100 Then
                         I = 0
-                        sw.Write("INSERT INTO `" & strtabel.Trim & "` (" & field_val & ") VALUES " & Chr(13) & Chr(10))
+                        sw.Write("INSERT INTO `" & strtabel.Trim & "` (" & field_val & ") VALUES " & vbCrLf)
                         inirec = False
                     End If
                     I = I + 1
-                    sw.Write(" (" & strdatafld & " );" & Chr(13) & Chr(10) & " commit;" & Chr(13) & Chr(10))
+                    sw.Write(" (" & strdatafld & " );" & vbCrLf & " commit;" & vbCrLf)
                     sw.Write(vbCrLf)
                 End If
 
@@ -1445,7 +1445,7 @@ Public Class FrmBackupRestore
     End Sub
 
     Sub PTransferTriggersDel()
-        If MessageBox.Show("Anda yakin, Triggers akan dihapus ??????????" & Chr(13) & Chr(10) & "Jika dihapus akan menyebakan program tidak bekerja/salah update", "Hapus Triggers", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
+        If MessageBox.Show("Anda yakin, Triggers akan dihapus ??????????" & vbCrLf & "Jika dihapus akan menyebakan program tidak bekerja/salah update", "Hapus Triggers", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         BtnBackup.Enabled = False
         Dim blnGagal As Boolean = False
