@@ -321,13 +321,13 @@ Partial Public Class FrmInv
                         Me.myCommand.Parameters.AddWithValue("@trno", OldStrRefno)
                         Me.myCommand.Parameters.AddWithValue("@branch", strgbra)
                         myReader = myCommand.ExecuteReader
-                        Dim anna As Boolean = False
+                        Dim found As Boolean = False
                         Do While myReader.Read
                             awal = IIf(IsDBNull(myReader.Item("product")), "", myReader.Item("product"))
                             qty = IIf(IsDBNull(myReader.GetDecimal("jumlah")), 0, myReader.GetDecimal("jumlah"))
 
                             linen = IIf(IsDBNull(myReader.GetInt16("line")), 0, myReader.GetInt16("line"))
-                            anna = False
+                            found = False
                             For i = 0 To DTINV.Rows.Count - 1
                                 ' A remaining row matches an item line on product code and on line
                                 ' against column 25, which holds line_ref. Every matching row gets
@@ -335,13 +335,13 @@ Partial Public Class FrmInv
                                 If awal.Trim = DTINV.Rows(i).Item(10).ToString.Trim And linen = DTINV.Rows(i).Item(25) Then
                                     DTINV.Rows(i).Item(18) += qty
                                     DTINV.Rows(i).Item(24) += qty
-                                    anna = True
+                                    found = True
                                 End If
                             Next
                             ' A remaining quantity with no matching item line becomes its own row
                             ' with zero price and quantity. Column 13 is set to 1 only on these
                             ' rows, and column 18 carries the open quantity.
-                            If Not anna Then
+                            If Not found Then
                                 p = p + 1
                                 DRow = DTINV.NewRow
 
