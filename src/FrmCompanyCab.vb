@@ -610,11 +610,11 @@ Public Class FrmCompanyCab
                 ' With an empty tree nothing is reset, and focus simply moves to the name.
                 If TreeComp.Nodes.Count > 0 Then
                     CariKode = False
-                    Dim gu1 As Infragistics.Win.UltraWinTree.UltraTreeNode
-                    For Each gu1 In TreeComp.Nodes
+                    Dim node As Infragistics.Win.UltraWinTree.UltraTreeNode
+                    For Each node In TreeComp.Nodes
                         ' The code is matched case-insensitively against the tree keys. A match
                         ' loads that record using the text as typed.
-                        If gu1.Key.ToLower = TBoxkode.Text.ToLower Then
+                        If node.Key.ToLower = TBoxkode.Text.ToLower Then
                             ptampil2(TBoxkode.Text)
                             CariKode = True
                             Exit For
