@@ -158,7 +158,7 @@ Public Class FrmGLNeracaPerbandinganPrint
         ' This local hides the form-level myCommand; the field is used only by Load.
         Dim myCommand As MySqlCommand
         Dim bacameter As Integer
-        Dim wc2 As String = ""
+        Dim strKdProyek As String = ""
         Dim strPrinted As String
         Dim strJudul As String = ""
         Dim strJudul1 As String = ""
@@ -184,17 +184,17 @@ Public Class FrmGLNeracaPerbandinganPrint
         End If
 
         ' The project is identified by its name text. The first DtProyek row whose trimmed name
-        ' equals the combo text supplies the code in wc2. If nothing matches, wc2 stays empty and
+        ' equals the combo text supplies the code in strKdProyek. If nothing matches, strKdProyek stays empty and
         ' the unfiltered queries below run.
         If Me.CboBra.Text.Trim <> "" Then
             For Each rprow As DataRow In DtProyek.Rows
                 If CboBra.Text.Trim = rprow(0).ToString.Trim Then
-                    wc2 = rprow(1)
+                    strKdProyek = rprow(1)
                     Exit For
                 End If
             Next
 
-            If wc2 <> "" Then strCab = "Proyek/Cabang : " & wc2 & " - " & CboBra.Text
+            If strKdProyek <> "" Then strCab = "Proyek/Cabang : " & strKdProyek & " - " & CboBra.Text
         End If
 
         Dim strperiode As String = CboPeriod.Text.Trim
@@ -222,9 +222,9 @@ Public Class FrmGLNeracaPerbandinganPrint
         bacameter = Integer.Parse(Strings.Right(Me.CboPeriod.Text, 2))
         If Me.CboPeriod.Text.Length = 6 AndAlso bacameter < 1 Then MessageBox.Show("Periode tidak valid") : Exit Sub
 
-        ' An empty wc2 selects the queries without the mid(norek,5,3)=@cab filter. @cab is still
+        ' An empty strKdProyek selects the queries without the mid(norek,5,3)=@cab filter. @cab is still
         ' bound below but those queries never reference it.
-        If wc2 = "" Then
+        If strKdProyek = "" Then
 
             Select Case Me.CboPeriod.Text.Length
                 Case 4
@@ -277,7 +277,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             ' Connector/NET cancels it.
             myCommand.CommandTimeout = 10000
             myCommand.Parameters.AddWithValue("@thn", Strings.Left(Me.CboPeriod.Text, 4))
-            myCommand.Parameters.AddWithValue("@cab", wc2)
+            myCommand.Parameters.AddWithValue("@cab", strKdProyek)
             Dim myReader As MySqlDataReader = myCommand.ExecuteReader
             ' The current-period totals start at zero here and all four current-period passes add
             ' into them.
@@ -339,7 +339,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             End While
             myReader.Close()
 
-            If wc2 = "" Then
+            If strKdProyek = "" Then
                 Select Case Me.CboPeriod.Text.Length
                     Case 4
                         ' The second pass reads trhjbfa detail lines grouped by account and
@@ -365,7 +365,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             myCommand = New MySqlCommand(strSQL, conn)
             myCommand.CommandTimeout = 10000
             myCommand.Parameters.AddWithValue("@thn", Strings.Left(Me.CboPeriod.Text, 4))
-            myCommand.Parameters.AddWithValue("@cab", wc2)
+            myCommand.Parameters.AddWithValue("@cab", strKdProyek)
             myReader = myCommand.ExecuteReader
             While myReader.Read()
                 blnvalue = False
@@ -427,7 +427,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             End While
             myReader.Close()
 
-            If wc2 = "" Then
+            If strKdProyek = "" Then
                 Select Case Me.CboPeriod.Text.Length
                     Case 4
                         ' The third pass reads totals from the trhjbfa headers with the roles
@@ -452,7 +452,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             myCommand = New MySqlCommand(strSQL, conn)
             myCommand.CommandTimeout = 10000
             myCommand.Parameters.AddWithValue("@thn", Strings.Left(Me.CboPeriod.Text, 4))
-            myCommand.Parameters.AddWithValue("@cab", wc2)
+            myCommand.Parameters.AddWithValue("@cab", strKdProyek)
             myReader = myCommand.ExecuteReader
             While myReader.Read()
                 blnvalue = False
@@ -514,7 +514,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             End While
             myReader.Close()
 
-            If wc2 = "" Then
+            If strKdProyek = "" Then
                 Select Case Me.CboPeriod.Text.Length
                     Case 4
                         ' The fourth pass reads trhsafa through its period column rather than
@@ -539,7 +539,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             myCommand = New MySqlCommand(strSQL, conn)
             myCommand.CommandTimeout = 10000
             myCommand.Parameters.AddWithValue("@thn", Strings.Left(Me.CboPeriod.Text, 4))
-            myCommand.Parameters.AddWithValue("@cab", wc2)
+            myCommand.Parameters.AddWithValue("@cab", strKdProyek)
             myReader = myCommand.ExecuteReader
             While myReader.Read()
                 blnvalue = False
@@ -597,7 +597,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             ' read.
             bacameter = Integer.Parse(Strings.Right(strperiode, 2))
 
-            If wc2 = "" Then
+            If strKdProyek = "" Then
                 Select Case Me.CboPeriod.Text.Length
                     Case 4
                         strSQL = "select b.`norek`,sum(b.`debet`-b.`kredit`) as `nilai`,c.`name` as namagrp,c.`jenis_sal`,d.`name` as namrek from `trhjvfa` a,`trdjvfa` b,`master_tabel_rek` c,`master_rek` d where a.`branch`=b.`branch` and a.`trno`=b.`trno` and MID(b.`norek`,3,2)=d.`code` and left(b.`norek`,2)=d.`kd_tbl_rek` "
@@ -621,7 +621,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             myCommand.CommandTimeout = 10000
             myCommand.Parameters.AddWithValue("@thn", Strings.Left(strperiode, 4))
             myCommand.Parameters.AddWithValue("@thnlalu", strperiode)
-            myCommand.Parameters.AddWithValue("@cab", wc2)
+            myCommand.Parameters.AddWithValue("@cab", strKdProyek)
             myReader = myCommand.ExecuteReader
             totdebetpre = 0
             totkreditpre = 0
@@ -677,7 +677,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             End While
             myReader.Close()
 
-            If wc2 = "" Then
+            If strKdProyek = "" Then
                 Select Case Me.CboPeriod.Text.Length
                     Case 4
                         strSQL = "select b.`norek`,sum(b.`jumlah`) as `nilai`,a.`jenis_jurnal`,c.`name` as namagrp,c.`jenis_sal`,d.`name` as namrek from `trhjbfa` a,`trdjbfa` b,`master_tabel_rek` c,`master_rek` d where a.`branch`=b.`branch` and a.`trno`=b.`trno` and MID(b.`norek`,3,2)=d.`code` and left(b.`norek`,2)=d.`kd_tbl_rek` "
@@ -701,7 +701,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             myCommand.CommandTimeout = 10000
             myCommand.Parameters.AddWithValue("@thn", Strings.Left(strperiode, 4))
             myCommand.Parameters.AddWithValue("@thnlalu", strperiode)
-            myCommand.Parameters.AddWithValue("@cab", wc2)
+            myCommand.Parameters.AddWithValue("@cab", strKdProyek)
             myReader = myCommand.ExecuteReader
             While myReader.Read()
                 blnvalue = False
@@ -763,7 +763,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             End While
             myReader.Close()
 
-            If wc2 = "" Then
+            If strKdProyek = "" Then
                 Select Case Me.CboPeriod.Text.Length
                     Case 4
                         strSQL = "select a.`norek`,sum(a.`total`) as `nilai`,a.`jenis_jurnal`,b.`name` as namagrp,b.`jenis_sal`,c.`name` as namrek from `trhjbfa` a,`master_tabel_rek` b,`master_rek` c where MID(a.`norek`,3,2)=c.`code` and left(a.`norek`,2)=c.`kd_tbl_rek` "
@@ -787,7 +787,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             myCommand.CommandTimeout = 10000
             myCommand.Parameters.AddWithValue("@thn", Strings.Left(strperiode, 4))
             myCommand.Parameters.AddWithValue("@thnlalu", strperiode)
-            myCommand.Parameters.AddWithValue("@cab", wc2)
+            myCommand.Parameters.AddWithValue("@cab", strKdProyek)
             myReader = myCommand.ExecuteReader
             While myReader.Read()
                 blnvalue = False
@@ -848,7 +848,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             End While
             myReader.Close()
 
-            If wc2 = "" Then
+            If strKdProyek = "" Then
                 Select Case Me.CboPeriod.Text.Length
                     Case 4
                         strSQL = "select a.`norek`,sum(a.`debet`-a.`kredit`) as `nilai`,b.`name` as namagrp,b.`jenis_sal`,c.`name` as namrek from `trhsafa` a,`master_tabel_rek` b,`master_rek` c where  MID(a.`norek`,3,2)=c.`code` and left(a.`norek`,2)=c.`kd_tbl_rek`  "
@@ -872,7 +872,7 @@ Public Class FrmGLNeracaPerbandinganPrint
             myCommand.CommandTimeout = 10000
             myCommand.Parameters.AddWithValue("@thn", Strings.Left(strperiode, 4))
             myCommand.Parameters.AddWithValue("@thnlalu", strperiode)
-            myCommand.Parameters.AddWithValue("@cab", wc2)
+            myCommand.Parameters.AddWithValue("@cab", strKdProyek)
             myReader = myCommand.ExecuteReader
             While myReader.Read()
                 blnvalue = False
@@ -971,11 +971,11 @@ Public Class FrmGLNeracaPerbandinganPrint
                     ' Rugilaba opens its own connection; the one used above is already closed by
                     ' this point. Integer arguments, such as the year minus one, are converted to
                     ' String by the call.
-                    ruglabaval = Rugilaba(wc2, Me.CboPeriod.Text, "")
-                    ruglabapre = Rugilaba(wc2, Integer.Parse(Me.CboPeriod.Text) - 1, "")
+                    ruglabaval = Rugilaba(strKdProyek, Me.CboPeriod.Text, "")
+                    ruglabapre = Rugilaba(strKdProyek, Integer.Parse(Me.CboPeriod.Text) - 1, "")
                 Case 6
-                    ruglabaval = Rugilaba(wc2, Me.CboPeriod.Text, Strings.Right(Me.CboPeriod.Text, 2))
-                    ruglabapre = Rugilaba(wc2, strperiode, Strings.Right(strperiode, 2))
+                    ruglabaval = Rugilaba(strKdProyek, Me.CboPeriod.Text, Strings.Right(Me.CboPeriod.Text, 2))
+                    ruglabapre = Rugilaba(strKdProyek, strperiode, Strings.Right(strperiode, 2))
             End Select
 
             ' The profit row is added before the sign loop below, so its current value is negated
