@@ -135,7 +135,7 @@ Partial Public Class FrmGLRugiLaba
                 ' gives 7, "MAR", so the label reads "2023  MAR". A month outside 1 to 12 gives no
                 ' valid label, and a null month read as 0 makes Mid throw, which ends the load in
                 ' the Catch below.
-                datrowss(0) = iMon & "  " & Mid("JANFEBMARAPRMEIJUNJULAGUSEPOKTNOVDES", (CInt(iscount) - 1) * 3 + 1, 3)
+                datrowss(0) = iMon & "  " & Mid("JANFEBMARAPRMEIJUNJULAGUSEPOKTNOVDES", (iscount - 1) * 3 + 1, 3)
                 ' Pads the month to two digits, e.g. 2023 and 3 give "202303". Month keys are
                 ' therefore six characters, while year-end keys are four.
                 datrowss(1) = iMon & Microsoft.VisualBasic.Right("0" & iscount, 2)
