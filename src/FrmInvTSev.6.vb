@@ -67,7 +67,7 @@ Partial Public Class FrmInvTSev
         PBar.Value = 0
 
         ' CBool(intpd10) is True for any nonzero value, negative ones included.
-        If CBool((IntPd50 > 0 Or IntPd1 > 0 Or IntPd5 > 0)) Or CBool(intpd10) Or CBool(IntPr > 0) Then
+        If (IntPd50 > 0 Or IntPd1 > 0 Or IntPd5 > 0) Or CBool(intpd10) Or IntPr > 0 Then
 
             timer1.Enabled = True
             RTBoxAt.AppendText(Now.ToString("[ HH:mm:ss ]") & " Isi Reguler ke " & strhp & ControlChars.NewLine)
