@@ -131,7 +131,7 @@ Partial Public Class FrmMasuk
                 dbayart = (dqty * dpromosi) / 1.1
                 Dim edit1 As Boolean = False
                 For Each drow In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
-                    If drow(3).ToString.Trim = strbarang.ToString.Trim Then
+                    If drow(3).ToString.Trim = strbarang.Trim Then
                         edit1 = True
                         If dtgltrn < Me.DTPTgl.Value.Date Then
                             drow(5) -= dqty

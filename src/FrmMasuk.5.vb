@@ -37,7 +37,7 @@ Partial Public Class FrmMasuk
             Loop
             RdR.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         ' The connection close and cursor reset sit outside the Try, so they run after an error as
         ' well.
@@ -137,7 +137,7 @@ Partial Public Class FrmMasuk
             Loop
             RdR.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         con.Close()
         Dim row1 As UltraWinGrid.UltraGridRow
@@ -223,7 +223,7 @@ Partial Public Class FrmMasuk
             Loop
             RdR.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         con.Close()
         Dim row1 As UltraWinGrid.UltraGridRow
@@ -303,7 +303,7 @@ Partial Public Class FrmMasuk
             Loop
             RdR.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         con.Close()
         Dim row1 As UltraWinGrid.UltraGridRow

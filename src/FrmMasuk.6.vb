@@ -110,7 +110,7 @@ Partial Public Class FrmMasuk
             End While
             MyReader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' Runs whether or not the query failed.
         myConn.Close()

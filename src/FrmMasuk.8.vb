@@ -229,7 +229,7 @@ Partial Public Class FrmMasuk
                         End If
                     Next
                 Catch ex As Exception
-                    MessageBox.Show("Error code: " & ex.Message.ToString)
+                    MessageBox.Show("Error code: " & ex.Message)
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 End Try
@@ -612,7 +612,7 @@ Partial Public Class FrmMasuk
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intNewNo & " telah disimpan ")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             PRollback(tx)
             con.Close()
             Me.Cursor = Cursors.Default

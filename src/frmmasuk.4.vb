@@ -377,7 +377,7 @@ Partial Public Class FrmMasuk
             OldStrdst = strFromb
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         cnn.Close()
 
