@@ -729,11 +729,11 @@ Partial Public Class FrmMasuk
                     rowx(16) = rowx(6) + rowx(8) + rowx(10) + rowx(22) - (rowx(12) + rowx(14) + rowx(24))
                     rowx(17) = "## S E V   -   T L D "
                     DSLapInventory1.Tables("DtPersediaanGlobal").Rows.Add(rowx)
-                    Dim xxx As Integer = 0
+                    Dim productNo As Integer = 0
                     ' Only a new SIM number gets child rows, one per product of the branch tree,
                     ' headed by column 17.
                     For Each rowid As DataRow In tb_produk.Rows
-                        xxx = xxx + 1
+                        productNo = productNo + 1
                         rowz = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow
                         rowz(0) = ""
                         rowz(1) = ""
@@ -742,7 +742,7 @@ Partial Public Class FrmMasuk
                         ' tld child keys join msisdn and product with no separator. Their numbered
                         ' description in column 4 keeps them out of the stock-detail writes.
                         rowz(3) = (cns_product) & rowid(0)
-                        rowz(4) = "    " & CStr(xxx) & ". " & rowid(1)
+                        rowz(4) = "    " & CStr(productNo) & ". " & rowid(1)
                         rowz(17) = "## S E V   -   T L D "
                         DSLapInventory1.Tables("DtPersediaanGlobal").Rows.Add(rowz)
                     Next
@@ -811,9 +811,9 @@ Partial Public Class FrmMasuk
                     rowx(16) = rowx(6) + rowx(8) + rowx(10) + rowx(22) - (rowx(12) + rowx(14) + rowx(24))
                     rowx(17) = "## S E V   -   S D "
                     DSLapInventory1.Tables("DtPersediaanGlobal").Rows.Add(rowx)
-                    Dim xxx As Integer = 0
+                    Dim productNo As Integer = 0
                     For Each rowid As DataRow In tb_produk.Rows
-                        xxx = xxx + 1
+                        productNo = productNo + 1
                         rowz = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow
                         rowz(18) = 0
                         ' sd child keys are msisdn;product with a blank column 4, so their balance
@@ -887,9 +887,9 @@ Partial Public Class FrmMasuk
                     rowx(16) = rowx(6) + rowx(8) + rowx(10) + rowx(22) - (rowx(12) + rowx(14) + rowx(24))
                     rowx(17) = "## S E V   -   R S "
                     DSLapInventory1.Tables("DtPersediaanGlobal").Rows.Add(rowx)
-                    Dim xxx As Integer = 0
+                    Dim productNo As Integer = 0
                     For Each rowid As DataRow In tb_produk.Rows
-                        xxx = xxx + 1
+                        productNo = productNo + 1
                         rowz = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow
                         rowz(18) = 0
                         rowz(3) = cns_product & ";" & rowid(0)
