@@ -146,7 +146,7 @@ Public Class FrmGLBank
             End While
             myRead1.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
 
@@ -286,7 +286,7 @@ Public Class FrmGLBank
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub
