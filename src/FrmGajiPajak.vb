@@ -217,7 +217,7 @@ Public Class FrmGajiPajak
             End While
             mread.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -272,7 +272,7 @@ Public Class FrmGajiPajak
             mread.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         ' Deleting the whole component for the period is offered only when something is stored and
@@ -557,7 +557,7 @@ Public Class FrmGajiPajak
                 MessageBox.Show("Data telah disimpan ")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
