@@ -231,7 +231,7 @@ Public Class FrmMPPrint
             Loop
             myTRHSLIP.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         If mycount > 0 Then
@@ -265,7 +265,7 @@ Public Class FrmMPPrint
             Loop
             myTRHSH.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
