@@ -126,7 +126,7 @@ Public Class FrmPOPrint
             End While
             Dbcokpt.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' Runs after the Try so a failed query still releases the connection.
         dbkoneksi.Close()
