@@ -64,7 +64,7 @@ Public Class FrmQEditPO
             Loop
             drh.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         Conn.Close()
         DtHdr.AcceptChanges()
@@ -103,7 +103,7 @@ Public Class FrmQEditPO
             Loop
             drd.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         Conn.Close()
         DtDtl.AcceptChanges()
@@ -213,7 +213,7 @@ Public Class FrmQEditPO
             DtDtl.AcceptChanges()
             MessageBox.Show("Data telah disimpan")
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         Conn.Close()
         Me.Cursor = Cursors.Default
