@@ -171,7 +171,7 @@ Public Class Frmsis
             End While
             myReader.Close()
         Catch err As Exception
-            MessageBox.Show("Error code: " & err.Message.ToString)
+            MessageBox.Show("Error code: " & err.Message)
         End Try
         mycn.Close()
 
@@ -435,7 +435,7 @@ Public Class Frmsis
             End If
 
         Catch Ex As Exception
-            MessageBox.Show("Error code: " & Ex.Message.ToString)
+            MessageBox.Show("Error code: " & Ex.Message)
         End Try
 
 
