@@ -328,7 +328,7 @@ Public Class FrmSP
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' Runs after errors too, so a failed save still clears the form below.
         mycn.Close()
@@ -582,7 +582,7 @@ Public Class FrmSP
             myReader.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
 
         mycn.Close()
@@ -623,7 +623,7 @@ Public Class FrmSP
             myReader.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
 
         mycn.Close()
