@@ -323,7 +323,7 @@ Partial Public Class FrmGroup
             End While
             myreader.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
 
         mycn.Close()

@@ -138,7 +138,7 @@ Partial Public Class FrmGroup
             End While
             myRd.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
 
         ' This runs after an error too, because the Catch shows the message and does not rethrow.

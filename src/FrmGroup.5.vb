@@ -172,7 +172,7 @@ Partial Public Class FrmGroup
             End While
             myreader.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' Closing outside the Try runs after success and after a caught error alike, so the
         ' connection and the wait cursor are released either way.
@@ -389,7 +389,7 @@ Partial Public Class FrmGroup
             End While
             myreader.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -476,7 +476,7 @@ Partial Public Class FrmGroup
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -92,7 +92,7 @@ Partial Public Class FrmGroup
         Catch MyEx As Exception
             ' The statements run one by one without a transaction, so rows written before a
             ' failure stay written.
-            MessageBox.Show("Error code: " & MyEx.Message.ToString())
+            MessageBox.Show("Error code: " & MyEx.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -197,7 +197,7 @@ Partial Public Class FrmGroup
                 MessageBox.Show(TmpStrGGrp & " telah disimpan")
             End If
         Catch MyEx As Exception
-            MessageBox.Show("Error code: " & MyEx.Message.ToString())
+            MessageBox.Show("Error code: " & MyEx.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -299,7 +299,7 @@ Partial Public Class FrmGroup
                 MessageBox.Show(TmpStrGGrp & " telah disimpan")
             End If
         Catch MyEx As Exception
-            MessageBox.Show("Error code: " & MyEx.Message.ToString())
+            MessageBox.Show("Error code: " & MyEx.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub
