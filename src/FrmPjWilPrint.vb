@@ -264,7 +264,7 @@ Public Class FrmPjWilPrint
         Dim DsetPrint As DSLapPenjualan
         Dim tgle1, tgla1 As String
         Dim EMConn As New NorneMex
-        Dim Emp As New ObteNiaTra
+        Dim NorneMexTra1 As New ObteNiaTra
         Me.Cursor = Cursors.WaitCursor
         cnr = EMConn.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
         DsetPrint = New DSLapPenjualan
@@ -330,7 +330,7 @@ Public Class FrmPjWilPrint
             cmd.Parameters.AddWithValue("@tgla", tgla1)
             cmd.Parameters.AddWithValue("@tgle", tgle1)
             dr1 = cmd.ExecuteReader
-            strlokasi1 = Emp.F_formcode("INV")
+            strlokasi1 = NorneMexTra1.F_formcode("INV")
             If RBtnK1.Checked Then
                 strcterian = "LAPORAN TOTAL PENJUALAN PER REPS "
             End If
@@ -762,7 +762,7 @@ Public Class FrmPjWilPrint
         Dim DsetPrint As DSLapPenjualan
         Dim tgle1, tgla1 As String
         Dim EMConn As New NorneMex
-        Dim Emp As New ObteNiaTra
+        Dim NorneMexTra1 As New ObteNiaTra
         Me.Cursor = Cursors.WaitCursor
         cnr = EMConn.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
         DsetPrint = New DSLapPenjualan
@@ -826,7 +826,7 @@ Public Class FrmPjWilPrint
             cmd.Parameters.AddWithValue("@tgla", tgla1)
             cmd.Parameters.AddWithValue("@tgle", tgle1)
             dr1 = cmd.ExecuteReader
-            strlokasi1 = Emp.F_formcode("INV")
+            strlokasi1 = NorneMexTra1.F_formcode("INV")
             If RBtnK1.Checked Then
                 strcterian = "LAPORAN PELANGGAN YANG TIDAK PERNAH DEPOSIT PER REPS "
             End If
@@ -1052,7 +1052,7 @@ Public Class FrmPjWilPrint
         Dim DsetPrint As DSLapPenjualan
         Dim tgle1, tgla1 As String
         Dim EMConn As New NorneMex
-        Dim Emp As New ObteNiaTra
+        Dim NorneMexTra1 As New ObteNiaTra
         Me.Cursor = Cursors.WaitCursor
         cnr = EMConn.F_con(NorneMexMod.Strsvr, NorneMexMod.strusr, NorneMexMod.strpass, NorneMexMod.StrdbMain)
         DsetPrint = New DSLapPenjualan
@@ -1121,7 +1121,7 @@ Public Class FrmPjWilPrint
             cmd.Parameters.AddWithValue("@tgla", tgla1)
             cmd.Parameters.AddWithValue("@tgle", tgle1)
             dr1 = cmd.ExecuteReader
-            strlokasi1 = Emp.F_formcode("INV")
+            strlokasi1 = NorneMexTra1.F_formcode("INV")
             strsev = ""
             ' The sub-type is appended to the title. Example: "LAPORAN TOTAL PENJUALAN PER CLUSTER
             ' " becomes "LAPORAN TOTAL PENJUALAN PER CLUSTER  / RS".
