@@ -200,7 +200,7 @@ Public Class FrmPjRekapPrint
                 newcstrowPR(0) = CStr(nyear) & "  " & Mid("Januari  Februari Maret    April    Mei      Juni     Juli     Agustus  SeptemberOktober  November Desember ", (9 * (nmonth - 1)) + 1, 9)
                 newcstrowPR(1) = myReader.GetDateTime("date_from")
                 newcstrowPR(2) = myReader.GetDateTime("date_to")
-                newcstrowPR(3) = CInt(nmonth)
+                newcstrowPR(3) = nmonth
                 DtPeriod.Rows.Add(newcstrowPR)
             End While
             myReader.Close()
@@ -1193,7 +1193,7 @@ Public Class FrmPjRekapPrint
                     newcstrowPR(0) = CStr(nyear) & "  " & Mid("Januari  Februari Maret    April    Mei      Juni     Juli     Agustus  SeptemberOktober  November Desember ", (9 * (nmonth - 1)) + 1, 9)
                     newcstrowPR(1) = myReader.GetDateTime("date_from")
                     newcstrowPR(2) = myReader.GetDateTime("date_to")
-                    newcstrowPR(3) = CInt(nmonth)
+                    newcstrowPR(3) = nmonth
                     DtPeriod.Rows.Add(newcstrowPR)
                 Loop
                 myReader.Close()
