@@ -312,7 +312,7 @@ Public Class FrmKeluarRpPrint
       Loop
       FIDReader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
     myConn.Close()
     If mkcount > 0 Then
