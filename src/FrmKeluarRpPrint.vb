@@ -60,14 +60,14 @@ Public Class FrmKeluarRpPrint
             Dim mReader As MySqlDataReader
             mReader = myCommand.ExecuteReader
             Dim selnamex, selmsisdnx As String
-            Dim abijx As DataRow
+            Dim sevRow As DataRow
             Do While mReader.Read()
                 selnamex = IIf(IsDBNull(mReader.Item("name")), "", mReader.Item("name"))
                 selmsisdnx = IIf(IsDBNull(mReader.Item("msisdn")), "", mReader.Item("msisdn"))
-                abijx = DtSev.NewRow
-                abijx(0) = selmsisdnx
-                abijx(1) = selnamex
-                DtSev.Rows.Add(abijx)
+                sevRow = DtSev.NewRow
+                sevRow(0) = selmsisdnx
+                sevRow(1) = selnamex
+                DtSev.Rows.Add(sevRow)
         Loop
             mReader.Close()
             mySQL = "select `name`,`msisdn` from `master_sev_sd` where `branch`=@branch and `jenis`='1' order by `msisdn`"
@@ -77,10 +77,10 @@ Public Class FrmKeluarRpPrint
             Do While mReader.Read()
                 selnamex = IIf(IsDBNull(mReader.Item("name")), "", mReader.Item("name"))
                 selmsisdnx = IIf(IsDBNull(mReader.Item("msisdn")), "", mReader.Item("msisdn"))
-                abijx = DtSev.NewRow
-                abijx(0) = selmsisdnx
-                abijx(1) = selnamex
-                DtSev.Rows.Add(abijx)
+                sevRow = DtSev.NewRow
+                sevRow(0) = selmsisdnx
+                sevRow(1) = selnamex
+                DtSev.Rows.Add(sevRow)
             Loop
             mReader.Close()
             mySQL = "select `name`,`msisdn` from `master_sev_rs` where `branch`=@branch and `jenis`='1' order by `msisdn`"
@@ -90,10 +90,10 @@ Public Class FrmKeluarRpPrint
             Do While mReader.Read()
                 selnamex = IIf(IsDBNull(mReader.Item("name")), "", mReader.Item("name"))
                 selmsisdnx = IIf(IsDBNull(mReader.Item("msisdn")), "", mReader.Item("msisdn"))
-                abijx = DtSev.NewRow
-                abijx(0) = selmsisdnx
-                abijx(1) = selnamex
-                DtSev.Rows.Add(abijx)
+                sevRow = DtSev.NewRow
+                sevRow(0) = selmsisdnx
+                sevRow(1) = selnamex
+                DtSev.Rows.Add(sevRow)
             Loop
             mReader.Close()
             ' Products are not filtered by branch, unlike the outlet lists above.
