@@ -626,9 +626,9 @@ Public Class FrmPjRekapPrint
                     discprice = If(IsDBNull(myListReader.Item("disc")) = True, 0D, myListReader.GetDecimal("disc"))
                     disctagihan = If(IsDBNull(myListReader.Item("tagihan")) = True, 0D, myListReader.GetDecimal("tagihan"))
                     Dim noInvoice As String = IIf(IsDBNull(myListReader.Item("no_faktur")) = True, "", myListReader.Item("no_faktur"))
-                    Dim sipe As String = IIf(IsDBNull(myListReader.Item("type_sales")) = True, "", myListReader.Item("type_sales"))
+                    Dim typeSales As String = IIf(IsDBNull(myListReader.Item("type_sales")) = True, "", myListReader.Item("type_sales"))
                     Dim sales As String = IIf(IsDBNull(myListReader.Item("cd_sales")) = True, "", myListReader.Item("cd_sales"))
-                    Dim Stcus As String = IIf(IsDBNull(myListReader.Item("type_cust")) = True, "", myListReader.Item("type_cust"))
+                    Dim typeCust As String = IIf(IsDBNull(myListReader.Item("type_cust")) = True, "", myListReader.Item("type_cust"))
                     Dim idCust As String = IIf(IsDBNull(myListReader.Item("cd_cust")) = True, "", myListReader.Item("cd_cust"))
                     Dim NamaCust As String = IIf(IsDBNull(myListReader.Item("name")) = True, "", myListReader.Item("name"))
                     Dim Ketsort As String = ""
@@ -712,7 +712,7 @@ Public Class FrmPjRekapPrint
                     If haveFill = False Then
                         ' Customer type 2 is looked up in DtSup and type 3 in DtCust. Any other
                         ' type keeps the name returned by the query.
-                        Select Case Stcus
+                        Select Case typeCust
                             Case "2"
                                 For Each sr As DataRow In DtSup.Select("kode='" & idCust & "'", "kode")
                                     NamaCust = sr(1)
@@ -727,7 +727,7 @@ Public Class FrmPjRekapPrint
 
                         ' Sales type 1 is looked up in DtBra1 and type 4 in DtSales. Any other
                         ' type keeps the raw cd_sales code.
-                        Select Case sipe
+                        Select Case typeSales
                             Case "1"
                                 For Each sr As DataRow In DtBra1.Select("nama='" & sales & "'", "kode")
                                     sales = sr(0)
@@ -861,9 +861,9 @@ Public Class FrmPjRekapPrint
                     discprice = If(IsDBNull(myListReader.Item("disc")) = True, 0D, myListReader.GetDecimal("disc"))
                     disctagihan = If(IsDBNull(myListReader.Item("bayar")) = True, 0D, myListReader.GetDecimal("bayar"))
                     Dim noInvoice As String = IIf(IsDBNull(myListReader.Item("no_faktur")) = True, "", myListReader.Item("no_faktur"))
-                    Dim sipe As String = IIf(IsDBNull(myListReader.Item("type_sales")) = True, "", myListReader.Item("type_sales"))
+                    Dim typeSales As String = IIf(IsDBNull(myListReader.Item("type_sales")) = True, "", myListReader.Item("type_sales"))
                     Dim sales As String = IIf(IsDBNull(myListReader.Item("cd_sales")) = True, "", myListReader.Item("cd_sales"))
-                    Dim Stcus As String = IIf(IsDBNull(myListReader.Item("type_cust")) = True, "", myListReader.Item("type_cust"))
+                    Dim typeCust As String = IIf(IsDBNull(myListReader.Item("type_cust")) = True, "", myListReader.Item("type_cust"))
                     Dim idCust As String = IIf(IsDBNull(myListReader.Item("cd_cust")) = True, "", myListReader.Item("cd_cust"))
                     Dim NamaCust As String = IIf(IsDBNull(myListReader.Item("name")) = True, "", myListReader.Item("name"))
                     ' Service lines have no product lookup. They always belong to the fixed group
@@ -900,7 +900,7 @@ Public Class FrmPjRekapPrint
                         Exit For
                     Next
                     If fillcek = False Then
-                        Select Case Stcus
+                        Select Case typeCust
                             Case "2"
                                 For Each sr As DataRow In DtSup.Select("kode='" & idCust & "'", "kode")
                                     NamaCust = sr(1)
@@ -913,7 +913,7 @@ Public Class FrmPjRekapPrint
                                 Next
                         End Select
 
-                        Select Case sipe
+                        Select Case typeSales
                             Case "1"
                                 For Each sr As DataRow In DtBra1.Select("nama='" & sales & "'", "kode")
                                     sales = sr(0)
@@ -985,9 +985,9 @@ Public Class FrmPjRekapPrint
                     discprice = If(IsDBNull(myListReader.Item("disc")) = True, 0D, myListReader.GetDecimal("disc"))
                     disctagihan = If(IsDBNull(myListReader.Item("tagihan")) = True, 0D, myListReader.GetDecimal("tagihan"))
                     Dim noInvoice As String = IIf(IsDBNull(myListReader.Item("no_faktur")) = True, "", myListReader.Item("no_faktur"))
-                    Dim sipe As String = IIf(IsDBNull(myListReader.Item("type_sales")) = True, "", myListReader.Item("type_sales"))
+                    Dim typeSales As String = IIf(IsDBNull(myListReader.Item("type_sales")) = True, "", myListReader.Item("type_sales"))
                     Dim sales As String = IIf(IsDBNull(myListReader.Item("cd_sales")) = True, "", myListReader.Item("cd_sales"))
-                    Dim Stcus As String = IIf(IsDBNull(myListReader.Item("type_cust")) = True, "", myListReader.Item("type_cust"))
+                    Dim typeCust As String = IIf(IsDBNull(myListReader.Item("type_cust")) = True, "", myListReader.Item("type_cust"))
                     Dim idCust As String = IIf(IsDBNull(myListReader.Item("cd_cust")) = True, "", myListReader.Item("cd_cust"))
                     Dim NamaCust As String = IIf(IsDBNull(myListReader.Item("name")) = True, "", myListReader.Item("name"))
                     Dim Ketsort As String = ""
@@ -1045,7 +1045,7 @@ Public Class FrmPjRekapPrint
                         Next
                     End If
                     If haveFill = False Then
-                        Select Case Stcus
+                        Select Case typeCust
                             Case "2"
                                 For Each sr As DataRow In DtSup.Select("kode='" & idCust & "'", "kode")
                                     NamaCust = sr(1)
@@ -1058,7 +1058,7 @@ Public Class FrmPjRekapPrint
                                 Next
                         End Select
 
-                        Select Case sipe
+                        Select Case typeSales
                             Case "1"
                                 For Each sr As DataRow In DtBra1.Select("nama='" & sales & "'", "kode")
                                     sales = sr(0)
