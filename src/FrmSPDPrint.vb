@@ -365,16 +365,16 @@ Public Class FrmSPDPrint
                 End If
 
                 Rows = dsx.Tables("dtspd").NewRow()
-                Rows.Item(0) = CType(strTrno, String)
-                Rows.Item(1) = CType(stremp, String)
-                Rows.Item(2) = CType(strname, String)
-                Rows.Item(3) = CType(strprnt, String)
-                Rows.Item(4) = CType(strdep, String)
+                Rows.Item(0) = strTrno
+                Rows.Item(1) = stremp
+                Rows.Item(2) = strname
+                Rows.Item(3) = strprnt
+                Rows.Item(4) = strdep
                 ' Section and position share one column, for example "Sales / Staff".
                 Rows.Item(5) = strbag & " / " & strjab
                 ' Column 6 is never filled here, so it stays at the dataset's default.
-                Rows.Item(7) = CType(strbran, String)
-                Rows.Item(8) = CType(strnotes, String)
+                Rows.Item(7) = strbran
+                Rows.Item(8) = strnotes
                 Rows.Item(9) = dTglA
                 Rows.Item(10) = dTglA1
                 Rows.Item(11) = Sno
@@ -397,7 +397,7 @@ Public Class FrmSPDPrint
 
         rptDepos.SetDataSource(dsx)
         ' "strprinted" must match the name of a parameter in RptFrmSPD.
-        rptDepos.SetParameterValue("strprinted", CType(str, String))
+        rptDepos.SetParameterValue("strprinted", str)
         CRptV.Visible = True
         If Me.CRptV.ReportSource IsNot rptDepos AndAlso TypeOf Me.CRptV.ReportSource Is IDisposable Then DirectCast(Me.CRptV.ReportSource, IDisposable).Dispose()
         Me.CRptV.ReportSource = rptDepos
