@@ -12,12 +12,12 @@ Partial Public Class FrmPenerimaan
             e.Cancel = True
             Exit Sub
         End If
-        Dim NorneMex As New ObteNiaTra
+        Dim clspro As New ObteNiaTra
         Dim intedit As Integer
         ' F_edit looks at the closing state of the transaction date. A True BooPOSEdit lets one
         ' delete past a closed date, then is cleared, so the next delete is checked again.
         If BooPOSEdit = False Or intspecial = 0 Then
-            intedit = NorneMex.F_edit(DTPTgl.Value)
+            intedit = clspro.F_edit(DTPTgl.Value)
             If BooPOSEdit = False And intedit = 1 Then
                 MessageBox.Show("Transaksi tanggal " & DTPTgl.Value & " telah di closing, tidak boleh edit lagi atau hubungin dep Finance")
                 e.Cancel = True
@@ -44,7 +44,7 @@ Partial Public Class FrmPenerimaan
         Dim trans As MySqlTransaction = Nothing
         For Each drow As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
         If drow.Cells(5).Value = 0 Then
-            Dim strprd As String = NorneMex.F_Period(DTPTgl.Value)
+            Dim strprd As String = clspro.F_Period(DTPTgl.Value)
             ' The database is changed only when the period status is "O".
             If strprd <> "O" Then
                 MessageBox.Show("Periode tgl " & DTPTgl.Value & _
