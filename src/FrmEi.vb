@@ -340,11 +340,11 @@ Public Class FrmEi
                     If rowcount Mod 2 = 1 Then
                         row.CellAppearance.BackColor = Color.Thistle
                         row.CellAppearance.BackColor2 = Color.GhostWhite
-                        row.CellAppearance.BackGradientStyle = CType(0, Infragistics.Win.GradientStyle)
+                        row.CellAppearance.BackGradientStyle = Infragistics.Win.GradientStyle.Default
                     End If
                 Next
                 frmLoadinggrid.DtGrid.DisplayLayout.Bands(0).Columns(0).Width = 100
-                frmLoadinggrid.DtGrid.DisplayLayout.Bands(0).Columns(0).MaskDisplayMode = CType(1, Infragistics.Win.UltraWinMaskedEdit.MaskMode)
+                frmLoadinggrid.DtGrid.DisplayLayout.Bands(0).Columns(0).MaskDisplayMode = Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeLiterals
                 frmLoadinggrid.DtGrid.DisplayLayout.Bands(0).Columns(0).MaskInput = "999999-9999"
                 frmLoadinggrid.DtGrid.DisplayLayout.Bands(0).Columns(1).Width = 300
 
