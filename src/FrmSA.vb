@@ -142,7 +142,7 @@ Public Class FrmSA
         DDownLoc.DataSource = DtLoc
         DDownLoc.DisplayLayout.Bands(0).Columns(0).Width = 40
         DDownLoc.DisplayLayout.Bands(0).Columns(1).Width = 250
-        GrdSA.DisplayLayout.Bands(0).Columns(4).Style = CType(5, UltraWinGrid.ColumnStyle)
+        GrdSA.DisplayLayout.Bands(0).Columns(4).Style = UltraWinGrid.ColumnStyle.DropDownList
         GrdSA.DisplayLayout.Bands(0).Columns(4).ValueList = DDownLoc
         ' The Old* values are the baseline for change detection in the key handlers. A new entry
         ' compares against empty text and today's date.
