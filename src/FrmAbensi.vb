@@ -394,8 +394,7 @@ Public Class FrmAbensi
             GrdAbsen.ActiveRow.Cells(7).Value = 1
             TBarM.Tools(1).SharedProps.Enabled = True
         End If
-        Dim strcol As String = e.Cell.Column.Key.ToLower
-        Select Case strcol
+        Select Case e.Cell.Column.Key.ToLower
             ' A holiday change also re-runs the lateness check.
             Case "in1", "libur"
                 Call phitung1("in")
