@@ -802,8 +802,7 @@ Public Class FrmBukuBank
                         SendKeys.Send("{F2}")
                     End If
                 Case Keys.Enter, Keys.Right
-                    Dim strcol As String = GrdBuku.ActiveCell.Column.ToString.ToLower
-                    Select Case strcol
+                    Select Case GrdBuku.ActiveCell.Column.ToString.ToLower
                         Case "no"
                             GrdBuku.ActiveRow.Cells(1).Activate()
                             SendKeys.Send("{F2}")
@@ -864,8 +863,7 @@ Public Class FrmBukuBank
 
                 Case Keys.Left
 
-                    Dim strcol As String = GrdBuku.ActiveCell.Column.ToString.ToLower
-                    Select Case strcol
+                    Select Case GrdBuku.ActiveCell.Column.ToString.ToLower
                         Case "no"
 
                             If GrdBuku.ActiveRow.Index > 0 Then
