@@ -55,8 +55,7 @@ Partial Public Class FrmProduk
         ' The tab Key is a string compared with numbers, so every tab key must be a numeric string
         ' such as "0" or "8". Only tabs 0 to 4 move the focus on activation; other tabs keep it
         ' where it was.
-        Dim ActiveTabz As String = TabCtrl.ActiveTab.Key
-        Select Case ActiveTabz
+        Select Case TabCtrl.ActiveTab.Key
             Case 0
                 TBoxkode.Focus()
             Case 1
@@ -196,11 +195,10 @@ Partial Public Class FrmProduk
             Case 0
                 Pclear()
             Case 1
-                Dim ActiveTabz As String = TabCtrl.ActiveTab.Key
                 ' A save is routed by the active tab. Tab 0 saves the product and then reloads
                 ' with Ptampil. Tabs 5, 6 and 8 have their own routines, and the remaining tabs
                 ' share PSaved1.
-                Select Case ActiveTabz
+                Select Case TabCtrl.ActiveTab.Key
                     Case 0
                         Me.PSaved("") : Ptampil()
                     Case 6
@@ -214,10 +212,9 @@ Partial Public Class FrmProduk
                 End Select
 
             Case 2
-                Dim ActiveTabz As String = TabCtrl.ActiveTab.Key
                 ' Delete passes "D" to the same routines. Tabs other than 0 and 6 fall through to
                 ' PSaved1.
-                Select Case ActiveTabz
+                Select Case TabCtrl.ActiveTab.Key
                     Case 0
                         Me.PSaved("D") : Ptampil()
                     Case 6
@@ -264,8 +261,7 @@ Partial Public Class FrmProduk
 
         ' Tab 0 reloads with Ptampil, and tabs 5 and 6 only move the focus to their grid. Every
         ' other tab reloads with Ptampilx.
-        Dim ActiveTabz As String = TabCtrl.ActiveTab.Key
-        Select Case ActiveTabz
+        Select Case TabCtrl.ActiveTab.Key
             Case 0
                 Me.Ptampil()
                 TBoxkode.Focus()
