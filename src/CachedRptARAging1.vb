@@ -44,7 +44,6 @@
 
     Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
         ' Returning Nothing supplies no custom cache key.
-        Dim key As String = Nothing
-        Return key
+        Return Nothing
     End Function
 End Class
