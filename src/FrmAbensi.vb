@@ -281,7 +281,7 @@ Public Class FrmAbensi
             myReader.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
 
         mycn.Close()
@@ -715,7 +715,7 @@ Public Class FrmAbensi
 
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default

@@ -572,7 +572,7 @@ Partial Public Class FrmAkj
                     Exit Sub
                 End If
             Catch ex As Exception
-                MessageBox.Show("Error code: " & ex.Message.ToString)
+                MessageBox.Show("Error code: " & ex.Message)
                 Conn.Close()
                 Me.Cursor = Cursors.Default
                 Exit Sub
@@ -1708,7 +1708,7 @@ Partial Public Class FrmAkj
                         myCommand.ExecuteNonQuery()
                     End If
                 Catch myerror As Exception
-                    MessageBox.Show("Error code: " & myerror.Message.ToString)
+                    MessageBox.Show("Error code: " & myerror.Message)
                     Conn.Close()
                     Me.Cursor = Cursors.Default
                     Exit Sub
@@ -2079,7 +2079,7 @@ Partial Public Class FrmAkj
         Catch myerror As Exception
             ' A failure outside the per-row blocks ends the remaining writes. Statements already
             ' run stay applied, because no transaction is used.
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         Conn.Close()
         Me.Cursor = Cursors.Default

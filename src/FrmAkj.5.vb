@@ -849,7 +849,7 @@ Partial Public Class FrmAkj
             ' Failures are reported in a message box and not rethrown. Lists loaded before the
             ' failure stay filled and BolStatus keeps its value, so a partly loaded record can
             ' still return True.
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         ' Nothing below runs when the person was not found. Tool 2 stays disabled and every grid

@@ -313,7 +313,7 @@ Public Class FrmAkjPrint
             End While
             RdA.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         MyConA.Close()
         If cno > 0 Then

@@ -156,7 +156,7 @@ Public Class FrmBOperasional
             End If
         Catch ex As Exception
             PRollback(trans)
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
 
         mycn.Close()

@@ -262,7 +262,7 @@ Public Class FrmBukuBank
             End If
         Catch ex As Exception
 
-            MessageBox.Show("Error code: " + ex.Message.ToString)
+            MessageBox.Show("Error code: " + ex.Message)
 
         End Try
         mycn.Close()
@@ -543,7 +543,7 @@ Public Class FrmBukuBank
             End If
         Catch ex As Exception
 
-            MessageBox.Show("Error code: " + ex.Message.ToString)
+            MessageBox.Show("Error code: " + ex.Message)
 
             Try
                 If trx IsNot Nothing Then trx.Rollback()

@@ -269,7 +269,7 @@ Public Class FrmCompany
                 MessageBox.Show(TBoxNama.Text & " telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             MyConn.Close()
             Cursor = Cursors.Default
             Exit Sub

@@ -130,7 +130,7 @@ Public Class FrmCompanyBagian
             End While
             rd.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
 
         mycn.Close()
@@ -227,7 +227,7 @@ Public Class FrmCompanyBagian
                 MessageBox.Show(TBoxNama.Text & " telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

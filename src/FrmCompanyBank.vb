@@ -140,7 +140,7 @@ Public Class FrmCompanyBank
             End While
             mydr.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' This runs even after a read error, and the grid keeps whatever rows were read before the
         ' failure.
@@ -269,7 +269,7 @@ Public Class FrmCompanyBank
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn1.Close()
             Cursor = Cursors.Default
             Exit Sub

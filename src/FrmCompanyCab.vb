@@ -470,7 +470,7 @@ Public Class FrmCompanyCab
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             dbcon.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

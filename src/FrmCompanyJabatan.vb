@@ -131,7 +131,7 @@ Public Class FrmCompanyJabatan
             rd.Close()
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
 
@@ -241,7 +241,7 @@ Public Class FrmCompanyJabatan
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Cursor = Cursors.Default
             Exit Sub

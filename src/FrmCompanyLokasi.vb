@@ -142,7 +142,7 @@ Public Class FrmCompanyLokasi
             End While
             edr.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
 
 
@@ -260,7 +260,7 @@ Public Class FrmCompanyLokasi
                 MessageBox.Show(TBoxNama.Text & " telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             conn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

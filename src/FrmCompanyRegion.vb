@@ -155,7 +155,7 @@ Public Class FrmCompanyRegion
             End While
             myDr.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         For Each row In GrdRegion.Rows
@@ -203,7 +203,7 @@ Public Class FrmCompanyRegion
             End While
             myDr.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         ' Delete becomes available only after a region's branches have been loaded.
@@ -284,7 +284,7 @@ Public Class FrmCompanyRegion
                 MessageBox.Show(TBoxNama.Text + " telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -374,7 +374,7 @@ Public Class FrmCompanyRegion
                 MessageBox.Show(CboRegion.ActiveRow.Cells(1).Text + " telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

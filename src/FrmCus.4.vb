@@ -624,7 +624,7 @@ Partial Public Class FrmCus
         Catch ex As Exception
             ' After an error the message is shown, then the connection is still closed and the
             ' form cleared below.
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
 
         ConnDB.Close()

@@ -94,7 +94,7 @@ Partial Public Class FrmCus
             strpes = ""
             MessageBox.Show("Max Unit telah disimpan")
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycon.Close()
         Me.Cursor = Cursors.Default
@@ -136,7 +136,7 @@ Partial Public Class FrmCus
                 mycomd.ExecuteNonQuery()
             Catch ex As Exception
                 mycon.Close()
-                MessageBox.Show("Error code: " & ex.Message.ToString)
+                MessageBox.Show("Error code: " & ex.Message)
                 Exit Sub
             End Try
             mycon.Close()

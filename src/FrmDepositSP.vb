@@ -312,7 +312,7 @@ Public Class FrmDepositSP
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         ' The transaction type cannot change after a lookup. Pclear enables it again.
@@ -552,7 +552,7 @@ Public Class FrmDepositSP
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default

@@ -104,7 +104,7 @@ Public Class FrmDepositSPPrint
             End While
             MySQLReader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         Mysqlconn.Close()
         If intjlh > 0 Then

@@ -322,7 +322,7 @@ Partial Public Class FrmEK
         Catch myerror As Exception
             ' The error is shown and the function carries on. It can still return True if a row
             ' had been read before the failure.
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' Closing here, after the Try block, means the connection is closed after both success and
         ' a caught error.

@@ -307,7 +307,7 @@ Partial Public Class FrmEK
         Catch myerror As Exception
             ' A failure shows a message and does not stop the form. The function then returns
             ' False unless a row was already read.
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' This is outside the Try, so the connection is closed and the cursor restored even after
         ' an error.

@@ -444,7 +444,7 @@ Partial Public Class FrmEK
         Catch ex As Exception
             ' Any failure, from opening the connection through running the statement, ends here
             ' with only the message shown. No success message appears in that case.
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             ErrInput = True
         End Try
         ' Runs after both success and a caught error, so the connection is closed either way.

@@ -258,7 +258,7 @@ Public Class FrmEi
         Catch ex As Exception
             ' On error the message is shown, and the form keeps whatever fields were filled before
             ' the failure.
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         ' Delete is offered only for a record that was found, whose dst is not "006", and only
@@ -400,7 +400,7 @@ Public Class FrmEi
             End While
             dr.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -669,7 +669,7 @@ Public Class FrmEi
                 MessageBox.Show("Surat Exit Interview " & TBoxNama.Text & " telah disimpan ")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' Runs after success or failure alike. PClear then empties the form either way, so text
         ' entered before a failed save is not kept.

@@ -233,7 +233,7 @@ Public Class FrmEiPrint
             End While
             dr.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         MysqlConn.Close()
         If intrec > 0 Then FTampil1 = True

@@ -644,7 +644,7 @@ Public Class FrmEkPrint
             End While
             myreader1.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         mycn.Close()
         If rNbRecs > 0 Then
@@ -895,7 +895,7 @@ Public Class FrmEkPrint
             End While
             myreader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default

@@ -147,7 +147,7 @@ Public Class FrmGLCab
             Loop
             myReader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -253,7 +253,7 @@ Public Class FrmGLCab
                 MessageBox.Show(TBoxNama.Text & " telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -134,7 +134,7 @@ Public Class FrmGLDep
             holderok.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
 
         End Try
         mycn.Close()
@@ -240,7 +240,7 @@ Public Class FrmGLDep
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

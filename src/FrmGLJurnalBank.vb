@@ -145,7 +145,7 @@ Public Class FrmGLJurnalBank
             Loop
             myreader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default
@@ -243,7 +243,7 @@ Public Class FrmGLJurnalBank
             Call PClear()
         Catch myerror As Exception
             If mytrans IsNot Nothing Then mytrans.Rollback()
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default

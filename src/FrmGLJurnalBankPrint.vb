@@ -120,7 +120,7 @@ Public Class FrmGLJurnalBankPrint
             End While
             myRead.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         cn1.Close()
         If intrw > 0 Then

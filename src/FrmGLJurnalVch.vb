@@ -129,7 +129,7 @@ Public Class FrmGLJurnalVch
             Loop
             myreader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default
@@ -228,7 +228,7 @@ Public Class FrmGLJurnalVch
             Call PClear()
         Catch myerror As Exception
             If mytrans IsNot Nothing Then mytrans.Rollback()
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default

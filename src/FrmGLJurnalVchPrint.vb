@@ -131,7 +131,7 @@ Public Class FrmGLJurnalVchPrint
             End While
             mydr.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         If intbaris > 0 Then

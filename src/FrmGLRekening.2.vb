@@ -412,7 +412,7 @@ Partial Public Class FrmGLRekening
             myreader.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -485,7 +485,7 @@ Partial Public Class FrmGLRekening
             myreader.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default

@@ -78,7 +78,7 @@ Partial Public Class FrmGLRekening
             myReader.Close()
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         ' The connection is closed here whether or not the Try block failed.
         mycn.Close()
@@ -165,7 +165,7 @@ Partial Public Class FrmGLRekening
             myReader.Close()
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         mycn.Close()
 
@@ -254,7 +254,7 @@ Partial Public Class FrmGLRekening
             myReader.Close()
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         mycn.Close()
 
@@ -370,7 +370,7 @@ Partial Public Class FrmGLRekening
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -105,7 +105,7 @@ Partial Public Class FrmGLRekening
         Catch myerror As Exception
             ' Any failure, including a missing active row or a failed connection, is reported
             ' and the entered values are kept, so the user can correct them and retry.
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             My_Connection.Close()
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -234,7 +234,7 @@ Partial Public Class FrmGLRekening
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             My_Connection.Close()
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -377,7 +377,7 @@ Partial Public Class FrmGLRekening
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             My_Connection.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

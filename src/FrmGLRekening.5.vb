@@ -145,7 +145,7 @@ Partial Public Class FrmGLRekening
         Catch ex As Exception
             ' Any database or conversion error ends up here. The connection is still closed and
             ' the form cleared afterwards.
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         Scon.Close()
         Me.Cursor = Cursors.Default

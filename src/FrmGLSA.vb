@@ -212,7 +212,7 @@ Public Class FrmGLSA
             CEKredit.Value = TotKR
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default
@@ -326,7 +326,7 @@ Public Class FrmGLSA
                 MessageBox.Show("No. Rekening " & CBoRKode.Text & " untuk periode " & DtpTgl.Value.ToString("yyyyMM") & " telah disimpan ")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default
@@ -463,7 +463,7 @@ Public Class FrmGLSA
                 Dim objdst As Object = myCommand.ExecuteScalar()
                 OldStrdst = If(objdst Is Nothing OrElse IsDBNull(objdst), "", objdst.ToString)
             Catch myerror As Exception
-                MessageBox.Show("Error code: " & myerror.Message.ToString)
+                MessageBox.Show("Error code: " & myerror.Message)
             Finally
                 mycn.Close()
             End Try

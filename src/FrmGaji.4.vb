@@ -257,7 +257,7 @@ Partial Public Class FrmGaji
             myrdr.Close()
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
 
         mycn.Close()
@@ -337,7 +337,7 @@ Partial Public Class FrmGaji
             Loop
             myrdr.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default
@@ -401,7 +401,7 @@ Partial Public Class FrmGaji
             Loop
             myrdr.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default

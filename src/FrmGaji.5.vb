@@ -267,7 +267,7 @@ Partial Public Class FrmGaji
 
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' This runs after the Catch, so the connection is closed whether or not the read
         ' failed.
@@ -523,7 +523,7 @@ Partial Public Class FrmGaji
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' This runs after the Catch, so the connection is closed whether or not the read
         ' failed.

@@ -91,7 +91,7 @@ Partial Public Class FrmGaji
             End While
             Objek.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' Close runs after the Try, so the connection is closed even when a query failed.
         Me.mycn.Close()
@@ -157,7 +157,7 @@ Partial Public Class FrmGaji
             End While
             Objek.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         Me.mycn.Close()
         Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -305,7 +305,7 @@ Partial Public Class FrmGaji
                 MessageBox.Show(Me.TBoxSetKompNama.Text.Trim & " telah disimpan ")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         Me.mycn.Close()
         Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -422,7 +422,7 @@ Partial Public Class FrmGaji
                 MessageBox.Show(CBoGjGjKd.Text.Trim & " telah disimpan ")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         Me.mycn.Close()
         Me.Cursor = System.Windows.Forms.Cursors.Default

@@ -159,7 +159,7 @@ Partial Public Class FrmGaji
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' Close runs after the Catch, so the connection is closed after both success and error.
         Me.mycn.Close()

@@ -123,7 +123,7 @@ Partial Public Class FrmHitInsentif
             End If
         Catch ex As Exception
             PRollback(Trans)
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             Cons.Close()
             Cursor = Cursors.Default
             Exit Sub

@@ -322,7 +322,7 @@ Public Class FrmInsentif
                 MessageBox.Show(" Data telah disimpan")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default

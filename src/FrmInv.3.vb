@@ -580,7 +580,7 @@ Partial Public Class FrmInv
         Catch ex As Exception
             ' After an error the function still goes on: it closes the connection, restores the
             ' cursor and returns cbr, which can be True with only part of the data loaded.
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         cn1.Close()
         If cbr = True Then

@@ -49,7 +49,7 @@ Partial Public Class FrmInv
             End While
             MyData.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' Runs after the catch, so the cursor resets even when the query fails.
         myConn.Close()

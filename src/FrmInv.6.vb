@@ -272,7 +272,7 @@ Partial Public Class FrmInv
                 End While
                 MyRd.Close()
             Catch ex As Exception
-                MessageBox.Show("Error code: " & ex.Message.ToString)
+                MessageBox.Show("Error code: " & ex.Message)
                 MyCon.Close()
                 Exit Sub
             End Try
@@ -748,7 +748,7 @@ Partial Public Class FrmInv
                 End If
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             MyCon.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -296,7 +296,7 @@ Public Class FrmInvAllPrint
             Loop
             Dreader.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString())
+            MessageBox.Show("Error code: " + ex.Message)
         End Try
         conn.Close()
         If myint > 0 Then

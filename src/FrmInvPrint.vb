@@ -343,7 +343,7 @@ Public Class FrmInvPrint
             End While
             fcb.Close()
         Catch cbex As Exception
-            MessageBox.Show("Error code: " & cbex.Message.ToString)
+            MessageBox.Show("Error code: " & cbex.Message)
         End Try
         EMConnection.Close()
         If intff > 0 Then

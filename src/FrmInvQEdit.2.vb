@@ -119,7 +119,7 @@ Partial Public Class FrmInvQEdit
                 Loop
                 drh.Close()
             Catch ex As Exception
-                MessageBox.Show("Error code: " & ex.Message.ToString)
+                MessageBox.Show("Error code: " & ex.Message)
             End Try
             ' Reached even when the query fails, because the inner Catch only shows the message.
             ConAccounting.Close()
@@ -283,7 +283,7 @@ Partial Public Class FrmInvQEdit
                 Loop
                 drd.Close()
             Catch ex As Exception
-                MessageBox.Show("Error code: " & ex.Message.ToString)
+                MessageBox.Show("Error code: " & ex.Message)
             End Try
             ConAccounting.Close()
 

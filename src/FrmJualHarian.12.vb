@@ -279,7 +279,7 @@ Partial Public Class FrmJualHarian
                 MessageBox.Show(TBoxCons.Text.Trim & "." & IntNo & " telah disimpan (Permintaan Awal)")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' Also runs after an error, because the Catch only shows the message. The form is then
         ' reset for a new entry.
@@ -393,7 +393,7 @@ Partial Public Class FrmJualHarian
             MessageBox.Show(TBoxCons.Text.Trim & "." & IntNo & " telah disimpan (Penarikan)")
         Catch myerror As Exception
             If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         objcon.Close()
         Me.Cursor = Cursors.Default

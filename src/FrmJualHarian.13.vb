@@ -166,7 +166,7 @@ Partial Public Class FrmJualHarian
 
         Catch ex As Exception
             If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' Closing sits after Try/Catch so the connection is closed on both success and error. Rows
         ' written before an exception are rolled back.
@@ -326,7 +326,7 @@ Partial Public Class FrmJualHarian
 
         Catch ex As Exception
             If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         conn.Close()
 
@@ -438,7 +438,7 @@ Partial Public Class FrmJualHarian
 
         Catch ex As Exception
             If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         conn.Close()
 

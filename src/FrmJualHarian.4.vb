@@ -328,7 +328,7 @@ Partial Public Class FrmJualHarian
         Catch ex As Exception
             ' Errors only show a message. Whatever was loaded before the failure stays on screen,
             ' and the result is still whether a header was found.
-            MessageBox.Show("Error code: " + ex.Message.ToString)
+            MessageBox.Show("Error code: " + ex.Message)
         End Try
 
         ' The connection is closed outside the Try, so it is also reached after an error.
@@ -403,7 +403,7 @@ Partial Public Class FrmJualHarian
             MyDR2.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString)
+            MessageBox.Show("Error code: " + ex.Message)
         End Try
 
         MyConnection2.Close()

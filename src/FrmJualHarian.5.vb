@@ -350,7 +350,7 @@ Partial Public Class FrmJualHarian
             PTampilItemRec()
         Catch ex As Exception
             PRollback(trans)
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         sqlConn.Close()
     End Sub

@@ -314,7 +314,7 @@ Public Class FrmJualHarianPrint
             End While
             DR1.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         MyConH.Close()
         If jlh > 0 Then

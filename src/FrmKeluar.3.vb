@@ -288,7 +288,7 @@ Partial Public Class FrmKeluar
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         myConn.Close()
 
@@ -353,7 +353,7 @@ Partial Public Class FrmKeluar
             End While
             myReader.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         myConn.Close()
         Me.Cursor = Cursors.Default

@@ -123,7 +123,7 @@ Partial Public Class FrmKeluar
             End While
             data.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         conn.Close()
 
@@ -259,7 +259,7 @@ Partial Public Class FrmKeluar
             End While
             data.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         conn.Close()
         Dim i1 As Integer

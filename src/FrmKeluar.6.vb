@@ -431,7 +431,7 @@ Jump:
             End If
         Catch ex As Exception
             PRollback(myTrans)
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
 
         ' Runs after success and after a caught error alike. boobaru is reset so the cleared form

@@ -478,7 +478,7 @@ Public Class FrmKeluarPrint
             Loop
             myReader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycon.Close()
         If jumData > 0 Then

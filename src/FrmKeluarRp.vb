@@ -407,7 +407,7 @@ Public Class FrmKeluarRp
 
             drMySQL.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         If vret = True Then
@@ -664,7 +664,7 @@ Public Class FrmKeluarRp
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default

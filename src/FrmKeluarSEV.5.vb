@@ -276,7 +276,7 @@ Partial Public Class FrmKeluarSEV
         Catch myerror As Exception
             ' The error is only shown and not rethrown. If it happens after the first row, bol is
             ' already True and the form is partly filled.
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' This is outside the Try, so it runs after an error too. Closing a connection that never
         ' opened does not throw.

@@ -289,7 +289,7 @@ Partial Public Class FrmKeluarSEV
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' The connection is closed and the form is cleared after both success and failure, so the
         ' input is gone even when the save fails.

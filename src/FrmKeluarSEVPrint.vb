@@ -280,7 +280,7 @@ Public Class FrmKeluarSEVPrint
             End While
             Rs.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         cn.Close()
         If strjum > 0 Then FTampil1 = True

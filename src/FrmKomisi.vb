@@ -303,7 +303,7 @@ Public Class FrmKomisi
                 MessageBox.Show(" Data telah disimpan")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' Closed after the Catch so a failed save still closes the connection.
         mycnx.Close()

@@ -521,7 +521,7 @@ Public Class FrmKomisiSEV
             Loop
             oReader.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString)
+            MessageBox.Show("Error code: " + ex.Message)
         End Try
         mycon.Close()
         If tampil = True Then
@@ -833,7 +833,7 @@ Public Class FrmKomisiSEV
                 MessageBox.Show(TBoxCons.Text.Trim + "." + CStr(strtrno) + " telah disimpan ")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         mycon.Close()
         Me.Cursor = Cursors.Default

@@ -264,7 +264,7 @@ Public Class FrmKomisiSEVPrint
             End While
             mySQLReaderA.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         MycnA.Close()
         If myjlh > 0 Then

@@ -100,7 +100,7 @@ Public Class FrmLoginC
             MessageBox.Show("Kata Sandi yang baru telah disimpan")
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' Runs after success or failure, and the form then closes either way.
         myConN.Close()

@@ -279,7 +279,7 @@ Partial Public Class FrmMP
             End While
             myReader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
 
         ' The connection is closed here, outside the Try, so it is also closed after a caught

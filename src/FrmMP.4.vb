@@ -193,7 +193,7 @@ Partial Public Class FrmMP
             End While
             myreader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' Outside the Try, so it also runs after an error has been shown.
         mycn.Close()

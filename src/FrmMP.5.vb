@@ -779,7 +779,7 @@ Partial Public Class FrmMP
         Catch ex As Exception
             ' Execution continues after the Catch. The connection close and PClear therefore run
             ' whether or not the statement succeeded, and the form is cleared in both cases.
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
 
         ' This runs on both the success path and the error path. It does not run on the validation

@@ -363,7 +363,7 @@ Partial Public Class FrmMain
             End While
             dralert.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
 
         ' This point is reached after an error too, since the Catch only shows a message, so the

@@ -512,7 +512,7 @@ Rollback1:
             End While
             myreadcomm.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         myconn.Close()
         If intrec > 0 Then

@@ -194,7 +194,7 @@ Partial Public Class FrmMasukSEV
 
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         myConn.Close()
 
@@ -264,7 +264,7 @@ Partial Public Class FrmMasukSEV
             ds.Close()
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         myConn.Close()
         Me.Cursor = Cursors.Default

@@ -274,7 +274,7 @@ Partial Public Class FrmMasukSEV
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intNoTrans & " telah disimpan ")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' Runs after both success and error, and the form is cleared in either case.
         Myconn.Close()

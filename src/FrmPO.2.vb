@@ -31,7 +31,7 @@ Partial Public Class FrmPO
 
             myReader.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' This runs after the Try, so the connection is closed and the cursor restored even when
         ' the query fails.

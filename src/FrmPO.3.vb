@@ -324,7 +324,7 @@ Partial Public Class FrmPO
             ' executed before the error are rolled back.
             PRollback(trans)
             blferror = True
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' Runs after both success and a caught error.
         mycn.Close()

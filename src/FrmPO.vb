@@ -369,7 +369,7 @@ Partial Public Class FrmPO
                 OldDecByr = CEdtBayar.Value
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' This is outside the Try, so the connection is closed even when a query fails.
         mycn.Close()

@@ -168,7 +168,7 @@ Partial Public Class FrmPOS
             End While
             myreader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         If vld Then
@@ -307,7 +307,7 @@ Partial Public Class FrmPOS
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intnomor & " telah disimpan ")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default

@@ -132,7 +132,7 @@ Public Class FrmPOSPrint
             End While
             MyReader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' This runs after a caught error too, so the connection is always closed.
         MyConn.Close()

@@ -749,7 +749,7 @@ Public Class FrmPbln
                 MyDataReader.Close()
             End With
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         MyConn.Close()
         If JLhData > 0 Then FTampil1 = True

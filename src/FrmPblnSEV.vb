@@ -390,7 +390,7 @@ Public Class FrmPblnSEV
             End While
             TmpRS.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         cn.Close()
         If InRec > 0 Then

@@ -475,7 +475,7 @@ Public Class FrmPembayaran
             End While
             oReader2.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         ' Delete needs a found record, dst other than "006", and the delete right.
@@ -529,7 +529,7 @@ Public Class FrmPembayaran
             End While
             oReader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -698,7 +698,7 @@ Public Class FrmPembayaran
                 MessageBox.Show(TBoxCons.Text.Trim & "." & strTrNo & " telah disimpan ")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default

@@ -128,7 +128,7 @@ Public Class FrmPembayaranPrint
             Loop
             dr.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString())
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         cn.Close()
         ' intJlh stays 0 if the query failed, so a failed lookup reads as "not found".

@@ -378,7 +378,7 @@ Partial Public Class FrmPenerimaan
 
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         If SdA = True Then

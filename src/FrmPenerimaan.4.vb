@@ -177,7 +177,7 @@ Partial Public Class FrmPenerimaan
         Catch ex As Exception
             ' On error, rows already added stay in the grid. The totals keep their old values if
             ' the failure came before they were set.
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             bol = False
         End Try
         mycn.Close()

@@ -302,7 +302,7 @@ Partial Public Class FrmPenerimaan
             End If
         Catch ex As Exception
             PRollback(trans)
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
 

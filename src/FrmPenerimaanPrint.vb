@@ -280,7 +280,7 @@ Public Class FrmPenerimaanPrint
             Loop
             mydr.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         conn.Close()
         If myCount > 0 Then

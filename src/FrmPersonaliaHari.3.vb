@@ -118,7 +118,7 @@ Partial Public Class FrmPersonaliaHari
                 MessageBox.Show(CBoxHari.Text & " telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycon.Close()
             Cursor = Cursors.Default
             Exit Sub
@@ -196,7 +196,7 @@ Partial Public Class FrmPersonaliaHari
                 MessageBox.Show(DTPLibur.Value.Date & " telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycon.Close()
             Cursor = Cursors.Default
             Exit Sub

@@ -115,7 +115,7 @@ Partial Public Class FrmPersonaliaHari
             End While
             rd.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -151,7 +151,7 @@ Partial Public Class FrmPersonaliaHari
             End While
             rd.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -181,7 +181,7 @@ Partial Public Class FrmPersonaliaHari
             End While
             rd.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -228,7 +228,7 @@ Partial Public Class FrmPersonaliaHari
                 MessageBox.Show("Periode " & NUDThn.Value & "/" & NUDBln.Value & " telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycon.Close()
             Cursor = Cursors.Default
             Exit Sub

@@ -301,7 +301,7 @@ Partial Public Class FrmPjCabangPrint
             dr.Close()
         Catch myerror As Exception
             ' On a database error Jmldt stays 0, so the caller treats the invoice as not found.
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         Cn.Close()
         If Jmldt > 0 Then FTampil1 = True

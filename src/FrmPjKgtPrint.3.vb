@@ -388,7 +388,7 @@ Partial Public Class FrmPjKgtPrint
             Loop
             DR1.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         CN.Close()
 

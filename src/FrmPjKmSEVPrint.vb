@@ -180,7 +180,7 @@ Public Class FrmPjKmSEVPrint
             End While
             myReader1.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         sCon.Close()
         If cnt > 0 Then

@@ -130,7 +130,7 @@ Public Class FrmPjOptionPrint
             Loop
             myRead.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' Close runs outside the Try so it also runs after an error. Closing a connection that
         ' never opened does nothing.

@@ -246,7 +246,7 @@ Partial Public Class FrmPjSEVPrint
             myreader.Close()
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         cn.Close()
         If cnt > 0 Then

@@ -30,7 +30,7 @@ Partial Public Class FrmPjTunaiPrint
             End While
             myData.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' Runs after the Try block, so the connection is closed on error as well.
         Conn.Close()

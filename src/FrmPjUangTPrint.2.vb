@@ -292,7 +292,7 @@ Partial Public Class FrmPjUangTPrint
             End While
             myreader.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString)
+            MessageBox.Show("Error code: " + ex.Message)
         End Try
 
         myconn.Close()

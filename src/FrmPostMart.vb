@@ -108,7 +108,7 @@ Public Class FrmPostMart
             End While
             rd.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         ' With nothing saved yet, saving needs create rights; with saved entries, create or edit
@@ -368,7 +368,7 @@ Public Class FrmPostMart
                 MessageBox.Show("Data telah disimpan ")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default

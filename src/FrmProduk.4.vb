@@ -188,7 +188,7 @@ Partial Public Class FrmProduk
                 MessageBox.Show(TBoxNama.Text & " telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycon.Close()
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -322,7 +322,7 @@ Partial Public Class FrmProduk
                 MessageBox.Show(IIf(TabCtrl.ActiveTab.Key = 1, TBoxKNama.Text, IIf(TabCtrl.ActiveTab.Key = 2, TBoxMNama.Text, IIf(TabCtrl.ActiveTab.Key = 3, TBoxJNama.Text, TBoxTNama.Text))) & " telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycon.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -92,7 +92,7 @@ Partial Public Class FrmProduk
                 MessageBox.Show(" Data telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         sqlcon.Close()
         Me.Cursor = Cursors.Default
@@ -165,7 +165,7 @@ Partial Public Class FrmProduk
                 MessageBox.Show(" Data telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         sqlcon.Close()
         Me.Cursor = Cursors.Default
@@ -240,7 +240,7 @@ Partial Public Class FrmProduk
             strpes = ""
             MessageBox.Show(" Data telah disimpan")
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         sqlcon.Close()
         Me.Cursor = Cursors.Default

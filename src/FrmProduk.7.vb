@@ -208,7 +208,7 @@ Partial Public Class FrmProduk
             End If
             MessageBox.Show("Data Kelompok Produk telah di simpan")
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         myConnection.Close()
     End Sub
@@ -383,7 +383,7 @@ Partial Public Class FrmProduk
             myCommand.ExecuteNonQuery()
             MessageBox.Show("Harga Modal Telah di ganti")
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             myConnection.Close()
             Exit Sub
         End Try

@@ -288,7 +288,7 @@ Public Class FrmSA
                 CEdtBayar.Value = decTot
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         If lvAng = True Then
@@ -350,7 +350,7 @@ Public Class FrmSA
             DaReadr1.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -732,7 +732,7 @@ Public Class FrmSA
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
 
         mycn.Close()

@@ -134,7 +134,7 @@ Public Class FrmSAPrint
             End While
             DTR1.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ConSA.Close()
 

@@ -529,7 +529,7 @@ Partial Public Class FrmSEV
                 MessageBox.Show(TBoxTNama.Text & " telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
             CmdDB.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -251,7 +251,7 @@ Partial Public Class FrmSEV
         Catch ex As Exception
             ' Any failure, including open, SQL or a missing grid row, ends up here. Only
             ' ex.Message is shown.
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
             MyConn2.Close()
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -485,7 +485,7 @@ Partial Public Class FrmSEV
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
             MyConn2.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

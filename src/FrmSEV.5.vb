@@ -102,7 +102,7 @@ Partial Public Class FrmSEV
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             MyConn2.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

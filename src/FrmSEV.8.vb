@@ -563,7 +563,7 @@ Partial Public Class FrmSEV
             myCommand.ExecuteNonQuery()
             MessageBox.Show("Harga Modal Telah di ganti")
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             tampconn.Close()
             Exit Sub
         End Try
@@ -592,7 +592,7 @@ Partial Public Class FrmSEV
             myCommand.ExecuteNonQuery()
             MessageBox.Show("Saldo Awal Pulsa Telah di ganti")
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             tampconn.Close()
             Exit Sub
         End Try

@@ -22,7 +22,7 @@ Partial Public Class FrmSEV
             MessageBox.Show("Saldo Awal Rp Telah di ganti")
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Exit Sub
         End Try
@@ -57,7 +57,7 @@ Partial Public Class FrmSEV
             MessageBox.Show("Harga Modal Telah di ganti")
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Exit Sub
         End Try
@@ -84,7 +84,7 @@ Partial Public Class FrmSEV
             MessageBox.Show("Saldo Awal Pulsa Telah di ganti")
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Exit Sub
         End Try
@@ -109,7 +109,7 @@ Partial Public Class FrmSEV
             MessageBox.Show("Saldo Awal Rp Telah di ganti")
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Exit Sub
         End Try
@@ -141,7 +141,7 @@ Partial Public Class FrmSEV
             MessageBox.Show("Harga Modal Telah di ganti")
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Exit Sub
         End Try
@@ -166,7 +166,7 @@ Partial Public Class FrmSEV
             MessageBox.Show("Saldo Awal Pulsa Telah di ganti")
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Exit Sub
         End Try
@@ -191,7 +191,7 @@ Partial Public Class FrmSEV
             MessageBox.Show("Saldo Awal Rp Telah di ganti")
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Exit Sub
         End Try

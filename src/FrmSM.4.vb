@@ -187,7 +187,7 @@ Partial Public Class FrmSM
             myReader.Close()
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' This sits outside the Try, so the connection is closed on the error path as well.
         mycn.Close()

@@ -87,7 +87,7 @@ Partial Public Class FrmSM
             End While
             myReader.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -363,7 +363,7 @@ Partial Public Class FrmSM
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intNum & " telah disimpan ")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default

@@ -22,7 +22,7 @@ Partial Public Class FrmSM
             myCommand.ExecuteNonQuery()
             MessageBox.Show("Data karyawan sudah dipindahkan")
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default

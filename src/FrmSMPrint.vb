@@ -264,7 +264,7 @@ Public Class FrmSMPrint
             End While
             mysqlr.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mysqlc.Close()
         If intjlh > 0 Then

@@ -355,7 +355,7 @@ Public Class FrmSOP
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         myConn.Close()
         If blnfound = True Then
@@ -584,7 +584,7 @@ Public Class FrmSOP
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         myConnz.Close()
         Me.Cursor = Cursors.Default

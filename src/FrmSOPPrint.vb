@@ -161,7 +161,7 @@ Public Class FrmSOPPrint
             readerx.Close()
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' Kept outside the Try so the connection is closed after an error too.
         cono.Close()

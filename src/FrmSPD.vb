@@ -334,7 +334,7 @@ Public Class FrmSPD
 
             rd.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         Finally
             mycn.Close()
         End Try
@@ -502,7 +502,7 @@ Public Class FrmSPD
             Loop
             rd.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         Finally
             mycn.Close()
         End Try
@@ -683,7 +683,7 @@ Public Class FrmSPD
                 MessageBox.Show(TBoxCons.Text.Trim & "." & inttrno & " telah disimpan ")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         Finally
             mycn.Close()
         End Try

@@ -236,7 +236,7 @@ Public Class FrmSPDPrint
             End While
             strread.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         Con.Close()
         Bcari = False

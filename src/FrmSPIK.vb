@@ -325,7 +325,7 @@ Public Class FrmSPIK
             Loop
             myreader.Close()
         Catch MyErr As Exception
-            MessageBox.Show("Error code: " & MyErr.Message.ToString)
+            MessageBox.Show("Error code: " & MyErr.Message)
         End Try
         mycn.Close()
         If mfound = True Then
@@ -502,7 +502,7 @@ Public Class FrmSPIK
             Loop
             myreader.Close()
         Catch MyErr As Exception
-            MessageBox.Show("Error code: " & MyErr.Message.ToString)
+            MessageBox.Show("Error code: " & MyErr.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -680,7 +680,7 @@ JUMPDELETE:
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intr & " telah disimpan ")
             End If
         Catch MyErr As Exception
-            MessageBox.Show("Error code: " & MyErr.Message.ToString)
+            MessageBox.Show("Error code: " & MyErr.Message)
         End Try
         mycn.Close()
 

@@ -228,7 +228,7 @@ Public Class FrmSPIKPrint
             End While
             csql.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ConMain.Close()
 

@@ -413,7 +413,7 @@ Public Class FrmSPP
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         mycn.Close()
 
@@ -578,7 +578,7 @@ Public Class FrmSPP
             Loop
             myReader1.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -839,7 +839,7 @@ Public Class FrmSPP
                 MessageBox.Show(TBoxCons.Text.Trim & "." & CStr(INumb) & " telah disimpan ")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default

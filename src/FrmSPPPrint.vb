@@ -236,7 +236,7 @@ Public Class FrmSPPPrint
             Loop
             rd.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         Finally
 
         End Try

@@ -206,7 +206,7 @@ Public Class FrmSPPrint
             Loop
             dr.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         CN.Close()
         If jl > 0 Then ada = True

@@ -236,7 +236,7 @@ Public Class FrmSaAr
             myreader.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
 
         mycn.Close()
@@ -435,7 +435,7 @@ Public Class FrmSaAr
                 MessageBox.Show(TBoxCons.Text.Trim & "." & Int_1 & " telah disimpan ")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default

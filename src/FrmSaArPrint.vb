@@ -180,7 +180,7 @@ Public Class FrmSaArPrint
             Loop
             Drd.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         If jlh > 0 Then

@@ -336,7 +336,7 @@ Partial Public Class FrmSales
             End If
         Catch ex As Exception
             ' Any failure, including a failed Open, shows the message and keeps the input.
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             MyConn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -430,7 +430,7 @@ Partial Public Class FrmSales
             End If
         Catch ex As Exception
             ' As in PSaved, a failure keeps the input.
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             MyConn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -123,7 +123,7 @@ Partial Public Class FrmSales
             sqlcmd.ExecuteNonQuery()
             MessageBox.Show("Data telah disimpan")
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
         End Try
         SqlCon.Close()
         Cursor = Cursors.Default
@@ -195,7 +195,7 @@ Partial Public Class FrmSales
             strpes = ""
             MessageBox.Show(TBoxLNama.Text & " telah disimpan")
         Catch myerror As Exception
-            MessageBox.Show("Error code: " + myerror.Message.ToString)
+            MessageBox.Show("Error code: " + myerror.Message)
             SqlCon.Close()
             Cursor = Cursors.Default
             Exit Sub

@@ -462,7 +462,7 @@ Partial Public Class FrmSales
         Catch ex As Exception
             ' Any failure in opening the connection or running the update ends up here. The
             ' exception is not rethrown, so the form stays open.
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
 
         End Try
         ' Placed after the Try, this line runs on success and after a caught error alike.

@@ -246,7 +246,7 @@ Partial Public Class FrmSalesJP
 
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
             con.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

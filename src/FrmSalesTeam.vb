@@ -265,7 +265,7 @@ Public Class FrmSalesTeam
             Loop
             mydatareader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -439,7 +439,7 @@ Public Class FrmSalesTeam
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn2.Close()
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -545,7 +545,7 @@ Public Class FrmSalesTeam
             End If
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -254,7 +254,7 @@ Public Class FrmSekolah
             rs.Close()
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString())
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         ' Sits outside the Try, so the connection is closed even after an error has been shown.
         mycn.Close()
@@ -322,7 +322,7 @@ Public Class FrmSekolah
             rs.Close()
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString())
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
 
@@ -428,7 +428,7 @@ Public Class FrmSekolah
 
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString())
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub
@@ -522,7 +522,7 @@ Public Class FrmSekolah
 
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString())
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -162,7 +162,7 @@ Partial Public Class FrmSetoranBank
             End While
             myReader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
 
@@ -285,7 +285,7 @@ Partial Public Class FrmSetoranBank
             ' currency editor unchanged.
             CEdtSetor.Value = Decsumetol
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
 
         mycn.Close()

@@ -192,7 +192,7 @@ Public Class FrmSetoranBankPrint
             Loop
             MyReader.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
 
         mycn1.Close()

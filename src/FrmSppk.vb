@@ -383,7 +383,7 @@ keluar2:
 
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         ' Delete is enabled only for a found record whose dst is not "006", and only for a user
@@ -691,7 +691,7 @@ keluar4:
         Catch myerror As Exception
             If Not mytrans Is Nothing Then mytrans.Rollback()
             isErr = True
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default

@@ -202,7 +202,7 @@ Public Class FrmSppkPrint
             End While
             Dr.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         conn.Close()
         ' A query error leaves n at 0, so it is reported the same way as a missing number.

@@ -524,7 +524,7 @@ Public Class FrmSupplier
 
             MessageBox.Show(TBoxNama.Text & " telah disimpan")
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycomm.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

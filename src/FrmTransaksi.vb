@@ -112,7 +112,7 @@ Public Class FrmTransaksi
             mydr.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString)
+            MessageBox.Show("Error code: " + ex.Message)
         End Try
 
         ' This sits outside the Try, so the connection is also closed after a read error.
@@ -169,7 +169,7 @@ Public Class FrmTransaksi
                 MessageBox.Show(TBoxNama.Text & " telah disimpan")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString)
+            MessageBox.Show("Error code: " + ex.Message)
             mycn1.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -38,7 +38,7 @@ Public Class FrmUser
             PIsi(CBoxDep, "select code, name from master_department order by code")
             PIsi(CBoxGrp, "select code, name from master_group order by code")
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Pclear()
@@ -138,7 +138,7 @@ Public Class FrmUser
             End While
             rd.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -252,7 +252,7 @@ Public Class FrmUser
                 MessageBox.Show(strusrid & " telah disimpan")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
             mycn.Close()
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -193,7 +193,7 @@ Public Class FrmWilayah
             myData.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString())
+            MessageBox.Show("Error code: " + ex.Message)
         End Try
         mycn.Close()
 
@@ -274,7 +274,7 @@ Public Class FrmWilayah
             myData.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString())
+            MessageBox.Show("Error code: " + ex.Message)
         End Try
         mycn.Close()
 
@@ -428,7 +428,7 @@ Public Class FrmWilayah
                 MessageBox.Show(TBoxNama.Text + " telah disimpan")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString())
+            MessageBox.Show("Error code: " + ex.Message)
             mycn.Close()
             Cursor = Cursors.Default
             Exit Sub
@@ -805,7 +805,7 @@ Public Class FrmWilayah
             MessageBox.Show(TBoxSArea.Text + " telah disimpan")
             booSaved = True
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString())
+            MessageBox.Show("Error code: " + ex.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default
