@@ -8,7 +8,7 @@ Partial Public Class FrmBackupkeHO
     ''' Reads saved paths and update rules, loads both table lists from tabel.txt and tabel2.txt,
     ''' then loads FTP settings. The same line format applies to both table files.
     ''' </summary>
-    Private Sub FormBackupkeHO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmBackupkeHO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim vCol As DataColumn
         Dim vCol1 As DataColumn
         Dim vCol2 As DataColumn

@@ -9,7 +9,7 @@ Public Class FrmCanvasser
     Dim myCommand As MySqlCommand
     Public DSIsat1 As New DSIsat
     Dim DtBra As New DataTable
-    Private Sub FrmSDM_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmCanvasser_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
         CboBra.Focus()
     End Sub
 

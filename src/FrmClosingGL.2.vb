@@ -11,7 +11,7 @@ Partial Public Class FrmClosingGL
         EMCorpuser1.F_frmrights(strgrp, "gl4")
     End Sub
 
-    Private Sub FrmClosing_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmClosingGL_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         EMCorpuser1.F_frmrights(strgrp, "gl4")
         TTips.SetToolTip(CboPeriode, "Pilih Periode yang akan di closing")
         TTips.SetToolTip(BtnOk, "Tekan Tombol ini maka proses Closing akan dimulai")

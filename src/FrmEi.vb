@@ -54,7 +54,7 @@ Public Class FrmEi
         End If
     End Sub
 
-    Private Sub FrmSPIK_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmEi_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         TBoxNik.Select()
     End Sub
 

@@ -13,11 +13,11 @@ Public Class FrmGLBank
     Dim OldStrrem As String
     Dim OldStrNoRek As String
 
-    Private Sub FrmCompanyBank_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmGLBank_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         TBoxNama.Focus()
     End Sub
 
-    Private Sub FrmCompanyBank_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub FrmGLBank_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         ' Looks up this group's rights for "MasterGL3" before the int* flags below are read.
         EMCorpuser1.F_frmrights(strgrp, "MasterGL3")
         TBarM.Tools(2).SharedProps.Enabled = False
@@ -35,7 +35,7 @@ Public Class FrmGLBank
 
     End Sub
 
-    Private Sub FrmCompanyBank_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FrmGLBank_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         EMCorpuser1.F_frmrights(strgrp, "MasterGL3")
         boobaru = True
 

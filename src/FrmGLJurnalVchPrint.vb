@@ -33,7 +33,7 @@ Public Class FrmGLJurnalVchPrint
     ' Form event
     '======================================================
 
-    Private Sub FrmGLJurnalBankPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmGLJurnalVchPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         TBoxvNo1.Focus()
     End Sub
     Private Sub FrmGLJurnalvchPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -11,12 +11,12 @@ Public Class FrmGLRekeningPrint
     Dim mySQL As String
     Public intfprint As Integer
     Public DSMaster1 As New DSMaster
-    Private Sub FrmGLJurnalBankPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmGLRekeningPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
     End Sub
 
   
-    Private Sub FrmGLJurnalBankPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmGLRekeningPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim aa As FrmMain = Me.MdiParent
         ' The form must be opened as an MDI child of FrmMain, or aa is Nothing and this line
         ' throws. The width is capped at 900 and the height is fixed at 504.

@@ -23,7 +23,7 @@ Public Class FrmGLTrialBalancePrint
     ''' <summary>
     ''' Puts the cursor on the start date each time the form is activated.
     ''' </summary>
-    Private Sub FrmGLBukuBesarPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub FrmGLTrialBalancePrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         DTPTgl1.Focus()
 
     End Sub
@@ -46,7 +46,7 @@ Public Class FrmGLTrialBalancePrint
         End If
     End Sub
 
-    Private Sub FrmGLBukuBesarPrint_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmGLTrialBalancePrint_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim MDIParent1 As FrmMain = Me.MdiParent
         Dim NorneMexUser1 As New NorneMexUser
         Call NorneMexUser1.F_frmrights(strgrp, "lapgl25")

@@ -8,7 +8,7 @@ Public Class FrmHitInsentifPrint
     Dim DtBra As New DataTable
     Dim DsMaster2 As New DSMaster
 
-    Private Sub FrmInsentifPrint_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmHitInsentifPrint_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim pDCod As New DataColumn
         Dim pDName As New DataColumn
 

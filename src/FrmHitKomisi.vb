@@ -20,11 +20,11 @@ Public Class FrmHitKomisi
     Dim DecBBensin As Decimal
     Dim DecBPulsa As Decimal
 
-    Private Sub FrmHitInsentif_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub FrmHitKomisi_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         NorneMexUser1.F_frmrights(strgrp, "penjualan52")
     End Sub
 
-    Private Sub FrmHitInsentif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmHitKomisi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         NorneMexUser1.F_frmrights(strgrp, "penjualan52")
 
         ' Tools 1 to 3 are save, delete and print. Save waits for a calculation, and delete waits

@@ -2,11 +2,11 @@ Imports MySql.Data.MySqlClient
 Partial Public Class FrmHitPrestasi
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmHitInsentif_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub FrmHitPrestasi_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         F_frmrights(strgrp, "penjualan54")
     End Sub
 
-    Private Sub FrmHitInsentif_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmHitPrestasi_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         F_frmrights(strgrp, "penjualan54")
         ' Save and Delete start disabled, and Print is enabled below only when intPrint = 1.
         TBarM.Tools(1).SharedProps.Enabled = False

@@ -36,7 +36,7 @@ Partial Public Class FrmHitungPajak
     Dim Strnpwpcomp As String
     Dim Straddrcomp As String
 
-    Private Sub FrmGaji_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus
+    Private Sub FrmHitungPajak_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus
         EMCorpuser1.F_frmrights(NorneMexMod.strgrp, "payrollpajak2")
         ' Save is always disabled here. Print is enabled when either the preview flag or the print
         ' flag is 1.
@@ -48,7 +48,7 @@ Partial Public Class FrmHitungPajak
         End If
 
     End Sub
-    Private Sub FrmGaji_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmHitungPajak_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         CboPeriod.Select()
     End Sub
     Private Sub FrmHitungPajak_Load(sender As Object, e As EventArgs) Handles MyBase.Load

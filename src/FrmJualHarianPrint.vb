@@ -14,7 +14,7 @@ Public Class FrmJualHarianPrint
     Public strcomp As String
     Public strbrap As String
 
-    Private Sub FrmKeluarPrint_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmJualHarianPrint_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
         TBoxNo1.Focus()
     End Sub
 

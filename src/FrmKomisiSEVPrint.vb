@@ -22,7 +22,7 @@ Public Class FrmKomisiSEVPrint
     Private mySQL As String
     Private myCommand As MySqlCommand
 
-    Private Sub FrmMasukSEVPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmKomisiSEVPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         TBoxNo1.Focus()
     End Sub
 

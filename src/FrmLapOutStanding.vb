@@ -8,16 +8,16 @@ Public Class FrmLapOutStanding
     Dim DtSup As New DataTable
     Dim MySql As String
 
-    Private Sub FrmOutSPembelianPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub FrmLapOutStanding_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Dtp1.Select()
     End Sub
 
-    Private Sub FrmOutSPembelianPrint_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub FrmLapOutStanding_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         ' This repeats the rights call from Load each time the form gets focus.
         EMCorpuser1.F_frmrights(NorneMexMod.strgrp, "lappembelian1")
     End Sub
 
-    Private Sub FrmOutSPembelianPrint_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmLapOutStanding_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         EMCorpuser1.F_frmrights(NorneMexMod.strgrp, "lappembelian1")
         Dim MyDtColom1, MyDtColom2 As New System.Data.DataColumn
         MyDtColom1.ColumnName = "Supplier"

@@ -10,15 +10,15 @@ Public Class FrmLapPemasukkanPrint
     Private mycommand As MySqlCommand
     Private MySql As String
 
-    Private Sub FrmPemasukkanPrint_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub FrmLapPemasukkanPrint_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Dtp1.Select()
     End Sub
 
-    Private Sub FrmPemasukkanPrint_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus
+    Private Sub FrmLapPemasukkanPrint_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus
         EMCorpuser1.F_frmrights(NorneMexMod.strgrp, "lapinventory1")
     End Sub
 
-    Private Sub FrmPemasukkanPrint_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmLapPemasukkanPrint_Load(sender As Object, e As EventArgs) Handles Me.Load
         EMCorpuser1.F_frmrights(NorneMexMod.strgrp, "lapinventory1")
         p_tipe()
     End Sub

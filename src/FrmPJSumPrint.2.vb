@@ -4,13 +4,13 @@ Imports System.Math
 Partial Public Class FrmPJSumPrint
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmPJSlsGPPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmPJSumPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Runs on every activation, so returning to this window always puts the cursor back on the
         ' start date.
         DTPTgl1.Focus()
     End Sub
 
-    Private Sub FrmPJSlsGPPrint_GotFocus(sender As Object, e As System.EventArgs) Handles Me.GotFocus
+    Private Sub FrmPJSumPrint_GotFocus(sender As Object, e As System.EventArgs) Handles Me.GotFocus
         ' Requires this form to be shown as an MDI child of FrmMain, since mainForm.Width is read
         ' below.
         Dim mainForm As FrmMain = CType(Me.MdiParent, FrmMain)

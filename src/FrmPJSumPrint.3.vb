@@ -10,7 +10,7 @@ Partial Public Class FrmPJSumPrint
     ''' combos are bound. Each reader is closed before the next command runs, because a MySQL
     ''' connection allows only one open reader at a time.
     ''' </summary>
-    Private Sub FrmPJSlsGPPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmPJSumPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim frmMainx As FrmMain = CType(Me.MdiParent, FrmMain)
         Dim UserSql As NorneMexUser
         UserSql = New NorneMexUser

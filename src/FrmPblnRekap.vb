@@ -8,7 +8,7 @@ Public Class FrmPblnRekap
     Public DSLapPembelian1 As New DSLapPembelian
 
     Dim DtGroup, DtBra, DtBra1, DtSup, DtSetItem, DtPeriod, DtSev As New DataTable
-    Private Sub FrmInvPersediaanPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmPblnRekap_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         DTPTgl1.Focus()
     End Sub
     Private Sub FrmPblnRekap_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus

@@ -47,7 +47,7 @@ Public Class FrmPblnSEV
     Private Sub FrmPblnSEV_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         EMCorpuser1.F_frmrights(strgrp, "LapPblPembeliansev")
     End Sub
-    Private Sub FrmPbln_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmPblnSEV_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         EMCorpuser1.F_frmrights(strgrp, "LapPblPembeliansev")
         TTips.SetToolTip(DTpTglA, "Tampilkan Laporan Dari Tanggal")
         TTips.SetToolTip(DTpTglB, "Tampilkan Laporan Sampai Tanggal")

@@ -13,7 +13,7 @@ Public Class FrmPembayaranPrint
     ''' <summary>
     ''' Runs on every activation, not only the first show, so focus returns to the start number.
     ''' </summary>
-    Private Sub FrmByrPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmPembayaranPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         TBoxByrNo1.Focus()
     End Sub
 

@@ -20,7 +20,7 @@ Public Class FrmPjGPPrint
     Dim DtBra, DtSetItem, DtProduct, DtProductPrc, DtPeriod, DtSev, DtSetItemsev As New DataTable
     Dim Dttgl1, Dttgl2 As Date
 
-    Private Sub FrmInvPersediaanPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmPjGPPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         CboPeriod.Focus()
     End Sub
 

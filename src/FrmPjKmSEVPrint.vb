@@ -17,7 +17,7 @@ Public Class FrmPjKmSEVPrint
         ' Rights are re-applied each time the form regains focus, not only on load.
         EMCorpuser1.F_frmrights(NorneMexMod.strgrp, "LapPjlKomisiSev")
     End Sub
-    Private Sub FrmPjSEVPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmPjKmSEVPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         EMCorpuser1.F_frmrights(NorneMexMod.strgrp, "LapPjlKomisiSev")
         TTips.SetToolTip(DTpTglA, "Tampilkan Laporan Dari Tanggal")
         TTips.SetToolTip(DTpTglB, "Tampilkan Laporan Sampai Tanggal")

@@ -16,7 +16,7 @@ Public Class FrmPjRekapPrint
     Dim DtGroup, DtBra, DtBra1, DtCust, DtSup, DtSales, DtSetItem, DtPeriod, DtSev As New DataTable
 
 
-    Private Sub FrmInvPersediaanPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmPjRekapPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         DTPTgl1.Focus()
     End Sub
 

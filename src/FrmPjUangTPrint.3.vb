@@ -37,7 +37,7 @@ Partial Public Class FrmPjUangTPrint
         EMCorpuser1.F_frmrights(strgrp, "LapPjlPenjualanTunaiAR")
     End Sub
 
-    Private Sub FrmPjTunaiPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmPjUangTPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         EMCorpuser1.F_frmrights(strgrp, "LapPjlPenjualanTunaiAR")
         ' The form must be opened as an MDI child of FrmMain, since the parent's width sets the
         ' size.

@@ -16,7 +16,7 @@ Partial Public Class FrmSEV
     ''' <summary>
     ''' Each activation moves the focus back to TBoxTKode.
     ''' </summary>
-    Private Sub FrmCust_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub FrmSEV_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         TBoxTKode.Focus()
     End Sub
 
@@ -24,7 +24,7 @@ Partial Public Class FrmSEV
     ''' Rights are applied again each time the form gets focus, so the toolbar state is reset, not
     ''' just set once at load.
     ''' </summary>
-    Private Sub FrmCust_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus
+    Private Sub FrmSEV_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus
         EMCorpuser1.F_frmrights(strgrp, "msev")
         ' Toolbar tool 2 is always disabled, whatever the rights.
         Me.TBarM.Tools(2).SharedProps.Enabled = False

@@ -10,7 +10,7 @@ Public Class Frmsis
     Dim DtBra As New DataTable
     Dim DtDep As New DataTable
 
-    Private Sub FrmAbensi_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub Frmsis_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.GotFocus
 
         EMCorpuser1.F_frmrights(NorneMexMod.strgrp, "penjualan51")
         ' Delete is switched off every time the form gets focus. It comes back only when PTampil
@@ -23,7 +23,7 @@ Public Class Frmsis
         End If
 
     End Sub
-    Private Sub FrmAbensi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frmsis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         EMCorpuser1.F_frmrights(NorneMexMod.strgrp, "penjualan51")
         TBarM.Tools(1).SharedProps.Enabled = False

@@ -36,11 +36,11 @@ Public Class FrmSekolah
     Dim OldStrkode1 As String
     Dim OldStrnama1 As String
 
-    Private Sub FrmCompanySekolah_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmSekolah_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         TBoxKode.Focus()
     End Sub
 
-    Private Sub FrmCompanySekolah_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub FrmSekolah_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         ' Runs before the NorneMexMod rights flags are read below. This block repeats the Load
         ' logic so the toolbar is rechecked whenever the form regains focus.
         EMCorpuser1.F_frmrights(NorneMexMod.strgrp, "Sekolah")
@@ -61,7 +61,7 @@ Public Class FrmSekolah
         End If
     End Sub
 
-    Private Sub FrmCompanySekolah_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmSekolah_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Must run before the rights flags are read below.
         EMCorpuser1.F_frmrights(NorneMexMod.strgrp, "Sekolah")
         boobaru = True

@@ -17,11 +17,11 @@ Public Class FrmSisPrint
     ''' <summary>
     ''' Focus returns to the period combo every time the form is activated.
     ''' </summary>
-    Private Sub FrmAbsensiPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmSisPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         CboPeriod.Focus()
     End Sub
 
-    Private Sub FrmAbsensiPrint_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FrmSisPrint_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The form must be an MDI child of FrmMain, because its width caps this form at 900.
         Dim frm As FrmMain = Me.MdiParent
         If frm.Width >= 900 Then Me.Size = New Size(900, 504) Else Me.Size = New Size(frm.Width, 504)

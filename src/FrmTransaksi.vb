@@ -8,11 +8,11 @@ Public Class FrmTransaksi
     Dim myCommand As MySql.Data.MySqlClient.MySqlCommand
     Dim OldStrkode, OldStrnama As String
 
-    Private Sub FrmCompanyTransaksi_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmTransaksi_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Me.TBoxKode.Focus()
     End Sub
 
-    Private Sub FrmCompanyTransaksi_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub FrmTransaksi_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         Call EMCorpuser1.F_frmrights(strgrp, "transaksi")
         ' Delete stays off after each focus until a row is activated again.
         Me.TBarM.Tools.Item(2).SharedProps.Enabled = False

@@ -12,11 +12,11 @@ Public Class FrmWilayah
     Dim myCommand As MySqlCommand
     Dim OldStrkode, OldStrnama, OldStrrem, OldStrkode1, OldStrSCluster, OldstrRarea, OldstrRsarea, OldstrRCluster, OldstrRJCluster, OldstrRSCluster, OldstrRCmo, OldStrSales As String
     Dim OldintLine As Integer
-    Private Sub FrmCompanyWilayah_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmWilayah_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         TBoxKode.Focus()
     End Sub
 
-    Private Sub FrmCompanyWilayah_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub FrmWilayah_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         ' Rights are read again each time the form gets focus, so the print tool and BtnUNew
         ' follow the current group's flags. Delete is always disabled here and is only enabled by
         ' activating a region row.
