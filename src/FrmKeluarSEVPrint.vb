@@ -58,9 +58,9 @@ Public Class FrmKeluarSEVPrint
         Dim Column5 As New DataColumn
         Dim Column5n As New DataColumn
 
-        TTips.SetToolTip(Me.TBoxNo1, "<INPUT NO. Keluar\Mutasi> untuk panggil Transaksi Pengeluaran\Mutasi Voucher Elektronik yang sudah ada" + Chr(13) + Chr(10) + _
+        TTips.SetToolTip(Me.TBoxNo1, "<INPUT NO. Keluar\Mutasi> untuk panggil Transaksi Pengeluaran\Mutasi Voucher Elektronik yang sudah ada" + vbCrLf + _
                         "<RightMouse> or <F1> Daftar No. Keluar\Mutasi ")
-        TTips.SetToolTip(Me.TBoxNo2, "<INPUT NO. Keluar\Mutasi> untuk panggil Transaksi Pengeluaran\Mutasi Voucher Elektronik yang sudah ada" + Chr(13) + Chr(10) + _
+        TTips.SetToolTip(Me.TBoxNo2, "<INPUT NO. Keluar\Mutasi> untuk panggil Transaksi Pengeluaran\Mutasi Voucher Elektronik yang sudah ada" + vbCrLf + _
                         "<RightMouse> or <F1> Daftar No. Keluar\Mutasi ")
         Column2.Caption = "TLD"
         Column2n.Caption = "Nama"
