@@ -54,7 +54,7 @@ Public Class FrmEi
         End If
     End Sub
 
-    Private Sub FrmSPIK_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmEi_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         TBoxNik.Select()
     End Sub
 
@@ -258,7 +258,7 @@ Public Class FrmEi
         Catch ex As Exception
             ' On error the message is shown, and the form keeps whatever fields were filled before
             ' the failure.
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         ' Delete is offered only for a record that was found, whose dst is not "006", and only
@@ -340,11 +340,11 @@ Public Class FrmEi
                     If rowcount Mod 2 = 1 Then
                         row.CellAppearance.BackColor = Color.Thistle
                         row.CellAppearance.BackColor2 = Color.GhostWhite
-                        row.CellAppearance.BackGradientStyle = CType(0, Infragistics.Win.GradientStyle)
+                        row.CellAppearance.BackGradientStyle = Infragistics.Win.GradientStyle.Default
                     End If
                 Next
                 frmLoadinggrid.DtGrid.DisplayLayout.Bands(0).Columns(0).Width = 100
-                frmLoadinggrid.DtGrid.DisplayLayout.Bands(0).Columns(0).MaskDisplayMode = CType(1, Infragistics.Win.UltraWinMaskedEdit.MaskMode)
+                frmLoadinggrid.DtGrid.DisplayLayout.Bands(0).Columns(0).MaskDisplayMode = Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeLiterals
                 frmLoadinggrid.DtGrid.DisplayLayout.Bands(0).Columns(0).MaskInput = "999999-9999"
                 frmLoadinggrid.DtGrid.DisplayLayout.Bands(0).Columns(1).Width = 300
 
@@ -400,7 +400,7 @@ Public Class FrmEi
             End While
             dr.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default
@@ -669,7 +669,7 @@ Public Class FrmEi
                 MessageBox.Show("Surat Exit Interview " & TBoxNama.Text & " telah disimpan ")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         ' Runs after success or failure alike. PClear then empties the form either way, so text
         ' entered before a failed save is not kept.

@@ -212,7 +212,7 @@ Public Class FrmGLSA
             CEKredit.Value = TotKR
 
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default
@@ -224,9 +224,9 @@ Public Class FrmGLSA
     Private Sub PSaved(ByVal strstat As String)
         Cursor = Cursors.WaitCursor
         Dim intcekRBtn As Boolean = False
-        Dim Nann As New ObteNiaTra
+        Dim NorneMexTra1 As New ObteNiaTra
         ' Saving and deleting are both refused unless F_PeriodGl reports "O" for the picked month.
-        If Nann.F_PeriodGl(DtpTgl.Value) <> "O" Then
+        If NorneMexTra1.F_PeriodGl(DtpTgl.Value) <> "O" Then
             MessageBox.Show("Periode tgl " & DtpTgl.Value & " telah di tutup atau belum tersedia")
             Exit Sub
         End If
@@ -326,7 +326,7 @@ Public Class FrmGLSA
                 MessageBox.Show("No. Rekening " & CBoRKode.Text & " untuk periode " & DtpTgl.Value.ToString("yyyyMM") & " telah disimpan ")
             End If
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default
@@ -463,7 +463,7 @@ Public Class FrmGLSA
                 Dim objdst As Object = myCommand.ExecuteScalar()
                 OldStrdst = If(objdst Is Nothing OrElse IsDBNull(objdst), "", objdst.ToString)
             Catch myerror As Exception
-                MessageBox.Show("Error code: " & myerror.Message.ToString)
+                MessageBox.Show("Error code: " & myerror.Message)
             Finally
                 mycn.Close()
             End Try

@@ -14,7 +14,7 @@ Public Class FrmJualHarianPrint
     Public strcomp As String
     Public strbrap As String
 
-    Private Sub FrmKeluarPrint_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmJualHarianPrint_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
         TBoxNo1.Focus()
     End Sub
 
@@ -314,7 +314,7 @@ Public Class FrmJualHarianPrint
             End While
             DR1.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         MyConH.Close()
         If jlh > 0 Then

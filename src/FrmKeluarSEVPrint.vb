@@ -25,7 +25,7 @@ Public Class FrmKeluarSEVPrint
     Dim mySQL As String
     Dim myCommand As MySqlCommand
 
-    Private Sub FrmMasukSEVPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmKeluarSEVPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         TBoxNo1.Focus()
     End Sub
 
@@ -58,9 +58,9 @@ Public Class FrmKeluarSEVPrint
         Dim Column5 As New DataColumn
         Dim Column5n As New DataColumn
 
-        TTips.SetToolTip(Me.TBoxNo1, "<INPUT NO. Keluar\Mutasi> untuk panggil Transaksi Pengeluaran\Mutasi Voucher Elektronik yang sudah ada" + Chr(13) + Chr(10) + _
+        TTips.SetToolTip(Me.TBoxNo1, "<INPUT NO. Keluar\Mutasi> untuk panggil Transaksi Pengeluaran\Mutasi Voucher Elektronik yang sudah ada" + vbCrLf + _
                         "<RightMouse> or <F1> Daftar No. Keluar\Mutasi ")
-        TTips.SetToolTip(Me.TBoxNo2, "<INPUT NO. Keluar\Mutasi> untuk panggil Transaksi Pengeluaran\Mutasi Voucher Elektronik yang sudah ada" + Chr(13) + Chr(10) + _
+        TTips.SetToolTip(Me.TBoxNo2, "<INPUT NO. Keluar\Mutasi> untuk panggil Transaksi Pengeluaran\Mutasi Voucher Elektronik yang sudah ada" + vbCrLf + _
                         "<RightMouse> or <F1> Daftar No. Keluar\Mutasi ")
         Column2.Caption = "TLD"
         Column2n.Caption = "Nama"
@@ -280,7 +280,7 @@ Public Class FrmKeluarSEVPrint
             End While
             Rs.Close()
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         cn.Close()
         If strjum > 0 Then FTampil1 = True

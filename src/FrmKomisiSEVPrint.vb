@@ -22,7 +22,7 @@ Public Class FrmKomisiSEVPrint
     Private mySQL As String
     Private myCommand As MySqlCommand
 
-    Private Sub FrmMasukSEVPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmKomisiSEVPrint_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         TBoxNo1.Focus()
     End Sub
 
@@ -38,8 +38,8 @@ Public Class FrmKomisiSEVPrint
         Else
             Me.Size = New System.Drawing.Size(Frm1.Width, 504)
         End If
-        TTips.SetToolTip(TBoxNo1, "<INPUT NO. Komisi> untuk panggil Transaksi Komisi Voucher Elektronik yang sudah ada" & Chr(13) & Chr(10) & "<RightMouse> or <F1> Daftar No. Komisi ")
-        TTips.SetToolTip(TBoxNo2, "<INPUT NO. Komisi> untuk panggil Transaksi Komisi Voucher Elektronik yang sudah ada" & Chr(13) & Chr(10) & "<RightMouse> or <F1> Daftar No. Komisi ")
+        TTips.SetToolTip(TBoxNo1, "<INPUT NO. Komisi> untuk panggil Transaksi Komisi Voucher Elektronik yang sudah ada" & vbCrLf & "<RightMouse> or <F1> Daftar No. Komisi ")
+        TTips.SetToolTip(TBoxNo2, "<INPUT NO. Komisi> untuk panggil Transaksi Komisi Voucher Elektronik yang sudah ada" & vbCrLf & "<RightMouse> or <F1> Daftar No. Komisi ")
 
         nmr1 = New DataColumn
         msdn1 = New DataColumn
@@ -264,7 +264,7 @@ Public Class FrmKomisiSEVPrint
             End While
             mySQLReaderA.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         MycnA.Close()
         If myjlh > 0 Then

@@ -168,7 +168,7 @@ Partial Public Class FrmPOS
             End While
             myreader.Close()
         Catch myerror As Exception
-            MessageBox.Show("Error code: " & myerror.Message.ToString)
+            MessageBox.Show("Error code: " & myerror.Message)
         End Try
         mycn.Close()
         If vld Then
@@ -207,7 +207,7 @@ Partial Public Class FrmPOS
     ''' adds 10% on top, as in FrmPO. The bill (tagihan) is what payments are set against.
     ''' </summary>
     Sub phitung(ByVal strbaris As String)
-        CEdtTotal.Value = CDec(CEdtQty.Value) * CDec(CEdtPrice.Value)
+        CEdtTotal.Value = CEdtQty.Value * CEdtPrice.Value
         Select Case strbaris
             Case "total", "dis"
                 CEdtDiscA.Value = CEdtTotal.Value * (CEdtDisc.Value / 100)
@@ -307,7 +307,7 @@ Partial Public Class FrmPOS
                 MessageBox.Show(TBoxCons.Text.Trim & "." & intnomor & " telah disimpan ")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString)
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         mycn.Close()
         Me.Cursor = Cursors.Default

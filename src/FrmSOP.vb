@@ -41,8 +41,8 @@ Public Class FrmSOP
             TBarM.Tools(3).SharedProps.Enabled = False
         End If
 
-        TTips.SetToolTip(Me.TBoxNo, "<ENTER> Kosongin untuk bikin transaksi baru " & Chr(13) + Chr(10) & _
-                      "<INPUT NO. SOP> untuk panggil No. Stok Opname yang sudah ada" & Chr(13) + Chr(10) & _
+        TTips.SetToolTip(Me.TBoxNo, "<ENTER> Kosongin untuk bikin transaksi baru " & vbCrLf & _
+                      "<INPUT NO. SOP> untuk panggil No. Stok Opname yang sudah ada" & vbCrLf & _
                       "<RightMouse> OR <F1> Daftar No. SOP ")
 
         If P_Check_generate() = True Then
@@ -130,7 +130,7 @@ Public Class FrmSOP
         Try
 
             myConnz.Open()
-            Dim vbapping As Char = Chr(39)
+            Dim ChrOpname As Char = Chr(39)
             ' membuat commond
             MyComme.Connection = myConnz
             MyComme.CommandText = "sp_stok_opname_check"
@@ -148,9 +148,9 @@ Public Class FrmSOP
 
             ' Only the first character of the output is kept, because it is assigned to a Char.
             ' Any output starting with "1" counts as found.
-            vbapping = MyComme.Parameters("?stropname").Value
+            ChrOpname = MyComme.Parameters("?stropname").Value
 
-            If vbapping = "1" Then
+            If ChrOpname = "1" Then
                 blnFound = True
 
             End If
@@ -355,7 +355,7 @@ Public Class FrmSOP
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         myConn.Close()
         If blnfound = True Then
@@ -584,7 +584,7 @@ Public Class FrmSOP
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " & ex.Message.ToString())
+            MessageBox.Show("Error code: " & ex.Message)
         End Try
         myConnz.Close()
         Me.Cursor = Cursors.Default

@@ -12,11 +12,11 @@ Public Class FrmWilayah
     Dim myCommand As MySqlCommand
     Dim OldStrkode, OldStrnama, OldStrrem, OldStrkode1, OldStrSCluster, OldstrRarea, OldstrRsarea, OldstrRCluster, OldstrRJCluster, OldstrRSCluster, OldstrRCmo, OldStrSales As String
     Dim OldintLine As Integer
-    Private Sub FrmCompanyWilayah_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub FrmWilayah_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         TBoxKode.Focus()
     End Sub
 
-    Private Sub FrmCompanyWilayah_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
+    Private Sub FrmWilayah_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
         ' Rights are read again each time the form gets focus, so the print tool and BtnUNew
         ' follow the current group's flags. Delete is always disabled here and is only enabled by
         ' activating a region row.
@@ -193,7 +193,7 @@ Public Class FrmWilayah
             myData.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString())
+            MessageBox.Show("Error code: " + ex.Message)
         End Try
         mycn.Close()
 
@@ -274,7 +274,7 @@ Public Class FrmWilayah
             myData.Close()
 
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString())
+            MessageBox.Show("Error code: " + ex.Message)
         End Try
         mycn.Close()
 
@@ -428,7 +428,7 @@ Public Class FrmWilayah
                 MessageBox.Show(TBoxNama.Text + " telah disimpan")
             End If
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString())
+            MessageBox.Show("Error code: " + ex.Message)
             mycn.Close()
             Cursor = Cursors.Default
             Exit Sub
@@ -805,7 +805,7 @@ Public Class FrmWilayah
             MessageBox.Show(TBoxSArea.Text + " telah disimpan")
             booSaved = True
         Catch ex As Exception
-            MessageBox.Show("Error code: " + ex.Message.ToString())
+            MessageBox.Show("Error code: " + ex.Message)
         End Try
         mycn.Close()
         Cursor = Cursors.Default
