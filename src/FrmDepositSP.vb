@@ -672,10 +672,10 @@ Public Class FrmDepositSP
                         Case "no" : GrdDeposit.ActiveRow.Cells(1).Activate() : SendKeys.Send("{F2}")
                         Case "cabang"
                             If RBtn1.Checked Then
-                                GrdDeposit.ActiveRow.Cells(6).Activate() : SendKeys.Send("{F2}")
+                                GrdDeposit.ActiveRow.Cells(2).Activate() : SendKeys.Send("{F2}")
                             End If
                             If RBtn2.Checked Then
-                                GrdDeposit.ActiveRow.Cells(2).Activate() : SendKeys.Send("{F2}")
+                                GrdDeposit.ActiveRow.Cells(6).Activate() : SendKeys.Send("{F2}")
                             End If
                         Case "kebutuhan" : GrdDeposit.ActiveRow.Cells(7).Activate() : SendKeys.Send("{F2}")
                         Case "jumlah", "pembayaran"

@@ -560,4 +560,18 @@ Public Class PurchasingJobsTests
             Exec("DELETE FROM trhpofa WHERE trno=9248")
         End Try
     End Sub
+
+    ''' <summary>Enter in the branch column of a type 1 deposit moves on to its Jumlah column.</summary>
+    <Test>
+    Public Sub DepositBranchEnterMovesToTheAmountOfItsType()
+        Dim frm As FrmDepositSP = OpenScreen(Of FrmDepositSP)("podeposit")
+        PressKey(frm.MTBoxNo, Keys.Enter)
+        frm.RBtn1.Checked = True
+        Dim row As DataRow = frm.DTDeposit.NewRow
+        row("No") = 1 : row("Cabang") = "Pusat" : row("new") = 1
+        frm.DTDeposit.Rows.Add(row)
+        frm.GrdDeposit.Rows(0).Cells(1).Activate()
+        PressKey(frm.GrdDeposit, Keys.Enter)
+        Assert.AreEqual("Jumlah", frm.GrdDeposit.ActiveCell.Column.Key)
+    End Sub
 End Class
