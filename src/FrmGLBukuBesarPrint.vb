@@ -91,20 +91,21 @@ Public Class FrmGLBukuBesarPrint
             Loop
             MyReader2.Close()
 
-            ' Only the last code read is kept. If no row comes back, stracccab stays empty and
-            ' the account list below stays empty.
+            ' Every code read is kept, comma separated, so the accounts of all the branch's
+            ' projects are listed. If no row comes back, stracccab stays empty and the account
+            ' list below stays empty.
             mySQL = "select distinct `code`  from `master_proyek` where `cab`=@cab"
             myCommand = New MySqlCommand(mySQL, MyConn2)
             myCommand.Parameters.AddWithValue("@cab", NorneMexMod.strgbra)
 
             MyReader2 = myCommand.ExecuteReader
             Do While MyReader2.Read
-                stracccab = IIf(IsDBNull(MyReader2.Item("code")) = True, "", MyReader2.Item("code"))
+                stracccab &= IIf(stracccab = "", "", ",") & IIf(IsDBNull(MyReader2.Item("code")) = True, "", MyReader2.Item("code"))
             Loop
             MyReader2.Close()
 
 
-            mySQL = "select distinct `account`,`name` from `master_rek_sub2` where `kd_proyek`=@proyek order by `account`"
+            mySQL = "select distinct `account`,`name` from `master_rek_sub2` where find_in_set(`kd_proyek`,@proyek) order by `account`"
             myCommand = New MySqlCommand(mySQL, MyConn2)
             myCommand.Parameters.AddWithValue("@proyek", stracccab.Trim)
 

@@ -565,4 +565,15 @@ Public Class LedgerJobsTests
             Assert.AreEqual(choice.Value, String.Join(",", frm.CboPelanggan.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) r.Cells(0).Text & "|" & r.Cells(1).Text)), choice.Key.Text)
         Next
     End Sub
+
+    ''' <summary>The ledger book offers the accounts of each project of the user's branch.</summary>
+    <Test>
+    Public Sub LedgerBookOffersTheAccountsOfEveryProjectOfTheBranch()
+        ExecIn(StrdbGL, "INSERT INTO master_proyek (code,name,cab) VALUES ('T7P','T7 proyek','01'),('T7Q','T7 proyek 2','01')")
+        ExecIn(StrdbGL, "INSERT INTO master_rek_sub2 (kd_tbl_rek,kd_rek,sub_kd_rek,code,name,account,kd_proyek) VALUES ('1','10','100','T7','T7 Kas P','110100010001','T7P'),('1','10','100','T8','T7 Kas Q','110100020001','T7Q')")
+        Dim texts As List(Of String) = Nothing
+        Dim frm As FrmGLBukuBesarPrint = CType(OpenScreens("LapGL12", texts).Single, FrmGLBukuBesarPrint)
+        Assert.IsEmpty(texts)
+        Assert.AreEqual({"110-100-01-0001", "110-100-02-0001"}, CType(frm.CBoRKode.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray)
+    End Sub
 End Class
