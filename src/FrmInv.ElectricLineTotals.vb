@@ -27,11 +27,11 @@ Partial Public Class FrmInv
                 ' Pulsa copies cell 10 into cell 7, and tunai copies cell 7 into cell 10, so the
                 ' two modes run in opposite directions.
                 If GridInvS.ActiveRow.Cells(12).Text.ToLower = "pulsa" Then
-                    GridInvS.ActiveRow.Cells(10).Value = GridInvS.ActiveRow.Cells(7).Value
+                    GridInvS.ActiveRow.Cells(7).Value = GridInvS.ActiveRow.Cells(10).Value
                 End If
 
                 If GridInvS.ActiveRow.Cells(12).Text.ToLower = "tunai" Then
-                    GridInvS.ActiveRow.Cells(7).Value = GridInvS.ActiveRow.Cells(10).Value
+                    GridInvS.ActiveRow.Cells(10).Value = GridInvS.ActiveRow.Cells(7).Value
                 End If
 
                 ' Cell 8 is a percentage: 100000 * (2 / 100) = 2000. A zero price or percentage

@@ -173,4 +173,17 @@ Public Class ElectricStockTests
         Assert.AreEqual(750000D, Exec("SELECT saldo FROM master_sev_tld WHERE branch='01' AND msisdn='0831000'"))
         Assert.AreEqual(100000D, Saldo())
     End Sub
+
+    ''' <summary>Enter on the discount type of a pulsa line paying 100,000 with 5% (105,000 sent)
+    ''' leaves its amounts as they are.</summary>
+    <Test>
+    Public Sub ElectricLineKeepsItsAmountsWhenItsDiscountTypeIsPassed()
+        Dim frm As FrmInv = OpenScreen(Of FrmInv)("inv")
+        PressKey(frm.TBoxNo, Keys.Enter)
+        AddElectric(frm, 100000D)
+        frm.DTSEV.Rows(0)(7) = 105000D : frm.DTSEV.Rows(0)(8) = 5D : frm.DTSEV.Rows(0)(9) = 5000D
+        frm.GridInvS.Rows(0).Cells(12).Activate()
+        Assert.IsEmpty(Messages(Sub() PressKey(frm.GridInvS, Keys.Enter)))
+        Assert.AreEqual({105000D, 5000D, 100000D}, {frm.DTSEV.Rows(0)(7), frm.DTSEV.Rows(0)(9), frm.DTSEV.Rows(0)(10)})
+    End Sub
 End Class
