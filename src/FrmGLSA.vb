@@ -70,13 +70,12 @@ Public Class FrmGLSA
             Dim myreader As MySqlDataReader
             myreader = myCommand.ExecuteReader
             Do While myreader.Read = True
-                ' If the branch has several project codes, only the last one read is kept. If it
-                ' has none, stracccab stays empty and the account query below runs with an empty
-                ' project.
-                stracccab = IIf(IsDBNull(myreader("code")), "", myreader("code"))
+                ' Every project code of the branch is kept, comma separated. If it has none,
+                ' stracccab stays empty and the account query below runs with an empty project.
+                stracccab &= IIf(stracccab = "", "", ",") & IIf(IsDBNull(myreader("code")), "", myreader("code"))
             Loop
             myreader.Close()
-            mySQL = "select distinct `account`,`name`,`account` from `master_rek_sub2` where `kd_proyek`=@proyek order by `account`"
+            mySQL = "select distinct `account`,`name`,`account` from `master_rek_sub2` where find_in_set(`kd_proyek`,@proyek) order by `account`"
             myCommand = New MySqlCommand(mySQL, mycn)
             myCommand.Parameters.AddWithValue("@proyek", stracccab.Trim)
             myreader = myCommand.ExecuteReader

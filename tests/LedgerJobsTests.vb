@@ -164,11 +164,12 @@ Public Class LedgerJobsTests
     <Test>
     Public Sub OpeningBalanceSaves()
         SetPeriod("O")
-        ExecIn(StrdbGL, "INSERT INTO master_proyek (code,name,cab) VALUES ('T7P','T7 proyek','01')")
+        ExecIn(StrdbGL, "INSERT INTO master_proyek (code,name,cab) VALUES ('T7P','T7 proyek','01'),('T7Q','T7 proyek 2','01')")
         ExecIn(StrdbGL, "INSERT INTO master_rek_sub2 (kd_tbl_rek,kd_rek,sub_kd_rek,code,name,account,kd_proyek) VALUES ('1','10','100','T7','T7 Kas','T71100','T7P')")
         Dim texts As List(Of String) = Nothing
         Dim frm As FrmGLSA = CType(OpenScreens("GL1", texts).Single, FrmGLSA)
         Assert.IsEmpty(texts)
+        Assert.That(CType(frm.CBoRKode.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r(0)), Has.Member("T71100"))
         frm.CBoRKode.Value = "T71100"
         frm.TBoxDebet.Value = 250D
         texts = ClickTool(frm, frm.TBarM, 1)
