@@ -61,6 +61,17 @@ Partial Public Class FrmJualHarian
             ' no row is written.
             nomerd = Integer.Parse(Me.TBoxNo.Text)
             mySQL = ""
+            ' "D" takes the order's round-1 request back: minta1 goes to 0 on all its lines, and no
+            ' grid row is written below.
+            If strstat = "D" Then
+                mySQL = "UPDATE `trdppjfa` SET `user_update`=@usr,`grpu`=@grp,`minta1`=0 WHERE `branch`=@bra AND `trno`=@trno"
+                myCommand = New MySqlCommand(mySQL, conn)
+                myCommand.Parameters.AddWithValue("@usr", strusr)
+                myCommand.Parameters.AddWithValue("@grp", strgrp)
+                myCommand.Parameters.AddWithValue("@bra", strgbra)
+                myCommand.Parameters.AddWithValue("@trno", nomerd)
+                myCommand.ExecuteNonQuery()
+            End If
             For Each row As UltraGridRow In Me.GridMinta1.Rows
                 prd = row.Cells(5).Text
                 kolom1 = row.Cells(1).Text
@@ -73,7 +84,7 @@ Partial Public Class FrmJualHarian
                 ' A row is written only when it has a product and a location and both its quantity
                 ' and leftover value are positive. Rows that passed the check above through column
                 ' 8 = 1 with quantity 0 are still skipped here.
-                If Not prd.Trim = "" And Not loc.Trim = "" And qty > 0 And qty_sisa > 0 Then
+                If strstat <> "D" And Not prd.Trim = "" And Not loc.Trim = "" And qty > 0 And qty_sisa > 0 Then
                     mySQL = ""
                     ' A positive line number means the row already exists in trdppjfa. It is
                     ' updated only when column 9 holds an editor name, and otherwise the row is
@@ -156,10 +167,8 @@ Partial Public Class FrmJualHarian
                 End If
             Next
             trans.Commit()
-            ' The rows loop has no delete branch, so with "D" it writes the same edits as a save
-            ' and only the message differs.
             If strstat = "D" Then
-                MessageBox.Show(Me.TBoxCons.Text.Trim & "." & nomerd & " telah dihapus ")
+                MessageBox.Show(Me.TBoxCons.Text.Trim & "." & nomerd & " telah dihapus (Permintaan Tambahan 1)")
             Else
                 MessageBox.Show(Me.TBoxCons.Text.Trim & "." & nomerd & " telah disimpan (Permintaan Tambahan 1)")
             End If
@@ -232,6 +241,17 @@ Partial Public Class FrmJualHarian
             trans = conn.BeginTransaction()
             nomerd = Integer.Parse(Me.TBoxNo.Text)
             mySQL = ""
+            ' "D" takes the order's round-2 request back: minta2 goes to 0 on all its lines, and no
+            ' grid row is written below.
+            If strstat = "D" Then
+                mySQL = "UPDATE `trdppjfa` SET `user_update`=@usr,`grpu`=@grp,`minta2`=0 WHERE `branch`=@bra AND `trno`=@trno"
+                myCommand = New MySqlCommand(mySQL, conn)
+                myCommand.Parameters.AddWithValue("@usr", strusr)
+                myCommand.Parameters.AddWithValue("@grp", strgrp)
+                myCommand.Parameters.AddWithValue("@bra", strgbra)
+                myCommand.Parameters.AddWithValue("@trno", nomerd)
+                myCommand.ExecuteNonQuery()
+            End If
             For Each row As UltraGridRow In Me.GridMinta2.Rows
                 prd = row.Cells(5).Text
                 kolom1 = row.Cells(1).Text
@@ -241,7 +261,7 @@ Partial Public Class FrmJualHarian
                 qty_sisa = row.Cells(8).Value
                 urutd = row.Cells(7).Value
                 Dim user_edit2 As String = row.Cells(9).Text
-                If Not prd.Trim = "" And Not loc.Trim = "" And qty > 0 And qty_sisa > 0 Then
+                If strstat <> "D" And Not prd.Trim = "" And Not loc.Trim = "" And qty > 0 And qty_sisa > 0 Then
                     mySQL = ""
                     ' Same rule as round 1: an existing line is updated only when column 9 holds
                     ' an editor name.
@@ -319,7 +339,7 @@ Partial Public Class FrmJualHarian
             Next
             trans.Commit()
             If strstat = "D" Then
-                MessageBox.Show(Me.TBoxCons.Text.Trim & "." & nomerd & " telah dihapus ")
+                MessageBox.Show(Me.TBoxCons.Text.Trim & "." & nomerd & " telah dihapus (Permintaan Tambahan 2)")
             Else
                 MessageBox.Show(Me.TBoxCons.Text.Trim & "." & nomerd & " telah disimpan (Permintaan Tambahan 2)")
             End If
