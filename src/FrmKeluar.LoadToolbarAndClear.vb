@@ -27,13 +27,11 @@ Partial Public Class FrmKeluar
 
         FMain.StBar.Panels(0).Text = ""
         ' A new, unsaved entry (boobaru True) with a number in TBoxNo can leave draft detail rows
-        ' in trdserfa, so they are removed before the form goes away.
-        If boobaru = True And TBoxNo.Text.Trim <> "" Then
+        ' in trdserfa, so they are removed before the form goes away. A number past the Integer
+        ' range has no rows.
+        If boobaru = True And Int32.TryParse(TBoxNo.Text, id0) Then
             EMcorptra1 = New ObteNiaTra
             Dim mycon As New MySqlConnection
-            ' TBoxNo must hold only digits here, because this parse sits outside the Try and a bad
-            ' value throws out of the closing handler.
-            id0 = Int32.Parse(TBoxNo.Text)
             mycon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
             Try
                 mycon.Open()
@@ -389,10 +387,9 @@ Partial Public Class FrmKeluar
 
         ' The draft delete must run before boobaru is reset and before TBoxNo is cleared, because
         ' it reads both.
-        If boobaru = True And TBoxNo.Text.Trim <> "" Then
+        If boobaru = True And Int32.TryParse(TBoxNo.Text, id0) Then
             EMcorptra1 = New ObteNiaTra
             Dim mycon As New MySqlConnection
-            id0 = Int32.Parse(TBoxNo.Text)
             mycon = NorneMex1.F_con(Strsvr, strusr, strpass, StrdbMain)
             Try
                 mycon.Open()

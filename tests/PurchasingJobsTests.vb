@@ -574,4 +574,13 @@ Public Class PurchasingJobsTests
         PressKey(frm.GrdDeposit, Keys.Enter)
         Assert.AreEqual("Jumlah", frm.GrdDeposit.ActiveCell.Column.Key)
     End Sub
+
+    ''' <summary>A new goods out whose number box holds ten digits, past the Integer range, closes.</summary>
+    <Test>
+    Public Sub GoodsOutClosesWithANumberPastTheIntegerRange()
+        Dim frm As FrmKeluar = OpenScreen(Of FrmKeluar)("sin")
+        frm.TBoxNo.Text = "9999999999"
+        Assert.IsEmpty(ClickTool(frm, "exit"))
+        Assert.IsTrue(frm.IsDisposed)
+    End Sub
 End Class
