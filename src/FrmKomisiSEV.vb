@@ -475,7 +475,6 @@ Public Class FrmKomisiSEV
                     End If
                 Next
 
-                CEdtModal.Value = OldDecModal
                 TBoxKet.Text = OldstrKet
                 OldStrdst = IIf(IsDBNull(oReader("dst")), "", oReader("dst"))
 
@@ -511,9 +510,11 @@ Public Class FrmKomisiSEV
                         DecJlh = MSISDN_stok("rs", OldStrMSISDNKeNo)
                 End Select
 
-                ' The option button must be set before the number, because each CheckedChanged
-                ' handler swaps the list and clears the number and name.
+                ' The option button must be set before the number, and the cost after both, because
+                ' each CheckedChanged handler swaps the list and clears the number and name, and a
+                ' changed number reloads the cost.
                 CBOMSIDNKe.Text = OldStrMSISDNKeNo
+                CEdtModal.Value = OldDecModal
                 DtpTopUp.Value = OldDTPTopUp
                 TboxJam.Text = OldJam
                 CEdtJlh.Value = OldDecJlh

@@ -675,4 +675,21 @@ Public Class SalesJobsTests
         Assert.AreEqual(2D, Exec("SELECT `qty` FROM `trdinvfa` WHERE `branch`='01' AND `trno`=@p0", trno))
         Assert.AreEqual(2000D, Exec("SELECT `tagihan` FROM `trhinvfa` WHERE `branch`='01' AND `trno`=@p0", trno))
     End Sub
+
+    ''' <summary>A commission to an SDe, loaded after one to a TLD, shows the cost it was saved with.</summary>
+    <Test>
+    Public Sub CommissionToAnSDeLoadedAfterOneToATldKeepsItsCost()
+        MainWindow()
+        Exec("INSERT INTO `trhsrnefb` (`branch`,`trno`,`trdate`,`dt_topup`,`to`,`to_MSISDN`,`Qty`,`modal`) VALUES ('01',930011,@p0,@p0,'1','T3083',1000,0.98),('01',930012,@p0,@p0,'2','T3084',1000,0.97)", Now.Date)
+        Try
+            Dim frm As FrmKomisiSEV = OpenScreen(Of FrmKomisiSEV)("komisisev")
+            For Each strtrno As String In {"930011", "930012"}
+                frm.TBoxNo.Text = strtrno
+                Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
+            Next
+            Assert.AreEqual(0.97D, frm.CEdtModal.Value)
+        Finally
+            Exec("DELETE FROM `trhsrnefb` WHERE `branch`='01' AND `trno` IN (930011,930012)")
+        End Try
+    End Sub
 End Class
