@@ -455,7 +455,7 @@ Partial Public Class FrmAkj
             Case Keys.Enter
                 CBoxAgama.Focus()
             Case Else
-                If Tboxtmplhr.Text = oldstrtmplahir Then Exit Sub
+                If TboxKeturunan.Text = oldstrketurunan Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TabCtrl.ActiveTab.Appearance.ForeColor = Color.Red

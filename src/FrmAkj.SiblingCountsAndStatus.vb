@@ -341,16 +341,14 @@ Partial Public Class FrmAkj
     End Sub
 
     ''' <summary>
-    ''' In the status handlers, the contract date fields and Label96 change visibility only inside
-    ''' this check. Clicking the option that matches the loaded oldssts_kywn leaves them as they
-    ''' were. For example, with "1" loaded, clicking 3 shows the dates, and clicking 1 again does
-    ''' not hide them.
+    ''' In the status handlers, the contract date fields and Label96 follow the option clicked; only
+    ''' marking the tab and enabling Save wait for an option other than the loaded oldssts_kywn.
     ''' </summary>
     Private Sub rbtnstskaryawan1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtnstskaryawan1.Click
+        dtglawalstskaryawan.Visible = False
+        dtglakhirstskaryawan.Visible = False
+        Label96.Visible = False
         If oldssts_kywn <> "1" Then
-            dtglawalstskaryawan.Visible = False
-            dtglakhirstskaryawan.Visible = False
-            Label96.Visible = False
             If boobaru Then
                 If intCreate = 1 Then
                     Me.TabCtrl.ActiveTab.Appearance.ForeColor = Color.Red
@@ -370,10 +368,10 @@ Partial Public Class FrmAkj
     End Sub
 
     Private Sub rbtnstskaryawan2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtnstskaryawan2.Click
+        dtglawalstskaryawan.Visible = False
+        dtglakhirstskaryawan.Visible = False
+        Label96.Visible = False
         If oldssts_kywn <> "2" Then
-            dtglawalstskaryawan.Visible = False
-            dtglakhirstskaryawan.Visible = False
-            Label96.Visible = False
             If boobaru Then
                 If intCreate = 1 Then
                     Me.TabCtrl.ActiveTab.Appearance.ForeColor = Color.Red
@@ -393,12 +391,12 @@ Partial Public Class FrmAkj
     End Sub
 
     Private Sub rbtnstskaryawan3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtnstskaryawan3.Click
+        ' Status "3" is the only option that shows the contract start and end dates and their
+        ' label.
+        dtglawalstskaryawan.Visible = True
+        dtglakhirstskaryawan.Visible = True
+        Label96.Visible = True
         If oldssts_kywn <> "3" Then
-            ' Status "3" is the only option that shows the contract start and end dates and their
-            ' label.
-            dtglawalstskaryawan.Visible = True
-            dtglakhirstskaryawan.Visible = True
-            Label96.Visible = True
             If boobaru Then
                 If intCreate = 1 Then
                     Me.TabCtrl.ActiveTab.Appearance.ForeColor = Color.Red
@@ -420,10 +418,10 @@ Partial Public Class FrmAkj
     End Sub
 
     Private Sub rbtnstskaryawan4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtnstskaryawan4.Click
+        dtglawalstskaryawan.Visible = False
+        dtglakhirstskaryawan.Visible = False
+        Label96.Visible = False
         If oldssts_kywn <> "4" Then
-            dtglawalstskaryawan.Visible = False
-            dtglakhirstskaryawan.Visible = False
-            Label96.Visible = False
             If boobaru Then
                 If intCreate = 1 Then
                     Me.TabCtrl.ActiveTab.Appearance.ForeColor = Color.Red

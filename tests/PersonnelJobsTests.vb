@@ -674,4 +674,28 @@ Public Class PersonnelJobsTests
             ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
         End Try
     End Sub
+
+    ''' <summary>An employee on contract (status 3) read back: the descent edited can be saved, and
+    ''' status 3 chosen again after another shows the contract dates.</summary>
+    <Test>
+    Public Sub EmployeeOnContractSavesTheDescentAndShowsTheContractDates()
+        MainWindow()
+        ClearApplicant()
+        ExecIn(StrdbPersonalia, "INSERT INTO apk_pribadi (branch, nik, namek, tmplahir, keturunan, sts_kywn, pelamar) VALUES (@p0, '96004', 'T6 Pelamar', 'Medan', 'Batak', '3', 1)", strgbra)
+        Try
+            Dim frm As FrmAkj = OpenScreen(Of FrmAkj)("pkak")
+            frm.TBoxNik.Text = "96004"
+            Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNik, Keys.Enter)))
+            frm.TboxKeturunan.Text = "Jawa"
+            PressKey(frm.TboxKeturunan, Keys.A)
+            Assert.IsTrue(ToolItem(frm, "save").Enabled)
+            frm.TabCtrl.ActiveTab = frm.TabCtrl.Tabs(6)
+            frm.rbtnstskaryawan1.PerformClick()
+            frm.rbtnstskaryawan3.PerformClick()
+            Assert.IsTrue(frm.dtglawalstskaryawan.Visible)
+            frm.Close()
+        Finally
+            ClearApplicant()
+        End Try
+    End Sub
 End Class
