@@ -15,11 +15,11 @@ Partial Public Class FrmEK
             Else 'Edit
                 If intEdit = 1 And (OldStrdst <> "006") Then TBarM.Tools(1).SharedProps.Enabled = True
             End If
-            TabKinerja.Tabs(0).Visible = True
-            TabKinerja.Tabs(1).Visible = False
-            TabPribadi.Tabs(0).Visible = True
-            TabPribadi.Tabs(1).Visible = False
         End If
+        TabKinerja.Tabs(0).Visible = True
+        TabKinerja.Tabs(1).Visible = False
+        TabPribadi.Tabs(0).Visible = True
+        TabPribadi.Tabs(1).Visible = False
         DTPTgl.Focus()
     End Sub
     ''' <summary>
@@ -33,11 +33,11 @@ Partial Public Class FrmEK
             Else 'Edit
                 If intEdit = 1 And (OldStrdst <> "006") Then TBarM.Tools(1).SharedProps.Enabled = True
             End If
-            TabKinerja.Tabs(0).Visible = False
-            TabKinerja.Tabs(1).Visible = True
-            TabPribadi.Tabs(0).Visible = False
-            TabPribadi.Tabs(1).Visible = True
         End If
+        TabKinerja.Tabs(0).Visible = False
+        TabKinerja.Tabs(1).Visible = True
+        TabPribadi.Tabs(0).Visible = False
+        TabPribadi.Tabs(1).Visible = True
         DTPTgl.Focus()
     End Sub
 
@@ -221,26 +221,26 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxKR1.Focus()
             Case Else
-                ' The row is recalculated only while the value differs from the one that was
-                ' loaded.
-                If TBoxKT1.Value <> OldIntKSK1 Then
-                    ' Both values must be above zero. This avoids dividing by zero, and a zero or
-                    ' negative entry scores the row as 0.
-                    If TBoxKR1.Value > 0 And TBoxKT1.Value > 0 Then
-                        ' Percentage = actual / target × 100, capped at 100. For example, target
-                        ' 50 and actual 40 give 80; actual 60 gives 120, which is cut to 100.
-                        TBoxKS1.Value = IIf(((TBoxKR1.Value / TBoxKT1.Value) * 100) > 100, 100, (TBoxKR1.Value / TBoxKT1.Value) * 100)
-                        ' Each row is worth at most 8 points. 80% gives 6.4 points and 100% gives
-                        ' 8.
-                        TBoxKN1.Value = (TBoxKS1.Value * 8) / 100
-                    Else
-                        TBoxKS1.Value = 0
-                        TBoxKN1.Value = 0
-                    End If
-                    ' The total is rebuilt from all five point fields after every row change, so
-                    ' rows computed elsewhere stay included.
-                    TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
+                ' The row is recalculated on every key, so a value typed back to the loaded one
+                ' is scored again; Save is enabled only while it differs from the loaded value.
+                ' Both values must be above zero. This avoids dividing by zero, and a zero or
+                ' negative entry scores the row as 0.
+                If TBoxKR1.Value > 0 And TBoxKT1.Value > 0 Then
+                    ' Percentage = actual / target × 100, capped at 100. For example, target
+                    ' 50 and actual 40 give 80; actual 60 gives 120, which is cut to 100.
+                    TBoxKS1.Value = IIf(((TBoxKR1.Value / TBoxKT1.Value) * 100) > 100, 100, (TBoxKR1.Value / TBoxKT1.Value) * 100)
+                    ' Each row is worth at most 8 points. 80% gives 6.4 points and 100% gives
+                    ' 8.
+                    TBoxKN1.Value = (TBoxKS1.Value * 8) / 100
+                Else
+                    TBoxKS1.Value = 0
+                    TBoxKN1.Value = 0
+                End If
+                ' The total is rebuilt from all five point fields after every row change, so
+                ' rows computed elsewhere stay included.
+                TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
 
+                If TBoxKT1.Value <> OldIntKSK1 Then
                     If boobaru Then
                         If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                     Else 'Edit
@@ -258,16 +258,16 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxKT2.Focus()
             Case Else
-                If TBoxKR1.Value <> OldIntKSR1 Then
-                    If TBoxKR1.Value > 0 And TBoxKT1.Value > 0 Then
-                        TBoxKS1.Value = IIf(((TBoxKR1.Value / TBoxKT1.Value) * 100) > 100, 100, (TBoxKR1.Value / TBoxKT1.Value) * 100)
-                        TBoxKN1.Value = (TBoxKS1.Value * 8) / 100
-                    Else
-                        TBoxKS1.Value = 0
-                        TBoxKN1.Value = 0
-                    End If
-                    TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
+                If TBoxKR1.Value > 0 And TBoxKT1.Value > 0 Then
+                    TBoxKS1.Value = IIf(((TBoxKR1.Value / TBoxKT1.Value) * 100) > 100, 100, (TBoxKR1.Value / TBoxKT1.Value) * 100)
+                    TBoxKN1.Value = (TBoxKS1.Value * 8) / 100
+                Else
+                    TBoxKS1.Value = 0
+                    TBoxKN1.Value = 0
+                End If
+                TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
 
+                If TBoxKR1.Value <> OldIntKSR1 Then
                     If boobaru Then
                         If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                     Else 'Edit
@@ -286,16 +286,16 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxKR2.Focus()
             Case Else
-                If TBoxKT2.Value <> OldIntKSK2 Then
-                    If TBoxKR2.Value > 0 And TBoxKT2.Value > 0 Then
-                        TBoxKS2.Value = IIf(((TBoxKR2.Value / TBoxKT2.Value) * 100) > 100, 100, (TBoxKR2.Value / TBoxKT2.Value) * 100)
-                        TBoxKN2.Value = (TBoxKS2.Value * 8) / 100
-                    Else
-                        TBoxKS2.Value = 0
-                        TBoxKN2.Value = 0
-                    End If
-                    TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
+                If TBoxKR2.Value > 0 And TBoxKT2.Value > 0 Then
+                    TBoxKS2.Value = IIf(((TBoxKR2.Value / TBoxKT2.Value) * 100) > 100, 100, (TBoxKR2.Value / TBoxKT2.Value) * 100)
+                    TBoxKN2.Value = (TBoxKS2.Value * 8) / 100
+                Else
+                    TBoxKS2.Value = 0
+                    TBoxKN2.Value = 0
+                End If
+                TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
 
+                If TBoxKT2.Value <> OldIntKSK2 Then
                     If boobaru Then
                         If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                     Else 'Edit
@@ -309,16 +309,16 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxKT3.Focus()
             Case Else
-                If TBoxKR2.Value <> OldIntKSR2 Then
-                    If TBoxKR2.Value > 0 And TBoxKT2.Value > 0 Then
-                        TBoxKS2.Value = IIf(((TBoxKR2.Value / TBoxKT2.Value) * 100) > 100, 100, (TBoxKR2.Value / TBoxKT2.Value) * 100)
-                        TBoxKN2.Value = (TBoxKS2.Value * 8) / 100
-                    Else
-                        TBoxKS2.Value = 0
-                        TBoxKN2.Value = 0
-                    End If
-                    TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
+                If TBoxKR2.Value > 0 And TBoxKT2.Value > 0 Then
+                    TBoxKS2.Value = IIf(((TBoxKR2.Value / TBoxKT2.Value) * 100) > 100, 100, (TBoxKR2.Value / TBoxKT2.Value) * 100)
+                    TBoxKN2.Value = (TBoxKS2.Value * 8) / 100
+                Else
+                    TBoxKS2.Value = 0
+                    TBoxKN2.Value = 0
+                End If
+                TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
 
+                If TBoxKR2.Value <> OldIntKSR2 Then
                     If boobaru Then
                         If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                     Else 'Edit
@@ -336,16 +336,16 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxKR3.Focus()
             Case Else
-                If TBoxKT3.Value <> OldIntKSK3 Then
-                    If TBoxKR3.Value > 0 And TBoxKT3.Value > 0 Then
-                        TBoxKS3.Value = IIf(((TBoxKR3.Value / TBoxKT3.Value) * 100) > 100, 100, (TBoxKR3.Value / TBoxKT3.Value) * 100)
-                        TBoxKN3.Value = (TBoxKS3.Value * 8) / 100
-                    Else
-                        TBoxKS3.Value = 0
-                        TBoxKN3.Value = 0
-                    End If
-                    TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
+                If TBoxKR3.Value > 0 And TBoxKT3.Value > 0 Then
+                    TBoxKS3.Value = IIf(((TBoxKR3.Value / TBoxKT3.Value) * 100) > 100, 100, (TBoxKR3.Value / TBoxKT3.Value) * 100)
+                    TBoxKN3.Value = (TBoxKS3.Value * 8) / 100
+                Else
+                    TBoxKS3.Value = 0
+                    TBoxKN3.Value = 0
+                End If
+                TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
 
+                If TBoxKT3.Value <> OldIntKSK3 Then
                     If boobaru Then
                         If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                     Else 'Edit
@@ -359,16 +359,16 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxKT4.Focus()
             Case Else
-                If TBoxKR3.Value <> OldIntKSR3 Then
-                    If TBoxKR3.Value > 0 And TBoxKT3.Value > 0 Then
-                        TBoxKS3.Value = IIf(((TBoxKR3.Value / TBoxKT3.Value) * 100) > 100, 100, (TBoxKR3.Value / TBoxKT3.Value) * 100)
-                        TBoxKN3.Value = (TBoxKS3.Value * 8) / 100
-                    Else
-                        TBoxKS3.Value = 0
-                        TBoxKN3.Value = 0
-                    End If
-                    TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
+                If TBoxKR3.Value > 0 And TBoxKT3.Value > 0 Then
+                    TBoxKS3.Value = IIf(((TBoxKR3.Value / TBoxKT3.Value) * 100) > 100, 100, (TBoxKR3.Value / TBoxKT3.Value) * 100)
+                    TBoxKN3.Value = (TBoxKS3.Value * 8) / 100
+                Else
+                    TBoxKS3.Value = 0
+                    TBoxKN3.Value = 0
+                End If
+                TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
 
+                If TBoxKR3.Value <> OldIntKSR3 Then
                     If boobaru Then
                         If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                     Else 'Edit
@@ -386,16 +386,16 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxKR4.Focus()
             Case Else
-                If TBoxKT4.Value <> OldIntKSK4 Then
-                    If TBoxKR4.Value > 0 And TBoxKT4.Value > 0 Then
-                        TBoxKS4.Value = IIf(((TBoxKR4.Value / TBoxKT4.Value) * 100) > 100, 100, (TBoxKR4.Value / TBoxKT4.Value) * 100)
-                        TBoxKN4.Value = (TBoxKS4.Value * 8) / 100
-                    Else
-                        TBoxKS4.Value = 0
-                        TBoxKN4.Value = 0
-                    End If
-                    TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
+                If TBoxKR4.Value > 0 And TBoxKT4.Value > 0 Then
+                    TBoxKS4.Value = IIf(((TBoxKR4.Value / TBoxKT4.Value) * 100) > 100, 100, (TBoxKR4.Value / TBoxKT4.Value) * 100)
+                    TBoxKN4.Value = (TBoxKS4.Value * 8) / 100
+                Else
+                    TBoxKS4.Value = 0
+                    TBoxKN4.Value = 0
+                End If
+                TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
 
+                If TBoxKT4.Value <> OldIntKSK4 Then
                     If boobaru Then
                         If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                     Else 'Edit
@@ -409,16 +409,16 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxKT5.Focus()
             Case Else
-                If TBoxKR4.Value <> OldIntKSR4 Then
-                    If TBoxKR4.Value > 0 And TBoxKT4.Value > 0 Then
-                        TBoxKS4.Value = IIf(((TBoxKR4.Value / TBoxKT4.Value) * 100) > 100, 100, (TBoxKR4.Value / TBoxKT4.Value) * 100)
-                        TBoxKN4.Value = (TBoxKS4.Value * 8) / 100
-                    Else
-                        TBoxKS4.Value = 0
-                        TBoxKN4.Value = 0
-                    End If
-                    TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
+                If TBoxKR4.Value > 0 And TBoxKT4.Value > 0 Then
+                    TBoxKS4.Value = IIf(((TBoxKR4.Value / TBoxKT4.Value) * 100) > 100, 100, (TBoxKR4.Value / TBoxKT4.Value) * 100)
+                    TBoxKN4.Value = (TBoxKS4.Value * 8) / 100
+                Else
+                    TBoxKS4.Value = 0
+                    TBoxKN4.Value = 0
+                End If
+                TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
 
+                If TBoxKR4.Value <> OldIntKSR4 Then
                     If boobaru Then
                         If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                     Else 'Edit

@@ -52,8 +52,8 @@ Partial Public Class FrmEK
                 Str1 = IIf(IsDBNull(myReader("namek")), "", myReader("namek"))
                 OldStrPenyelia = IIf(IsDBNull(myReader("penyelia")), "", myReader("penyelia"))
                 StrDep = IIf(IsDBNull(myReader("cd_dep")), "", myReader("cd_dep"))
-                StrBag = IIf(IsDBNull(myReader("cd_jab")), "", myReader("cd_jab"))
-                StrJab = IIf(IsDBNull(myReader("cd_bagian")), "", myReader("cd_bagian"))
+                StrJab = IIf(IsDBNull(myReader("cd_jab")), "", myReader("cd_jab"))
+                StrBag = IIf(IsDBNull(myReader("cd_bagian")), "", myReader("cd_bagian"))
                 OldStrJenis = IIf(IsDBNull(myReader("type")), "", myReader("type"))
                 OldStrAlasan = IIf(IsDBNull(myReader("alasan")), "", myReader("alasan"))
                 OldIntKSK1 = IIf(IsDBNull(myReader.GetInt64("KS_Target1")), 0, myReader.GetInt64("KS_Target1"))
@@ -170,7 +170,7 @@ Partial Public Class FrmEK
                 Str2 = ""
                 If Not StrBag.Trim = "" Then
                     For Each drow In DtBagian.Rows
-                        If drow(1).ToString.Trim = StrJab.Trim Then
+                        If drow(1).ToString.Trim = StrBag.Trim Then
                             Str2 = drow(0)
                             Exit For
                         End If
@@ -213,13 +213,13 @@ Partial Public Class FrmEK
                     TBoxKS2.Value = IIf(OldIntKSR2 / OldIntKSK2 * 100 > 100, 100, OldIntKSR2 / OldIntKSK2 * 100)
                 End If
                 If OldIntKSR3 > 0 And OldIntKSK3 > 0 Then
-                    TBoxKS2.Value = IIf(OldIntKSR3 / OldIntKSK3 * 100 > 100, 100, OldIntKSR3 / OldIntKSK3 * 100)
+                    TBoxKS3.Value = IIf(OldIntKSR3 / OldIntKSK3 * 100 > 100, 100, OldIntKSR3 / OldIntKSK3 * 100)
                 End If
                 If OldIntKSR4 > 0 And OldIntKSK4 > 0 Then
-                    TBoxKS2.Value = IIf(OldIntKSR4 / OldIntKSK4 * 100 > 100, 100, OldIntKSR4 / OldIntKSK4 * 100)
+                    TBoxKS4.Value = IIf(OldIntKSR4 / OldIntKSK4 * 100 > 100, 100, OldIntKSR4 / OldIntKSK4 * 100)
                 End If
                 If OldIntKSR5 > 0 And OldIntKSK5 > 0 Then
-                    TBoxKS2.Value = IIf(OldIntKSR5 / OldIntKSK5 * 100 > 100, 100, OldIntKSR5 / OldIntKSK5 * 100)
+                    TBoxKS5.Value = IIf(OldIntKSR5 / OldIntKSK5 * 100 > 100, 100, OldIntKSR5 / OldIntKSK5 * 100)
                 End If
                 TBoxKN1.Value = OldDecKSN1
                 TBoxKN2.Value = OldDecKSN2

@@ -44,19 +44,19 @@ Partial Public Class FrmEK
             ' KSN5 and DTPR5 behave the same.
             Case Keys.Enter
             Case Else
-                If Not (TBoxI6.Value = OldDecITot) Then
-                    ' The overall score has two formulas chosen by the radio buttons. Under J1 it
-                    ' is KT6 + T7 + I6 + PS5, e.g. 30 + 20 + 25 + 15 = 90. If neither button is
-                    ' checked, R0 keeps its old value.
-                    If RbtnJ1.Checked = True Then
-                        TBoxR0.Value = TBoxKT6.Value + TBoxT7.Value + TBoxI6.Value + TBoxPS5.Value
-                    End If
-                    If RbtnJ2.Checked = True Then
-                        ' Under J2, KSN5 replaces KT6 and PN4 replaces PS5, e.g. 28 + 20 + 25 + 12
-                        ' = 85.
-                        TBoxR0.Value = TBoxKSN5.Value + TBoxT7.Value + TBoxI6.Value + TBoxPN4.Value
-                    End If
+                ' The overall score has two formulas chosen by the radio buttons. Under J1 it
+                ' is KT6 + T7 + I6 + PS5, e.g. 30 + 20 + 25 + 15 = 90. If neither button is
+                ' checked, R0 keeps its old value.
+                If RbtnJ1.Checked = True Then
+                    TBoxR0.Value = TBoxKT6.Value + TBoxT7.Value + TBoxI6.Value + TBoxPS5.Value
+                End If
+                If RbtnJ2.Checked = True Then
+                    ' Under J2, KSN5 replaces KT6 and PN4 replaces PS5, e.g. 28 + 20 + 25 + 12
+                    ' = 85.
+                    TBoxR0.Value = TBoxKSN5.Value + TBoxT7.Value + TBoxI6.Value + TBoxPN4.Value
+                End If
 
+                If Not (TBoxI6.Value = OldDecITot) Then
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -77,11 +77,10 @@ Partial Public Class FrmEK
                 ' PS2, PS21, PS3, PS31, then PS5.
                 TBoxPS11.Focus()
             Case Else
+                ' PS4 is the sum of the three personal scores, e.g. 3 + 4 + 5 = 12. It is
+                ' recomputed on every key, also when PS1 is typed back to its stored value.
+                TBoxPS4.Value = TBoxPS1.Value + TBoxPS2.Value + TBoxPS3.Value
                 If Not (TBoxPS1.Value = OldIntPS1) Then
-                    ' PS4 is the sum of the three personal scores, e.g. 3 + 4 + 5 = 12. It is
-                    ' recomputed only when PS1 differs from its snapshot, so a keystroke leaving
-                    ' PS1 at its stored value does not refresh the subtotal.
-                    TBoxPS4.Value = TBoxPS1.Value + TBoxPS2.Value + TBoxPS3.Value
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -117,10 +116,10 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxPS21.Focus()
             Case Else
+                ' Same three-term sum as in the PS1 handler, so PS4 stays consistent whichever
+                ' of the three was edited.
+                TBoxPS4.Value = TBoxPS1.Value + TBoxPS2.Value + TBoxPS3.Value
                 If Not (TBoxPS2.Value = OldIntPS2) Then
-                    ' Same three-term sum as in the PS1 handler, so PS4 stays consistent whichever
-                    ' of the three was edited.
-                    TBoxPS4.Value = TBoxPS1.Value + TBoxPS2.Value + TBoxPS3.Value
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -156,9 +155,9 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxPS31.Focus()
             Case Else
+                ' Same three-term sum, recomputed from the current values of all three boxes.
+                TBoxPS4.Value = TBoxPS1.Value + TBoxPS2.Value + TBoxPS3.Value
                 If Not (TBoxPS3.Value = OldIntPS3) Then
-                    ' Same three-term sum, recomputed from the current values of all three boxes.
-                    TBoxPS4.Value = TBoxPS1.Value + TBoxPS2.Value + TBoxPS3.Value
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -193,12 +192,12 @@ Partial Public Class FrmEK
         Select Case e.KeyCode
             Case Keys.Enter
             Case Else
+                ' PS5 only feeds the overall score under J1. Under J2 a change still enables
+                ' the tool but leaves R0 as it was.
+                If RbtnJ1.Checked = True Then
+                    TBoxR0.Value = TBoxKT6.Value + TBoxT7.Value + TBoxI6.Value + TBoxPS5.Value
+                End If
                 If Not (TBoxPS5.Value = OldDecPSTot) Then
-                    ' PS5 only feeds the overall score under J1. Under J2 a change still enables
-                    ' the tool but leaves R0 as it was.
-                    If RbtnJ1.Checked = True Then
-                        TBoxR0.Value = TBoxKT6.Value + TBoxT7.Value + TBoxI6.Value + TBoxPS5.Value
-                    End If
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -218,9 +217,9 @@ Partial Public Class FrmEK
                 ' Enter walks the family section the same way: PN1, PN11, PN2, PN21, then PN4.
                 TBoxPN11.Focus()
             Case Else
+                ' PN3 is the sum of the two family scores, e.g. 6 + 4 = 10.
+                TBoxPN3.Value = TBoxPN1.Value + TBoxPN2.Value
                 If Not (TBoxPN1.Value = OldIntPN1) Then
-                    ' PN3 is the sum of the two family scores, e.g. 6 + 4 = 10.
-                    TBoxPN3.Value = TBoxPN1.Value + TBoxPN2.Value
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -256,9 +255,9 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxPN21.Focus()
             Case Else
+                ' Same two-term sum as in the PN1 handler.
+                TBoxPN3.Value = TBoxPN1.Value + TBoxPN2.Value
                 If Not (TBoxPN2.Value = OldIntPN2) Then
-                    ' Same two-term sum as in the PN1 handler.
-                    TBoxPN3.Value = TBoxPN1.Value + TBoxPN2.Value
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -293,11 +292,11 @@ Partial Public Class FrmEK
         Select Case e.KeyCode
             Case Keys.Enter
             Case Else
+                ' PN4 only feeds the overall score under J2, mirroring PS5 under J1.
+                If RbtnJ2.Checked = True Then
+                    TBoxR0.Value = TBoxKSN5.Value + TBoxT7.Value + TBoxI6.Value + TBoxPN4.Value
+                End If
                 If Not (TBoxPN4.Value = OldDecPNTot) Then
-                    ' PN4 only feeds the overall score under J2, mirroring PS5 under J1.
-                    If RbtnJ2.Checked = True Then
-                        TBoxR0.Value = TBoxKSN5.Value + TBoxT7.Value + TBoxI6.Value + TBoxPN4.Value
-                    End If
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -489,11 +488,11 @@ Partial Public Class FrmEK
         Select Case e.KeyCode
             Case Keys.Enter
             Case Else
+                ' KSN5 only feeds the overall score under J2. Under J1, KT6 is used instead.
+                If RbtnJ2.Checked = True Then
+                    TBoxR0.Value = TBoxKSN5.Value + TBoxT7.Value + TBoxI6.Value + TBoxPN4.Value
+                End If
                 If Not (TBoxKSN5.Value = OldDecKNTot) Then
-                    ' KSN5 only feeds the overall score under J2. Under J1, KT6 is used instead.
-                    If RbtnJ2.Checked = True Then
-                        TBoxR0.Value = TBoxKSN5.Value + TBoxT7.Value + TBoxI6.Value + TBoxPN4.Value
-                    End If
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True

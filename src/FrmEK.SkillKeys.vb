@@ -20,10 +20,6 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxKR5.Focus()
             Case Else
-                ' KeyUp fires for every key released, including Shift, the arrows and Tab. The
-                ' handler therefore returns while the value still equals OldIntKSK5, leaving the
-                ' totals and the toolbar tool untouched.
-                If TBoxKT5.Value = OldIntKSK5 Then Exit Sub
                 ' Both values must be above zero before dividing, so a zero or negative KT5 never
                 ' reaches the division. In every other case the share and the bonus are reset to
                 ' 0.
@@ -42,6 +38,10 @@ Partial Public Class FrmEK
                 ' difference, so it always matches the fields as they stand. KN1 to KN4 are read
                 ' as they are and are not recalculated here.
                 TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
+                ' KeyUp fires for every key released, including Shift, the arrows and Tab. The
+                ' share, bonus and KN6 above are rebuilt from the fields as they stand, and the
+                ' handler returns before the toolbar tool while the value equals OldIntKSK5.
+                If TBoxKT5.Value = OldIntKSK5 Then Exit Sub
                 ' The tool at index 1 of TBarM is enabled only in two cases: with boobaru True,
                 ' when intCreate is 1; with boobaru False, when intEdit is 1 and OldStrdst is not
                 ' "006". With boobaru True and intCreate not 1, it is left as it was even when
@@ -67,7 +67,6 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxKT6.Focus()
             Case Else
-                If TBoxKR5.Value = OldIntKSR5 Then Exit Sub
                 If TBoxKR5.Value > 0 And TBoxKT5.Value > 0 Then
                     ' This is the same calculation as in TBoxKT5_KeyUp. Change both handlers
                     ' together, so the share does not depend on which of the two fields was typed
@@ -79,6 +78,7 @@ Partial Public Class FrmEK
                     TBoxKN5.Value = 0
                 End If
                 TBoxKN6.Value = TBoxKN1.Value + TBoxKN2.Value + TBoxKN3.Value + TBoxKN4.Value + TBoxKN5.Value
+                If TBoxKR5.Value = OldIntKSR5 Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -95,12 +95,12 @@ Partial Public Class FrmEK
             ' Enter has no action here, so focus stays in KT6 instead of moving on.
             Case Keys.Enter
             Case Else
-                If TBoxKT6.Value = OldDecKSTot Then Exit Sub
                 ' KT6 is part of the grand total R0 only for the RbtnJ1 claim type. With RbtnJ2
                 ' checked, R0 is built from KSN5 and PN4 instead, as in TBoxT7_KeyUp.
                 If RbtnJ1.Checked = True Then
                     TBoxR0.Value = TBoxKT6.Value + TBoxT7.Value + TBoxI6.Value + TBoxPS5.Value
                 End If
+                If TBoxKT6.Value = OldDecKSTot Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -119,12 +119,12 @@ Partial Public Class FrmEK
                 ' amount: KSN1, KSN11, KSN2, KSN21, KSN3, KSN31 and then KSN5.
                 TBoxKSN11.Focus()
             Case Else
-                If TBoxKSN1.Value = OldIntKN1 Then Exit Sub
                 ' KSN4 is kept up to date only while RbtnJ2 is checked. With RbtnJ1 checked, it
                 ' keeps its last value.
                 If RbtnJ2.Checked = True Then
                     TBoxKSN4.Value = TBoxKSN1.Value + TBoxKSN2.Value + TBoxKSN3.Value
                 End If
+                If TBoxKSN1.Value = OldIntKN1 Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -161,10 +161,10 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxKSN21.Focus()
             Case Else
-                If TBoxKSN2.Value = OldIntKN2 Then Exit Sub
                 If RbtnJ2.Checked = True Then
                     TBoxKSN4.Value = TBoxKSN1.Value + TBoxKSN2.Value + TBoxKSN3.Value
                 End If
+                If TBoxKSN2.Value = OldIntKN2 Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -198,10 +198,10 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxKSN31.Focus()
             Case Else
-                If TBoxKSN3.Value = OldIntKN3 Then Exit Sub
                 If RbtnJ2.Checked = True Then
                     TBoxKSN4.Value = TBoxKSN1.Value + TBoxKSN2.Value + TBoxKSN3.Value
                 End If
+                If TBoxKSN3.Value = OldIntKN3 Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -235,11 +235,11 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxT11.Focus()
             Case Else
-                If TBoxT1.Value = OldIntT1 Then Exit Sub
                 ' T6 is recomputed from all five T amounts on every change, whatever claim type is
                 ' selected. Rebuilding the full sum means a corrected entry never leaves a stale
                 ' amount in the total.
                 TBoxT6.Value = TBoxT1.Value + TBoxT2.Value + TBoxT3.Value + TBoxT4.Value + TBoxT5.Value
+                If TBoxT1.Value = OldIntT1 Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -273,8 +273,8 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxT21.Focus()
             Case Else
-                If TBoxT2.Value = OldIntT2 Then Exit Sub
                 TBoxT6.Value = TBoxT1.Value + TBoxT2.Value + TBoxT3.Value + TBoxT4.Value + TBoxT5.Value
+                If TBoxT2.Value = OldIntT2 Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -308,8 +308,8 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxT31.Focus()
             Case Else
-                If TBoxT3.Value = OldIntT3 Then Exit Sub
                 TBoxT6.Value = TBoxT1.Value + TBoxT2.Value + TBoxT3.Value + TBoxT4.Value + TBoxT5.Value
+                If TBoxT3.Value = OldIntT3 Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -343,8 +343,8 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxT41.Focus()
             Case Else
-                If TBoxT4.Value = OldIntT4 Then Exit Sub
                 TBoxT6.Value = TBoxT1.Value + TBoxT2.Value + TBoxT3.Value + TBoxT4.Value + TBoxT5.Value
+                If TBoxT4.Value = OldIntT4 Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -378,8 +378,8 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxT51.Focus()
             Case Else
-                If TBoxT5.Value = OldIntT5 Then Exit Sub
                 TBoxT6.Value = TBoxT1.Value + TBoxT2.Value + TBoxT3.Value + TBoxT4.Value + TBoxT5.Value
+                If TBoxT5.Value = OldIntT5 Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -415,7 +415,6 @@ Partial Public Class FrmEK
             Case Keys.Enter
             ' Enter has no action here, so focus stays in T7.
             Case Else
-                If TBoxT7.Value = OldDecTTot Then Exit Sub
                 ' R0 is recalculated only for the claim type that is checked. If neither RbtnJ1
                 ' nor RbtnJ2 is checked, R0 keeps its previous value. Both formulas use T7 and I6.
                 If RbtnJ1.Checked = True Then
@@ -424,6 +423,7 @@ Partial Public Class FrmEK
                 If RbtnJ2.Checked = True Then
                     TBoxR0.Value = TBoxKSN5.Value + TBoxT7.Value + TBoxI6.Value + TBoxPN4.Value
                 End If
+                If TBoxT7.Value = OldDecTTot Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -445,10 +445,10 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxI11.Focus()
             Case Else
-                If TBoxI1.Value = OldIntI1 Then Exit Sub
                 ' I5 is recomputed from I1 to I4 in full on every change. The R0 formulas read I6,
                 ' not I5.
                 TBoxI5.Value = TBoxI1.Value + TBoxI2.Value + TBoxI3.Value + TBoxI4.Value
+                If TBoxI1.Value = OldIntI1 Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -482,8 +482,8 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxI21.Focus()
             Case Else
-                If TBoxI2.Value = OldIntI2 Then Exit Sub
                 TBoxI5.Value = TBoxI1.Value + TBoxI2.Value + TBoxI3.Value + TBoxI4.Value
+                If TBoxI2.Value = OldIntI2 Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -517,8 +517,8 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxI31.Focus()
             Case Else
-                If TBoxI3.Value = OldIntI3 Then Exit Sub
                 TBoxI5.Value = TBoxI1.Value + TBoxI2.Value + TBoxI3.Value + TBoxI4.Value
+                If TBoxI3.Value = OldIntI3 Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True
@@ -552,8 +552,8 @@ Partial Public Class FrmEK
             Case Keys.Enter
                 TBoxI41.Focus()
             Case Else
-                If TBoxI4.Value = OldIntI4 Then Exit Sub
                 TBoxI5.Value = TBoxI1.Value + TBoxI2.Value + TBoxI3.Value + TBoxI4.Value
+                If TBoxI4.Value = OldIntI4 Then Exit Sub
                 If boobaru = True Then
                     If intCreate = 1 Then
                         TBarM.Tools(1).SharedProps.Enabled = True

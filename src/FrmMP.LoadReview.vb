@@ -41,8 +41,8 @@ Partial Public Class FrmMP
                 OldDtTgl = IIf(IsDBNull(myReader.GetDateTime("dt_nilai")), Now, myReader.GetDateTime("dt_nilai"))
 
                 Strdep = IIf(IsDBNull(myReader("cd_dep")), "", myReader("cd_dep"))
-                StrBag = IIf(IsDBNull(myReader("cd_jab")), "", myReader("cd_jab"))
-                StrJab = IIf(IsDBNull(myReader("cd_bagian")), "", myReader("cd_bagian"))
+                StrJab = IIf(IsDBNull(myReader("cd_jab")), "", myReader("cd_jab"))
+                StrBag = IIf(IsDBNull(myReader("cd_bagian")), "", myReader("cd_bagian"))
 
                 Dim dtGabung As Date = If(IsDBNull(myReader("tgl_mskkrj")), Now, myReader.GetDateTime("tgl_mskkrj"))
                 Dim StrMsPercb As String = IIf(IsDBNull(myReader.Item("ms_percb")), "", myReader.Item("ms_percb"))
@@ -169,7 +169,7 @@ Partial Public Class FrmMP
                 Dim strtempBag As String = ""
                 If StrBag.Trim <> "" Then
                     For Each row As DataRow In DtBagian.Rows
-                        If row.Item(1).ToString.Trim = StrJab.Trim Then
+                        If row.Item(1).ToString.Trim = StrBag.Trim Then
                             strtempBag = row.Item(0)
                             Exit For
                         End If

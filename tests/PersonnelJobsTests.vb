@@ -698,4 +698,90 @@ Public Class PersonnelJobsTests
             ClearApplicant()
         End Try
     End Sub
+
+    ''' <summary>Employee 96004 placed in section T6B as position T6J.</summary>
+    Private Sub Employee96004Placed()
+        Employee96004()
+        ClearCodes()
+        Exec("INSERT INTO master_bagian (code, name) VALUES ('T6B', 'T6 Bongkar')")
+        ExecIn(StrdbPersonalia, "INSERT INTO master_jabatan (code, name) VALUES ('T6J', 'T6 Kepala')")
+        ExecIn(StrdbPersonalia, "UPDATE apk_pribadi SET cd_jab='T6J', cd_bagian='T6B' WHERE nik='96004'")
+    End Sub
+
+    ''' <summary>A saved appraisal read back shows the employee's section and position.</summary>
+    <Test>
+    Public Sub AppraisalReadBackShowsTheSectionAndPosition()
+        MainWindow()
+        Employee96004Placed()
+        Try
+            Dim frm As FrmMP = OpenScreen(Of FrmMP)("ppmp")
+            Dim texts As List(Of String) = Messages(Sub()
+                                                        frm.TBoxNik.Text = "96004"
+                                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                                        For Each strbox As String In "S1 S2 S3 I1 I2 I3 A1 A2 A3 L1 L2 L3".Split(" "c).Concat(From a In "1234567" From p In "123" Select a & p)
+                                                            frm.Controls.Find("TBox" & strbox, True)(0).Text = "0"
+                                                        Next
+                                                        frm.TBoxS1.Text = "2"
+                                                        PressKey(frm.TBoxS1, Keys.A)
+                                                        frm.RBtn1.PerformClick()
+                                                        frm.TBoxGaji.Value = 3000000D
+                                                    End Sub)
+            texts.AddRange(ClickTool(frm, "Save"))
+            texts.AddRange(Messages(Sub()
+                                        frm.TBoxNik.Text = "96004"
+                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                    End Sub))
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            Assert.AreEqual("T6 Bongkar / T6 Kepala", frm.TBoxJab.Text)
+            frm.Close()
+        Finally
+            ClearEmployee96004()
+            ClearCodes()
+        End Try
+    End Sub
+
+    ''' <summary>A saved evaluation read back: each row's achievement in its own box, the section and
+    ''' position, a target retyped digit by digit scored anew, and type 1 chosen again after type 2
+    ''' showing its tabs.</summary>
+    <Test>
+    Public Sub EvaluationReadBackShowsAndRescoresItsMarks()
+        MainWindow()
+        Employee96004Placed()
+        Try
+            Dim frm As FrmEK = OpenScreen(Of FrmEK)("ppek")
+            Dim texts As List(Of String) = Messages(Sub()
+                                                        frm.TBoxNik.Text = "96004"
+                                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                                        frm.RbtnJ1.PerformClick()
+                                                        frm.TBoxPenyelia.Text = "T6 Penyelia"
+                                                        PressKey(frm.TBoxPenyelia, Keys.A)
+                                                        frm.TBoxKT3.Value = 50D
+                                                        frm.TBoxKR3.Value = 40D
+                                                        frm.TBoxKT5.Value = 50D
+                                                        frm.TBoxKR5.Value = 40D
+                                                    End Sub)
+            texts.AddRange(ClickTool(frm, "Save"))
+            texts.AddRange(Messages(Sub()
+                                        frm.TBoxNik.Text = "96004"
+                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                    End Sub))
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            ' 40 of 50 is 80%.
+            Assert.AreEqual(80D, frm.TBoxKS3.Value)
+            Assert.AreEqual("T6 Bongkar / T6 Kepala", frm.TBoxJab.Text)
+            For Each dectarget As Decimal In {5D, 50D}
+                frm.TBoxKT5.Value = dectarget
+                PressKey(frm.TBoxKT5, Keys.D0)
+            Next
+            ' 80% of 8 points.
+            Assert.AreEqual(6.4D, frm.TBoxKN5.Value)
+            frm.RbtnJ2.PerformClick()
+            frm.RbtnJ1.PerformClick()
+            Assert.IsTrue(frm.TabKinerja.Tabs(0).Visible)
+            frm.Close()
+        Finally
+            ClearEmployee96004()
+            ClearCodes()
+        End Try
+    End Sub
 End Class
