@@ -65,8 +65,8 @@ Partial Public Class FrmBackupkeHO
                         intstatus = -1
                         strInsert = ""
                         strnilaistatus = ""
-                        arrfield = IsiField.Split(",")
-                        arrValue = strValue.Split("|")
+                        arrfield = IsiField.Replace("`", "``").Split(",")
+                        arrValue = strValue.Replace("`", "``").Split("|")
                         arrStatus = strTStatus.Split("|")
                         For cc As Integer = 0 To arrValue.Count - 1
                             If arrValue(cc).ToLower.Trim = "status_transaksi" Then
@@ -77,7 +77,7 @@ Partial Public Class FrmBackupkeHO
                         If intstatus >= 0 Then
                             strnilaistatus = arrStatus(intstatus)
                         End If
-                        strsTable = strsTable.Trim
+                        strsTable = strsTable.Trim.Replace("`", "``")
                         Select Case strnilaistatus
                             Case "'C'" 'insert
                                 strInsert = "INSERT INTO `" & strsTable & "`("
@@ -97,9 +97,9 @@ Partial Public Class FrmBackupkeHO
                                             strInsert = strInsert & If(strInsert.EndsWith("VALUES("), "", ",") & "1"
                                         Else
                                             If strInsert.EndsWith("VALUES(") Then
-                                                strInsert = strInsert & arrStatus(yy)
+                                                strInsert = strInsert & "@v" & yy
                                             Else
-                                                strInsert = strInsert & "," & arrStatus(yy)
+                                                strInsert = strInsert & ",@v" & yy
                                             End If
                                         End If
                                     End If
@@ -113,9 +113,9 @@ Partial Public Class FrmBackupkeHO
                                             strInsert = strInsert & If(strInsert.EndsWith(" SET "), "`", ",`") & arrValue(yy).Trim & "`=1"
                                         Else
                                             If strInsert.EndsWith(" SET ") Then
-                                                strInsert = strInsert & "`" & arrValue(yy).Trim & "`=" & arrStatus(yy)
+                                                strInsert = strInsert & "`" & arrValue(yy).Trim & "`=@v" & yy
                                             Else
-                                                strInsert = strInsert & ",`" & arrValue(yy).Trim & "`=" & arrStatus(yy)
+                                                strInsert = strInsert & ",`" & arrValue(yy).Trim & "`=@v" & yy
                                             End If
                                         End If
                                     End If
@@ -129,7 +129,7 @@ Partial Public Class FrmBackupkeHO
                                     End If
                                     For dd As Integer = 0 To arrValue.Count - 1
                                         If arrValue(dd).Trim.ToLower = arrfield(yy).Trim.ToLower Then
-                                            strInsert = strInsert & arrStatus(dd)
+                                            strInsert = strInsert & "@v" & dd
                                             Exit For
                                         End If
                                     Next
@@ -144,7 +144,7 @@ Partial Public Class FrmBackupkeHO
                                     End If
                                     For dd As Integer = 0 To arrValue.Count - 1
                                         If arrValue(dd).Trim.ToLower = arrfield(yy).Trim.ToLower Then
-                                            strInsert = strInsert & arrStatus(dd)
+                                            strInsert = strInsert & "@v" & dd
                                             Exit For
                                         End If
                                     Next
@@ -153,6 +153,9 @@ Partial Public Class FrmBackupkeHO
                         If strInsert.Trim <> "" Then
                             Try
                                 cm = New MySqlCommand(strInsert, cn)
+                                For pp As Integer = 0 To arrStatus.Count - 1
+                                    cm.Parameters.AddWithValue("@v" & pp, If(arrStatus(pp).Trim.ToLower = "null", DBNull.Value, CObj(arrStatus(pp).Trim.Trim("'"c))))
+                                Next
                                 cm.ExecuteNonQuery()
                             Catch ex As Exception
                                 intGagal += 1

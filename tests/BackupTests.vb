@@ -171,4 +171,20 @@ Public Class BackupTests
             If frm IsNot Nothing Then frm.Close()
         End Try
     End Sub
+
+    ''' <summary>A branch's update file stores a text with a backslash as the branch wrote it.</summary>
+    <Test>
+    Public Sub BranchUpdateKeepsABackslashInItsText()
+        Dim frm As FrmBackupkeHO = OpenScreen(Of FrmBackupkeHO)("Transfer")
+        Dim strtxt As String = Path.Combine(NewFolder("ho-branch"), "update.txt")
+        File.WriteAllText(strtxt, "#1 backup_master_bank" & vbCrLf & "#2 branch,code" & vbCrLf & "#3 branch|code|name|status_transaksi" & vbCrLf & "#4 '01'|9956|'BCA\Sudirman'|'C'" & vbCrLf)
+        Try
+            Dim texts As List(Of String) = Messages(Sub() frm.PUpdate(strtxt))
+            Assert.That(texts, Has.Count.EqualTo(1).And.Some.Contains("Update Berhasil"))
+            Assert.AreEqual("BCA\Sudirman", Exec("SELECT `name` FROM `master_bank` WHERE `code`=9956"))
+        Finally
+            Exec("DELETE FROM `master_bank` WHERE `code`=9956")
+            frm.Close()
+        End Try
+    End Sub
 End Class
