@@ -223,11 +223,16 @@ lnjt:
             Dim myps As New Process
             Dim myp As New ProcessStartInfo
 
-            myp.FileName = "7za.exe"
-            ' 7za "a" adds the text file to the archive with the password given by -p.
-            myp.Arguments = "a -pYOUR_ARCHIVE_PASSWORD """ & flnzbackup & """ """ & fln & """"
+            myp.FileName = Application.StartupPath & "\7za.exe"
+            ' 7za "a" adds the text file to the archive; -p without a value has it read the password
+            ' from its input, off its command line.
+            myp.Arguments = "a -p """ & flnzbackup & """ """ & fln & """"
+            myp.UseShellExecute = False
+            myp.RedirectStandardInput = True
             myps.StartInfo = myp
             myps.Start()
+            myps.StandardInput.WriteLine("YOUR_ARCHIVE_PASSWORD")
+            myps.StandardInput.Close()
             ' Waits for the archive to be written so the text file is not deleted before it is
             ' packed.
             myps.WaitForExit()

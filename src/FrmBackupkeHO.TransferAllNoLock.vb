@@ -237,11 +237,15 @@ ignore2:
             Dim p1 As New System.Diagnostics.Process
             Dim es As New System.Diagnostics.ProcessStartInfo
 
-            es.FileName = "7za" + ".exe"
-            es.Arguments = "a -pARCHIVE_PASSWORD " & Chr(34) & strnamezip & Chr(34) & " " & Chr(34) & strname & Chr(34)
+            es.FileName = Application.StartupPath + "\7za.exe"
+            es.Arguments = "a -p " & Chr(34) & strnamezip & Chr(34) & " " & Chr(34) & strname & Chr(34)
+            es.UseShellExecute = False
+            es.RedirectStandardInput = True
 
             p1.StartInfo = es
             p1.Start()
+            p1.StandardInput.WriteLine("ARCHIVE_PASSWORD")
+            p1.StandardInput.Close()
             ' Wait for 7za to finish before deleting the text file it reads.
             p1.WaitForExit()
             zipOk = (p1.ExitCode = 0)

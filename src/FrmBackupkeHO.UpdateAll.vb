@@ -178,10 +178,14 @@ Lanjut1:
         Try
             Dim Proses1 As New Process
             Dim ProsesInfo1 As New ProcessStartInfo
-            ProsesInfo1.FileName = "7za.exe"
-            ProsesInfo1.Arguments = "a -pARCHIVE_PASSWORD """ + strnmzip + """ """ + strfileuser + """"
+            ProsesInfo1.FileName = Application.StartupPath + "\7za.exe"
+            ProsesInfo1.Arguments = "a -p """ + strnmzip + """ """ + strfileuser + """"
+            ProsesInfo1.UseShellExecute = False
+            ProsesInfo1.RedirectStandardInput = True
             Proses1.StartInfo = ProsesInfo1
             Proses1.Start()
+            Proses1.StandardInput.WriteLine("ARCHIVE_PASSWORD")
+            Proses1.StandardInput.Close()
             Proses1.WaitForExit()
             If Proses1.ExitCode <> 0 Then Throw New Exception("7za exit code " + CStr(Proses1.ExitCode) + " : " + strfileuser)
             zipOk = True
@@ -239,9 +243,13 @@ Lanjut1:
             Dim Proses1 As New Process
             Dim ProsesInfo1 As New ProcessStartInfo
             ProsesInfo1.FileName = Application.StartupPath + "\7za.exe"
-            ProsesInfo1.Arguments = "e -pARCHIVE_PASSWORD """ + strflname + """  -o""" + strpath + """ -aoa"
+            ProsesInfo1.Arguments = "e """ + strflname + """  -o""" + strpath + """ -aoa"
+            ProsesInfo1.UseShellExecute = False
+            ProsesInfo1.RedirectStandardInput = True
             Proses1.StartInfo = ProsesInfo1
             Proses1.Start()
+            Proses1.StandardInput.WriteLine("ARCHIVE_PASSWORD")
+            Proses1.StandardInput.Close()
             Proses1.WaitForExit()
         Catch ex As Exception
             MessageBox.Show("Error code " + ex.Message)
@@ -375,9 +383,13 @@ Lanjut1:
             Dim Proses1 As New Process
             Dim ProsesInfo1 As New ProcessStartInfo
             ProsesInfo1.FileName = Application.StartupPath + "\7za.exe"
-            ProsesInfo1.Arguments = "e -pARCHIVE_PASSWORD """ + strflname + """  -o""" + strpath + """ -aoa"
+            ProsesInfo1.Arguments = "e """ + strflname + """  -o""" + strpath + """ -aoa"
+            ProsesInfo1.UseShellExecute = False
+            ProsesInfo1.RedirectStandardInput = True
             Proses1.StartInfo = ProsesInfo1
             Proses1.Start()
+            Proses1.StandardInput.WriteLine("ARCHIVE_PASSWORD")
+            Proses1.StandardInput.Close()
             Proses1.WaitForExit()
         Catch ex As Exception
             MessageBox.Show("1Error code " + ex.Message)

@@ -272,12 +272,17 @@ Partial Public Class FrmClosing
         Try
             Dim myProcess As New System.Diagnostics.Process()
             Dim myProcessStartInfo As New System.Diagnostics.ProcessStartInfo()
-            myProcessStartInfo.FileName = "7za.exe"
-            ' 7-Zip's "a" command adds the script to the archive named first and -p sets its
-            ' password. Both paths are quoted so folders with spaces still parse.
-            myProcessStartInfo.Arguments = "a -pARCHIVE_PASSWORD " & Chr(34) & strfilename & Chr(34) & " " & Chr(34) & StrSave & Chr(34)
+            myProcessStartInfo.FileName = Application.StartupPath & "\7za.exe"
+            ' 7-Zip's "a" command adds the script to the archive named first and -p has it read
+            ' the password from its input, off its command line. Both paths are quoted so folders
+            ' with spaces still parse.
+            myProcessStartInfo.Arguments = "a -p " & Chr(34) & strfilename & Chr(34) & " " & Chr(34) & StrSave & Chr(34)
+            myProcessStartInfo.UseShellExecute = False
+            myProcessStartInfo.RedirectStandardInput = True
             myProcess.StartInfo = myProcessStartInfo
             myProcess.Start()
+            myProcess.StandardInput.WriteLine("ARCHIVE_PASSWORD")
+            myProcess.StandardInput.Close()
             ' Waiting here keeps the script file from being deleted before 7-Zip has finished
             ' reading it.
             myProcess.WaitForExit()
