@@ -400,14 +400,17 @@ Partial Public Class FrmBackupkeHO
         DBConn = NorneMex.F_con(Strsvr, strusr, strpass, StrdbMain)
         Try
             DBConn.Open()
+            ' The rows read are locked until the commit after marking, so no row can be added
+            ' or set back to 0 between the export and the marking.
+            Dim tran As MySqlTransaction = DBConn.BeginTransaction()
 
             SW = New StreamWriter(LokBackupQ)
             For Each dtrow In dttabel.Rows
                 Stabel = dtrow(0)
                 StrKey = dtrow(1)
 
-                strsql = "SELECT * FROM " & Stabel & " WHERE `transfer`=0"
-                dbcomm = New MySqlCommand(strsql, DBConn)
+                strsql = "SELECT * FROM " & Stabel & " WHERE `transfer`=0 FOR UPDATE"
+                dbcomm = New MySqlCommand(strsql, DBConn, tran)
                 data_reader = dbcomm.ExecuteReader
 
                 jmfieldname = 0
@@ -508,20 +511,21 @@ Partial Public Class FrmBackupkeHO
             End If
 
             ' Rows are marked only after the file is written and copied. An error earlier jumps to
-            ' the catch below and leaves the rows unmarked, so they are exported again on the next
-            ' run.
+            ' the catch below and leaves the rows unmarked (closing the connection rolls back), so
+            ' they are exported again on the next run.
             For Each dtrow In dttabel.Rows
                 Stabel = dtrow(0)
 
-                ' Doubling backticks keeps the table name inside one quoted identifier. Rows
-                ' already at 1 are not touched.
-                strsql = "UPDATE `" & Stabel.Trim.Replace("`", "``") & "` SET `transfer`=1 WHERE `transfer`<>1"
+                ' Doubling backticks keeps the table name inside one quoted identifier. Only the
+                ' rows the locked select exported are still at 0.
+                strsql = "UPDATE `" & Stabel.Trim.Replace("`", "``") & "` SET `transfer`=1 WHERE `transfer`=0"
                 Try
-                    dbcomm = New MySqlCommand(strsql, DBConn)
+                    dbcomm = New MySqlCommand(strsql, DBConn, tran)
                     dbcomm.ExecuteNonQuery()
                 Catch ex As Exception
                 End Try
             Next
+            tran.Commit()
 
             ' The path shown is empty when the copy option was not chosen.
             MessageBox.Show("Transfer Berhasil " & LokBackupQ1)

@@ -106,6 +106,9 @@ Partial Public Class FrmClosing
         Dim objwrt As StreamWriter = Nothing
         Try
             mycon.Open()
+            ' The rows read are locked until the commit after marking, so no row can be added
+            ' or set back to 0 between the export and the marking.
+            Dim tran As MySqlTransaction = mycon.BeginTransaction()
 
             objwrt = New StreamWriter(strpath6)
 
@@ -114,8 +117,8 @@ Partial Public Class FrmClosing
                 tabel = dr(0)
                 strkey = dr(1)
 
-                Dim strqp As String = "SELECT * FROM " + tabel + " WHERE `transfer`=0"
-                Dim objcom As New MySqlCommand(strqp, mycon)
+                Dim strqp As String = "SELECT * FROM " + tabel + " WHERE `transfer`=0 FOR UPDATE"
+                Dim objcom As New MySqlCommand(strqp, mycon, tran)
                 Dim objrd As MySqlDataReader = objcom.ExecuteReader
                 Dim i, j As Integer
                 Dim strp2, strtb As String
@@ -207,14 +210,15 @@ Partial Public Class FrmClosing
             File.Copy(strpath6a, strpath5, True)
 
             ' Marking runs only after writing, encrypting and copying succeed; an earlier
-            ' exception jumps to the outer Catch and leaves the records pending.
+            ' exception jumps to the outer Catch and leaves the records pending (closing the
+            ' connection rolls back). Only the rows the locked select exported are still at 0.
             For Each dr In dt.Rows
                 Dim tabel As String
 
                 tabel = dr(0)
-                strsql = "UPDATE `" & tabel.Trim & "` SET `transfer`=1 WHERE `transfer`<>1"
+                strsql = "UPDATE `" & tabel.Trim & "` SET `transfer`=1 WHERE `transfer`=0"
                 Try
-                    Dim objcom As New MySqlCommand(strsql, mycon)
+                    Dim objcom As New MySqlCommand(strsql, mycon, tran)
                     ' A failed update for one table is ignored, and the other tables are still
                     ' marked.
                     objcom.ExecuteNonQuery()
@@ -222,6 +226,7 @@ Partial Public Class FrmClosing
 
                 End Try
             Next
+            tran.Commit()
 
             ' Backup paths from successive calls are collected as a comma-separated list.
             If strfilebackup = "" Then
