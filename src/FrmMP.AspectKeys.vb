@@ -703,15 +703,13 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 MTBoxT11.Focus()
             Case Else
-                ' The total is refreshed only inside this branch. A key that leaves MTboxT1 equal
-                ' to OldIntMI1 recalculates nothing.
+                ' The total is recomputed on every key, so typing the stored value back sums the
+                ' five boxes again. It runs before the rights check, so it updates even when the
+                ' command stays off for lack of rights or a "006" status. For example, 100, 200,
+                ' 0, 50 and 0 give 350.
+                MTboxT6.Value = CDec(MTboxT1.Value + MTboxT2.Value + MTboxT3.Value + MTboxT4.Value + MTboxT5.Value)
+                ' The command is turned on only while MTboxT1 differs from OldIntMI1.
                 If MTboxT1.Value <> OldIntMI1 Then
-                    ' The total is recomputed only while MTboxT1 differs from OldIntMI1. It runs
-                    ' before the rights check, so it updates even when the command stays off for
-                    ' lack of rights or a "006" status. Typing the stored value back skips the sum
-                    ' and leaves MTboxT6 at the last total. For example, 100, 200, 0, 50 and 0
-                    ' give 350.
-                    MTboxT6.Value = CDec(MTboxT1.Value + MTboxT2.Value + MTboxT3.Value + MTboxT4.Value + MTboxT5.Value)
                     If boobaru = True Then
                         If intCreate = 1 Then
                             Me.TBarM.Tools.Item(1).SharedProps.Enabled = True
@@ -735,11 +733,10 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 mTBoxT12.Focus()
             Case Else
+                ' This is the same five-field sum. Both handlers must list the same fields, or
+                ' MTboxT6 will depend on which box was typed in last.
+                MTboxT6.Value = CDec(MTboxT1.Value + MTboxT2.Value + MTboxT3.Value + MTboxT4.Value + MTboxT5.Value)
                 If MTboxT2.Value <> OldIntMI2 Then
-                    ' This is the same five-field sum, but it is gated on MTboxT2 differing from
-                    ' OldIntMI2. Both handlers must list the same fields, or MTboxT6 will depend
-                    ' on which box was typed in last.
-                    MTboxT6.Value = CDec(MTboxT1.Value + MTboxT2.Value + MTboxT3.Value + MTboxT4.Value + MTboxT5.Value)
                     If boobaru = True Then
                         If intCreate = 1 Then
                             Me.TBarM.Tools.Item(1).SharedProps.Enabled = True

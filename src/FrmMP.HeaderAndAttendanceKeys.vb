@@ -106,30 +106,30 @@ Partial Public Class FrmMP
     End Sub
 
     ''' <summary>
-    ''' Every key except Enter recomputes the row total, as long as this box differs from its loaded
-    ''' value. Row 1 sums S1, I1, A1 and L1 into T1. Enter walks A, S, I, L and then on to the next
-    ''' row.
+    ''' Every key except Enter recomputes the row total, also when this box is typed back to its
+    ''' loaded value. Row 1 sums S1, I1, A1 and L1 into T1. Enter walks A, S, I, L and then on to
+    ''' the next row.
     ''' </summary>
     Private Sub TBoxA1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TBoxA1.KeyUp
         Select Case e.KeyCode
             Case Keys.Enter
                 TBoxS1.Focus()
             Case Else
+                Dim TX, TY, TZ, JMLH As Integer
+                ' A blank or whitespace-only box counts as 0. Example: S1 3, I1 blank, A1 2,
+                ' L1 5 gives T1 = 10.
+                TX = CInt(IIf(TBoxS1.Text.Trim = "", 0, TBoxS1.Text))
+                TY = CInt(IIf(TBoxI1.Text.Trim = "", 0, TBoxI1.Text))
+                TZ = CInt(IIf(TBoxA1.Text.Trim = "", 0, TBoxA1.Text))
+                JMLH = CInt(IIf(TBoxL1.Text.Trim = "", 0, TBoxL1.Text))
+                ' The Integer sum goes into the total box through an implicit conversion to
+                ' text.
+                TBoxT1.Text = TX + TY + TZ + JMLH
+
                 ' Compared as text against the loaded value, so "05" against 5, or a blank box
                 ' against 0, counts as a change. Only this box is compared, not the rest of the
                 ' row.
                 If TBoxA1.Text <> OldIntA1.ToString Then
-                    Dim TX, TY, TZ, JMLH As Integer
-                    ' A blank or whitespace-only box counts as 0. Example: S1 3, I1 blank, A1 2,
-                    ' L1 5 gives T1 = 10.
-                    TX = CInt(IIf(TBoxS1.Text.Trim = "", 0, TBoxS1.Text))
-                    TY = CInt(IIf(TBoxI1.Text.Trim = "", 0, TBoxI1.Text))
-                    TZ = CInt(IIf(TBoxA1.Text.Trim = "", 0, TBoxA1.Text))
-                    JMLH = CInt(IIf(TBoxL1.Text.Trim = "", 0, TBoxL1.Text))
-                    ' The Integer sum goes into the total box through an implicit conversion to
-                    ' text.
-                    TBoxT1.Text = TX + TY + TZ + JMLH
-
                     ' Same enabling rule as the date: create rights for a new record, or edit
                     ' rights and OldStrdst not "006" for an existing one. Typing the old value
                     ' back does not disable tool 1 here.
@@ -154,14 +154,14 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 TBoxI1.Focus()
             Case Else
-                If TBoxS1.Text <> OldIntS1.ToString Then
-                    Dim TX, TY, TZ, JMLH As Integer
-                    TX = CInt(IIf(TBoxS1.Text.Trim = "", 0, TBoxS1.Text))
-                    TY = CInt(IIf(TBoxI1.Text.Trim = "", 0, TBoxI1.Text))
-                    TZ = CInt(IIf(TBoxA1.Text.Trim = "", 0, TBoxA1.Text))
-                    JMLH = CInt(IIf(TBoxL1.Text.Trim = "", 0, TBoxL1.Text))
-                    TBoxT1.Text = TX + TY + TZ + JMLH
+                Dim TX, TY, TZ, JMLH As Integer
+                TX = CInt(IIf(TBoxS1.Text.Trim = "", 0, TBoxS1.Text))
+                TY = CInt(IIf(TBoxI1.Text.Trim = "", 0, TBoxI1.Text))
+                TZ = CInt(IIf(TBoxA1.Text.Trim = "", 0, TBoxA1.Text))
+                JMLH = CInt(IIf(TBoxL1.Text.Trim = "", 0, TBoxL1.Text))
+                TBoxT1.Text = TX + TY + TZ + JMLH
 
+                If TBoxS1.Text <> OldIntS1.ToString Then
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -183,14 +183,14 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 TBoxL1.Focus()
             Case Else
-                If TBoxI1.Text <> OldIntI1.ToString Then
-                    Dim TX, TY, TZ, JMLH As Integer
-                    TX = CInt(IIf(TBoxS1.Text.Trim = "", 0, TBoxS1.Text))
-                    TY = CInt(IIf(TBoxI1.Text.Trim = "", 0, TBoxI1.Text))
-                    TZ = CInt(IIf(TBoxA1.Text.Trim = "", 0, TBoxA1.Text))
-                    JMLH = CInt(IIf(TBoxL1.Text.Trim = "", 0, TBoxL1.Text))
-                    TBoxT1.Text = TX + TY + TZ + JMLH
+                Dim TX, TY, TZ, JMLH As Integer
+                TX = CInt(IIf(TBoxS1.Text.Trim = "", 0, TBoxS1.Text))
+                TY = CInt(IIf(TBoxI1.Text.Trim = "", 0, TBoxI1.Text))
+                TZ = CInt(IIf(TBoxA1.Text.Trim = "", 0, TBoxA1.Text))
+                JMLH = CInt(IIf(TBoxL1.Text.Trim = "", 0, TBoxL1.Text))
+                TBoxT1.Text = TX + TY + TZ + JMLH
 
+                If TBoxI1.Text <> OldIntI1.ToString Then
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -212,14 +212,14 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 TBoxA2.Focus()
             Case Else
-                If TBoxL1.Text <> OldIntL1.ToString Then
-                    Dim TX, TY, TZ, JMLH As Integer
-                    TX = CInt(IIf(TBoxS1.Text.Trim = "", 0, TBoxS1.Text))
-                    TY = CInt(IIf(TBoxI1.Text.Trim = "", 0, TBoxI1.Text))
-                    TZ = CInt(IIf(TBoxA1.Text.Trim = "", 0, TBoxA1.Text))
-                    JMLH = CInt(IIf(TBoxL1.Text.Trim = "", 0, TBoxL1.Text))
-                    TBoxT1.Text = TX + TY + TZ + JMLH
+                Dim TX, TY, TZ, JMLH As Integer
+                TX = CInt(IIf(TBoxS1.Text.Trim = "", 0, TBoxS1.Text))
+                TY = CInt(IIf(TBoxI1.Text.Trim = "", 0, TBoxI1.Text))
+                TZ = CInt(IIf(TBoxA1.Text.Trim = "", 0, TBoxA1.Text))
+                JMLH = CInt(IIf(TBoxL1.Text.Trim = "", 0, TBoxL1.Text))
+                TBoxT1.Text = TX + TY + TZ + JMLH
 
+                If TBoxL1.Text <> OldIntL1.ToString Then
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -241,14 +241,14 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 TBoxS2.Focus()
             Case Else
-                If TBoxA2.Text <> OldIntA2.ToString Then
-                    Dim TX, TY, TZ, JMLH As Integer
-                    TX = CInt(IIf(TBoxS2.Text.Trim = "", 0, TBoxS2.Text))
-                    TY = CInt(IIf(TBoxI2.Text.Trim = "", 0, TBoxI2.Text))
-                    TZ = CInt(IIf(TBoxA2.Text.Trim = "", 0, TBoxA2.Text))
-                    JMLH = CInt(IIf(TBoxL2.Text.Trim = "", 0, TBoxL2.Text))
-                    TBoxT2.Text = TX + TY + TZ + JMLH
+                Dim TX, TY, TZ, JMLH As Integer
+                TX = CInt(IIf(TBoxS2.Text.Trim = "", 0, TBoxS2.Text))
+                TY = CInt(IIf(TBoxI2.Text.Trim = "", 0, TBoxI2.Text))
+                TZ = CInt(IIf(TBoxA2.Text.Trim = "", 0, TBoxA2.Text))
+                JMLH = CInt(IIf(TBoxL2.Text.Trim = "", 0, TBoxL2.Text))
+                TBoxT2.Text = TX + TY + TZ + JMLH
 
+                If TBoxA2.Text <> OldIntA2.ToString Then
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -270,14 +270,14 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 TBoxI2.Focus()
             Case Else
-                If TBoxS2.Text <> OldIntS2.ToString Then
-                    Dim TX, TY, TZ, JMLH As Integer
-                    TX = CInt(IIf(TBoxS2.Text.Trim = "", 0, TBoxS2.Text))
-                    TY = CInt(IIf(TBoxI2.Text.Trim = "", 0, TBoxI2.Text))
-                    TZ = CInt(IIf(TBoxA2.Text.Trim = "", 0, TBoxA2.Text))
-                    JMLH = CInt(IIf(TBoxL2.Text.Trim = "", 0, TBoxL2.Text))
-                    TBoxT2.Text = TX + TY + TZ + JMLH
+                Dim TX, TY, TZ, JMLH As Integer
+                TX = CInt(IIf(TBoxS2.Text.Trim = "", 0, TBoxS2.Text))
+                TY = CInt(IIf(TBoxI2.Text.Trim = "", 0, TBoxI2.Text))
+                TZ = CInt(IIf(TBoxA2.Text.Trim = "", 0, TBoxA2.Text))
+                JMLH = CInt(IIf(TBoxL2.Text.Trim = "", 0, TBoxL2.Text))
+                TBoxT2.Text = TX + TY + TZ + JMLH
 
+                If TBoxS2.Text <> OldIntS2.ToString Then
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -299,14 +299,14 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 TBoxL2.Focus()
             Case Else
-                If TBoxI2.Text <> OldIntI2.ToString Then
-                    Dim TX, TY, TZ, JMLH As Integer
-                    TX = CInt(IIf(TBoxS2.Text.Trim = "", 0, TBoxS2.Text))
-                    TY = CInt(IIf(TBoxI2.Text.Trim = "", 0, TBoxI2.Text))
-                    TZ = CInt(IIf(TBoxA2.Text.Trim = "", 0, TBoxA2.Text))
-                    JMLH = CInt(IIf(TBoxL2.Text.Trim = "", 0, TBoxL2.Text))
-                    TBoxT2.Text = TX + TY + TZ + JMLH
+                Dim TX, TY, TZ, JMLH As Integer
+                TX = CInt(IIf(TBoxS2.Text.Trim = "", 0, TBoxS2.Text))
+                TY = CInt(IIf(TBoxI2.Text.Trim = "", 0, TBoxI2.Text))
+                TZ = CInt(IIf(TBoxA2.Text.Trim = "", 0, TBoxA2.Text))
+                JMLH = CInt(IIf(TBoxL2.Text.Trim = "", 0, TBoxL2.Text))
+                TBoxT2.Text = TX + TY + TZ + JMLH
 
+                If TBoxI2.Text <> OldIntI2.ToString Then
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -328,14 +328,14 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 TBoxA3.Focus()
             Case Else
-                If TBoxL2.Text <> OldIntL2.ToString Then
-                    Dim TX, TY, TZ, JMLH As Integer
-                    TX = CInt(IIf(TBoxS2.Text.Trim = "", 0, TBoxS2.Text))
-                    TY = CInt(IIf(TBoxI2.Text.Trim = "", 0, TBoxI2.Text))
-                    TZ = CInt(IIf(TBoxA2.Text.Trim = "", 0, TBoxA2.Text))
-                    JMLH = CInt(IIf(TBoxL2.Text.Trim = "", 0, TBoxL2.Text))
-                    TBoxT2.Text = TX + TY + TZ + JMLH
+                Dim TX, TY, TZ, JMLH As Integer
+                TX = CInt(IIf(TBoxS2.Text.Trim = "", 0, TBoxS2.Text))
+                TY = CInt(IIf(TBoxI2.Text.Trim = "", 0, TBoxI2.Text))
+                TZ = CInt(IIf(TBoxA2.Text.Trim = "", 0, TBoxA2.Text))
+                JMLH = CInt(IIf(TBoxL2.Text.Trim = "", 0, TBoxL2.Text))
+                TBoxT2.Text = TX + TY + TZ + JMLH
 
+                If TBoxL2.Text <> OldIntL2.ToString Then
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -357,14 +357,14 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 TBoxS3.Focus()
             Case Else
-                If TBoxA3.Text <> OldIntA3.ToString Then
-                    Dim TX, TY, TZ, JMLH As Integer
-                    TX = CInt(IIf(TBoxS3.Text.Trim = "", 0, TBoxS3.Text))
-                    TY = CInt(IIf(TBoxI3.Text.Trim = "", 0, TBoxI3.Text))
-                    TZ = CInt(IIf(TBoxA3.Text.Trim = "", 0, TBoxA3.Text))
-                    JMLH = CInt(IIf(TBoxL3.Text.Trim = "", 0, TBoxL3.Text))
-                    TBoxT3.Text = TX + TY + TZ + JMLH
+                Dim TX, TY, TZ, JMLH As Integer
+                TX = CInt(IIf(TBoxS3.Text.Trim = "", 0, TBoxS3.Text))
+                TY = CInt(IIf(TBoxI3.Text.Trim = "", 0, TBoxI3.Text))
+                TZ = CInt(IIf(TBoxA3.Text.Trim = "", 0, TBoxA3.Text))
+                JMLH = CInt(IIf(TBoxL3.Text.Trim = "", 0, TBoxL3.Text))
+                TBoxT3.Text = TX + TY + TZ + JMLH
 
+                If TBoxA3.Text <> OldIntA3.ToString Then
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -386,14 +386,14 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 TBoxI3.Focus()
             Case Else
-                If TBoxS3.Text <> OldIntS3.ToString Then
-                    Dim TX, TY, TZ, JMLH As Integer
-                    TX = CInt(IIf(TBoxS3.Text.Trim = "", 0, TBoxS3.Text))
-                    TY = CInt(IIf(TBoxI3.Text.Trim = "", 0, TBoxI3.Text))
-                    TZ = CInt(IIf(TBoxA3.Text.Trim = "", 0, TBoxA3.Text))
-                    JMLH = CInt(IIf(TBoxL3.Text.Trim = "", 0, TBoxL3.Text))
-                    TBoxT3.Text = TX + TY + TZ + JMLH
+                Dim TX, TY, TZ, JMLH As Integer
+                TX = CInt(IIf(TBoxS3.Text.Trim = "", 0, TBoxS3.Text))
+                TY = CInt(IIf(TBoxI3.Text.Trim = "", 0, TBoxI3.Text))
+                TZ = CInt(IIf(TBoxA3.Text.Trim = "", 0, TBoxA3.Text))
+                JMLH = CInt(IIf(TBoxL3.Text.Trim = "", 0, TBoxL3.Text))
+                TBoxT3.Text = TX + TY + TZ + JMLH
 
+                If TBoxS3.Text <> OldIntS3.ToString Then
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -415,14 +415,14 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 TBoxL3.Focus()
             Case Else
-                If TBoxI3.Text <> OldIntI3.ToString Then
-                    Dim TX, TY, TZ, JMLH As Integer
-                    TX = CInt(IIf(TBoxS3.Text.Trim = "", 0, TBoxS3.Text))
-                    TY = CInt(IIf(TBoxI3.Text.Trim = "", 0, TBoxI3.Text))
-                    TZ = CInt(IIf(TBoxA3.Text.Trim = "", 0, TBoxA3.Text))
-                    JMLH = CInt(IIf(TBoxL3.Text.Trim = "", 0, TBoxL3.Text))
-                    TBoxT3.Text = TX + TY + TZ + JMLH
+                Dim TX, TY, TZ, JMLH As Integer
+                TX = CInt(IIf(TBoxS3.Text.Trim = "", 0, TBoxS3.Text))
+                TY = CInt(IIf(TBoxI3.Text.Trim = "", 0, TBoxI3.Text))
+                TZ = CInt(IIf(TBoxA3.Text.Trim = "", 0, TBoxA3.Text))
+                JMLH = CInt(IIf(TBoxL3.Text.Trim = "", 0, TBoxL3.Text))
+                TBoxT3.Text = TX + TY + TZ + JMLH
 
+                If TBoxI3.Text <> OldIntI3.ToString Then
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True
@@ -444,14 +444,14 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 TBox11.Focus()
             Case Else
-                If TBoxL3.Text <> OldIntL3.ToString Then
-                    Dim TX, TY, TZ, JMLH As Integer
-                    TX = CInt(IIf(TBoxS3.Text.Trim = "", 0, TBoxS3.Text))
-                    TY = CInt(IIf(TBoxI3.Text.Trim = "", 0, TBoxI3.Text))
-                    TZ = CInt(IIf(TBoxA3.Text.Trim = "", 0, TBoxA3.Text))
-                    JMLH = CInt(IIf(TBoxL3.Text.Trim = "", 0, TBoxL3.Text))
-                    TBoxT3.Text = TX + TY + TZ + JMLH
+                Dim TX, TY, TZ, JMLH As Integer
+                TX = CInt(IIf(TBoxS3.Text.Trim = "", 0, TBoxS3.Text))
+                TY = CInt(IIf(TBoxI3.Text.Trim = "", 0, TBoxI3.Text))
+                TZ = CInt(IIf(TBoxA3.Text.Trim = "", 0, TBoxA3.Text))
+                JMLH = CInt(IIf(TBoxL3.Text.Trim = "", 0, TBoxL3.Text))
+                TBoxT3.Text = TX + TY + TZ + JMLH
 
+                If TBoxL3.Text <> OldIntL3.ToString Then
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True

@@ -27,15 +27,16 @@ Partial Public Class FrmMP
                 mTBoxT13.Focus()
             ' Any key but Enter, including arrows and Tab, goes through the change test.
             Case Else
+                ' MTboxT6 is the sum of the five functional amounts, for example 100 + 50
+                ' + 0 + 25 + 0 = 175. It is rebuilt in full from all five boxes on every
+                ' key, also when a value is typed back to the stored one, not adjusted by a
+                ' difference.
+                MTboxT6.Value = MTboxT1.Value + MTboxT2.Value + MTboxT3.Value + MTboxT4.Value + MTboxT5.Value
                 ' The Integer baseline is widened to Decimal for this comparison.
                 Select Case MTboxT3.Value
                     Case OldIntMI3
                         'do nothing
                     Case Else
-                        ' MTboxT6 is the sum of the five functional amounts, for example 100 + 50
-                        ' + 0 + 25 + 0 = 175. It is rebuilt in full from all five boxes on each
-                        ' change, not adjusted by a difference.
-                        MTboxT6.Value = MTboxT1.Value + MTboxT2.Value + MTboxT3.Value + MTboxT4.Value + MTboxT5.Value
                         ' True means a new record, so only the create permission matters.
                         If boobaru = True Then
                             ' intCreate must be exactly 1; any other value leaves the save tool as
@@ -56,13 +57,13 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 MTBoxT14.Focus()
             Case Else
+                ' Same five-amount total as in MTboxT3_KeyUp. Keep all copies in step if a
+                ' box is added.
+                MTboxT6.Value = MTboxT1.Value + MTboxT2.Value + MTboxT3.Value + MTboxT4.Value + MTboxT5.Value
                 Select Case MTboxT4.Value
                     Case OldIntMI4
                         'do nothing
                     Case Else
-                        ' Same five-amount total as in MTboxT3_KeyUp. Keep all copies in step if a
-                        ' box is added.
-                        MTboxT6.Value = MTboxT1.Value + MTboxT2.Value + MTboxT3.Value + MTboxT4.Value + MTboxT5.Value
                         If boobaru = True Then
                             If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                         Else
@@ -77,12 +78,12 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 MTBoxT15.Focus()
             Case Else
+                ' Same five-amount total as in MTboxT3_KeyUp.
+                MTboxT6.Value = MTboxT1.Value + MTboxT2.Value + MTboxT3.Value + MTboxT4.Value + MTboxT5.Value
                 Select Case MTboxT5.Value
                     Case OldIntMI5
                         'do nothing
                     Case Else
-                        ' Same five-amount total as in MTboxT3_KeyUp.
-                        MTboxT6.Value = MTboxT1.Value + MTboxT2.Value + MTboxT3.Value + MTboxT4.Value + MTboxT5.Value
                         If boobaru = True Then
                             If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                         Else
@@ -201,13 +202,13 @@ Partial Public Class FrmMP
                 ' Mtbox6, then back to Mtbox1.
                 Mtbox11.Focus()
             Case Else
+                ' Mtbox5 is the sum of the four local amounts, for example 200 + 0 + 75.50
+                ' + 24.50 = 300.
+                Mtbox5.Value = Mtbox1.Value + Mtbox2.Value + Mtbox3.Value + Mtbox4.Value
                 Select Case Mtbox1.Value
                     Case OldMI1
                         'do nothing
                     Case Else
-                        ' Mtbox5 is the sum of the four local amounts, for example 200 + 0 + 75.50
-                        ' + 24.50 = 300.
-                        Mtbox5.Value = Mtbox1.Value + Mtbox2.Value + Mtbox3.Value + Mtbox4.Value
                         If boobaru = True Then
                             If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                         Else
@@ -244,11 +245,11 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 Mtbox12.Focus()
             Case Else
+                Mtbox5.Value = Mtbox1.Value + Mtbox2.Value + Mtbox3.Value + Mtbox4.Value
                 Select Case Mtbox2.Value
                     Case OldMI2
                         'do nothing
                     Case Else
-                        Mtbox5.Value = Mtbox1.Value + Mtbox2.Value + Mtbox3.Value + Mtbox4.Value
                         If boobaru = True Then
                             If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                         Else
@@ -263,11 +264,11 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 Mtbox13.Focus()
             Case Else
+                Mtbox5.Value = Mtbox1.Value + Mtbox2.Value + Mtbox3.Value + Mtbox4.Value
                 Select Case Mtbox3.Value
                     Case OldMI3
                         'do nothing
                     Case Else
-                        Mtbox5.Value = Mtbox1.Value + Mtbox2.Value + Mtbox3.Value + Mtbox4.Value
                         If boobaru = True Then
                             If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                         Else
@@ -282,11 +283,11 @@ Partial Public Class FrmMP
             Case Keys.Enter
                 Mtbox14.Focus()
             Case Else
+                Mtbox5.Value = Mtbox1.Value + Mtbox2.Value + Mtbox3.Value + Mtbox4.Value
                 Select Case Mtbox4.Value
                     Case OldMI4
                         'do nothing
                     Case Else
-                        Mtbox5.Value = Mtbox1.Value + Mtbox2.Value + Mtbox3.Value + Mtbox4.Value
                         If boobaru = True Then
                             If intCreate = 1 Then TBarM.Tools(1).SharedProps.Enabled = True
                         Else

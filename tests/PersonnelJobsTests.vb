@@ -740,6 +740,29 @@ Public Class PersonnelJobsTests
         End Try
     End Sub
 
+    ''' <summary>An appraisal's totals follow an amount or count typed and then typed back to its stored value.</summary>
+    <Test>
+    Public Sub AppraisalTotalsFollowAValueTypedBackToItsStoredOne()
+        MainWindow()
+        Dim frm As FrmMP = OpenScreen(Of FrmMP)("ppmp")
+        For Each ctl As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor In {frm.MTboxT1, frm.MTboxT2, frm.MTboxT3, frm.MTboxT4, frm.MTboxT5, frm.Mtbox1, frm.Mtbox2, frm.Mtbox3, frm.Mtbox4}
+            For Each decvalue As Decimal In {100D, 0D}
+                ctl.Value = decvalue
+                PressKey(ctl, Keys.D0)
+            Next
+            Assert.AreEqual({0D, 0D}, {frm.MTboxT6.Value, frm.Mtbox5.Value}, ctl.Name)
+        Next
+        For Each strbox As String In "S1 I1 A1 L1 S2 I2 A2 L2 S3 I3 A3 L3".Split(" "c)
+            Dim ctl As Control = frm.Controls.Find("TBox" & strbox, True)(0)
+            For Each strvalue As String In {"2", "0"}
+                ctl.Text = strvalue
+                PressKey(ctl, Keys.D0)
+            Next
+            Assert.AreEqual("0", frm.Controls.Find("TBoxT" & strbox(1), True)(0).Text, strbox)
+        Next
+        frm.Close()
+    End Sub
+
     ''' <summary>A saved evaluation read back: each row's achievement in its own box, the section and
     ''' position, a target retyped digit by digit scored anew, and type 1 chosen again after type 2
     ''' showing its tabs.</summary>
