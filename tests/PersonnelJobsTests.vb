@@ -780,6 +780,7 @@ Public Class PersonnelJobsTests
                                                         PressKey(frm.TBoxPenyelia, Keys.A)
                                                         frm.TBoxKT3.Value = 50D
                                                         frm.TBoxKR3.Value = 40D
+                                                        PressKey(frm.TBoxKR3, Keys.D0)
                                                         frm.TBoxKT5.Value = 50D
                                                         frm.TBoxKR5.Value = 40D
                                                     End Sub)
@@ -789,8 +790,9 @@ Public Class PersonnelJobsTests
                                         PressKey(frm.TBoxNik, Keys.Enter)
                                     End Sub))
             Assert.AreEqual(1, texts.Count, String.Join("|", texts))
-            ' 40 of 50 is 80%.
+            ' 40 of 50 is 80%, 6.4 of its 8 points.
             Assert.AreEqual(80D, frm.TBoxKS3.Value)
+            Assert.AreEqual(6.4D, frm.TBoxKN3.Value)
             Assert.AreEqual("T6 Bongkar / T6 Kepala", frm.TBoxJab.Text)
             For Each dectarget As Decimal In {5D, 50D}
                 frm.TBoxKT5.Value = dectarget
