@@ -470,7 +470,7 @@ Partial Public Class FrmEK
             Case Else
                 ' Only the date part is compared, so a differing time of day on the picker does
                 ' not count as a change.
-                If Not (DTPR5.Value.ToString("yyyyMMdd") = OldDtEvl.ToString("yyyyMMdd")) Then
+                If Not (DTPR5.Value.ToString("yyyyMMdd") = OldDtDiskusi.ToString("yyyyMMdd")) Then
                     If boobaru = True Then
                         If intCreate = 1 Then
                             TBarM.Tools(1).SharedProps.Enabled = True

@@ -382,7 +382,7 @@ Partial Public Class FrmEK
                     If TBoxR4.Text <> OldStrLain Then
                         If mySQL.Trim = "" Then mySQL = "`R_lain`=@r4" Else mySQL = mySQL & ",`R_lain`=@r4"
                     End If
-                    If DTPR5.Value.ToString("yyyyMMdd") <> OldDtEvl.ToString("yyyyMMdd") Then
+                    If DTPR5.Value.ToString("yyyyMMdd") <> OldDtDiskusi.ToString("yyyyMMdd") Then
                         If mySQL.Trim = "" Then mySQL = "`R_dtdiskusi`='" & StrTgl2 & "'" Else mySQL = mySQL & ",`R_dtdiskusi`='" & StrTgl2 & "'"
                     End If
                     ' When nothing differs, mySQL stays empty and no UPDATE is sent.

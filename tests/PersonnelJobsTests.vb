@@ -809,4 +809,36 @@ Public Class PersonnelJobsTests
             ClearCodes()
         End Try
     End Sub
+
+    ''' <summary>A saved evaluation whose discussion date is then moved to the evaluation date.</summary>
+    <Test>
+    Public Sub EvaluationCorrectionSavesTheDiscussionDateMovedToTheEvaluationDate()
+        MainWindow()
+        Employee96004()
+        Try
+            Dim frm As FrmEK = OpenScreen(Of FrmEK)("ppek")
+            Dim texts As List(Of String) = Messages(Sub()
+                                                        frm.TBoxNik.Text = "96004"
+                                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                                        frm.RbtnJ1.PerformClick()
+                                                        frm.TBoxPenyelia.Text = "T6 Penyelia"
+                                                        frm.DTPR5.Value = Now.Date.AddDays(7)
+                                                        PressKey(frm.DTPR5, Keys.Up)
+                                                    End Sub)
+            texts.AddRange(ClickTool(frm, "Save"))
+            texts.AddRange(Messages(Sub()
+                                        frm.TBoxNik.Text = "96004"
+                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                        frm.DTPR5.Value = Now.Date
+                                        PressKey(frm.DTPR5, Keys.Down)
+                                    End Sub))
+            texts.AddRange(ClickTool(frm, "Save"))
+            Assert.AreEqual(2, texts.Count, String.Join("|", texts))
+            Assert.AreEqual(Now.Date, ExecIn(StrdbPersonalia, "select R_dtdiskusi from trhsekfa where branch=@p0 and nik='96004'", strgbra))
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trhsekfa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
 End Class
