@@ -278,6 +278,7 @@ Partial Public Class FrmEK
                 TBoxPN1.Value = OldIntPN1
                 TBoxPN2.Value = OldIntPN2
                 TBoxPN3.Value = OldIntPN1 + OldIntPN2
+                TBoxPN4.Value = OldDecPNTot
                 TBoxPN11.Text = OldStrPN1
                 TBoxPN21.Text = OldStrPN2
 

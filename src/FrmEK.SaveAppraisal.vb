@@ -353,7 +353,7 @@ Partial Public Class FrmEK
                     If TBoxPN2.Value <> CInt(OldIntPN2) Then
                         If mySQL.Trim = "" Then mySQL = "`PN_2`='" & TBoxPN2.Value & "'" Else mySQL = mySQL & ",`PN_2`='" & TBoxPN2.Value & "'"
                     End If
-                    If TBoxPN4.Value <> CInt(OldIntPN3) Then
+                    If TBoxPN4.Value <> OldDecPNTot Then
                         If mySQL.Trim = "" Then mySQL = "`PN_NilTot`='" & Convert.ToString(TBoxPN4.Value, CultureInfo.InvariantCulture) & "'" Else mySQL = mySQL & ",`PN_NilTot`='" & Convert.ToString(TBoxPN4.Value, CultureInfo.InvariantCulture) & "'"
                     End If
 

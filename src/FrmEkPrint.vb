@@ -392,22 +392,22 @@ Public Class FrmEkPrint
                 dKS_Target1 = CDec(strKS_Target1)
                 dKS_Real1 = CDec(strKS_Real1)
                 ' Achievement percent for each sales target, capped at 100. Real 45 against target
-                ' 60 gives 75; real 120 against target 100 gives 120, shown as 100. IIf evaluates
-                ' both branches, and Decimal division by a zero target throws
-                ' DivideByZeroException, so every target must be non-zero.
-                dKS_Perc1 = IIf((((dKS_Real1 / dKS_Target1) * 100) > 100), 100, (((dKS_Real1 / dKS_Target1) * 100)))
+                ' 60 gives 75; real 120 against target 100 gives 120, shown as 100. A target left
+                ' at 0 gives 0, as the evaluation screen scores it; IIf evaluates both branches,
+                ' so the zero target is tested by If, which divides only when it is not 0.
+                dKS_Perc1 = If(dKS_Target1 = 0, 0, IIf((((dKS_Real1 / dKS_Target1) * 100) > 100), 100, (((dKS_Real1 / dKS_Target1) * 100))))
                 dKS_Target2 = CDec(strKS_Target2)
                 dKS_Real2 = CDec(strKS_Real2)
-                dKS_Perc2 = IIf((((dKS_Real2 / dKS_Target2) * 100) > 100), 100, (((dKS_Real2 / dKS_Target2) * 100)))
+                dKS_Perc2 = If(dKS_Target2 = 0, 0, IIf((((dKS_Real2 / dKS_Target2) * 100) > 100), 100, (((dKS_Real2 / dKS_Target2) * 100))))
                 dKS_Target3 = CDec(strKS_Target3)
                 dKS_Real3 = CDec(strKS_Real3)
-                dKS_Perc3 = IIf((((dKS_Real3 / dKS_Target3) * 100) > 100), 100, (((dKS_Real3 / dKS_Target3) * 100)))
+                dKS_Perc3 = If(dKS_Target3 = 0, 0, IIf((((dKS_Real3 / dKS_Target3) * 100) > 100), 100, (((dKS_Real3 / dKS_Target3) * 100))))
                 dKS_Target4 = CDec(strKS_Target4)
                 dKS_Real4 = CDec(strKS_Real4)
-                dKS_Perc4 = IIf((((dKS_Real4 / dKS_Target4) * 100) > 100), 100, (((dKS_Real4 / dKS_Target4) * 100)))
+                dKS_Perc4 = If(dKS_Target4 = 0, 0, IIf((((dKS_Real4 / dKS_Target4) * 100) > 100), 100, (((dKS_Real4 / dKS_Target4) * 100))))
                 dKS_Target5 = CDec(strKS_Target5)
                 dKS_Real5 = CDec(strKS_Real5)
-                dKS_Perc5 = IIf((((dKS_Real5 / dKS_Target5) * 100) > 100), 100, (((dKS_Real5 / dKS_Target5) * 100)))
+                dKS_Perc5 = If(dKS_Target5 = 0, 0, IIf((((dKS_Real5 / dKS_Target5) * 100) > 100), 100, (((dKS_Real5 / dKS_Target5) * 100))))
                 ' Raw sum of the five KS scores. It is kept beside the stored KS_NilTot in column
                 ' 75, which is not recomputed.
                 dKS_NilSum = CDec(strKS_Nil1) + CDec(strKS_Nil2) + CDec(strKS_Nil3) + CDec(strKS_Nil4) + CDec(strKS_Nil5)
@@ -525,8 +525,8 @@ Public Class FrmEkPrint
                 Row6(12) = dKN_Mgg
                 Row6(14) = dKN_Bln
                 Row6(11) = strKN_HarK
-                Row6(13) = strKN_BlnK
-                Row6(15) = strKN_MggK
+                Row6(13) = strKN_MggK
+                Row6(15) = strKN_BlnK
                 Row6(16) = dKN_Sum
                 Row6(17) = strKN_NilTot
 

@@ -503,6 +503,8 @@ Public Class PersonnelJobsTests
             Assert.AreEqual(1, texts.Count, String.Join("|", texts))
             StringAssert.Contains("telah disimpan", texts(0))
             Assert.AreEqual("1 D1 T6 Penyelia", ExecIn(StrdbPersonalia, "select concat_ws(' ', `type`, cd_dep, penyelia) from trhsekfa where branch=@p0 and nik='96004'", strgbra))
+            ' Its targets left empty, it is previewed with each achievement at 0.
+            Assert.AreEqual(0, EvaluationPreview(frm).Rows(0)("sjualsev"))
             frm.Close()
         Finally
             ExecIn(StrdbPersonalia, "DELETE FROM trhsekfa WHERE nik='96004'")
@@ -841,4 +843,49 @@ Public Class PersonnelJobsTests
             ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
         End Try
     End Sub
+
+    ''' <summary>A saved non-sales evaluation read back with its closing total, and previewed with the
+    ''' weekly and monthly notes beside their own marks.</summary>
+    <Test>
+    Public Sub NonSalesEvaluationShowsItsTotalAndEachNoteBesideItsMark()
+        MainWindow()
+        Employee96004()
+        Try
+            Dim frm As FrmEK = OpenScreen(Of FrmEK)("ppek")
+            Dim texts As List(Of String) = Messages(Sub()
+                                                        frm.TBoxNik.Text = "96004"
+                                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                                        frm.RbtnJ2.PerformClick()
+                                                        frm.TBoxPenyelia.Text = "T6 Penyelia"
+                                                        frm.TBoxKSN21.Text = "T6 Minggu"
+                                                        frm.TBoxKSN31.Text = "T6 Bulan"
+                                                        frm.TBoxPN4.Value = 12D
+                                                    End Sub)
+            texts.AddRange(ClickTool(frm, "Save"))
+            texts.AddRange(Messages(Sub()
+                                        frm.TBoxNik.Text = "96004"
+                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                    End Sub))
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            Assert.AreEqual(12D, frm.TBoxPN4.Value)
+            Dim row As DataRow = EvaluationPreview(frm).Rows(0)
+            Assert.AreEqual({"T6 Minggu", "T6 Bulan"}, {row("kminggu"), row("kbulan")})
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trhsekfa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
+
+    ''' <summary>Today's evaluation of 96004 as the evaluation screen's print tool previews it.</summary>
+    Private Function EvaluationPreview(ByVal frm As FrmEK) As DataTable
+        Dim before As Form() = MainWindow().MdiChildren
+        Assert.IsEmpty(ClickTool(frm, "Print"))
+        Dim prn As FrmEkPrint = MainWindow().MdiChildren.Except(before).OfType(Of FrmEkPrint).Single
+        prn.TBoxEkNo1.Text = "96004"
+        Assert.IsEmpty(Messages(Sub() prn.BtnPreview.PerformClick()))
+        Dim dt As DataTable = ReportData(prn.CRptV).Tables("DtEk")
+        prn.Close()
+        Return dt
+    End Function
 End Class
