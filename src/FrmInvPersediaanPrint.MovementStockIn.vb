@@ -48,7 +48,7 @@ Partial Public Class FrmInvPersediaanPrint
             Do While DRd.Read
                 Ckode = IIf(IsDBNull(DRd("product")) = True, "", DRd("product"))
                 nm = IIf(IsDBNull(DRd("desc")) = True, "", DRd("desc"))
-                qty = IIf(IsDBNull(DRd.GetDecimal("bbq_mutasi")) = True, 0, DRd.GetDecimal("bbq_mutasi"))
+                qty = IIf(IsDBNull(DRd("bbq_mutasi")) = True, 0, DRd("bbq_mutasi"))
                 hrg = 0
                 ' DtProduct column 0 holds the product code and column 2 the list price. A product
                 ' not found keeps hrg = 0, so its quantity still counts but its value adds zero.
@@ -116,7 +116,7 @@ Partial Public Class FrmInvPersediaanPrint
                 akd = IIf(IsDBNull(DRd("category")) = True, "", DRd("category"))
                 appfrm = IIf(IsDBNull(DRd("ref_cons")) = True, "", DRd("ref_cons"))
                 nm = IIf(IsDBNull(DRd("desc")) = True, "", DRd("desc"))
-                qty = IIf(IsDBNull(DRd.GetDecimal("qty")) = True, 0, DRd.GetDecimal("qty"))
+                qty = IIf(IsDBNull(DRd("qty")) = True, 0, DRd("qty"))
                 hrg = 0
                 For Each row As DataRow In DtProduct.Rows
                     If Ckode.Trim = row.Item(0).ToString.Trim Then
@@ -219,7 +219,7 @@ Partial Public Class FrmInvPersediaanPrint
                 Ckode = IIf(IsDBNull(DRd("product")) = True, "", DRd("product"))
                 akd = IIf(IsDBNull(DRd("category")) = True, "", DRd("category"))
                 nm = IIf(IsDBNull(DRd("desc")) = True, "", DRd("desc"))
-                qty = IIf(IsDBNull(DRd.GetDecimal("qty")) = True, 0, DRd.GetDecimal("qty"))
+                qty = IIf(IsDBNull(DRd("qty")) = True, 0, DRd("qty"))
                 hrg = 0
 
                 For Each row As DataRow In DtProduct.Rows
