@@ -685,6 +685,8 @@ Public Class FrmPJSlsGPPrint
                                     tdiskQ = tQty * tharga - tdiskC
                                 ElseIf tharga <> 0 Then
                                     tdiskQ = tharga - tdiskC
+                                Else
+                                    tdiskQ = 0
                                 End If
                             Else
                                 tdiskQ = tQty * tharga - tdiskC
@@ -804,6 +806,8 @@ Public Class FrmPJSlsGPPrint
                                     tdiskQ = tQty * tharga - tdiskC
                                 ElseIf tharga <> 0 Then
                                     tdiskQ = tharga - tdiskC
+                                Else
+                                    tdiskQ = 0
                                 End If
                             Else
                                 tdiskQ = tQty * tharga - tdiskC
@@ -860,7 +864,8 @@ Public Class FrmPJSlsGPPrint
                         DReader.Close()
 
                         ' Stock-out lines with jenis_sin '1' and type 006 or 013 take their unit
-                        ' cost only from the cost history.
+                        ' cost only from the cost history. They add quantity and cost, and no sales
+                        ' amount.
                         If RBtn1.Checked Then
                             strSQL = "select a.`branch`,a.`trno`,a.`trdate`,a.`type`,b.`product`,b.`Qty`,c.`category` from `trhsinfa` a, `trdsinfa` b, master_product c where a.`branch`=b.`branch` and a.`trno`=b.`trno` and b.`product`=c.`product` " & strfil1 & " AND a.`jenis_sin`='1' AND (a.`type`='006' OR a.`type`='013') AND DATE_FORMAT(a.`trdate`,'%Y%m')=@period order by a.`trdate`,a.`trno`"
                         End If
@@ -876,6 +881,7 @@ Public Class FrmPJSlsGPPrint
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
                             tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
+                            tdiskQ = 0
                             tidx = IIf(IsDBNull(DReader.Item("category")), 0, DReader.Item("category"))
                             thargamodal = 0
                             tbulan = DateTemp.Month
@@ -947,6 +953,7 @@ Public Class FrmPJSlsGPPrint
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
                             tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
+                            tdiskQ = 0
                             thargamodal = 0
                             tbulan = DateTemp.Month
 
@@ -993,7 +1000,8 @@ Public Class FrmPJSlsGPPrint
                         DReader.Close()
 
                         ' Returns with jenis_srn '1' and type 006 or 013 go to row 2 or 3 by
-                        ' category, the same way invoice lines do.
+                        ' category, the same way invoice lines do. With no sales amount, they take
+                        ' their quantity and cost back off what the stock-out lines added.
                         If RBtn1.Checked Then
                             strSQL = "select a.`branch`,a.`trno`,a.`trdate`,a.`jenis_srn`,b.`product`,b.`Qty`,c.`category` from trhsrnfa a, trdsrnfa b, master_product c where  a.`branch`=b.`branch` and a.`trno`=b.`trno` and b.`product`=c.`product` and a.`jenis_srn`='1' AND (a.`type`='006' or a.`type`='013') " & strfil1 & "  AND DATE_FORMAT(a.`trdate`,'%Y%m')=@period order by a.`trno`"
                         End If
@@ -1008,6 +1016,7 @@ Public Class FrmPJSlsGPPrint
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
                             tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
+                            tdiskQ = 0 : tQty = -tQty
                             tidx = IIf(IsDBNull(DReader.Item("category")), 0, DReader.Item("category"))
                             thargamodal = 0
                             tbulan = DateTemp.Month
@@ -1065,7 +1074,8 @@ Public Class FrmPJSlsGPPrint
                         Loop
                         DReader.Close()
 
-                        ' Returns with jenis_srn '2' and type '002' always add into header row 1.
+                        ' Returns with jenis_srn '2' and type '002' always go into header row 1,
+                        ' taking their quantity and cost off as above.
                         If RBtn1.Checked Then
                             strSQL = "select a.`branch`,a.`trno`,a.`trdate`,a.`jenis_srn`,b.`product`,b.`Qty` from trhsrnfa a, trdsrnfa b where  a.`branch`=b.`branch` and a.`trno`=b.`trno` and a.`jenis_srn`='2' AND a.`type`='002' " & strfil1 & "  AND DATE_FORMAT(a.`trdate`,'%Y%m')=@period order by a.`trno`"
                         End If
@@ -1082,6 +1092,7 @@ Public Class FrmPJSlsGPPrint
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
                             tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
+                            tdiskQ = 0 : tQty = -tQty
                             thargamodal = 0
                             tbulan = DateTemp.Month
 

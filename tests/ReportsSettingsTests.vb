@@ -507,6 +507,71 @@ Public Class ReportsSettingsTests
         End Try
     End Sub
 
+    ''' <summary>Sales &amp; GP by day for today, read from the main database typed into the period's
+    ''' Database cell: the day's net sales, quantity and gross profit of the product's row.</summary>
+    Private Function SalesGPToday(ByVal strproduct As String, ByRef msgs As List(Of String)) As Decimal()
+        Dim rpt As ReportDocument = Preview(Of FrmPJSlsGPPrint)("lappjlslsgp", msgs, Sub(frm)
+                                                                                          frm.RBtn2.Checked = True
+                                                                                          frm.Dtp1.Value = Today
+                                                                                          frm.DtPeriod.Rows(0)(1) = StrdbMain
+                                                                                      End Sub)
+        Dim row As DataRow = Table(rpt, "DtSGP").Single(Function(r) r(2).ToString = strproduct)
+        Return {0, 1, 2}.Select(Function(i) Math.Round(CDec(row(Today.Day * 3 + i)), 2)).ToArray
+    End Function
+
+    <Test>
+    Public Sub SalesAndGPTakesAStockOutAndItsReturnAtCostWithNoSales()
+        Exec("insert into master_product (`product`,`desc`,`category`) values ('T58P','T58 Kartu',1)")
+        Exec("insert into master_product_tree (`branch`,`name`,`product`,`group`) values ('01','T58 Kartu','T58P',0)")
+        Exec("insert into master_product_modal_detail (`branch`,`product`,`date`,`hrg_modal`) values ('01','T58P',@p0,1100)", Today.AddDays(-1))
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type`,`type_cust`) values ('01',95581,@p0,'001','3')", Today)
+        Exec("insert into trdinvfa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95581,'T58P',1,2200)")
+        ' 3 taken out for other use (Keluar Lain-lain) and 1 of them received back.
+        Exec("insert into trhsinfa (`branch`,`trno`,`trdate`,`jenis_sin`,`type`) values ('01',95581,@p0,'1','006')", Today)
+        Exec("insert into trdsinfa (`branch`,`trno`,`product`,`qty`) values ('01',95581,'T58P',3)")
+        Exec("insert into trhsrnfa (`branch`,`trno`,`trdate`,`jenis_srn`,`type`) values ('01',95581,@p0,'1','006')", Today)
+        Exec("insert into trdsrnfa (`branch`,`trno`,`product`,`qty`) values ('01',95581,'T58P',1)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            ' The sale of 1 at 2,000 net of VAT and 1,000 cost; the 2 kept out cost 2,000 and sell nothing.
+            Assert.AreEqual({2000D, 3D, -1000D}, SalesGPToday("T58P", msgs))
+            Assert.IsEmpty(msgs)
+        Finally
+            Exec("delete from trdsrnfa where branch='01' and trno=95581")
+            Exec("delete from trhsrnfa where branch='01' and trno=95581")
+            Exec("delete from trdsinfa where branch='01' and trno=95581")
+            Exec("delete from trhsinfa where branch='01' and trno=95581")
+            Exec("delete from trdinvfa where branch='01' and trno=95581")
+            Exec("delete from trhinvfa where branch='01' and trno=95581")
+            Exec("delete from master_stock_detail where product='T58P'")
+            Exec("delete from master_stock_branch where product='T58P'")
+            Exec("delete from master_product_modal_detail where product='T58P'")
+            Exec("delete from backup_master_product_modal_detail where product='T58P'")
+            Exec("delete from master_product_tree where branch='01' and product='T58P'")
+            Exec("delete from master_product where product='T58P'")
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub SalesAndGPAddsNothingForAFreeLineOfAManualPriceInvoice()
+        Exec("insert into master_product (`product`,`desc`,`category`) values ('T58A','T58 A',1),('T58B','T58 B',1)")
+        Exec("insert into master_product_tree (`branch`,`name`,`product`,`group`) values ('01','T58 Kartu','T58A',0),('01','T58 Kartu','T58B',0)")
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type`,`type_cust`) values ('01',95582,@p0,'014','3'),('01',95583,@p0,'014','3')", Today)
+        Exec("insert into trdinvfa (`branch`,`trno`,`product`,`qty`,`price`) values ('01',95582,'T58A',2,1100),('01',95583,'T58B',1,0)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Assert.AreEqual({0D, 1D, 0D}, SalesGPToday("T58B", msgs))
+            Assert.IsEmpty(msgs)
+        Finally
+            Exec("delete from trdinvfa where branch='01' and trno in (95582,95583)")
+            Exec("delete from trhinvfa where branch='01' and trno in (95582,95583)")
+            Exec("delete from master_stock_detail where product in ('T58A','T58B')")
+            Exec("delete from master_stock_branch where product in ('T58A','T58B')")
+            Exec("delete from master_product_tree where branch='01' and product in ('T58A','T58B')")
+            Exec("delete from master_product where product in ('T58A','T58B')")
+        End Try
+    End Sub
+
     <Test>
     Public Sub InvoiceSerialReportKeepsACheckedCategoryWithAHyphenInItsName()
         Exec("insert into master_product_category (`name`) values ('T50-Kartu')")
