@@ -232,7 +232,7 @@ Partial Public Class FrmPjSEVPrint
                     Dim arrClaim2() As DataRow
                     ' Only the first matching row is used. It accumulates qty and disca, and its
                     ' price and other fields stay as they were when it was first added.
-                    arrClaim2 = DS.Tables("DtSevUnit").Select("noinv='" + trno.Trim.Replace("'", "''") + "' AND nofaktur='" + nosc2.Trim.Replace("'", "''") + "' AND group='" + fromto.Trim.Replace("'", "''") + "' AND produk='" + product.Replace("'", "''") + "'", "group,nofaktur,noinv,produk")
+                    arrClaim2 = DS.Tables("DtSevUnit").Select("noinv='" + trno.Trim.Replace("'", "''") + "' AND nofaktur='" + IIf(nosc2 = "", ".", nosc2).ToString.Trim.Replace("'", "''") + "' AND group='" + fromto.Trim.Replace("'", "''") + "' AND produk='" + product.Replace("'", "''") + "'", "group,nofaktur,noinv,produk")
                     For Each DRow In arrClaim2
                         Posting = True
                         DRow.Item(10) += qty

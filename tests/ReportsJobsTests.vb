@@ -369,6 +369,29 @@ Public Class ReportsJobsTests
     End Sub
 
     <Test>
+    Public Sub ElectricUnitRecapAddsARepeatLineOfAnInvoiceIntoItsRow()
+        Exec("insert into master_sev_sd (`branch`,`msisdn`,`jenis`,`name`) values ('01','T58D','1','T58 SDe')")
+        Exec("insert into trhinvfa (`branch`,`trno`,`trdate`,`type_cust`,`cd_cust`) values ('01',95584,@p0,'3','T58C')", Today)
+        ' Two lines of one voucher from the SDe, to two numbers, on an invoice with no faktur number.
+        Exec("insert into trdinvfc (`branch`,`trno`,`topup_type`,`from_MSISDN`,`to_MSISDN`,`product`,`qty`,`price`) values ('01',95584,'3','T58D','0858','T58V',2,5000),('01',95584,'3','T58D','0859','T58V',3,5000)")
+        Try
+            Dim msgs As List(Of String) = Nothing
+            Dim dt As DataTable = Preview("LapPjlPenjualanSEV", "DtSevUnit", msgs, Sub(frm)
+                                                                                      FromToday(frm)
+                                                                                      CType(frm, FrmPjSEVPrint).RBtnJns2.Checked = True
+                                                                                      CType(frm, FrmPjSEVPrint).RBSDeRekap.Checked = True
+                                                                                  End Sub)
+            Assert.IsEmpty(msgs)
+            Assert.AreEqual({5D}, dt.Rows.Cast(Of DataRow).Where(Function(r) r(2).ToString.EndsWith(".95584")).Select(Function(r) CDec(r(10))).ToArray)
+        Finally
+            Exec("delete from trdinvfc where branch='01' and trno=95584")
+            Exec("delete from trhinvfa where branch='01' and trno=95584")
+            Exec("delete from master_stock_detail1 where branch='01' and msisdn='T58D'")
+            Exec("delete from master_sev_sd where branch='01' and msisdn='T58D'")
+        End Try
+    End Sub
+
+    <Test>
     Public Sub SalesRecapListsTheVouchersOfTheChosenTypeWithTheCustomerAndSalesNames()
         AddSales()
         Exec("insert into master_customer (`branch`,`code`,`name`) values ('01','T5C','T5 Customer')")
