@@ -1141,15 +1141,15 @@ Public Class FrmGLRugiLabaPerbandingan
                     Select Case kolomrowD(0)
                         Case 1
                             kolomrowD(2) = totbulan1
-                            kolomrowD(10) = totbulan1_1
+                            kolomrowD(9) = totbulan1_1
                             kolomrowD(1) = "LABA/(RUGI) KOTOR"
                         Case 2
                             kolomrowD(2) = totbulan1 - totbulan2
-                            kolomrowD(10) = totbulan1_1 - totbulan2_1
+                            kolomrowD(9) = totbulan1_1 - totbulan2_1
                             kolomrowD(1) = "LABA/(RUGI) USAHA"
                         Case 3
                             kolomrowD(2) = totbulan1 - totbulan2 + totbulan3
-                            kolomrowD(10) = totbulan1_1 - totbulan2_1 + totbulan3_1
+                            kolomrowD(9) = totbulan1_1 - totbulan2_1 + totbulan3_1
                             kolomrowD(1) = "LABA/(RUGI) BERSIH SEBELUM PAJAK "
                         Case Else
                     End Select
