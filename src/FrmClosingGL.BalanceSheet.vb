@@ -365,7 +365,13 @@ Partial Public Class FrmClosingGL
 
         ' The profit or loss is added only after the balance loop has run, so the loop cannot
         ' overwrite it. A row created here gets its side code set directly for the same reason.
-        totsal = Rugilaba(strgbra)
+        ' After a read error Rugilaba has shown it, and no balance sheet is built.
+        Try
+            totsal = Rugilaba(strgbra)
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End Try
 
         ' A zero result adds nothing and skips the lookup of the retained-earnings account
         ' entirely.

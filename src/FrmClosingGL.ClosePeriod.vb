@@ -405,8 +405,14 @@ Partial Public Class FrmClosingGL
 
         ' The current-year profit or loss is posted to the Strlrthnberjalan account. A positive
         ' result goes on the K side and a negative one on the D side as its absolute value, so
-        ' -500 becomes 500 debit.
-        rugi = Rugilaba(strgbra)
+        ' -500 becomes 500 debit. After a read error Rugilaba has shown it, and nothing is
+        ' written.
+        Try
+            rugi = Rugilaba(strgbra)
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End Try
         If rugi <> 0 Then
             Dim row4 As DataRow
             row4 = DS.Tables("DtJurTrx").NewRow

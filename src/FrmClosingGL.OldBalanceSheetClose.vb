@@ -449,8 +449,14 @@ Partial Public Class FrmClosingGL
         RTBoxSql.Text = ""
 
         Dim L_Rugilaba As Decimal
-        ' A profit is written below as credit and a loss as debit. Zero adds no row.
-        L_Rugilaba = OLDRugilaba()
+        ' A profit is written below as credit and a loss as debit. Zero adds no row. After a read
+        ' error OLDRugilaba has shown it, and nothing is written.
+        Try
+            L_Rugilaba = OLDRugilaba()
+        Catch myerror As Exception
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End Try
 
         strperiode = CboPeriode.ActiveRow.Cells(1).Value
         stremon = CboPeriode.ActiveRow.Cells(2).Value

@@ -15,7 +15,8 @@ Partial Public Class FrmClosingGL
     ''' CboPeriode. Income-statement accounts (jenis_rek 'R') from five sources are merged into the
     ''' table dtrugilaba, with one row per type, group and six-character account. Those rows are
     ''' then signed and summed by the three formulas read from master_setup. If no rows are loaded,
-    ''' it returns 0.
+    ''' it returns 0. A database error is shown and passed on to the caller, so no total is built
+    ''' from partly loaded rows.
     ''' </summary>
     Public Function OLDRugilaba() As Decimal
         Dim Totrugikotor As Decimal, Totrugiusaha As Decimal, TotLBSPJK As Decimal, Totrugilaba As Decimal
@@ -423,8 +424,9 @@ Partial Public Class FrmClosingGL
 
         Catch myerror As Exception
             MessageBox.Show("Error Code " & myerror.Message)
+            Rcon.Close()
+            Throw
         End Try
-        ' Placed after the Try block, so the connection is closed after an error as well.
         Rcon.Close()
 
 

@@ -7,8 +7,8 @@ Partial Public Class FrmClosingGL
     ''' Returns the profit or loss for the period picked in CboPeriode. Income and expense accounts
     ''' (groups flagged R) from five sources are gathered into dtrugilaba, with one row per section,
     ''' group and six-character account. Each row is then signed by the formula of its section. A
-    ''' database error is shown in a message box, and the total is built from whatever rows were
-    ''' loaded before it.
+    ''' database error is shown in a message box and passed on to the caller, so no total is built
+    ''' from partly loaded rows.
     ''' </summary>
     Public Function Rugilaba(ByVal strbrax As String) As Decimal
 
@@ -509,6 +509,8 @@ Partial Public Class FrmClosingGL
             dr.Close()
         Catch ex As Exception
             MessageBox.Show("Error Code " & ex.Message)
+            cn.Close()
+            Throw
         End Try
         cn.Close()
 
