@@ -13,7 +13,8 @@ Partial Public Class FrmHitungPajak
     ''' <summary>
     ''' Returns the sum of column `11` already saved for this employee in this branch's earlier
     ''' months of the same year. The first four characters of strperiod are the year and the last
-    ''' two the month. No rows, a NULL sum or any database error all give 0.
+    ''' two the month. No rows or a NULL sum give 0. A database error is passed on to the caller,
+    ''' which shows it, so no tax is worked out as if nothing had been taxed before.
     ''' </summary>
     Public Function CekPKP(ByVal strnik As String, ByVal strperiod As String) As Decimal
         CekPKP = 0
@@ -36,6 +37,8 @@ Partial Public Class FrmHitungPajak
             End While
             exereader.Close()
         Catch ex As Exception
+            mycn.Close()
+            Throw
         End Try
         mycn.Close()
     End Function
