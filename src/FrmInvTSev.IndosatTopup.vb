@@ -97,6 +97,7 @@ Partial Public Class FrmInvTSev
         ' session.
         If Nom2 > 0 And Nom12 > 0 Then
             MessageBox.Show("Trx GAGAL, Nom 2 dan 12 tidak bisa ditopup secara bersamaan")
+            BooTopup = False
             Exit Sub
         End If
 

@@ -74,6 +74,24 @@ Public Class TopUpTests
         Assert.AreEqual({": Tidak boleh transfer lagi, Transaksi sudah sukses"}, ClickButton(frm.GridInv, 1, 11))
     End Sub
 
+    ''' <summary>An invoice with both Nom 2 and Nom 12 is refused before the modem is used, and the
+    ''' screen is free for the next top-up: a second click is refused for the same reason, not as
+    ''' one still running.</summary>
+    <Test>
+    Public Sub InvoiceTopUpOfNom2And12IsRefusedAndLeavesTheScreenFree()
+        Exec("INSERT INTO trhinvfa (branch, trno, trdate, cd_cust) VALUES ('01', 92101, CURDATE(), 'T21C')")
+        For Each strline As String In {"'2', 1", "'12', 1"}
+            Exec("INSERT INTO trdinvfc (branch, trno, from_MSISDN, to_MSISDN, product, qty) VALUES ('01', 92101, @p0, '0812000222', " & strline & ")", Tld)
+        Next
+        Dim frm As FrmInvTSev = ConnectedScreen(Of FrmInvTSev)("inv", "SIMMODEM", "5000")
+        frm.TBoxPin.Text = "1234"
+        frm.CboSDe.Text = Tld
+        Assert.IsEmpty(Messages(AddressOf frm.BtnRefresh.PerformClick))
+        For i As Integer = 1 To 2
+            Assert.AreEqual({": Trx GAGAL, Nom 2 dan 12 tidak bisa ditopup secara bersamaan"}, ClickButton(frm.GridInv, 0, 11))
+        Next
+    End Sub
+
     ''' <summary>With Axis chosen in the main window, the invoice's payment lines (trdinvfb) of a
     ''' fixed amount and a free one go through Axis's menu, and the operator's SMS marks them done
     ''' with its reference.</summary>
