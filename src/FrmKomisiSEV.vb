@@ -760,24 +760,25 @@ Public Class FrmKomisiSEV
 
                 mySQL = "`user_update`=@user,`grpu`=@grp,"
 
-                ' Delete takes the entry's amount off `bbq` and `saldo`, and a new entry adds it.
+                ' Delete takes the saved entry's amount off its saved target's `bbq` and `saldo`,
+                ' and a new entry adds it.
                 ' For the same MSISDN and amount, a saved-then-deleted entry nets to zero.
                 If strstat = "D" Then
-                    If RBtn1.Checked = True Then
+                    If OldStrMSISDNKe = "1" Then
                         mySQL = "UPDATE `master_sev_tld` SET " + mySQL + "`bbq`=`bbq`-@jlh,`saldo`=`saldo`-@jlh WHERE `branch`=@branch AND `msisdn`=@msisdn"
                     End If
-                    If RBtn2.Checked = True Then
+                    If OldStrMSISDNKe = "2" Then
                         mySQL = "UPDATE `master_sev_sd` SET " + mySQL + "`bbq`=`bbq`-@jlh,`saldo`=`saldo`-@jlh WHERE `branch`=@branch AND `msisdn`=@msisdn"
                     End If
-                    If RBtn3.Checked = True Then
+                    If OldStrMSISDNKe = "3" Then
                         mySQL = "UPDATE `master_sev_rs` SET " + mySQL + "`bbq`=`bbq`-@jlh,`saldo`=`saldo`-@jlh WHERE `branch`=@branch AND `msisdn`=@msisdn"
                     End If
                     myCommand = New MySqlCommand(mySQL, mycon)
                     myCommand.Parameters.AddWithValue("@user", NorneMexMod.strusr)
                     myCommand.Parameters.AddWithValue("@grp", NorneMexMod.strgrp)
-                    myCommand.Parameters.AddWithValue("@jlh", CEdtJlh.Value)
+                    myCommand.Parameters.AddWithValue("@jlh", OldDecJlh)
                     myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
-                    myCommand.Parameters.AddWithValue("@msisdn", CBOMSIDNKe.Text)
+                    myCommand.Parameters.AddWithValue("@msisdn", OldStrMSISDNKeNo)
                     myCommand.ExecuteNonQuery()
 
                 ElseIf boobaru = True Then
@@ -802,11 +803,25 @@ Public Class FrmKomisiSEV
                 Else
                     ' On edit only the difference is applied. An entry saved at 50,000 and changed
                     ' to 80,000 adds 30,000 to `bbq` and `saldo`; changed to 20,000 it adds
-                    ' -30,000. Nothing is sent when the amount is unchanged.
+                    ' -30,000. A changed target number or type first takes the saved amount off the
+                    ' saved target, and the new one gets the whole amount. Nothing is sent when the
+                    ' amount and the target are unchanged.
                     decidr = 0
-                    If CEdtJlh.Value <> OldDecJlh Then
+                    Dim decold As Decimal = OldDecJlh
+                    If myTo <> OldStrMSISDNKe Or CBOMSIDNKe.Text <> OldStrMSISDNKeNo Then
+                        Dim strtabel As String = IIf(OldStrMSISDNKe = "2", "master_sev_sd", IIf(OldStrMSISDNKe = "3", "master_sev_rs", "master_sev_tld"))
+                        myCommand = New MySqlCommand("UPDATE `" + strtabel + "` SET " + mySQL + "`bbq`=`bbq`-@jlh,`saldo`=`saldo`-@jlh WHERE `branch`=@branch AND `msisdn`=@msisdn", mycon)
+                        myCommand.Parameters.AddWithValue("@user", NorneMexMod.strusr)
+                        myCommand.Parameters.AddWithValue("@grp", NorneMexMod.strgrp)
+                        myCommand.Parameters.AddWithValue("@jlh", OldDecJlh)
+                        myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
+                        myCommand.Parameters.AddWithValue("@msisdn", OldStrMSISDNKeNo)
+                        myCommand.ExecuteNonQuery()
+                        decold = 0
+                    End If
+                    If CEdtJlh.Value <> decold Then
 
-                        decidr = CEdtJlh.Value - OldDecJlh
+                        decidr = CEdtJlh.Value - decold
 
                         If RBtn1.Checked = True Then
                             mySQL = "UPDATE `master_sev_tld` SET " + mySQL + "`bbq`=`bbq`+@jlh,`saldo`=`saldo`+@jlh WHERE `branch`=@branch AND `msisdn`=@msisdn"

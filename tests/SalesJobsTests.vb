@@ -207,6 +207,38 @@ Public Class SalesJobsTests
         Exec("DELETE FROM `master_sev_tld` WHERE `msisdn`='T3081'")
     End Sub
 
+    ''' <summary>A commission saved with the balance update (upd_sa 1) to one TLD, moved to another
+    ''' TLD, takes its whole amount off the first one's bbq onto the second; moved back and deleted,
+    ''' it takes it off the TLD it was saved to.</summary>
+    <Test>
+    Public Sub CommissionMovedToAnotherNumberMovesItsBalanceUpdate()
+        MainWindow()
+        Exec("INSERT INTO `master_supplier` (`branch`,`code`,`name`) VALUES ('01','T3SU2','T3 Pemasok 2')")
+        Exec("INSERT INTO `master_sev_tld` (`branch`,`msisdn`,`name`,`bbq`) VALUES ('01','T3085','T3 TLD A',50000),('01','T3086','T3 TLD B',0)")
+        Exec("INSERT INTO `trhsrnefb` (`branch`,`trno`,`trdate`,`dt_topup`,`cd_from`,`to`,`to_MSISDN`,`Qty`,`upd_sa`) VALUES ('01',930013,@p0,@p0,'T3SU2','1','T3085',50000,'1')", Now.Date)
+        Try
+            Dim frm As FrmKomisiSEV = OpenScreen(Of FrmKomisiSEV)("komisisev")
+            Dim bbq As Func(Of Object()) = Function() {Exec("SELECT `bbq` FROM `master_sev_tld` WHERE `msisdn`='T3085'"), Exec("SELECT `bbq` FROM `master_sev_tld` WHERE `msisdn`='T3086'")}
+            frm.TBoxNo.Text = "930013"
+            Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
+            Assert.IsTrue(frm.CBoxupdate.Checked)
+            frm.CBOMSIDNKe.Text = "T3086"
+            PressKey(frm.CBOMSIDNKe, Keys.D6)
+            StringAssert.Contains("telah disimpan", String.Join(vbLf, ClickTool(frm, "save")))
+            Assert.AreEqual({0D, 50000D}, bbq())
+            frm.TBoxNo.Text = "930013"
+            Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNo, Keys.Enter)))
+            frm.CBOMSIDNKe.Text = "T3085"
+            PressKey(frm.CBOMSIDNKe, Keys.D5)
+            StringAssert.Contains("telah dihapus", String.Join(vbLf, ClickTool(frm, "delete")))
+            Assert.AreEqual({0D, 0D}, bbq())
+        Finally
+            Exec("DELETE FROM `trhsrnefb` WHERE `branch`='01' AND `trno`=930013")
+            Exec("DELETE FROM `master_sev_tld` WHERE `msisdn` IN ('T3085','T3086')")
+            Exec("DELETE FROM `master_supplier` WHERE `code`='T3SU2'")
+        End Try
+    End Sub
+
     <Test>
     Public Sub CommissionPreviewNamesTheNumberItWasPaidTo()
         MainWindow()
