@@ -353,7 +353,7 @@ Partial Public Class FrmEK
                     If TBoxPN2.Value <> CInt(OldIntPN2) Then
                         If mySQL.Trim = "" Then mySQL = "`PN_2`='" & TBoxPN2.Value & "'" Else mySQL = mySQL & ",`PN_2`='" & TBoxPN2.Value & "'"
                     End If
-                    If TBoxPN4.Value <> CInt(OldIntPN3) Then
+                    If TBoxPN4.Value <> OldDecPNTot Then
                         If mySQL.Trim = "" Then mySQL = "`PN_NilTot`='" & Convert.ToString(TBoxPN4.Value, CultureInfo.InvariantCulture) & "'" Else mySQL = mySQL & ",`PN_NilTot`='" & Convert.ToString(TBoxPN4.Value, CultureInfo.InvariantCulture) & "'"
                     End If
 
@@ -382,7 +382,7 @@ Partial Public Class FrmEK
                     If TBoxR4.Text <> OldStrLain Then
                         If mySQL.Trim = "" Then mySQL = "`R_lain`=@r4" Else mySQL = mySQL & ",`R_lain`=@r4"
                     End If
-                    If DTPR5.Value.ToString("yyyyMMdd") <> OldDtEvl.ToString("yyyyMMdd") Then
+                    If DTPR5.Value.ToString("yyyyMMdd") <> OldDtDiskusi.ToString("yyyyMMdd") Then
                         If mySQL.Trim = "" Then mySQL = "`R_dtdiskusi`='" & StrTgl2 & "'" Else mySQL = mySQL & ",`R_dtdiskusi`='" & StrTgl2 & "'"
                     End If
                     ' When nothing differs, mySQL stays empty and no UPDATE is sent.

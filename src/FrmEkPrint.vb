@@ -230,7 +230,7 @@ Public Class FrmEkPrint
             strtipe = IIf(IsDBNull(myReader("type")), "", myReader("type"))
             tmpnik = IIf(IsDBNull(myReader("nik")), "", myReader("nik"))
             ' Holds gaji_terakhir, which is written to column 79.
-            tmpdtmsk = IIf(IsDBNull(myReader.GetInt32("gaji_terakhir")), 0, myReader.GetInt32("gaji_terakhir"))
+            tmpdtmsk = If(IsDBNull(myReader("gaji_terakhir")), 0, myReader.GetInt32("gaji_terakhir"))
             tmplevel = IIf(IsDBNull(myReader("namek")), "", myReader("namek"))
             tmpjbtn = IIf(IsDBNull(myReader("penyelia")), "", myReader("penyelia"))
             tmpdep = IIf(IsDBNull(myReader("cd_dep")), "", myReader("cd_dep"))
@@ -240,73 +240,73 @@ Public Class FrmEkPrint
             ' A missing salary-raise date is shown as today's date.
             tmp_dtnaik = IIf(IsDBNull(myReader("dt_naik_gaji")), Now.Date, myReader("dt_naik_gaji"))
 
-            strKS_Target1 = IIf(IsDBNull(myReader.GetInt32("ks_target1")), 0, myReader.GetInt32("ks_target1"))
+            strKS_Target1 = If(IsDBNull(myReader("ks_target1")), 0, myReader.GetInt32("ks_target1"))
             strKS_Target2 = IIf(IsDBNull(myReader("ks_target2")), "", myReader("ks_target2"))
-            strKS_Target3 = IIf(IsDBNull(myReader.GetInt32("ks_target3")), 0, myReader.GetInt32("ks_target3"))
-            strKS_Target4 = IIf(IsDBNull(myReader.GetInt32("ks_target4")), 0, myReader.GetInt32("ks_target4"))
-            strKS_Target5 = IIf(IsDBNull(myReader.GetInt32("ks_target5")), 0, myReader.GetInt32("ks_target5"))
-            strKS_Real1 = IIf(IsDBNull(myReader.GetInt32("ks_real1")), 0, myReader.GetInt32("ks_real1"))
-            strKS_Real2 = IIf(IsDBNull(myReader.GetInt32("ks_real2")), 0, myReader.GetInt32("ks_real2"))
-            strKS_Real3 = IIf(IsDBNull(myReader.GetInt32("ks_real3")), 0, myReader.GetInt32("ks_real3"))
-            strKS_Real4 = IIf(IsDBNull(myReader.GetInt32("ks_real4")), 0, myReader.GetInt32("ks_real4"))
-            strKS_Real5 = IIf(IsDBNull(myReader.GetInt32("ks_real5")), 0, myReader.GetInt32("ks_real5"))
-            strKS_Nil1 = IIf(IsDBNull(myReader.GetDecimal("KS_Nil1")), 0, myReader.GetDecimal("KS_Nil1"))
-            strKS_Nil2 = IIf(IsDBNull(myReader.GetDecimal("KS_Nil2")), 0, myReader.GetDecimal("KS_Nil2"))
-            strKS_Nil3 = IIf(IsDBNull(myReader.GetDecimal("KS_Nil3")), 0, myReader.GetDecimal("KS_Nil3"))
-            strKS_Nil4 = IIf(IsDBNull(myReader.GetDecimal("KS_Nil4")), 0, myReader.GetDecimal("KS_Nil4"))
-            strKS_Nil5 = IIf(IsDBNull(myReader.GetDecimal("KS_Nil5")), 0, myReader.GetDecimal("KS_Nil5"))
-            strKS_NilTot = IIf(IsDBNull(myReader.GetDecimal("KS_NilTot")), 0, myReader.GetDecimal("KS_NilTot"))
+            strKS_Target3 = If(IsDBNull(myReader("ks_target3")), 0, myReader.GetInt32("ks_target3"))
+            strKS_Target4 = If(IsDBNull(myReader("ks_target4")), 0, myReader.GetInt32("ks_target4"))
+            strKS_Target5 = If(IsDBNull(myReader("ks_target5")), 0, myReader.GetInt32("ks_target5"))
+            strKS_Real1 = If(IsDBNull(myReader("ks_real1")), 0, myReader.GetInt32("ks_real1"))
+            strKS_Real2 = If(IsDBNull(myReader("ks_real2")), 0, myReader.GetInt32("ks_real2"))
+            strKS_Real3 = If(IsDBNull(myReader("ks_real3")), 0, myReader.GetInt32("ks_real3"))
+            strKS_Real4 = If(IsDBNull(myReader("ks_real4")), 0, myReader.GetInt32("ks_real4"))
+            strKS_Real5 = If(IsDBNull(myReader("ks_real5")), 0, myReader.GetInt32("ks_real5"))
+            strKS_Nil1 = If(IsDBNull(myReader("KS_Nil1")), 0, myReader.GetDecimal("KS_Nil1"))
+            strKS_Nil2 = If(IsDBNull(myReader("KS_Nil2")), 0, myReader.GetDecimal("KS_Nil2"))
+            strKS_Nil3 = If(IsDBNull(myReader("KS_Nil3")), 0, myReader.GetDecimal("KS_Nil3"))
+            strKS_Nil4 = If(IsDBNull(myReader("KS_Nil4")), 0, myReader.GetDecimal("KS_Nil4"))
+            strKS_Nil5 = If(IsDBNull(myReader("KS_Nil5")), 0, myReader.GetDecimal("KS_Nil5"))
+            strKS_NilTot = If(IsDBNull(myReader("KS_NilTot")), 0, myReader.GetDecimal("KS_NilTot"))
 
-            dKN_Har = IIf(IsDBNull(myReader.GetInt32("KN_Har")), 0, myReader.GetInt32("KN_Har"))
-            dKN_Mgg = IIf(IsDBNull(myReader.GetInt32("KN_Mgg")), 0, myReader.GetInt32("KN_Mgg"))
-            dKN_Bln = IIf(IsDBNull(myReader.GetInt32("KN_Bln")), 0, myReader.GetInt32("KN_Bln"))
+            dKN_Har = If(IsDBNull(myReader("KN_Har")), 0, myReader.GetInt32("KN_Har"))
+            dKN_Mgg = If(IsDBNull(myReader("KN_Mgg")), 0, myReader.GetInt32("KN_Mgg"))
+            dKN_Bln = If(IsDBNull(myReader("KN_Bln")), 0, myReader.GetInt32("KN_Bln"))
             strKN_HarK = IIf(IsDBNull(myReader("KN_HarK")), "", myReader("KN_HarK"))
             strKN_MggK = IIf(IsDBNull(myReader("KN_MggK")), "", myReader("KN_MggK"))
             strKN_BlnK = IIf(IsDBNull(myReader("KN_BlnK")), "", myReader("KN_BlnK"))
-            strKN_NilTot = IIf(IsDBNull(myReader.GetDecimal("KN_NilTot")), 0, myReader.GetDecimal("KN_NilTot"))
+            strKN_NilTot = If(IsDBNull(myReader("KN_NilTot")), 0, myReader.GetDecimal("KN_NilTot"))
 
-            dT_1 = IIf(IsDBNull(myReader.GetInt32("T_1")), 0, myReader.GetInt32("T_1"))
-            dT_2 = IIf(IsDBNull(myReader.GetInt32("T_2")), 0, myReader.GetInt32("T_2"))
-            dT_3 = IIf(IsDBNull(myReader.GetInt32("T_3")), 0, myReader.GetInt32("T_3"))
-            dT_4 = IIf(IsDBNull(myReader.GetInt32("T_4")), 0, myReader.GetInt32("T_4"))
-            dT_5 = IIf(IsDBNull(myReader.GetInt32("T_5")), 0, myReader.GetInt32("T_5"))
+            dT_1 = If(IsDBNull(myReader("T_1")), 0, myReader.GetInt32("T_1"))
+            dT_2 = If(IsDBNull(myReader("T_2")), 0, myReader.GetInt32("T_2"))
+            dT_3 = If(IsDBNull(myReader("T_3")), 0, myReader.GetInt32("T_3"))
+            dT_4 = If(IsDBNull(myReader("T_4")), 0, myReader.GetInt32("T_4"))
+            dT_5 = If(IsDBNull(myReader("T_5")), 0, myReader.GetInt32("T_5"))
 
             strT_1K = IIf(IsDBNull(myReader("T_1K")), "", myReader("T_1K"))
             strT_2K = IIf(IsDBNull(myReader("T_2K")), "", myReader("T_2K"))
             strT_3K = IIf(IsDBNull(myReader("T_3K")), "", myReader("T_3K"))
             strT_4K = IIf(IsDBNull(myReader("T_4K")), "", myReader("T_4K"))
             strT_5K = IIf(IsDBNull(myReader("T_5K")), "", myReader("T_5K"))
-            dT_NilTot = IIf(IsDBNull(myReader.GetDecimal("T_NilTot")), 0, myReader.GetDecimal("T_NilTot"))
+            dT_NilTot = If(IsDBNull(myReader("T_NilTot")), 0, myReader.GetDecimal("T_NilTot"))
 
-            dI_1 = IIf(IsDBNull(myReader.GetInt32("I_1")), 0, myReader.GetInt32("I_1"))
-            dI_2 = IIf(IsDBNull(myReader.GetInt32("I_2")), 0, myReader.GetInt32("I_2"))
-            dI_3 = IIf(IsDBNull(myReader.GetInt32("I_3")), 0, myReader.GetInt32("I_3"))
-            dI_4 = IIf(IsDBNull(myReader.GetInt32("I_4")), 0, myReader.GetInt32("I_4"))
+            dI_1 = If(IsDBNull(myReader("I_1")), 0, myReader.GetInt32("I_1"))
+            dI_2 = If(IsDBNull(myReader("I_2")), 0, myReader.GetInt32("I_2"))
+            dI_3 = If(IsDBNull(myReader("I_3")), 0, myReader.GetInt32("I_3"))
+            dI_4 = If(IsDBNull(myReader("I_4")), 0, myReader.GetInt32("I_4"))
 
             strI_1K = IIf(IsDBNull(myReader("I_1K")), "", myReader("I_1K"))
             strI_2K = IIf(IsDBNull(myReader("I_2K")), "", myReader("I_2K"))
             strI_3K = IIf(IsDBNull(myReader("I_3K")), "", myReader("I_3K"))
             strI_4K = IIf(IsDBNull(myReader("I_4K")), "", myReader("I_4K"))
 
-            dI_NilTot = IIf(IsDBNull(myReader.GetInt32("I_NilTot")), 0, myReader.GetInt32("I_NilTot"))
-            dPS_1 = IIf(IsDBNull(myReader.GetInt32("PS_1")), 0, myReader.GetInt32("PS_1"))
-            dPS_2 = IIf(IsDBNull(myReader.GetInt32("PS_2")), 0, myReader.GetInt32("PS_2"))
-            dPS_3 = IIf(IsDBNull(myReader.GetInt32("PS_3")), 0, myReader.GetInt32("PS_3"))
+            dI_NilTot = If(IsDBNull(myReader("I_NilTot")), 0, myReader.GetInt32("I_NilTot"))
+            dPS_1 = If(IsDBNull(myReader("PS_1")), 0, myReader.GetInt32("PS_1"))
+            dPS_2 = If(IsDBNull(myReader("PS_2")), 0, myReader.GetInt32("PS_2"))
+            dPS_3 = If(IsDBNull(myReader("PS_3")), 0, myReader.GetInt32("PS_3"))
             strPS_1K = IIf(IsDBNull(myReader("PS_1K")), "", myReader("PS_1K"))
             strPS_2K = IIf(IsDBNull(myReader("PS_2K")), "", myReader("PS_2K"))
             strPS_3K = IIf(IsDBNull(myReader("PS_3K")), "", myReader("PS_3K"))
-            dPS_NilTot = IIf(IsDBNull(myReader.GetDecimal("PS_NilTot")), 0, myReader.GetDecimal("PS_NilTot"))
+            dPS_NilTot = If(IsDBNull(myReader("PS_NilTot")), 0, myReader.GetDecimal("PS_NilTot"))
             dPN_1 = IIf(IsDBNull(myReader("PN_1")), "", myReader("PN_1"))
             dPN_2 = IIf(IsDBNull(myReader("PN_2")), "", myReader("PN_2"))
             strPN_1K = IIf(IsDBNull(myReader("PN_1K")), "", myReader("PN_1K"))
             strPN_2K = IIf(IsDBNull(myReader("PN_2K")), "", myReader("PN_2K"))
-            dPN_NilTot = IIf(IsDBNull(myReader.GetDecimal("PN_NilTot")), 0, myReader.GetDecimal("PN_NilTot"))
+            dPN_NilTot = If(IsDBNull(myReader("PN_NilTot")), 0, myReader.GetDecimal("PN_NilTot"))
             stRPosisi = IIf(IsDBNull(myReader("R_Posisi")), "", myReader("R_Posisi"))
 
             stRpromisi_ke = IIf(IsDBNull(myReader("R_promisi_ke")), "", myReader("R_promisi_ke"))
             stRpindah_ke = IIf(IsDBNull(myReader("R_pindah_ke")), "", myReader("R_pindah_ke"))
 
-            dRGaji = IIf(IsDBNull(myReader.GetInt32("R_Gaji")), 0, myReader.GetInt32("R_Gaji"))
+            dRGaji = If(IsDBNull(myReader("R_Gaji")), 0, myReader.GetInt32("R_Gaji"))
             stRpelatihan = IIf(IsDBNull(myReader("R_pelatihan")), "", myReader("R_pelatihan"))
             stRlain = IIf(IsDBNull(myReader("R_lain")), "", myReader("R_lain"))
 
@@ -392,22 +392,22 @@ Public Class FrmEkPrint
                 dKS_Target1 = CDec(strKS_Target1)
                 dKS_Real1 = CDec(strKS_Real1)
                 ' Achievement percent for each sales target, capped at 100. Real 45 against target
-                ' 60 gives 75; real 120 against target 100 gives 120, shown as 100. IIf evaluates
-                ' both branches, and Decimal division by a zero target throws
-                ' DivideByZeroException, so every target must be non-zero.
-                dKS_Perc1 = IIf((((dKS_Real1 / dKS_Target1) * 100) > 100), 100, (((dKS_Real1 / dKS_Target1) * 100)))
+                ' 60 gives 75; real 120 against target 100 gives 120, shown as 100. A target left
+                ' at 0 gives 0, as the evaluation screen scores it; IIf evaluates both branches,
+                ' so the zero target is tested by If, which divides only when it is not 0.
+                dKS_Perc1 = If(dKS_Target1 = 0, 0, IIf((((dKS_Real1 / dKS_Target1) * 100) > 100), 100, (((dKS_Real1 / dKS_Target1) * 100))))
                 dKS_Target2 = CDec(strKS_Target2)
                 dKS_Real2 = CDec(strKS_Real2)
-                dKS_Perc2 = IIf((((dKS_Real2 / dKS_Target2) * 100) > 100), 100, (((dKS_Real2 / dKS_Target2) * 100)))
+                dKS_Perc2 = If(dKS_Target2 = 0, 0, IIf((((dKS_Real2 / dKS_Target2) * 100) > 100), 100, (((dKS_Real2 / dKS_Target2) * 100))))
                 dKS_Target3 = CDec(strKS_Target3)
                 dKS_Real3 = CDec(strKS_Real3)
-                dKS_Perc3 = IIf((((dKS_Real3 / dKS_Target3) * 100) > 100), 100, (((dKS_Real3 / dKS_Target3) * 100)))
+                dKS_Perc3 = If(dKS_Target3 = 0, 0, IIf((((dKS_Real3 / dKS_Target3) * 100) > 100), 100, (((dKS_Real3 / dKS_Target3) * 100))))
                 dKS_Target4 = CDec(strKS_Target4)
                 dKS_Real4 = CDec(strKS_Real4)
-                dKS_Perc4 = IIf((((dKS_Real4 / dKS_Target4) * 100) > 100), 100, (((dKS_Real4 / dKS_Target4) * 100)))
+                dKS_Perc4 = If(dKS_Target4 = 0, 0, IIf((((dKS_Real4 / dKS_Target4) * 100) > 100), 100, (((dKS_Real4 / dKS_Target4) * 100))))
                 dKS_Target5 = CDec(strKS_Target5)
                 dKS_Real5 = CDec(strKS_Real5)
-                dKS_Perc5 = IIf((((dKS_Real5 / dKS_Target5) * 100) > 100), 100, (((dKS_Real5 / dKS_Target5) * 100)))
+                dKS_Perc5 = If(dKS_Target5 = 0, 0, IIf((((dKS_Real5 / dKS_Target5) * 100) > 100), 100, (((dKS_Real5 / dKS_Target5) * 100))))
                 ' Raw sum of the five KS scores. It is kept beside the stored KS_NilTot in column
                 ' 75, which is not recomputed.
                 dKS_NilSum = CDec(strKS_Nil1) + CDec(strKS_Nil2) + CDec(strKS_Nil3) + CDec(strKS_Nil4) + CDec(strKS_Nil5)
@@ -525,8 +525,8 @@ Public Class FrmEkPrint
                 Row6(12) = dKN_Mgg
                 Row6(14) = dKN_Bln
                 Row6(11) = strKN_HarK
-                Row6(13) = strKN_BlnK
-                Row6(15) = strKN_MggK
+                Row6(13) = strKN_MggK
+                Row6(15) = strKN_BlnK
                 Row6(16) = dKN_Sum
                 Row6(17) = strKN_NilTot
 

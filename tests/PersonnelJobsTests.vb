@@ -503,6 +503,8 @@ Public Class PersonnelJobsTests
             Assert.AreEqual(1, texts.Count, String.Join("|", texts))
             StringAssert.Contains("telah disimpan", texts(0))
             Assert.AreEqual("1 D1 T6 Penyelia", ExecIn(StrdbPersonalia, "select concat_ws(' ', `type`, cd_dep, penyelia) from trhsekfa where branch=@p0 and nik='96004'", strgbra))
+            ' Its targets left empty, it is previewed with each achievement at 0.
+            Assert.AreEqual(0, EvaluationPreview(frm).Rows(0)("sjualsev"))
             frm.Close()
         Finally
             ExecIn(StrdbPersonalia, "DELETE FROM trhsekfa WHERE nik='96004'")
@@ -740,6 +742,29 @@ Public Class PersonnelJobsTests
         End Try
     End Sub
 
+    ''' <summary>An appraisal's totals follow an amount or count typed and then typed back to its stored value.</summary>
+    <Test>
+    Public Sub AppraisalTotalsFollowAValueTypedBackToItsStoredOne()
+        MainWindow()
+        Dim frm As FrmMP = OpenScreen(Of FrmMP)("ppmp")
+        For Each ctl As Infragistics.Win.UltraWinEditors.UltraCurrencyEditor In {frm.MTboxT1, frm.MTboxT2, frm.MTboxT3, frm.MTboxT4, frm.MTboxT5, frm.Mtbox1, frm.Mtbox2, frm.Mtbox3, frm.Mtbox4}
+            For Each decvalue As Decimal In {100D, 0D}
+                ctl.Value = decvalue
+                PressKey(ctl, Keys.D0)
+            Next
+            Assert.AreEqual({0D, 0D}, {frm.MTboxT6.Value, frm.Mtbox5.Value}, ctl.Name)
+        Next
+        For Each strbox As String In "S1 I1 A1 L1 S2 I2 A2 L2 S3 I3 A3 L3".Split(" "c)
+            Dim ctl As Control = frm.Controls.Find("TBox" & strbox, True)(0)
+            For Each strvalue As String In {"2", "0"}
+                ctl.Text = strvalue
+                PressKey(ctl, Keys.D0)
+            Next
+            Assert.AreEqual("0", frm.Controls.Find("TBoxT" & strbox(1), True)(0).Text, strbox)
+        Next
+        frm.Close()
+    End Sub
+
     ''' <summary>A saved evaluation read back: each row's achievement in its own box, the section and
     ''' position, a target retyped digit by digit scored anew, and type 1 chosen again after type 2
     ''' showing its tabs.</summary>
@@ -757,6 +782,7 @@ Public Class PersonnelJobsTests
                                                         PressKey(frm.TBoxPenyelia, Keys.A)
                                                         frm.TBoxKT3.Value = 50D
                                                         frm.TBoxKR3.Value = 40D
+                                                        PressKey(frm.TBoxKR3, Keys.D0)
                                                         frm.TBoxKT5.Value = 50D
                                                         frm.TBoxKR5.Value = 40D
                                                     End Sub)
@@ -766,8 +792,9 @@ Public Class PersonnelJobsTests
                                         PressKey(frm.TBoxNik, Keys.Enter)
                                     End Sub))
             Assert.AreEqual(1, texts.Count, String.Join("|", texts))
-            ' 40 of 50 is 80%.
+            ' 40 of 50 is 80%, 6.4 of its 8 points.
             Assert.AreEqual(80D, frm.TBoxKS3.Value)
+            Assert.AreEqual(6.4D, frm.TBoxKN3.Value)
             Assert.AreEqual("T6 Bongkar / T6 Kepala", frm.TBoxJab.Text)
             For Each dectarget As Decimal In {5D, 50D}
                 frm.TBoxKT5.Value = dectarget
@@ -784,4 +811,81 @@ Public Class PersonnelJobsTests
             ClearCodes()
         End Try
     End Sub
+
+    ''' <summary>A saved evaluation whose discussion date is then moved to the evaluation date.</summary>
+    <Test>
+    Public Sub EvaluationCorrectionSavesTheDiscussionDateMovedToTheEvaluationDate()
+        MainWindow()
+        Employee96004()
+        Try
+            Dim frm As FrmEK = OpenScreen(Of FrmEK)("ppek")
+            Dim texts As List(Of String) = Messages(Sub()
+                                                        frm.TBoxNik.Text = "96004"
+                                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                                        frm.RbtnJ1.PerformClick()
+                                                        frm.TBoxPenyelia.Text = "T6 Penyelia"
+                                                        frm.DTPR5.Value = Now.Date.AddDays(7)
+                                                        PressKey(frm.DTPR5, Keys.Up)
+                                                    End Sub)
+            texts.AddRange(ClickTool(frm, "Save"))
+            texts.AddRange(Messages(Sub()
+                                        frm.TBoxNik.Text = "96004"
+                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                        frm.DTPR5.Value = Now.Date
+                                        PressKey(frm.DTPR5, Keys.Down)
+                                    End Sub))
+            texts.AddRange(ClickTool(frm, "Save"))
+            Assert.AreEqual(2, texts.Count, String.Join("|", texts))
+            Assert.AreEqual(Now.Date, ExecIn(StrdbPersonalia, "select R_dtdiskusi from trhsekfa where branch=@p0 and nik='96004'", strgbra))
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trhsekfa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
+
+    ''' <summary>A saved non-sales evaluation read back with its closing total, and previewed with the
+    ''' weekly and monthly notes beside their own marks.</summary>
+    <Test>
+    Public Sub NonSalesEvaluationShowsItsTotalAndEachNoteBesideItsMark()
+        MainWindow()
+        Employee96004()
+        Try
+            Dim frm As FrmEK = OpenScreen(Of FrmEK)("ppek")
+            Dim texts As List(Of String) = Messages(Sub()
+                                                        frm.TBoxNik.Text = "96004"
+                                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                                        frm.RbtnJ2.PerformClick()
+                                                        frm.TBoxPenyelia.Text = "T6 Penyelia"
+                                                        frm.TBoxKSN21.Text = "T6 Minggu"
+                                                        frm.TBoxKSN31.Text = "T6 Bulan"
+                                                        frm.TBoxPN4.Value = 12D
+                                                    End Sub)
+            texts.AddRange(ClickTool(frm, "Save"))
+            texts.AddRange(Messages(Sub()
+                                        frm.TBoxNik.Text = "96004"
+                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                    End Sub))
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            Assert.AreEqual(12D, frm.TBoxPN4.Value)
+            Dim row As DataRow = EvaluationPreview(frm).Rows(0)
+            Assert.AreEqual({"T6 Minggu", "T6 Bulan"}, {row("kminggu"), row("kbulan")})
+            frm.Close()
+        Finally
+            ExecIn(StrdbPersonalia, "DELETE FROM trhsekfa WHERE nik='96004'")
+            ExecIn(StrdbPersonalia, "DELETE FROM apk_pribadi WHERE nik='96004'")
+        End Try
+    End Sub
+
+    ''' <summary>Today's evaluation of 96004 as the evaluation screen's print tool previews it.</summary>
+    Private Function EvaluationPreview(ByVal frm As FrmEK) As DataTable
+        Dim before As Form() = MainWindow().MdiChildren
+        Assert.IsEmpty(ClickTool(frm, "Print"))
+        Dim prn As FrmEkPrint = MainWindow().MdiChildren.Except(before).OfType(Of FrmEkPrint).Single
+        prn.TBoxEkNo1.Text = "96004"
+        Assert.IsEmpty(Messages(Sub() prn.BtnPreview.PerformClick()))
+        Dim dt As DataTable = ReportData(prn.CRptV).Tables("DtEk")
+        prn.Close()
+        Return dt
+    End Function
 End Class
