@@ -295,7 +295,7 @@ Partial Public Class FrmSEV
         Dim blnSukses As Boolean = False
         ' Dropping these update triggers first means the renames below run without firing them.
         ' Each DROP commits on its own, so the drops stay in effect even if a later statement
-        ' fails.
+        ' fails. The renames after them run in one transaction.
         StrSqltrg = "drop trigger if exists `trg_trdinvfb_update`; " & _
                     "drop trigger if exists `trg_trdinvfc_update`; " & _
                     "drop trigger if exists `trg_trhsinefa_update`; " & _
@@ -304,7 +304,7 @@ Partial Public Class FrmSEV
                     "drop trigger if exists `trg_trhsrnefa_update`; " & _
                     "drop trigger if exists `trg_trhsrnefb_update`; " & _
                     "drop trigger if exists `trg_master_stock_detail1_update`; " & _
-                    "COMMIT; "
+                    "COMMIT; START TRANSACTION; "
         ' Every statement in the batch shares the same @baru, @branch and @lama values. Only rows
         ' in the current branch that match the old number are changed.
         StrSqltrg = StrSqltrg & " UPDATE master_customer_sev set `msisdn1`=@baru where `branch`=@branch and `msisdn1`=@lama; "
@@ -336,7 +336,8 @@ Partial Public Class FrmSEV
             ' CommandTimeout is in seconds. The long limit lets one batch cover every transaction
             ' table.
             mysqlquery2.CommandTimeout = 100000
-            ' Statements that ran before a failing one stay applied.
+            ' A failing statement stops the batch before its COMMIT, and closing the connection
+            ' rolls back the renames that ran before it.
             mysqlquery2.ExecuteNonQuery()
             blnSukses = True
         Catch MyError As Exception

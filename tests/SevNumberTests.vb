@@ -161,10 +161,14 @@ Public Class SevNumberTests
         Assert.AreEqual(triggersBefore, Triggers())
     End Sub
 
-    ''' <summary>"Ganti No SDe" of 0812001 to 0812002, a number the branch already has: the renames
-    ''' fail, no success is reported, and the triggers they dropped are back.</summary>
+    ''' <summary>"Ganti No SDe" of 0812001, with an RS number and its customer, to 0812002, a number
+    ''' the branch already has: the renames fail, no success is reported, none of them stays, and
+    ''' the triggers they dropped are back.</summary>
     <Test>
     Public Sub ReplacementOntoAnExistingSdReportsNoSuccessAndRestoresTheTriggers()
+        Exec("INSERT INTO master_sev_rs (branch, msisdn, msisdn_sd, name, jenis) VALUES ('01', '0815031', '0812001', 'T31 RS', '1')")
+        Exec("INSERT INTO master_customer_sev (branch, cd_cust, jenis, msisdn1, msisdn2) VALUES ('01', 'T31C', '2', '0812001', '0815031')")
+        Dim before As Object() = Uses("0812001")
         Dim triggersBefore As List(Of String) = Triggers()
         Dim frm As FrmSEV = OpenScreen(Of FrmSEV)("msev")
         frm.TabCtrl.SelectedTab = frm.TabCtrl.Tabs("4")
@@ -172,6 +176,7 @@ Public Class SevNumberTests
         frm.TBoxGKode.Text = "0812002"
         Dim texts As List(Of String) = AnsweringYes(Sub() frm.BtnGProcess.PerformClick())
         Assert.IsFalse(texts.Any(Function(s) s.Contains("Berhasil")), String.Join("|", texts))
+        Assert.AreEqual(before, Uses("0812001"))
         Assert.AreEqual(triggersBefore, Triggers())
     End Sub
 
