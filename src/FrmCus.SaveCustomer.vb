@@ -64,6 +64,7 @@ Partial Public Class FrmCus
         Dim str2, strfield, strTgl, strTgL2, strKat, strIsat, strWil As String
         Dim Row As DataRow
         Dim strsales, strkode As String
+        Dim trans As MySqlTransaction = Nothing
 
         ' The combo texts carry the key at a fixed place. Sales takes the first 5 characters,
         ' category the last 10 and area the first 10. For example, "S0012 Some Name" gives
@@ -100,6 +101,7 @@ Partial Public Class FrmCus
 
         Try
             ConnDB.Open()
+            trans = ConnDB.BeginTransaction()
 
             Dim intRowsAffect As Integer
             Dim dataSR As MySqlDataReader
@@ -153,7 +155,7 @@ Partial Public Class FrmCus
                 ' none are left behind for a deleted code.
                 strfield = "DELETE FROM master_customer WHERE `code`=@code and branch=@branch; "
                 strfield = strfield & " DELETE FROM master_customer_sev WHERE branch=@branch and cd_cust=@code; "
-                Coll = New MySqlCommand(strfield, ConnDB)
+                Coll = New MySqlCommand(strfield, ConnDB, trans)
                 Coll.Parameters.AddWithValue("@code", TBoxKode.Text)
                 Coll.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
                 Coll.ExecuteNonQuery()
@@ -488,7 +490,7 @@ Partial Public Class FrmCus
 
                     ' All parameters are added for both insert and update, whichever columns the
                     ' statement names.
-                    Coll = New MySqlCommand(strfield, ConnDB)
+                    Coll = New MySqlCommand(strfield, ConnDB, trans)
                     Coll.Parameters.AddWithValue("@usr", strusr)
                     Coll.Parameters.AddWithValue("@grp", strgrp)
                     Coll.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
@@ -594,7 +596,7 @@ Partial Public Class FrmCus
                         End If
 
                         If str2 <> "" Then
-                            myCommand = New MySqlCommand(str2, ConnDB)
+                            myCommand = New MySqlCommand(str2, ConnDB, trans)
                             myCommand.Parameters.AddWithValue("@usr", strusr)
                             myCommand.Parameters.AddWithValue("@grp", strgrp)
                             myCommand.Parameters.AddWithValue("@branch", NorneMexMod.strgbra)
@@ -611,6 +613,7 @@ Partial Public Class FrmCus
                 Next
             End If
 
+            trans.Commit()
             strpes = ""
             If strstat = "D" Then
 
@@ -622,16 +625,19 @@ Partial Public Class FrmCus
 
 
         Catch ex As Exception
-            ' After an error the message is shown, then the connection is still closed and the
-            ' form cleared below.
+            ' After an error nothing of the save stays, the message is shown, and the form keeps
+            ' what the user typed.
+            PRollback(trans)
             MessageBox.Show("Error code: " & ex.Message)
+            ConnDB.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         ConnDB.Close()
         Me.Cursor = Cursors.Default
 
-        ' The form is cleared after every save or delete that reaches here, including one that
-        ' failed with an error.
+        ' The form is cleared after every save or delete that reaches here.
         Pclear()
 
     End Sub

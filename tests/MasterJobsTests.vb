@@ -454,6 +454,36 @@ Public Class MasterJobsTests
         End Try
     End Sub
 
+    ''' <summary>A renamed customer saved with a service number row it already has: the save fails,
+    ''' the stored name stays, and the form keeps the new one for the user to correct.</summary>
+    <Test>
+    Public Sub PelangganSaveThatFailsKeepsTheStoredCustomerAndTheTypedForm()
+        MainWindow()
+        Exec("insert into master_sales(branch,code,name) values(@p0,'T1SL','T1 Sales')", strgbra)
+        Exec("insert into master_wilayah(branch,code,name) values(@p0,'T1WL','T1 Wilayah')", strgbra)
+        Exec("insert into master_customer(branch,code,name,sales,wilayah,category) values(@p0,'T1C','T1 Pelanggan','T1SL','T1WL',3)", strgbra)
+        Exec("insert into master_customer_sev(branch,cd_cust,jenis,msisdn1,msisdn2) values(@p0,'T1C','2','0812001','0813001')", strgbra)
+        Dim frm As FrmCus = OpenScreen(Of FrmCus)("npelanggan")
+        Try
+            frm.RbtnT1.Checked = True
+            frm.BtnRefresh.PerformClick()
+            frm.GrdCus.ActiveRow = Row(frm.GrdCus, 1, "T1C")
+            Typed(frm.TBoxNama, "T1 Pelanggan Baru")
+            frm.DtSev.Rows.Add(2, "RSc", "0812001", "0813001", 1, 0)
+            Dim texts As List(Of String) = ClickTool(frm, "save")
+            Assert.IsFalse(Saved(texts), String.Join("|", texts))
+            Assert.AreEqual("T1 Pelanggan", Exec("select name from master_customer where branch=@p0 and code='T1C'", strgbra))
+            Assert.AreEqual("T1 Pelanggan Baru", frm.TBoxNama.Text)
+        Finally
+            frm.Close()
+            Exec("delete from master_customer_sev where cd_cust='T1C'")
+            Exec("delete from master_customer_history where cust='T1C'")
+            Exec("delete from master_customer where code='T1C'")
+            Exec("delete from master_sales where code='T1SL'")
+            Exec("delete from master_wilayah where code='T1WL'")
+        End Try
+    End Sub
+
     <Test>
     Public Sub ProdukSavesANewProduct()
         Dim frm As FrmProduk = OpenScreen(Of FrmProduk)("nproduk")
