@@ -10,8 +10,8 @@ Partial Public Class FrmTrxImport
         Dim jml As Integer
 
         Me.Cursor = Cursors.WaitCursor
-        ' Month and year are read here, before the period query below resets the picker, so the
-        ' day list and closing query use the picker value on entry.
+        ' Month and year are read here for the day list, and again after the period query below
+        ' resets the picker, so the closing query reads the open period's closed days.
         bln = Month(DTPPeriod.Value)
         thn = Year(DTPPeriod.Value)
         jml = 0
@@ -39,6 +39,8 @@ Partial Public Class FrmTrxImport
                 Exit While
             End While
             drh.Close()
+            bln = Month(DTPPeriod.Value)
+            thn = Year(DTPPeriod.Value)
             '========================= cari date from master_closing_harian
             Select Case Strings.Left(CBoxJenis.Text.Trim.ToLower, 3)
                 Case "pen"

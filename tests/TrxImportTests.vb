@@ -90,6 +90,24 @@ Public Class TrxImportTests
         Assert.IsTrue(frm.ChkLBox.Items.Contains(Day.Day))
     End Sub
 
+    ''' <summary>The ledger month closed while the screen is open: the next kind chosen lists the days
+    ''' of the next month, the day posted in this one among them.</summary>
+    <Test>
+    Public Sub AfterTheMonthIsClosedTheDaysOfTheNextMonthAreOffered()
+        SeedReceipt()
+        Dim frm As FrmTrxImport = Import("Perlunasan", True)
+        frm.CBoxJenis.SelectedItem = "Penjualan"
+        Dim month1 As Date = Day.AddDays(-4)
+        ExecIn(StrdbGL, "UPDATE master_periode SET status=IF(date_from=@p0,'C','O') WHERE branch='01' AND date_from IN (@p0,@p1)", month1, month1.AddMonths(1))
+        Try
+            frm.CBoxJenis.SelectedItem = "Perlunasan"
+            Assert.AreEqual(month1.AddMonths(1).Month, frm.DTPPeriod.Value.Month)
+            Assert.IsTrue(frm.ChkLBox.Items.Contains(Day.Day))
+        Finally
+            ExecIn(StrdbGL, "UPDATE master_periode SET status=IF(date_from=@p0,'O','') WHERE branch='01' AND date_from IN (@p0,@p1)", month1, month1.AddMonths(1))
+        End Try
+    End Sub
+
     <Test>
     Public Sub GoodsInFromABranchPostStockAgainstWhatIsOwedToIt()
         ' The two kinds PMutasiM takes: goods (jenis 1, type 006) and electric (jenis 2, type 003); 10 and 5 at a cost of 1,100.
