@@ -38,7 +38,7 @@ Partial Public Class FrmMP
                 ' disabled.
                 OldStrdst = "006"
                 OldStrNik = strnika
-                OldDtTgl = IIf(IsDBNull(myReader.GetDateTime("dt_nilai")), Now, myReader.GetDateTime("dt_nilai"))
+                OldDtTgl = If(IsDBNull(myReader("dt_nilai")), Now, myReader.GetDateTime("dt_nilai"))
 
                 Strdep = IIf(IsDBNull(myReader("cd_dep")), "", myReader("cd_dep"))
                 StrJab = IIf(IsDBNull(myReader("cd_jab")), "", myReader("cd_jab"))
@@ -97,13 +97,13 @@ Partial Public Class FrmMP
                 OldStrAP6 = IIf(IsDBNull(myReader("AP6")), 0, myReader("AP6"))
                 OldStrAP7 = IIf(IsDBNull(myReader("AP7")), 0, myReader("AP7"))
 
-                OldIntMI1 = IIf(IsDBNull(myReader.GetInt16("I_1")), 0, myReader.GetInt16("I_1"))
-                OldIntMI2 = IIf(IsDBNull(myReader.GetInt16("I_2")), 0, myReader.GetInt16("I_2"))
-                OldIntMI3 = IIf(IsDBNull(myReader.GetInt16("I_3")), 0, myReader.GetInt16("I_3"))
-                OldIntMI4 = IIf(IsDBNull(myReader.GetInt16("I_4")), 0, myReader.GetInt16("I_4"))
-                OldIntMI5 = IIf(IsDBNull(myReader.GetInt16("I_5")), 0, myReader.GetInt16("I_5"))
+                OldIntMI1 = If(IsDBNull(myReader("I_1")), 0, myReader.GetInt16("I_1"))
+                OldIntMI2 = If(IsDBNull(myReader("I_2")), 0, myReader.GetInt16("I_2"))
+                OldIntMI3 = If(IsDBNull(myReader("I_3")), 0, myReader.GetInt16("I_3"))
+                OldIntMI4 = If(IsDBNull(myReader("I_4")), 0, myReader.GetInt16("I_4"))
+                OldIntMI5 = If(IsDBNull(myReader("I_5")), 0, myReader.GetInt16("I_5"))
 
-                OldDecMITot = IIf(IsDBNull(myReader.GetDecimal("I_NilTot")), 0, myReader.GetDecimal("I_NilTot"))
+                OldDecMITot = If(IsDBNull(myReader("I_NilTot")), 0, myReader.GetDecimal("I_NilTot"))
 
                 oldStrMI1 = IIf(IsDBNull(myReader("I_1K")), "", myReader("I_1K"))
                 oldStrMI2 = IIf(IsDBNull(myReader("I_2K")), "", myReader("I_2K"))
@@ -112,12 +112,12 @@ Partial Public Class FrmMP
                 oldStrMI5 = IIf(IsDBNull(myReader("I_5K")), "", myReader("I_5K"))
 
 
-                OldMI1 = IIf(IsDBNull(myReader.GetInt16("T1")), 0, myReader.GetInt16("T1"))
-                OldMI2 = IIf(IsDBNull(myReader.GetInt16("T2")), 0, myReader.GetInt16("T2"))
-                OldMI3 = IIf(IsDBNull(myReader.GetInt16("T3")), 0, myReader.GetInt16("T3"))
-                OldMI4 = IIf(IsDBNull(myReader.GetInt16("T4")), 0, myReader.GetInt16("T4"))
+                OldMI1 = If(IsDBNull(myReader("T1")), 0, myReader.GetInt16("T1"))
+                OldMI2 = If(IsDBNull(myReader("T2")), 0, myReader.GetInt16("T2"))
+                OldMI3 = If(IsDBNull(myReader("T3")), 0, myReader.GetInt16("T3"))
+                OldMI4 = If(IsDBNull(myReader("T4")), 0, myReader.GetInt16("T4"))
 
-                OldDecMTot = IIf(IsDBNull(myReader.GetDecimal("T_SASARAN")), 0, myReader.GetDecimal("T_SASARAN"))
+                OldDecMTot = If(IsDBNull(myReader("T_SASARAN")), 0, myReader.GetDecimal("T_SASARAN"))
 
                 oldStrM1 = IIf(IsDBNull(myReader("T_1K")), "", myReader("T_1K"))
                 oldStrM2 = IIf(IsDBNull(myReader("T_2K")), "", myReader("T_2K"))
@@ -141,7 +141,7 @@ Partial Public Class FrmMP
                     Case "2"
 
                         RBtn2.Checked = True
-                        OldDtTgl1 = IIf(IsDBNull(myReader.GetDateTime("dt_berhenti")), Now, myReader.GetDateTime("dt_berhenti"))
+                        OldDtTgl1 = If(IsDBNull(myReader("dt_berhenti")), Now, myReader.GetDateTime("dt_berhenti"))
                         Dtp3.Value = OldDtTgl1
 
                 End Select
