@@ -5,7 +5,8 @@ Partial Public Class FrmMP
     ''' <summary>
     ''' strstat "D" deletes the record for the current branch and NIK. Any other value saves it:
     ''' boobaru chooses between inserting every column and updating only the changed ones. The
-    ''' success message and PClear follow whichever path runs.
+    ''' success message and PClear follow whichever path runs; after a caught error the form keeps
+    ''' its input.
     ''' </summary>
     Private Sub PSaved(ByVal strstat As String)
         Me.Cursor = Cursors.WaitCursor
@@ -777,13 +778,16 @@ Partial Public Class FrmMP
                 MessageBox.Show("Masa Percobaan " & TBoxNama.Text & " telah disimpan ")
             End If
         Catch ex As Exception
-            ' Execution continues after the Catch. The connection close and PClear therefore run
-            ' whether or not the statement succeeded, and the form is cleared in both cases.
+            ' A failure keeps the input: the connection is closed and the cursor restored here,
+            ' and PClear is skipped.
             MessageBox.Show("Error code: " & ex.Message)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
-        ' This runs on both the success path and the error path. It does not run on the validation
-        ' exit above, which returns before the connection is opened.
+        ' This runs on the success path only. It does not run on the validation exit above, which
+        ' returns before the connection is opened.
         mycn.Close()
         Me.Cursor = Cursors.Default
         PClear()

@@ -486,6 +486,29 @@ Public Class PersonnelJobsTests
         End Try
     End Sub
 
+    ''' <summary>An appraisal whose note is too long for its column is refused and keeps what was typed.</summary>
+    <Test>
+    Public Sub AppraisalRefusedBySaveKeepsTheInput()
+        MainWindow()
+        Employee96004()
+        Try
+            Dim frm As FrmMP = OpenScreen(Of FrmMP)("ppmp")
+            Assert.IsEmpty(Messages(Sub()
+                                        frm.TBoxNik.Text = "96004"
+                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                        frm.TBoxS1.Text = "2"
+                                        PressKey(frm.TBoxS1, Keys.A)
+                                        frm.RBtn2.PerformClick()
+                                        frm.MTBoxT11.Text = New String("x"c, 201)
+                                    End Sub))
+            StringAssert.Contains("Data too long", ClickTool(frm, "Save").Single)
+            Assert.AreEqual({"96004", "2"}, {frm.TBoxNik.Text, frm.TBoxS1.Text})
+            frm.Close()
+        Finally
+            ClearEmployee96004()
+        End Try
+    End Sub
+
     <Test>
     Public Sub EvaluationSavesTheEmployeesReview()
         MainWindow()
