@@ -664,7 +664,7 @@ Public Class PersonnelJobsTests
         End Try
     End Sub
 
-    ''' <summary>An appraisal corrected after it was saved: the sick count changed is written.</summary>
+    ''' <summary>An appraisal saved with its other counts left blank, read back and corrected: the sick count changed is written.</summary>
     <Test>
     Public Sub AppraisalCorrectionSavesTheChangedSickCount()
         MainWindow()
@@ -674,10 +674,6 @@ Public Class PersonnelJobsTests
             Dim texts As List(Of String) = Messages(Sub()
                                                         frm.TBoxNik.Text = "96004"
                                                         PressKey(frm.TBoxNik, Keys.Enter)
-                                                        ' Every count is typed: a blank one is stored empty, which the correction cannot read back.
-                                                        For Each strbox As String In "S1 S2 S3 I1 I2 I3 A1 A2 A3 L1 L2 L3".Split(" "c).Concat(From a In "1234567" From p In "123" Select a & p)
-                                                            frm.Controls.Find("TBox" & strbox, True)(0).Text = "0"
-                                                        Next
                                                         frm.TBoxS1.Text = "2"
                                                         PressKey(frm.TBoxS1, Keys.A)
                                                         frm.RBtn1.PerformClick()
