@@ -194,7 +194,7 @@ Partial Public Class FrmMasuk
                 cns_trno = IIf(IsDBNull(reader1("trno")) = True, "", reader1("trno"))
                 cns_ppn_type = IIf(IsDBNull(reader1("ppn_type")) = True, "", reader1("ppn_type"))
                 cns_product = IIf(IsDBNull(reader1("product")) = True, "", reader1("product"))
-                cns_total = IIf(IsDBNull(reader1.GetDecimal("total")) = True, 0, reader1.GetDecimal("total"))
+                cns_total = IIf(IsDBNull(reader1("total")) = True, 0, reader1("total"))
                 Select Case cns_ppn_type
                     Case "1"
                         cns_total = cns_total * 1.1
@@ -1060,7 +1060,7 @@ Partial Public Class FrmMasuk
                 cns_trno = IIf(IsDBNull(reader1("trno")) = True, "", reader1("trno"))
                 cns_ppn_type = IIf(IsDBNull(reader1("ppn_type")) = True, "", reader1("ppn_type"))
                 cns_product = IIf(IsDBNull(reader1("product")) = True, "", reader1("product"))
-                cns_total = IIf(IsDBNull(reader1.GetDecimal("total")) = True, 0, reader1.GetDecimal("total"))
+                cns_total = IIf(IsDBNull(reader1("total")) = True, 0, reader1("total"))
                 Select Case cns_ppn_type
                     Case "1"
                         cns_total = cns_total * 1.1
@@ -1094,7 +1094,7 @@ Partial Public Class FrmMasuk
                 cns_trno = IIf(IsDBNull(reader1("trno")) = True, "", reader1("trno"))
                 cns_ppn_type = IIf(IsDBNull(reader1("ppn_type")) = True, "", reader1("ppn_type"))
                 cns_product = IIf(IsDBNull(reader1("product")) = True, "", reader1("product"))
-                cns_total = IIf(IsDBNull(reader1.GetDecimal("total")) = True, 0, reader1.GetDecimal("total"))
+                cns_total = IIf(IsDBNull(reader1("total")) = True, 0, reader1("total"))
                 Select Case cns_ppn_type
                     Case "1"
                         cns_total = cns_total * 1.1
