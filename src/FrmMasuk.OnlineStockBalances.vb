@@ -206,7 +206,7 @@ Partial Public Class FrmMasuk
                 xnopo = IIf(IsDBNull(MyRd.Item("trno")) = True, "", MyRd.Item("trno"))
                 xtipe = IIf(IsDBNull(MyRd.Item("ppn_type")) = True, "", MyRd.Item("ppn_type"))
                 xproduct = IIf(IsDBNull(MyRd.Item("product")) = True, "", MyRd.Item("product"))
-                xhrgbl = IIf(IsDBNull(MyRd.GetDecimal("total")) = True, 0, MyRd.GetDecimal("total"))
+                xhrgbl = IIf(IsDBNull(MyRd.Item("total")) = True, 0, MyRd.Item("total"))
                 Select Case xtipe
                     Case "1"
                         xhrgbl = xhrgbl * 1.1
@@ -1046,7 +1046,7 @@ Partial Public Class FrmMasuk
                 xnopo = IIf(IsDBNull(MyRd.Item("trno")) = True, "", MyRd.Item("trno"))
                 xtipe = IIf(IsDBNull(MyRd.Item("ppn_type")) = True, "", MyRd.Item("ppn_type"))
                 xproduct = IIf(IsDBNull(MyRd.Item("product")) = True, "", MyRd.Item("product"))
-                xhrgmodal = IIf(IsDBNull(MyRd.GetDecimal("total")) = True, 0, MyRd.GetDecimal("total"))
+                xhrgmodal = IIf(IsDBNull(MyRd.Item("total")) = True, 0, MyRd.Item("total"))
                 Select Case xtipe
                     Case "1"
                         xhrgmodal = xhrgmodal * 1.1
@@ -1086,7 +1086,7 @@ Partial Public Class FrmMasuk
                 xnopo = IIf(IsDBNull(MyRd.Item("trno")) = True, "", MyRd.Item("trno"))
                 xtipe = IIf(IsDBNull(MyRd.Item("ppn_type")) = True, "", MyRd.Item("ppn_type"))
                 xproduct = IIf(IsDBNull(MyRd.Item("product")) = True, "", MyRd.Item("product"))
-                xhrgmodal = IIf(IsDBNull(MyRd.GetDecimal("total")) = True, 0, MyRd.GetDecimal("total"))
+                xhrgmodal = IIf(IsDBNull(MyRd.Item("total")) = True, 0, MyRd.Item("total"))
                 Select Case xtipe
                     Case "1"
                         xhrgmodal = xhrgmodal * 1.1
