@@ -1540,23 +1540,27 @@ Partial Public Class FrmMasuk
                 End If
             Next
             If xtxt.Text.Trim <> "" Then
+                Dim xtrans As MySqlTransaction = MyConnection.BeginTransaction()
                 Try
                     ' The delete is put in front of the inserts in the same command, so the
                     ' branch's snapshot for strdtto is replaced rather than appended to. This
                     ' block runs only when at least one insert was built. If no row qualifies,
                     ' the rows already stored for that date stay as they were. A failure in
-                    ' this batch is caught here and does not reach the outer message box.
-                    xtxt.Text = "Delete from ol_stock where branch=@cab AND tgl=@dtto; commit;" & xtxt.Text
+                    ' this batch is rolled back and shown here, not by the outer message box.
+                    xtxt.Text = "Delete from ol_stock where branch=@cab AND tgl=@dtto; " & xtxt.Text
                     xInsCmd.Parameters.AddWithValue("@cab", strcab)
                     xInsCmd.Parameters.AddWithValue("@dtto", strdtto)
                     xSqlCmd = xInsCmd
-                    xSqlCmd.CommandText = xtxt.Text + vbNewLine + " commit; "
+                    xSqlCmd.CommandText = xtxt.Text
                     xSqlCmd.Connection = MyConnection
+                    xSqlCmd.Transaction = xtrans
                     ' The timeout is in seconds and allows for a large batch of inserts.
                     xSqlCmd.CommandTimeout = 1000
                     xSqlCmd.ExecuteNonQuery()
-
+                    xtrans.Commit()
                 Catch ex As Exception
+                    xtrans.Rollback()
+                    MessageBox.Show("Error Code " & ex.Message)
                 End Try
             End If
         Catch ex As Exception

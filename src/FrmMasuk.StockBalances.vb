@@ -1609,7 +1609,7 @@ Partial Public Class FrmMasuk
                     End If
                 End If
             Next
-            ' An error in this batch is swallowed, and the saldo writes below still run.
+            ' An error in this batch is shown, and the saldo writes below still run.
             If rtb.Text.Trim <> "" Then
                 Try
                     ' Sent as one multi-statement command with a long timeout, since the batch
@@ -1618,6 +1618,7 @@ Partial Public Class FrmMasuk
                     strcmd1.CommandTimeout = 1000
                     strcmd1.ExecuteNonQuery()
                 Catch ex As Exception
+                    MessageBox.Show("Error Code " & ex.Message)
                 End Try
             End If
             rtb.Text = ""
