@@ -699,7 +699,7 @@ Public Class FrmInvPrint
                 rowy.Item(9) = disc
                 rowy.Item(10) = disca
                 DS_Penjualan.Tables("dtsevunit").Rows.Add(rowy)
-                For Each rowx As DataRow In DS_Penjualan.Tables("dtsevunit").Rows
+                For Each rowx As DataRow In DS_Penjualan.Tables("dtinv").Rows
                     If rowx(2) = trno Then
                         rowx(25) = 1
                         Exit For

@@ -652,7 +652,7 @@ Public Class SalesJobsTests
     End Sub
 
     ''' <summary>An electric-unit line saved without a top-up date, as the Excel invoice saves it,
-    ''' prints with the date blank.</summary>
+    ''' prints with the date blank, and its invoice's header is marked as having electric-unit lines.</summary>
     <Test>
     Public Sub InvoicePrintShowsAnElectricUnitLineWithNoTopUpDate()
         SalesData()
@@ -665,6 +665,7 @@ Public Class SalesJobsTests
             Assert.AreEqual(1, units.Rows.Count)
             Assert.AreEqual({"0813T3RS", "T3 Produk"}, {units.Rows(0)(2), units.Rows(0)(6)})
             Assert.IsTrue(IsDBNull(units.Rows(0)(4)))
+            Assert.AreEqual(1S, units.DataSet.Tables("dtinv").Rows(0)("print_sevunit"))
         Finally
             Exec("DELETE FROM `trhinvfa` WHERE `branch`='01' AND `cd_cust`='T3C'")
             Exec("DELETE FROM `master_stock_detail1` WHERE `msisdn`='0813T3SD'")
