@@ -1147,7 +1147,7 @@ Public Class FrmPJSlsGPPrint
                 End If
             Next
             '------------------------------------------------------------------------22-06-2013
-            If DSLapPenjualan1.Tables("DtSGP").Rows.Count >= 10 Then
+            If DSLapPenjualan1.Tables("DtSGP").Rows.Count >= 4 Then
                 For shrt = 0 To 92
                     DSLapPenjualan1.Tables("DtSGP").Rows(0).Item(shrt + 3) = DSLapPenjualan1.Tables("DtSGP").Rows(1).Item(shrt + 3) + DSLapPenjualan1.Tables("DtSGP").Rows(2).Item(shrt + 3) + DSLapPenjualan1.Tables("DtSGP").Rows(3).Item(shrt + 3)
                 Next

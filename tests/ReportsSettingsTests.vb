@@ -536,6 +536,8 @@ Public Class ReportsSettingsTests
             ' The sale of 1 at 2,000 net of VAT and 1,000 cost; the 2 kept out cost 2,000 and sell nothing.
             Assert.AreEqual({2000D, 3D, -1000D}, SalesGPToday("T58P", msgs))
             Assert.IsEmpty(msgs)
+            ' The grand total adds up the groups, here the one product's.
+            Assert.AreEqual({2000D, 3D, -1000D}, SalesGPToday("GRAND TOTAL", msgs))
         Finally
             Exec("delete from trdsrnfa where branch='01' and trno=95581")
             Exec("delete from trhsrnfa where branch='01' and trno=95581")
