@@ -457,7 +457,7 @@ Public Class FrmKomisiSEV
                 OldstrDari = IIf(IsDBNull(oReader("cd_from")), "", oReader("cd_from"))
                 OldstrKet = IIf(IsDBNull(oReader("remarks")), "", oReader("remarks"))
                 OldDecJlh = IIf(IsDBNull(oReader.GetDecimal("qty")), 0, oReader.GetDecimal("qty"))
-                OldDecModal = IIf(IsDBNull(oReader.GetDecimal("modal")), 0, oReader.GetDecimal("modal"))
+                OldDecModal = IIf(IsDBNull(oReader("modal")), 0, oReader("modal"))
                 OldStrMSISDNKe = IIf(IsDBNull(oReader("to")), "", oReader("to"))
                 OldStrMSISDNKeNo = IIf(IsDBNull(oReader("to_MSISDN")), "", oReader("to_MSISDN"))
                 OldDTPTopUp = IIf(IsDBNull(oReader.GetDateTime("dt_topup")), Now, oReader.GetDateTime("dt_topup"))
