@@ -695,7 +695,7 @@ Partial Public Class FrmClosing
                 sqlstr = "UPDATE `trhinvfa` SET `eop`=1 WHERE (`type` between '001' and '005') and `tagihan`-`penerimaan`=0 and `branch`=@bra and `trdate`<='" + strdateto + "' order by `trno`; "
                 ' Type 006 invoices are flagged only when ref_no no longer matches a trno in
                 ' trhppjfa. This depends on the sales purge above having run first.
-                sqlstr = sqlstr + " UPDATE `trhinvfa` SET `eop`=1 WHERE type='006' and `penerimaan`-`penerimaan`=0 and `branch`=@bra and `trdate`<='" + strdateto + "' and `ref_no` not in (select `trno` from trhppjfa); "
+                sqlstr = sqlstr + " UPDATE `trhinvfa` SET `eop`=1 WHERE type='006' and `tagihan`-`penerimaan`=0 and `branch`=@bra and `trdate`<='" + strdateto + "' and `ref_no` not in (select `trno` from trhppjfa); "
                 ' Every trhsbkfa row of the branch up to the period end is purged, with no balance
                 ' check.
                 sqlstr = sqlstr + " UPDATE `trhsbkfa` SET `eop`=1 WHERE `branch`=@bra and `trdate`<='" + strdateto + "'; "
