@@ -1897,13 +1897,14 @@ Partial Public Class FrmClosing
             ' a statement.
             If RTBoxSql.Text.Trim <> "" Then
                 Try
-                    ' A failure in this batch is caught and ignored, and the clean-up below still
-                    ' runs on whatever was written.
+                    ' A failure in this batch is passed on to the "Error Code" message at the end,
+                    ' so the clean-up and rebuild below do not run on stale quantities.
                     ObjCmd.CommandText = RTBoxSql.Text & vbCrLf & " commit; "
                     ObjCmd.Connection = DbConx1
                     ObjCmd.CommandTimeout = 1000
                     ObjCmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    Throw
                 End Try
 
                 RTBoxSql.Text = ""
