@@ -287,9 +287,12 @@ Partial Public Class FrmGaji
                     Next
                 Next
             Catch ex As Exception
+                MessageBox.Show("Error code " & ex.Message)
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
 
-            ' Any error above is swallowed, so slips gathered before it still print.
+            ' An error above shows its message and stops, so no partial slip prints.
             If dtgaji.Tables("DtSlip").Rows.Count > 0 Then
                 Dim cr As New RptFrmGajiSlip
                 ' The printed stamp reads user\yyyyMMdd\HHmmss, e.g. ADMIN\20140705\093005.
