@@ -62,6 +62,9 @@ Partial Public Class FrmGaji
                 ' 2023, month 4 and code "12" give "20230412". Right("00" & month, 2) pads 4 to
                 ' "04" and leaves 12 as "12".
                 NodeKomGaji.Key = CStr(intThn) & Strings.Right("00" & CStr(intBln), 2) & StrCariKode
+                ' A key is unique in the tree: a second payment of the component in that month
+                ' shows without one, and the tree's select and delete pass it over.
+                If Me.TreeGjTbh.Nodes.Exists(NodeKomGaji.Key) Then NodeKomGaji.Key = Nothing
                 ' The name is padded or cut to exactly 30 characters, and the total is
                 ' right-aligned in 10 characters, so the rows line up as columns.
                 NodeKomGaji.Text = CStr(intThn) & Strings.Right("00" & CStr(intBln), 2) & Space(2) & Strings.Left(StrNamaKode & Space(30), 30) _
