@@ -5,7 +5,8 @@ Partial Public Class FrmMP
     ''' <summary>
     ''' strstat "D" deletes the record for the current branch and NIK. Any other value saves it:
     ''' boobaru chooses between inserting every column and updating only the changed ones. The
-    ''' success message and PClear follow whichever path runs.
+    ''' success message and PClear follow whichever path runs; after a caught error the form keeps
+    ''' its input.
     ''' </summary>
     Private Sub PSaved(ByVal strstat As String)
         Me.Cursor = Cursors.WaitCursor
@@ -112,41 +113,40 @@ Partial Public Class FrmMP
                     sqlParams.Add(New MySqlParameter("@p_gaji", TBoxGaji.Value))
                     sqlParams.Add(New MySqlParameter("@p_fasilitas", TBoxFasilitas.Text))
                     sqlParams.Add(New MySqlParameter("@p_dt_berhenti", vDtberhenti))
-                    ' On insert, the count and score boxes go in as raw text, so a blank box is
-                    ' sent as empty text. The update branch sends 0 for a blank box instead.
-                    sqlParams.Add(New MySqlParameter("@p_1Sakit", TBoxS1.Text))
-                    sqlParams.Add(New MySqlParameter("@p_1Ijin", TBoxI1.Text))
-                    sqlParams.Add(New MySqlParameter("@p_1Alpa", TBoxA1.Text))
-                    sqlParams.Add(New MySqlParameter("@p_1Lambat", TBoxL1.Text))
-                    sqlParams.Add(New MySqlParameter("@p_2Sakit", TBoxS2.Text))
-                    sqlParams.Add(New MySqlParameter("@p_2Ijin", TBoxI2.Text))
-                    sqlParams.Add(New MySqlParameter("@p_2Alpa", TBoxA2.Text))
-                    sqlParams.Add(New MySqlParameter("@p_2Lambat", TBoxL2.Text))
-                    sqlParams.Add(New MySqlParameter("@p_3Sakit", TBoxS3.Text))
-                    sqlParams.Add(New MySqlParameter("@p_3Ijin", TBoxI3.Text))
-                    sqlParams.Add(New MySqlParameter("@p_3Alpa", TBoxA3.Text))
-                    sqlParams.Add(New MySqlParameter("@p_3Lambat", TBoxL3.Text))
-                    sqlParams.Add(New MySqlParameter("@p_1A1", TBox11.Text))
-                    sqlParams.Add(New MySqlParameter("@p_1A2", TBox21.Text))
-                    sqlParams.Add(New MySqlParameter("@p_1A3", TBox31.Text))
-                    sqlParams.Add(New MySqlParameter("@p_1A4", TBox41.Text))
-                    sqlParams.Add(New MySqlParameter("@p_1A5", TBox51.Text))
-                    sqlParams.Add(New MySqlParameter("@p_1A6", TBox61.Text))
-                    sqlParams.Add(New MySqlParameter("@p_1A7", TBox71.Text))
-                    sqlParams.Add(New MySqlParameter("@p_2A1", TBox12.Text))
-                    sqlParams.Add(New MySqlParameter("@p_2A2", TBox22.Text))
-                    sqlParams.Add(New MySqlParameter("@p_2A3", TBox32.Text))
-                    sqlParams.Add(New MySqlParameter("@p_2A4", TBox42.Text))
-                    sqlParams.Add(New MySqlParameter("@p_2A5", TBox52.Text))
-                    sqlParams.Add(New MySqlParameter("@p_2A6", TBox62.Text))
-                    sqlParams.Add(New MySqlParameter("@p_2A7", TBox72.Text))
-                    sqlParams.Add(New MySqlParameter("@p_3A1", TBox13.Text))
-                    sqlParams.Add(New MySqlParameter("@p_3A2", TBox23.Text))
-                    sqlParams.Add(New MySqlParameter("@p_3A3", TBox33.Text))
-                    sqlParams.Add(New MySqlParameter("@p_3A4", TBox43.Text))
-                    sqlParams.Add(New MySqlParameter("@p_3A5", TBox53.Text))
-                    sqlParams.Add(New MySqlParameter("@p_3A6", TBox63.Text))
-                    sqlParams.Add(New MySqlParameter("@p_3A7", TBox73.Text))
+                    ' On insert, as on update, a blank count or score box is sent as 0.
+                    sqlParams.Add(New MySqlParameter("@p_1Sakit", IIf(TBoxS1.Text.Trim = "", 0, TBoxS1.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_1Ijin", IIf(TBoxI1.Text.Trim = "", 0, TBoxI1.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_1Alpa", IIf(TBoxA1.Text.Trim = "", 0, TBoxA1.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_1Lambat", IIf(TBoxL1.Text.Trim = "", 0, TBoxL1.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_2Sakit", IIf(TBoxS2.Text.Trim = "", 0, TBoxS2.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_2Ijin", IIf(TBoxI2.Text.Trim = "", 0, TBoxI2.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_2Alpa", IIf(TBoxA2.Text.Trim = "", 0, TBoxA2.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_2Lambat", IIf(TBoxL2.Text.Trim = "", 0, TBoxL2.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_3Sakit", IIf(TBoxS3.Text.Trim = "", 0, TBoxS3.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_3Ijin", IIf(TBoxI3.Text.Trim = "", 0, TBoxI3.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_3Alpa", IIf(TBoxA3.Text.Trim = "", 0, TBoxA3.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_3Lambat", IIf(TBoxL3.Text.Trim = "", 0, TBoxL3.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_1A1", IIf(TBox11.Text.Trim = "", 0, TBox11.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_1A2", IIf(TBox21.Text.Trim = "", 0, TBox21.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_1A3", IIf(TBox31.Text.Trim = "", 0, TBox31.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_1A4", IIf(TBox41.Text.Trim = "", 0, TBox41.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_1A5", IIf(TBox51.Text.Trim = "", 0, TBox51.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_1A6", IIf(TBox61.Text.Trim = "", 0, TBox61.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_1A7", IIf(TBox71.Text.Trim = "", 0, TBox71.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_2A1", IIf(TBox12.Text.Trim = "", 0, TBox12.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_2A2", IIf(TBox22.Text.Trim = "", 0, TBox22.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_2A3", IIf(TBox32.Text.Trim = "", 0, TBox32.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_2A4", IIf(TBox42.Text.Trim = "", 0, TBox42.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_2A5", IIf(TBox52.Text.Trim = "", 0, TBox52.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_2A6", IIf(TBox62.Text.Trim = "", 0, TBox62.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_2A7", IIf(TBox72.Text.Trim = "", 0, TBox72.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_3A1", IIf(TBox13.Text.Trim = "", 0, TBox13.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_3A2", IIf(TBox23.Text.Trim = "", 0, TBox23.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_3A3", IIf(TBox33.Text.Trim = "", 0, TBox33.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_3A4", IIf(TBox43.Text.Trim = "", 0, TBox43.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_3A5", IIf(TBox53.Text.Trim = "", 0, TBox53.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_3A6", IIf(TBox63.Text.Trim = "", 0, TBox63.Text)))
+                    sqlParams.Add(New MySqlParameter("@p_3A7", IIf(TBox73.Text.Trim = "", 0, TBox73.Text)))
                     sqlParams.Add(New MySqlParameter("@p_AP1", TBox14.Text))
                     sqlParams.Add(New MySqlParameter("@p_AP2", TBox24.Text))
                     sqlParams.Add(New MySqlParameter("@p_AP3", TBox34.Text))
@@ -777,13 +777,16 @@ Partial Public Class FrmMP
                 MessageBox.Show("Masa Percobaan " & TBoxNama.Text & " telah disimpan ")
             End If
         Catch ex As Exception
-            ' Execution continues after the Catch. The connection close and PClear therefore run
-            ' whether or not the statement succeeded, and the form is cleared in both cases.
+            ' A failure keeps the input: the connection is closed and the cursor restored here,
+            ' and PClear is skipped.
             MessageBox.Show("Error code: " & ex.Message)
+            mycn.Close()
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
-        ' This runs on both the success path and the error path. It does not run on the validation
-        ' exit above, which returns before the connection is opened.
+        ' This runs on the success path only. It does not run on the validation exit above, which
+        ' returns before the connection is opened.
         mycn.Close()
         Me.Cursor = Cursors.Default
         PClear()

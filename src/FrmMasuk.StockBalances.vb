@@ -194,7 +194,7 @@ Partial Public Class FrmMasuk
                 cns_trno = IIf(IsDBNull(reader1("trno")) = True, "", reader1("trno"))
                 cns_ppn_type = IIf(IsDBNull(reader1("ppn_type")) = True, "", reader1("ppn_type"))
                 cns_product = IIf(IsDBNull(reader1("product")) = True, "", reader1("product"))
-                cns_total = IIf(IsDBNull(reader1.GetDecimal("total")) = True, 0, reader1.GetDecimal("total"))
+                cns_total = IIf(IsDBNull(reader1("total")) = True, 0, reader1("total"))
                 Select Case cns_ppn_type
                     Case "1"
                         cns_total = cns_total * 1.1
@@ -1060,7 +1060,7 @@ Partial Public Class FrmMasuk
                 cns_trno = IIf(IsDBNull(reader1("trno")) = True, "", reader1("trno"))
                 cns_ppn_type = IIf(IsDBNull(reader1("ppn_type")) = True, "", reader1("ppn_type"))
                 cns_product = IIf(IsDBNull(reader1("product")) = True, "", reader1("product"))
-                cns_total = IIf(IsDBNull(reader1.GetDecimal("total")) = True, 0, reader1.GetDecimal("total"))
+                cns_total = IIf(IsDBNull(reader1("total")) = True, 0, reader1("total"))
                 Select Case cns_ppn_type
                     Case "1"
                         cns_total = cns_total * 1.1
@@ -1094,7 +1094,7 @@ Partial Public Class FrmMasuk
                 cns_trno = IIf(IsDBNull(reader1("trno")) = True, "", reader1("trno"))
                 cns_ppn_type = IIf(IsDBNull(reader1("ppn_type")) = True, "", reader1("ppn_type"))
                 cns_product = IIf(IsDBNull(reader1("product")) = True, "", reader1("product"))
-                cns_total = IIf(IsDBNull(reader1.GetDecimal("total")) = True, 0, reader1.GetDecimal("total"))
+                cns_total = IIf(IsDBNull(reader1("total")) = True, 0, reader1("total"))
                 Select Case cns_ppn_type
                     Case "1"
                         cns_total = cns_total * 1.1
@@ -1609,7 +1609,7 @@ Partial Public Class FrmMasuk
                     End If
                 End If
             Next
-            ' An error in this batch is swallowed, and the saldo writes below still run.
+            ' An error in this batch is shown, and the saldo writes below still run.
             If rtb.Text.Trim <> "" Then
                 Try
                     ' Sent as one multi-statement command with a long timeout, since the batch
@@ -1618,6 +1618,7 @@ Partial Public Class FrmMasuk
                     strcmd1.CommandTimeout = 1000
                     strcmd1.ExecuteNonQuery()
                 Catch ex As Exception
+                    MessageBox.Show("Error Code " & ex.Message)
                 End Try
             End If
             rtb.Text = ""

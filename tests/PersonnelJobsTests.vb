@@ -486,6 +486,29 @@ Public Class PersonnelJobsTests
         End Try
     End Sub
 
+    ''' <summary>An appraisal whose note is too long for its column is refused and keeps what was typed.</summary>
+    <Test>
+    Public Sub AppraisalRefusedBySaveKeepsTheInput()
+        MainWindow()
+        Employee96004()
+        Try
+            Dim frm As FrmMP = OpenScreen(Of FrmMP)("ppmp")
+            Assert.IsEmpty(Messages(Sub()
+                                        frm.TBoxNik.Text = "96004"
+                                        PressKey(frm.TBoxNik, Keys.Enter)
+                                        frm.TBoxS1.Text = "2"
+                                        PressKey(frm.TBoxS1, Keys.A)
+                                        frm.RBtn2.PerformClick()
+                                        frm.MTBoxT11.Text = New String("x"c, 201)
+                                    End Sub))
+            StringAssert.Contains("Data too long", ClickTool(frm, "Save").Single)
+            Assert.AreEqual({"96004", "2"}, {frm.TBoxNik.Text, frm.TBoxS1.Text})
+            frm.Close()
+        Finally
+            ClearEmployee96004()
+        End Try
+    End Sub
+
     <Test>
     Public Sub EvaluationSavesTheEmployeesReview()
         MainWindow()
@@ -641,7 +664,7 @@ Public Class PersonnelJobsTests
         End Try
     End Sub
 
-    ''' <summary>An appraisal corrected after it was saved: the sick count changed is written.</summary>
+    ''' <summary>An appraisal saved with its other counts left blank, read back and corrected: the sick count changed is written.</summary>
     <Test>
     Public Sub AppraisalCorrectionSavesTheChangedSickCount()
         MainWindow()
@@ -651,10 +674,6 @@ Public Class PersonnelJobsTests
             Dim texts As List(Of String) = Messages(Sub()
                                                         frm.TBoxNik.Text = "96004"
                                                         PressKey(frm.TBoxNik, Keys.Enter)
-                                                        ' Every count is typed: a blank one is stored empty, which the correction cannot read back.
-                                                        For Each strbox As String In "S1 S2 S3 I1 I2 I3 A1 A2 A3 L1 L2 L3".Split(" "c).Concat(From a In "1234567" From p In "123" Select a & p)
-                                                            frm.Controls.Find("TBox" & strbox, True)(0).Text = "0"
-                                                        Next
                                                         frm.TBoxS1.Text = "2"
                                                         PressKey(frm.TBoxS1, Keys.A)
                                                         frm.RBtn1.PerformClick()
