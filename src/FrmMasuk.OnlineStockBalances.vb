@@ -1559,7 +1559,7 @@ Partial Public Class FrmMasuk
                     xSqlCmd.ExecuteNonQuery()
                     xtrans.Commit()
                 Catch ex As Exception
-                    xtrans.Rollback()
+                    PRollback(xtrans)
                     MessageBox.Show("Error Code " & ex.Message)
                 End Try
             End If
