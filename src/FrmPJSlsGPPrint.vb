@@ -511,8 +511,9 @@ Public Class FrmPJSlsGPPrint
     End Sub
 
     ''' <summary>
-    ''' Rebuilds DtPeriod the same way as Dtp1_ValueChanged, without touching Dtp1. Errors here are
-    ''' shown in a message box.
+    ''' Rebuilds DtPeriod the same way as Dtp1_ValueChanged, without touching Dtp1, except that the
+    ''' yearly months run on into Dtp2's year: Nov 2013 to Feb 2014 gives 201311 to 201402. Errors
+    ''' here are shown in a message box.
     ''' </summary>
     Private Sub Dtp2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles Dtp2.ValueChanged
         Try
@@ -531,9 +532,9 @@ Public Class FrmPJSlsGPPrint
             Dim i As Integer
             If RBtn1.Checked Then
                 If Dtp2.Value.ToString("yyyyMM") >= Dtp1.Value.ToString("yyyyMM") Then
-                    For i = Dtp1.Value.Month To Dtp2.Value.Month
+                    For i = 0 To (Dtp2.Value.Year - Dtp1.Value.Year) * 12 + Dtp2.Value.Month - Dtp1.Value.Month
                         RowT = DtPeriod.NewRow
-                        RowT(0) = Dtp1.Value.Year & Microsoft.VisualBasic.Right("0" & i, 2) : RowT(1) = branch.Trim & RowT(0) : DtPeriod.Rows.Add(RowT)
+                        RowT(0) = Dtp1.Value.AddMonths(i).ToString("yyyyMM") : RowT(1) = branch.Trim & RowT(0) : DtPeriod.Rows.Add(RowT)
                     Next
                     GrdPeriod.Refresh()
                 Else

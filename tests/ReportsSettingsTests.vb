@@ -574,6 +574,25 @@ Public Class ReportsSettingsTests
         End Try
     End Sub
 
+    ''' <summary>The periods the Sales &amp; GP screen's period grid lists.</summary>
+    Private Function Periods(ByVal frm As FrmPJSlsGPPrint) As String()
+        Return frm.GrdPeriod.Rows.Cast(Of UltraGridRow).Select(Function(r) r.Cells(0).Text).ToArray
+    End Function
+
+    <Test>
+    Public Sub SalesAndGPByYearListsTheMonthsOnIntoTheEndDatesYear()
+        Dim frm As FrmPJSlsGPPrint = OpenScreen(Of FrmPJSlsGPPrint)("lappjlslsgp")
+        Try
+            Assert.IsEmpty(Messages(Sub()
+                                        frm.Dtp1.Value = New Date(2025, 11, 15)
+                                        frm.Dtp2.Value = New Date(2026, 2, 10)
+                                    End Sub))
+            Assert.AreEqual({"202511", "202512", "202601", "202602"}, Periods(frm))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
     <Test>
     Public Sub InvoiceSerialReportKeepsACheckedCategoryWithAHyphenInItsName()
         Exec("insert into master_product_category (`name`) values ('T50-Kartu')")
