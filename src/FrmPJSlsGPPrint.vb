@@ -443,16 +443,19 @@ Public Class FrmPJSlsGPPrint
     End Sub
 
     ''' <summary>
-    ''' Changes only the display format. The Dtp values and DtPeriod stay as they are.
+    ''' Changes the display format and rebuilds DtPeriod for the mode through Dtp2_ValueChanged. The
+    ''' Dtp values stay as they are.
     ''' </summary>
     Private Sub RBtn1_Click(sender As System.Object, e As System.EventArgs) Handles RBtn1.Click
         Dtp1.CustomFormat = "MMM yyyy"
         Dtp2.CustomFormat = "MMM yyyy"
+        Dtp2_ValueChanged(sender, e)
     End Sub
 
     Private Sub RBtn2_Click(sender As System.Object, e As System.EventArgs) Handles RBtn2.Click
         Dtp1.CustomFormat = "dd MMM yyyy"
         Dtp2.CustomFormat = "dd MMM yyyy"
+        Dtp2_ValueChanged(sender, e)
     End Sub
 
     ''' <summary>

@@ -594,6 +594,26 @@ Public Class ReportsSettingsTests
     End Sub
 
     <Test>
+    Public Sub SalesAndGPSwitchedBetweenDailyAndYearlyListsThePeriodsOfTheMode()
+        Dim frm As FrmPJSlsGPPrint = OpenScreen(Of FrmPJSlsGPPrint)("lappjlslsgp")
+        Try
+            Assert.IsEmpty(Messages(Sub()
+                                        frm.RBtn2.PerformClick()
+                                        frm.Dtp1.Value = New Date(2026, 1, 10)
+                                        frm.Dtp2.Value = New Date(2026, 3, 20)
+                                    End Sub))
+            Assert.AreEqual({"202601"}, Periods(frm))
+            ' The same dates by year read every month; back by day, the start's month again.
+            Assert.IsEmpty(Messages(Sub() frm.RBtn1.PerformClick()))
+            Assert.AreEqual({"202601", "202602", "202603"}, Periods(frm))
+            Assert.IsEmpty(Messages(Sub() frm.RBtn2.PerformClick()))
+            Assert.AreEqual({"202601"}, Periods(frm))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Test>
     Public Sub InvoiceSerialReportKeepsACheckedCategoryWithAHyphenInItsName()
         Exec("insert into master_product_category (`name`) values ('T50-Kartu')")
         Dim strkat As String = Exec("select `code` from master_product_category where `name`='T50-Kartu'").ToString
