@@ -232,7 +232,7 @@ Public Class FrmPJSlsGPPrint
 
                 RowT = DtProductPrc.NewRow
                 RowT(0) = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
-                RowT(1) = strdate : RowT(2) = IIf(IsDBNull(DReader.GetDecimal("hrg_modal")), 0, DReader.GetDecimal("hrg_modal"))
+                RowT(1) = strdate : RowT(2) = IIf(IsDBNull(DReader.Item("hrg_modal")), 0, DReader.Item("hrg_modal"))
                 RowT(3) = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                 DtProductPrc.Rows.Add(RowT)
             Loop
