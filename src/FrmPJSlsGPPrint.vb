@@ -675,11 +675,11 @@ Public Class FrmPJSlsGPPrint
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
                             tidx = IIf(IsDBNull(DReader.Item("category")), 0, DReader.Item("category"))
-                            tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
-                            tdiskpersen = IIf(IsDBNull(DReader.GetDecimal("disc")), 0, DReader.GetDecimal("disc"))
-                            tdiskC = IIf(IsDBNull(DReader.GetDecimal("disca")), 0, DReader.GetDecimal("disca"))
-                            tharga = IIf(IsDBNull(DReader.GetDecimal("price")), 0, DReader.GetDecimal("price"))
-                            thargagp = IIf(IsDBNull(DReader.GetDecimal("harga_modal")), 0, DReader.GetDecimal("harga_modal"))
+                            tQty = IIf(IsDBNull(DReader.Item("qty")), 0, DReader.Item("qty"))
+                            tdiskpersen = IIf(IsDBNull(DReader.Item("disc")), 0, DReader.Item("disc"))
+                            tdiskC = IIf(IsDBNull(DReader.Item("disca")), 0, DReader.Item("disca"))
+                            tharga = IIf(IsDBNull(DReader.Item("price")), 0, DReader.Item("price"))
+                            thargagp = IIf(IsDBNull(DReader.Item("harga_modal")), 0, DReader.Item("harga_modal"))
 
                             ' For type "014" a zero quantity counts as one unit, so price 5000,
                             ' disca 500 and qty 0 give 4500. Every other type uses qty * price -
@@ -800,11 +800,11 @@ Public Class FrmPJSlsGPPrint
 
                             strtype = IIf(IsDBNull(DReader.Item("type")), "", DReader.Item("type"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
-                            tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
-                            tdiskpersen = IIf(IsDBNull(DReader.GetDecimal("disc")), 0, DReader.GetDecimal("disc"))
-                            tdiskC = IIf(IsDBNull(DReader.GetDecimal("disca")), 0, DReader.GetDecimal("disca"))
-                            tharga = IIf(IsDBNull(DReader.GetDecimal("price")), 0, DReader.GetDecimal("price"))
-                            thargagp = IIf(IsDBNull(DReader.GetDecimal("harga_modal")), 0, DReader.GetDecimal("harga_modal"))
+                            tQty = IIf(IsDBNull(DReader.Item("qty")), 0, DReader.Item("qty"))
+                            tdiskpersen = IIf(IsDBNull(DReader.Item("disc")), 0, DReader.Item("disc"))
+                            tdiskC = IIf(IsDBNull(DReader.Item("disca")), 0, DReader.Item("disca"))
+                            tharga = IIf(IsDBNull(DReader.Item("price")), 0, DReader.Item("price"))
+                            thargagp = IIf(IsDBNull(DReader.Item("harga_modal")), 0, DReader.Item("harga_modal"))
                             If strtype = "014" Then
                                 If tQty <> 0 And tharga <> 0 Then
                                     tdiskQ = tQty * tharga - tdiskC
@@ -884,7 +884,7 @@ Public Class FrmPJSlsGPPrint
                             DateTemp = DReader.GetDateTime("trdate")
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
-                            tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
+                            tQty = IIf(IsDBNull(DReader.Item("qty")), 0, DReader.Item("qty"))
                             tdiskQ = 0
                             tidx = IIf(IsDBNull(DReader.Item("category")), 0, DReader.Item("category"))
                             thargamodal = 0
@@ -956,7 +956,7 @@ Public Class FrmPJSlsGPPrint
                             DateTemp = DReader.GetDateTime("trdate")
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
-                            tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
+                            tQty = IIf(IsDBNull(DReader.Item("qty")), 0, DReader.Item("qty"))
                             tdiskQ = 0
                             thargamodal = 0
                             tbulan = DateTemp.Month
@@ -1019,7 +1019,7 @@ Public Class FrmPJSlsGPPrint
                             DateTemp = DReader.GetDateTime("trdate")
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
-                            tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
+                            tQty = IIf(IsDBNull(DReader.Item("qty")), 0, DReader.Item("qty"))
                             tdiskQ = 0 : tQty = -tQty
                             tidx = IIf(IsDBNull(DReader.Item("category")), 0, DReader.Item("category"))
                             thargamodal = 0
@@ -1095,7 +1095,7 @@ Public Class FrmPJSlsGPPrint
                             DateTemp = DReader.GetDateTime("trdate")
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
-                            tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
+                            tQty = IIf(IsDBNull(DReader.Item("qty")), 0, DReader.Item("qty"))
                             tdiskQ = 0 : tQty = -tQty
                             thargamodal = 0
                             tbulan = DateTemp.Month
