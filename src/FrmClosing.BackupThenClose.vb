@@ -142,19 +142,21 @@ Partial Public Class FrmClosing
                 ' Rows with every quantity at zero are dropped first, so the carry-forward below
                 ' does not touch them. The stock aging and serial purge near the end relies on
                 ' this removal.
-                sqlstr = "DELETE FROM `master_stock_branch` WHERE `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0; "
-                sqlstr = sqlstr + " DELETE FROM `master_stock_detail` WHERE `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0; "
+                sqlstr = "DELETE FROM `master_stock_branch` WHERE `branch`=@bra AND `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0; "
+                sqlstr = sqlstr + " DELETE FROM `master_stock_detail` WHERE `branch`=@bra AND `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0; "
                 cmd = New MySqlCommand(sqlstr, con)
+                cmd.Parameters.AddWithValue("@bra", strgbra)
                 cmd.ExecuteNonQuery()
 
                 ' The new opening balance is bbq = qty + qop. For example qty 10 and qop 2 give
                 ' bbq 12. The mutation balance is carried over the same way.
-                sqlstr = "UPDATE `master_stock_branch` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`qty`+`qop`,`bbq_mutasi`=`qty_mutasi` WHERE `bbq`>0 OR `qty`>0 OR `bbq_mutasi`>0 OR `qty_mutasi`>0; "
-                sqlstr = sqlstr & " UPDATE `master_stock_detail` SET `user_update`=@usr,`grpu`=@grp,`eop`=1,`bbq`=`qty`+`qop`,`bbq_mutasi`=`qty_mutasi` WHERE `bbq`>0 OR `qty`>0 OR `bbq_mutasi`>0 OR `qty_mutasi`>0; "
+                sqlstr = "UPDATE `master_stock_branch` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`qty`+`qop`,`bbq_mutasi`=`qty_mutasi` WHERE `branch`=@bra AND (`bbq`>0 OR `qty`>0 OR `bbq_mutasi`>0 OR `qty_mutasi`>0); "
+                sqlstr = sqlstr & " UPDATE `master_stock_detail` SET `user_update`=@usr,`grpu`=@grp,`eop`=1,`bbq`=`qty`+`qop`,`bbq_mutasi`=`qty_mutasi` WHERE `branch`=@bra AND (`bbq`>0 OR `qty`>0 OR `bbq_mutasi`>0 OR `qty_mutasi`>0); "
 
                 cmd = New MySqlCommand(sqlstr, con)
                 cmd.Parameters.AddWithValue("@usr", strusr)
                 cmd.Parameters.AddWithValue("@grp", strgrp)
+                cmd.Parameters.AddWithValue("@bra", strgbra)
                 cmd.ExecuteNonQuery()
 
                 ' Clears the eop flag that the detail update above set. No stock detail row stays
@@ -172,12 +174,13 @@ Partial Public Class FrmClosing
 
             Try
                 ' Service balances carry forward: the closing saldo becomes the opening bbq.
-                sqlstr = "UPDATE `master_sev_tld` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `bbq`>0 OR `saldo`>0; "
-                sqlstr = sqlstr & " UPDATE `master_sev_sd` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `bbq`>0 OR `saldo`>0; "
-                sqlstr = sqlstr & " UPDATE `master_sev_rs` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `bbq`>0 OR `saldo`>0; "
+                sqlstr = "UPDATE `master_sev_tld` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `branch`=@bra AND (`bbq`>0 OR `saldo`>0); "
+                sqlstr = sqlstr & " UPDATE `master_sev_sd` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `branch`=@bra AND (`bbq`>0 OR `saldo`>0); "
+                sqlstr = sqlstr & " UPDATE `master_sev_rs` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `branch`=@bra AND (`bbq`>0 OR `saldo`>0); "
                 cmd = New MySqlCommand(sqlstr, con)
                 cmd.Parameters.AddWithValue("@usr", strusr)
                 cmd.Parameters.AddWithValue("@grp", strgrp)
+                cmd.Parameters.AddWithValue("@bra", strgbra)
                 cmd.CommandTimeout = 1000
                 cmd.ExecuteNonQuery()
             Catch myerror As Exception

@@ -137,29 +137,33 @@ Partial Public Class FrmClosing
             ' skipped without a message and the closing carries on.
             Try
                 ' Stock rows whose four quantity columns are all zero are removed before the
-                ' carry-forward. None of these stock statements has a branch condition, so they
-                ' act on the rows of every branch in the table.
-                StrSql = "DELETE FROM `master_stock_branch` WHERE `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0"
+                ' carry-forward. These stock statements keep to the branch being closed, so the
+                ' rows of other branches are left as they are.
+                StrSql = "DELETE FROM `master_stock_branch` WHERE `branch`=@branch AND `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0"
                 scmd = New MySqlCommand(StrSql, cn)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
-                StrSql = "DELETE FROM `master_stock_detail` WHERE `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0"
+                StrSql = "DELETE FROM `master_stock_detail` WHERE `branch`=@branch AND `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0"
                 scmd = New MySqlCommand(StrSql, cn)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
                 ' Carry-forward: the current qty becomes the opening balance bbq. For example, qty
                 ' 12 and bbq 5 give bbq 12. Rows where neither bbq nor qty is above zero keep
                 ' their values.
-                StrSql = "UPDATE `master_stock_branch` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`qty` WHERE `bbq`>0 OR `qty`>0"
+                StrSql = "UPDATE `master_stock_branch` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`qty` WHERE `branch`=@branch AND (`bbq`>0 OR `qty`>0)"
                 scmd = New MySqlCommand(StrSql, cn)
                 scmd.Parameters.AddWithValue("@usr", strusr)
                 scmd.Parameters.AddWithValue("@grp", strgrp)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
                 ' eop is raised to 1 together with the carry-forward and cleared by the next
                 ' statement. Anything that reads these rows during this update sees eop=1, and no
                 ' detail row is left at eop=1 once the block ends.
-                StrSql = "UPDATE `master_stock_detail` SET `user_update`=@usr,`grpu`=@grp,`eop`=1,`bbq`=`qty` WHERE `bbq`>0 OR `qty`>0"
+                StrSql = "UPDATE `master_stock_detail` SET `user_update`=@usr,`grpu`=@grp,`eop`=1,`bbq`=`qty` WHERE `branch`=@branch AND (`bbq`>0 OR `qty`>0)"
                 scmd = New MySqlCommand(StrSql, cn)
                 scmd.Parameters.AddWithValue("@usr", strusr)
                 scmd.Parameters.AddWithValue("@grp", strgrp)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
                 ' This clears eop on every detail row that has it set, not only on the rows raised
                 ' just above.
@@ -172,23 +176,26 @@ Partial Public Class FrmClosing
 
             End Try
             ' Service balances carry forward the same way: saldo becomes the opening bbq. As in
-            ' the stock block, one Try covers all three tables, and none of these statements
-            ' filters by branch.
+            ' the stock block, one Try covers all three tables, and each statement keeps to the
+            ' branch being closed.
             Try
-                StrSql = "UPDATE `master_sev_tld` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `bbq`>0 OR `saldo`>0"
+                StrSql = "UPDATE `master_sev_tld` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `branch`=@branch AND (`bbq`>0 OR `saldo`>0)"
                 scmd = New MySqlCommand(StrSql, cn)
                 scmd.Parameters.AddWithValue("@usr", strusr)
                 scmd.Parameters.AddWithValue("@grp", strgrp)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
-                StrSql = "UPDATE `master_sev_sd` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `bbq`>0 OR `saldo`>0"
+                StrSql = "UPDATE `master_sev_sd` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `branch`=@branch AND (`bbq`>0 OR `saldo`>0)"
                 scmd = New MySqlCommand(StrSql, cn)
                 scmd.Parameters.AddWithValue("@usr", strusr)
                 scmd.Parameters.AddWithValue("@grp", strgrp)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
-                StrSql = "UPDATE `master_sev_rs` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `bbq`>0 OR `saldo`>0"
+                StrSql = "UPDATE `master_sev_rs` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `branch`=@branch AND (`bbq`>0 OR `saldo`>0)"
                 scmd = New MySqlCommand(StrSql, cn)
                 scmd.Parameters.AddWithValue("@usr", strusr)
                 scmd.Parameters.AddWithValue("@grp", strgrp)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
             Catch ex As Exception
 
