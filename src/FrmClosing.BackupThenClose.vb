@@ -227,12 +227,12 @@ Partial Public Class FrmClosing
             DR = cmd.ExecuteReader
             Do While DR.Read
                 nrurut = IIf(IsDBNull(DR!trno) = True, 0, DR!trno)
-                tgh = IIf(IsDBNull(DR.GetDecimal("tagihan")) = True, 0, DR.GetDecimal("tagihan"))
-                bay = IIf(IsDBNull(DR.GetDecimal("pembayaran")) = True, 0, DR.GetDecimal("pembayaran"))
-                qty = IIf(IsDBNull(DR.GetDecimal("qty")) = True, 0, DR.GetDecimal("qty"))
-                qty_del = IIf(IsDBNull(DR.GetDecimal("qty_del")) = True, 0, DR.GetDecimal("qty_del"))
-                qty_issue = IIf(IsDBNull(DR.GetDecimal("qty_issue")) = True, 0, DR.GetDecimal("qty_issue"))
-                qty_receive = IIf(IsDBNull(DR.GetDecimal("qty_receive")) = True, 0, DR.GetDecimal("qty_receive"))
+                tgh = If(IsDBNull(DR("tagihan")), 0D, DR.GetDecimal("tagihan"))
+                bay = If(IsDBNull(DR("pembayaran")), 0D, DR.GetDecimal("pembayaran"))
+                qty = If(IsDBNull(DR("qty")), 0D, DR.GetDecimal("qty"))
+                qty_del = If(IsDBNull(DR("qty_del")), 0D, DR.GetDecimal("qty_del"))
+                qty_issue = If(IsDBNull(DR("qty_issue")), 0D, DR.GetDecimal("qty_issue"))
+                qty_receive = If(IsDBNull(DR("qty_receive")), 0D, DR.GetDecimal("qty_receive"))
                 rw = dt3.NewRow
                 rw(0) = nrurut
                 ' The bill is settled when tagihan - pembayaran <= 0. For example 100 billed and
@@ -369,8 +369,8 @@ Partial Public Class FrmClosing
             dt3.Rows.Clear()
             Do While DR.Read
                 nrurut = IIf(IsDBNull(DR!trno) = True, 0, DR!trno)
-                qty = IIf(IsDBNull(DR.GetDecimal("qty")) = True, 0, DR.GetDecimal("qty"))
-                qty_del = IIf(IsDBNull(DR.GetDecimal("qty2")) = True, 0, DR.GetDecimal("qty2"))
+                qty = If(IsDBNull(DR("qty")), 0D, DR.GetDecimal("qty"))
+                qty_del = If(IsDBNull(DR("qty2")), 0D, DR.GetDecimal("qty2"))
                 rw = dt3.NewRow
                 rw(0) = nrurut
                 rw(1) = qty - qty_del 'qty - qty2
@@ -448,8 +448,8 @@ Partial Public Class FrmClosing
             dt3.Rows.Clear()
             Do While DR.Read
                 nrurut = IIf(IsDBNull(DR!trno) = True, 0, DR!trno)
-                qty = IIf(IsDBNull(DR.GetDecimal("qty")) = True, 0, DR.GetDecimal("qty"))
-                qty_del = IIf(IsDBNull(DR.GetDecimal("qty2")) = True, 0, DR.GetDecimal("qty2"))
+                qty = If(IsDBNull(DR("qty")), 0D, DR.GetDecimal("qty"))
+                qty_del = If(IsDBNull(DR("qty2")), 0D, DR.GetDecimal("qty2"))
                 rw = dt3.NewRow
                 rw(0) = nrurut
                 rw(1) = qty - qty_del 'qty - qty2
@@ -532,8 +532,8 @@ Partial Public Class FrmClosing
             dt3.Rows.Clear()
             Do While DR.Read
                 nrurut = IIf(IsDBNull(DR!trno) = True, 0, DR!trno)
-                qty = IIf(IsDBNull(DR.GetDecimal("qty_selisih")) = True, 0, DR.GetDecimal("qty_selisih"))
-                qty_del = IIf(IsDBNull(DR.GetDecimal("qty2")) = True, 0, DR.GetDecimal("qty2"))
+                qty = If(IsDBNull(DR("qty_selisih")), 0D, DR.GetDecimal("qty_selisih"))
+                qty_del = If(IsDBNull(DR("qty2")), 0D, DR.GetDecimal("qty2"))
                 rw = dt3.NewRow
                 rw(0) = nrurut
                 rw(1) = qty - qty_del 'qty - (qty2)
@@ -621,8 +621,8 @@ Partial Public Class FrmClosing
             dt3.Rows.Clear()
             Do While DR.Read
                 nrurut = IIf(IsDBNull(DR!trno) = True, 0, DR!trno)
-                qty = IIf(IsDBNull(DR.GetDecimal("sisax")) = True, 0, DR.GetDecimal("sisax"))
-                qty_del = IIf(IsDBNull(DR.GetDecimal("sisa")) = True, 0, DR.GetDecimal("sisa"))
+                qty = If(IsDBNull(DR("sisax")), 0D, DR.GetDecimal("sisax"))
+                qty_del = If(IsDBNull(DR("sisa")), 0D, DR.GetDecimal("sisa"))
                 rw = dt3.NewRow
                 rw(0) = nrurut
                 rw(1) = qty - qty_del 'saldo awal+minta1+minta2-(tarik+jual)-sisa

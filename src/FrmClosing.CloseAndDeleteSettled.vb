@@ -484,10 +484,10 @@ Partial Public Class FrmClosing
             sdr = scmd.ExecuteReader
             While sdr.Read
                 ntrno = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
-                bayarx = IIf(IsDBNull(sdr.GetDecimal("tagihan")), 0, sdr.GetDecimal("tagihan"))
-                tagihanx = IIf(IsDBNull(sdr.GetDecimal("pembayaran")), 0, sdr.GetDecimal("pembayaran"))
-                qtyx = IIf(IsDBNull(sdr.GetDecimal("qty")), 0, sdr.GetDecimal("qty"))
-                deltx = IIf(IsDBNull(sdr.GetDecimal("qty_del")), 0, sdr.GetDecimal("qty_del"))
+                bayarx = If(IsDBNull(sdr("tagihan")), 0D, sdr.GetDecimal("tagihan"))
+                tagihanx = If(IsDBNull(sdr("pembayaran")), 0D, sdr.GetDecimal("pembayaran"))
+                qtyx = If(IsDBNull(sdr("qty")), 0D, sdr.GetDecimal("qty"))
+                deltx = If(IsDBNull(sdr("qty_del")), 0D, sdr.GetDecimal("qty_del"))
                 If bayarx - tagihanx = 0 And qtyx - deltx = 0 Then
                     rb = temp.NewRow
                     rb(0) = ntrno
@@ -711,8 +711,8 @@ Partial Public Class FrmClosing
             While sdr.Read
                 ntrno = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
 
-                qtyx = IIf(IsDBNull(sdr.GetDecimal("qty")), 0, sdr.GetDecimal("qty"))
-                deltx = IIf(IsDBNull(sdr.GetDecimal("qty2")), 0, sdr.GetDecimal("qty2"))
+                qtyx = If(IsDBNull(sdr("qty")), 0D, sdr.GetDecimal("qty"))
+                deltx = If(IsDBNull(sdr("qty2")), 0D, sdr.GetDecimal("qty2"))
 
                 r = temp.NewRow
                 r(0) = ntrno
@@ -857,8 +857,8 @@ Partial Public Class FrmClosing
             While sdr.Read
                 ntrno = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
 
-                qtyx = IIf(IsDBNull(sdr.GetDecimal("qty")), 0, sdr.GetDecimal("qty"))
-                deltx = IIf(IsDBNull(sdr.GetDecimal("qty2")), 0, sdr.GetDecimal("qty2"))
+                qtyx = If(IsDBNull(sdr("qty")), 0D, sdr.GetDecimal("qty"))
+                deltx = If(IsDBNull(sdr("qty2")), 0D, sdr.GetDecimal("qty2"))
 
                 r = temp.NewRow
                 r(0) = ntrno
@@ -995,8 +995,8 @@ Partial Public Class FrmClosing
                         sdr = scmd.ExecuteReader
                         While sdr.Read
                             mm = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
-                            invoicex = IIf(IsDBNull(sdr.GetDecimal("tagihan")), 0, sdr.GetDecimal("tagihan"))
-                            nerimax = IIf(IsDBNull(sdr.GetDecimal("penerimaan")), 0, sdr.GetDecimal("penerimaan"))
+                            invoicex = If(IsDBNull(sdr("tagihan")), 0D, sdr.GetDecimal("tagihan"))
+                            nerimax = If(IsDBNull(sdr("penerimaan")), 0D, sdr.GetDecimal("penerimaan"))
                             If invoicex - nerimax = 0 Then
                                 r = temp2.NewRow
                                 r(0) = mm
@@ -1133,8 +1133,8 @@ Partial Public Class FrmClosing
             While sdr.Read
                 ntrno = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
 
-                qtyx = IIf(IsDBNull(sdr.GetDecimal("qty_selisih")), 0, sdr.GetDecimal("qty_selisih"))
-                deltx = IIf(IsDBNull(sdr.GetDecimal("qty2")), 0, sdr.GetDecimal("qty2"))
+                qtyx = If(IsDBNull(sdr("qty_selisih")), 0D, sdr.GetDecimal("qty_selisih"))
+                deltx = If(IsDBNull(sdr("qty2")), 0D, sdr.GetDecimal("qty2"))
 
                 r = temp.NewRow
                 r(0) = ntrno
@@ -1257,8 +1257,8 @@ Partial Public Class FrmClosing
                         sdr = scmd.ExecuteReader
                         While sdr.Read
                             mm = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
-                            invoicex = IIf(IsDBNull(sdr.GetDecimal("tagihan")), 0, sdr.GetDecimal("tagihan"))
-                            nerimax = IIf(IsDBNull(sdr.GetDecimal("penerimaan")), 0, sdr.GetDecimal("penerimaan"))
+                            invoicex = If(IsDBNull(sdr("tagihan")), 0D, sdr.GetDecimal("tagihan"))
+                            nerimax = If(IsDBNull(sdr("penerimaan")), 0D, sdr.GetDecimal("penerimaan"))
                             If invoicex - nerimax = 0 Then
                                 r = temp2.NewRow
                                 r(0) = mm
@@ -1388,8 +1388,8 @@ Partial Public Class FrmClosing
             While sdr.Read
                 ntrno = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
 
-                qtyx = IIf(IsDBNull(sdr.GetDecimal("sisax")), 0, sdr.GetDecimal("sisax"))
-                deltx = IIf(IsDBNull(sdr.GetDecimal("sisa")), 0, sdr.GetDecimal("sisa"))
+                qtyx = If(IsDBNull(sdr("sisax")), 0D, sdr.GetDecimal("sisax"))
+                deltx = If(IsDBNull(sdr("sisa")), 0D, sdr.GetDecimal("sisa"))
 
                 r = temp.NewRow
                 r(0) = ntrno
@@ -1452,8 +1452,8 @@ Partial Public Class FrmClosing
                         sdr = scmd.ExecuteReader
                         While sdr.Read
                             mm = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
-                            invoicex = IIf(IsDBNull(sdr.GetDecimal("tagihan")), 0, sdr.GetDecimal("tagihan"))
-                            nerimax = IIf(IsDBNull(sdr.GetDecimal("penerimaan")), 0, sdr.GetDecimal("penerimaan"))
+                            invoicex = If(IsDBNull(sdr("tagihan")), 0D, sdr.GetDecimal("tagihan"))
+                            nerimax = If(IsDBNull(sdr("penerimaan")), 0D, sdr.GetDecimal("penerimaan"))
                             If invoicex - nerimax = 0 Then
                                 r = temp2.NewRow
                                 r(0) = mm
