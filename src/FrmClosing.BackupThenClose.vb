@@ -73,8 +73,8 @@ Partial Public Class FrmClosing
             BtnOk.Enabled = False
 
             Try
-                ' Marks the chosen period closed ('C'). A failure here is swallowed and the rest
-                ' of the closing still runs.
+                ' Marks the chosen period closed ('C'). A failure here is passed on to the
+                ' "Closing Gagal" message, so the carry-forward and purges below do not run.
                 sqlstr = "UPDATE `master_periode` SET `user_update`=@usr,`grpu`=@grp,`status`='C' " _
                         & "WHERE `branch`=@bra and `year`=@yr and " _
                         & "`month`=@ms"
@@ -91,7 +91,7 @@ Partial Public Class FrmClosing
 
 
             Catch ex As Exception
-
+                Throw
             End Try
 
             Dim ok As Boolean = False

@@ -77,8 +77,8 @@ Partial Public Class FrmClosing
             BtnOk.Enabled = False
             Try
                 ' Sets the selected period (year in cell 1, month in cell 2) to 'C' and records
-                ' the user and group. A failure here is swallowed, so the reopen and carry-forward
-                ' below still run.
+                ' the user and group. A failure here is passed on to the "Closing Gagal" message,
+                ' so the reopen and carry-forward below do not run.
                 StrSql = "UPDATE `master_periode` SET `user_update`=@usr,`grpu`=@grp,`status`='C' WHERE `branch`=@branch and `year`=@year and `month`=@month"
                 scmd = New MySqlCommand(StrSql, cn)
                 scmd.Parameters.AddWithValue("@usr", strusr)
@@ -88,7 +88,7 @@ Partial Public Class FrmClosing
                 scmd.Parameters.AddWithValue("@month", CboPeriode.ActiveRow.Cells(2).Value)
                 scmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                Throw
             End Try
 
             Dim ada As Boolean = False
