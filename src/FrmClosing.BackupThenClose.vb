@@ -169,7 +169,7 @@ Partial Public Class FrmClosing
                 cmd.ExecuteNonQuery()
 
             Catch myerror As Exception
-
+                Throw
             End Try
 
             Try
@@ -184,7 +184,7 @@ Partial Public Class FrmClosing
                 cmd.CommandTimeout = 1000
                 cmd.ExecuteNonQuery()
             Catch myerror As Exception
-
+                Throw
             End Try
             PgrBar.Value += 10
             PgrBar.Refresh()

@@ -133,8 +133,8 @@ Partial Public Class FrmClosing
                 scmd.Parameters.AddWithValue("@month", Nb)
                 scmd.ExecuteNonQuery()
             End If
-            ' One Try covers all five stock statements. If one fails, the rest of this block is
-            ' skipped without a message and the closing carries on.
+            ' One Try covers all five stock statements. If one fails, its error is passed on to
+            ' the "Closing Gagal" message and the closing stops.
             Try
                 ' Stock rows whose four quantity columns are all zero are removed before the
                 ' carry-forward. These stock statements keep to the branch being closed, so the
@@ -173,7 +173,7 @@ Partial Public Class FrmClosing
                 scmd.Parameters.AddWithValue("@grp", strgrp)
                 scmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                Throw
             End Try
             ' Service balances carry forward the same way: saldo becomes the opening bbq. As in
             ' the stock block, one Try covers all three tables, and each statement keeps to the
@@ -198,7 +198,7 @@ Partial Public Class FrmClosing
                 scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                Throw
             End Try
 
             ' Progress reaches 5 after the period switch and grows by 10 at each marker, so it
