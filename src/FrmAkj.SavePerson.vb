@@ -1526,6 +1526,14 @@ Partial Public Class FrmAkj
                                     mySQL = mySQL & ",`npwp`=" & Prm(TBoxSnpwp.Text)
                                 End If
                             End If
+                            'pelamar
+                            If strPelamar <> oldspelamar Then
+                                If mySQL.Trim = "" Then
+                                    mySQL = "`pelamar`=" & Prm(strPelamar)
+                                Else
+                                    mySQL = mySQL & ",`pelamar`=" & Prm(strPelamar)
+                                End If
+                            End If
 
                             'sts_kywn
                             If strsogah <> oldssts_kywn Then

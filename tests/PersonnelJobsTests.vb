@@ -566,7 +566,7 @@ Public Class PersonnelJobsTests
                                         frm.CBoxAgama.Text = "Islam"
                                         frm.CBoKawin.Text = "Kawin"
                                         frm.TBoxTelp.Text = "0812"
-                                        frm.cborumah.Text = "Sendiri"
+                                        frm.cborumah.Text = "Pribadi"
                                         frm.TboxHobby.Text = "Catur"
                                         frm.cbopend.ActiveRow = Row(frm.cbopend, 1, "T6S")
                                         frm.TboxKaos.Text = "L"
@@ -594,7 +594,7 @@ Public Class PersonnelJobsTests
                                         frm.TabCtr4.ActiveTab = frm.TabCtr4.Tabs(2)
                                         frm.Cmblps.Text = "Kantor"
                                         PressKey(frm.Cmblps, Keys.A)
-                                        frm.Cmbjpk.Text = "Admin"
+                                        frm.Cmbjpk.Text = "Personalia"
                                         frm.tboxket.Text = "Sehat"
                                         For Each rbtn As RadioButton In {frm.Rbtshift1, frm.Rbtrotasi1, frm.Rbtlembur1, frm.Rbtkerjamlm2, frm.Rbtperjalanan1, frm.Rbtditempatkan2}
                                             rbtn.Checked = True
@@ -633,6 +633,16 @@ Public Class PersonnelJobsTests
             Assert.AreEqual("Medan 1990-05-06 T6S Kantor 1 T6 Ayah T6 Ibu T6 HRD 1 1 T6D T6J T6B", ExecIn(StrdbPersonalia, "select concat_ws(' ', tmplahir, tgl_lhr, pend_thr, lingk_pekerjaan, kerja_shift, nm_ayah, nm_ibu, intv, pelamar, sts_kywn, cd_dep, cd_jab, cd_bagian) from apk_pribadi where branch=@p0 and nik=@p1", strgbra, strnik))
             Assert.AreEqual("SMA 2005 2008 SMA T6", ExecIn(StrdbPersonalia, "select concat_ws(' ', pend, drpen, samppen, nm_pend) from apk_pformal where branch=@p0 and nik=@p1", strgbra, strnik))
             Assert.AreEqual("Inggris", ExecIn(StrdbPersonalia, "select bahasa from apk_pbahasa where branch=@p0 and nik=@p1", strgbra, strnik))
+            ' Read back, marked moved (Mutasi) with a new interviewer: Save writes both.
+            frm.TBoxNik.Text = strnik.ToString
+            Assert.IsEmpty(Messages(Sub() PressKey(frm.TBoxNik, Keys.Enter)))
+            frm.TabCtrl.ActiveTab = frm.TabCtrl.Tabs(6)
+            frm.rbtnpelamar4.PerformClick()
+            frm.tboxwawancara.Text = "T6 HRD2"
+            PressKey(frm.tboxwawancara, Keys.A)
+            texts = ClickTool(frm, "save")
+            Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+            Assert.AreEqual("4 T6 HRD2", ExecIn(StrdbPersonalia, "select concat_ws(' ', pelamar, intv) from apk_pribadi where branch=@p0 and nik=@p1", strgbra, strnik))
             frm.Close()
         Finally
             ClearApplicant()
