@@ -148,10 +148,9 @@ Partial Public Class FrmInvPersediaanPrint
 
             If blnfound = False Then
                 If count = 1 Then
-                    ' Only the first master record of a section builds the heading rows. From the
-                    ' second record on, the search above stops at the heading row keyed "TLD", and
-                    ' the record is added there. The numbered "1. TLD" row therefore carries at
-                    ' most the first record.
+                    ' Only the first master record of a section builds the heading rows. The
+                    ' heading row has no key, so from the second record on the search above stops
+                    ' at the numbered "1. TLD" row keyed "TLD", and the record is added there.
                     drPr = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow
                     drPr(0) = strcompany
                     drPr(1) = strperiod
@@ -169,7 +168,7 @@ Partial Public Class FrmInvPersediaanPrint
                     drpr(1) = strperiod
                     drpr(2) = CboBra.Text
                     drpr(18) = 0
-                    drpr(3) = "TLD"
+                    drpr(3) = ""
                     drpr(4) = "## S E V   -   T L D "
                     drpr(17) = "## S E V   -   T L D "
 
@@ -216,8 +215,8 @@ Partial Public Class FrmInvPersediaanPrint
         Loop
         ' The total row is added only when the section had at least one master row.
         If count > 0 Then
-            ' The total row reuses key "TLD" but comes after the heading row, so every later
-            ' lookup by key still stops at the heading row. This row holds only labels.
+            ' The total row reuses key "TLD" but comes after the numbered row, so every later
+            ' lookup by key still stops at the numbered row. This row holds only labels.
             drpr = DSLapInventory1.Tables("DtPersediaanGlobal").NewRow
             drpr(0) = strcompany
             drpr(1) = strperiod
@@ -272,7 +271,7 @@ Partial Public Class FrmInvPersediaanPrint
 
 
             ' Same accumulation as the TLD pass, keyed "SD"; from the second record on, records
-            ' add into the SD heading row.
+            ' add into the numbered SD row.
             blnfound = False
             For Each dr In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                 If dr(3).ToString.Trim = "SD" Then
@@ -306,7 +305,7 @@ Partial Public Class FrmInvPersediaanPrint
                     drpr(1) = strperiod
                     drpr(2) = CboBra.Text
                     drpr(18) = 0
-                    drpr(3) = "SD"
+                    drpr(3) = ""
                     drpr(4) = "## S E V   -   S D "
                     drpr(17) = "## S E V   -   S D "
 
@@ -402,8 +401,8 @@ Partial Public Class FrmInvPersediaanPrint
                 DtSev.Rows.Add(drpr)
             End If
 
-            ' Same accumulation keyed "RS"; from the second record on, records add into the RS
-            ' heading row.
+            ' Same accumulation keyed "RS"; from the second record on, records add into the
+            ' numbered RS row.
             blnfound = False
             For Each dr In DSLapInventory1.Tables("DtPersediaanGlobal").Rows
                 If dr(3).ToString.Trim = "RS" Then
@@ -437,7 +436,7 @@ Partial Public Class FrmInvPersediaanPrint
                     drpr(1) = strperiod
                     drpr(2) = CboBra.Text
                     drpr(18) = 0
-                    drpr(3) = "RS"
+                    drpr(3) = ""
                     drpr(4) = "## S E V   -   R S "
                     drpr(17) = "## S E V   -   R S "
 
