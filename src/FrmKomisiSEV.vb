@@ -1180,7 +1180,7 @@ Public Class FrmKomisiSEV
         Select Case e.KeyCode
             Case Keys.Enter
             Case Else
-                If CEdtJlh.Value <> OldDecJlh Then
+                If CEdtModal.Value <> OldDecModal Then
                     If (NorneMexMod.intCreate = 1 And boobaru = True) Or (NorneMexMod.intEdit = 1 And (boobaru = False And OldStrdst <> "006")) Then
                         TBarM.Tools.Item(1).SharedProps.Enabled = True
                     End If

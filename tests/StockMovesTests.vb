@@ -295,6 +295,23 @@ Public Class StockMovesTests
                        Function() Exec("SELECT saldo FROM master_sev_tld WHERE msisdn='0811000111'"), 100000D, 150000D, 0D)
     End Sub
 
+    ''' <summary>Commission WOS.1 of 100,000 to TLD 0811000111, edited in its cost alone, saves the
+    ''' new cost.</summary>
+    <Test>
+    Public Sub CommissionEditedInItsCostAloneSavesIt()
+        Dim frm As FrmKomisiSEV = OpenScreen(Of FrmKomisiSEV)("komisisev")
+        PressKey(frm.TBoxNo, Keys.Enter)
+        frm.CboDari.Text = "Pemasok Satu"
+        frm.RBtn1.Checked = True
+        frm.CBOMSIDNKe.Text = "0811000111"
+        frm.CEdtJlh.Value = 100000
+        SaveEditDelete(frm, "trhsrnefb", Sub()
+                                             frm.CEdtModal.Value = 0.95D
+                                             PressKey(frm.CEdtModal, Keys.D5)
+                                         End Sub,
+                       Function() Exec("SELECT modal FROM trhsrnefb WHERE branch='01'"), 0D, 0.95D, Nothing)
+    End Sub
+
     ''' <summary>Goods issue WKB.1 (type 002) took 3 of P001's 10 at L01; an invoice of type 007 on
     ''' it, its line picked from the issue, leaves the stock at 7 when saved and when deleted.</summary>
     <Test>
