@@ -426,9 +426,9 @@ Public Class FrmCheckSEV
             End While
             Excrd.Close()
             RTBox.Clear()
-            ' Unit sales per date, dealer and reload amount. The date is filtered in code because
-            ' the query groups on the raw date value.
-            mySQL = "SELECT `Transaction Date:` as `DATE`,`From Dealer MSISDN:` as `INITIATOR_MSISDN`,`Reload Amount:` as `DENOMINATION`,SUM(`No of Units:`) as `AMOUNT` FROM [Sheet1$] where `No of Units:`>0 GROUP BY `Transaction Date:`,`From Dealer MSISDN:`,`Reload Amount:` ORDER BY `Transaction Date:`,`From Dealer MSISDN:`,`Reload Amount:`"
+            ' Complete unit sales per date, dealer and reload amount. The date is filtered in code
+            ' because the query groups on the raw date value.
+            mySQL = "SELECT `Transaction Date:` as `DATE`,`From Dealer MSISDN:` as `INITIATOR_MSISDN`,`Reload Amount:` as `DENOMINATION`,SUM(`No of Units:`) as `AMOUNT` FROM [Sheet1$] where `Transaction Status:` ='Complete' and `No of Units:`>0 GROUP BY `Transaction Date:`,`From Dealer MSISDN:`,`Reload Amount:` ORDER BY `Transaction Date:`,`From Dealer MSISDN:`,`Reload Amount:`"
 
             Excmd = New OleDb.OleDbCommand(mySQL, ExclConn)
             Excmd.CommandTimeout = 10000
@@ -463,8 +463,8 @@ Public Class FrmCheckSEV
             End While
             Excrd.Close()
 
-            ' Zero-unit rows summed per parent dealer, each giving one SALDO line.
-            mySQL = "SELECT `Transaction Date:` as `DATE`,`From Dealer MSISDN:` AS parent,SUM(`Reload Amount:`) as `AMOUNT` FROM [Sheet1$] where `No of Units:`= 0 GROUP BY `Transaction Date:`,`From Dealer Name:`,`From Dealer MSISDN:` ORDER BY `Transaction Date:`,`From Dealer MSISDN:`"
+            ' Complete zero-unit rows summed per parent dealer, each giving one SALDO line.
+            mySQL = "SELECT `Transaction Date:` as `DATE`,`From Dealer MSISDN:` AS parent,SUM(`Reload Amount:`) as `AMOUNT` FROM [Sheet1$] where `Transaction Status:` ='Complete' and `No of Units:`= 0 GROUP BY `Transaction Date:`,`From Dealer Name:`,`From Dealer MSISDN:` ORDER BY `Transaction Date:`,`From Dealer MSISDN:`"
 
             Excmd = New OleDb.OleDbCommand(mySQL, ExclConn)
             Excmd.CommandTimeout = 10000
