@@ -1598,14 +1598,14 @@ Partial Public Class FrmMasuk
                         awal = cns_product.Split(";")
                         ' Only the first two parts of the key are used.
                         If awal.Count >= 2 Then
-                            rtb.AppendText(" update master_stock_detail1 set `qty`=" & cns_qty & " where `branch`='" & MySqlHelper.EscapeString(strcab) & "' and `product`='" & MySqlHelper.EscapeString(awal(1)) & "' and `msisdn`='" & MySqlHelper.EscapeString(awal(0)) & "'; " & vbNewLine)
+                            rtb.AppendText(" update master_stock_detail1 set `qty`=" & cns_qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where `branch`='" & MySqlHelper.EscapeString(strcab) & "' and `product`='" & MySqlHelper.EscapeString(awal(1)) & "' and `msisdn`='" & MySqlHelper.EscapeString(awal(0)) & "'; " & vbNewLine)
                         End If
                     Else
                         ' The record is matched by location, product and colli taken from the row.
                         ' These are the values stored when the row was first created, so one
                         ' product seen at several locations puts its whole balance on that first
                         ' location's record.
-                        rtb.AppendText(" update master_stock_detail set `qty`=" & cns_qty & " where `branch`='" & MySqlHelper.EscapeString(strcab) & "' and `location`='" & MySqlHelper.EscapeString(cns_lokasi) & "' and `product`='" & MySqlHelper.EscapeString(cns_product) & "' and `colli`='" & MySqlHelper.EscapeString(cns_colly) & "'; " & vbNewLine)
+                        rtb.AppendText(" update master_stock_detail set `qty`=" & cns_qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where `branch`='" & MySqlHelper.EscapeString(strcab) & "' and `location`='" & MySqlHelper.EscapeString(cns_lokasi) & "' and `product`='" & MySqlHelper.EscapeString(cns_product) & "' and `colli`='" & MySqlHelper.EscapeString(cns_colly) & "'; " & vbNewLine)
                     End If
                 End If
             Next
@@ -1628,7 +1628,7 @@ Partial Public Class FrmMasuk
                 cns_bayar = rowx(16)
                 ' tld rows set master_sev_tld.saldo by msisdn.
                 If rowx(4) = "tld" Then
-                    rtb.Text = rtb.Text & " update master_sev_tld set `saldo`=" & cns_qty & " where `branch`='" & MySqlHelper.EscapeString(strcab) & "' and `msisdn`='" & MySqlHelper.EscapeString(cns_product) & "'; " & vbNewLine
+                    rtb.Text = rtb.Text & " update master_sev_tld set `saldo`=" & cns_qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where `branch`='" & MySqlHelper.EscapeString(strcab) & "' and `msisdn`='" & MySqlHelper.EscapeString(cns_product) & "'; " & vbNewLine
                 End If
             Next
             ' These saldo batches have no local catch. A failure in the tld batch skips the sd and
@@ -1645,7 +1645,7 @@ Partial Public Class FrmMasuk
                 cns_bayar = rowx(16)
                 ' sd rows set master_sev_sd.saldo by msisdn.
                 If rowx(4) = "sd" Then
-                    rtb.Text = rtb.Text & " update master_sev_sd set `saldo`=" & cns_qty & " where `branch`='" & MySqlHelper.EscapeString(strcab) & "' and `msisdn`='" & MySqlHelper.EscapeString(cns_product) & "'; " & vbNewLine
+                    rtb.Text = rtb.Text & " update master_sev_sd set `saldo`=" & cns_qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where `branch`='" & MySqlHelper.EscapeString(strcab) & "' and `msisdn`='" & MySqlHelper.EscapeString(cns_product) & "'; " & vbNewLine
                 End If
             Next
             If rtb.Text <> "" Then
@@ -1660,7 +1660,7 @@ Partial Public Class FrmMasuk
                 cns_bayar = rowx(16)
                 ' rs rows set master_sev_rs.saldo by msisdn.
                 If rowx(4) = "rs" Then
-                    rtb.Text = rtb.Text & " update master_sev_rs set `saldo`=" & cns_qty & " where `branch`='" & MySqlHelper.EscapeString(strcab) & "' and `msisdn`='" & MySqlHelper.EscapeString(cns_product) & "'; " & vbNewLine
+                    rtb.Text = rtb.Text & " update master_sev_rs set `saldo`=" & cns_qty.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where `branch`='" & MySqlHelper.EscapeString(strcab) & "' and `msisdn`='" & MySqlHelper.EscapeString(cns_product) & "'; " & vbNewLine
                 End If
             Next
             If rtb.Text <> "" Then

@@ -381,6 +381,23 @@ Public Class StockMovesTests
         Assert.AreEqual(2.5D, Stock("P001"))
     End Sub
 
+    ''' <summary>Rekon Stok where a comma is the decimal separator writes the stock of P001 (2.5 in)
+    ''' and the TLD's saldo, and says only that it is done.</summary>
+    <Test>
+    Public Sub StockReconciliationWritesOnACommaDecimalCulture()
+        Dim frm As FrmMasuk = NewGoodsIn("Gudang L01")
+        AddLine(frm.DTMasuk, "P001", 2.5D, "Harga", 900D)
+        ClickDone(frm, "save", "telah disimpan")
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("id-ID")
+        Try
+            Assert.AreEqual({": Rekon Stok selesai"}, Messages(Sub() frm.BtnRekon.PerformClick()))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.AreEqual(2.5D, Stock("P001"))
+    End Sub
+
     ''' <summary>A saved goods-in line of P001, serialized, with its serials 93001 and 93002 chosen,
     ''' deleted with the Delete key takes its serials with it.</summary>
     <Test>
