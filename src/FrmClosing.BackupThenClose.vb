@@ -73,8 +73,8 @@ Partial Public Class FrmClosing
             BtnOk.Enabled = False
 
             Try
-                ' Marks the chosen period closed ('C'). A failure here is swallowed and the rest
-                ' of the closing still runs.
+                ' Marks the chosen period closed ('C'). A failure here is passed on to the
+                ' "Closing Gagal" message, so the carry-forward and purges below do not run.
                 sqlstr = "UPDATE `master_periode` SET `user_update`=@usr,`grpu`=@grp,`status`='C' " _
                         & "WHERE `branch`=@bra and `year`=@yr and " _
                         & "`month`=@ms"
@@ -91,7 +91,7 @@ Partial Public Class FrmClosing
 
 
             Catch ex As Exception
-
+                Throw
             End Try
 
             Dim ok As Boolean = False
@@ -142,19 +142,21 @@ Partial Public Class FrmClosing
                 ' Rows with every quantity at zero are dropped first, so the carry-forward below
                 ' does not touch them. The stock aging and serial purge near the end relies on
                 ' this removal.
-                sqlstr = "DELETE FROM `master_stock_branch` WHERE `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0; "
-                sqlstr = sqlstr + " DELETE FROM `master_stock_detail` WHERE `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0; "
+                sqlstr = "DELETE FROM `master_stock_branch` WHERE `branch`=@bra AND `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0; "
+                sqlstr = sqlstr + " DELETE FROM `master_stock_detail` WHERE `branch`=@bra AND `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0; "
                 cmd = New MySqlCommand(sqlstr, con)
+                cmd.Parameters.AddWithValue("@bra", strgbra)
                 cmd.ExecuteNonQuery()
 
                 ' The new opening balance is bbq = qty + qop. For example qty 10 and qop 2 give
                 ' bbq 12. The mutation balance is carried over the same way.
-                sqlstr = "UPDATE `master_stock_branch` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`qty`+`qop`,`bbq_mutasi`=`qty_mutasi` WHERE `bbq`>0 OR `qty`>0 OR `bbq_mutasi`>0 OR `qty_mutasi`>0; "
-                sqlstr = sqlstr & " UPDATE `master_stock_detail` SET `user_update`=@usr,`grpu`=@grp,`eop`=1,`bbq`=`qty`+`qop`,`bbq_mutasi`=`qty_mutasi` WHERE `bbq`>0 OR `qty`>0 OR `bbq_mutasi`>0 OR `qty_mutasi`>0; "
+                sqlstr = "UPDATE `master_stock_branch` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`qty`+`qop`,`bbq_mutasi`=`qty_mutasi` WHERE `branch`=@bra AND (`bbq`>0 OR `qty`>0 OR `bbq_mutasi`>0 OR `qty_mutasi`>0); "
+                sqlstr = sqlstr & " UPDATE `master_stock_detail` SET `user_update`=@usr,`grpu`=@grp,`eop`=1,`bbq`=`qty`+`qop`,`bbq_mutasi`=`qty_mutasi` WHERE `branch`=@bra AND (`bbq`>0 OR `qty`>0 OR `bbq_mutasi`>0 OR `qty_mutasi`>0); "
 
                 cmd = New MySqlCommand(sqlstr, con)
                 cmd.Parameters.AddWithValue("@usr", strusr)
                 cmd.Parameters.AddWithValue("@grp", strgrp)
+                cmd.Parameters.AddWithValue("@bra", strgbra)
                 cmd.ExecuteNonQuery()
 
                 ' Clears the eop flag that the detail update above set. No stock detail row stays
@@ -167,21 +169,22 @@ Partial Public Class FrmClosing
                 cmd.ExecuteNonQuery()
 
             Catch myerror As Exception
-
+                Throw
             End Try
 
             Try
                 ' Service balances carry forward: the closing saldo becomes the opening bbq.
-                sqlstr = "UPDATE `master_sev_tld` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `bbq`>0 OR `saldo`>0; "
-                sqlstr = sqlstr & " UPDATE `master_sev_sd` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `bbq`>0 OR `saldo`>0; "
-                sqlstr = sqlstr & " UPDATE `master_sev_rs` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `bbq`>0 OR `saldo`>0; "
+                sqlstr = "UPDATE `master_sev_tld` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `branch`=@bra AND (`bbq`>0 OR `saldo`>0); "
+                sqlstr = sqlstr & " UPDATE `master_sev_sd` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `branch`=@bra AND (`bbq`>0 OR `saldo`>0); "
+                sqlstr = sqlstr & " UPDATE `master_sev_rs` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `branch`=@bra AND (`bbq`>0 OR `saldo`>0); "
                 cmd = New MySqlCommand(sqlstr, con)
                 cmd.Parameters.AddWithValue("@usr", strusr)
                 cmd.Parameters.AddWithValue("@grp", strgrp)
+                cmd.Parameters.AddWithValue("@bra", strgbra)
                 cmd.CommandTimeout = 1000
                 cmd.ExecuteNonQuery()
             Catch myerror As Exception
-
+                Throw
             End Try
             PgrBar.Value += 10
             PgrBar.Refresh()
@@ -224,12 +227,12 @@ Partial Public Class FrmClosing
             DR = cmd.ExecuteReader
             Do While DR.Read
                 nrurut = IIf(IsDBNull(DR!trno) = True, 0, DR!trno)
-                tgh = IIf(IsDBNull(DR.GetDecimal("tagihan")) = True, 0, DR.GetDecimal("tagihan"))
-                bay = IIf(IsDBNull(DR.GetDecimal("pembayaran")) = True, 0, DR.GetDecimal("pembayaran"))
-                qty = IIf(IsDBNull(DR.GetDecimal("qty")) = True, 0, DR.GetDecimal("qty"))
-                qty_del = IIf(IsDBNull(DR.GetDecimal("qty_del")) = True, 0, DR.GetDecimal("qty_del"))
-                qty_issue = IIf(IsDBNull(DR.GetDecimal("qty_issue")) = True, 0, DR.GetDecimal("qty_issue"))
-                qty_receive = IIf(IsDBNull(DR.GetDecimal("qty_receive")) = True, 0, DR.GetDecimal("qty_receive"))
+                tgh = If(IsDBNull(DR("tagihan")), 0D, DR.GetDecimal("tagihan"))
+                bay = If(IsDBNull(DR("pembayaran")), 0D, DR.GetDecimal("pembayaran"))
+                qty = If(IsDBNull(DR("qty")), 0D, DR.GetDecimal("qty"))
+                qty_del = If(IsDBNull(DR("qty_del")), 0D, DR.GetDecimal("qty_del"))
+                qty_issue = If(IsDBNull(DR("qty_issue")), 0D, DR.GetDecimal("qty_issue"))
+                qty_receive = If(IsDBNull(DR("qty_receive")), 0D, DR.GetDecimal("qty_receive"))
                 rw = dt3.NewRow
                 rw(0) = nrurut
                 ' The bill is settled when tagihan - pembayaran <= 0. For example 100 billed and
@@ -366,8 +369,8 @@ Partial Public Class FrmClosing
             dt3.Rows.Clear()
             Do While DR.Read
                 nrurut = IIf(IsDBNull(DR!trno) = True, 0, DR!trno)
-                qty = IIf(IsDBNull(DR.GetDecimal("qty")) = True, 0, DR.GetDecimal("qty"))
-                qty_del = IIf(IsDBNull(DR.GetDecimal("qty2")) = True, 0, DR.GetDecimal("qty2"))
+                qty = If(IsDBNull(DR("qty")), 0D, DR.GetDecimal("qty"))
+                qty_del = If(IsDBNull(DR("qty2")), 0D, DR.GetDecimal("qty2"))
                 rw = dt3.NewRow
                 rw(0) = nrurut
                 rw(1) = qty - qty_del 'qty - qty2
@@ -445,8 +448,8 @@ Partial Public Class FrmClosing
             dt3.Rows.Clear()
             Do While DR.Read
                 nrurut = IIf(IsDBNull(DR!trno) = True, 0, DR!trno)
-                qty = IIf(IsDBNull(DR.GetDecimal("qty")) = True, 0, DR.GetDecimal("qty"))
-                qty_del = IIf(IsDBNull(DR.GetDecimal("qty2")) = True, 0, DR.GetDecimal("qty2"))
+                qty = If(IsDBNull(DR("qty")), 0D, DR.GetDecimal("qty"))
+                qty_del = If(IsDBNull(DR("qty2")), 0D, DR.GetDecimal("qty2"))
                 rw = dt3.NewRow
                 rw(0) = nrurut
                 rw(1) = qty - qty_del 'qty - qty2
@@ -529,8 +532,8 @@ Partial Public Class FrmClosing
             dt3.Rows.Clear()
             Do While DR.Read
                 nrurut = IIf(IsDBNull(DR!trno) = True, 0, DR!trno)
-                qty = IIf(IsDBNull(DR.GetDecimal("qty_selisih")) = True, 0, DR.GetDecimal("qty_selisih"))
-                qty_del = IIf(IsDBNull(DR.GetDecimal("qty2")) = True, 0, DR.GetDecimal("qty2"))
+                qty = If(IsDBNull(DR("qty_selisih")), 0D, DR.GetDecimal("qty_selisih"))
+                qty_del = If(IsDBNull(DR("qty2")), 0D, DR.GetDecimal("qty2"))
                 rw = dt3.NewRow
                 rw(0) = nrurut
                 rw(1) = qty - qty_del 'qty - (qty2)
@@ -618,8 +621,8 @@ Partial Public Class FrmClosing
             dt3.Rows.Clear()
             Do While DR.Read
                 nrurut = IIf(IsDBNull(DR!trno) = True, 0, DR!trno)
-                qty = IIf(IsDBNull(DR.GetDecimal("sisax")) = True, 0, DR.GetDecimal("sisax"))
-                qty_del = IIf(IsDBNull(DR.GetDecimal("sisa")) = True, 0, DR.GetDecimal("sisa"))
+                qty = If(IsDBNull(DR("sisax")), 0D, DR.GetDecimal("sisax"))
+                qty_del = If(IsDBNull(DR("sisa")), 0D, DR.GetDecimal("sisa"))
                 rw = dt3.NewRow
                 rw(0) = nrurut
                 rw(1) = qty - qty_del 'saldo awal+minta1+minta2-(tarik+jual)-sisa

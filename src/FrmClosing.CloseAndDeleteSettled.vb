@@ -77,8 +77,8 @@ Partial Public Class FrmClosing
             BtnOk.Enabled = False
             Try
                 ' Sets the selected period (year in cell 1, month in cell 2) to 'C' and records
-                ' the user and group. A failure here is swallowed, so the reopen and carry-forward
-                ' below still run.
+                ' the user and group. A failure here is passed on to the "Closing Gagal" message,
+                ' so the reopen and carry-forward below do not run.
                 StrSql = "UPDATE `master_periode` SET `user_update`=@usr,`grpu`=@grp,`status`='C' WHERE `branch`=@branch and `year`=@year and `month`=@month"
                 scmd = New MySqlCommand(StrSql, cn)
                 scmd.Parameters.AddWithValue("@usr", strusr)
@@ -88,7 +88,7 @@ Partial Public Class FrmClosing
                 scmd.Parameters.AddWithValue("@month", CboPeriode.ActiveRow.Cells(2).Value)
                 scmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                Throw
             End Try
 
             Dim ada As Boolean = False
@@ -133,33 +133,37 @@ Partial Public Class FrmClosing
                 scmd.Parameters.AddWithValue("@month", Nb)
                 scmd.ExecuteNonQuery()
             End If
-            ' One Try covers all five stock statements. If one fails, the rest of this block is
-            ' skipped without a message and the closing carries on.
+            ' One Try covers all five stock statements. If one fails, its error is passed on to
+            ' the "Closing Gagal" message and the closing stops.
             Try
                 ' Stock rows whose four quantity columns are all zero are removed before the
-                ' carry-forward. None of these stock statements has a branch condition, so they
-                ' act on the rows of every branch in the table.
-                StrSql = "DELETE FROM `master_stock_branch` WHERE `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0"
+                ' carry-forward. These stock statements keep to the branch being closed, so the
+                ' rows of other branches are left as they are.
+                StrSql = "DELETE FROM `master_stock_branch` WHERE `branch`=@branch AND `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0"
                 scmd = New MySqlCommand(StrSql, cn)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
-                StrSql = "DELETE FROM `master_stock_detail` WHERE `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0"
+                StrSql = "DELETE FROM `master_stock_detail` WHERE `branch`=@branch AND `bbq`=0 AND `qty`=0 AND `qop`=0 AND `qfop`=0"
                 scmd = New MySqlCommand(StrSql, cn)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
                 ' Carry-forward: the current qty becomes the opening balance bbq. For example, qty
                 ' 12 and bbq 5 give bbq 12. Rows where neither bbq nor qty is above zero keep
                 ' their values.
-                StrSql = "UPDATE `master_stock_branch` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`qty` WHERE `bbq`>0 OR `qty`>0"
+                StrSql = "UPDATE `master_stock_branch` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`qty` WHERE `branch`=@branch AND (`bbq`>0 OR `qty`>0)"
                 scmd = New MySqlCommand(StrSql, cn)
                 scmd.Parameters.AddWithValue("@usr", strusr)
                 scmd.Parameters.AddWithValue("@grp", strgrp)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
                 ' eop is raised to 1 together with the carry-forward and cleared by the next
                 ' statement. Anything that reads these rows during this update sees eop=1, and no
                 ' detail row is left at eop=1 once the block ends.
-                StrSql = "UPDATE `master_stock_detail` SET `user_update`=@usr,`grpu`=@grp,`eop`=1,`bbq`=`qty` WHERE `bbq`>0 OR `qty`>0"
+                StrSql = "UPDATE `master_stock_detail` SET `user_update`=@usr,`grpu`=@grp,`eop`=1,`bbq`=`qty` WHERE `branch`=@branch AND (`bbq`>0 OR `qty`>0)"
                 scmd = New MySqlCommand(StrSql, cn)
                 scmd.Parameters.AddWithValue("@usr", strusr)
                 scmd.Parameters.AddWithValue("@grp", strgrp)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
                 ' This clears eop on every detail row that has it set, not only on the rows raised
                 ' just above.
@@ -169,29 +173,32 @@ Partial Public Class FrmClosing
                 scmd.Parameters.AddWithValue("@grp", strgrp)
                 scmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                Throw
             End Try
             ' Service balances carry forward the same way: saldo becomes the opening bbq. As in
-            ' the stock block, one Try covers all three tables, and none of these statements
-            ' filters by branch.
+            ' the stock block, one Try covers all three tables, and each statement keeps to the
+            ' branch being closed.
             Try
-                StrSql = "UPDATE `master_sev_tld` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `bbq`>0 OR `saldo`>0"
+                StrSql = "UPDATE `master_sev_tld` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `branch`=@branch AND (`bbq`>0 OR `saldo`>0)"
                 scmd = New MySqlCommand(StrSql, cn)
                 scmd.Parameters.AddWithValue("@usr", strusr)
                 scmd.Parameters.AddWithValue("@grp", strgrp)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
-                StrSql = "UPDATE `master_sev_sd` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `bbq`>0 OR `saldo`>0"
+                StrSql = "UPDATE `master_sev_sd` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `branch`=@branch AND (`bbq`>0 OR `saldo`>0)"
                 scmd = New MySqlCommand(StrSql, cn)
                 scmd.Parameters.AddWithValue("@usr", strusr)
                 scmd.Parameters.AddWithValue("@grp", strgrp)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
-                StrSql = "UPDATE `master_sev_rs` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `bbq`>0 OR `saldo`>0"
+                StrSql = "UPDATE `master_sev_rs` SET `user_update`=@usr,`grpu`=@grp,`bbq`=`saldo` WHERE `branch`=@branch AND (`bbq`>0 OR `saldo`>0)"
                 scmd = New MySqlCommand(StrSql, cn)
                 scmd.Parameters.AddWithValue("@usr", strusr)
                 scmd.Parameters.AddWithValue("@grp", strgrp)
+                scmd.Parameters.AddWithValue("@branch", strgbra)
                 scmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                Throw
             End Try
 
             ' Progress reaches 5 after the period switch and grows by 10 at each marker, so it
@@ -477,10 +484,10 @@ Partial Public Class FrmClosing
             sdr = scmd.ExecuteReader
             While sdr.Read
                 ntrno = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
-                bayarx = IIf(IsDBNull(sdr.GetDecimal("tagihan")), 0, sdr.GetDecimal("tagihan"))
-                tagihanx = IIf(IsDBNull(sdr.GetDecimal("pembayaran")), 0, sdr.GetDecimal("pembayaran"))
-                qtyx = IIf(IsDBNull(sdr.GetDecimal("qty")), 0, sdr.GetDecimal("qty"))
-                deltx = IIf(IsDBNull(sdr.GetDecimal("qty_del")), 0, sdr.GetDecimal("qty_del"))
+                bayarx = If(IsDBNull(sdr("tagihan")), 0D, sdr.GetDecimal("tagihan"))
+                tagihanx = If(IsDBNull(sdr("pembayaran")), 0D, sdr.GetDecimal("pembayaran"))
+                qtyx = If(IsDBNull(sdr("qty")), 0D, sdr.GetDecimal("qty"))
+                deltx = If(IsDBNull(sdr("qty_del")), 0D, sdr.GetDecimal("qty_del"))
                 If bayarx - tagihanx = 0 And qtyx - deltx = 0 Then
                     rb = temp.NewRow
                     rb(0) = ntrno
@@ -704,8 +711,8 @@ Partial Public Class FrmClosing
             While sdr.Read
                 ntrno = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
 
-                qtyx = IIf(IsDBNull(sdr.GetDecimal("qty")), 0, sdr.GetDecimal("qty"))
-                deltx = IIf(IsDBNull(sdr.GetDecimal("qty2")), 0, sdr.GetDecimal("qty2"))
+                qtyx = If(IsDBNull(sdr("qty")), 0D, sdr.GetDecimal("qty"))
+                deltx = If(IsDBNull(sdr("qty2")), 0D, sdr.GetDecimal("qty2"))
 
                 r = temp.NewRow
                 r(0) = ntrno
@@ -850,8 +857,8 @@ Partial Public Class FrmClosing
             While sdr.Read
                 ntrno = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
 
-                qtyx = IIf(IsDBNull(sdr.GetDecimal("qty")), 0, sdr.GetDecimal("qty"))
-                deltx = IIf(IsDBNull(sdr.GetDecimal("qty2")), 0, sdr.GetDecimal("qty2"))
+                qtyx = If(IsDBNull(sdr("qty")), 0D, sdr.GetDecimal("qty"))
+                deltx = If(IsDBNull(sdr("qty2")), 0D, sdr.GetDecimal("qty2"))
 
                 r = temp.NewRow
                 r(0) = ntrno
@@ -988,8 +995,8 @@ Partial Public Class FrmClosing
                         sdr = scmd.ExecuteReader
                         While sdr.Read
                             mm = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
-                            invoicex = IIf(IsDBNull(sdr.GetDecimal("tagihan")), 0, sdr.GetDecimal("tagihan"))
-                            nerimax = IIf(IsDBNull(sdr.GetDecimal("penerimaan")), 0, sdr.GetDecimal("penerimaan"))
+                            invoicex = If(IsDBNull(sdr("tagihan")), 0D, sdr.GetDecimal("tagihan"))
+                            nerimax = If(IsDBNull(sdr("penerimaan")), 0D, sdr.GetDecimal("penerimaan"))
                             If invoicex - nerimax = 0 Then
                                 r = temp2.NewRow
                                 r(0) = mm
@@ -1126,8 +1133,8 @@ Partial Public Class FrmClosing
             While sdr.Read
                 ntrno = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
 
-                qtyx = IIf(IsDBNull(sdr.GetDecimal("qty_selisih")), 0, sdr.GetDecimal("qty_selisih"))
-                deltx = IIf(IsDBNull(sdr.GetDecimal("qty2")), 0, sdr.GetDecimal("qty2"))
+                qtyx = If(IsDBNull(sdr("qty_selisih")), 0D, sdr.GetDecimal("qty_selisih"))
+                deltx = If(IsDBNull(sdr("qty2")), 0D, sdr.GetDecimal("qty2"))
 
                 r = temp.NewRow
                 r(0) = ntrno
@@ -1250,8 +1257,8 @@ Partial Public Class FrmClosing
                         sdr = scmd.ExecuteReader
                         While sdr.Read
                             mm = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
-                            invoicex = IIf(IsDBNull(sdr.GetDecimal("tagihan")), 0, sdr.GetDecimal("tagihan"))
-                            nerimax = IIf(IsDBNull(sdr.GetDecimal("penerimaan")), 0, sdr.GetDecimal("penerimaan"))
+                            invoicex = If(IsDBNull(sdr("tagihan")), 0D, sdr.GetDecimal("tagihan"))
+                            nerimax = If(IsDBNull(sdr("penerimaan")), 0D, sdr.GetDecimal("penerimaan"))
                             If invoicex - nerimax = 0 Then
                                 r = temp2.NewRow
                                 r(0) = mm
@@ -1381,8 +1388,8 @@ Partial Public Class FrmClosing
             While sdr.Read
                 ntrno = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
 
-                qtyx = IIf(IsDBNull(sdr.GetDecimal("sisax")), 0, sdr.GetDecimal("sisax"))
-                deltx = IIf(IsDBNull(sdr.GetDecimal("sisa")), 0, sdr.GetDecimal("sisa"))
+                qtyx = If(IsDBNull(sdr("sisax")), 0D, sdr.GetDecimal("sisax"))
+                deltx = If(IsDBNull(sdr("sisa")), 0D, sdr.GetDecimal("sisa"))
 
                 r = temp.NewRow
                 r(0) = ntrno
@@ -1445,8 +1452,8 @@ Partial Public Class FrmClosing
                         sdr = scmd.ExecuteReader
                         While sdr.Read
                             mm = IIf(IsDBNull(sdr("trno")), 0, sdr("trno"))
-                            invoicex = IIf(IsDBNull(sdr.GetDecimal("tagihan")), 0, sdr.GetDecimal("tagihan"))
-                            nerimax = IIf(IsDBNull(sdr.GetDecimal("penerimaan")), 0, sdr.GetDecimal("penerimaan"))
+                            invoicex = If(IsDBNull(sdr("tagihan")), 0D, sdr.GetDecimal("tagihan"))
+                            nerimax = If(IsDBNull(sdr("penerimaan")), 0D, sdr.GetDecimal("penerimaan"))
                             If invoicex - nerimax = 0 Then
                                 r = temp2.NewRow
                                 r(0) = mm

@@ -232,7 +232,7 @@ Public Class FrmPJSlsGPPrint
 
                 RowT = DtProductPrc.NewRow
                 RowT(0) = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
-                RowT(1) = strdate : RowT(2) = IIf(IsDBNull(DReader.GetDecimal("hrg_modal")), 0, DReader.GetDecimal("hrg_modal"))
+                RowT(1) = strdate : RowT(2) = IIf(IsDBNull(DReader.Item("hrg_modal")), 0, DReader.Item("hrg_modal"))
                 RowT(3) = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                 DtProductPrc.Rows.Add(RowT)
             Loop
@@ -443,16 +443,19 @@ Public Class FrmPJSlsGPPrint
     End Sub
 
     ''' <summary>
-    ''' Changes only the display format. The Dtp values and DtPeriod stay as they are.
+    ''' Changes the display format and rebuilds DtPeriod for the mode through Dtp2_ValueChanged. The
+    ''' Dtp values stay as they are.
     ''' </summary>
     Private Sub RBtn1_Click(sender As System.Object, e As System.EventArgs) Handles RBtn1.Click
         Dtp1.CustomFormat = "MMM yyyy"
         Dtp2.CustomFormat = "MMM yyyy"
+        Dtp2_ValueChanged(sender, e)
     End Sub
 
     Private Sub RBtn2_Click(sender As System.Object, e As System.EventArgs) Handles RBtn2.Click
         Dtp1.CustomFormat = "dd MMM yyyy"
         Dtp2.CustomFormat = "dd MMM yyyy"
+        Dtp2_ValueChanged(sender, e)
     End Sub
 
     ''' <summary>
@@ -511,8 +514,9 @@ Public Class FrmPJSlsGPPrint
     End Sub
 
     ''' <summary>
-    ''' Rebuilds DtPeriod the same way as Dtp1_ValueChanged, without touching Dtp1. Errors here are
-    ''' shown in a message box.
+    ''' Rebuilds DtPeriod the same way as Dtp1_ValueChanged, without touching Dtp1, except that the
+    ''' yearly months run on into Dtp2's year: Nov 2013 to Feb 2014 gives 201311 to 201402. Errors
+    ''' here are shown in a message box.
     ''' </summary>
     Private Sub Dtp2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles Dtp2.ValueChanged
         Try
@@ -531,9 +535,9 @@ Public Class FrmPJSlsGPPrint
             Dim i As Integer
             If RBtn1.Checked Then
                 If Dtp2.Value.ToString("yyyyMM") >= Dtp1.Value.ToString("yyyyMM") Then
-                    For i = Dtp1.Value.Month To Dtp2.Value.Month
+                    For i = 0 To (Dtp2.Value.Year - Dtp1.Value.Year) * 12 + Dtp2.Value.Month - Dtp1.Value.Month
                         RowT = DtPeriod.NewRow
-                        RowT(0) = Dtp1.Value.Year & Microsoft.VisualBasic.Right("0" & i, 2) : RowT(1) = branch.Trim & RowT(0) : DtPeriod.Rows.Add(RowT)
+                        RowT(0) = Dtp1.Value.AddMonths(i).ToString("yyyyMM") : RowT(1) = branch.Trim & RowT(0) : DtPeriod.Rows.Add(RowT)
                     Next
                     GrdPeriod.Refresh()
                 Else
@@ -671,11 +675,11 @@ Public Class FrmPJSlsGPPrint
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
                             tidx = IIf(IsDBNull(DReader.Item("category")), 0, DReader.Item("category"))
-                            tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
-                            tdiskpersen = IIf(IsDBNull(DReader.GetDecimal("disc")), 0, DReader.GetDecimal("disc"))
-                            tdiskC = IIf(IsDBNull(DReader.GetDecimal("disca")), 0, DReader.GetDecimal("disca"))
-                            tharga = IIf(IsDBNull(DReader.GetDecimal("price")), 0, DReader.GetDecimal("price"))
-                            thargagp = IIf(IsDBNull(DReader.GetDecimal("harga_modal")), 0, DReader.GetDecimal("harga_modal"))
+                            tQty = IIf(IsDBNull(DReader.Item("qty")), 0, DReader.Item("qty"))
+                            tdiskpersen = IIf(IsDBNull(DReader.Item("disc")), 0, DReader.Item("disc"))
+                            tdiskC = IIf(IsDBNull(DReader.Item("disca")), 0, DReader.Item("disca"))
+                            tharga = IIf(IsDBNull(DReader.Item("price")), 0, DReader.Item("price"))
+                            thargagp = IIf(IsDBNull(DReader.Item("harga_modal")), 0, DReader.Item("harga_modal"))
 
                             ' For type "014" a zero quantity counts as one unit, so price 5000,
                             ' disca 500 and qty 0 give 4500. Every other type uses qty * price -
@@ -796,11 +800,11 @@ Public Class FrmPJSlsGPPrint
 
                             strtype = IIf(IsDBNull(DReader.Item("type")), "", DReader.Item("type"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
-                            tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
-                            tdiskpersen = IIf(IsDBNull(DReader.GetDecimal("disc")), 0, DReader.GetDecimal("disc"))
-                            tdiskC = IIf(IsDBNull(DReader.GetDecimal("disca")), 0, DReader.GetDecimal("disca"))
-                            tharga = IIf(IsDBNull(DReader.GetDecimal("price")), 0, DReader.GetDecimal("price"))
-                            thargagp = IIf(IsDBNull(DReader.GetDecimal("harga_modal")), 0, DReader.GetDecimal("harga_modal"))
+                            tQty = IIf(IsDBNull(DReader.Item("qty")), 0, DReader.Item("qty"))
+                            tdiskpersen = IIf(IsDBNull(DReader.Item("disc")), 0, DReader.Item("disc"))
+                            tdiskC = IIf(IsDBNull(DReader.Item("disca")), 0, DReader.Item("disca"))
+                            tharga = IIf(IsDBNull(DReader.Item("price")), 0, DReader.Item("price"))
+                            thargagp = IIf(IsDBNull(DReader.Item("harga_modal")), 0, DReader.Item("harga_modal"))
                             If strtype = "014" Then
                                 If tQty <> 0 And tharga <> 0 Then
                                     tdiskQ = tQty * tharga - tdiskC
@@ -880,7 +884,7 @@ Public Class FrmPJSlsGPPrint
                             DateTemp = DReader.GetDateTime("trdate")
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
-                            tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
+                            tQty = IIf(IsDBNull(DReader.Item("qty")), 0, DReader.Item("qty"))
                             tdiskQ = 0
                             tidx = IIf(IsDBNull(DReader.Item("category")), 0, DReader.Item("category"))
                             thargamodal = 0
@@ -952,7 +956,7 @@ Public Class FrmPJSlsGPPrint
                             DateTemp = DReader.GetDateTime("trdate")
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
-                            tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
+                            tQty = IIf(IsDBNull(DReader.Item("qty")), 0, DReader.Item("qty"))
                             tdiskQ = 0
                             thargamodal = 0
                             tbulan = DateTemp.Month
@@ -1015,7 +1019,7 @@ Public Class FrmPJSlsGPPrint
                             DateTemp = DReader.GetDateTime("trdate")
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
-                            tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
+                            tQty = IIf(IsDBNull(DReader.Item("qty")), 0, DReader.Item("qty"))
                             tdiskQ = 0 : tQty = -tQty
                             tidx = IIf(IsDBNull(DReader.Item("category")), 0, DReader.Item("category"))
                             thargamodal = 0
@@ -1091,7 +1095,7 @@ Public Class FrmPJSlsGPPrint
                             DateTemp = DReader.GetDateTime("trdate")
                             strcab = IIf(IsDBNull(DReader.Item("branch")), "", DReader.Item("branch"))
                             strproduct = IIf(IsDBNull(DReader.Item("product")), "", DReader.Item("product"))
-                            tQty = IIf(IsDBNull(DReader.GetDecimal("qty")), 0, DReader.GetDecimal("qty"))
+                            tQty = IIf(IsDBNull(DReader.Item("qty")), 0, DReader.Item("qty"))
                             tdiskQ = 0 : tQty = -tQty
                             thargamodal = 0
                             tbulan = DateTemp.Month
