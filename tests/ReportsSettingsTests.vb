@@ -580,7 +580,7 @@ Public Class ReportsSettingsTests
     End Function
 
     <Test>
-    Public Sub SalesAndGPByYearListsTheMonthsOnIntoTheEndDatesYear()
+    Public Sub SalesAndGPListsThePeriodsOfItsModeAcrossTheYearEnd()
         Dim frm As FrmPJSlsGPPrint = OpenScreen(Of FrmPJSlsGPPrint)("lappjlslsgp")
         Try
             Assert.IsEmpty(Messages(Sub()
@@ -588,26 +588,11 @@ Public Class ReportsSettingsTests
                                         frm.Dtp2.Value = New Date(2026, 2, 10)
                                     End Sub))
             Assert.AreEqual({"202511", "202512", "202601", "202602"}, Periods(frm))
-        Finally
-            frm.Close()
-        End Try
-    End Sub
-
-    <Test>
-    Public Sub SalesAndGPSwitchedBetweenDailyAndYearlyListsThePeriodsOfTheMode()
-        Dim frm As FrmPJSlsGPPrint = OpenScreen(Of FrmPJSlsGPPrint)("lappjlslsgp")
-        Try
-            Assert.IsEmpty(Messages(Sub()
-                                        frm.RBtn2.PerformClick()
-                                        frm.Dtp1.Value = New Date(2026, 1, 10)
-                                        frm.Dtp2.Value = New Date(2026, 3, 20)
-                                    End Sub))
-            Assert.AreEqual({"202601"}, Periods(frm))
-            ' The same dates by year read every month; back by day, the start's month again.
-            Assert.IsEmpty(Messages(Sub() frm.RBtn1.PerformClick()))
-            Assert.AreEqual({"202601", "202602", "202603"}, Periods(frm))
+            ' The same dates by day read the start's month; back by year, every month again.
             Assert.IsEmpty(Messages(Sub() frm.RBtn2.PerformClick()))
-            Assert.AreEqual({"202601"}, Periods(frm))
+            Assert.AreEqual({"202511"}, Periods(frm))
+            Assert.IsEmpty(Messages(Sub() frm.RBtn1.PerformClick()))
+            Assert.AreEqual({"202511", "202512", "202601", "202602"}, Periods(frm))
         Finally
             frm.Close()
         End Try

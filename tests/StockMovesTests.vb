@@ -277,16 +277,22 @@ Public Class StockMovesTests
                        {750000D, 250000D}, {700000D, 300000D}, {1000000D, 0D})
     End Sub
 
-    ''' <summary>Commission WOS.1 of 100,000 from S01 to TLD 0811000111 raises its saldo; edited to
-    ''' 150,000 it follows; deleted, the saldo is back to 0.</summary>
-    <Test>
-    Public Sub CommissionMovesTheSaldo()
+    ''' <summary>Commission WOS.1 of 100,000 from Pemasok Satu to TLD 0811000111, not yet saved.</summary>
+    Private Function NewCommission() As FrmKomisiSEV
         Dim frm As FrmKomisiSEV = OpenScreen(Of FrmKomisiSEV)("komisisev")
         PressKey(frm.TBoxNo, Keys.Enter)
         frm.CboDari.Text = "Pemasok Satu"
         frm.RBtn1.Checked = True
         frm.CBOMSIDNKe.Text = "0811000111"
         frm.CEdtJlh.Value = 100000
+        Return frm
+    End Function
+
+    ''' <summary>Commission WOS.1 of 100,000 from S01 to TLD 0811000111 raises its saldo; edited to
+    ''' 150,000 it follows; deleted, the saldo is back to 0.</summary>
+    <Test>
+    Public Sub CommissionMovesTheSaldo()
+        Dim frm As FrmKomisiSEV = NewCommission()
         PressKey(frm.CEdtJlh, Keys.D0)
         SaveEditDelete(frm, "trhsrnefb", Sub()
                                              frm.CEdtJlh.Value = 150000
@@ -299,12 +305,7 @@ Public Class StockMovesTests
     ''' new cost.</summary>
     <Test>
     Public Sub CommissionEditedInItsCostAloneSavesIt()
-        Dim frm As FrmKomisiSEV = OpenScreen(Of FrmKomisiSEV)("komisisev")
-        PressKey(frm.TBoxNo, Keys.Enter)
-        frm.CboDari.Text = "Pemasok Satu"
-        frm.RBtn1.Checked = True
-        frm.CBOMSIDNKe.Text = "0811000111"
-        frm.CEdtJlh.Value = 100000
+        Dim frm As FrmKomisiSEV = NewCommission()
         SaveEditDelete(frm, "trhsrnefb", Sub()
                                              frm.CEdtModal.Value = 0.95D
                                              PressKey(frm.CEdtModal, Keys.D5)
